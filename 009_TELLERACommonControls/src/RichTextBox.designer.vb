@@ -1,0 +1,28 @@
+Partial Class RichTextBox
+    Inherits System.Windows.Forms.TextBox
+
+    'The control overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents tmrFocus As System.Windows.Forms.Timer
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.tmrFocus = New System.Windows.Forms.Timer(Me.components)
+        '
+        'tmrFocus
+        '
+        Me.tmrFocus.Interval = 10
+    End Sub
+End Class

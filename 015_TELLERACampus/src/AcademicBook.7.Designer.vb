@@ -1,0 +1,4 @@
+Partial Class AcademicBook
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,746 @@
+#Region "Imports Directives"
+Imports DataDynamics.ActiveReports
+Imports DataDynamics.ActiveReports.Document
+#End Region
+
+''' <summary>
+''' Summary description for rptUnaddressedPreferencesByUnit
+''' </summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class rptUnaddressedPreferencesByUnit
+	Inherits ActiveReport
+
+#Region " ActiveReports Designer generated code "
+
+  Public Sub New()
+		MyBase.New()
+
+		'This call is required by the ActiveReports Designer
+		InitializeComponent()
+  End Sub
+
+	'ActiveReports overrides Dispose to clean up the component list.
+	Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+		If disposing Then
+			If Not (components Is Nothing) Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(disposing)
+	End Sub
+
+	'NOTE: The following procedure is required by the ActiveReports Designer
+	'It can be modified using the ActiveReports Designer... 
+	'Do not modify it using the code editor.
+    Private WithEvents PageHeader As DataDynamics.ActiveReports.PageHeader
+    Private WithEvents Detail As DataDynamics.ActiveReports.Detail
+    Private WithEvents PageFooter As DataDynamics.ActiveReports.PageFooter
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(rptUnaddressedPreferencesByUnit))
+        Me.PageHeader = New DataDynamics.ActiveReports.PageHeader()
+        Me.lblCompanyName = New DataDynamics.ActiveReports.Label()
+        Me.lblReportName = New DataDynamics.ActiveReports.Label()
+        Me.lblCourseTitle = New DataDynamics.ActiveReports.Label()
+        Me.lblEvent = New DataDynamics.ActiveReports.Label()
+        Me.lblLocation = New DataDynamics.ActiveReports.Label()
+        Me.lblCourse = New DataDynamics.ActiveReports.Label()
+        Me.Label8 = New DataDynamics.ActiveReports.Label()
+        Me.Label9 = New DataDynamics.ActiveReports.Label()
+        Me.Label = New DataDynamics.ActiveReports.Label()
+        Me.Label2 = New DataDynamics.ActiveReports.Label()
+        Me.Label3 = New DataDynamics.ActiveReports.Label()
+        Me.Label1 = New DataDynamics.ActiveReports.Label()
+        Me.Label4 = New DataDynamics.ActiveReports.Label()
+        Me.Label5 = New DataDynamics.ActiveReports.Label()
+        Me.lblTerm = New DataDynamics.ActiveReports.Label()
+        Me.Line5 = New DataDynamics.ActiveReports.Line()
+        Me.txtReportComment = New DataDynamics.ActiveReports.TextBox()
+        Me.Detail = New DataDynamics.ActiveReports.Detail()
+        Me.txtDays = New DataDynamics.ActiveReports.TextBox()
+        Me.txtCRN = New DataDynamics.ActiveReports.TextBox()
+        Me.txtLocation = New DataDynamics.ActiveReports.TextBox()
+        Me.txtStartTime = New DataDynamics.ActiveReports.TextBox()
+        Me.txtEndTime = New DataDynamics.ActiveReports.TextBox()
+        Me.txtCourse = New DataDynamics.ActiveReports.TextBox()
+        Me.txtEstimatedEnrollment = New DataDynamics.ActiveReports.TextBox()
+        Me.txtCourseTitle = New DataDynamics.ActiveReports.TextBox()
+        Me.txtInstructor = New DataDynamics.ActiveReports.TextBox()
+        Me.txtCrossList = New DataDynamics.ActiveReports.TextBox()
+        Me.txtState = New DataDynamics.ActiveReports.TextBox()
+        Me.txtActualEnrollment = New DataDynamics.ActiveReports.TextBox()
+        Me.txtNotes = New DataDynamics.ActiveReports.TextBox()
+        Me.subMetPreferences = New DataDynamics.ActiveReports.SubReport()
+        Me.lblMetPreferences = New DataDynamics.ActiveReports.Label()
+        Me.subUnmetPreferences = New DataDynamics.ActiveReports.SubReport()
+        Me.lblUnmetPreferences = New DataDynamics.ActiveReports.Label()
+        Me.PageFooter = New DataDynamics.ActiveReports.PageFooter()
+        Me.Line3 = New DataDynamics.ActiveReports.Line()
+        Me.lblTELLERA = New DataDynamics.ActiveReports.Label()
+        Me.lblReportFooterDate = New DataDynamics.ActiveReports.Label()
+        Me.lblPages = New DataDynamics.ActiveReports.Label()
+        Me.txtPageNumber = New DataDynamics.ActiveReports.TextBox()
+        Me.txtNumberOfPages = New DataDynamics.ActiveReports.TextBox()
+        Me.Line1 = New DataDynamics.ActiveReports.Line()
+        Me.ghUnit = New DataDynamics.ActiveReports.GroupHeader()
+        Me.gfUnit = New DataDynamics.ActiveReports.GroupFooter()
+        Me.txtUnitDescription = New DataDynamics.ActiveReports.TextBox()
+        CType(Me.lblCompanyName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblReportName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblCourseTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblEvent, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblLocation, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblCourse, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTerm, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtReportComment, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDays, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCRN, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtLocation, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtStartTime, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtEndTime, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCourse, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtEstimatedEnrollment, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCourseTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtInstructor, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCrossList, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtState, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtActualEnrollment, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtNotes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblMetPreferences, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblUnmetPreferences, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTELLERA, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblReportFooterDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPages, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPageNumber, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtNumberOfPages, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtUnitDescription, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.lblCompanyName, Me.lblReportName, Me.lblCourseTitle, Me.lblEvent, Me.lblLocation, Me.lblCourse, Me.Label8, Me.Label9, Me.Label, Me.Label2, Me.Label3, Me.Label1, Me.Label4, Me.Label5, Me.lblTerm, Me.Line5, Me.txtReportComment})
+        Me.PageHeader.Height = 1.083333!
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'lblCompanyName
+        '
+        Me.lblCompanyName.Height = 0.25!
+        Me.lblCompanyName.HyperLink = Nothing
+        Me.lblCompanyName.Left = 0!
+        Me.lblCompanyName.Name = "lblCompanyName"
+        Me.lblCompanyName.Style = "font-size: 12pt; ddo-char-set: 0"
+        Me.lblCompanyName.Text = "Sample Company, Inc."
+        Me.lblCompanyName.Top = 0.0505!
+        Me.lblCompanyName.Width = 3.9375!
+        '
+        'lblReportName
+        '
+        Me.lblReportName.Height = 0.25!
+        Me.lblReportName.HyperLink = Nothing
+        Me.lblReportName.Left = 4.125!
+        Me.lblReportName.Name = "lblReportName"
+        Me.lblReportName.Style = "font-size: 12pt; text-align: right; ddo-char-set: 0"
+        Me.lblReportName.Text = "Unmet Preferences"
+        Me.lblReportName.Top = 0.05!
+        Me.lblReportName.Width = 5.875!
+        '
+        'lblCourseTitle
+        '
+        Me.lblCourseTitle.Height = 0.1875!
+        Me.lblCourseTitle.HyperLink = Nothing
+        Me.lblCourseTitle.Left = 1.625!
+        Me.lblCourseTitle.Name = "lblCourseTitle"
+        Me.lblCourseTitle.Style = "font-size: 8pt; font-weight: bold"
+        Me.lblCourseTitle.Text = "Course Title"
+        Me.lblCourseTitle.Top = 0.875!
+        Me.lblCourseTitle.Width = 1.5!
+        '
+        'lblEvent
+        '
+        Me.lblEvent.Height = 0.1875!
+        Me.lblEvent.HyperLink = Nothing
+        Me.lblEvent.Left = 4.5!
+        Me.lblEvent.Name = "lblEvent"
+        Me.lblEvent.Style = "font-size: 8pt; font-weight: bold"
+        Me.lblEvent.Text = "Days"
+        Me.lblEvent.Top = 0.875!
+        Me.lblEvent.Width = 0.625!
+        '
+        'lblLocation
+        '
+        Me.lblLocation.Height = 0.1875!
+        Me.lblLocation.HyperLink = Nothing
+        Me.lblLocation.Left = 7.75!
+        Me.lblLocation.Name = "lblLocation"
+        Me.lblLocation.Style = "font-size: 8pt; font-weight: bold"
+        Me.lblLocation.Text = "Location"
+        Me.lblLocation.Top = 0.875!
+        Me.lblLocation.Width = 1.125!
+        '
+        'lblCourse
+        '
+        Me.lblCourse.Height = 0.1875!
+        Me.lblCourse.HyperLink = Nothing
+        Me.lblCourse.Left = 0!
+        Me.lblCourse.Name = "lblCourse"
+        Me.lblCourse.Style = "font-size: 8pt; font-weight: bold"
+        Me.lblCourse.Text = "Course"
+        Me.lblCourse.Top = 0.875!
+        Me.lblCourse.Width = 0.9375!
+        '
+        'Label8
+        '
+        Me.Label8.Height = 0.1875!
+        Me.Label8.HyperLink = Nothing
+        Me.Label8.Left = 1.0!
+        Me.Label8.Name = "Label8"
+        Me.Label8.Style = "font-size: 8pt; font-weight: bold"
+        Me.Label8.Text = "CRN"
+        Me.Label8.Top = 0.875!
+        Me.Label8.Width = 0.5625!
+        '
+        'Label9
+        '
+        Me.Label9.Height = 0.1875!
+        Me.Label9.HyperLink = Nothing
+        Me.Label9.Left = 6.5!
+        Me.Label9.Name = "Label9"
+        Me.Label9.Style = "font-size: 8pt; font-weight: bold; text-align: right"
+        Me.Label9.Text = "Est Enroll"
+        Me.Label9.Top = 0.875!
+        Me.Label9.Width = 0.5625!
+        '
+        'Label
+        '
+        Me.Label.Height = 0.1875!
+        Me.Label.HyperLink = Nothing
+        Me.Label.Left = 3.1875!
+        Me.Label.Name = "Label"
+        Me.Label.Style = "font-size: 8pt; font-weight: bold"
+        Me.Label.Text = "Instructor"
+        Me.Label.Top = 0.875!
+        Me.Label.Width = 1.25!
+        '
+        'Label2
+        '
+        Me.Label2.Height = 0.1875!
+        Me.Label2.HyperLink = Nothing
+        Me.Label2.Left = 5.1875!
+        Me.Label2.Name = "Label2"
+        Me.Label2.Style = "font-size: 8pt; font-weight: bold; text-align: right"
+        Me.Label2.Text = "Start Time"
+        Me.Label2.Top = 0.875!
+        Me.Label2.Width = 0.625!
+        '
+        'Label3
+        '
+        Me.Label3.Height = 0.1875!
+        Me.Label3.HyperLink = Nothing
+        Me.Label3.Left = 5.875!
+        Me.Label3.Name = "Label3"
+        Me.Label3.Style = "font-size: 8pt; font-weight: bold; text-align: right"
+        Me.Label3.Text = "End Time"
+        Me.Label3.Top = 0.875!
+        Me.Label3.Width = 0.55!
+        '
+        'Label1
+        '
+        Me.Label1.Height = 0.1875!
+        Me.Label1.HyperLink = Nothing
+        Me.Label1.Left = 8.9375!
+        Me.Label1.Name = "Label1"
+        Me.Label1.Style = "font-size: 8pt; font-weight: bold; text-align: center"
+        Me.Label1.Text = "XList"
+        Me.Label1.Top = 0.875!
+        Me.Label1.Width = 0.375!
+        '
+        'Label4
+        '
+        Me.Label4.Height = 0.1875!
+        Me.Label4.HyperLink = Nothing
+        Me.Label4.Left = 9.375!
+        Me.Label4.Name = "Label4"
+        Me.Label4.Style = "font-size: 8pt; font-weight: bold"
+        Me.Label4.Text = "State"
+        Me.Label4.Top = 0.875!
+        Me.Label4.Width = 0.5916662!
+        '
+        'Label5
+        '
+        Me.Label5.Height = 0.1875!
+        Me.Label5.HyperLink = Nothing
+        Me.Label5.Left = 7.125!
+        Me.Label5.Name = "Label5"
+        Me.Label5.Style = "font-size: 8pt; font-weight: bold; text-align: right"
+        Me.Label5.Text = "Act Enroll"
+        Me.Label5.Top = 0.875!
+        Me.Label5.Width = 0.5625!
+        '
+        'lblTerm
+        '
+        Me.lblTerm.Height = 0.1875!
+        Me.lblTerm.HyperLink = Nothing
+        Me.lblTerm.Left = 0!
+        Me.lblTerm.Name = "lblTerm"
+        Me.lblTerm.Style = "font-size: 12pt; font-weight: bold; text-align: center"
+        Me.lblTerm.Text = "Term"
+        Me.lblTerm.Top = 0.38!
+        Me.lblTerm.Width = 10.0!
+        '
+        'Line5
+        '
+        Me.Line5.Height = 0.0!
+        Me.Line5.Left = 0.0!
+        Me.Line5.LineWeight = 1.0!
+        Me.Line5.Name = "Line5"
+        Me.Line5.Top = 1.0625!
+        Me.Line5.Width = 10.0!
+        Me.Line5.X1 = 0.0!
+        Me.Line5.X2 = 10.0!
+        Me.Line5.Y1 = 1.0625!
+        Me.Line5.Y2 = 1.0625!
+        '
+        'txtReportComment
+        '
+        Me.txtReportComment.Height = 0.2!
+        Me.txtReportComment.Left = 1.75!
+        Me.txtReportComment.Name = "txtReportComment"
+        Me.txtReportComment.Style = "text-align: center; ddo-char-set: 0"
+        Me.txtReportComment.Text = "ReportComment"
+        Me.txtReportComment.Top = 0.63!
+        Me.txtReportComment.Width = 6.5!
+        '
+        'Detail
+        '
+        Me.Detail.CanShrink = True
+        Me.Detail.ColumnSpacing = 0.0!
+        Me.Detail.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.txtDays, Me.txtCRN, Me.txtLocation, Me.txtStartTime, Me.txtEndTime, Me.txtCourse, Me.txtEstimatedEnrollment, Me.txtCourseTitle, Me.txtInstructor, Me.txtCrossList, Me.txtState, Me.txtActualEnrollment, Me.txtNotes, Me.subMetPreferences, Me.lblMetPreferences, Me.subUnmetPreferences, Me.lblUnmetPreferences})
+        Me.Detail.Height = 0.90625!
+        Me.Detail.KeepTogether = True
+        Me.Detail.Name = "Detail"
+        '
+        'txtDays
+        '
+        Me.txtDays.DataField = "Days"
+        Me.txtDays.Height = 0.1875!
+        Me.txtDays.Left = 4.5!
+        Me.txtDays.Name = "txtDays"
+        Me.txtDays.Style = "font-size: 8pt"
+        Me.txtDays.Text = "Days"
+        Me.txtDays.Top = 0.0!
+        Me.txtDays.Width = 0.625!
+        '
+        'txtCRN
+        '
+        Me.txtCRN.DataField = "CRN"
+        Me.txtCRN.Height = 0.1875!
+        Me.txtCRN.Left = 1.0!
+        Me.txtCRN.Name = "txtCRN"
+        Me.txtCRN.Style = "font-size: 8pt"
+        Me.txtCRN.Text = "CRN"
+        Me.txtCRN.Top = 0.0!
+        Me.txtCRN.Width = 0.5625!
+        '
+        'txtLocation
+        '
+        Me.txtLocation.DataField = "Room"
+        Me.txtLocation.Height = 0.1875!
+        Me.txtLocation.Left = 7.75!
+        Me.txtLocation.Name = "txtLocation"
+        Me.txtLocation.Style = "font-size: 8pt"
+        Me.txtLocation.Text = "Room"
+        Me.txtLocation.Top = 0.0!
+        Me.txtLocation.Width = 1.125!
+        '
+        'txtStartTime
+        '
+        Me.txtStartTime.DataField = "StartTime"
+        Me.txtStartTime.Height = 0.1875!
+        Me.txtStartTime.Left = 5.1875!
+        Me.txtStartTime.Name = "txtStartTime"
+        Me.txtStartTime.Style = "font-size: 8pt; text-align: right"
+        Me.txtStartTime.Text = "StartTime"
+        Me.txtStartTime.Top = 0.0!
+        Me.txtStartTime.Width = 0.625!
+        '
+        'txtEndTime
+        '
+        Me.txtEndTime.DataField = "EndTime"
+        Me.txtEndTime.Height = 0.1875!
+        Me.txtEndTime.Left = 5.875!
+        Me.txtEndTime.Name = "txtEndTime"
+        Me.txtEndTime.Style = "font-size: 8pt; text-align: right"
+        Me.txtEndTime.Text = "EndTime"
+        Me.txtEndTime.Top = 0.0!
+        Me.txtEndTime.Width = 0.55!
+        '
+        'txtCourse
+        '
+        Me.txtCourse.DataField = "Course"
+        Me.txtCourse.Height = 0.1875!
+        Me.txtCourse.Left = 0.0!
+        Me.txtCourse.Name = "txtCourse"
+        Me.txtCourse.Style = "font-size: 8pt"
+        Me.txtCourse.Text = "Course"
+        Me.txtCourse.Top = 0.0!
+        Me.txtCourse.Width = 0.9375!
+        '
+        'txtEstimatedEnrollment
+        '
+        Me.txtEstimatedEnrollment.CanGrow = False
+        Me.txtEstimatedEnrollment.CanShrink = True
+        Me.txtEstimatedEnrollment.DataField = "EstimatedEnrollment"
+        Me.txtEstimatedEnrollment.Height = 0.1875!
+        Me.txtEstimatedEnrollment.Left = 6.5!
+        Me.txtEstimatedEnrollment.Name = "txtEstimatedEnrollment"
+        Me.txtEstimatedEnrollment.Style = "font-size: 8pt; text-align: right"
+        Me.txtEstimatedEnrollment.Text = "EstimatedEnrollment"
+        Me.txtEstimatedEnrollment.Top = 0.0!
+        Me.txtEstimatedEnrollment.Width = 0.5625!
+        '
+        'txtCourseTitle
+        '
+        Me.txtCourseTitle.DataField = "CourseTitle"
+        Me.txtCourseTitle.Height = 0.1875!
+        Me.txtCourseTitle.Left = 1.625!
+        Me.txtCourseTitle.Name = "txtCourseTitle"
+        Me.txtCourseTitle.Style = "font-size: 8pt"
+        Me.txtCourseTitle.Text = "CourseTitle"
+        Me.txtCourseTitle.Top = 0.0!
+        Me.txtCourseTitle.Width = 1.5!
+        '
+        'txtInstructor
+        '
+        Me.txtInstructor.DataField = "Instructor"
+        Me.txtInstructor.Height = 0.1875!
+        Me.txtInstructor.Left = 3.1875!
+        Me.txtInstructor.Name = "txtInstructor"
+        Me.txtInstructor.Style = "font-size: 8pt"
+        Me.txtInstructor.Text = "Instructor"
+        Me.txtInstructor.Top = 0.0!
+        Me.txtInstructor.Width = 1.25!
+        '
+        'txtCrossList
+        '
+        Me.txtCrossList.CanGrow = False
+        Me.txtCrossList.CanShrink = True
+        Me.txtCrossList.DataField = "CrossList"
+        Me.txtCrossList.Height = 0.1875!
+        Me.txtCrossList.Left = 8.9375!
+        Me.txtCrossList.Name = "txtCrossList"
+        Me.txtCrossList.Style = "font-size: 8pt; text-align: center"
+        Me.txtCrossList.Text = "CrossList"
+        Me.txtCrossList.Top = 0.0!
+        Me.txtCrossList.Width = 0.375!
+        '
+        'txtState
+        '
+        Me.txtState.CanGrow = False
+        Me.txtState.CanShrink = True
+        Me.txtState.DataField = "State"
+        Me.txtState.Height = 0.1875!
+        Me.txtState.Left = 9.375!
+        Me.txtState.Name = "txtState"
+        Me.txtState.Style = "font-size: 8pt"
+        Me.txtState.Text = "State"
+        Me.txtState.Top = 0.0!
+        Me.txtState.Width = 0.5916662!
+        '
+        'txtActualEnrollment
+        '
+        Me.txtActualEnrollment.CanGrow = False
+        Me.txtActualEnrollment.CanShrink = True
+        Me.txtActualEnrollment.DataField = "ActualEnrollment"
+        Me.txtActualEnrollment.Height = 0.1875!
+        Me.txtActualEnrollment.Left = 7.125!
+        Me.txtActualEnrollment.Name = "txtActualEnrollment"
+        Me.txtActualEnrollment.Style = "font-size: 8pt; text-align: right"
+        Me.txtActualEnrollment.Text = "ActualEnrollment"
+        Me.txtActualEnrollment.Top = 0.0!
+        Me.txtActualEnrollment.Width = 0.5625!
+        '
+        'txtNotes
+        '
+        Me.txtNotes.CanShrink = True
+        Me.txtNotes.DataField = "Notes"
+        Me.txtNotes.Height = 0.1875!
+        Me.txtNotes.Left = 1.81!
+        Me.txtNotes.Name = "txtNotes"
+        Me.txtNotes.Style = "font-size: 8pt"
+        Me.txtNotes.Text = "Notes"
+        Me.txtNotes.Top = 0.19!
+        Me.txtNotes.Width = 8.125!
+        '
+        'subMetPreferences
+        '
+        Me.subMetPreferences.CloseBorder = False
+        Me.subMetPreferences.Height = 0.1875!
+        Me.subMetPreferences.Left = 3.125!
+        Me.subMetPreferences.Name = "subMetPreferences"
+        Me.subMetPreferences.Report = Nothing
+        Me.subMetPreferences.ReportName = "SubReport1"
+        Me.subMetPreferences.Top = 0.4375!
+        Me.subMetPreferences.Width = 6.8125!
+        '
+        'lblMetPreferences
+        '
+        Me.lblMetPreferences.Height = 0.1875!
+        Me.lblMetPreferences.HyperLink = Nothing
+        Me.lblMetPreferences.Left = 1.8125!
+        Me.lblMetPreferences.Name = "lblMetPreferences"
+        Me.lblMetPreferences.Style = "font-size: 8pt"
+        Me.lblMetPreferences.Text = "Met Preferences:"
+        Me.lblMetPreferences.Top = 0.4375!
+        Me.lblMetPreferences.Width = 1.1875!
+        '
+        'subUnmetPreferences
+        '
+        Me.subUnmetPreferences.CloseBorder = False
+        Me.subUnmetPreferences.Height = 0.1875!
+        Me.subUnmetPreferences.Left = 3.125!
+        Me.subUnmetPreferences.Name = "subUnmetPreferences"
+        Me.subUnmetPreferences.Report = Nothing
+        Me.subUnmetPreferences.ReportName = "SubReport1"
+        Me.subUnmetPreferences.Top = 0.6875!
+        Me.subUnmetPreferences.Width = 6.8125!
+        '
+        'lblUnmetPreferences
+        '
+        Me.lblUnmetPreferences.Height = 0.1875!
+        Me.lblUnmetPreferences.HyperLink = Nothing
+        Me.lblUnmetPreferences.Left = 1.8125!
+        Me.lblUnmetPreferences.Name = "lblUnmetPreferences"
+        Me.lblUnmetPreferences.Style = "font-size: 8pt; font-weight: bold"
+        Me.lblUnmetPreferences.Text = "Unmet Preferences:"
+        Me.lblUnmetPreferences.Top = 0.6875!
+        Me.lblUnmetPreferences.Width = 1.1875!
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.Line3, Me.lblTELLERA, Me.lblReportFooterDate, Me.lblPages, Me.txtPageNumber, Me.txtNumberOfPages, Me.Line1})
+        Me.PageFooter.Height = 0.4270833!
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0.0!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.0625!
+        Me.Line3.Width = 10.0!
+        Me.Line3.X1 = 0.0!
+        Me.Line3.X2 = 10.0!
+        Me.Line3.Y1 = 0.0625!
+        Me.Line3.Y2 = 0.0625!
+        '
+        'lblTELLERA
+        '
+        Me.lblTELLERA.Height = 0.1875!
+        Me.lblTELLERA.HyperLink = Nothing
+        Me.lblTELLERA.Left = 4.0!
+        Me.lblTELLERA.Name = "lblTELLERA"
+        Me.lblTELLERA.Style = "font-size: 8pt; text-align: center; ddo-char-set: 0"
+        Me.lblTELLERA.Text = "TELLERA Enterprise"
+        Me.lblTELLERA.Top = 0.125!
+        Me.lblTELLERA.Width = 2.0!
+        '
+        'lblReportFooterDate
+        '
+        Me.lblReportFooterDate.Height = 0.1875!
+        Me.lblReportFooterDate.HyperLink = Nothing
+        Me.lblReportFooterDate.Left = 0.006944444!
+        Me.lblReportFooterDate.Name = "lblReportFooterDate"
+        Me.lblReportFooterDate.Style = "font-size: 8pt; ddo-char-set: 0"
+        Me.lblReportFooterDate.Text = ""
+        Me.lblReportFooterDate.Top = 0.1324444!
+        Me.lblReportFooterDate.Width = 2.375!
+        '
+        'lblPages
+        '
+        Me.lblPages.Height = 0.1875!
+        Me.lblPages.HyperLink = Nothing
+        Me.lblPages.Left = 7.6875!
+        Me.lblPages.Name = "lblPages"
+        Me.lblPages.Style = "font-size: 8pt; text-align: right; ddo-char-set: 0"
+        Me.lblPages.Text = "Page"
+        Me.lblPages.Top = 0.125!
+        Me.lblPages.Width = 2.3125!
+        '
+        'txtPageNumber
+        '
+        Me.txtPageNumber.Height = 0.1875!
+        Me.txtPageNumber.Left = 7.625!
+        Me.txtPageNumber.Name = "txtPageNumber"
+        Me.txtPageNumber.Style = "font-size: 8pt; text-align: center; ddo-char-set: 0"
+        Me.txtPageNumber.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.All
+        Me.txtPageNumber.SummaryType = DataDynamics.ActiveReports.SummaryType.PageCount
+        Me.txtPageNumber.Text = "#"
+        Me.txtPageNumber.Top = 0.125!
+        Me.txtPageNumber.Visible = False
+        Me.txtPageNumber.Width = 0.25!
+        '
+        'txtNumberOfPages
+        '
+        Me.txtNumberOfPages.Height = 0.1875!
+        Me.txtNumberOfPages.Left = 7.875!
+        Me.txtNumberOfPages.Name = "txtNumberOfPages"
+        Me.txtNumberOfPages.Style = "font-size: 8pt; ddo-char-set: 0"
+        Me.txtNumberOfPages.SummaryType = DataDynamics.ActiveReports.SummaryType.PageCount
+        Me.txtNumberOfPages.Text = "##"
+        Me.txtNumberOfPages.Top = 0.125!
+        Me.txtNumberOfPages.Visible = False
+        Me.txtNumberOfPages.Width = 0.1875!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0.0!
+        Me.Line1.Left = 0.0!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.0625!
+        Me.Line1.Width = 10.0!
+        Me.Line1.X1 = 0.0!
+        Me.Line1.X2 = 10.0!
+        Me.Line1.Y1 = 0.0625!
+        Me.Line1.Y2 = 0.0625!
+        '
+        'ghUnit
+        '
+        Me.ghUnit.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.txtUnitDescription})
+        Me.ghUnit.DataField = "UnitDescription"
+        Me.ghUnit.Height = 0.25!
+        Me.ghUnit.Name = "ghUnit"
+        '
+        'gfUnit
+        '
+        Me.gfUnit.Height = 0.0!
+        Me.gfUnit.Name = "gfUnit"
+        '
+        'txtUnitDescription
+        '
+        Me.txtUnitDescription.DataField = "UnitDescription"
+        Me.txtUnitDescription.Height = 0.1875!
+        Me.txtUnitDescription.Left = 0.0!
+        Me.txtUnitDescription.Name = "txtUnitDescription"
+        Me.txtUnitDescription.Style = "font-weight: bold"
+        Me.txtUnitDescription.Text = "UnitDescription"
+        Me.txtUnitDescription.Top = 0.03!
+        Me.txtUnitDescription.Width = 2.8125!
+        '
+        'rptUnaddressedPreferencesByUnit
+        '
+        Me.MasterReport = False
+        Me.PageSettings.Margins.Bottom = 0.2!
+        Me.PageSettings.Margins.Left = 0.5!
+        Me.PageSettings.Margins.Right = 0.4!
+        Me.PageSettings.Margins.Top = 0.2!
+        Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Landscape
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 10.0!
+        Me.Sections.Add(Me.PageHeader)
+        Me.Sections.Add(Me.ghUnit)
+        Me.Sections.Add(Me.Detail)
+        Me.Sections.Add(Me.gfUnit)
+        Me.Sections.Add(Me.PageFooter)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; fo" &
+            "nt-size: 10pt; color: Black", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: italic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.lblCompanyName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblReportName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblCourseTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblEvent, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblLocation, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblCourse, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTerm, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtReportComment, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDays, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCRN, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtLocation, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtStartTime, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtEndTime, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCourse, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtEstimatedEnrollment, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCourseTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtInstructor, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCrossList, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtState, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtActualEnrollment, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNotes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblMetPreferences, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblUnmetPreferences, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTELLERA, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblReportFooterDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPages, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPageNumber, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNumberOfPages, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtUnitDescription, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+
+    Friend WithEvents lblCompanyName As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblReportName As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblCourseTitle As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblEvent As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblLocation As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblCourse As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label8 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label9 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label3 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Line5 As DataDynamics.ActiveReports.Line
+    Friend WithEvents txtDays As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtCRN As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtLocation As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtStartTime As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtEndTime As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtCourse As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtEstimatedEnrollment As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtCourseTitle As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtInstructor As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents Line3 As DataDynamics.ActiveReports.Line
+    Friend WithEvents lblTELLERA As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblReportFooterDate As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblPages As DataDynamics.ActiveReports.Label
+    Friend WithEvents txtPageNumber As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtNumberOfPages As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents Label1 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label4 As DataDynamics.ActiveReports.Label
+    Friend WithEvents txtCrossList As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents Line1 As DataDynamics.ActiveReports.Line
+    Friend WithEvents txtState As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents Label5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents txtActualEnrollment As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents lblTerm As DataDynamics.ActiveReports.Label
+    Friend WithEvents txtNotes As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents subMetPreferences As DataDynamics.ActiveReports.SubReport
+    Friend WithEvents lblMetPreferences As DataDynamics.ActiveReports.Label
+    Friend WithEvents subUnmetPreferences As DataDynamics.ActiveReports.SubReport
+    Friend WithEvents lblUnmetPreferences As DataDynamics.ActiveReports.Label
+    Friend WithEvents txtReportComment As DataDynamics.ActiveReports.TextBox
+    Private WithEvents ghUnit As DataDynamics.ActiveReports.GroupHeader
+    Private WithEvents gfUnit As DataDynamics.ActiveReports.GroupFooter
+    Private WithEvents txtUnitDescription As DataDynamics.ActiveReports.TextBox
+
+#End Region
+End Class

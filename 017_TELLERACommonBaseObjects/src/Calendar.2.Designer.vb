@@ -1,0 +1,54 @@
+Partial Public Class Calendar
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lbl15 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lbl08 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lbl01 As System.Windows.Forms.LinkLabel
+    Friend WithEvents pnlWeekButtons As System.Windows.Forms.Panel
+    Friend WithEvents lblWeekDayLine0 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDayLine1 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDayLine2 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDayLine3 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDayLine4 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDayLine5 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDayLine6 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeek6 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeek5 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeek4 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeek3 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeek2 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeek1 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekLine0 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekLine1 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekLine2 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekLine3 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekLine4 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekLine5 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeeksLine As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay1Line0 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay1Line1 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay1Line2 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay1Line3 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay1Line4 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay1Line5 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay2Line0 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay2Line1 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay2Line2 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay2Line3 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay2Line4 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay2Line5 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay3Line0 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay3Line1 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay3Line2 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay3Line3 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay3Line4 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay3Line5 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay4Line0 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay4Line1 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay4Line2 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay4Line3 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay4Line4 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay4Line5 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay5Line0 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblWeekDay5Line1 As TELLERA.Common.Controls.Label
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class Calendar
+    Inherits System.Windows.Forms.UserControl
+End Class

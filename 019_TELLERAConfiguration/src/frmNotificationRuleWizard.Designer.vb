@@ -1,0 +1,52 @@
+Partial Class frmNotificationRuleWizard
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+    Friend WithEvents btnCancel As TELLERA.Common.Controls.Button
+    Friend WithEvents pnlUsers As System.Windows.Forms.Panel
+    Friend WithEvents pnlNotificationType As System.Windows.Forms.Panel
+    Friend WithEvents pnlBooking As System.Windows.Forms.Panel
+    Friend WithEvents pnlServiceOrder As System.Windows.Forms.Panel
+    Friend WithEvents pnlRooms As System.Windows.Forms.Panel
+    Friend WithEvents pnlStatuses As System.Windows.Forms.Panel
+    Friend WithEvents dgvEmailAddresses As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents Label2 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtEmailAddress As System.Windows.Forms.TextBox
+    Friend WithEvents btnAddEmailAddress As TELLERA.Common.Controls.Button
+    Friend WithEvents rdoBooking As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoServiceOrder As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoVIP As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoWebUser As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents chkNewBookings As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkBookingDateTimeChanges As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkBookingRoomChanges As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkBookingStatusChanges As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkServiceOrderDeletionCancellations As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkServiceOrderChanges As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkNewServiceOrders As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents cboCategory As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label4 As TELLERA.Common.Controls.Label
+    Friend WithEvents rpRooms As TELLERA.Common.Controls.RoomPicker
+    Friend WithEvents rdoBookingInformation As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoReservationInformation As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents chkClient As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkWeb As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents lblNotify As TELLERA.Common.Controls.Label
+    Friend WithEvents btnRemove As TELLERA.Common.Controls.Button
+    Friend WithEvents pnlNotify As System.Windows.Forms.Panel
+    Friend WithEvents Label13 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label14 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblRoomsLabel As TELLERA.Common.Controls.Label
+    Friend WithEvents Label16 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label1 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label6 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label18 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label19 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label20 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label21 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtDescription As System.Windows.Forms.TextBox
+    Friend WithEvents btnFinish As TELLERA.Common.Controls.Button
+    Friend WithEvents numDaySensitivity As TELLERA.Common.Controls.NumericTextBox
+    Friend WithEvents lblHoursSensitivityOf As TELLERA.Common.Controls.Label
+    Friend WithEvents tabItem As System.Windows.Forms.TabControl
+    Protected WithEvents tabAudit As System.Windows.Forms.TabPage
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmResourceEdit
+    Inherits TELLERA.Common.BaseObjects.EditForm
+
+    Friend WithEvents dgvImages As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlImageControls As System.Windows.Forms.Panel
+    Friend WithEvents btnNewImage As TELLERA.Common.Controls.Button
+    Friend WithEvents btnDeleteImage As TELLERA.Common.Controls.Button
+    Friend WithEvents chkExpressCheckout As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents numWebSequence As TELLERA.Common.Controls.NumericTextBox
+    Friend WithEvents Label3 As TELLERA.Common.Controls.Label
+    Friend WithEvents tabProductionItems As System.Windows.Forms.TabPage
+    Friend WithEvents dgvProductionItems As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents cboProductionArea As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label4 As TELLERA.Common.Controls.Label
+    Friend WithEvents tmrItemEditNextCell As System.Windows.Forms.Timer
+    Friend WithEvents chkProductionItem As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As TELLERA.Common.Controls.Label
+    Friend WithEvents chkInUse As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents pnlImageBase As System.Windows.Forms.Panel
+    Friend WithEvents tabExcludedRooms As System.Windows.Forms.TabPage
+    Friend WithEvents rpRooms As TELLERA.Common.Controls.RoomPicker
+    Friend WithEvents numMinQuantity As TELLERA.Common.Controls.NumericTextBox
+    Friend WithEvents lblMinQuantity As TELLERA.Common.Controls.Label
+    Friend WithEvents numServes As TELLERA.Common.Controls.NumericTextBox
+    Friend WithEvents lblServes As TELLERA.Common.Controls.Label
+    Friend WithEvents lblExternalReference As TELLERA.Common.Controls.Label
+    Friend WithEvents txtExternalReference As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents txtNotes As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents chkInternal As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkPackage As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents tabPackageItems As System.Windows.Forms.TabPage
+    Friend WithEvents dgvResources As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents chkShowSelectedOnly As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkWebHideSpecialInstructions As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkUsePackageItemPrice As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkResourceAlertDisplayOnWeb As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents tabExchangeRoomSync As System.Windows.Forms.TabPage
+    Friend WithEvents txtExchangeEquipmentMailbox5 As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents Label10 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtExchangeEquipmentMailbox4 As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents Label9 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtExchangeEquipmentMailbox3 As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents Label8 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtExchangeEquipmentMailbox2 As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents Label6 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtExchangeEquipmentMailbox1 As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents Label7 As TELLERA.Common.Controls.Label
+    Friend WithEvents tmrEditNextCell As System.Windows.Forms.Timer
+End Class

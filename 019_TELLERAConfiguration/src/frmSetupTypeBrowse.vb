@@ -1,0 +1,71 @@
+Imports TELLERA.Common.BaseObjects
+
+Public Class frmSetupTypeBrowse
+
+#Region "   Constructor"
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+        '  //--End--//
+    End Sub
+
+#End Region
+
+
+
+#Region "   Initialization"
+
+    Protected Overrides Sub SetObjects()
+        MyBase.SetObjects()
+        MyBase.EMSobject = New SetupType
+        MyBase.Project = BrowseForm.BrowseProject.Configuration
+        MyBase.ListType = "Setup Types"
+    End Sub
+
+#End Region
+
+#Region "   Implementation"
+
+    Protected Overrides Function GetListData() As DataView
+
+        ' The last two arguments carry the Active and Inactive checkbox states, read at each call.
+        Return Common.List.SetupTypes(False, False, False, chkActive.Checked, chkInactive.Checked)
+
+    End Function
+
+    Protected Overrides Function GetReportData() As DataView
+
+        Return Common.ReportData.SetupTypes(chkActive.Checked, chkInactive.Checked)
+
+    End Function
+
+    Protected Overrides Function EditItem() As Boolean
+
+        ' Replaced with a fresh SetupType before the base call; the edit form opens only when
+        ' MyBase.EditItem returns True.
+        MyBase.EMSobject = New SetupType
+
+        If MyBase.EditItem Then
+
+            OpenItem(New frmSetupTypeEdit(MyBase.EMSobject))
+
+
+        End If
+    End Function
+    Protected Overrides Sub NewItem()
+        MyBase.EMSobject = New SetupType
+
+        OpenItem(New frmSetupTypeEdit(MyBase.EMSobject))
+
+    End Sub
+
+#End Region
+
+
+End Class

@@ -1,0 +1,13 @@
+using TELLERA.Kernel;
+using TELLERA.QueryRequestDtos.Contracts;
+
+namespace TELLERA.QueryRequestDtos.Lists
+{
+    /// <summary>
+    /// Adds nothing to ListRequestDto and takes on all of its defaults.
+    /// </summary>
+    public class ReservationWizardTemplateRequestDto : ListRequestDto
+    {
+    }
+   
+}

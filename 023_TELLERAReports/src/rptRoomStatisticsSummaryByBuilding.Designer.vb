@@ -1,0 +1,638 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class rptRoomStatisticsSummaryByBuilding
+
+    Inherits DataDynamics.ActiveReports.ActiveReport
+
+    'UserControl overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private WithEvents PageHeader As DataDynamics.ActiveReports.PageHeader
+
+    Private WithEvents Detail As DataDynamics.ActiveReports.Detail
+    Private WithEvents PageFooter As DataDynamics.ActiveReports.PageFooter
+    'ActiveReports requires the following procedure
+    'It can be modified using ActiveReports only
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(rptRoomStatisticsSummaryByBuilding))
+        Me.PageHeader = New DataDynamics.ActiveReports.PageHeader()
+        Me.lblCompanyName = New DataDynamics.ActiveReports.Label()
+        Me.lblReportTitle = New DataDynamics.ActiveReports.Label()
+        Me.lblBuilding = New DataDynamics.ActiveReports.Label()
+        Me.txtReportComment = New DataDynamics.ActiveReports.TextBox()
+        Me.lblAmount = New DataDynamics.ActiveReports.Label()
+        Me.Label5 = New DataDynamics.ActiveReports.Label()
+        Me.Label6 = New DataDynamics.ActiveReports.Label()
+        Me.Label7 = New DataDynamics.ActiveReports.Label()
+        Me.Line16 = New DataDynamics.ActiveReports.Line()
+        Me.lblAttendance = New DataDynamics.ActiveReports.Label()
+        Me.Detail = New DataDynamics.ActiveReports.Detail()
+        Me.PageFooter = New DataDynamics.ActiveReports.PageFooter()
+        Me.Line3 = New DataDynamics.ActiveReports.Line()
+        Me.lblTELLERA = New DataDynamics.ActiveReports.Label()
+        Me.lblReportFooterDate = New DataDynamics.ActiveReports.Label()
+        Me.lblPages = New DataDynamics.ActiveReports.Label()
+        Me.txtPageNumber = New DataDynamics.ActiveReports.TextBox()
+        Me.txtNumberOfPages = New DataDynamics.ActiveReports.TextBox()
+        Me.ReportHeader = New DataDynamics.ActiveReports.ReportHeader()
+        Me.ReportFooter = New DataDynamics.ActiveReports.ReportFooter()
+        Me.txtTotalBookings = New DataDynamics.ActiveReports.TextBox()
+        Me.txtTotal = New DataDynamics.ActiveReports.TextBox()
+        Me.Line8 = New DataDynamics.ActiveReports.Line()
+        Me.TextBox10 = New DataDynamics.ActiveReports.TextBox()
+        Me.TextBox11 = New DataDynamics.ActiveReports.TextBox()
+        Me.TextBox12 = New DataDynamics.ActiveReports.TextBox()
+        Me.Line10 = New DataDynamics.ActiveReports.Line()
+        Me.Line12 = New DataDynamics.ActiveReports.Line()
+        Me.Line14 = New DataDynamics.ActiveReports.Line()
+        Me.txtGrandTotalAttendance = New DataDynamics.ActiveReports.TextBox()
+        Me.linGrandTotalAttendance = New DataDynamics.ActiveReports.Line()
+        Me.ghBuilding = New DataDynamics.ActiveReports.GroupHeader()
+        Me.txtBuildingDescription = New DataDynamics.ActiveReports.TextBox()
+        Me.gfBuilding = New DataDynamics.ActiveReports.GroupFooter()
+        Me.TextBox16 = New DataDynamics.ActiveReports.TextBox()
+        Me.TextBox18 = New DataDynamics.ActiveReports.TextBox()
+        Me.TextBox19 = New DataDynamics.ActiveReports.TextBox()
+        Me.TextBox20 = New DataDynamics.ActiveReports.TextBox()
+        Me.txtTotalAttendance = New DataDynamics.ActiveReports.TextBox()
+        CType(Me.lblCompanyName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblReportTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblBuilding, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtReportComment, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAmount, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblAttendance, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTELLERA, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblReportFooterDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPages, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPageNumber, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtNumberOfPages, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtTotalBookings, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtTotal, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextBox10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextBox11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextBox12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtGrandTotalAttendance, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBuildingDescription, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextBox16, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextBox18, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextBox19, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TextBox20, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtTotalAttendance, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.lblCompanyName, Me.lblReportTitle, Me.lblBuilding, Me.txtReportComment, Me.lblAmount, Me.Label5, Me.Label6, Me.Label7, Me.Line16, Me.lblAttendance})
+        Me.PageHeader.Height = 1.052083!
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'lblCompanyName
+        '
+        Me.lblCompanyName.Height = 0.25!
+        Me.lblCompanyName.HyperLink = Nothing
+        Me.lblCompanyName.Left = 0.0!
+        Me.lblCompanyName.Name = "lblCompanyName"
+        Me.lblCompanyName.Style = "font-size: 12pt; ddo-char-set: 0"
+        Me.lblCompanyName.Text = "Contoso Scheduling Group"
+        Me.lblCompanyName.Top = 0.0505!
+        Me.lblCompanyName.Width = 3.9375!
+        '
+        'lblReportTitle
+        '
+        Me.lblReportTitle.Height = 0.25!
+        Me.lblReportTitle.HyperLink = Nothing
+        Me.lblReportTitle.Left = 4.125!
+        Me.lblReportTitle.Name = "lblReportTitle"
+        Me.lblReportTitle.Style = "text-align: right; font-size: 12pt; ddo-char-set: 0"
+        Me.lblReportTitle.Text = "Room Statistics"
+        Me.lblReportTitle.Top = 0.0625!
+        Me.lblReportTitle.Width = 5.875!
+        '
+        'lblBuilding
+        '
+        Me.lblBuilding.Height = 0.1875!
+        Me.lblBuilding.HyperLink = Nothing
+        Me.lblBuilding.Left = 0.0!
+        Me.lblBuilding.Name = "lblBuilding"
+        Me.lblBuilding.Style = "font-weight: bold"
+        Me.lblBuilding.Text = "Building"
+        Me.lblBuilding.Top = 0.7875!
+        Me.lblBuilding.Width = 2.1!
+        '
+        'txtReportComment
+        '
+        Me.txtReportComment.Height = 0.2!
+        Me.txtReportComment.Left = 1.75!
+        Me.txtReportComment.Name = "txtReportComment"
+        Me.txtReportComment.Style = "text-align: center; ddo-char-set: 0"
+        Me.txtReportComment.Text = "ReportComment"
+        Me.txtReportComment.Top = 0.35!
+        Me.txtReportComment.Width = 6.5!
+        '
+        'lblAmount
+        '
+        Me.lblAmount.Height = 0.1875!
+        Me.lblAmount.HyperLink = Nothing
+        Me.lblAmount.Left = 4.6875!
+        Me.lblAmount.Name = "lblAmount"
+        Me.lblAmount.Style = "text-align: right; font-weight: bold"
+        Me.lblAmount.Text = "Bookings"
+        Me.lblAmount.Top = 0.7875!
+        Me.lblAmount.Width = 0.8125!
+        '
+        'Label5
+        '
+        Me.Label5.Height = 0.1875!
+        Me.Label5.HyperLink = Nothing
+        Me.Label5.Left = 5.59!
+        Me.Label5.Name = "Label5"
+        Me.Label5.Style = "text-align: right; font-weight: bold"
+        Me.Label5.Text = "Reserved Hours"
+        Me.Label5.Top = 0.7875!
+        Me.Label5.Width = 1.118333!
+        '
+        'Label6
+        '
+        Me.Label6.Height = 0.1875!
+        Me.Label6.HyperLink = Nothing
+        Me.Label6.Left = 6.75!
+        Me.Label6.Name = "Label6"
+        Me.Label6.Style = "text-align: right; font-weight: bold"
+        Me.Label6.Text = "Event Hours"
+        Me.Label6.Top = 0.7875!
+        Me.Label6.Width = 0.9375!
+        '
+        'Label7
+        '
+        Me.Label7.Height = 0.3500001!
+        Me.Label7.HyperLink = Nothing
+        Me.Label7.Left = 8.0!
+        Me.Label7.Name = "Label7"
+        Me.Label7.Style = "text-align: right; font-weight: bold; vertical-align: bottom"
+        Me.Label7.Text = "Estimated Attendance"
+        Me.Label7.Top = 0.625!
+        Me.Label7.Width = 0.8125!
+        '
+        'Line16
+        '
+        Me.Line16.Height = 0.0!
+        Me.Line16.Left = 0.006944444!
+        Me.Line16.LineWeight = 1.0!
+        Me.Line16.Name = "Line16"
+        Me.Line16.Top = 1.006944!
+        Me.Line16.Width = 9.999995!
+        Me.Line16.X1 = 0.006944444!
+        Me.Line16.X2 = 10.00694!
+        Me.Line16.Y1 = 1.006944!
+        Me.Line16.Y2 = 1.006944!
+        '
+        'lblAttendance
+        '
+        Me.lblAttendance.Height = 0.3500001!
+        Me.lblAttendance.HyperLink = Nothing
+        Me.lblAttendance.Left = 9.125!
+        Me.lblAttendance.Name = "lblAttendance"
+        Me.lblAttendance.Style = "text-align: right; font-weight: bold; vertical-align: bottom"
+        Me.lblAttendance.Text = "Actual Attendance"
+        Me.lblAttendance.Top = 0.625!
+        Me.lblAttendance.Width = 0.8125!
+        '
+        'Detail
+        '
+        Me.Detail.CanShrink = True
+        Me.Detail.ColumnSpacing = 0.0!
+        Me.Detail.Height = 0.0!
+        Me.Detail.Name = "Detail"
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.Line3, Me.lblTELLERA, Me.lblReportFooterDate, Me.lblPages, Me.txtPageNumber, Me.txtNumberOfPages})
+        Me.PageFooter.Height = 0.3958333!
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0.0!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.07291666!
+        Me.Line3.Width = 10.0!
+        Me.Line3.X1 = 0.0!
+        Me.Line3.X2 = 10.0!
+        Me.Line3.Y1 = 0.07291666!
+        Me.Line3.Y2 = 0.07291666!
+        '
+        'lblTELLERA
+        '
+        Me.lblTELLERA.Height = 0.1875!
+        Me.lblTELLERA.HyperLink = Nothing
+        Me.lblTELLERA.Left = 4.0!
+        Me.lblTELLERA.Name = "lblTELLERA"
+        Me.lblTELLERA.Style = "text-align: center; font-size: 8pt; ddo-char-set: 0"
+        Me.lblTELLERA.Text = "TELLERA Enterprise"
+        Me.lblTELLERA.Top = 0.1354167!
+        Me.lblTELLERA.Width = 2.0!
+        '
+        'lblReportFooterDate
+        '
+        Me.lblReportFooterDate.Height = 0.1875!
+        Me.lblReportFooterDate.HyperLink = Nothing
+        Me.lblReportFooterDate.Left = 0.006944444!
+        Me.lblReportFooterDate.Name = "lblReportFooterDate"
+        Me.lblReportFooterDate.Style = "font-size: 8pt; ddo-char-set: 0"
+        Me.lblReportFooterDate.Text = ""
+        Me.lblReportFooterDate.Top = 0.1428611!
+        Me.lblReportFooterDate.Width = 2.375!
+        '
+        'lblPages
+        '
+        Me.lblPages.Height = 0.1875!
+        Me.lblPages.HyperLink = Nothing
+        Me.lblPages.Left = 7.6875!
+        Me.lblPages.Name = "lblPages"
+        Me.lblPages.Style = "text-align: right; font-size: 8pt; ddo-char-set: 0"
+        Me.lblPages.Text = "Page"
+        Me.lblPages.Top = 0.1354167!
+        Me.lblPages.Width = 2.3125!
+        '
+        'txtPageNumber
+        '
+        Me.txtPageNumber.Height = 0.1875!
+        Me.txtPageNumber.Left = 7.625!
+        Me.txtPageNumber.Name = "txtPageNumber"
+        Me.txtPageNumber.Style = "text-align: center; font-size: 8pt; ddo-char-set: 0"
+        Me.txtPageNumber.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.All
+        Me.txtPageNumber.SummaryType = DataDynamics.ActiveReports.SummaryType.PageCount
+        Me.txtPageNumber.Text = "#"
+        Me.txtPageNumber.Top = 0.1354167!
+        Me.txtPageNumber.Visible = False
+        Me.txtPageNumber.Width = 0.25!
+        '
+        'txtNumberOfPages
+        '
+        Me.txtNumberOfPages.Height = 0.1875!
+        Me.txtNumberOfPages.Left = 7.875!
+        Me.txtNumberOfPages.Name = "txtNumberOfPages"
+        Me.txtNumberOfPages.Style = "font-size: 8pt; ddo-char-set: 0"
+        Me.txtNumberOfPages.SummaryType = DataDynamics.ActiveReports.SummaryType.PageCount
+        Me.txtNumberOfPages.Text = "##"
+        Me.txtNumberOfPages.Top = 0.1354167!
+        Me.txtNumberOfPages.Visible = False
+        Me.txtNumberOfPages.Width = 0.1875!
+        '
+        'ReportHeader
+        '
+        Me.ReportHeader.Height = 0.0!
+        Me.ReportHeader.Name = "ReportHeader"
+        '
+        'ReportFooter
+        '
+        Me.ReportFooter.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.txtTotalBookings, Me.txtTotal, Me.Line8, Me.TextBox10, Me.TextBox11, Me.TextBox12, Me.Line10, Me.Line12, Me.Line14, Me.txtGrandTotalAttendance, Me.linGrandTotalAttendance})
+        Me.ReportFooter.Height = 0.3958333!
+        Me.ReportFooter.Name = "ReportFooter"
+        '
+        'txtTotalBookings
+        '
+        Me.txtTotalBookings.DataField = "BookingCount"
+        Me.txtTotalBookings.Height = 0.1875!
+        Me.txtTotalBookings.Left = 4.6875!
+        Me.txtTotalBookings.Name = "txtTotalBookings"
+        Me.txtTotalBookings.OutputFormat = resources.GetString("txtTotalBookings.OutputFormat")
+        Me.txtTotalBookings.Style = "text-align: right"
+        Me.txtTotalBookings.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.All
+        Me.txtTotalBookings.SummaryType = DataDynamics.ActiveReports.SummaryType.GrandTotal
+        Me.txtTotalBookings.Text = "BookingCount"
+        Me.txtTotalBookings.Top = 0.125!
+        Me.txtTotalBookings.Width = 0.8125!
+        '
+        'txtTotal
+        '
+        Me.txtTotal.Height = 0.1875!
+        Me.txtTotal.Left = 3.6875!
+        Me.txtTotal.Name = "txtTotal"
+        Me.txtTotal.Style = "text-align: right"
+        Me.txtTotal.Text = "Total"
+        Me.txtTotal.Top = 0.125!
+        Me.txtTotal.Width = 0.5!
+        '
+        'Line8
+        '
+        Me.Line8.Height = 0.0!
+        Me.Line8.Left = 4.6875!
+        Me.Line8.LineWeight = 1.0!
+        Me.Line8.Name = "Line8"
+        Me.Line8.Top = 0.06944445!
+        Me.Line8.Width = 0.8125!
+        Me.Line8.X1 = 4.6875!
+        Me.Line8.X2 = 5.5!
+        Me.Line8.Y1 = 0.06944445!
+        Me.Line8.Y2 = 0.06944445!
+        '
+        'TextBox10
+        '
+        Me.TextBox10.DataField = "ReservationHours"
+        Me.TextBox10.Height = 0.1875!
+        Me.TextBox10.Left = 5.895833!
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.OutputFormat = resources.GetString("TextBox10.OutputFormat")
+        Me.TextBox10.Style = "text-align: right"
+        Me.TextBox10.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.All
+        Me.TextBox10.SummaryType = DataDynamics.ActiveReports.SummaryType.GrandTotal
+        Me.TextBox10.Text = "ReservationHours"
+        Me.TextBox10.Top = 0.125!
+        Me.TextBox10.Width = 0.8125!
+        '
+        'TextBox11
+        '
+        Me.TextBox11.DataField = "EventHours"
+        Me.TextBox11.Height = 0.1875!
+        Me.TextBox11.Left = 6.75!
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.OutputFormat = resources.GetString("TextBox11.OutputFormat")
+        Me.TextBox11.Style = "text-align: right"
+        Me.TextBox11.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.All
+        Me.TextBox11.SummaryType = DataDynamics.ActiveReports.SummaryType.GrandTotal
+        Me.TextBox11.Text = "EventHours"
+        Me.TextBox11.Top = 0.125!
+        Me.TextBox11.Width = 0.9375!
+        '
+        'TextBox12
+        '
+        Me.TextBox12.DataField = "SetupCount"
+        Me.TextBox12.Height = 0.1875!
+        Me.TextBox12.Left = 7.75!
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.OutputFormat = resources.GetString("TextBox12.OutputFormat")
+        Me.TextBox12.Style = "text-align: right"
+        Me.TextBox12.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.All
+        Me.TextBox12.SummaryType = DataDynamics.ActiveReports.SummaryType.GrandTotal
+        Me.TextBox12.Text = "SetupCount"
+        Me.TextBox12.Top = 0.125!
+        Me.TextBox12.Width = 1.0625!
+        '
+        'Line10
+        '
+        Me.Line10.Height = 0.0!
+        Me.Line10.Left = 5.881945!
+        Me.Line10.LineWeight = 1.0!
+        Me.Line10.Name = "Line10"
+        Me.Line10.Top = 0.06944445!
+        Me.Line10.Width = 0.8125!
+        Me.Line10.X1 = 5.881945!
+        Me.Line10.X2 = 6.694445!
+        Me.Line10.Y1 = 0.06944445!
+        Me.Line10.Y2 = 0.06944445!
+        '
+        'Line12
+        '
+        Me.Line12.Height = 0.0!
+        Me.Line12.Left = 6.75!
+        Me.Line12.LineWeight = 1.0!
+        Me.Line12.Name = "Line12"
+        Me.Line12.Top = 0.06944445!
+        Me.Line12.Width = 0.9375!
+        Me.Line12.X1 = 6.75!
+        Me.Line12.X2 = 7.6875!
+        Me.Line12.Y1 = 0.06944445!
+        Me.Line12.Y2 = 0.06944445!
+        '
+        'Line14
+        '
+        Me.Line14.Height = 0.0!
+        Me.Line14.Left = 7.75!
+        Me.Line14.LineWeight = 1.0!
+        Me.Line14.Name = "Line14"
+        Me.Line14.Top = 0.06944445!
+        Me.Line14.Width = 1.0625!
+        Me.Line14.X1 = 7.75!
+        Me.Line14.X2 = 8.8125!
+        Me.Line14.Y1 = 0.06944445!
+        Me.Line14.Y2 = 0.06944445!
+        '
+        'txtGrandTotalAttendance
+        '
+        Me.txtGrandTotalAttendance.DataField = "Attendance"
+        Me.txtGrandTotalAttendance.Height = 0.1875!
+        Me.txtGrandTotalAttendance.Left = 8.881945!
+        Me.txtGrandTotalAttendance.Name = "txtGrandTotalAttendance"
+        Me.txtGrandTotalAttendance.OutputFormat = resources.GetString("txtGrandTotalAttendance.OutputFormat")
+        Me.txtGrandTotalAttendance.Style = "text-align: right"
+        Me.txtGrandTotalAttendance.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.All
+        Me.txtGrandTotalAttendance.SummaryType = DataDynamics.ActiveReports.SummaryType.GrandTotal
+        Me.txtGrandTotalAttendance.Text = "Attendance"
+        Me.txtGrandTotalAttendance.Top = 0.125!
+        Me.txtGrandTotalAttendance.Width = 1.0625!
+        '
+        'linGrandTotalAttendance
+        '
+        Me.linGrandTotalAttendance.Height = 0.0!
+        Me.linGrandTotalAttendance.Left = 8.881945!
+        Me.linGrandTotalAttendance.LineWeight = 1.0!
+        Me.linGrandTotalAttendance.Name = "linGrandTotalAttendance"
+        Me.linGrandTotalAttendance.Top = 0.06944445!
+        Me.linGrandTotalAttendance.Width = 1.0625!
+        Me.linGrandTotalAttendance.X1 = 8.881945!
+        Me.linGrandTotalAttendance.X2 = 9.944445!
+        Me.linGrandTotalAttendance.Y1 = 0.06944445!
+        Me.linGrandTotalAttendance.Y2 = 0.06944445!
+        '
+        'ghBuilding
+        '
+        Me.ghBuilding.DataField = "BuildingDescription"
+        Me.ghBuilding.Height = 0.0!
+        Me.ghBuilding.Name = "ghBuilding"
+        '
+        'txtBuildingDescription
+        '
+        Me.txtBuildingDescription.DataField = "BuildingDescription"
+        Me.txtBuildingDescription.Height = 0.1875!
+        Me.txtBuildingDescription.Left = 0.007!
+        Me.txtBuildingDescription.Name = "txtBuildingDescription"
+        Me.txtBuildingDescription.Text = "BuildingDescription"
+        Me.txtBuildingDescription.Top = 0.0!
+        Me.txtBuildingDescription.Width = 2.1!
+        '
+        'gfBuilding
+        '
+        Me.gfBuilding.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.TextBox16, Me.TextBox18, Me.TextBox19, Me.TextBox20, Me.txtTotalAttendance, Me.txtBuildingDescription})
+        Me.gfBuilding.Height = 0.21875!
+        Me.gfBuilding.Name = "gfBuilding"
+        '
+        'TextBox16
+        '
+        Me.TextBox16.DataField = "BookingCount"
+        Me.TextBox16.Height = 0.1875!
+        Me.TextBox16.Left = 4.694556!
+        Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.OutputFormat = resources.GetString("TextBox16.OutputFormat")
+        Me.TextBox16.Style = "text-align: right"
+        Me.TextBox16.SummaryGroup = "ghBuilding"
+        Me.TextBox16.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
+        Me.TextBox16.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
+        Me.TextBox16.Text = "BookingCount"
+        Me.TextBox16.Top = 0.0!
+        Me.TextBox16.Width = 0.8125!
+        '
+        'TextBox18
+        '
+        Me.TextBox18.DataField = "ReservationHours"
+        Me.TextBox18.Height = 0.1875!
+        Me.TextBox18.Left = 5.881!
+        Me.TextBox18.Name = "TextBox18"
+        Me.TextBox18.OutputFormat = resources.GetString("TextBox18.OutputFormat")
+        Me.TextBox18.Style = "text-align: right"
+        Me.TextBox18.SummaryGroup = "ghBuilding"
+        Me.TextBox18.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
+        Me.TextBox18.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
+        Me.TextBox18.Text = "ReservationHours"
+        Me.TextBox18.Top = 0.0!
+        Me.TextBox18.Width = 0.8135562!
+        '
+        'TextBox19
+        '
+        Me.TextBox19.DataField = "EventHours"
+        Me.TextBox19.Height = 0.1875!
+        Me.TextBox19.Left = 6.736223!
+        Me.TextBox19.Name = "TextBox19"
+        Me.TextBox19.OutputFormat = resources.GetString("TextBox19.OutputFormat")
+        Me.TextBox19.Style = "text-align: right"
+        Me.TextBox19.SummaryGroup = "ghBuilding"
+        Me.TextBox19.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
+        Me.TextBox19.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
+        Me.TextBox19.Text = "EventHours"
+        Me.TextBox19.Top = 0.0!
+        Me.TextBox19.Width = 0.9375!
+        '
+        'TextBox20
+        '
+        Me.TextBox20.DataField = "SetupCount"
+        Me.TextBox20.Height = 0.1875!
+        Me.TextBox20.Left = 7.757056!
+        Me.TextBox20.Name = "TextBox20"
+        Me.TextBox20.OutputFormat = resources.GetString("TextBox20.OutputFormat")
+        Me.TextBox20.Style = "text-align: right"
+        Me.TextBox20.SummaryGroup = "ghBuilding"
+        Me.TextBox20.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
+        Me.TextBox20.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
+        Me.TextBox20.Text = "SetupCount"
+        Me.TextBox20.Top = 0.0!
+        Me.TextBox20.Width = 1.0625!
+        '
+        'txtTotalAttendance
+        '
+        Me.txtTotalAttendance.DataField = "Attendance"
+        Me.txtTotalAttendance.Height = 0.1875!
+        Me.txtTotalAttendance.Left = 8.889001!
+        Me.txtTotalAttendance.Name = "txtTotalAttendance"
+        Me.txtTotalAttendance.OutputFormat = resources.GetString("txtTotalAttendance.OutputFormat")
+        Me.txtTotalAttendance.Style = "text-align: right"
+        Me.txtTotalAttendance.SummaryGroup = "ghBuilding"
+        Me.txtTotalAttendance.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
+        Me.txtTotalAttendance.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
+        Me.txtTotalAttendance.Text = "Attendance"
+        Me.txtTotalAttendance.Top = 0.0!
+        Me.txtTotalAttendance.Width = 1.0625!
+        '
+        'rptRoomStatisticsSummaryByBuilding
+        '
+        Me.MasterReport = False
+        Me.PageSettings.Margins.Bottom = 0.2!
+        Me.PageSettings.Margins.Left = 0.5!
+        Me.PageSettings.Margins.Right = 0.4!
+        Me.PageSettings.Margins.Top = 0.2!
+        Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Landscape
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 10.0!
+        Me.Sections.Add(Me.ReportHeader)
+        Me.Sections.Add(Me.PageHeader)
+        Me.Sections.Add(Me.ghBuilding)
+        Me.Sections.Add(Me.Detail)
+        Me.Sections.Add(Me.gfBuilding)
+        Me.Sections.Add(Me.PageFooter)
+        Me.Sections.Add(Me.ReportFooter)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-style: normal; text-decoration: none; font-weight: normal; " &
+            "font-size: 10pt; color: Black", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 16pt; font-weight: bold", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-size: 14pt; font-weight: bold; font-style: ita" &
+            "lic", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-size: 13pt; font-weight: bold", "Heading3", "Normal"))
+        CType(Me.lblCompanyName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblReportTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblBuilding, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtReportComment, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAmount, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblAttendance, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTELLERA, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblReportFooterDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPages, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPageNumber, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNumberOfPages, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTotalBookings, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTotal, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextBox10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextBox11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextBox12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtGrandTotalAttendance, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBuildingDescription, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextBox16, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextBox18, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextBox19, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextBox20, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTotalAttendance, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Friend WithEvents ReportHeader As DataDynamics.ActiveReports.ReportHeader
+    Friend WithEvents ReportFooter As DataDynamics.ActiveReports.ReportFooter
+    Friend WithEvents ghBuilding As DataDynamics.ActiveReports.GroupHeader
+    Friend WithEvents gfBuilding As DataDynamics.ActiveReports.GroupFooter
+    Friend WithEvents lblCompanyName As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblReportTitle As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblBuilding As DataDynamics.ActiveReports.Label
+    Friend WithEvents txtReportComment As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents lblAmount As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label6 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label7 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Line16 As DataDynamics.ActiveReports.Line
+    Friend WithEvents lblAttendance As DataDynamics.ActiveReports.Label
+    Friend WithEvents Line3 As DataDynamics.ActiveReports.Line
+    Friend WithEvents lblTELLERA As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblReportFooterDate As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblPages As DataDynamics.ActiveReports.Label
+    Friend WithEvents txtPageNumber As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtNumberOfPages As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtTotalBookings As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtTotal As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents Line8 As DataDynamics.ActiveReports.Line
+    Friend WithEvents TextBox10 As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents TextBox11 As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents TextBox12 As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents Line10 As DataDynamics.ActiveReports.Line
+    Friend WithEvents Line12 As DataDynamics.ActiveReports.Line
+    Friend WithEvents Line14 As DataDynamics.ActiveReports.Line
+    Friend WithEvents txtGrandTotalAttendance As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents linGrandTotalAttendance As DataDynamics.ActiveReports.Line
+    Friend WithEvents txtBuildingDescription As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents TextBox16 As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents TextBox18 As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents TextBox19 As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents TextBox20 As DataDynamics.ActiveReports.TextBox
+    Friend WithEvents txtTotalAttendance As DataDynamics.ActiveReports.TextBox
+End Class

@@ -1,0 +1,60 @@
+Partial Class frmDashboard
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+    Friend WithEvents Button2 As TELLERA.Common.Controls.Button
+    Friend WithEvents lblDateTime As TELLERA.Common.Controls.Label
+    Friend WithEvents Label27 As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlResults As System.Windows.Forms.Panel
+    Friend WithEvents btnChart As TELLERA.Common.Controls.Button
+    Friend WithEvents lblNumberOfRecords As TELLERA.Common.Controls.Label
+    Friend WithEvents txtReportComment As TextBox
+    Friend WithEvents Label22 As TELLERA.Common.Controls.Label
+    Friend WithEvents dgvResults As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents btnExport As TELLERA.Common.Controls.Button
+    Friend WithEvents btnRefresh As TELLERA.Common.Controls.Button
+    Friend WithEvents Label23 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label24 As TELLERA.Common.Controls.Label
+    Friend WithEvents btnPrint As TELLERA.Common.Controls.Button
+    Friend WithEvents btnAnalytics As TELLERA.Common.Controls.Button
+    Friend WithEvents btnExecutiveOverview As TELLERA.Common.Controls.Button
+    Friend WithEvents pnlQueryList As System.Windows.Forms.Panel
+    Friend WithEvents dgvQueries As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents ctxOptions As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuOptionsDateTime As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuBookingStarts As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuBookingStartsOrEnds As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuFilterBySpecificRoom As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIncludeComboRoomComponents As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuNumber As System.Windows.Forms.MenuItem
+    Friend WithEvents mnu100 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnu250 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnu500 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnu1000 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuUnlimited As System.Windows.Forms.MenuItem
+    Friend WithEvents ctxExport As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XMLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSelectQueries As TELLERA.Common.Controls.MenuItem
+    Friend WithEvents pnlQueryMenu As System.Windows.Forms.Panel
+    Friend WithEvents pnlExecutiveOverview As System.Windows.Forms.Panel
+    Friend WithEvents calOverviewDate As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents Label25 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblTotalBookings As TELLERA.Common.Controls.Label
+    Friend WithEvents lblTotalReservations As TELLERA.Common.Controls.Label
+    Friend WithEvents Label28 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label26 As TELLERA.Common.Controls.Label
+    Friend WithEvents cboOverviewType As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label29 As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlExecutiveOverviewDetails As System.Windows.Forms.Panel
+    Friend WithEvents pnlOverviewBookingsLabel As System.Windows.Forms.Panel
+    Friend WithEvents Label34 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label35 As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlOverviewServiceOrdersLabel As System.Windows.Forms.Panel
+    Friend WithEvents Label36 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label37 As TELLERA.Common.Controls.Label
+    Friend WithEvents btnNextDay As TELLERA.Common.Controls.Button
+    Friend WithEvents btnPreviousDay As TELLERA.Common.Controls.Button
+    Friend WithEvents btnToday As TELLERA.Common.Controls.Button
+    Friend WithEvents btnCourseUpdates As TELLERA.Common.Controls.Button
+
+End Class

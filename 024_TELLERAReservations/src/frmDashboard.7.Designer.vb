@@ -1,0 +1,59 @@
+Partial Class frmDashboard
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+
+    Friend WithEvents btnClose As TELLERA.Common.Controls.Button
+    Friend WithEvents Label1 As TELLERA.Common.Controls.Label
+    Friend WithEvents splDashboard As System.Windows.Forms.SplitContainer
+    Friend WithEvents pnlDashboardBase As System.Windows.Forms.Panel
+    Friend WithEvents pnlDashboardItemsBase As System.Windows.Forms.Panel
+    Friend WithEvents pnlDashboardControls As System.Windows.Forms.Panel
+    Friend WithEvents btnNotifications As TELLERA.Common.Controls.Button
+    Friend WithEvents btnReminders As TELLERA.Common.Controls.Button
+    Friend WithEvents btnReconfirmDates As TELLERA.Common.Controls.Button
+    Friend WithEvents btnWebRequests As TELLERA.Common.Controls.Button
+    Friend WithEvents pnlDashboardFunctionsBase As System.Windows.Forms.Panel
+    Friend WithEvents pnlNotificationRules As System.Windows.Forms.Panel
+    Friend WithEvents chkShowNewOnly As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents dgvNotificationRule As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlRemindersResponsibleUsers As System.Windows.Forms.Panel
+    Friend WithEvents dgvUsers As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlReminders As System.Windows.Forms.Panel
+    Friend WithEvents pnlNotifications As System.Windows.Forms.Panel
+    Friend WithEvents splNotifications As System.Windows.Forms.SplitContainer
+    Friend WithEvents dgvNotifications As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlNotification As System.Windows.Forms.Panel
+    Friend WithEvents tabNotification As System.Windows.Forms.TabControl
+    Friend WithEvents tabItems As System.Windows.Forms.TabPage
+    Friend WithEvents dgvItems As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents tabNew As System.Windows.Forms.TabPage
+    Friend WithEvents dgvNew As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents tabHistory As System.Windows.Forms.TabPage
+    Friend WithEvents btnPrintChanges As TELLERA.Common.Controls.Button
+    Friend WithEvents dgvHistory As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents tabDeleted As System.Windows.Forms.TabPage
+    Friend WithEvents dgvDeleted As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents tabNotified As System.Windows.Forms.TabPage
+    Friend WithEvents dgvNotified As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents lblSplitter As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlNotificationControls As System.Windows.Forms.Panel
+    Friend WithEvents gbShow As System.Windows.Forms.GroupBox
+    Friend WithEvents chkUnreviewed As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkOld As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkReviewed As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents btnRefreshNotifications As TELLERA.Common.Controls.Button
+    Friend WithEvents btnDeleteNotification As TELLERA.Common.Controls.Button
+    Friend WithEvents btnReviewed As TELLERA.Common.Controls.Button
+    Friend WithEvents btnGoTo As TELLERA.Common.Controls.Button
+    Friend WithEvents pnlNotificationChangesControls As System.Windows.Forms.Panel
+    Friend WithEvents tmrSetSplitters As System.Windows.Forms.Timer
+    Friend WithEvents pnlRemindersControls As System.Windows.Forms.Panel
+    Friend WithEvents btnCompleted As TELLERA.Common.Controls.Button
+    Friend WithEvents btnGoToReminder As TELLERA.Common.Controls.Button
+    Friend WithEvents btnNewReminder As TELLERA.Common.Controls.Button
+    Friend WithEvents btnDeleteReminder As TELLERA.Common.Controls.Button
+    Friend WithEvents btnEditReminder As TELLERA.Common.Controls.Button
+    Friend WithEvents btnPrintReminders As TELLERA.Common.Controls.Button
+    Friend WithEvents dgvReminders As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlReminderFilter As Panel
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmDashboard
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+    Friend WithEvents btnRefreshReminders As TELLERA.Common.Controls.Button
+    Friend WithEvents chkExcludeCompleted As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents chkHideCanceled As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents Label4 As TELLERA.Common.Controls.Label
+    Friend WithEvents cboAttachedTo As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label3 As TELLERA.Common.Controls.Label
+    Friend WithEvents cboReminderType As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents cboView As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label2 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblDateCompletedTo As TELLERA.Common.Controls.Label
+    Friend WithEvents calDateCompletedEnd As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents calDateCompletedStart As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents lblDateCompleted As TELLERA.Common.Controls.Label
+    Friend WithEvents lblDateDueTo As TELLERA.Common.Controls.Label
+    Friend WithEvents calDateDueEnd As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents calDateDueStart As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents lblDateDue As TELLERA.Common.Controls.Label
+    Friend WithEvents mnuOptions As TELLERA.Common.Controls.MenuItem
+    Friend WithEvents Label5 As TELLERA.Common.Controls.Label
+    Friend WithEvents btnBuildingHoursExceptions As TELLERA.Common.Controls.Button
+    Friend WithEvents pnlWebRequests As System.Windows.Forms.Panel
+    Friend WithEvents pnlWebRequestsControls As System.Windows.Forms.Panel
+    Friend WithEvents btnWebRequestRefresh As TELLERA.Common.Controls.Button
+    Friend WithEvents btnWebRequestDelete As TELLERA.Common.Controls.Button
+    Friend WithEvents btnWebRequestPrint As TELLERA.Common.Controls.Button
+    Friend WithEvents btnWebRequestEdit As TELLERA.Common.Controls.Button
+    Friend WithEvents dgvWebRequests As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlBuildingStatuses As System.Windows.Forms.Panel
+    Friend WithEvents splBuildingStatuses As System.Windows.Forms.SplitContainer
+    Friend WithEvents dgvStatuses As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents dgvBuildings As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlBuildingHoursExceptions As System.Windows.Forms.Panel
+    Friend WithEvents dgvBuildingHoursExceptions As Common.Controls.DataGridView
+    Friend WithEvents pnlReconfirmDates As Panel
+    Friend WithEvents dgvReconfirmDates As Common.Controls.DataGridView
+    Friend WithEvents pnlBuildingHoursExceptionsControls As Panel
+    Friend WithEvents btnGoToBuildingHoursExceptions As Common.Controls.Button
+    Friend WithEvents pnlReconfirmDatesControls As Panel
+    Friend WithEvents btnGoToReconfirmDate As Common.Controls.Button
+    Friend WithEvents pnlReconfirmDatesFilter As Panel
+    Friend WithEvents cboReconfirmDatesView As Common.Controls.ComboBox
+    Friend WithEvents Label6 As Common.Controls.Label
+    Friend WithEvents Label7 As Common.Controls.Label
+    Friend WithEvents calReconfirmDatesDateEnd As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents calReconfirmDatesDateStart As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents Label9 As Common.Controls.Label
+    Friend WithEvents pnlReconfirmDatesDates As Panel
+    Friend WithEvents btnRefreshReconfirmDates As Common.Controls.Button
+    Friend WithEvents btnRefreshBuildingHoursExceptions As Common.Controls.Button
+    Friend WithEvents pnlBuildingHoursExceptionsDates As Panel
+End Class

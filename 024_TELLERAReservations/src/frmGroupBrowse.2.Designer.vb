@@ -1,0 +1,4 @@
+Partial Class frmGroupBrowse
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+End Class

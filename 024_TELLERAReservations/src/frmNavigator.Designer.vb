@@ -1,0 +1,49 @@
+Partial Public Class frmNavigator
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+    Friend WithEvents tabReminders As System.Windows.Forms.TabPage
+    Friend WithEvents tabComments As System.Windows.Forms.TabPage
+    Friend WithEvents tabUserDefinedFields As System.Windows.Forms.TabPage
+    Friend WithEvents tabAttachments As System.Windows.Forms.TabPage
+    Friend WithEvents tabHistory As System.Windows.Forms.TabPage
+    Friend WithEvents mnuSettings As TELLERA.Common.Controls.MenuItem
+    Friend WithEvents mnuDetailNewReminder As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDetailNewComment As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDetailNewAttachment As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDetailNewUDF As System.Windows.Forms.MenuItem
+    Friend WithEvents ctxDetail As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuToolsWizards As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEditCounts As System.Windows.Forms.MenuItem
+    Friend WithEvents pnlChildControls As System.Windows.Forms.Panel
+    Friend WithEvents btnChildNew As TELLERA.Common.Controls.Button
+    Friend WithEvents btnChildEdit As TELLERA.Common.Controls.Button
+    Friend WithEvents btnChildDelete As TELLERA.Common.Controls.Button
+    Friend WithEvents btnChildPrint As TELLERA.Common.Controls.Button
+    Friend WithEvents tabSummary As System.Windows.Forms.TabPage
+    Friend WithEvents pnlHeader As System.Windows.Forms.Panel
+    Friend WithEvents pnlBookingInformation As System.Windows.Forms.Panel
+    Friend WithEvents lblBookingEventTime As TELLERA.Common.Controls.Label
+    Friend WithEvents lblBookingLocation As TELLERA.Common.Controls.Label
+    Friend WithEvents lblBookingStatus As TELLERA.Common.Controls.Label
+    Friend WithEvents lblBookingReservedTime As TELLERA.Common.Controls.Label
+    Friend WithEvents lblBookingEventName As TELLERA.Common.Controls.Label
+    Friend WithEvents lblBookingDate As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlReservationInformation As System.Windows.Forms.Panel
+    Friend WithEvents lblStatus As TELLERA.Common.Controls.Label
+    Friend WithEvents lblPhone As TELLERA.Common.Controls.Label
+    Friend WithEvents lblContact As TELLERA.Common.Controls.Label
+    Friend WithEvents lblContactLabel As TELLERA.Common.Controls.Label
+    Friend WithEvents lblEventName As TELLERA.Common.Controls.Label
+    Friend WithEvents lblGroup As TELLERA.Common.Controls.Label
+    Friend WithEvents lblGroupLabel As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlServiceOrderInformation As System.Windows.Forms.Panel
+    Friend WithEvents pnlServiceOrderService As System.Windows.Forms.Panel
+    Friend WithEvents lblServiceOrderTime As TELLERA.Common.Controls.Label
+    Friend WithEvents lblServiceOrderService As TELLERA.Common.Controls.Label
+    Friend WithEvents lblServiceOrderCategory As TELLERA.Common.Controls.Label
+    Friend WithEvents lblServiceOrderLocation As TELLERA.Common.Controls.Label
+    Friend WithEvents lblServiceOrderDate As TELLERA.Common.Controls.Label
+    Friend WithEvents lblServiceOrderStatus As TELLERA.Common.Controls.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents btnReminderDelete As TELLERA.Common.Controls.Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmNavigatorTools
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+    Friend WithEvents rdoMoveBookingsExistingReservation As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents txtMoveBookingExistingReservation As System.Windows.Forms.TextBox
+    Friend WithEvents btnPrevious As TELLERA.Common.Controls.Button
+    Friend WithEvents Label11 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblSelectItems As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlCopyBookingDetails As System.Windows.Forms.Panel
+    Friend WithEvents Label13 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtCopyBookingDetailsReservationID As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblCopyBookingDetailsEventName As TELLERA.Common.Controls.Label
+    Friend WithEvents lblCopyBookingDetailsGroup As TELLERA.Common.Controls.Label
+    Friend WithEvents lblCopyBookingDetailsGroupLabel As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlAddBookingDetails As System.Windows.Forms.Panel
+    Friend WithEvents dgvAddBookingDetailCategories As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents pnlAddBookingDetailTime As System.Windows.Forms.Panel
+    Friend WithEvents timAddBookingDetailEndTime As TELLERA.Common.Controls.TimeDropDown
+    Friend WithEvents Label15 As TELLERA.Common.Controls.Label
+    Friend WithEvents timAddBookingDetailStartTime As TELLERA.Common.Controls.TimeDropDown
+    Friend WithEvents Label16 As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlAddBookingDetailCount As System.Windows.Forms.Panel
+    Friend WithEvents Label17 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label18 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label19 As TELLERA.Common.Controls.Label
+    Friend WithEvents cboAddBookingDetailService As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents lblAddBookingDetailService As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlResources As System.Windows.Forms.Panel
+    Friend WithEvents Label22 As TELLERA.Common.Controls.Label
+    Friend WithEvents cboResourceGrouping As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label23 As TELLERA.Common.Controls.Label
+    Friend WithEvents dgvResourcesAvailable As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents dgvResourcesSelected As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents btnResourceRemoveAll As TELLERA.Common.Controls.Button
+    Friend WithEvents txtTempResourceDescription As System.Windows.Forms.TextBox
+    Friend WithEvents btnMoveDown As TELLERA.Common.Controls.Button
+    Friend WithEvents btnMoveUp As TELLERA.Common.Controls.Button
+    Friend WithEvents dgvCopyReservationBookingDetails As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents btnCopyReservationBookingDetailsSelectAll As TELLERA.Common.Controls.Button
+    Friend WithEvents btnCopyReservationBookingDetailsUnSelectAll As TELLERA.Common.Controls.Button
+    Friend WithEvents lblTempResourceDescription As TELLERA.Common.Controls.Label
+    Friend WithEvents btnResourceRemoveSelected As TELLERA.Common.Controls.Button
+    Friend WithEvents btnResourceAddSelected As TELLERA.Common.Controls.Button
+    Friend WithEvents lblCopyReservationBookingDetails As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlActivities As System.Windows.Forms.Panel
+    Friend WithEvents pnlAttendees As System.Windows.Forms.Panel
+    Friend WithEvents pnlNotes As System.Windows.Forms.Panel
+    Friend WithEvents pnlRoomCharge As System.Windows.Forms.Panel
+    Friend WithEvents Label24 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtNotesActivity As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtActivity As System.Windows.Forms.TextBox
+End Class

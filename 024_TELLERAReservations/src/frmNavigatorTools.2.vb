@@ -1,0 +1,4 @@
+Partial Public Class frmNavigatorTools
+	Inherits TELLERA.Common.BaseObjects.GenericForm
+
+End Class

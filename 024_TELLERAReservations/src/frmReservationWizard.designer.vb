@@ -1,0 +1,51 @@
+Partial Class frmReservationWizard
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+    Friend WithEvents calReconfirmDate As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents lblReconfirmDate As TELLERA.Common.Controls.Label
+    Friend WithEvents lblTempRoomDescription As TELLERA.Common.Controls.Label
+    Friend WithEvents lblRoom As TELLERA.Common.Controls.Label
+    Friend WithEvents lblBuilding As TELLERA.Common.Controls.Label
+    Friend WithEvents Label9 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label10 As TELLERA.Common.Controls.Label
+    Friend WithEvents btnSearchRoom As TELLERA.Common.Controls.SearchButton
+    Friend WithEvents pnlBuilding As System.Windows.Forms.Panel
+    Friend WithEvents pnlRoom As System.Windows.Forms.Panel
+    Friend WithEvents pnlRoomSpecifications As System.Windows.Forms.Panel
+    Friend WithEvents lblTime As TELLERA.Common.Controls.Label
+    Friend WithEvents btnGoToDate As TELLERA.Common.Controls.Button
+    Friend WithEvents pnlWizard2 As System.Windows.Forms.Panel
+    Friend WithEvents tabRoomsAvailable As System.Windows.Forms.TabControl
+    Friend WithEvents tabAvailable As System.Windows.Forms.TabPage
+    Friend WithEvents tabConflict As System.Windows.Forms.TabPage
+    Friend WithEvents dgvAvailable As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents dgvSelected As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents btnAddSelected As TELLERA.Common.Controls.Button
+    Friend WithEvents btnRemoveSelected As TELLERA.Common.Controls.Button
+    Friend WithEvents btnRemoveAll As TELLERA.Common.Controls.Button
+    Friend WithEvents dgvConflict As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents Label2 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label11 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label19 As TELLERA.Common.Controls.Label
+    Friend WithEvents txtEventName As TELLERA.Common.Controls.RichTextBox
+    Friend WithEvents Label26 As TELLERA.Common.Controls.Label
+    Friend WithEvents lblGroupContact As TELLERA.Common.Controls.Label
+    Friend WithEvents Label29 As TELLERA.Common.Controls.Label
+    Friend WithEvents chkVIPEvent As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents cboEventType As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label32 As TELLERA.Common.Controls.Label
+    Friend WithEvents cboReservationSource As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents lblGroup As TELLERA.Common.Controls.Label
+    Friend WithEvents cboGroup As TELLERA.Common.Controls.AutoCompleteComboBox
+    Friend WithEvents btnGroupSearch As TELLERA.Common.Controls.SearchButton
+    Friend WithEvents lblFirstContact As TELLERA.Common.Controls.Label
+    Friend WithEvents cboFirstContact As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents btnNewContact As TELLERA.Common.Controls.NewButton
+    Friend WithEvents txtFirstContactTemp As System.Windows.Forms.TextBox
+    Friend WithEvents txtSecondContactTemp As System.Windows.Forms.TextBox
+    Friend WithEvents lblSecondContact As TELLERA.Common.Controls.Label
+    Friend WithEvents cboSecondContact As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents Label42 As TELLERA.Common.Controls.Label
+    Friend WithEvents Label43 As TELLERA.Common.Controls.Label
+    Friend WithEvents cboRatePlan As TELLERA.Common.Controls.ComboBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmServiceOrderDetailEdit
+    Inherits TELLERA.Common.BaseObjects.EditForm
+
+End Class

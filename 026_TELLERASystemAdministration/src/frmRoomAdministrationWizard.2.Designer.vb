@@ -1,0 +1,57 @@
+Partial Class frmRoomAdministrationWizard
+    Inherits TELLERA.Common.BaseObjects.GenericForm
+
+    Friend WithEvents btnClose As TELLERA.Common.Controls.Button
+    Friend WithEvents btnNext As TELLERA.Common.Controls.Button
+    Friend WithEvents btnPrevious As TELLERA.Common.Controls.Button
+    Friend WithEvents Label1 As TELLERA.Common.Controls.Label
+    Friend WithEvents pnlRooms As System.Windows.Forms.Panel
+    Friend WithEvents calDate As TELLERA.Common.Controls.CalendarDropDown
+    Friend WithEvents dgvRooms As TELLERA.Common.Controls.DataGridView
+    Friend WithEvents lblFilter As TELLERA.Common.Controls.Label
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents cboRoomType As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents lblRoomType As TELLERA.Common.Controls.Label
+    Friend WithEvents cboClassification As TELLERA.Common.Controls.ComboBox
+    Friend WithEvents lblRoomClassification As TELLERA.Common.Controls.Label
+    Friend WithEvents lblBuilding As TELLERA.Common.Controls.Label
+    Friend WithEvents cboBuilding As TELLERA.Common.Controls.BuildingComboBox
+    Friend WithEvents pnlWebTemplates As System.Windows.Forms.Panel
+    Friend WithEvents pnlNotificationRules As System.Windows.Forms.Panel
+    Friend WithEvents pnlViews As System.Windows.Forms.Panel
+    Friend WithEvents pnlGroupNotificationRules As System.Windows.Forms.Panel
+    Friend WithEvents pnlKioskProfiles As System.Windows.Forms.Panel
+    Friend WithEvents pnlUsers As System.Windows.Forms.Panel
+    Friend WithEvents pnlUserTemplates As System.Windows.Forms.Panel
+    Friend WithEvents btnUnselectAll As TELLERA.Common.Controls.Button
+    Friend WithEvents btnSelectAll As TELLERA.Common.Controls.Button
+    Friend WithEvents pikWebTemplates As TELLERA.Common.Controls.Picker
+    Friend WithEvents pikNotificationRules As TELLERA.Common.Controls.Picker
+    Friend WithEvents pikViews As TELLERA.Common.Controls.Picker
+    Friend WithEvents pikGroupNotificationRules As TELLERA.Common.Controls.Picker
+    Friend WithEvents pikUsers As TELLERA.Common.Controls.Picker
+    Friend WithEvents pikUserTemplates As TELLERA.Common.Controls.Picker
+    Friend WithEvents pikKioskProfiles As TELLERA.Common.Controls.Picker
+    Friend WithEvents gbWebTemplates As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoWebTemplateKeepExisting As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoWebTemplateOverwrite As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents gbGroupNotificationRules As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoGroupNotificationRulesKeepExisting As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents gbKioskProfiles As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoKioskProfilesKeepExisting As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents gbNotificationRules As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoNotificationRulesKeepExisting As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents gbViews As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoViewsKeepExisting As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents gbUsers As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoUsersKeepExisting As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoUsersOverwrite As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents gbUserTemplates As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoUserTemplatesKeepExisting As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoUserTemplatesOverwrite As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoUserTemplatesAddTo As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoGroupNotificationRulesAddTo As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoKioskProfilesAddTo As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoNotificationRulesAddTo As TELLERA.Common.Controls.RadioButton
+    Friend WithEvents rdoUsersAddTo As TELLERA.Common.Controls.RadioButton
+End Class
