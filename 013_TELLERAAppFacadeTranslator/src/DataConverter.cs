@@ -9,7 +9,6 @@ using System.Net;
 using System.Runtime.Serialization.Json;
 using System.Text;
 using System.Xml;
-using TELLERA.Globalization;
 using TELLERA.Kernel;
 using TELLERA.QueryRequestDtos.Login;
 using TELLERA.QueryResponseDtos.Login;

@@ -611,12 +611,26 @@ namespace TELLERA.DC.Core.PAMWebService
         }
 
         /// <summary>
-        /// Starts the save with a null user state. The completing overload taking userState is
-        /// declared elsewhere in this partial class.
+        /// Starts the save with a null user state. The completing overload taking userState
+        /// follows.
         /// </summary>
         public void SaveReservationUdfAnswersAsync(int reservationId, string udfXml, string auditName)
         {
             SaveReservationUdfAnswersAsync(reservationId, udfXml, auditName, null);
+        }
+
+        public void SaveReservationUdfAnswersAsync(int reservationId, string udfXml, string auditName, object userState)
+        {
+            if (SaveReservationUdfAnswersOperationCompleted == null)
+                SaveReservationUdfAnswersOperationCompleted = new SendOrPostCallback(OnSaveReservationUdfAnswersOperationCompleted);
+            InvokeAsync("SaveReservationUdfAnswers", new object[] { reservationId, udfXml, auditName }, SaveReservationUdfAnswersOperationCompleted, userState);
+        }
+
+        private void OnSaveReservationUdfAnswersOperationCompleted(object arg)
+        {
+            if (SaveReservationUdfAnswersCompleted == null) return;
+            var invokeArgs = (InvokeCompletedEventArgs)arg;
+            SaveReservationUdfAnswersCompleted(this, new SaveReservationUdfAnswersCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
         }
 
         #endregion

@@ -324,6 +324,22 @@ namespace TELLERA.DC.Core.PAMWebService {
             }
         }
         
+        /// <summary>
+        /// A URL on localhost with a port of 1024 or above counts as a local web service.
+        /// </summary>
+        private bool IsLocalFileSystemWebService(string url) {
+            if (((url == null) 
+                        || (url == string.Empty))) {
+                return false;
+            }
+            System.Uri wsUri = new System.Uri(url);
+            if (((wsUri.Port >= 1024) 
+                        && (string.Compare(wsUri.Host, "localHost", System.StringComparison.OrdinalIgnoreCase) == 0))) {
+                return true;
+            }
+            return false;
+        }
+        
         public event OutlookGetWebUserRoomsCompletedEventHandler OutlookGetWebUserRoomsCompleted;
         
         public event OutlookGetWebUserRoomsBinCompletedEventHandler OutlookGetWebUserRoomsBinCompleted;

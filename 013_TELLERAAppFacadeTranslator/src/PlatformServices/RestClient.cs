@@ -213,6 +213,15 @@ namespace TELLERA.AppFacadeTranslator.PlatformServices
             return credential ?? new RestCredential();
         }
 
+        /// <summary>
+        /// Posts the batch with the web user's credential; the log call itself is not logged.
+        /// </summary>
+        public IRestResponse<string> Log(int webUserId, ILogMessagesModel logMessages)
+        {
+            var credential = GetCredential<int>(webUserId);
+            return Request<string>(_baseUrl + "logs", HttpVerb.POST, credential, JsonConvert.SerializeObject(logMessages), false);
+        }
+
         public RestResponse<TokenResponse> RefreshToken(string token)
         {
             var urlPath = _baseUrl + "webtokens/refresh";
