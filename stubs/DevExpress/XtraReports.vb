@@ -1,0 +1,985 @@
+' Stands in for DevExpress (DevExpress.XtraReports.UI): reports made of bands and controls.
+' CreateDocument runs the bands over the report's DataSource (sorted and grouped by the group
+' headers' GroupFields), fills the bound controls from each row, raises BeforePrint on the
+' report, bands and controls, and lays the printed rows out on pages whose text can be read
+' (Pages(i).Text / Pages(i).Lines). Exports write that text to the file asked for.
+
+Imports DevExpress.Utils
+Imports DevExpress.XtraPrinting
+
+Namespace DevExpress.XtraReports.UI
+
+    Public Enum PageBreak
+        None = 0
+        BeforeBand = 1
+        AfterBand = 2
+        BeforeBandExceptFirstEntry = 3
+        AfterBandExceptLastEntry = 4
+    End Enum
+
+    Public Enum SummaryRunning
+        None = 0
+        Group = 1
+        Page = 2
+        Report = 3
+    End Enum
+
+    Public Enum SummaryFunc
+        Sum = 0
+        Avg = 1
+        Count = 2
+        Min = 3
+        Max = 4
+        RecordNumber = 5
+    End Enum
+
+    Public Enum XRColumnSortOrder
+        None = 0
+        Ascending = 1
+        Descending = 2
+    End Enum
+
+    Public Enum GroupFooterUnion
+        None = 0
+        WithLastDetail = 1
+    End Enum
+
+    Public Enum GroupUnion
+        None = 0
+        WholePage = 1
+        WithFirstDetail = 2
+    End Enum
+
+    Public Enum BandKind
+        TopMargin = 0
+        ReportHeader = 1
+        PageHeader = 2
+        GroupHeader = 3
+        Detail = 4
+        GroupFooter = 5
+        ReportFooter = 6
+        PageFooter = 7
+        BottomMargin = 8
+    End Enum
+
+    ''' <summary>Which style values a control takes from itself rather than from its parent.</summary>
+    Public Class StylePriority
+        Public Property UseFont As Boolean = True
+        Public Property UseForeColor As Boolean = True
+        Public Property UseBackColor As Boolean = True
+        Public Property UseBorders As Boolean = True
+        Public Property UseBorderWidth As Boolean = True
+        Public Property UseBorderColor As Boolean = True
+        Public Property UseTextAlignment As Boolean = True
+        Public Property UsePadding As Boolean = True
+    End Class
+
+    ''' <summary>Binds a property of a control to a field of a data source.</summary>
+    Public Class XRBinding
+        Public Sub New(ByVal propertyName As String, ByVal dataSource As Object, ByVal dataMember As String)
+            Me.New(propertyName, dataSource, dataMember, String.Empty)
+        End Sub
+
+        Public Sub New(ByVal propertyName As String, ByVal dataSource As Object, ByVal dataMember As String, ByVal formatString As String)
+            Me.PropertyName = propertyName
+            Me.DataSource = dataSource
+            Me.DataMember = dataMember
+            Me.FormatString = formatString
+        End Sub
+
+        Public ReadOnly Property PropertyName As String
+        Public ReadOnly Property DataSource As Object
+        Public ReadOnly Property DataMember As String
+        Public Property FormatString As String
+
+        Friend Function Format(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return String.Empty
+            If String.IsNullOrEmpty(FormatString) Then Return Convert.ToString(value)
+            Return String.Format(FormatString, value)
+        End Function
+    End Class
+
+    Public Class XRBindingCollection
+        Inherits System.Collections.ObjectModel.Collection(Of XRBinding)
+
+        ''' <summary>Adds a binding; a later binding of the same property takes the place of the earlier one.</summary>
+        Public Overloads Function Add(ByVal propertyName As String, ByVal dataSource As Object, ByVal dataMember As String) As XRBinding
+            Return Add(propertyName, dataSource, dataMember, String.Empty)
+        End Function
+
+        Public Overloads Function Add(ByVal propertyName As String, ByVal dataSource As Object, ByVal dataMember As String, ByVal formatString As String) As XRBinding
+            Dim b As New XRBinding(propertyName, dataSource, dataMember, formatString)
+            Add(b)
+            Return b
+        End Function
+
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal binding As XRBinding)
+            Dim old As XRBinding = Me.Item(binding.PropertyName)
+            If old IsNot Nothing Then
+                index = IndexOf(old)
+                RemoveAt(index)
+            End If
+            MyBase.InsertItem(Math.Min(index, Count), binding)
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(ByVal propertyName As String) As XRBinding
+            Get
+                For Each b As XRBinding In Me
+                    If String.Equals(b.PropertyName, propertyName, StringComparison.OrdinalIgnoreCase) Then Return b
+                Next
+                Return Nothing
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>How a label sums a bound field over a group, page or report.</summary>
+    Public Class XRSummary
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal running As SummaryRunning, ByVal func As SummaryFunc, ByVal formatString As String)
+            Me.Running = running
+            Me.Func = func
+            Me.FormatString = formatString
+        End Sub
+
+        Public Property Running As SummaryRunning = SummaryRunning.None
+        Public Property Func As SummaryFunc = SummaryFunc.Sum
+        Public Property FormatString As String = String.Empty
+        Public Property IgnoreNullValues As Boolean
+
+        Friend Function Calculate(ByVal values As IEnumerable(Of Object)) As Object
+            Dim list As List(Of Object) = values.Where(Function(v) v IsNot Nothing AndAlso Not IsDBNull(v)).ToList()
+            Select Case Func
+                Case SummaryFunc.Count, SummaryFunc.RecordNumber
+                    Return list.Count
+            End Select
+            Dim nums As New List(Of Decimal)
+            For Each v As Object In list
+                Dim d As Decimal
+                If Decimal.TryParse(Convert.ToString(v, Globalization.CultureInfo.InvariantCulture), Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, d) Then nums.Add(d)
+            Next
+            If nums.Count = 0 Then Return If(Func = SummaryFunc.Sum, CObj(0D), Nothing)
+            Select Case Func
+                Case SummaryFunc.Sum : Return nums.Sum()
+                Case SummaryFunc.Avg : Return nums.Average()
+                Case SummaryFunc.Min : Return nums.Min()
+                Case SummaryFunc.Max : Return nums.Max()
+            End Select
+            Return Nothing
+        End Function
+    End Class
+
+    ''' <summary>A field that a group header groups (and sorts) the report's rows by.</summary>
+    Public Class GroupField
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal fieldName As String)
+            Me.FieldName = fieldName
+        End Sub
+
+        Public Sub New(ByVal fieldName As String, ByVal sortOrder As XRColumnSortOrder)
+            Me.FieldName = fieldName
+            Me.SortOrder = sortOrder
+        End Sub
+
+        Public Property FieldName As String = String.Empty
+        Public Property SortOrder As XRColumnSortOrder = XRColumnSortOrder.Ascending
+    End Class
+
+    Public Class GroupFieldCollection
+        Inherits System.Collections.ObjectModel.Collection(Of GroupField)
+
+        Public Sub AddRange(ByVal fields As GroupField())
+            For Each f As GroupField In fields
+                Add(f)
+            Next
+        End Sub
+    End Class
+
+    Public Class XRControlCollection
+        Inherits System.Collections.ObjectModel.Collection(Of XRControl)
+
+        Private ReadOnly _owner As XRControl
+
+        Public Sub New(ByVal owner As XRControl)
+            _owner = owner
+        End Sub
+
+        Public Sub AddRange(ByVal controls As XRControl())
+            For Each c As XRControl In controls
+                Add(c)
+            Next
+        End Sub
+
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As XRControl)
+            item.Parent = _owner
+            MyBase.InsertItem(index, item)
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(ByVal name As String) As XRControl
+            Get
+                For Each c As XRControl In Me
+                    If String.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase) Then Return c
+                Next
+                Return Nothing
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>The base of every report element: bounds, text, style, bindings and child controls.</summary>
+    Public Class XRControl
+        Inherits Component
+        Implements ISupportInitialize
+
+        Private ReadOnly _controls As XRControlCollection
+        Private ReadOnly _bindings As New XRBindingCollection
+        Private ReadOnly _stylePriority As New StylePriority
+        Private _location As PointFloat
+        Private _size As New SizeF(100.0F, 23.0F)
+        Private _font As Font
+
+        Public Event BeforePrint As PrintEventHandler
+        Public Event AfterPrint As EventHandler
+        Public Event TextChanged As EventHandler
+
+        Public Sub New()
+            _controls = New XRControlCollection(Me)
+        End Sub
+
+        Public Property Name As String = String.Empty
+        Public Property Tag As Object
+        Public Property Visible As Boolean = True
+        Public Property CanShrink As Boolean
+        Public Property CanGrow As Boolean = True
+        Public Property KeepTogether As Boolean
+        Public Property ForeColor As Color = Color.Black
+        Public Property BackColor As Color = Color.Transparent
+        Public Property BorderColor As Color = Color.Black
+        Public Property Borders As BorderSide = BorderSide.None
+        Public Property BorderWidth As Single = 1.0F
+        Public Property Padding As PaddingInfo
+        Public Property TextAlignment As TextAlignment = TextAlignment.TopLeft
+        Public Property WordWrap As Boolean = True
+        Public Property Multiline As Boolean
+        Public Property NavigateUrl As String = String.Empty
+        Public Property Dpi As Single = 100.0F
+        Public Property Parent As XRControl
+
+        Private _text As String = String.Empty
+        Public Overridable Property Text As String
+            Get
+                Return _text
+            End Get
+            Set(ByVal value As String)
+                If value Is Nothing Then value = String.Empty
+                If _text = value Then Return
+                _text = value
+                RaiseEvent TextChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Public Property Font As Font
+            Get
+                If _font IsNot Nothing Then Return _font
+                If Parent IsNot Nothing Then Return Parent.Font
+                Return New Font("Times New Roman", 9.75F)
+            End Get
+            Set(ByVal value As Font)
+                _font = value
+            End Set
+        End Property
+
+        Public ReadOnly Property StylePriority As StylePriority
+            Get
+                Return _stylePriority
+            End Get
+        End Property
+
+        Public ReadOnly Property Controls As XRControlCollection
+            Get
+                Return _controls
+            End Get
+        End Property
+
+        Public ReadOnly Property DataBindings As XRBindingCollection
+            Get
+                Return _bindings
+            End Get
+        End Property
+
+        Public Property LocationFloat As PointFloat
+            Get
+                Return _location
+            End Get
+            Set(ByVal value As PointFloat)
+                _location = value
+            End Set
+        End Property
+
+        Public Property SizeF As SizeF
+            Get
+                Return _size
+            End Get
+            Set(ByVal value As SizeF)
+                _size = value
+            End Set
+        End Property
+
+        Public Property Location As Point
+            Get
+                Return New Point(CInt(_location.X), CInt(_location.Y))
+            End Get
+            Set(ByVal value As Point)
+                _location = New PointFloat(value.X, value.Y)
+            End Set
+        End Property
+
+        Public Property Size As Size
+            Get
+                Return New Size(CInt(_size.Width), CInt(_size.Height))
+            End Get
+            Set(ByVal value As Size)
+                _size = New SizeF(value.Width, value.Height)
+            End Set
+        End Property
+
+        Public Property LeftF As Single
+            Get
+                Return _location.X
+            End Get
+            Set(ByVal value As Single)
+                _location = New PointFloat(value, _location.Y)
+            End Set
+        End Property
+
+        Public Property TopF As Single
+            Get
+                Return _location.Y
+            End Get
+            Set(ByVal value As Single)
+                _location = New PointFloat(_location.X, value)
+            End Set
+        End Property
+
+        Public Property WidthF As Single
+            Get
+                Return _size.Width
+            End Get
+            Set(ByVal value As Single)
+                _size = New SizeF(value, _size.Height)
+            End Set
+        End Property
+
+        Public Overridable Property HeightF As Single
+            Get
+                Return _size.Height
+            End Get
+            Set(ByVal value As Single)
+                _size = New SizeF(_size.Width, value)
+            End Set
+        End Property
+
+        Public Property Height As Integer
+            Get
+                Return CInt(HeightF)
+            End Get
+            Set(ByVal value As Integer)
+                HeightF = value
+            End Set
+        End Property
+
+        Public Property Width As Integer
+            Get
+                Return CInt(_size.Width)
+            End Get
+            Set(ByVal value As Integer)
+                WidthF = value
+            End Set
+        End Property
+
+        Public Property Left As Integer
+            Get
+                Return CInt(_location.X)
+            End Get
+            Set(ByVal value As Integer)
+                LeftF = value
+            End Set
+        End Property
+
+        Public Property Top As Integer
+            Get
+                Return CInt(_location.Y)
+            End Get
+            Set(ByVal value As Integer)
+                TopF = value
+            End Set
+        End Property
+
+        ''' <summary>The report this control belongs to.</summary>
+        Public ReadOnly Property RootReport As XtraReport
+            Get
+                Dim c As XRControl = Me
+                While c.Parent IsNot Nothing
+                    c = c.Parent
+                End While
+                Return TryCast(c, XtraReport)
+            End Get
+        End Property
+
+        Public ReadOnly Property Band As Band
+            Get
+                Dim c As XRControl = Me
+                While c IsNot Nothing AndAlso Not TypeOf c Is Band
+                    c = c.Parent
+                End While
+                Return TryCast(c, Band)
+            End Get
+        End Property
+
+        ''' <summary>Raises BeforePrint; True when a handler cancelled printing of this element.</summary>
+        Friend Function RaiseBeforePrint() As Boolean
+            Dim e As New PrintEventArgs
+            OnBeforePrint(e)
+            Return e.Cancel
+        End Function
+
+        Protected Overridable Sub OnBeforePrint(ByVal e As PrintEventArgs)
+            RaiseEvent BeforePrint(Me, e)
+        End Sub
+
+        Friend Sub RaiseAfterPrint()
+            RaiseEvent AfterPrint(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Sets the bound properties from the current row of the running report.</summary>
+        Friend Overridable Sub ApplyBindings(ByVal run As ReportRun)
+            For Each b As XRBinding In _bindings
+                Dim value As Object = run.ValueFor(b)
+                ApplyBinding(b, value)
+            Next
+        End Sub
+
+        Protected Friend Overridable Sub ApplyBinding(ByVal binding As XRBinding, ByVal value As Object)
+            Select Case binding.PropertyName.ToLowerInvariant()
+                Case "text" : Text = binding.Format(value)
+                Case "tag" : Tag = value
+                Case "navigateurl" : NavigateUrl = binding.Format(value)
+                Case "visible" : If value IsNot Nothing AndAlso Not IsDBNull(value) Then Visible = CBool(value)
+            End Select
+        End Sub
+
+        ''' <summary>The text this control prints (empty for lines and pictures).</summary>
+        Friend Overridable Function PrintedText(ByVal run As ReportRun) As String
+            Return Text
+        End Function
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class XRLabel
+        Inherits XRControl
+
+        Public Property Summary As XRSummary = New XRSummary
+        Public Property AutoWidth As Boolean
+        Public Property Angle As Single
+        Public Property NullValueText As String = String.Empty
+
+        Public Sub New()
+            Padding = New PaddingInfo(2, 2, 0, 0, 100.0F)
+        End Sub
+
+        Friend Overrides Sub ApplyBindings(ByVal run As ReportRun)
+            If Summary IsNot Nothing AndAlso Summary.Running <> SummaryRunning.None Then
+                Dim b As XRBinding = DataBindings("Text")
+                If b IsNot Nothing Then
+                    Dim total As Object = Summary.Calculate(run.SummaryValues(b, Summary.Running, Me))
+                    If total Is Nothing Then
+                        Text = String.Empty
+                    ElseIf Not String.IsNullOrEmpty(Summary.FormatString) Then
+                        Text = String.Format(Summary.FormatString, total)
+                    Else
+                        Text = b.Format(total)
+                    End If
+                    For Each other As XRBinding In DataBindings
+                        If other IsNot b Then ApplyBinding(other, run.ValueFor(other))
+                    Next
+                    Return
+                End If
+            End If
+            MyBase.ApplyBindings(run)
+            If Text.Length = 0 AndAlso NullValueText.Length > 0 Then Text = NullValueText
+        End Sub
+    End Class
+
+    Public Class XRLine
+        Inherits XRControl
+
+        Public Property LineWidth As Integer = 1
+        Public Property LineStyle As Drawing2D.DashStyle = Drawing2D.DashStyle.Solid
+        Public Property LineDirection As LineDirection = LineDirection.Horizontal
+
+        Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
+            Return String.Empty
+        End Function
+    End Class
+
+    Public Enum LineDirection
+        Horizontal = 0
+        Vertical = 1
+        Slant = 2
+        BackSlant = 3
+    End Enum
+
+    ''' <summary>Prints the page number (and count) or the date.</summary>
+    Public Class XRPageInfo
+        Inherits XRControl
+
+        Public Property Format As String = String.Empty
+        Public Property PageInfo As PageInfo = PageInfo.NumberOfTotal
+        Public Property StartPageNumber As Integer = 1
+
+        Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
+            Select Case PageInfo
+                Case PageInfo.DateTime
+                    Return If(String.IsNullOrEmpty(Format), Date.Now.ToString(), String.Format(Format, Date.Now))
+                Case PageInfo.UserName
+                    Return If(String.IsNullOrEmpty(Format), Environment.UserName, String.Format(Format, Environment.UserName))
+                Case PageInfo.None
+                    Return Text
+            End Select
+            ' Page numbers are filled in once the pages are known.
+            Return ReportRun.PageInfoMarker & Name & ReportRun.PageInfoMarker
+        End Function
+
+        Friend Function PageText(ByVal pageNumber As Integer, ByVal pageCount As Integer) As String
+            Dim n As Integer = pageNumber + StartPageNumber - 1
+            Select Case PageInfo
+                Case PageInfo.Number
+                    Return If(String.IsNullOrEmpty(Format), n.ToString(), String.Format(Format, n, pageCount))
+                Case PageInfo.Total
+                    Return If(String.IsNullOrEmpty(Format), pageCount.ToString(), String.Format(Format, pageCount))
+                Case Else
+                    Return If(String.IsNullOrEmpty(Format), String.Format("{0} / {1}", n, pageCount), String.Format(Format, n, pageCount))
+            End Select
+        End Function
+    End Class
+
+    Public Class XRPictureBox
+        Inherits XRControl
+
+        Public Property Image As Image
+        Public Property ImageUrl As String = String.Empty
+        Public Property Sizing As ImageSizeMode = ImageSizeMode.Normal
+
+        Protected Friend Overrides Sub ApplyBinding(ByVal binding As XRBinding, ByVal value As Object)
+            If String.Equals(binding.PropertyName, "Image", StringComparison.OrdinalIgnoreCase) Then
+                Image = ToImage(value)
+            Else
+                MyBase.ApplyBinding(binding, value)
+            End If
+        End Sub
+
+        Private Shared Function ToImage(ByVal value As Object) As Image
+            If TypeOf value Is Image Then Return CType(value, Image)
+            Dim bytes As Byte() = TryCast(value, Byte())
+            If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
+            Try
+                Return Image.FromStream(New MemoryStream(bytes))
+            Catch ex As ArgumentException
+                Return Nothing
+            End Try
+        End Function
+
+        Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
+            Return String.Empty
+        End Function
+    End Class
+
+    ''' <summary>Rich text: set as HTML or RTF, printed as its plain text.</summary>
+    Public Class XRRichText
+        Inherits XRControl
+
+        Private _html As String = String.Empty
+        Private _rtf As String = String.Empty
+
+        Public Property Html As String
+            Get
+                Return _html
+            End Get
+            Set(ByVal value As String)
+                _html = If(value, String.Empty)
+                _rtf = String.Empty
+                MyBase.Text = HtmlToText(_html)
+            End Set
+        End Property
+
+        Public Property Rtf As String
+            Get
+                Return _rtf
+            End Get
+            Set(ByVal value As String)
+                _rtf = If(value, String.Empty)
+                _html = String.Empty
+                MyBase.Text = RtfToText(_rtf)
+            End Set
+        End Property
+
+        Public Property SerializableRtfString As String
+            Get
+                Return _rtf
+            End Get
+            Set(ByVal value As String)
+                Rtf = value
+            End Set
+        End Property
+
+        Protected Friend Overrides Sub ApplyBinding(ByVal binding As XRBinding, ByVal value As Object)
+            Select Case binding.PropertyName.ToLowerInvariant()
+                Case "html" : Html = binding.Format(value)
+                Case "rtf" : Rtf = binding.Format(value)
+                Case Else : MyBase.ApplyBinding(binding, value)
+            End Select
+        End Sub
+
+        Friend Shared Function HtmlToText(ByVal html As String) As String
+            If String.IsNullOrEmpty(html) Then Return String.Empty
+            Dim s As String = Regex.Replace(html, "<(script|style|head)[^>]*>.*?</\1>", String.Empty, RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            s = Regex.Replace(s, "[\r\n]+", " ")
+            s = Regex.Replace(s, "<br\s*/?>|</p>|</div>|</tr>|</h\d>|</li>", vbLf, RegexOptions.IgnoreCase)
+            s = Regex.Replace(s, "</td>|</th>", vbTab, RegexOptions.IgnoreCase)
+            s = Regex.Replace(s, "<[^>]+>", String.Empty)
+            s = Net.WebUtility.HtmlDecode(s).Replace(ChrW(160), " "c)
+            Dim lines As IEnumerable(Of String) = s.Split(ControlChars.Lf).Select(Function(l) Regex.Replace(l, "[ ]{2,}", " ").Trim(" "c, ControlChars.Tab))
+            Return String.Join(vbLf, lines.Where(Function(l) l.Length > 0))
+        End Function
+
+        Friend Shared Function RtfToText(ByVal rtf As String) As String
+            If String.IsNullOrEmpty(rtf) Then Return String.Empty
+            If Not rtf.TrimStart().StartsWith("{\rtf", StringComparison.Ordinal) Then Return rtf
+            Dim s As String = Regex.Replace(rtf, "\{\\\*[^{}]*(\{[^{}]*\}[^{}]*)*\}", String.Empty)
+            s = Regex.Replace(s, "\{\\(fonttbl|colortbl|stylesheet|info)[^{}]*(\{[^{}]*\}[^{}]*)*\}", String.Empty)
+            s = Regex.Replace(s, "\\par[d]?\b ?", vbLf)
+            s = Regex.Replace(s, "\\'([0-9a-fA-F]{2})", Function(m) ChrW(Convert.ToInt32(m.Groups(1).Value, 16)).ToString())
+            s = Regex.Replace(s, "\\[a-zA-Z]+-?\d* ?", String.Empty)
+            s = s.Replace("{", String.Empty).Replace("}", String.Empty).Replace("\\", "\")
+            Dim lines As IEnumerable(Of String) = s.Split(ControlChars.Lf).Select(Function(l) l.Trim())
+            Return String.Join(vbLf, lines.Where(Function(l) l.Length > 0))
+        End Function
+    End Class
+
+    ''' <summary>Prints another report (ReportSource) inside the band that holds it.</summary>
+    Public Class XRSubreport
+        Inherits XRControl
+
+        Public Property ReportSource As XtraReport
+        Public Property ReportSourceUrl As String = String.Empty
+
+        Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
+            Return String.Empty
+        End Function
+    End Class
+
+    ''' <summary>A horizontal strip of a report.</summary>
+    Public Class Band
+        Inherits XRControl
+
+        Public Sub New()
+            HeightF = 100.0F
+            Padding = New PaddingInfo(0, 0, 0, 0, 100.0F)
+        End Sub
+
+        Public Property PageBreak As PageBreak = PageBreak.None
+        Public Property Level As Integer
+
+        Public Overridable ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.Detail
+            End Get
+        End Property
+    End Class
+
+    Public Class DetailBand
+        Inherits Band
+
+        Public Property ColumnCount As Integer = 1
+        Public Property ColumnSpacing As Single
+        Public Property SortFields As New GroupFieldCollection
+    End Class
+
+    Public Class TopMarginBand
+        Inherits Band
+
+        Public Overrides ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.TopMargin
+            End Get
+        End Property
+    End Class
+
+    Public Class BottomMarginBand
+        Inherits Band
+
+        Public Overrides ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.BottomMargin
+            End Get
+        End Property
+    End Class
+
+    Public Class PageHeaderBand
+        Inherits Band
+
+        Public Overrides ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.PageHeader
+            End Get
+        End Property
+    End Class
+
+    Public Class PageFooterBand
+        Inherits Band
+
+        Public Overrides ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.PageFooter
+            End Get
+        End Property
+    End Class
+
+    Public Class GroupHeaderBand
+        Inherits Band
+
+        Private ReadOnly _groupFields As New GroupFieldCollection
+
+        Public ReadOnly Property GroupFields As GroupFieldCollection
+            Get
+                Return _groupFields
+            End Get
+        End Property
+
+        Public Property RepeatEveryPage As Boolean
+        Public Property GroupUnion As GroupUnion = GroupUnion.None
+
+        Public Overrides ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.GroupHeader
+            End Get
+        End Property
+    End Class
+
+    Public Class GroupFooterBand
+        Inherits Band
+
+        Public Property RepeatEveryPage As Boolean
+        Public Property GroupUnion As GroupFooterUnion = GroupFooterUnion.None
+
+        Public Overrides ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.GroupFooter
+            End Get
+        End Property
+    End Class
+
+    Public Class BandCollection
+        Inherits System.Collections.ObjectModel.Collection(Of Band)
+
+        Private ReadOnly _owner As XtraReport
+
+        Public Sub New(ByVal owner As XtraReport)
+            _owner = owner
+        End Sub
+
+        Public Sub AddRange(ByVal bands As Band())
+            For Each b As Band In bands
+                Add(b)
+            Next
+        End Sub
+
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Band)
+            item.Parent = _owner
+            MyBase.InsertItem(index, item)
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(ByVal kind As BandKind) As Band
+            Get
+                For Each b As Band In Me
+                    If b.BandKind = kind Then Return b
+                Next
+                Return Nothing
+            End Get
+        End Property
+
+    End Class
+
+    Public Class Watermark
+        Public Property Text As String = String.Empty
+        Public Property Font As Font
+        Public Property ForeColor As Color = Color.Red
+        Public Property TextTransparency As Integer = 50
+        Public Property ShowBehind As Boolean = True
+        Public Property Image As Image
+    End Class
+
+    ''' <summary>A report: bands over a data source, made into pages by CreateDocument.</summary>
+    Public Class XtraReport
+        Inherits Band
+
+        Private ReadOnly _bands As BandCollection
+        Private ReadOnly _printingSystem As New PrintingSystem
+        Private ReadOnly _watermark As New Watermark
+
+        Public Sub New()
+            _bands = New BandCollection(Me)
+            Font = New Font("Times New Roman", 9.75F)
+        End Sub
+
+        Public Property DataSource As Object
+        Public Property DataMember As String = String.Empty
+        Public Property Version As String = String.Empty
+        Public Property Margins As Margins = New Margins(100, 100, 100, 100)
+        Public Property PaperKind As PaperKind = PaperKind.Letter
+        Public Property Landscape As Boolean
+        Public Property DisplayName As String = String.Empty
+
+        Public ReadOnly Property Bands As BandCollection
+            Get
+                Return _bands
+            End Get
+        End Property
+
+        Public ReadOnly Property Watermark As Watermark
+            Get
+                Return _watermark
+            End Get
+        End Property
+
+        Public ReadOnly Property PrintingSystem As PrintingSystem
+            Get
+                Return _printingSystem
+            End Get
+        End Property
+
+        ''' <summary>The pages made by CreateDocument.</summary>
+        Public ReadOnly Property Pages As PageList
+            Get
+                Return _printingSystem.Pages
+            End Get
+        End Property
+
+        Public Property PageWidth As Integer
+            Get
+                Dim s As Size = PaperSize()
+                Return If(Landscape, s.Height, s.Width)
+            End Get
+            Set(ByVal value As Integer)
+                _customSize = New Size(value, PageHeight)
+                PaperKind = PaperKind.Custom
+            End Set
+        End Property
+
+        Public Property PageHeight As Integer
+            Get
+                Dim s As Size = PaperSize()
+                Return If(Landscape, s.Width, s.Height)
+            End Get
+            Set(ByVal value As Integer)
+                _customSize = New Size(PageWidth, value)
+                PaperKind = PaperKind.Custom
+            End Set
+        End Property
+
+        Private _customSize As Size = New Size(850, 1100)
+
+        Private Function PaperSize() As Size
+            Select Case PaperKind
+                Case PaperKind.Letter : Return New Size(850, 1100)
+                Case PaperKind.Legal : Return New Size(850, 1400)
+                Case PaperKind.A4 : Return New Size(827, 1169)
+                Case PaperKind.Custom : Return _customSize
+                Case Else : Return New Size(850, 1100)
+            End Select
+        End Function
+
+        Public Overrides ReadOnly Property BandKind As BandKind
+            Get
+                Return BandKind.Detail
+            End Get
+        End Property
+
+        ''' <summary>Runs the report over its data and makes its pages.</summary>
+        Public Sub CreateDocument()
+            Dim run As New ReportRun(Me)
+            Dim pages As List(Of Page) = run.MakePages()
+            _printingSystem.Pages.Clear()
+            _printingSystem.Pages.AddRange(pages)
+        End Sub
+
+        Private Sub EnsureDocument()
+            If _printingSystem.Pages.Count = 0 Then CreateDocument()
+        End Sub
+
+        ''' <summary>Makes the subreport's rows (without page bands) for a band that holds it.</summary>
+        Friend Function RunAsSubreport() As List(Of PrintedLine)
+            Dim run As New ReportRun(Me)
+            Return run.BodyLines()
+        End Function
+
+        Public Sub ExportToPdf(ByVal path As String)
+            EnsureDocument()
+            _printingSystem.ExportToPdf(path)
+        End Sub
+
+    End Class
+
+    ''' <summary>Report helpers called as module functions.</summary>
+    Public Module XtraReportExtensions
+
+        ''' <summary>Asks for a printer and prints the report's pages there.</summary>
+        <Extension()>
+        Public Function PrintDialog(ByVal report As XtraReport) As DialogResult
+            If report.Pages.Count = 0 Then report.CreateDocument()
+            Using doc As PrintDocument = ReportPreview.MakePrintDocument(report)
+                Using dlg As New System.Windows.Forms.PrintDialog With {.Document = doc, .UseEXDialog = True}
+                    Dim result As DialogResult = dlg.ShowDialog()
+                    If result = DialogResult.OK Then doc.Print()
+                    Return result
+                End Using
+            End Using
+        End Function
+    End Module
+
+    ''' <summary>A print document for a report's pages.</summary>
+    Friend Module ReportPreview
+
+        Friend Function MakePrintDocument(ByVal report As XtraReport) As PrintDocument
+            Dim doc As New PrintDocument
+            Dim index As Integer = 0
+            doc.DefaultPageSettings.Landscape = report.Landscape
+            doc.DefaultPageSettings.Margins = report.Margins
+            AddHandler doc.PrintPage,
+                Sub(s As Object, e As PrintPageEventArgs)
+                    If index >= report.Pages.Count Then
+                        e.HasMorePages = False
+                        Return
+                    End If
+                    Using font As New Font("Arial", 9.0F)
+                        Dim y As Single = e.MarginBounds.Top
+                        For Each line As String In report.Pages(index).Lines
+                            e.Graphics.DrawString(line.Replace(vbTab, "    "), font, Brushes.Black, e.MarginBounds.Left, y)
+                            y += font.GetHeight(e.Graphics)
+                        Next
+                    End Using
+                    index += 1
+                    e.HasMorePages = index < report.Pages.Count
+                End Sub
+            Return doc
+        End Function
+    End Module
+
+End Namespace
