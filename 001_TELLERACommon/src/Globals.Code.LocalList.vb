@@ -6,7 +6,7 @@ Imports TELLERA.Common.Globals
 ''' Description, so the order of the AddLocalRow calls does not decide display order. The ID is the
 ''' value stored and compared, not a position, so existing IDs must not be renumbered.
 ''' </summary>
-Public Class LocalList
+Partial Public Class LocalList
 #Region "General Methods"
 #Region "Non Customized"
 	Public Shared Function AcademicTypes(ByVal blnIncludeTemplate As Boolean) As DataView
@@ -71,10 +71,10 @@ Public Class LocalList
 		' A user setting outside the four standard values gets its own row, so a bound list can
 		' still show the current choice. A setting of 15, for example, adds "Every 15 Minute(s)"
 		' with ID 15.
-		Select Case Globals.TELLERAUser.BookRefreshTime
+		Select Case Globals.Variables.TELLERAUser.BookRefreshTime
 			Case Constants.BookRefreshTime.Never, Constants.BookRefreshTime.TwoMinutes, Constants.BookRefreshTime.FiveMinutes, Constants.BookRefreshTime.TenMinutes
 			Case Else
-				AddLocalRow(dtbTable, "Every " & CStr(CInt(Globals.TELLERAUser.BookRefreshTime)) & " Minute(s)", CInt(Globals.TELLERAUser.BookRefreshTime))
+				AddLocalRow(dtbTable, "Every " & CStr(CInt(Globals.Variables.TELLERAUser.BookRefreshTime)) & " Minute(s)", CInt(Globals.Variables.TELLERAUser.BookRefreshTime))
 		End Select
 
 		dvwData.Table = dtbTable
@@ -2629,7 +2629,7 @@ Public Class LocalList
 				If IsDate(drwCurrent("Value")) Then
 					dteCurrent = CDate(drwCurrent("Value"))
 				End If
-				drwCurrent("Value") = Format(dteCurrent, Globals.TELLERAUser.FormatDateShortPlusDay)
+				drwCurrent("Value") = Format(dteCurrent, Globals.Variables.TELLERAUser.FormatDateShortPlusDay)
 			End If
 		Next
 

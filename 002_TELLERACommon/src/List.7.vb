@@ -6,7 +6,7 @@ Partial Public Class List
     ''' <summary>
     ''' The shorter overloads pass False for blnShowAll and blnExcludeReconfirmDateStatuses.
     ''' </summary>
-    Public Overloads Shared Function Statuses(
+    Public Shared Function Statuses(
         ByVal blnShowNone As Boolean,
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean,
@@ -20,7 +20,7 @@ Partial Public Class List
         Return Statuses(blnShowNone, blnShowActive, blnShowInactive, blnShowBookedSpace, blnShowInfoOnly, blnShowWait, blnShowCancel, intIncludeID, intUserID, False, False)
     End Function
 
-    Public Overloads Shared Function Statuses(
+    Public Shared Function Statuses(
         ByVal blnShowNone As Boolean,
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean,
@@ -40,7 +40,7 @@ Partial Public Class List
     ''' hides ID 0, and intIncludeID is kept whenever any clause exists. intUserID and
     ''' intIncludeID are also sent to the procedure.
     ''' </summary>
-    Public Overloads Shared Function Statuses(
+    Public Shared Function Statuses(
         ByVal blnShowNone As Boolean,
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean,

@@ -63,7 +63,7 @@ Public Class frmMain
 			cboSMTPMode.ValueMember = "ID"
 
 			' Get config file full path
-			strFile = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty), "AutomatedReportDelivery.Config")
+			strFile = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty).Replace("file:", String.Empty), "AutomatedReportDelivery.Config")
 
 			If File.Exists(strFile) Then
 
@@ -353,7 +353,7 @@ Public Class frmMain
 			End If
 
 
-			dst.WriteXml(strFile)
+			dst.WriteXml(strFile, XmlWriteMode.WriteSchema)
 			dst.Dispose()
 			dst = Nothing
 

@@ -22,6 +22,10 @@ Public Class Constants
     ''' number.
     ''' </summary>
     Public Const EMSIDAll As Integer = -1
+    ''' <summary>The ID of the "(all)" row, the "(none)" row and the Active value those rows get.</summary>
+    Public Const All As Integer = EMSIDAll
+    Public Const None As Integer = EMSIDNone
+    Public Const Active As Boolean = True
     Public Const EMSIDOther As Integer = -10
     Public Const EMSIDUserDefinedComment As Integer = -38
     Public Const EMSIDUserDefinedReminder As Integer = -36
@@ -98,6 +102,25 @@ Public Class Constants
         Standard
         Registrar
         Template
+        ' Names the other parts use for these values.
+        [Department] = 3
+        [None] = 4
+        [Sports] = 5
+        [Administrator] = 6
+        [AcademicAdmin] = 7
+        [Instructor] = 8
+        [User] = 9
+        [Campus] = 10
+        [System] = 11
+        [CampusAuthor] = 12
+        [Head] = 13
+        [FacultyBuildingAdmin] = 14
+        [GenericUser] = 15
+        [AcademicAffairs] = 16
+        [DataAuthorized] = 17
+        [AcademicUnitAdmin] = 18
+        [Master] = 19
+        [eAdmin] = [Registrar]
     End Enum
 
     Public Enum AlertType
@@ -106,6 +129,8 @@ Public Class Constants
         Reservation
         Booking
         ServiceOrder
+        ' Names the other parts use for these values.
+        [Billing] = 5
     End Enum
 
     Public Enum AnalysisIDLevel
@@ -114,6 +139,22 @@ Public Class Constants
         Booking
         ServiceOrder
         ServiceOrderDetail
+        ' Names the other parts use for these values.
+        [SecondSub] = 5
+        [MasterSub] = 6
+        [FirstSub] = 7
+        [Room] = 8
+        [RoomType] = 9
+        [FunctionSpaceID] = 10
+        [ID4] = 11
+        [ID2] = 12
+        [Categories] = 13
+        [Event] = 14
+        [Course_Section_Instructor] = 15
+        [Resource] = 16
+        [GroupTypeMinimum] = 17
+        [ReservationMaster] = [Reservation]
+        [BookingIDs] = [Booking]
     End Enum
 
     Public Enum AutomatedReportPeriod
@@ -129,6 +170,13 @@ Public Class Constants
         ThisYear
         NumberOfDaysPriorToToday
         NumberOfDaysAfterToday
+        ' Names the other parts use for these values.
+        [DayRangeEndingToday] = 12
+        [DayRangeEndingYesterday] = 13
+        [ReportProcessingDate] = 14
+        [EntireYear] = 15
+        [PreviousNumberOfDays] = 16
+        [FollowingNumberOfDays] = 17
     End Enum
 
     ''' <summary>
@@ -174,18 +222,34 @@ Public Class Constants
         PositionalSundayFirst
         PositionalMondayFirst
         SpecificText
+        ' Names the other parts use for these values.
+        [Monday] = 3
+        [Sunday] = 4
+        [Numeric] = 5
+        [Specific] = [SpecificText]
     End Enum
 
     Public Enum BookBookingColorsBasedOn
         Status
         EventType
         CheckInStatus
+        ' Names the other parts use for these values.
+        [Booking] = 3
+        [Admins] = 4
+        [CheckStatus] = 5
+        [Event] = [EventType]
+        [EventTypes] = [EventType]
     End Enum
 
     Public Enum BookDisplayText
         EventName
         SetupType
         Group
+        ' Names the other parts use for these values.
+        [Description] = 3
+        [SubjectCourse] = 4
+        [EventNameCourse] = [EventName]
+        [GroupInstructor] = [Group]
     End Enum
 
     ''' <summary>
@@ -196,12 +260,26 @@ Public Class Constants
         TwoMinutes = 2
         FiveMinutes = 5
         TenMinutes = 10
+        ' Names the other parts use for these values.
+        [none] = Never
+        [NoRefresh] = Never
+        [Disabled] = Never
     End Enum
 
     Public Enum BookView
         Daily
         Weekly
         Monthly
+        ' Names the other parts use for these values.
+        [Day] = 3
+        [VWCal] = 4
+        [VWWork] = 5
+        [DayLong] = 6
+        [DayView] = 7
+        [WeekView] = 8
+        [MonthView] = 9
+        [Month] = [Monthly]
+        [Week] = [Weekly]
     End Enum
 
     ''' <summary>
@@ -725,6 +803,1592 @@ Public Class Constants
         ResourceCategoryTypeCode
         WebReservationsServiceOrdersExist
         'sourceID for browse academic dialog
+        ' Names the other parts use for these values.
+        [BookingUDF] = 5905
+        [BillingReference] = 5906
+        [OchAppointmentTypeUDF] = 5907
+        [UDFDefaultTransaction] = 5908
+        [UDFCustomTransaction] = 5909
+        [UDFGroup] = 5910
+        [UDFStandingOrder] = 5911
+        [UDFRoom] = 5912
+        [UDFBuilding] = 5913
+        [UDFCourse] = 5914
+        [ArrivalTotal] = 5915
+        [ArrivalSubtotal] = 5916
+        [PaymentTotal] = 5917
+        [Subject] = 5918
+        [Unit] = 5919
+        [CourseNumberComboTest] = 5920
+        [CourseNumber] = 5921
+        [SubjectComboTest] = 5922
+        [StartingDateNoLimit] = 5923
+        [EventName] = 5924
+        [GroupBookingUDF] = 5925
+        [BookingStartsWithinDateRange] = 5926
+        [ReservationBooking] = 5927
+        [DayAliasSun] = 5928
+        [DayAliasMon] = 5929
+        [DayAliasTues] = 5930
+        [DayAliasWed] = 5931
+        [DayAliasThurs] = 5932
+        [DayAliasFri] = 5933
+        [DayAliasSat] = 5934
+        [evDay_Session_Term_Year] = 5935
+        [evDay_Term_Begin] = 5936
+        [evDay_Term_End] = 5937
+        [evDay_2nd_Term_Begin] = 5938
+        [evDay_2nd_Term_End] = 5939
+        [evDay_3rd_Term_Begin] = 5940
+        [evDay_3rd_Term_End] = 5941
+        [EventType] = 5942
+        [GroupReservationUDF] = 5943
+        [UDF] = 5944
+        [CourseUDF] = 5945
+        [Term_ID] = 5946
+        [CourseID] = 5947
+        [Frozen] = 5948
+        [BillingBalance] = 5949
+        [TotalReservationAmount] = 5950
+        [BillingReferenceReservationAmount] = 5951
+        [PONumberReservationAmount] = 5952
+        [BillingReferenceArrivalTotal] = 5953
+        [BillingReferenceArrivalSubTotal] = 5954
+        [PONumberArrivalTotal] = 5955
+        [PONumberArrivalSubTotal] = 5956
+        [TotalReservationAmountCredit] = 5957
+        [DiscountWaiverTotal] = 5958
+        [CombinedCreditDebitDiscountWaiverTotal] = 5959
+        [BillingReferenceBookingAmount] = 5960
+        [PONumberBookingAmount] = 5961
+        [DetailOutputTypeUDF] = 5962
+        [ReservationDateCreated] = 5963
+        [HistoryReservationStart] = 5964
+        [AcademicTerm] = 5965
+        [ID] = 5966
+        [RoomComponents] = 5967
+        [RoomSearch] = 5968
+        [SetupType] = 5969
+        [ReservationBookingDateEnd] = 5970
+        [HouseUDF] = 5971
+        [ScheduleUDF] = 5972
+        [FunctionRoomSearch] = 5973
+        [BookingDetailUDF] = 5974
+        [BookingResourceUDF] = 5975
+        [Unit_ID] = 5976
+        [Subject_ID] = 5977
+        [SORType] = 5978
+        [BookingName] = 5979
+        [InvoiceNumber] = 5980
+        [PONumber] = 5981
+        [ReservationCustomer] = 5982
+        [BookingEndTime] = 5983
+        [GroupSearch] = 5984
+        [AssociationMembershipYear] = 5985
+        [UserGroups] = 5986
+        [TeamUDFControl] = 5987
+        [OrganizationUDFCharge] = 5988
+        [CustomerUDFControl] = 5989
+        [RoomWithBuildingAbbreviation] = 5990
+        [RoomName] = 5991
+        [ResourceName] = 5992
+        [ServiceOrderDetailStatus] = 5993
+        [AcademicInstructorName] = 5994
+        [ContactName] = 5995
+        [RoomCapacity] = 5996
+        [InvoiceDate] = 5997
+        [InvoiceAmount] = 5998
+        [InvoiceDueDate] = 5999
+        [UDFEmployeeYearMonth] = 6000
+        [UDFEmployeeTimeUnits] = 6001
+        [UDFvendorAdmin] = 6002
+        [UDFencroachments] = 6003
+        [UDFpermits] = 6004
+        [UDFVehicle] = 6005
+        [BillingReferenceGroup] = 6006
+        [PONumberGroup] = 6007
+        [BookingTimeStart] = 6008
+        [GLCodeHeader] = 6009
+        [Scenario] = 6010
+        [ReservationEndDateTime] = 6011
+        [DateAndTimeRange] = 6012
+        [Booking_EndDate] = 6013
+        [DateRangeUsingSetupDate] = 6014
+        [SetupCount] = 6015
+        [PaymentType] = 6016
+        [BookingStartTime] = 6017
+        [BookingNumber] = 6018
+        [SpaceDescription] = 6019
+        [SpaceId] = 6020
+        [UnitSearch] = 6021
+        [GroupBasedAccessRooms] = 6022
+        [RoomResourceList] = 6023
+        [DateMonthYear] = 6024
+        [ChangeGroup_] = 6025
+        [BookingUDFs_] = 6026
+        [BookingDetailUDFs_] = 6027
+        [BookingDetailChangedOverrides_] = 6028
+        [CourseUDFs_] = 6029
+        [EventStartDate] = 6030
+        [UserDefined1] = 6031
+        [EventDetails_UDF1_Text] = 6032
+        [BookingDetail_UserDefined1] = 6033
+        [SpaceScheduleAssignments_LayoutUDF1] = 6034
+        [SpaceScheduleAssignments_LayoutUDF2] = 6035
+        [CourseDetailFromDate] = 6036
+        [InvoiceNo] = 6037
+        [Instructor_ID] = 6038
+        [Published] = 6039
+        [Domain_ID] = 6040
+        [Setup_Exists] = 6041
+        [Preferences_Exist] = 6042
+        [BillingBookingDate] = 6043
+        [AcademicStartingDate] = 6044
+        [CategoryName] = 6045
+        [BillingAssignedTo] = 6046
+        [BookingBuilding] = 6047
+        [mnuOptionsCourse] = 6048
+        [btRoomSecurityGroupValuesCoursesTerm] = 6049
+        [AcademicPeriod] = 6050
+        [ReservationCreationDate] = 6051
+        [GroupWebSite] = 6052
+        [GroupIsActive] = 6053
+        [GroupCreatedDate] = 6054
+        [GroupNotes] = 6055
+        [GroupBillingAddress] = 6056
+        [ActivityType] = 6057
+        [RoomIsActive] = 6058
+        [RoomFloor] = 6059
+        [InvoiceStatus] = 6060
+        [UsageDate] = 6061
+        [ServiceOrderStatus] = 6062
+        [Quantity] = 6063
+        [UnitPrice] = 6064
+        [PricingMethod] = 6065
+        [Symbol] = 6066
+        [SectionNumber] = 6067
+        [Term] = 6068
+        [DatesSeatsOffered] = 6069
+        [DatesLoadRatio] = 6070
+        [DatesEnrollment] = 6071
+        [DatesWaitListed] = 6072
+        [TransferLinkedCourseMinDate] = 6073
+        [TransferLinkedCourseMaxDate] = 6074
+        [LastUpdate] = 6075
+        [EarliestApply] = 6076
+        [ChartfieldDistribution] = 6077
+        [StartEndDatesChildID] = 6078
+        [ReservationStartDateTime] = 6079
+        [ReservationStartTime] = 6080
+        [ReservationEndTime] = 6081
+        [AcademicDomain] = 6082
+        [CreationDateTime] = 6083
+        [RoomID] = 6084
+        [Date] = 6085
+        [CourseSubject] = 6086
+        [BookingOpenTime] = 6087
+        [GroupTaxExempt] = 6088
+        [Currency] = 6089
+        [InvoiceNotes] = 6090
+        [PaymentAmount] = 6091
+        [PaymentDate] = 6092
+        [ResourceQuantity] = 6093
+        [ServiceOrderNumber] = 6094
+        [ServiceOrderDescription] = 6095
+        [ChargeRate] = 6096
+        [RoomSetupType] = 6097
+        [ReservationPurposes] = 6098
+        [CustomerLastname] = 6099
+        [CustomerFirstname] = 6100
+        [AcademicSessionName] = 6101
+        [AcademicCourseSecName] = 6102
+        [AcademicDayPattern] = 6103
+        [AcademicCourseDateStartTime] = 6104
+        [AcademicCourseDateEndTime] = 6105
+        [AcademicRoomDescription] = 6106
+        [AcademicRoomSetupDescription] = 6107
+        [AcademicAttendeeCount] = 6108
+        [AcademicCustomerName] = 6109
+        [AcademicCourseStartDate] = 6110
+        [AcademicCourseEndDate] = 6111
+        [AcademicCoursesCourseName] = 6112
+        [AcademicPurpose] = 6113
+        [AcademicCourseAttendeeStartDate] = 6114
+        [AcademicMultipleDates] = 6115
+        [AcademicCancelReason] = 6116
+        [AcademicChangeDate] = 6117
+        [AcademicChangeBy] = 6118
+        [AcademicCreationDate] = 6119
+        [AcademicCreateBy] = 6120
+        [AcademicPoolNumbers] = 6121
+        [AcademicDaysInDateRange] = 6122
+        [AttendanceEstimated] = 6123
+        [SUMMARY] = 6124
+        [AcademicGroupUDF] = 6125
+        [GroupScheduleUDF] = 6126
+        [ResourceRefAgreements] = 6127
+        [AssociationItemCategory] = 6128
+        [UnitSearchMultiDomain] = 6129
+        [CategoryResources] = 6130
+        [UDF_Yes_No] = 6131
+        [UDF_Date] = 6132
+        [EventUDF] = 6133
+        [EventUDF_YesNo] = 6134
+        [EventUDF_Date] = 6135
+        [Category] = 6136
+        [DayAliasDescription] = 6137
+        [OccurFilter] = 6138
+        [LocaleUDFControl] = 6139
+        [TermEndDate] = 6140
+        [DateDayOfWeek] = 6141
+        [TransactionInvoiced] = 6142
+        [SYTAREX_DiningMeetingBillingSubtotal_] = 6143
+        [ResourceGroupUDF] = 6144
+        [ResourceGroupRequestor] = 6145
+        [ResourceGroupWebUserName] = 6146
+        [ReservationAccount] = 6147
+        [EndUserAccount] = 6148
+        [ReservationRooms] = 6149
+        [ComboRoomComponents] = 6150
+        [BookingEnds] = 6151
+        [Domain] = 6152
+        [GROUP_SALESPERSON_ID] = 6153
+        [GROUP_CONTACT_NAME] = 6154
+        [GROUP_CONTACT_EMAIL_ADDRESS] = 6155
+        [GROUP_CONTACT_CITY] = 6156
+        [GROUP_CONTACT_STATE] = 6157
+        [GROUP_CONTACT_PHONE] = 6158
+        [GROUP_GROUPFORM] = 6159
+        [CourseDate] = 6160
+        [ServiceOrderDetailResourceStatus] = 6161
+        [UseComboBedsFlag] = 6162
+        [ComboName] = 6163
+        [ExplodeComboRooms] = 6164
+        [ExplodeComboRoomComponents] = 6165
+        [ComboWebInformation] = 6166
+        [ExplodeOnlyComboRooms] = 6167
+        [RoomHasBreakoutRooms] = 6168
+        [RoomHasBearingRooms] = 6169
+        [ShowPlanningInformation] = 6170
+        [ShowWebInformation] = 6171
+        [CMReadOnly] = 6172
+        [RDSReadOnly] = 6173
+        [VideoReadOnly] = 6174
+        [AVOnlyReadOnly] = 6175
+        [IsInstructional] = 6176
+        [RoomsReadOnly] = 6177
+        [RoomMiscCharge] = 6178
+        [RegistrationBreakout] = 6179
+        [AcademicItemBasedQuantity] = 6180
+        [QuantityMultiplyCharge] = 6181
+        [GroupServicesMultiplyCharge] = 6182
+        [AcademicSectionNumber] = 6183
+        [AcademicCreditHours] = 6184
+        [AcademicEnrollment] = 6185
+        [AcademicMaxEnrollment] = 6186
+        [AcademicWaitList] = 6187
+        [AcademicStartDate] = 6188
+        [AcademicEndDate] = 6189
+        [AcademicStartTime] = 6190
+        [AcademicEndTime] = 6191
+        [AcademicDays] = 6192
+        [AcademicMonday] = 6193
+        [AcademicTuesday] = 6194
+        [AcademicWednesday] = 6195
+        [AcademicThursday] = 6196
+        [AcademicFriday] = 6197
+        [AcademicSaturday] = 6198
+        [AcademicSunday] = 6199
+        [AcademicMeetingCount] = 6200
+        [AcademicDuration] = 6201
+        [AcademicIsCrossListed] = 6202
+        [AcademicCombinedSection] = 6203
+        [AcademicLinkedSection] = 6204
+        [AcademicIsOnline] = 6205
+        [AcademicIsCancelled] = 6206
+        [AcademicIsExam] = 6207
+        [AcademicComments] = 6208
+        [AcademicNotes] = 6209
+        [AcademicLastImportDate] = 6210
+        [AcademicExternalID] = 6211
+        [AcademicSourceSystem] = 6212
+        [AcademicRoomCapacity] = 6213
+        [AcademicRoomConflict] = 6214
+        [AcademicIsPlaceholder] = 6215
+        [ShowAcademicInformation] = 6216
+        [AcademicBookingDate] = 6217
+        [AcademicBookingStartTime] = 6218
+        [AcademicBookingEndTime] = 6219
+        [AcademicBookingStatus] = 6220
+        [AcademicCourseTitle] = 6221
+        [AcademicCourseNumber] = 6222
+        [AcademicSubject] = 6223
+        [AcademicCatalogNumber] = 6224
+        [AcademicComponent] = 6225
+        [AcademicSession] = 6226
+        [AcademicCampus] = 6227
+        [AcademicLocation] = 6228
+        [AcademicInstructionMode] = 6229
+        [AcademicActualEnrollment] = 6230
+        [AcademicProjectedEnrollment] = 6231
+        [AcademicRequestedCapacity] = 6232
+        [AcademicRoomType] = 6233
+        [AcademicRoomFeatures] = 6234
+        [AcademicSectionStatusCode] = 6235
+        [AcademicClassNumber] = 6236
+        [AcademicClassID] = 6237
+        [AcademicMeetingStartDate] = 6238
+        [AcademicMeetingEndDate] = 6239
+        [AcademicMeetingStartTime] = 6240
+        [AcademicMeetingEndTime] = 6241
+        [AcademicMeetingDays] = 6242
+        [AcademicMeetingNumber] = 6243
+        [AcademicLastChangedDate] = 6244
+        [AcademicSectionType] = 6245
+        [AcademicSchedulePrint] = 6246
+        [AcademicConsent] = 6247
+        [AcademicGradingBasis] = 6248
+        [AcademicMinUnits] = 6249
+        [AcademicMaxUnits] = 6250
+        [AcademicContactHours] = 6251
+        [AcademicPrimarySection] = 6252
+        [AcademicExamCode] = 6253
+        [AcademicSectionStatus] = 6254
+        [AcademicCourseDepartment] = 6255
+        [AcademicCourseCareer] = 6256
+        [AcademicMeetingPattern] = 6257
+        [AcademicBookingStatusType] = 6258
+        [AcademicRoomName] = 6259
+        [AcademicAreaName] = 6260
+        [AcademicAreaCode] = 6261
+        [AcademicBuildingName] = 6262
+        [AcademicInstructorDepartment] = 6263
+        [AcademicInstructorDepartmentCode] = 6264
+        [AcademicInstructorID] = 6265
+        [AcademicInstructorEmail] = 6266
+        [AcademicTermName] = 6267
+        [AcademicTermCode] = 6268
+        [AcademicTermStartDate] = 6269
+        [AcademicTermEndDate] = 6270
+        [AcademicTermDescription] = 6271
+        [AcademicTermType] = 6272
+        [AcademicTermYear] = 6273
+        [AcademicTermIsActive] = 6274
+        [AcademicTermSortOrder] = 6275
+        [AcademicTermID] = 6276
+        [SecurityStartDate] = 6277
+        [SecurityEndDate] = 6278
+        [SecurityStartTime] = 6279
+        [SecurityEndTime] = 6280
+        [RoomStartDate] = 6281
+        [RoomEndDate] = 6282
+        [RoomStartTime] = 6283
+        [RoomEndTime] = 6284
+        [RateStartDate] = 6285
+        [RateEndDate] = 6286
+        [CreatedDate] = 6287
+        [EmployeeCount] = 6288
+        [EmployeeCountAudit] = 6289
+        [RealQuantityAudit] = 6290
+        [BedQuantity] = 6291
+        [BedQuantityAudit] = 6292
+        [GuaranteedBedQuantityAudit] = 6293
+        [OrigEmployeeID] = 6294
+        [AcademicReservationID] = 6295
+        [ApprovalStatus] = 6296
+        [StartTime] = 6297
+        [EndTime] = 6298
+        [BookingDetailID] = 6299
+        [QuantityRequested] = 6300
+        [BeforeSetupTime] = 6301
+        [AfterTeardownTime] = 6302
+        [OccupancyTimeRange] = 6303
+        [RealQuantity] = 6304
+        [RoomComboNameCount] = 6305
+        [RoomComboQuantity] = 6306
+        [ComboQuantity] = 6307
+        [RoomComboTime] = 6308
+        [ComboTime] = 6309
+        [GuaranteedBedQuantity] = 6310
+        [ComboStartDate] = 6311
+        [ComboEndDate] = 6312
+        [ComboStartTime] = 6313
+        [ComboEndTime] = 6314
+        [RoomComboName] = 6315
+        [ComboStartDate_sort] = 6316
+        [ComboEndDate_sort] = 6317
+        [ComboStartTime_sort] = 6318
+        [ComboEndTime_sort] = 6319
+        [RoomComboName_sort] = 6320
+        [ComboNameWithoutCount] = 6321
+        [IsResource] = 6322
+        [ComboPaidBy] = 6323
+        [BookingPaidBy] = 6324
+        [SetupPasses] = 6325
+        [SetupPassesCount] = 6326
+        [Coordinator] = 6327
+        [CreatedByUserRoleType] = 6328
+        [GroupCode] = 6329
+        [GroupComments] = 6330
+        [OrganizationIsConfidential] = 6331
+        [GroupDepartment] = 6332
+        [GroupParentName] = 6333
+        [ContactIsActive] = 6334
+        [DeliveryDetails] = 6335
+        [SetupReadyFlag] = 6336
+        [SetupReadyFlagDescription] = 6337
+        [CreatedDateTime] = 6338
+        [ActivityTypeCode] = 6339
+        [EventTypeCode] = 6340
+        [EventTypeDescription] = 6341
+        [EventTypeColor] = 6342
+        [EventTypeSortOrder] = 6343
+        [EventTypeIsPublic] = 6344
+        [EventTypeIsBillable] = 6345
+        [EventTypeDisplayOnWeb] = 6346
+        [EventTypeAvailableToWeb] = 6347
+        [EventTypeRequiresApproval] = 6348
+        [EventTypeIsDefault] = 6349
+        [EventTypeIsHidden] = 6350
+        [EventTypeIsActive] = 6351
+        [EventTypeIsWebVisible] = 6352
+        [EventTypeIsPlanning] = 6353
+        [EventTypeIsPrivate] = 6354
+        [EventTypeIsExam] = 6355
+        [AcademicEventType] = 6356
+        [BookingFlag] = 6357
+        [BookingFlagCode] = 6358
+        [BookingFlagDescription] = 6359
+        [BookingFlagColor] = 6360
+        [BookingFlagIsActive] = 6361
+        [BookingFlagDisplay] = 6362
+        [BookingFlagSortOrder] = 6363
+        [BookingFlagEventType] = 6364
+        [EventTypeCategory] = 6365
+        [RoomMaxOccupancy] = 6366
+        [RoomSqFt] = 6367
+        [RoomSetupQuantity] = 6368
+        [RoomRate] = 6369
+        [RoomComments] = 6370
+        [SetupHours] = 6371
+        [RoomWebDisplay] = 6372
+        [UseWaitListFlag] = 6373
+        [ContactExternalID] = 6374
+        [TimeZoneOffset] = 6375
+        [TimeZoneDaylightSaving] = 6376
+        [SetupStyle] = 6377
+        [OrganizationStatusType] = 6378
+        [PaidByAccount] = 6379
+        [ProjectCode] = 6380
+        [PodiumID] = 6381
+        [PurgeCategory] = 6382
+        [AccountNumber] = 6383
+        [RoomPaidBy] = 6384
+        [RoomPaidByLevel] = 6385
+        [UserDefinedField] = 6386
+        [RoomUserDefinedField] = 6387
+        [EventTypeUserDefinedField] = 6388
+        [GroupUserDefinedField] = 6389
+        [ContactUserDefinedField] = 6390
+        [AcademicUserDefinedField] = 6391
+        [CreatedByFullName] = 6392
+        [StatusChangeByFullName] = 6393
+        [ReservationType] = 6394
+        [InvoiceBalance] = 6395
+        [InvoiceTerms] = 6396
+        [InvoiceComments] = 6397
+        [InvoicePostedDate] = 6398
+        [ScheduleType] = 6399
+        [ScheduleInterval] = 6400
+        [ScheduleStartDate] = 6401
+        [ScheduleEndDate] = 6402
+        [ScheduleDays] = 6403
+        [ScheduleCount] = 6404
+        [MondayEnd] = 6405
+        [TuesdayEnd] = 6406
+        [WednesdayEnd] = 6407
+        [ThursdayEnd] = 6408
+        [FridayEnd] = 6409
+        [SaturdayEnd] = 6410
+        [SundayEnd] = 6411
+        [CateringMenu] = 6412
+        [CateringMenuItem] = 6413
+        [CateringQuantity] = 6414
+        [CateringRate] = 6415
+        [CateringExtendedPrice] = 6416
+        [CateringComments] = 6417
+        [CateringServiceTime] = 6418
+        [BSDName] = 6419
+        [BSDQuantity] = 6420
+        [BSDRate] = 6421
+        [BSDExtendedPrice] = 6422
+        [BSDStartTime] = 6423
+        [BSDEndTime] = 6424
+        [BSDDeposit] = 6425
+        [BSDAmountAfterDiscount] = 6426
+        [BSDExtDescription] = 6427
+        [EquipmentName] = 6428
+        [EquipmentQuantity] = 6429
+        [EquipmentRate] = 6430
+        [EquipmentExtendedPrice] = 6431
+        [EquipmentComments] = 6432
+        [EquipmentDeposit] = 6433
+        [MealName] = 6434
+        [MealCount] = 6435
+        [MealGuaranteeCount] = 6436
+        [MealTime] = 6437
+        [MealRate] = 6438
+        [MealComments] = 6439
+        [ConfigOptions] = 6440
+        [ConfigCode] = 6441
+        [ConfigMinCapacity] = 6442
+        [ConfigMaxCapacity] = 6443
+        [ConfigSetupHours] = 6444
+        [ConfigTeardownHours] = 6445
+        [FeatureName] = 6446
+        [FeatureCode] = 6447
+        [FeatureQuantity] = 6448
+        [FeatureDescription] = 6449
+        [FeatureComments] = 6450
+        [FeatureIsPortable] = 6451
+        [FeatureIsDefault] = 6452
+        [FeatureSortOrder] = 6453
+        [FeatureCategory] = 6454
+        [BookingStartDateTime] = 6455
+        [ReservationDateStart] = 6456
+        [ReservationTimeStart] = 6457
+        [ReservationDateEnd] = 6458
+        [ReservationTimeEnd] = 6459
+        [Duration] = 6460
+        [Description] = 6461
+        [ConfirmationNumber] = 6462
+        [ChangeCounter] = 6463
+        [ModifiedBy] = 6464
+        [DateAdded] = 6465
+        [DateModified] = 6466
+        [FunctionTypeId] = 6467
+        [FunctionType] = 6468
+        [ExcludeComponents] = 6469
+        [BillingAddress] = 6470
+        [ReservationAddress] = 6471
+        [ReservationAddressPrimaryPhone] = 6472
+        [BillingPhone] = 6473
+        [ReservationPurpose] = 6474
+        [Budget] = 6475
+        [ArrivalDate] = 6476
+        [ArrivalTime] = 6477
+        [BookingTimeEnd] = 6478
+        [EventDateStart] = 6479
+        [EventTimeStart] = 6480
+        [EventDateEnd] = 6481
+        [EventTimeEnd] = 6482
+        [BookingDescription] = 6483
+        [TempRoomDescription] = 6484
+        [Capacity] = 6485
+        [ExcludeComponentRates] = 6486
+        [ClassificationName] = 6487
+        [TranslatedTempRoom] = 6488
+        [ServiceOrderDateStart] = 6489
+        [ServiceOrderDateEnd] = 6490
+        [ServiceOrderDuration] = 6491
+        [ServiceOrderConfirmed] = 6492
+        [ServiceOrderType] = 6493
+        [Charge] = 6494
+        [ServiceDescription] = 6495
+        [ServiceDescription2] = 6496
+        [BillingDescription] = 6497
+        [TrailingSymbol] = 6498
+        [ReservationAmount] = 6499
+        [BillingArrivalTotals] = 6500
+        [BillingArrivalSubtotals] = 6501
+        [TranslatedService] = 6502
+        [CalculatedReservationDiscountText] = 6503
+        [SpecialRate] = 6504
+        [ProfitCenter] = 6505
+        [DateFrom] = 6506
+        [DateTo] = 6507
+        [BURCodeHeader] = 6508
+        [AcademicYear] = 6509
+        [AnalysisID] = 6510
+        [FMSCode] = 6511
+        [CourseTitle] = 6512
+        [FacultyName] = 6513
+        [EstimatedCapacity] = 6514
+        [ActualCapacity] = 6515
+        [LoadRatio] = 6516
+        [MeetingPattern] = 6517
+        [CourseDatesID] = 6518
+        [SectionNumberComboTest] = 6519
+        [PublishInSISRoomName] = 6520
+        [DurationDates] = 6521
+        [CourseSeatType] = 6522
+        [CourseNumberTitle] = 6523
+        [CourseMeetingStatus] = 6524
+        [CampusCode] = 6525
+        [SortBySectionOrder] = 6526
+        [GroupByMainKey] = 6527
+        [SeatsRequested] = 6528
+        [RoomsRequested] = 6529
+        [CourseDatesStartDate] = 6530
+        [CourseDatesStartTime] = 6531
+        [CourseDatesEndDate] = 6532
+        [CourseDatesEndTime] = 6533
+        [CourseDatesMonday] = 6534
+        [CourseDatesTuesday] = 6535
+        [CourseDatesWednesday] = 6536
+        [CourseDatesThursday] = 6537
+        [CourseDatesFriday] = 6538
+        [CourseDatesSaturday] = 6539
+        [CourseDatesSunday] = 6540
+        [HoursPerWeek] = 6541
+        [CourseDatesType] = 6542
+        [DatesIgnoreCrossListing] = 6543
+        [CourseDatesScheduleTypeName] = 6544
+        [Room2] = 6545
+        [RoomCategoryGroup] = 6546
+        [ParentCrossListRoom] = 6547
+        [ParentCrossListBuilding] = 6548
+        [ParentCrossListRoomCategoryGroup] = 6549
+        [CrossListCourseSubject] = 6550
+        [CrossListCourseNumber] = 6551
+        [CrossListCourseFullTitle] = 6552
+        [CrossListRoom] = 6553
+        [CrossListBuilding] = 6554
+        [CrossListRoomCategoryGroup] = 6555
+        [DatesRoomCapacity] = 6556
+        [DatesRoomSetupType] = 6557
+        [CrossListDates] = 6558
+        [StartEndDatesParentID] = 6559
+        [CourseDateTitle] = 6560
+        [FilterServiceDetailBillingReferenceDescription] = 6561
+        [FilterServiceDetailBillingReferenceNotes] = 6562
+        [PONumberDescription] = 6563
+        [PONumberNotes] = 6564
+        [TransactionSymbol] = 6565
+        [PaymentPrereceiptNumber] = 6566
+        [LastPrereceiptNumber] = 6567
+        [Course_Lookup] = 6568
+        [Notes] = 6569
+        [TermComboTest] = 6570
+        [CreditType] = 6571
+        [Lookup] = 6572
+        [BillingCredits] = 6573
+        [BillingCreditsPER] = 6574
+        [BillingCreditsNR] = 6575
+        [BillingDebits] = 6576
+        [Subject_Lookup] = 6577
+        [OutlookDateTime] = 6578
+        [CatalogDateCreated] = 6579
+        [UserDateCreated] = 6580
+        [UserDateModified] = 6581
+        [DateArchived] = 6582
+        [DateDeleted] = 6583
+        [DateEmailSent] = 6584
+        [OutlookStatusStartDate] = 6585
+        [OutlookStatusEndDate] = 6586
+        [OrderBillingCreditDateTime] = 6587
+        [OrderBillingDebitDateTime] = 6588
+        [OrderBillingExpirationDate] = 6589
+        [BillingPayPeriodDate] = 6590
+        [OrderDateUpdated] = 6591
+        [ReservationDefaultStartDateTime] = 6592
+        [ReservationDefaultEndDateTime] = 6593
+        [RoomReviewReservationDateTime] = 6594
+        [RoomReviewSetupDateTime] = 6595
+        [ReservationProgressPercent] = 6596
+        [BillingPayPeriodPercent] = 6597
+        [OrderBillingDiscountPercent] = 6598
+        [OrderBillingUnitCost] = 6599
+        [OrderBillingTotalCost] = 6600
+        [ChargeBillingRate] = 6601
+        [ChargeBillingExtendedCost] = 6602
+        [EquipmentCost] = 6603
+        [EquipmentReplacementCost] = 6604
+        [ReservationOriginalCost] = 6605
+        [ReservationNewCost] = 6606
+        [OrderBookingOriginalCost] = 6607
+        [OrderBookingNewCost] = 6608
+        [OrderBuildingOriginalItemCost] = 6609
+        [OrderBuildingNewItemCost] = 6610
+        [ReservationFinalCost] = 6611
+        [CampusBillingRate] = 6612
+        [CampusBillingQuantity] = 6613
+        [Number] = 6614
+        [ItemCode] = 6615
+        [ItemType] = 6616
+        [ExtendedPrice] = 6617
+        [Hours] = 6618
+        [NumAttendees] = 6619
+        [NumExpectedAttendees] = 6620
+        [NumActualAttendees] = 6621
+        [DefaultBuilding] = 6622
+        [DefaultRoom] = 6623
+        [CategoryID] = 6624
+        [EventTypeID] = 6625
+        [RoomGroupID] = 6626
+        [Course_OverrideCrosslisting] = 6627
+        [CourseGroup] = 6628
+        [CourseDates_Dates] = 6629
+        [CourseDates_Days] = 6630
+        [GLDistribution_Amount] = 6631
+        [CheckNo] = 6632
+        [ChargeCode] = 6633
+        [BookingDefinedUDF] = 6634
+        [CCUDF] = 6635
+        [CCDefinedUDF] = 6636
+        [ChargeCodeDefinedUDF] = 6637
+        [ReservationDefinedUDF] = 6638
+        [TimeEventStart] = 6639
+        [TimeEventEnd] = 6640
+        [TimeBookingStart] = 6641
+        [TimeBookingEnd] = 6642
+        [EstimatedCount] = 6643
+        [ActualCount] = 6644
+        [SetupMinutes] = 6645
+        [TeardownMinutes] = 6646
+        [BookingCloseTime] = 6647
+        [BookingSequence] = 6648
+        [BookingGMTStart] = 6649
+        [BookingGMTEnd] = 6650
+        [BookingRate] = 6651
+        [BookingDuration] = 6652
+        [BookingTotal] = 6653
+        [BookingOccurrenceID] = 6654
+        [BookingPrice] = 6655
+        [BookingVip] = 6656
+        [BookingCheckInTime] = 6657
+        [BookingCheckOutTime] = 6658
+        [BookingRequestedRoom] = 6659
+        [BookingShareable] = 6660
+        [BookingAttendanceTotal] = 6661
+        [BookingDisplayName] = 6662
+        [BookingAdjustedRate] = 6663
+        [BookingCancelled] = 6664
+        [BookingSetupTimeZone] = 6665
+        [BookingTeardownTimeZone] = 6666
+        [BookingIsPrivate] = 6667
+        [BookingContact] = 6668
+        [ReservationContactName] = 6669
+        [ReservationCustomerReference] = 6670
+        [ReservationAuthorization] = 6671
+        [ReservationTotal] = 6672
+        [ReservationStartDate] = 6673
+        [ReservationEndDate] = 6674
+        [ReservationBookingCount] = 6675
+        [ReservationEstimatedAttendance] = 6676
+        [ReservationNotes] = 6677
+        [ReservationExternalReference] = 6678
+        [ReservationCancelDate] = 6679
+        [ReservationCancelNotes] = 6680
+        [ReservationDiscount] = 6681
+        [ReservationTaxExempt] = 6682
+        [ReservationDeposit] = 6683
+        [ReservationSubtotal] = 6684
+        [ReservationTax] = 6685
+        [ReservationBalanceDue] = 6686
+        [ReservationPaidAmount] = 6687
+        [ReservationBilledAmount] = 6688
+        [ReservationIsVip] = 6689
+        [ReservationHasAttachments] = 6690
+        [ReservationCreatedVia] = 6691
+        [ReservationConfirmationSent] = 6692
+        [ReservationApproved] = 6693
+        [CheckInDate] = 6694
+        [CheckInBy] = 6695
+        [CheckOutDate] = 6696
+        [CheckOutBy] = 6697
+        [GroupContactName] = 6698
+        [GroupContactPhone] = 6699
+        [GroupContactFax] = 6700
+        [GroupContactEmail] = 6701
+        [GroupContactCell] = 6702
+        [GroupContactExternalReference] = 6703
+        [RecurrenceDescription] = 6704
+        [GroupSalesperson] = 6705
+        [GroupContactType] = 6706
+        [GroupContactTypeDescription] = 6707
+        [BookingNotes] = 6708
+        [Template] = 6709
+        [RoomSquareFeet] = 6710
+        [RoomDateAdded] = 6711
+        [RoomDateChanged] = 6712
+        [RoomWebImage] = 6713
+        [RoomDisplayName] = 6714
+        [RoomMaxCapacity] = 6715
+        [RoomMinCapacity] = 6716
+        [GroupContactIsActive] = 6717
+        [Region] = 6718
+        [RegionCode] = 6719
+        [RegionDescription] = 6720
+        [RegionNotes] = 6721
+        [RegionIsActive] = 6722
+        [RegionDateAdded] = 6723
+        [RegionDateChanged] = 6724
+        [RegionExternalReference] = 6725
+        [CancelReason] = 6726
+        [VipType] = 6727
+        [Terms] = 6728
+        [Language] = 6729
+        [TaxSchedule] = 6730
+        [DocumentName] = 6731
+        [DocumentDescription] = 6732
+        [GroupTerritory] = 6733
+        [GroupContactUDF] = 6734
+        [ContractNumber] = 6735
+        [ContractDate] = 6736
+        [ContractAmount] = 6737
+        [ContractDueDate] = 6738
+        [ContractSignedDate] = 6739
+        [ContractNotes] = 6740
+        [ContractStatus] = 6741
+        [ContractReturned] = 6742
+        [ContractType] = 6743
+        [PaymentReference] = 6744
+        [PaymentNotes] = 6745
+        [PaymentCardHolder] = 6746
+        [PaymentAuthorization] = 6747
+        [PaymentReceivedBy] = 6748
+        [PaymentIsRefund] = 6749
+        [ResourcePrice] = 6750
+        [ResourceTotal] = 6751
+        [ResourceNotes] = 6752
+        [ResourceStartTime] = 6753
+        [ResourceEndTime] = 6754
+        [ResourceIsActive] = 6755
+        [AttendeeName] = 6756
+        [AttendeeEmail] = 6757
+        [AttendeePhone] = 6758
+        [AttendeeCompany] = 6759
+        [AttendeeTitle] = 6760
+        [AttendeeStatus] = 6761
+        [ServiceOrderStartTime] = 6762
+        [ServiceOrderEndTime] = 6763
+        [ServiceOrderNotes] = 6764
+        [ServiceOrderQuantity] = 6765
+        [ServiceOrderTotal] = 6766
+        [ChargeDescription] = 6767
+        [ChargeQuantity] = 6768
+        [ChargeAmount] = 6769
+        [ChargeNotes] = 6770
+        [ChargeDate] = 6771
+        [RoomSetupCapacity] = 6772
+        [RoomSetupMinCapacity] = 6773
+        [RoomSetupSetupMinutes] = 6774
+        [RoomSetupTeardownMinutes] = 6775
+        [RoomSetupNotes] = 6776
+        [RoomSetupDescription] = 6777
+        [RoomSetupIsDefault] = 6778
+        [RoomSetupIsActive] = 6779
+        [AcademicCancelReasonComment] = 6780
+        [AcademicStatus] = 6781
+        [AcademicBlackout] = 6782
+        [AcademicBlackoutDescription] = 6783
+        [AcademicCancellationBy] = 6784
+        [BillingFromTime] = 6785
+        [BillingType] = 6786
+        [BillingProcessFlag] = 6787
+        [BillingXRefID] = 6788
+        [ServiceOrderBy] = 6789
+        [ServiceOrderAmount] = 6790
+        [ServiceOrderStationCode] = 6791
+        [BillingCount] = 6792
+        [CustomerContactPhone] = 6793
+        [CustomerContactEmail] = 6794
+        [ReservationLastUpdated] = 6795
+        [GroupEndDate] = 6796
+        [GroupStartDate] = 6797
+        [AddressTitle] = 6798
+        [CityName] = 6799
+        [Abbreviation] = 6800
+        [ContractID] = 6801
+        [GroupDefaultPhone1] = 6802
+        [ExternalReference] = 6803
+        [SalespersonInitials] = 6804
+        [EventCoordinatorInitials] = 6805
+        [LastName] = 6806
+        [FirstName] = 6807
+        [CheckIn] = 6808
+        [UD1_List] = 6809
+        [UD2_List] = 6810
+        [UD3_List] = 6811
+        [UD4_List] = 6812
+        [UD5_List] = 6813
+        [UD6_List] = 6814
+        [UD7_List] = 6815
+        [UD8_List] = 6816
+        [SourceList] = 6817
+        [GroupMAPName] = 6818
+        [GroupMAPID] = 6819
+        [BILL_STATUS_BILLING] = 6820
+        [BILL_CATEG_BILLING] = 6821
+        [BILL_TYPE_BILLING] = 6822
+        [BILL_LAST_UPDATED] = 6823
+        [BILL_NO_ANY] = 6824
+        [BILL_NO_RES_ONLY] = 6825
+        [BILL_REF_NO_ANY] = 6826
+        [BILL_REF_NO_RES_ONLY] = 6827
+        [BILL_ADJ_ANY] = 6828
+        [BILL_ADJ_RES_ONLY] = 6829
+        [BILL_PMT_ANY] = 6830
+        [BILL_PMT_RES_ONLY] = 6831
+        [BILL_ITEM] = 6832
+        [INVOICE_NO] = 6833
+        [INVOICE_REF_NO] = 6834
+        [BILL_PROVISIONALITY] = 6835
+        [PAYMENT_NO_RESTYPE] = 6836
+        [PAYMENT_STATUS] = 6837
+        [BILL_ITEM_CATEG] = 6838
+        [BILL_ITEM_TYPE] = 6839
+        [BILL_TAX_CODE] = 6840
+        [BILL_REVENUE_CODE] = 6841
+        [CASHIER_NAME] = 6842
+        [BILLING_COMMENT] = 6843
+        [BILL_OPER_ANY] = 6844
+        [BILL_OPER_RES_ONLY] = 6845
+        [FULL_NAME] = 6846
+        [BILL_DATE] = 6847
+        [BILLED_ON] = 6848
+        [BILLING_UDF] = 6849
+        [BILL_AMOUNT] = 6850
+        [ActualHead] = 6851
+        [ExpectedHead] = 6852
+        [InsuranceLimit] = 6853
+        [InsuredBy] = 6854
+        [MaxTaxPercent] = 6855
+        [MinTaxPercent] = 6856
+        [ProfessionalOrganization] = 6857
+        [ProfessionalTitle] = 6858
+        [VendorCode] = 6859
+        [DepositCharge] = 6860
+        [DepositRule] = 6861
+        [DepositType] = 6862
+        [DepositPaymentDueDate] = 6863
+        [DepositPercent] = 6864
+        [DeadlineForPayment] = 6865
+        [DeadlinePercent] = 6866
+        [DepositDeadline] = 6867
+        [CreditCardType] = 6868
+        [BILLTO_ADDR1] = 6869
+        [BILLTO_ADDR2] = 6870
+        [BILLTO_ADDR3] = 6871
+        [BILLTO_CITY] = 6872
+        [BILLTO_STATE] = 6873
+        [ADDR_BUS] = 6874
+        [ADDR_BUS_LINE_1] = 6875
+        [ADDR_BUS_LINE_2] = 6876
+        [ADDR_BUS_LINE_3] = 6877
+        [ADDR_BUS_CITY] = 6878
+        [ADDR_BUS_POST_CODE] = 6879
+        [ADDR_BUS_STATE] = 6880
+        [ADDR_BUS_COUNTRY] = 6881
+        [EMAIL] = 6882
+        [KEYWORDS] = 6883
+        [DIRECT_FAX] = 6884
+        [DIRECT_PHONE] = 6885
+        [COMPANY_NAME] = 6886
+        [COMPANY_ID] = 6887
+        [SBO_OWNER_ID] = 6888
+        [ADDR_BUS_USER] = 6889
+        [ADDR_BUS_COUNTY] = 6890
+        [MOBILE_PHONE] = 6891
+        [TOLL_FREE_PHONE] = 6892
+        [GROUP_SOURCE_NAME] = 6893
+        [SINGSDIV_CODE] = 6894
+        [SINGSDIV_DESC] = 6895
+        [CHAIN_CODE] = 6896
+        [CHAIN_NAME] = 6897
+        [CATEGGROUP_VALUE] = 6898
+        [GROUP_SOURCE_CODE] = 6899
+        [SINGSDIV_ID] = 6900
+        [CHAIN_ID] = 6901
+        [CATEGGROUP_CODE] = 6902
+        [CATEGGROUP_DESC] = 6903
+        [ACCT_STATUS] = 6904
+        [ACCT_TYPE] = 6905
+        [ACCT_RTG] = 6906
+        [ACCT_CREDIT_STATUS] = 6907
+        [ACCT_CREDIT_TURN_DOWN] = 6908
+        [ACCT_CREDIT_TURN_DOWN_DATE] = 6909
+        [ACCT_MANAGER] = 6910
+        [ACCT_NUMBER] = 6911
+        [ADDR_OVER] = 6912
+        [ADDR_OVER_LINE_1] = 6913
+        [ADDR_OVER_LINE_2] = 6914
+        [ADDR_OVER_LINE_3] = 6915
+        [ADDR_OVER_CITY] = 6916
+        [ADDR_OVER_POST_CODE] = 6917
+        [ADDR_OVER_COUNTRY] = 6918
+        [ADDR_OVER_USER] = 6919
+        [ADDR_OVER_STATE] = 6920
+        [CONTACT_NAME] = 6921
+        [CONTACT_USER] = 6922
+        [DEFAULT_ADDR_ADDRESS_TYPE_1] = 6923
+        [DEFAULT_ADDR_ADDRESS_TYPE_2] = 6924
+        [DEFAULT_ADDR_LINE_1] = 6925
+        [DEFAULT_ADDR_LINE_2] = 6926
+        [DEFAULT_ADDR_LINE_3] = 6927
+        [DEFAULT_ADDR_CITY] = 6928
+        [DEFAULT_ADDR_COUNTRY] = 6929
+        [DEFAULT_ADDR_EMAIL] = 6930
+        [DEFAULT_ADDR_DIR_PHONE] = 6931
+        [PARENT_GROUP_NAME] = 6932
+        [COMPANYGROUP_TEXT01] = 6933
+        [COMPANYGROUP_TEXT02] = 6934
+        [COMPANYGROUP_TEXT03] = 6935
+        [COMPANYGROUP_TEXT04] = 6936
+        [COMPANYGROUP_TEXT05] = 6937
+        [COMPANYGROUP_TEXT06] = 6938
+        [COMPANYGROUP_TEXT07] = 6939
+        [COMPANYGROUP_TEXT08] = 6940
+        [COMPANYGROUP_TEXT09] = 6941
+        [COMPANYGROUP_TEXT10] = 6942
+        [COMPANYGROUP_NUMBER01] = 6943
+        [COMPANYGROUP_NUMBER02] = 6944
+        [COMPANYGROUP_NUMBER03] = 6945
+        [COMPANYGROUP_NUMBER04] = 6946
+        [COMPANYGROUP_NUMBER05] = 6947
+        [GROUP_CREATED_ON] = 6948
+        [GROUP_CREATED_BY] = 6949
+        [GROUP_LAST_UPDATED] = 6950
+        [GROUP_LAST_UPDATED_BY] = 6951
+        [GROUP_NOTES] = 6952
+        [WEB_SITE] = 6953
+        [TAX_EXEMPT] = 6954
+        [COMMISSIONABLE] = 6955
+        [BookedCategoryId] = 6956
+        [BookingTime] = 6957
+        [UnitAdmin] = 6958
+        [UnitContract] = 6959
+        [ImportUnits] = 6960
+        [AccountCodeSearch] = 6961
+        [StaffSearch] = 6962
+        [PromoSponsors] = 6963
+        [InvitationGroup] = 6964
+        [MeetingIRPClassification] = 6965
+        [ReservationResourceSearch] = 6966
+        [DomainUserResourceFilter] = 6967
+        [AssociationEventCategory] = 6968
+        [ConflictType] = 6969
+        [DistributionsStatus] = 6970
+        [EventReservationType] = 6971
+        [EventCateringServiceCarts] = 6972
+        [EventCateringServiceSupplies] = 6973
+        [EventCateringServiceEquipment] = 6974
+        [EventConferenceServiceSupplies] = 6975
+        [EventConferenceServiceEquipment] = 6976
+        [EventCleaningLinen] = 6977
+        [Frequency] = 6978
+        [Functions] = 6979
+        [MarketingStatus] = 6980
+        [MenuSystemType] = 6981
+        [Organizations] = 6982
+        [RecurrencePattern] = 6983
+        [RecurringGroupType] = 6984
+        [RequirementsStatus] = 6985
+        [RequisitionStatus] = 6986
+        [ResourceState] = 6987
+        [RoomColor] = 6988
+        [Setup] = 6989
+        [SpaceTemplates] = 6990
+        [SpecialCharacteristics] = 6991
+        [Zipcode] = 6992
+        [EventWorkOrderStatus] = 6993
+        [EventWorkOrderResource] = 6994
+        [EventWorkOrderResourceGroup] = 6995
+        [EventWorkOrderResourceState] = 6996
+        [EventWorkOrderRoom] = 6997
+        [WorkOrderPriority] = 6998
+        [WorkOrderStatus] = 6999
+        [AlternatingPattern] = 7000
+        [Week] = 7001
+        [evReservation_ID_or_TELLERA_ID] = 7002
+        [ev_Order_Num] = 7003
+        [evRecurringNumber] = 7004
+        [evLink_Count] = 7005
+        [evBooking_ID] = 7006
+        [evGroup_ID] = 7007
+        [evOrganization_Account_Num] = 7008
+        [evBooking_Date] = 7009
+        [evReserved_Date] = 7010
+        [evChanged_Date] = 7011
+        [evCancel_Date] = 7012
+        [evSetup_Count] = 7013
+        [evHeadcount] = 7014
+        [evGuaranteed_Count] = 7015
+        [evActual_Count] = 7016
+        [evAttendance] = 7017
+        [evBooking_Start_Time] = 7018
+        [evBooking_End_Time] = 7019
+        [evEvent_Start_Time] = 7020
+        [evEvent_End_Time] = 7021
+        [evSetup_Time] = 7022
+        [evTeardown_Time] = 7023
+        [evBase_Start_Date] = 7024
+        [evBase_End_Date] = 7025
+        [evRecurring_Count] = 7026
+        [evOccur_Start_Date] = 7027
+        [evOccur_End_Date] = 7028
+        [evOccur_Start_Time] = 7029
+        [evOccur_End_Time] = 7030
+        [evSection_Start_Date] = 7031
+        [evSection_End_Date] = 7032
+        [evSection_Capacity] = 7033
+        [evEnrollment] = 7034
+        [evMax_Enrollment] = 7035
+        [evCharge_Amount] = 7036
+        [evDiscount_Amount] = 7037
+        [evTax_Amount] = 7038
+        [evTotal_Amount] = 7039
+        [evDeposit_Amount] = 7040
+        [evBalance_Due] = 7041
+        [evInvoice_Date] = 7042
+        [evPayment_Date] = 7043
+        [evBilled_Date] = 7044
+        [evDue_Date] = 7045
+        [evClosed_Date] = 7046
+        [evPosted_Date] = 7047
+        [evBase_Section_Name] = 7048
+        [RestrictReservation] = 7049
+        [LastUpdateDate] = 7050
+        [CancelDate] = 7051
+        [TermStartDate] = 7052
+        [CourseStartDate] = 7053
+        [CourseEndDate] = 7054
+        [MeetingStartDate] = 7055
+        [MeetingEndDate] = 7056
+        [ReservationSetupTime] = 7057
+        [ReservationTeardownTime] = 7058
+        [ReservationLastUpdateTime] = 7059
+        [TotalTime] = 7060
+        [CourseStartTime] = 7061
+        [CourseEndTime] = 7062
+        [PercentUsed] = 7063
+        [PercentEnrolled] = 7064
+        [PercentCapacity] = 7065
+        [AdjustmentRate] = 7066
+        [AttendeeRate] = 7067
+        [EstimatedCharge] = 7068
+        [ActualCharge] = 7069
+        [TotalCharge] = 7070
+        [Deposit] = 7071
+        [BudgetAmount] = 7072
+        [ActualAmount] = 7073
+        [ForecastAmount] = 7074
+        [Revenue] = 7075
+        [Attendees] = 7076
+        [ActualAttendees] = 7077
+        [TimeScheduled] = 7078
+        [DurationTotalStartToEndTime] = 7079
+        [DurationTotalSetupToTeardownTime] = 7080
+        [DurationTotalTransactionsTime] = 7081
+        [DurationTotalMeetingTime] = 7082
+        [DurationTotalEventTime] = 7083
+        [DurationTotalSetupTime] = 7084
+        [DurationTotalTeardownTime] = 7085
+        [TimeOpeningTime] = 7086
+        [TimeStartTime] = 7087
+        [TimeEndTime] = 7088
+        [TimeClosingTime] = 7089
+        [TimeTransactionStartTime] = 7090
+        [TimeTransactionEndTime] = 7091
+        [TimeTransactionStartTimeFiscalYear] = 7092
+        [TimeTransactionEndTimeFiscalYear] = 7093
+        [TimeTransactionEndTimeFiscalQuarter] = 7094
+        [DurationTotalActualOccupancy] = 7095
+        [DurationBTTBActualOccupancy] = 7096
+        [DurationActualOccupancy] = 7097
+        [DurationTotalTimeInUseByOthers] = 7098
+        [DurationBTTBTimeInUseByOthers] = 7099
+        [InvoiceApproved] = 7100
+        [NoteCalAbbreviation_] = 7101
+        [RoomCalAbbreviation_] = 7102
+        [GroupTracking_] = 7103
+        [SYTAREX_VideoBillingSubtotal_] = 7104
+        [SYTAREX_AudioVisualBillingSubtotal_] = 7105
+        [SYTAREX_LaborBillingSubtotal_] = 7106
+        [SYTAREX_AddOnMiscBillingSubtotal_] = 7107
+        [SYTAREX_SleepingRoomSubTotalTax1_] = 7108
+        [SYTAREX_SleepingRoomSubTotalTax2_] = 7109
+        [SYTAREX_SleepingRoomSubTotalTax3_] = 7110
+        [SYTAREX_SleepingRoomSubTotalTax4_] = 7111
+        [SYTAREX_MtgRoomTaxOnlyBilling_] = 7112
+        [SYTAREX_AVTaxOnlyBilling_] = 7113
+        [SYTAREX_LaborTaxOnlyBilling_] = 7114
+        [SYTAREX_AddonMiscTaxOnlyBilling_] = 7115
+        [SYTAREX_EventTotal_] = 7116
+        [SYTAREX_LeadsBookedOnEventDate_] = 7117
+        [SYTAREX_MtgRoomRevGoal_] = 7118
+        [SYTAREX_MtgRoomCostGoal_] = 7119
+        [SYTAREX_MtgRoomOrigRev_] = 7120
+        [SYTAREX_MtgRoomOrigCost_] = 7121
+        [SYTAREX_CateringHardRev_] = 7122
+        [SYTAREX_CateringHardCost_] = 7123
+        [SYTAREX_CateringSoftRev_] = 7124
+        [SYTAREX_CateringSoftCost_] = 7125
+        [SYTAREX_VideoHardRev_] = 7126
+        [SYTAREX_VideoHardCost_] = 7127
+        [SYTAREX_VideoSoftRev_] = 7128
+        [SYTAREX_VideoSoftCost_] = 7129
+        [SYTAREX_AVHardRev_] = 7130
+        [SYTAREX_AVHardCost_] = 7131
+        [SYTAREX_AVSoftRev_] = 7132
+        [SYTAREX_AVSoftCost_] = 7133
+        [SYTAREX_LaborHardRev_] = 7134
+        [SYTAREX_LaborHardCost_] = 7135
+        [SYTAREX_LaborSoftRev_] = 7136
+        [SYTAREX_LaborSoftCost_] = 7137
+        [SYTAREX_AddonMiscHardRev_] = 7138
+        [SYTAREX_AddonMiscHardCost_] = 7139
+        [SYTAREX_AddonMiscSoftRev_] = 7140
+        [SYTAREX_AddonMiscSoftCost_] = 7141
+        [SYTAREX_NumPattern_] = 7142
+        [SYTAREX_NumRooms_] = 7143
+        [SYTAREX_NumLeads_] = 7144
+        [SYTAREX_NumSpecialRequirements_] = 7145
+        [SYTAREX_NumAccountNotes_] = 7146
+        [SYTAREX_NumBookingNotes_] = 7147
+        [SYTAREX_NumROSNotes_] = 7148
+        [SYTAREX_RoomSummaryText_] = 7149
+        [SYTAREX_CreatedDate_] = 7150
+        [SYTAREX_LastModifiedDate_] = 7151
+        [SYTAREX_NumInvoices_] = 7152
+        [SYTAREX_FunctionSpaceEventNotes_] = 7153
+        [ARY_Compieted_] = 7154
+        [ARY_CompletedUserID_] = 7155
+        [ARY_CompletedDate_] = 7156
+        [UserAccessProfile_Long_] = 7157
+        [BLIReservationBookingStartTime] = 7158
+        [BLICalendarDateTime] = 7159
+        [TELLERARoomSeatID] = 7160
+        [BLICourseLevel] = 7161
+        [FirstNonReservationField] = 7162
+        [CourseDescription] = 7163
+        [CourseCredits] = 7164
+        [SectionEndDate] = 7165
+        [InstructorName] = 7166
+        [InstructorEmailAddress] = 7167
+        [CourseDepartment] = 7168
+        [MeetingDays] = 7169
+        [MeetingEndTime] = 7170
+        [TermDescription] = 7171
+        [SectionEnrollment] = 7172
+        [SectionStatus] = 7173
+        [SectionComments] = 7174
+        [CrossListedCode] = 7175
+        [CrossListedEnrollment] = 7176
+        [BookingWebUserName] = 7177
+        [ReservationWebUserName] = 7178
+        [BillingAmount] = 7179
+        [BillingDate] = 7180
+        [InvoiceTotal] = 7181
+        [InvoicePaymentDate] = 7182
+        [GroupChangedDate] = 7183
+        [ResourceGroupID] = 7184
+        [ResourceGroupPostalCode] = 7185
+        [ResourceGroupNotes] = 7186
+        [ResourceGroupContactName] = 7187
+        [ResourceGroupChangedDate] = 7188
+        [ResourceGroupStatus] = 7189
+        [ResourceGroupTotal] = 7190
+        [ReservationAttributeCategory] = 7191
+        [ResourceGroupResources] = 7192
+        [RoomAttributes] = 7193
+        [ReservationResources] = 7194
+        [Filter_Code] = 7195
+        [EventResources] = 7196
+        [CategoryGroup] = 7197
+        [CategoryServices] = 7198
+        [CategoryState] = 7199
+        [EventRoom] = 7200
+        [ServiceRoom] = 7201
+        [CampusRoomType] = 7202
+        [Selection] = 7203
+        [CampusRoom] = 7204
+        [CampusBuildingRoom] = 7205
+        [CampusAreaRoom] = 7206
+        [BookingPermissionStatus] = 7207
+        [BookingGroup] = 7208
+        [EventCoordinator] = 7209
+        [WebTemplate] = 7210
+        [RatePlan] = 7211
+        [SalesCategory] = 7212
+        [SalesPerson] = 7213
+        [BookingEntryMethod] = 7214
+        [BookingDayOfWeek] = 7215
+        [CourseDayOfWeek] = 7216
+        [RoomPrintOnCalendar] = 7217
+        [RoomConflictCheck] = 7218
+        [ReservationAttachmentPublic] = 7219
+        [BookingAttachmentPublic] = 7220
+        [GroupAutoApprove] = 7221
+        [GroupPortalAccess] = 7222
+        [TransactionPosted] = 7223
+        [GroupAttachmentPublic] = 7224
+        [GroupAttachmentPrintable] = 7225
+        [CourseCrossListed] = 7226
+        [CourseScheduled] = 7227
+        [CourseCancelled] = 7228
+        [CourseRequiresAV] = 7229
+        [CourseLab] = 7230
+        [CourseOnline] = 7231
+        [CourseHonors] = 7232
+        [CourseFinalExam] = 7233
+        [CampusRoomActive] = 7234
+        [CampusRoomShared] = 7235
+        [CourseDatesCancelled] = 7236
+        [CourseDatesOverride] = 7237
+        [CoursePreferenceRequired] = 7238
+        [CoursePreferenceMet] = 7239
+        [CourseAssigned] = 7240
+        [CourseMeetingPatternChanged] = 7241
+        [SpaceItemAssigned] = 7242
+        [SpaceItemLocked] = 7243
+        [SpaceItemConflict] = 7244
+        [SpaceItemCrossListed] = 7245
+        [SpaceItemHonored] = 7246
+        [SpaceItemPublished] = 7247
+        [ReservationReminderUser] = 7248
+        [BookingReminderUser] = 7249
+        [ServiceOrderReminderUser] = 7250
+        [GroupReminderUser] = 7251
+        [DepositTransactionType] = 7252
+        [CancellationReason] = 7253
+        [AccountCode] = 7254
+        [BookingDetailAccountCode] = 7255
+        [Features] = 7256
+        [CategoryContact] = 7257
+        [CategoryRoom] = 7258
+        [CategoryXfer] = 7259
+        [EventXfer] = 7260
+        [RecordState] = 7261
+        [CourseRecordState] = 7262
+        [CampusUnit] = 7263
+        [CampusEventCoordinator] = 7264
+        [CampusSubject] = 7265
+        [CampusBuilding] = 7266
+        [SpaceViewArea] = 7267
+        [CampusView] = 7268
+        [CampusSpaceViewRoomType] = 7269
+        [CampusFeature] = 7270
+        [CourseType] = 7271
+        [BookingStarts] = 7272
+        [RoomLayout_Tiers_Name] = 7273
+        [GroupStyles_Name] = 7274
+        [ReservationStates_Name] = 7275
+        [BENutritionalValues_Name] = 7276
+        [ReservationDates_StartDate] = 7277
+        [Groups_Name] = 7278
+        [Groups_BillingReference] = 7279
+        [Contacts_Name] = 7280
+        [EventTypes_Name] = 7281
+        [BookingDetails_ResourceName] = 7282
+        [BookingDetails_ResourceAccount_Name] = 7283
+        [BEAccount_Name] = 7284
+        [BEResourceStatus_Name] = 7285
+        [BEResourceServices_ServiceName] = 7286
+        [BEResourceServices_ServiceCode_ComboList] = 7287
+        [BEInvoices_Number] = 7288
+        [BEInvoices_Total] = 7289
+        [AcademicTerms_Name] = 7290
+        [Courses_Credits] = 7291
+        [Courses_Enrollment] = 7292
+        [CourseSections_Number] = 7293
+        [CourseSections_Notes] = 7294
+        [Instructors_Name] = 7295
+        [Instructors_Notes] = 7296
+        [CourseMeetings_StartDate] = 7297
+        [CourseMeetings_Notes] = 7298
+        [CourseMeetingTypes_Name] = 7299
+        [CourseMeetingPatterns_Days] = 7300
+        [CourseSubjects_Name] = 7301
+        [CourseDetails_Name] = 7302
+        [CourseDetails_Notes] = 7303
+        [CourseOccurrences_Date] = 7304
+        [CourseRequirements_Name] = 7305
+        [CourseRequirements_Notes] = 7306
+        [CourseCampuses_Name] = 7307
+        [CourseBuildings_Name] = 7308
+        [ReservationScheduleGroups_GroupName] = 7309
+        [BookingDetailVirtualMeetingCode_ComboListText] = 7310
+        [ReservationScheduleDates_CalendarItem] = 7311
+        [Resource] = [ResourceID]
+        [ReservationGroup] = [ReservationGroupUDF]
+        [ReservationContact] = [ReservationContactAddress1]
+        [Room] = [RoomDescription]
+        [DepartmentSearch] = [Department]
+        [ReservationUDFCharge] = [ReservationUDF]
+        [ReservationUDFControl] = [ReservationUDF]
+        [BuildingAbbreviation] = [Building]
+        [BuildingId] = [Building]
+        [ResourceCategory] = [ResourceCategoryTypeCode]
+        [ReservationUDFs_] = [ReservationUDF]
+        [Reservation] = [ReservationID]
+        [GROUP_NAME] = [GroupName]
+        [GROUP_ACTIVE] = [GroupActive]
+        [CONTACT_ACTIVE] = [ContactActive]
+        [Contact] = [ContactID]
+        [BookingStatusName] = [BookingStatus]
+        [GroupEmail] = [GroupEmailAddress]
+        [BookingStatusColor] = [BookingStatus]
+        [AreaDescription] = [Area]
+        [AreaManager] = [Area]
+        [BuildingDescription] = [Building]
+        [BuildingAddress1] = [Building]
+        [BuildingAddress2] = [Building]
+        [BuildingCity] = [Building]
+        [BuildingState] = [Building]
+        [BuildingZipCode] = [Building]
+        [BuildingCountry] = [Building]
+        [BuildingPhone] = [Building]
+        [BuildingWebSite] = [Building]
+        [BuildingHours] = [Building]
+        [BuildingContact] = [Building]
+        [BuildingEmail] = [Building]
+        [BuildingLatitude] = [Building]
+        [BuildingLongitude] = [Building]
+        [BuildingOpenTime] = [Building]
+        [BuildingCloseTime] = [Building]
+        [TimeZone] = [TimeZoneAbbreviation]
+        [Status] = [StatusTypeID]
+        [BookingDateEnd] = [BookingDate]
+        [ServiceOrderDate] = [ServiceOrderDateAdded]
+        [RoomSetup] = [RoomSetupHours]
+        [GroupTypeDescription] = [GroupType]
+        [GROUP_EMAIL_ADDRESS] = [GroupEmailAddress]
+        [GROUP_EXTERNAL_REFERENCE] = [GroupExternalReference]
+        [GROUP_TYPE_ID] = [GroupType]
+        [GROUP_CITY] = [GroupCity]
+        [GROUP_STATE] = [GroupState]
+        [GROUP_PHONE] = [GroupPhone]
+        [GROUP_EVENT_COORDINATOR_ID] = [GroupEventCoordinator]
+        [ReservationStatusType] = [ReservationStatus]
+        [ContactEmail] = [ContactEmailAddress]
+        [ContactAddress] = [ContactAddress1]
+        [BookingStatusType] = [BookingStatus]
+        [BookingStatusDescription] = [BookingStatus]
+        [BookingStatusCode] = [BookingStatus]
+        [BookingStatusIsCancel] = [BookingStatus]
+        [BookingStatusIsCrossover] = [BookingStatus]
+        [BookingStatusIsDefault] = [BookingStatus]
+        [BookingStatusIsActive] = [BookingStatus]
+        [BookingStatusSortOrder] = [BookingStatus]
+        [BookingStatusDisplayOnWeb] = [BookingStatus]
+        [BookingStatusIsConflict] = [BookingStatus]
+        [BookingStatusIsTentative] = [BookingStatus]
+        [BookingStatusIsInfo] = [BookingStatus]
+        [BookingStatusIsWaitList] = [BookingStatus]
+        [AreaName] = [Area]
+        [RoomTeardown] = [RoomTeardownHours]
+        [RoomDefaultSetup] = [RoomDefaultSetupType]
+        [BuildingName] = [Building]
+        [BuildingSortOrder] = [Building]
+        [BuildingStatus] = [Building]
+        [BuildingCampus] = [Building]
+        [BuildingCampusCode] = [Building]
+        [BuildingIsResidential] = [Building]
+        [BuildingCapacity] = [Building]
+        [FloorName] = [Floor]
+        [FloorCode] = [Floor]
+        [FloorDescription] = [Floor]
+        [FloorSortOrder] = [Floor]
+        [FloorID] = [Floor]
+        [FloorLevel] = [Floor]
+        [FloorDisplay] = [Floor]
+        [BuildingRegion] = [Building]
+        [AreaCode] = [Area]
+        [ReservationStatusFlag] = [ReservationStatus]
+        [BookingDateStart] = [BookingDate]
+        [ServiceOrderCategoryGroup] = [ServiceOrderCategory]
+        [Service] = [ServiceOrderID]
+        [Build] = [Building]
+        [BookingDateRange] = [BookingDate]
+        [Booking] = [BookingID]
+        [ServiceOrder] = [ServiceOrderID]
+        [TransactionPaymentType_Description] = [TransactionPaymentType]
+        [ReservationComment] = [ReservationCommentType]
+        [ReservationEmail] = [ReservationEmailAddress]
+        [WebUserName] = [WebUser]
+        [WebUserEmail] = [WebUser]
+        [WebUserPhone] = [WebUser]
+        [WebUserFax] = [WebUser]
+        [WebUserNetworkID] = [WebUser]
+        [WebUserAddress1] = [WebUser]
+        [WebUserAddress2] = [WebUser]
+        [WebUserCity] = [WebUser]
+        [WebUserState] = [WebUser]
+        [WebUserZipCode] = [WebUser]
+        [WebUserCountry] = [WebUser]
+        [WebUserExternalReference] = [WebUser]
+        [WebUserTimeZone] = [WebUser]
+        [WebUserIsActive] = [WebUser]
+        [WebUserDateAdded] = [WebUser]
+        [WebUserDateChanged] = [WebUser]
+        [WebUserLastLogin] = [WebUser]
+        [WebUserFirstName] = [WebUser]
+        [WebUserLastName] = [WebUser]
+        [WebUserTitle] = [WebUser]
+        [WebUserDepartmentName] = [WebUser]
+        [WebUserDepartmentCode] = [WebUser]
+        [WebUserDepartmentPhone] = [WebUser]
+        [WebUserDepartmentFax] = [WebUser]
+        [WebUserDepartmentEmail] = [WebUser]
+        [WebUserDepartmentAddress1] = [WebUser]
+        [WebUserDepartmentAddress2] = [WebUser]
+        [WebUserDepartmentCity] = [WebUser]
+        [WebUserDepartmentState] = [WebUser]
+        [WebUserDepartmentZipCode] = [WebUser]
+        [WebUserDepartmentCountry] = [WebUser]
+        [WebUserDepartmentExternalReference] = [WebUser]
+        [WebUserDepartmentNotes] = [WebUser]
+        [WebUserDepartmentIsActive] = [WebUser]
+        [WebUserTemplate] = [WebUser]
+        [WebUserTemplateDescription] = [WebUser]
+        [WebUserTemplateID] = [WebUser]
+        [WebUserTemplateIsActive] = [WebUser]
+        [WebUserTemplateDateAdded] = [WebUser]
+        [WebUserTemplateDateChanged] = [WebUser]
+        [WebUserTemplateNotes] = [WebUser]
+        [WebUserStatus] = [WebUser]
+        [RoomTypeCategory] = [RoomType]
+        [RoomTypeGroup] = [RoomType]
+        [BuildingFax] = [Building]
+        [BuildingDateAdded] = [Building]
+        [BuildingDateChanged] = [Building]
+        [BuildingIsActive] = [Building]
+        [BuildingDisplayName] = [Building]
+        [FloorPlan] = [Floor]
+        [AreaType] = [Area]
+        [RoomTypeDescription] = [RoomType]
+        [WebUserUDF] = [WebUser]
+        [RoomFeatureQuantity] = [RoomFeature]
+        [RoomFeatureDescription] = [RoomFeature]
+        [RoomFeatureNotes] = [RoomFeature]
+        [RoomFeatureIsActive] = [RoomFeature]
+        [RoomFeatureCode] = [RoomFeature]
+        [TransactionDateEnd] = [TransactionDate]
+        [TransactionDateStartTime] = [TransactionDate]
+        [GroupTypeOfGroup] = [GroupType]
+        [CONTACT_TITLE] = [ContactTitle]
+        [CONTACT_EMAIL] = [ContactEmailAddress]
+        [CONTACT_PHONE] = [ContactPhone]
+        [CONTACT_FAX] = [ContactFax]
+        [GROUP_ID] = [GroupID]
+        [Departments] = [Department]
+        [Group] = [GroupType]
+        [ResourceGroup] = [ResourceGrouping]
+        [FirstBookingDate] = [FirstBooking]
+        [LastBookingDate] = [LastBooking]
+        [WebUserAccessProfile_] = [WebUser]
+        [RoomFeatureCategory] = [RoomFeature]
+        [DepartmentRoomFeatures] = [Department]
+        [DepartmentAttributes] = [Department]
+        [ReservationVIP] = [ReservationVIPEvent]
+        [BookingChanged] = [BookingChangedBy]
+        [BuildingActive] = [Building]
+        [CalendarStyle] = [CalendarStyleID]
+        [ReservationStatus_Name] = [ReservationStatus]
+        [GroupTypes_Name] = [GroupType]
+        [Departments_Name] = [Department]
     End Enum
 
     ''' <summary>
@@ -737,6 +2401,39 @@ Public Class Constants
         Group
         Sales
         Academic
+        ' Names the other parts use for these values.
+        [RecursiveBooking] = 5
+        [WorkOrders] = 6
+        [TransactionDetail] = 7
+        [Employees] = 8
+        [Locations] = 9
+        [History] = 10
+        [ResourceGroup] = 11
+        [Reports] = 12
+        [Normal] = 13
+        [Archive] = 14
+        [Vehicles] = 15
+        [Request] = 16
+        [Statistics] = 17
+        [Usage] = 18
+        [Booking] = 19
+        [QuestionsAndAnswers] = 20
+        [SearchMode] = 21
+        [SchedulingObjects] = 22
+        [Course] = 23
+        [CourseSectionMapping] = 24
+        [CustomQuery] = 25
+        [Standard] = 26
+        [Master] = 27
+        [Reservations] = [Reservation]
+        [BillingTransaction] = [Billing]
+        [AcademicCalendar] = [Academic]
+        [AcademicCounts] = [Academic]
+        [GroupBooking] = [Group]
+        [AcademicActivity] = [Academic]
+        [AcademicTerm] = [Academic]
+        [GroupBrowse] = [Group]
+        [GroupTotal] = [Group]
     End Enum
 
     Public Enum BrowseOperator
@@ -755,6 +2452,31 @@ Public Class Constants
         [Between]
         IsNull
         IsNotNull
+        ' Names the other parts use for these values.
+        [EqualTo] = 11
+        [Contains] = 12
+        [Equal_To] = 13
+        [range] = 14
+        [all] = 15
+        [IsEquivalentTo] = 16
+        [IsEmpty] = 17
+        [IsNotEmpty] = 18
+        [DateBetween] = 19
+        [NotEqual] = 20
+        [Not_Equal_To] = 21
+        [IsSet] = 22
+        [IsNotSet] = 23
+        [DoesNotContain] = 24
+        [NotSet] = 25
+        [None] = 26
+        [EQUAL] = [Equals]
+        [LessThanEqual] = [LessThan]
+        [LessThanOrEqual] = [LessThan]
+        [GreaterThanOrEqual] = [GreaterThan]
+        [EqualsTemplateType] = [Equals]
+        [DoesNotEqualTemplateType] = [DoesNotEqual]
+        [GreaterThanEqualTo] = [GreaterThan]
+        [LessThanEqualTo] = [LessThan]
     End Enum
 
     Public Enum BrowseTableAcademic
@@ -852,6 +2574,173 @@ Public Class Constants
         tblResourceGrouping
         tblReservationAttachmentType
         tblBookingAttachmentType
+        ' Names the other parts use for these values.
+        [RoomOnlyBookingDetail] = 109
+        [Occupancy] = 110
+        [Reservation] = 111
+        [TelleraRoomStandard] = 112
+        [Group] = 113
+        [Area] = 114
+        [Building] = 115
+        [EventType] = 116
+        [Instructor] = 117
+        [AcademicBooking] = 118
+        [Contact] = 119
+        [BookingStatus] = 120
+        [Course] = 121
+        [TimeZone] = 122
+        [RoomFeature] = 123
+        [tblCampusDates] = 124
+        [tblCampusUnitUDF] = 125
+        [tblCampusSubjectUDF] = 126
+        [tblResearchNeedUDF] = 127
+        [tblCampusSubjectGroupUDF] = 128
+        [tblCampusSubjectCodeUDF] = 129
+        [AcademicBuilding] = 130
+        [AcademicArea] = 131
+        [Term] = 132
+        [ReservationStatus] = 133
+        [ReservationSource] = 134
+        [BookingFlagType] = 135
+        [Invoice] = 136
+        [BookingStandardDetail] = 137
+        [RoomBookings] = 138
+        [SectionStatus] = 139
+        [CourseDepartment] = 140
+        [CourseCareer] = 141
+        [MeetingPattern] = 142
+        [MeetingPatternDetail] = 143
+        [AcademicBookingStatus] = 144
+        [AcademicRoom] = 145
+        [InstructorDepartment] = 146
+        [AcademicPeriod] = 147
+        [ApprovalStatus] = 148
+        [ReservationSetupPasses] = 149
+        [Coordinator] = 150
+        [GroupAccount] = 151
+        [GroupDepartment] = 152
+        [GroupParent] = 153
+        [ReservationDeliveryDetails] = 154
+        [GroupBillingAddress] = 155
+        [ContactDetail] = 156
+        [SetupReadyFlag] = 157
+        [ReservationCreateDateTime] = 158
+        [EventTypeCategory] = 159
+        [AreaDetail] = 160
+        [AreaManager] = 161
+        [Floor] = 162
+        [BuildingAddress] = 163
+        [Region] = 164
+        [TimeZoneDetail] = 165
+        [DaylightSaving] = 166
+        [SetupType] = 167
+        [OrgStatus] = 168
+        [PaidByLookup] = 169
+        [Project] = 170
+        [ReservationServerXref] = 171
+        [Department] = 172
+        [PurgeCategory] = 173
+        [Account] = 174
+        [ReservationFlagType] = 175
+        [RoomPaidBy] = 176
+        [GroupType] = 177
+        [UserDefinedFields] = 178
+        [RoomUserDefinedFields] = 179
+        [EventTypeUserDefinedFields] = 180
+        [GroupUserDefinedFields] = 181
+        [ContactUserDefinedFields] = 182
+        [AcademicUserDefinedFields] = 183
+        [CreatedBy] = 184
+        [StatusChangeBy] = 185
+        [ReservationType] = 186
+        [InvoiceStatus] = 187
+        [ReservationSchedule] = 188
+        [RoomSchedulingHours] = 189
+        [CateringSelection] = 190
+        [BSDInfo] = 191
+        [EquipmentAcademic] = 192
+        [MealOrder] = 193
+        [RoomConfigOptions] = 194
+        [FeatureCategory] = 195
+        [CourseDates] = 196
+        [CourseDatesPreferencesExist] = 197
+        [CourseDatesPreferences] = 198
+        [CourseDatesPreferenceFeature] = 199
+        [CourseDatesRoom] = 200
+        [CourseDatesBuilding] = 201
+        [CourseDatesRoomType] = 202
+        [CourseDatesFinalExamRoom] = 203
+        [CourseDatesFinalExamBuilding] = 204
+        [CourseSubject] = 205
+        [CourseSubjectUnit] = 206
+        [Subject] = 207
+        [SubjectDomain] = 208
+        [Domain] = 209
+        [CourseType] = 210
+        [Booking] = 211
+        [BuildingView] = 212
+        [AreaView] = 213
+        [ServiceOrderResourceCategory] = 214
+        [ServiceOrderResourceCategoryServe] = 215
+        [ServiceOrderResourceCategoryState] = 216
+        [ReservationContact] = 217
+        [ReservationAlternateContact] = 218
+        [ReservationEventType] = 219
+        [BookingEventType] = 220
+        [ReservationGroup] = 221
+        [ReservationGroupType] = 222
+        [ServiceOrderResource] = 223
+        [ServiceOrderResourceItem] = 224
+        [Ol_ResourceItemValue] = 225
+        [ResourceAccount] = 226
+        [ResourceGrouping] = 227
+        [BookingRoom] = 228
+        [RoomAccount] = 229
+        [RoomDefaultSetupType] = 230
+        [RoomDefSetup] = 231
+        [BookingServiceOrder] = 232
+        [ServiceOrderDetail] = 233
+        [BookingCancelReason] = 234
+        [BuildingAlternateTimeZone] = 235
+        [ReservationEventCoordinator] = 236
+        [ReservationSalesperson] = 237
+        [ReservationPayType] = 238
+        [ReservationTemplate] = 239
+        [ReservationRatePlan] = 240
+        [ReservationSalesCategory] = 241
+        [RoomRoomType] = 242
+        [BookingSetupType] = 243
+        [RoomFloor] = 244
+        [ReservationUserDefinedField] = 245
+        [ServiceOrderUserDefinedField] = 246
+        [GroupUserDefinedField] = 247
+        [RoomUserDefinedField] = 248
+        [BuildingUserDefinedField] = 249
+        [CourseUserDefinedField] = 250
+        [ReservationBillToGroup] = 251
+        [ReservationBillToContact] = 252
+        [ReservationWebUser] = 253
+        [ReservationCalendarStyle] = 254
+        [ReservationAttachment] = 255
+        [ReservationComment] = 256
+        [ReservationReminder] = 257
+        [BookingAttachment] = 258
+        [BookingComment] = 259
+        [BookingDrawing] = 260
+        [BookingReminder] = 261
+        [ServiceOrderComment] = 262
+        [ServiceOrderReminder] = 263
+        [ReservationReminderResponsibleUser] = 264
+        [BookingReminderResponsibleUser] = 265
+        [ServiceOrderReminderResponsibleUser] = 266
+        [ServiceOrderAttendeeCategory] = 267
+        [ReservationBillingReference] = 268
+        [ReservationPONum] = 269
+        [tblCampusCourseDatesCrossList] = [tblCampusCourse]
+        [tblCampusCourseDatesCrossListInherited] = [tblCampusCourse]
+        [tblCampusCourseDatesFlags] = [tblCampusCourse]
+        [tblCampusCourseDatesReservationLink] = [tblCampusCourse]
+        [tblCampusCourseUDF] = [tblCampusCourse]
     End Enum
 
     Public Enum BrowseTableBilling
@@ -872,6 +2761,41 @@ Public Class Constants
         tblTransactionPaymentType
         tblReservationBillingReference
         tblReservationPONumber
+        ' Names the other parts use for these values.
+        [BILL_LINE] = 17
+        [BILL_LINE_INV] = 18
+        [btblTransaction] = 19
+        [btblGeneralLedgerDistribution] = 20
+        [btblDepartment] = 21
+        [btblEventType] = 22
+        [btblGroup] = 23
+        [btblGroupType] = 24
+        [btblReservation] = 25
+        [btblRatePlan] = 26
+        [btblSalesCategory] = 27
+        [btblPaymentType] = 28
+        [btblSalesPerson] = 29
+        [btblBillToGroup] = 30
+        [btblBillToContact] = 31
+        [btblReservationGroup] = 32
+        [btblTransactionPaymentType] = 33
+        [btblReservationBillingReference] = 34
+        [btblReservationPONumber] = 35
+        [BILL_HDR] = 36
+        [BILL_DESCRIPTIVE] = 37
+        [BILL_LINE_ADJ] = 38
+        [BILL_LINE_PMT] = 39
+        [ITEM] = 40
+        [INVOICE] = 41
+        [INVOICE_STATUS_HISTORY] = 42
+        [PROVISIONALITY] = 43
+        [PAYMENT] = 44
+        [PAY_STATUS_HISTORY] = 45
+        [ITEM_CATEG] = 46
+        [ITEM_TYPE] = 47
+        [TAX_CODE] = 48
+        [REVENUE_CODE] = 49
+        [CASHIER] = 50
     End Enum
 
     Public Enum BrowseTableGroup
@@ -892,6 +2816,42 @@ Public Class Constants
         tblDefaultContact
         tblAttachmentType
         tblWebUser
+        ' Names the other parts use for these values.
+        [ADDR_OVER] = 17
+        [DEFAULT_ADDRESS] = 18
+        [btblGroup] = 19
+        [btblContact] = 20
+        [btblGroupType] = 21
+        [btblEventCoordinator] = 22
+        [btblSalesCategory] = 23
+        [btblSalesPerson] = 24
+        [btblRatePlan] = 25
+        [btblPaymentType] = 26
+        [btblAccount] = 27
+        [btblUDF] = 28
+        [btblGroupComment] = 29
+        [btblGroupReminder] = 30
+        [btblGroupAttachment] = 31
+        [btblGroupAttachmentType] = 32
+        [btblGroupReminderResponsibleUser] = 33
+        [btblDefaultContact] = 34
+        [btblWebUserGroup] = 35
+        [BASIC] = 36
+        [ADDRESSES] = 37
+        [DESCRIPTIVE] = 38
+        [CUR_SEASON] = 39
+        [ACCOUNT_STATUS] = 40
+        [ACCOUNT_TYPE] = 41
+        [ACCT_RTG_HDR] = 42
+        [CREDIT_STATUS_HISTORY] = 43
+        [CREDIT_TURN_DOWN] = 44
+        [ACCOUNT_MANAGER] = 45
+        [UDF] = 46
+        [ADDR_OVER_STATE] = 47
+        [PRIMARY_CONTACT] = 48
+        [DEFAULT_COMMUNICATION] = 49
+        [PARENT_GROUP] = 50
+        [tblGroupUDF] = [tblGroup]
     End Enum
 
     ''' <summary>
@@ -966,6 +2926,133 @@ Public Class Constants
         tblResourceGrouping
         tblReservationAttachmentType
         tblBookingAttachmentType
+        ' Names the other parts use for these values.
+        [Reservation] = 66
+        [Room] = 67
+        [Group] = 68
+        [RoomType] = 69
+        [WebUser] = 70
+        [Building] = 71
+        [Booking] = 72
+        [GroupContact] = 73
+        [tblOchAppointmentTypeUDF] = 74
+        [Department] = 75
+        [Area] = 76
+        [ResourceItem] = 77
+        [ServiceOrder] = 78
+        [tblCombinationRoom] = 79
+        [ReservationSource] = 80
+        [Template] = 81
+        [Floor] = 82
+        [Contract] = 83
+        [Payment] = 84
+        [PaymentType] = 85
+        [RoomFeature] = 86
+        [RoomSetup] = 87
+        [tblCalendarItem] = 88
+        [BookingContact] = 89
+        [ReservationCheckIn] = 90
+        [ReservationCheckOut] = 91
+        [EventType] = 92
+        [GroupBilling] = 93
+        [GroupStatus] = 94
+        [GroupWebUser] = 95
+        [Recurrence] = 96
+        [GroupSalesperson] = 97
+        [ContactType] = 98
+        [Status] = 99
+        [BookingNote] = 100
+        [WebUserStatus] = 101
+        [RoomTypeCategory] = 102
+        [RoomTypeGroup] = 103
+        [Region] = 104
+        [FloorPlan] = 105
+        [AreaType] = 106
+        [AreaManager] = 107
+        [SetupType] = 108
+        [GroupType] = 109
+        [BillingReference] = 110
+        [CancelReason] = 111
+        [VipType] = 112
+        [Terms] = 113
+        [Currency] = 114
+        [Language] = 115
+        [TaxSchedule] = 116
+        [ReservationDocument] = 117
+        [Territory] = 118
+        [ReservationUDF] = 119
+        [RoomUDF] = 120
+        [WebUserUDF] = 121
+        [GroupUDF] = 122
+        [GroupContactUDF] = 123
+        [AddedByUser] = 124
+        [ChangedByUser] = 125
+        [ReservationStatus] = 126
+        [ContractType] = 127
+        [Invoice] = 128
+        [ResourceCategory] = 129
+        [Attendee] = 130
+        [ServiceOrderCategory] = 131
+        [BookingCharge] = 132
+        [RoomSetupType] = 133
+        [BuildingBookView] = 134
+        [AreaBookView] = 135
+        [CategoryParent] = 136
+        [CategoryServeParent] = 137
+        [CategoryState] = 138
+        [ContactParent] = 139
+        [AlternateContactParent] = 140
+        [EventTypeReservationParent] = 141
+        [EventTypeBookingParent] = 142
+        [GroupParent] = 143
+        [GroupTypeParent] = 144
+        [Resource] = 145
+        [ServiceOrderItem] = 146
+        [ResourceAccount] = 147
+        [ResourceGrouping] = 148
+        [RoomAccount] = 149
+        [RoomDefaultSetupType] = 150
+        [RoomDefSplit] = 151
+        [ServiceOrderDetail] = 152
+        [StatusReservation] = 153
+        [StatusBooking] = 154
+        [CancelReasonBooking] = 155
+        [TimeZone] = 156
+        [UserEventCoordinatorReservation] = 157
+        [UserSalesPerson] = 158
+        [TELLERAWebTemplates] = 159
+        [RatePlan] = 160
+        [SalesCategory] = 161
+        [SetupTypeBooking] = 162
+        [UDFReservation] = 163
+        [ReservationUDFServiceOrder] = 164
+        [UDFGroup] = 165
+        [UDFRoom] = 166
+        [UDFBuilding] = 167
+        [BillToGroup] = 168
+        [BillToContact] = 169
+        [CalendarStyle] = 170
+        [ReservationAttachment] = 171
+        [ReservationAttachmentType] = 172
+        [ReservationComment] = 173
+        [ReservationReminder] = 174
+        [BookingAttachment] = 175
+        [BookingAttachmentType] = 176
+        [BookingComment] = 177
+        [BookingDrawing] = 178
+        [BookingReminder] = 179
+        [ServiceOrderComment] = 180
+        [ServiceOrderReminder] = 181
+        [ReservationReminderResponsibleUser] = 182
+        [BookingReminderResponsibleUser] = 183
+        [ServiceOrderReminderResponsibleUser] = 184
+        [AttendeeCategoryParent] = 185
+        [ReservationBillingReference] = 186
+        [ReservationPONumber] = 187
+        [tblServiceOrderUDF] = [tblServiceOrder]
+        [tblGroupBookingUDF] = [tblGroup]
+        [tblGroupReservationUDF] = [tblGroup]
+        [tblReservationUDF] = [tblReservation]
     End Enum
 
     Public Enum BrowseType
@@ -980,11 +3067,61 @@ Public Class Constants
         Transactions = -6
         AcademicCourses = -7
         AcademicCourseDates = -8
+        ' Names the other parts use for these values.
+        [CourseDateOnly] = 0
+        [CourseSpaceOnly] = 1
+        [AllServiceOrder] = 2
+        [ResourceByDay] = 3
+        [EventsByResource] = 4
+        [ResourceByYear] = 5
+        [AllBooking] = 6
+        [AllServiceOrderDetail] = 7
+        [BookingGrid] = 8
+        [ResourceByMonth] = 9
+        [AllReservation] = 10
+        [BookingFlat] = 11
+        [ServiceOrderFlat] = 12
+        [Request] = 13
+        [Billing] = 14
+        [ReservationGrid] = 15
+        [NotSet] = 16
+        [Course] = 17
+        [DistinctCourse] = 18
+        [CourseBySponsor] = 19
+        [DistinctCourseBySponsor] = 20
+        [UnitNumber] = 21
+        [AllServiceOrderRemote] = 22
+        [ScheduledReports] = 23
+        [Calendar] = 24
+        [AcademicGeneral] = 25
+        [AcademicSchedule] = 26
+        [SOR] = 27
+        [TransactionItem] = 28
+        [ReservationDetails] = 29
+        [ServiceOrderManagementResults] = 30
+        [AcademicGrid] = 31
+        [AcademicCalendar] = 32
+        [ResourceCalendar] = 33
+        [ServiceOrderGrid] = 34
+        [ResourceGrid] = 35
+        [TelleraWebUserReservations] = 36
+        [EventsByDate] = 37
+        [Organizations] = 38
+        [Groups] = 39
+        [Services] = 40
+        [Reservation] = [Reservations]
+        [ServiceOrder] = [ServiceOrders]
+        [BookingsByDate] = [Bookings]
+        [Booking] = [Bookings]
+        [Transaction] = [Transactions]
     End Enum
 
     Public Enum BuildingDisplay
         BuildingCode
         BuildingDescription
+        ' Names the other parts use for these values.
+        [Code] = 2
+        [Description] = 3
     End Enum
 
     Public Enum BuildingHoursValidation
@@ -996,6 +3133,44 @@ Public Class Constants
         Buildings
         Views
         Areas
+        ' Names the other parts use for these values.
+        [All] = 3
+        [ViewList] = 4
+        [DefaultBuilding] = 5
+        [None] = 6
+        [AllBuildings] = 7
+        [ID] = 8
+        [ByBuilding] = 9
+        [OnlyBooked] = 10
+        [Campus] = 11
+        [ByBuildingSelected] = 12
+        [Standard] = 13
+        [ByArea] = 14
+        [ByView] = 15
+        [Full] = 16
+        [HideBuilding] = 17
+        [ShowArea] = 18
+        [AreaView] = 19
+        [BuildingView] = 20
+        [BuildingList] = 21
+        [Single] = 22
+        [BasedOnPreference] = 23
+        [ListAll] = 24
+        [IndividualBuildings] = 25
+        [Multiple] = 26
+        [SystemView] = 27
+        [Booking] = 28
+        [HybridView] = 29
+        [Regular] = 30
+        [Room] = 31
+        [AllLevels] = 32
+        [ViewView] = 33
+        [AreaList] = 34
+        [DisplayingAll] = 35
+        [ActiveAll] = 36
+        [Building] = [Buildings]
+        [Area] = [Areas]
+        [View] = [Views]
     End Enum
 
     Public Enum CalculationParentType
@@ -1005,6 +3180,10 @@ Public Class Constants
         RatePlan
         GroupType
         Category
+        ' Names the other parts use for these values.
+        [Building] = 6
+        [Global] = 7
+        [ResourceCategory] = [Resource]
     End Enum
 
     Public Enum CalendarField
@@ -1019,11 +3198,28 @@ Public Class Constants
         SetupCount
         ReservationEventName
         ReservationID
+        ' Names the other parts use for these values.
+        [TimeEventStart] = 11
+        [Room] = 12
+        [TimeEventEnd] = 13
+        [EventName] = 14
+        [Coordinator] = 15
+        [TimeSetupStart] = 16
+        [TimeTeardownEnd] = 17
+        [TimeBookingStart] = 18
+        [TimeBookingEnd] = 19
+        [ReservedStartTime] = 20
+        [ReservedEndTime] = 21
+        [Event] = [EventStartTime]
+        [GroupName] = [Group]
+        [EventCoordinatorInitials] = [EventCoordinator]
     End Enum
 
     Public Enum CalendarSystem
         Exchange
         GoogleCalendar
+        ' Names the other parts use for these values.
+        [Gregorian] = 2
     End Enum
 
     Public Enum CampusChangeType
@@ -1032,6 +3228,33 @@ Public Class Constants
         Cancelled
         Changed
         CapacityViolation
+        ' Names the other parts use for these values.
+        [Added] = 5
+        [SizeChange] = 6
+        [AllChanges] = 7
+        [NonCapacityChange] = 8
+        [AddComplete] = 9
+        [Add] = 10
+        [UpdateCourseDateTimeRoom] = 11
+        [AddedOnReview] = 12
+        [SISTermMove] = 13
+        [TimeChange] = 14
+        [ReviewCourse] = 15
+        [DateBoth] = 16
+        [DateEditStartEndTime] = 17
+        [DateAdd] = 18
+        [RelaxRoomCapacityExceedsViolation] = 19
+        [Removed] = 20
+        [Dropped] = 21
+        [Unchanged] = 22
+        [RoomConflict] = 23
+        [CourseChange] = 24
+        [SectionChange] = 25
+        [CapacityUpdate] = 26
+        [DateCancel] = 27
+        [CancelledCourse] = [Cancelled]
+        [Cancel] = [Cancelled]
+        [Capacity] = [CapacityViolation]
     End Enum
 
     Public Enum CampusCourseStatus
@@ -1039,6 +3262,11 @@ Public Class Constants
         Planning
         ReadyForPublish
         Published
+        ' Names the other parts use for these values.
+        [Tentative] = 4
+        [Confirmed] = 5
+        [Cancelled] = 6
+        [ReadyToBePublished] = 7
     End Enum
 
     ''' <summary>
@@ -1053,6 +3281,14 @@ Public Class Constants
         Thursday
         Friday
         Saturday
+        ' Names the other parts use for these values.
+        [DayOfWeek_Sunday] = 7
+        [DayOfWeek_Monday] = 8
+        [DayOfWeek_Tuesday] = 9
+        [DayOfWeek_Wednesday] = 10
+        [DayOfWeek_Thursday] = 11
+        [DayOfWeek_Friday] = 12
+        [DayOfWeek_Saturday] = 13
     End Enum
 
     Public Enum CampusDomainTermProcess
@@ -1064,21 +3300,34 @@ Public Class Constants
         DoNotUse
         Preferred
         Required
+        ' Names the other parts use for these values.
+        [Selected] = 3
+        [Unselected] = 4
+        [NotSelected] = 5
+        [Available] = 6
+        [eUnchecked] = 7
     End Enum
 
     Public Enum CampusFirstDayOfWeek
         Sunday
         Monday
+        ' Names the other parts use for these values.
+        [FirstDayOfWeek_Monday] = 2
     End Enum
 
     Public Enum CampusLocationDisplay
         BuildingCodeRoomCode
         BuildingDescriptionRoomCode
+        ' Names the other parts use for these values.
+        [Code] = 2
+        [LongDescription] = 3
     End Enum
 
     Public Enum CampusNotificationMode
         BumpedOnly
         All
+        ' Names the other parts use for these values.
+        [CreateAndBump] = 2
     End Enum
 
     Public Enum CampusParentType
@@ -1098,6 +3347,41 @@ Public Class Constants
         Room3
         Building2
         Building3
+        ' Names the other parts use for these values.
+        [WingFloor] = 11
+        [RequiredRoom] = 12
+        [RequiredBuilding] = 13
+        [Special] = 14
+        [FloorSpecificParentBased] = 15
+        [FloorSpecificChildBased] = 16
+        [RequiredRoomType] = 17
+        [RequiredFeature] = 18
+        [SpecificRoom] = 19
+        [TelevisionStudio] = 20
+        [LectureHall] = 21
+        [Resources] = 22
+        [PrivateRoom] = 23
+        [Date] = 24
+        [Zone] = 25
+        [Area] = 26
+        [Module_Set] = 27
+        [Module] = 28
+        [SecondBuilding] = 29
+        [ThirdBuilding] = 30
+        [SecondRoom] = 31
+        [ThirdRoom] = 32
+        [FavoriteBuilding] = 33
+        [AvoidBuilding] = 34
+        [FavoriteRoom] = 35
+        [AvoidRoom] = 36
+        [BuildingAvoided] = [Building]
+        [BuildingPreferred] = [Building]
+        [RoomPreferred] = [Room]
+        [RoomAvoided] = [Room]
+        [Room_Type] = [Room]
+        [BuildingView] = [Building]
+        [Room_Set] = [Room]
+        [Room_Pool] = [Room]
     End Enum
 
     Public Enum CampusRecordState
@@ -1106,6 +3390,30 @@ Public Class Constants
         Edited
         Cancelled
         ChangeNotMadeInSIS
+        ' Names the other parts use for these values.
+        [Added] = 5
+        [CampusApprovedCancelled] = 6
+        [CampusApprovedNotLoaded] = 7
+        [Active] = 8
+        [Build] = 9
+        [Delete] = 10
+        [Deleted] = 11
+        [Missed] = 12
+        [Pending] = 13
+        [ReadyToSubmit] = 14
+        [NewlyAdded] = 15
+        [ModifiedLocally] = 16
+        [HaveChangesFromVirtualDatabase] = 17
+        [None] = 18
+        [Inactive] = 19
+        [Updated] = 20
+        [CreateNew] = 21
+        [CourseSpaces_CourseSpaces_New] = 22
+        [NoChange] = 23
+        [SetupMode] = 24
+        [NeedsUpdate] = 25
+        [New0] = 26
+        [New1] = 27
     End Enum
 
     Public Enum CampusRepublishMode
@@ -1128,11 +3436,58 @@ Public Class Constants
         Matched
         Create
         Unsync
+        ' Names the other parts use for these values.
+        [NotSynchronized] = 7
+        [None] = 8
+        [BuildNew] = 9
+        [Ignored] = 10
+        [DoNotSynchronize] = 11
+        [Imported] = 12
+        [Favorite] = 13
+        [Nearby] = 14
+        [Cancelled] = 15
+        [Pending] = 16
+        [InProgress] = 17
+        [InProgressNeedMoreInfo] = 18
+        [Completed] = 19
+        [CompletedPPA] = 20
+        [Closed] = 21
+        [Added] = 22
+        [Synced] = 23
+        [SyncedInTELLERA] = 24
+        [Reimport] = 25
+        [SIS_Only] = 26
+        [DeleteFromSIS] = 27
+        [NewEntry] = 28
+        [NotSynchronizedUnsync] = 29
+        [AllNotSync] = 30
+        [Warning] = 31
+        [FlagUnsync] = 32
+        [NewImport] = 33
+        [OKToAdd] = 34
+        [NewTELLERA] = 35
+        [ReadyforUnsync] = 36
+        [NewCampus] = 37
+        [Active] = 38
+        [AnyNotSynchronized] = 39
+        [New0] = 40
+        [New1] = 41
+        [Modified] = 42
+        [Unsynchronized] = [Unsync]
+        [DoNotim] = [DoNotImport]
+        [CreateNewSIS] = [Create]
+        [Unsynced] = [Unsync]
+        [UnSynchronize] = [Unsync]
     End Enum
 
     Public Enum CampusSubjectParentType
         Domain
         Unit
+        ' Names the other parts use for these values.
+        [AcademicUnit] = 2
+        [Campus_Domain] = 3
+        [District] = 4
+        [Department] = 5
     End Enum
 
     Public Enum CampusWeightType
@@ -1153,6 +3508,13 @@ Public Class Constants
         WebTemplate
         User
         GroupNotificationRule
+        ' Names the other parts use for these values.
+        [Resource] = 4
+        [Room] = 5
+        [tblBuilding] = 6
+        [NotificationGroupRule] = [GroupNotificationRule]
+        ' Names the other parts use for these values.
+        [Default] = 7
     End Enum
 
     Public Enum CategoryType
@@ -1163,6 +3525,92 @@ Public Class Constants
         ResourcesWithServiceOrders
         Attendees
         RoomCharge
+        ' Names the other parts use for these values.
+        [Setup] = 8
+        [AV] = 9
+        [Miscellaneous] = 10
+        [Equipment] = 11
+        [None] = 12
+        [Activity] = 13
+        [Furniture] = 14
+        [Reservation] = 15
+        [Food] = 16
+        [RentalServiceOrder] = 17
+        [AVITServices] = 18
+        [CheckInItem] = 19
+        [CheckOutItem] = 20
+        [Theme] = 21
+        [Transportation] = 22
+        [SpecialEvent] = 23
+        [Live_Streaming] = 24
+        [AudioVisual] = 25
+        [Labor] = 26
+        [BeverageAttended] = 27
+        [Security] = 28
+        [Staff] = 29
+        [Staffing] = 30
+        [Service] = 31
+        [Price] = 32
+        [Billing_items] = 33
+        [CustomCategory] = 34
+        [EquipmentResource] = 35
+        [OtherResource] = 36
+        [RoomResource] = 37
+        [Other] = 38
+        [Audio] = 39
+        [Video] = 40
+        [BeverageUnattended] = 41
+        [FoodAndBeverage] = 42
+        [Delivery] = 43
+        [Program] = 44
+        [Housekeeping] = 45
+        [Subcontractor] = 46
+        [Rooming] = 47
+        [Decorations] = 48
+        [Housing] = 49
+        [Kitting] = 50
+        [Comments] = 51
+        [SleepingRoom] = 52
+        [GuestRoom] = 53
+        [ExpenseItems] = 54
+        [TravelTypes] = 55
+        [Stores] = 56
+        [AVEquipment] = 57
+        [Supplies] = 58
+        [Custom] = 59
+        [Booking] = 60
+        [ServiceOrder] = 61
+        [Group] = 62
+        [Rotation] = 63
+        [Category] = 64
+        [Decor] = 65
+        [ManualActivityAudioVisual] = 66
+        [Supply] = 67
+        [Goodwill] = 68
+        [Activity_Based_Setup] = 69
+        [Shipping] = 70
+        [Event] = 71
+        [Rentals] = 72
+        [NotSet] = 73
+        [HousingEvent] = 74
+        [Guest] = 75
+        [ATT] = 76
+        [DIS] = 77
+        [ActivityAttendees] = 78
+        [ActionItems] = 79
+        [Rooms] = 80
+        [Employee] = 81
+        [Undefined] = 82
+        [AttendeeRegistration] = 83
+        [CalendarType] = 84
+        [ResourceOrderGroup] = 85
+        [Attendee] = [Attendees]
+        [Note] = [Notes]
+        [Resource] = [ResourcesWithoutServiceOrders]
+        [Room] = [RoomCharge]
+        [CateringOrder] = [Catering]
+        ' Names the other parts use for these values.
+        [NOT] = 86
     End Enum
 
     Public Enum ChangeType
@@ -1178,12 +3626,17 @@ Public Class Constants
         ' 2 removed intentionally to keep us in sync with the 44 release.
         Top = 3
         Bottom
+        ' Names the other parts use for these values.
+        [BottomCenter] = [Bottom]
     End Enum
 
     Public Enum ChartMarkerSize
         Small
         Medium
         Large
+        ' Names the other parts use for these values.
+        [Default] = 3
+        [NoMarker] = 4
     End Enum
 
     Public Enum ChartMarkerStyle
@@ -1193,6 +3646,11 @@ Public Class Constants
         Point
         Square
         Triangle
+        ' Names the other parts use for these values.
+        [Arrow] = 6
+        [sphere] = 7
+        [Dot] = 8
+        [Circles] = [Circle]
     End Enum
 
     Public Enum ChartType
@@ -1208,6 +3666,16 @@ Public Class Constants
         Line3D
         Area2D
         Area3D
+        ' Names the other parts use for these values.
+        [Bar] = 12
+        [StackedBar] = 13
+        [StackedLine] = 14
+        [VBar] = 15
+        [Pie] = 16
+        [Funnel] = 17
+        [Doughnut] = 18
+        [ColorizedArea] = 19
+        [Line] = [Line2D]
     End Enum
 
     Public Enum ConfirmationEmailFormat
@@ -1219,6 +3687,11 @@ Public Class Constants
         ''' or None but not this one.
         ''' </summary>
         MobileFriendly = 3
+        ' Names the other parts use for these values.
+        [Text] = 4
+        [PlainText] = 5
+        [Detailed] = [Detail]
+        [NoneDetailed] = [None]
     End Enum
 
     Public Enum ConfirmationSummaryRoomDescriptionFormat
@@ -1230,6 +3703,14 @@ Public Class Constants
         Never
         Automatic
         Startup
+        ' Names the other parts use for these values.
+        [NoDisplay] = 3
+        [None] = 4
+        [DisplayOnlyOnReminder] = 5
+        [HideCheck] = 6
+        [Manual] = 7
+        [StartupOnly] = [Startup]
+        [Automatically] = [Automatic]
     End Enum
 
     Public Enum DatesType
@@ -1242,6 +3723,25 @@ Public Class Constants
         LastMonth
         LastQuarter
         [LastYear]
+        ' Names the other parts use for these values.
+        [Monthly] = 9
+        [Specific] = 10
+        [ChooseFromDatesList] = 11
+        [Quarterly] = 12
+        [Yearly] = 13
+        [SelectedDates] = 14
+        [Snapshot] = 15
+        [PreviousMonth] = 16
+        [PreviousQuarter] = 17
+        [PreviousYear] = 18
+        [QuarterToDate] = 19
+        [YearToDate] = 20
+        [UserSpecified] = 21
+        [Current_Quarter] = 22
+        [Current_Year] = 23
+        [Last_Month] = [LastMonth]
+        [Last_Quarter] = [LastQuarter]
+        [Last_Year] = [LastYear]
     End Enum
 
     Public Enum DefaultQuantityType
@@ -1249,12 +3749,20 @@ Public Class Constants
         One
         SetupCount
         EstimatedCount
+        ' Names the other parts use for these values.
+        [Count] = 4
+        [OneTotal] = 5
+        [Setup] = [SetupCount]
+        [Estimated] = [EstimatedCount]
     End Enum
 
     Public Enum DefaultSOTimeAndCount
         None
         EventTime
         ReservedTime
+        ' Names the other parts use for these values.
+        [Booking] = 3
+        [Event] = [EventTime]
     End Enum
 
     Public Enum DepartmentHeaderField
@@ -1276,6 +3784,32 @@ Public Class Constants
         ReservationStatus
         ReservationEstimatedCount
         ReservationActualCount
+        ' Names the other parts use for these values.
+        [ActualAttendance] = 18
+        [Attendance] = 19
+        [AlternatePhone] = 20
+        [AlternateFax] = 21
+        [OrderingContactEmail] = 22
+        [Name] = 23
+        [TELLERAReservationID] = 24
+        [BillRef] = 25
+        [Status] = 26
+        [ReservationType] = 27
+        [EstimatedAttendance] = 28
+        [ConfirmationStatus] = 29
+        [AlternateContact] = 30
+        [AlternateEmail] = 31
+        [EstimatedCount] = 32
+        [AttendanceCount] = 33
+        [SecondContact] = 34
+        [SecondContactEmailAddress] = 35
+        [SecondContactFax] = 36
+        [SecondContactPhone] = 37
+        [GeneralLedgerCode] = 38
+        [ReservationNumber] = 39
+        [EventActualAttendance] = 40
+        [EventEstimatedAttendance] = 41
+        [AltEmail] = [AltEmailAddress]
     End Enum
 
     Public Enum EditType
@@ -1283,6 +3817,73 @@ Public Class Constants
         INSERT
         UPDATE
         [DELETE]
+        ' Names the other parts use for these values.
+        [Read] = 4
+        [Change] = 5
+        [Save] = 6
+        [All] = 7
+        [Normal] = 8
+        [NewItem] = 9
+        [neInsert] = 10
+        [neDelete] = 11
+        [EditCounts] = 12
+        [Modify] = 13
+        [Reservations] = 14
+        [ReadOption] = 15
+        [AddOnly] = 16
+        [Lookup] = 17
+        [dtSelect] = 18
+        [dtDelete] = 19
+        [dtInsert] = 20
+        [LoadItem] = 21
+        [AddMode] = 22
+        [GetRow] = 23
+        [Resource] = 24
+        [neSelect] = 25
+        [AddWithReturn] = 26
+        [Reassign] = 27
+        [ReadMe] = 28
+        [AddDeleteEditList] = 29
+        [Write] = 30
+        [SaveOn] = 31
+        [AddNoDialog] = 32
+        [GetValues] = 33
+        [LoadRecord] = 34
+        [Any] = 35
+        [Browse] = 36
+        [ReadOnly] = 37
+        [Reset] = 38
+        [LoadMode] = 39
+        [ChangeMode] = 40
+        [Include] = 41
+        [Details] = 42
+        [LoadForEdit] = 43
+        [neUpdate] = 44
+        [Display] = 45
+        [eBook] = 46
+        [Detail] = 47
+        [GET] = 48
+        [PROCESS] = 49
+        [Add] = [INSERT]
+        [Load] = [SELECT]
+        [Edit] = [UPDATE]
+        [Retrieve] = [SELECT]
+        [Create] = [INSERT]
+        [None] = [SELECT]
+        [View] = [SELECT]
+        [Remove] = [DELETE]
+        [InsertRow] = [INSERT]
+        [DeleteRow] = [DELETE]
+        [UpdateItem] = [UPDATE]
+        [DeleteItem] = [DELETE]
+        [InsertRecord] = [INSERT]
+        [SelectForGrid] = [SELECT]
+        [UpdateChildRecords] = [UPDATE]
+        [UpdateRecord] = [UPDATE]
+        [DeleteRecord] = [DELETE]
+        [UpdateAttendanceEntry] = [UPDATE]
+        [DeleteMode] = [DELETE]
+        [UpdateRow] = [UPDATE]
     End Enum
 
     Public Enum EmailAddressSearchType
@@ -1290,16 +3891,27 @@ Public Class Constants
         Contact
         OutlookGlobalAddressList
         OutlookAddressBook
+        ' Names the other parts use for these values.
+        [GlobalAddressList] = 4
+        [Groups] = [Group]
+        [Contacts] = [Contact]
     End Enum
 
     Public Enum EmailFormat
         HTML
         PlainText
+        ' Names the other parts use for these values.
+        [RichText] = 2
+        [Text] = 3
     End Enum
 
     Public Enum EmailFrom
         User
         Department
+        ' Names the other parts use for these values.
+        [IndexOf] = 2
+        [DefaultUserEmailAddress] = 3
+        [Substring] = 4
     End Enum
 
     Public Enum EmailMode
@@ -1308,6 +3920,17 @@ Public Class Constants
         OutlookAndSMTP
         LotusNotes
         Gmail
+        ' Names the other parts use for these values.
+        [Global] = 5
+        [MAPI] = 6
+        [ExchangeServer] = 7
+        [None] = 8
+        [ExchangeOAuth] = 9
+        [Standard] = 10
+        [StandardSecure] = 11
+        [Notes] = 12
+        [GmailSMTP] = [Gmail]
+        [GmailOAuthSettings] = [Gmail]
     End Enum
 
     Public Enum EmailSource
@@ -1316,6 +3939,8 @@ Public Class Constants
         Report
         Confirmation
         NoShow
+        ' Names the other parts use for these values.
+        [Reservations] = 5
     End Enum
 
     Public Enum EmailType
@@ -1329,6 +3954,11 @@ Public Class Constants
         GroupNotificationRule
         WebTemplate
         NoShowNotificationRule
+        ' Names the other parts use for these values.
+        [CheckInNotificationRule] = 4
+        [Web] = 5
+        [NoShowNotification] = [NoShowNotificationRule]
+        [Notification] = [NotificationRule]
     End Enum
 
     Public Enum ExecutionFrequency
@@ -1344,6 +3974,14 @@ Public Class Constants
         ByRoomType
         ByReservationSource
         ByCategory
+        ' Names the other parts use for these values.
+        [ServiceOrders] = 6
+        [Status] = 7
+        [EventType] = 8
+        [GroupType] = 9
+        [RoomType] = 10
+        [ReservationSource] = 11
+        [Category] = 12
     End Enum
 
     Public Enum ExportType
@@ -1353,11 +3991,15 @@ Public Class Constants
         HTML
         [TEXT]
         [TIFF]
+        ' Names the other parts use for these values.
+        [TXT] = 6
     End Enum
 
     Public Enum FeatureParent
         Room
         GroupType
+        ' Names the other parts use for these values.
+        [GroupTypes] = [GroupType]
     End Enum
 
     Public Enum GroupBrowseImages
@@ -1390,6 +4032,30 @@ Public Class Constants
         BillingReferences
         PONumbers
         WebUsers
+        ' Names the other parts use for these values.
+        [GroupBrowseSpecial] = 13
+        [AccountNumber] = 14
+        [AccountName] = 15
+        [EventName] = 16
+        [BookedBy] = 17
+        [ClosedBy] = 18
+        [Preference] = 19
+        [GroupID] = 20
+        [UserGroups] = 21
+        [UDF] = 22
+        [ServiceOrderList] = 23
+        [EventTransactions] = 24
+        [EventPONumbers] = 25
+        [EventPayments] = 26
+        [GroupProperites] = 27
+        [ContactBrowseSpecial] = 28
+        [None] = 29
+        [NotSet] = 30
+        [User] = [UserDefinedFields]
+        [Reminder] = [Reminders]
+        [Comment] = [Comments]
+        [Attachment] = [Attachments]
+        [WebUser] = [WebUsers]
     End Enum
 
     Public Enum GroupChangeWizardPropertyType
@@ -1414,17 +4080,43 @@ Public Class Constants
         BillingReferences
         PONumbers
         WebUsers
+        ' Names the other parts use for these values.
+        [None] = 11
+        [HistoryComment] = 12
+        [Contact] = [Contacts]
+        [Reminder] = [Reminders]
+        [Attachment] = [Attachments]
+        [Reservation] = [Reservations]
+        [Calculation] = [Calculations]
+        [BillingReference] = [BillingReferences]
+        [PONumber] = [PONumbers]
+        [WebUser] = [WebUsers]
+        [GroupInfo] = [Group]
+        [Comment] = [Comments]
+        [UserDefinedField] = [UserDefinedFields]
     End Enum
 
     Public Enum GroupNotificationRuleMode
         Standard
         NoShow
+        ' Names the other parts use for these values.
+        [GracePeriod] = 2
+        [GroupRuleMode] = 3
+        [Confirmation] = 4
+        [NoShowNotification] = [NoShow]
     End Enum
 
     Public Enum GroupNotificationsDateFormat
         ShortFormat
         International
         LongFormat
+        ' Names the other parts use for these values.
+        [German] = 3
+        [YYYY_MM_DD] = 4
+        [DD_MMM_YYYY] = 5
+        [gdDefault] = 6
+        [gdSimple] = 7
+        [gdMedium] = 8
     End Enum
 
     Public Enum GroupParentType
@@ -1439,6 +4131,19 @@ Public Class Constants
         ExternalReference
         Empty
         EmailAddress
+        ' Names the other parts use for these values.
+        [ReservationNumber] = 5
+        [ContractID] = 6
+        [SearchGroupFields] = [Group]
+        [ContactName] = [Contact]
+        [StartsWith] = [Group]
+        [BeginWith] = [Group]
+        [GroupName] = [Group]
+        [GROUP_AND_CONTACT_NAME] = [Group]
+        [ContactSearch] = [Contact]
+        [GroupSearch] = [Group]
+        [GroupsOnly] = [Group]
+        [ContactsOnly] = [Contact]
     End Enum
 
     ''' <summary>
@@ -1448,17 +4153,45 @@ Public Class Constants
         OK = -23
         Warning
         Bad
+        ' Names the other parts use for these values.
+        [Tentative] = -20
+        [Active] = -19
+        [Cancelled] = -18
+        [Reserved] = -17
+        [RFP] = -16
+        [Unconfirmed] = -15
+        [TentativePicker] = -14
+        [Contact] = -13
+        [RequestIn] = -12
+        [RequestOut] = -11
+        [All] = -10
+        [ClosedFromAccepted] = -9
+        [ClosedFromSelectedForPurge] = -8
+        [Delinquent] = -7
+        [Prospect] = -6
+        [Deleted] = -5
+        [Existing] = -4
+        [NewPendingSave] = -3
+        [Definite] = -2
+        [HostOption] = -1
     End Enum
 
     Public Enum GroupTypeParentType
         GroupNotificationRule
         NoShowNotificationRule
+        ' Names the other parts use for these values.
+        [CheckInNotificationRule] = 2
+        [NoShowNotification] = [NoShowNotificationRule]
     End Enum
 
     Public Enum HistoryType
         Reservation
         Booking
         ServiceOrder
+        ' Names the other parts use for these values.
+        [Changes] = 3
+        [Cancellations] = 4
+        [Service_Orders] = [ServiceOrder]
     End Enum
 
     Public Enum ImportDataCrossReferenceView
@@ -1466,6 +4199,8 @@ Public Class Constants
         Assigned
         Unassigned
         DoNotImport
+        ' Names the other parts use for these values.
+        [Ignore] = 4
     End Enum
 
     Public Enum ImportFormatType
@@ -1476,6 +4211,17 @@ Public Class Constants
         Reservations
         FinalExamTemplates
         Attendees
+        ' Names the other parts use for these values.
+        [FinalExamScheduleTemplate] = 7
+        [NavDetailListData] = 8
+        [HousekeepingItem] = 9
+        [Entree] = 10
+        [CTSchedule] = 11
+        [Booking] = 12
+        [AttendeeVisitor] = 13
+        [ReservationSession] = [Reservations]
+        [Room] = [Rooms]
+        [Group] = [Groups]
     End Enum
 
     ''' <summary>
@@ -1487,6 +4233,30 @@ Public Class Constants
         TenMinutes = 10
         FifteenMinutes = 15
         ThirtyMinutes = 30
+        ' Names the other parts use for these values.
+        [Minutes30] = 31
+        [Half_Hour] = 32
+        [HalfHour] = 33
+        [ThirtyMinuteInterval] = 34
+        [IntervalMinutes_30] = 35
+        [Half] = 36
+        [OneHour] = 37
+        [None] = 38
+        [Mins15] = 39
+        [Interval30] = 40
+        [_30] = 41
+        [IntervalsOf30] = 42
+        [Time30] = 43
+        [QuarterHr] = 44
+        [Sixty] = 45
+        [Undefined] = 46
+        [Minutes_30] = 47
+        [Thirty] = [ThirtyMinutes]
+        [Fifteen] = [FifteenMinutes]
+        [FiveMin] = [FiveMinutes]
+        [TenMin] = [TenMinutes]
+        [fifteen_min] = [FifteenMinutes]
+        [ThirtyMinute] = [ThirtyMinutes]
     End Enum
 
     Public Enum InvoiceReprintFormat
@@ -1496,6 +4266,20 @@ Public Class Constants
         ByInvoice
         ByInvoicePaid
         ByInvoiceUnpaid
+        ' Names the other parts use for these values.
+        [InvoiceFormat] = 6
+        [Standard] = 7
+        [ByPaidReservation] = 8
+        [ByUnpaidReservation] = 9
+        [ByPaidInvoice] = 10
+        [ByUnpaidInvoice] = 11
+        [BookingInvoiceNumberEvent] = 12
+        [PaidBookingInvoiceNumberEvent] = 13
+        [UnpaidBookingInvoiceNumberEvent] = 14
+        [UnpaidBookingInvoiceNumber] = 15
+        [UnpaidAndPaidBookingInvoiceNumber] = 16
+        [PaidAndUnpaidBookingInvoiceNumber] = 17
+        [PDF] = 18
     End Enum
 
     Public Enum LabelTextType
@@ -1525,6 +4309,43 @@ Public Class Constants
         [PONumberPlural]
         [PaymentTypeSingular]
         [PaymentTypePlural]
+        ' Names the other parts use for these values.
+        [Unit] = 25
+        [GroupTitlePlural] = 26
+        [AcademicUnitTitlePlural] = 27
+        [Category] = 28
+        [SingularLower] = 29
+        [RoomTitleSingular] = 30
+        [RoomTitlePlural] = 31
+        [BuildingTitleSingular] = 32
+        [BuildingTitlePlural] = 33
+        [BillingReferenceTitle] = 34
+        [BillingReferenceTitlePlural] = 35
+        [GroupTitleSingular] = 36
+        [SalesCategoryTitleSingular] = 37
+        [SalesCategoryTitlePlural] = 38
+        [AreaTitlePlural] = 39
+        [AreaTitleSingular] = 40
+        [AcademicUnitTitleSingular] = 41
+        [SubjectTitlePlural] = 42
+        [DomainTitleSingular] = 43
+        [DomainTitlePlural] = 44
+        [PaymentTypeTitleSingular] = 45
+        [PaymentTypeTitlePlural] = 46
+        [Room] = [RoomSingular]
+        [Group] = [GroupSingular]
+        [Groups] = [GroupSingular]
+        [Rooms] = [RoomSingular]
+        [Buildings] = [BuildingSingular]
+        [BillingReferences] = [BillingReferenceSingular]
+        [BillingReference] = [BillingReferenceSingular]
+        [Building] = [BuildingSingular]
+        [Area] = [AreaSingular]
+        [PaymentType] = [PaymentTypeSingular]
+        [Subject] = [SubjectSingular]
+        [Domain] = [DomainSingular]
+        [PONumberTitlePlural] = [PONumber]
+        [ExternalReferenceTitle] = [ExternalReference]
     End Enum
 
     Public Enum ListAction
@@ -1532,6 +4353,21 @@ Public Class Constants
         RemoveSelected
         AddAll
         RemoveAll
+        ' Names the other parts use for these values.
+        [Add] = 4
+        [All] = 5
+        [RemoveSource] = 6
+        [AddItem] = 7
+        [RemoveItem] = 8
+        [Selected] = 9
+        [ActionSelect] = 10
+        [ActionUnSelect] = 11
+        [ActionUnSelectAll] = 12
+        [RemoveFromSelected] = 13
+        [Right] = 14
+        [Left] = 15
+        [Remove] = [RemoveSelected]
+        [RemoveAllOverride] = [RemoveAll]
     End Enum
 
     Public Enum ListType
@@ -1545,6 +4381,15 @@ Public Class Constants
         ''' </summary>
         ViewOnly = 2
         Secondary = 2
+        ' Names the other parts use for these values.
+        [NotSelected] = 3
+        [Primary] = 4
+        [None] = 5
+        [ListTypeAvailable] = 6
+        [ListTypeSelected] = 7
+        [Double] = 8
+        [Regular] = 9
+        [Selected2] = [Selected]
     End Enum
 
     Public Enum LiteStatus
@@ -1556,11 +4401,17 @@ Public Class Constants
     Public Enum NavigatorBookingDisplayTime
         ReservedTime
         EventTime
+        ' Names the other parts use for these values.
+        [Event] = [EventTime]
     End Enum
 
     Public Enum NavigatorDoubleClickMode
         OpenItem
         ExpandFolder
+        ' Names the other parts use for these values.
+        [OpensTheItem] = 2
+        [ExpandsFolder] = 3
+        [ReservationsOnly] = 4
     End Enum
 
     Public Enum NavigatorImages
@@ -1600,6 +4451,21 @@ Public Class Constants
         BillingReferenceAllocation
         PONumberAllocation
         Alert
+        ' Names the other parts use for these values.
+        [DeletedOldBooking] = 36
+        [DeletedOldBookingSelected] = 37
+        [CanceledOldBooking] = 38
+        [CanceledOldBookingSelected] = 39
+        [OldBookingWithServiceOrders] = 40
+        [OldBookingWithServiceOrdersSelected] = 41
+        [OldBooking] = 42
+        [OldBookingSelected] = 43
+        [DeletedBooking] = 44
+        [DeletedBookingSelected] = 45
+        [CanceledBooking] = 46
+        [CanceledBookingSelected] = 47
+        [BookingWithServiceOrders] = 48
+        [BookingWithServiceOrdersSelected] = 49
     End Enum
 
     Public Enum NavigatorListType
@@ -1620,6 +4486,38 @@ Public Class Constants
         BillingReferenceAllocations
         PONumberAllocations
         WebRequestDetail
+        ' Names the other parts use for these values.
+        [ServiceOrderList] = 17
+        [EventList] = 18
+        [Building] = 19
+        [Notification] = 20
+        [Room] = 21
+        [Function] = 22
+        [Resource] = 23
+        [Inventory] = 24
+        [RoomSecurity] = 25
+        [ContactUs] = 26
+        [Event] = 27
+        [Contract] = 28
+        [BookingList] = 29
+        [UDF] = 30
+        [ChangeHistory] = 31
+        [EventTransactions] = 32
+        [BillingReferences] = 33
+        [BillingReferencesWithDetails] = 34
+        [WebRequests] = 35
+        [Fixed] = 36
+        [Null] = 37
+        [ReservationBuilding] = 38
+        [None] = 39
+        [ServiceOrder] = [ServiceOrders]
+        [Email] = [Emails]
+        [Attachment] = [Attachments]
+        [Drawing] = [Drawings]
+        [Comment] = [Comments]
+        [Selection] = [Selections]
+        [BillingReferenceAllocation] = [BillingReferenceAllocations]
+        [PONumberAllocation] = [PONumberAllocations]
     End Enum
 
     Public Enum NavigatorOpenType
@@ -1627,6 +4525,8 @@ Public Class Constants
         Booking = -2
         ServiceOrder = -3
         Course = -4
+        ' Names the other parts use for these values.
+        [None] = 0
     End Enum
 
     Public Enum NavigatorSendConfirmationOption
@@ -1634,6 +4534,9 @@ Public Class Constants
         Email
         PrintPreview
         Print
+        ' Names the other parts use for these values.
+        [Prompt] = 4
+        [Preview] = 5
     End Enum
 
     Public Enum NotificationRuleBookingTime
@@ -1650,6 +4553,24 @@ Public Class Constants
         Client
         Web
         Both
+        ' Names the other parts use for these values.
+        [None] = 3
+        [GL] = 4
+        [TELLERA] = 5
+        [ProgramUser] = 6
+        [Reservation] = 7
+        [Book] = 8
+        [Group] = 9
+        [Bookings] = 10
+        [Application] = 11
+        [VirtualTELLERA] = 12
+        [Undefined] = 13
+        [ReservationWizard] = 14
+        [Navigator] = 15
+        [PC_Client] = 16
+        [Web_Client] = 17
+        [TELLERAClient] = 18
+        [EventsDiaryNavToolsChangeDateTime] = 19
     End Enum
 
     Public Enum NotificationTriggerType
@@ -1660,6 +4581,20 @@ Public Class Constants
         NewServiceOrder
         ServiceOrderChange
         ServiceOrderDeletionCancellation
+        ' Names the other parts use for these values.
+        [None] = 7
+        [Deleted] = 8
+        [DateTimeChange] = 9
+        [RoomChange] = 10
+        [StatusChange] = 11
+        [DateTimeChanges] = 12
+        [ResourceChanges] = 13
+        [StatusChanges] = 14
+        [ServiceOrderChanges] = [ServiceOrderChange]
+        [ServiceOrderDeletion] = [ServiceOrderDeletionCancellation]
+        [BookingDateTimeChanges] = [BookingDateTimeChange]
+        [BookingRoomChanges] = [BookingRoomChange]
+        [BookingStatusChanges] = [BookingStatusChange]
     End Enum
 
     Public Enum NotificationType
@@ -1669,6 +4604,44 @@ Public Class Constants
         WebUser
         VIP
         UDF
+        ' Names the other parts use for these values.
+        [NewCatering] = 6
+        [NewSecurity] = 7
+        [AttendanceChangeRequest] = 8
+        [NewAV] = 9
+        [Order] = 10
+        [NewBookings] = 11
+        [Requests] = 12
+        [Cancellations] = 13
+        [Changes] = 14
+        [VIP_Guests] = 15
+        [AttendeeNotProcessed] = 16
+        [PreCheckInNotification] = 17
+        [Rooms] = 18
+        [Contact_Booking] = 19
+        [NewBooking] = 20
+        [NewServiceOrders] = 21
+        [Messages] = 22
+        [None] = 23
+        [NewAttendee] = 24
+        [CateringDelivery] = 25
+        [AttendeeChanged] = 26
+        [VIPFeedbackDelivery] = 27
+        [Reservations] = 28
+        [VIPBookings] = 29
+        [UserDefinedField] = 30
+        [Unspecified] = 31
+        [Asset_Booking] = 32
+        [UDF_Parent] = 33
+        [Ending_Booking] = 34
+        [VIPEvent] = 35
+        [NewUserCreated] = 36
+        [AttendingGuests] = 37
+        [WebRegistration] = 38
+        [Service_Orders] = [ServiceOrder]
+        [BookingChanges] = [Booking]
+        [ServiceOrders] = [ServiceOrder]
+        [WebUserRegistration] = [WebUser]
     End Enum
 
     Public Enum PamServiceAuthenticationType
@@ -1681,6 +4654,27 @@ Public Class Constants
         Letter
         A4
         Legal
+        ' Names the other parts use for these values.
+        [Metric] = 3
+        [Portrait] = 4
+        [Landscape] = 5
+    End Enum
+
+    ''' <summary>The parent types offered in pick lists, with the numbers of ParentType.</summary>
+    Public Enum ParentTypeBase
+        None = ParentType.None
+        All = ParentType.All
+        Reservation = ParentType.Reservation
+        Book = ParentType.Booking
+        Group = ParentType.Group
+        ServiceOrder = ParentType.ServiceOrder
+        ServiceOrderDetail = ParentType.ServiceOrderDetail
+        Room = ParentType.Room
+        Building = ParentType.Building
+        Web = ParentType.WebRequest
+        WebUser = ParentType.WebUser
+        GroupReservation = ParentType.GroupReservation
+        Course = ParentType.CampusCourse
     End Enum
 
     Public Enum ParentType
@@ -1707,11 +4701,112 @@ Public Class Constants
         Category = -66
         GroupNotificationRule = -67
         WebMenu = -68
+        ' Names the other parts use for these values.
+        [Course] = 0
+        [PublicReservationType] = 1
+        [CourseDates] = 2
+        [OchAppointment] = 3
+        [AddOnService] = 4
+        [Order] = 5
+        [Vehicle] = 6
+        [Location] = 7
+        [Organization] = 8
+        [Contracts] = 9
+        [Default] = 10
+        [tblBuilding] = 11
+        [Employee] = 12
+        [Vendor] = 13
+        [Permit] = 14
+        [DetailOutputType] = 15
+        [WebAppOptions] = 16
+        [PrivateReservation] = 17
+        [OrganizationType] = 18
+        [Person] = 19
+        [ImportFilter] = 20
+        [DayEvent] = 21
+        [VirtualURLType] = 22
+        [KioskParent] = 23
+        [ScheduledRoom] = 24
+        [Tickler] = 25
+        [Unknown] = 26
+        [Team] = 27
+        [Customer] = 28
+        [CourseUDF] = 29
+        [KioskBuild] = 30
+        [VendorPortal] = 31
+        [Equipment] = 32
+        [Square] = 33
+        [ConfComCheckout] = 34
+        [EventManagerWebform] = 35
+        [NotSet] = 36
+        [REReservation] = 37
+        [REBooking] = 38
+        [CPServiceOrder] = 39
+        [CourseDefinition] = 40
+        [UserDefinedField] = 41
+        [ACCourses] = 42
+        [UserDefinedFieldValue] = 43
+        [TimeBlocking] = 44
+        [UserDefinedAttribute] = 45
+        [WebProcessTemplate] = 46
+        [Inventory] = 47
+        [ProposalAttachment] = 48
+        [AcademicGroup] = 49
+        [Locale] = 50
+        [UDFReservation] = 51
+        [UDFBooking] = 52
+        [UDFBookingDetail] = 53
+        [UDFBookingOverrides] = 54
+        [UDFCourse] = 55
+        [FrontDeskOptions] = 56
+        [ParentUDF] = 57
+        [EventCoordinator] = 58
+        [Misc] = 59
+        [DeletedComment] = 60
+        [VIPFeedback] = 61
+        [CleaningSchedule] = 62
+        [SavedSearch] = 63
+        [CourseDetailOccurrence] = 64
+        [CourseDetails] = 65
+        [WebProcessTemplates] = 66
+        [Event] = 67
+        [CallComment] = 68
+        [CallerAttribute] = 69
+        [NotificationRule] = 70
+        [SiteSettings] = 71
+        [Function_Room] = 72
+        [EventItem] = 73
+        [BookingGroup] = [Booking]
+        [KioskProfiles] = [KioskProfile]
+        [GroupUDF] = [Group]
+        [Groups] = [Group]
+        [ResourceAgegancy] = [Resource]
+        [ReservationScheduleDetail] = [Reservation]
+        [ReservationControl] = [Reservation]
+        [ReservationUDF] = [Reservation]
+        [BookingDetailUDF] = [Booking]
+        [BookingUDF] = [Booking]
+        [BookingResourceUDF] = [Booking]
+        [BookingItem] = [Booking]
+        [Book] = [Booking]
+        [ReservationUDFs] = [Reservation]
+        [GroupErrors] = [Group]
+        [RoomSetupSingle] = [Room]
+        [RoomSetup] = [Room]
+        [ReservationSchedule] = [Reservation]
+        [ReservationGroup] = [Reservation]
+        [BookingDetail] = [Booking]
+        [BookingLayout] = [Booking]
+        [ResourceItemServiceOrder] = [Resource]
+        [ReservationDetail] = [Reservation]
+        [BookingTime] = [Booking]
     End Enum
 
     Public Enum PasswordEncryptionMethod
         [DES]
         TripleDES
+        ' Names the other parts use for these values.
+        [Legacy] = 2
     End Enum
 
     Public Enum PricingMethod
@@ -1724,18 +4819,119 @@ Public Class Constants
         HalfDayFullDayReservedTime
         HalfDayFullDayEventTime
         HalfDayFullDayServiceOrderTime
+        ' Names the other parts use for these values.
+        [HourlySpecific] = 9
+        [Undetermined] = 10
+        [FacilityDefault] = 11
+        [ResourceDefault] = 12
+        [ItemDefault] = 13
+        [PerInterval] = 14
+        [FacilityHalfDayFullDay] = 15
+        [ResourceHalfDayFullDay] = 16
+        [ItemHalfDayFullDay] = 17
+        [Flat] = 18
+        [StandardUnitPrice] = 19
+        [PerItemPricing] = 20
+        [HourlyServiceTime] = 21
+        [HalfDayFullDayServiceTime] = 22
+        [PerGroupQuantity] = 23
+        [PerSetupCount] = 24
+        [PerServiceTime] = 25
+        [PerPricingItemQuantity] = 26
+        [PerTimeFrame] = 27
+        [PerHourTimeFrame] = 28
+        [PerHourServiceTime] = 29
+        [DiscountUnitPrice] = 30
+        [Hourly_PerHour] = 31
+        [Hourly_2HourSegments] = 32
+        [Hourly_NHours] = 33
+        [Daily_PerUnitDailyCharge] = 34
+        [Daily_FirstDayPlusNextNFreeDays] = 35
+        [Daily_FirstDayPlusNextNftHalfDayFreeDays] = 36
+        [PerPersonPricing] = 37
+        [PerRoomGroupPricing] = 38
+        [PerPerson] = 39
+        [TimeBase] = 40
+        [TimeBaseHD] = 41
+        [TimeBaseHDHrly] = 42
+        [PerHour] = 43
+        [EventDayPartRate] = 44
+        [ReservedDayPartRate] = 45
+        [ServiceDayPartRate] = 46
+        [EventTimeRate] = 47
+        [ReservedTimeRate] = 48
+        [ServiceTimeRate] = 49
+        [HourlyRate] = 50
+        [PerUnitRate] = 51
+        [Actual] = 52
+        [Complimentary] = 53
+        [Normal] = 54
+        [Fixed] = 55
+        [Setup] = 56
+        [HourlyMinimum] = 57
+        [Resource] = 58
+        [FixedHybridPerEventHour] = 59
+        [FixedHybridPerReservedHour] = 60
+        [FixedHybridPerServiceHour] = 61
+        [SetRatePerEventHour] = 62
+        [SetRatePerReservedHour] = 63
+        [SetRatePerServiceHour] = 64
+        [SetRatePerUnitOfMeasure] = 65
+        [SetRateFlatAmount] = 66
+        [ResrvdHourly] = 67
+        [EventHourly] = 68
+        [ServiceHourly] = 69
+        [ResrvdHalfOrFullDay] = 70
+        [EventHalfOrFulLDay] = 71
+        [ServiceHalfOrFullDay] = 72
+        [ZeroPrice] = 73
+        [DontApply] = 74
+        [FlatAmount] = 75
+        [Discount] = 76
+        [MinimumCharge] = 77
+        [MaxCharge] = 78
+        [HourlyAdjustable] = 79
+        [HalfDayFullDayMin] = 80
+        [HalfDayFullDayMax] = 81
+        [NoCharge] = 82
+        [DayHour] = 83
+        [DayReservedHour] = 84
+        [DayServiceHour] = 85
+        [ReservedHour] = 86
+        [ServiceHour] = 87
+        [HourlySetupTeardown] = 88
+        [Daily] = 89
+        [HalfdaySetupTeardown] = 90
+        [NA] = 91
+        [Hourly] = [HourlyReservedTime]
+        [HourlyReserved] = [HourlyReservedTime]
+        [HourlyEvent] = [HourlyEventTime]
+        [HalfDayFullDay] = [HalfDayFullDayReservedTime]
+        [Hour] = [HourlyReservedTime]
+        [HourlyService] = [HourlyServiceOrderTime]
+        [HalfDayFullDayReserved] = [HalfDayFullDayReservedTime]
+        [HalfDayFullDayEvent] = [HalfDayFullDayEventTime]
+        [HalfDayFullDayService] = [HalfDayFullDayServiceOrderTime]
+        [Halfday] = [HalfDayFullDayReservedTime]
     End Enum
 
     Public Enum QuickModeQuantityFlag
         QuantityBlank
         QuantityOne
         UseEstimatedCount
+        ' Names the other parts use for these values.
+        [One] = 3
+        [None] = 4
+        [Attendance] = 5
+        [Both] = 6
     End Enum
 
     Public Enum RatePlanCalculationType
         None
         OverrideGroup
         InAdditionToGroup
+        ' Names the other parts use for these values.
+        [NotUsed] = 3
     End Enum
 
 
@@ -1761,11 +4957,18 @@ Public Class Constants
         ComboBoxSpecial
         Memo
         Search
+        ' Names the other parts use for these values.
+        [Date] = 12
+        [ComboBoxFromString] = [ComboBox]
     End Enum
 
     Public Enum ReminderDueDateCalcMethod
         EventDate
         DateAdded
+        ' Names the other parts use for these values.
+        [ReminderAddedDate] = 2
+        [DateEntry] = 3
+        [EventDateOffset] = [EventDate]
     End Enum
 
     Public Enum ReportConstraintType
@@ -1785,6 +4988,39 @@ Public Class Constants
         CourseRoomType
         Term
         Floor
+        ' Names the other parts use for these values.
+        [Categories] = 15
+        [CampusBuilding] = 16
+        [CampusRoomType] = 17
+        [EventStatus] = 18
+        [eCategories] = 19
+        [ReservationTypes] = 20
+        [EventFilter] = 21
+        [GroupFilter] = 22
+        [Purposes] = 23
+        [Groups] = 24
+        [RoomCategory] = 25
+        [ContactType] = 26
+        [Locations] = 27
+        [Rooms] = 28
+        [Buildings] = [Building]
+        [Statuses] = [Status]
+        [EventTypes] = [EventType]
+        [GroupTypes] = [GroupType]
+        [RoomTypes] = [RoomType]
+        [BuildingConstraint] = [Building]
+        [StatusConstraint] = [Status]
+        [EventTypeConstraint] = [EventType]
+        [GroupTypeConstraint] = [GroupType]
+        [CategoryConstraint] = [Category]
+        [eBuildings] = [Building]
+        [eStatuses] = [Status]
+        [eGroupTypes] = [GroupType]
+        [Group] = [GroupType]
+        [BuildingFilter] = [Building]
+        [StatusFilter] = [Status]
+        [CategoryFilter] = [Category]
+        [BuildingDescription] = [Building]
     End Enum
 
     ''' <summary>
@@ -1969,6 +5205,103 @@ Public Class Constants
         CampusTrendReport = -317
         CampusInstructorSummary = -318
         CampusCourseConflictsReport = -319
+        ' Names the other parts use for these values.
+        [CourseTypeAnalysis] = 0
+        [UnmetPreferences] = 1
+        [AcademicUnitStatistics] = 2
+        [TrendReport] = 3
+        [PreferencesSummary] = 4
+        [FinalExamCourseList] = 5
+        [CoursePreferences] = 6
+        [CourseChanges] = 7
+        [CourseList] = 8
+        [Calendar] = 9
+        [PrimeTimeUsageReport] = 10
+        [Invoicing] = 11
+        [ClassroomUtilization] = 12
+        [InstructorBackToBackReport] = 13
+        [InstructorSummary] = 14
+        [CourseConflicts] = 15
+        [TimeBlockViolationReport] = 16
+        [TimeBlockRoomUsageReport] = 17
+        [AcademicTimeBlockUtilization] = 18
+        [ClassroomUtilizationBySeatCapacity] = 19
+        [ClassroomUtilizationByHour] = 20
+        [OverUnderUtilizationRep] = 21
+        [FinalExamSchedule] = 22
+        [VoidedTransactionList] = 23
+        [TransactionList] = 24
+        [CampusRoomTimeBlockViolations] = 25
+        [RoomRequest_FinalsSchedule] = 26
+        [CourseConflictsReport] = 27
+        [USA_PrimeTimeUsage] = 28
+        [OverUnderUtilization] = 29
+        [ClassroomUtilizatioByHourReport] = 30
+        [StatusReminders] = 31
+        [Schedules] = 32
+        [ResourceCalendar] = 33
+        [ServiceOrderChangesReport] = 34
+        [DisplayGridAvailability] = 35
+        [SetupCounts] = 36
+        [CalendarFormat] = 37
+        [CTMeetingUtilization] = 38
+        [CTFinalExamSchedule] = 39
+        [ChangeReport] = 40
+        [CourseListReport] = 41
+        [ConflictReport] = 42
+        [TBViolationReport] = 43
+        [TBRoomUsageReport] = 44
+        [CTStatistics1] = 45
+        [CTStatistics2] = 46
+        [CTFinalExamSettings] = 47
+        [HourlyClassroomUtilization] = 48
+        [PreferencesSummaryReport] = 49
+        [CoursePreferencesReport] = 50
+        [CTInstructorBTBReport] = 51
+        [UnderOverUtilizationReport] = 52
+        [GroupsWithMultiBKGS] = 53
+        [InactiveEverydayUserProcessTemp] = 54
+        [InvRefCodes] = 55
+        [Reminders] = 56
+        [ResourceAuditReport] = 57
+        [HourlyRoomUtilization] = 58
+        [HourlyResourceInvUtilization] = 59
+        [SalesByBillingCode] = 60
+        [ArrDeparturesReport] = 61
+        [ResChangeSummary] = 62
+        [BookingChangeSummary] = 63
+        [CheckInStats] = 64
+        [MetricsReport] = 65
+        [rptTransistionReport] = 66
+        [rptUndefinedSetups] = 67
+        [rptStatusReminders] = 68
+        [FunctionReportInvalidBillingRefs] = 69
+        [InactiveEventTemplate] = 70
+        [utilization] = 71
+        [FunctionReportInvalidServiceOrders] = 72
+        [FunctionReportInactiveGroups] = 73
+        [DailyReports_SetupWorksheet] = 74
+        [FunctionReportInactiveRooms] = 75
+        [rptSalesByGroupType] = 76
+        [ServiceOrders] = [ServiceOrderSchedule]
+        [AttendeeVisitor] = [AttendeeVisitorReport]
+        [BillingWorksheets] = [BillingWorksheet]
+        [Campus_InstructorBackToBackReport] = [CampusInstructorBackToBackReport]
+        [RoomCard] = [RoomCards]
+        [WaitList] = [WaitListReport]
+        [Confirmation] = [Confirmations]
+        [LabelsRoomCardsGridTopLite] = [Labels]
+        [ResourceScheduleByDate] = [ResourceSchedule]
+        [BuildingHours] = [BuildingHoursExceptions]
+        [CancellationSummaryReport] = [CancellationSummary]
+        [EarlyCheckOutReport] = [EarlyCheckOut]
+        [InactiveGroupsWithRes] = [InactiveGroups]
+        [InactiveRoomsWithBookings] = [InactiveRooms]
+        [ServiceOrder] = [ServiceOrderSchedule]
+        [Statements] = [Statement]
+        [RoomCards_QRCmb] = [RoomCards]
+        [ProductionArea] = [ProductionAreaReport]
+        [BuildingHoursExceptionsReport] = [BuildingHoursExceptions]
     End Enum
 
     ''' <summary>
@@ -2015,6 +5348,67 @@ Public Class Constants
         UDFs
         [URL]
         HostLocation
+        ' Names the other parts use for these values.
+        [RatePlan] = 21
+        [Views] = 22
+        [Buildings] = 23
+        [ReservationCategoryID] = 24
+        [Source] = 25
+        [NoRequired] = 26
+        [FaxLabel] = 27
+        [FaxLabel2] = 28
+        [RoomSetupType] = 29
+        [MasterAccount] = 30
+        [MeetingManager] = 31
+        [CateringCoordinator] = 32
+        [ExhibitHallCoordinator] = 33
+        [SetupCoordinator] = 34
+        [ReadOnlySalesperson] = 35
+        [Days] = 36
+        [SetupCheck] = 37
+        [VCLocation] = 38
+        [Contact1Method] = 39
+        [AddBookingsSetupCount] = 40
+        [AddBookingsEventType] = 41
+        [AddBookingsSetupType] = 42
+        [Resources] = 43
+        [None] = 44
+        [UserDefinedField1] = 45
+        [UserDefinedField2] = 46
+        [UserDefinedField3] = 47
+        [UserDefinedField4] = 48
+        [UserDefinedField5] = 49
+        [UserDefinedField16] = 50
+        [UserDefinedField17] = 51
+        [UserDefinedField18] = 52
+        [UserDefinedField19] = 53
+        [UserDefinedField20] = 54
+        [UserDefinedField11] = 55
+        [UserDefinedField12] = 56
+        [UserDefinedField13] = 57
+        [UserDefinedField14] = 58
+        [UserDefinedField15] = 59
+        [PayType] = 60
+        [ResSource] = 61
+        [OwnerID] = 62
+        [FirstContactPhone] = [FirstContact]
+        [FirstContactFax] = [FirstContact]
+        [FirstContactEmailAddress] = [FirstContact]
+        [PhoneLabel] = [Phone]
+        [PhoneLabel2] = [Phone]
+        [BillingReferenceNumber] = [BillingReference]
+        [FirstContactPhoneFax] = [FirstContact]
+        [FirstContactName] = [FirstContact]
+        [SecondContactName] = [SecondContact]
+        [FirstContactEmail] = [FirstContact]
+        [SetupTypes] = [SetupTypeSearch]
+        [Floors] = [Floor]
+        [RoomTypes] = [RoomType]
+        [TimeZone] = [TimeZoneID]
+        [FirstContactTempName] = [FirstContactTemp]
+        [SecondContactTempName] = [SecondContactTemp]
+        [EventCoord] = [EventCoordinator]
+        [SalesCat] = [SalesCategory]
     End Enum
 
     Public Enum ReservationSource
@@ -2031,17 +5425,25 @@ Public Class Constants
         ReservationImportUtility
         AIU
         RoomSign
+        ' Names the other parts use for these values.
+        [ServiceOrderDetail] = 10
+        [ServiceOrder] = 11
     End Enum
     Public Enum ResourceBlock
         ReservedTime = -66
         EventTime = -64
         ServiceOrderTime = -62
+        ' Names the other parts use for these values.
+        [DoesNotMatter] = -61
+        [DirectBill] = -60
     End Enum
 
     Public Enum RESTimeDisplay
         None
         EventTime
         ReservedTime
+        ' Names the other parts use for these values.
+        [Reserved] = [ReservedTime]
     End Enum
 
     Public Enum RoomCardField
@@ -2052,6 +5454,21 @@ Public Class Constants
         GroupName
         EventTime
         ReservedTime
+        ' Names the other parts use for these values.
+        [NotSelected] = 7
+        [CustomField] = 8
+        [RoomTypeName] = 9
+        [AttributeGroup1] = 10
+        [CensusDefinedAttributes] = 11
+        [DRGroup] = 12
+        [BlockDate] = 13
+        [ServiceDate] = 14
+        [BkgEventName] = 15
+        [ResTime] = 16
+        [EventTimes] = [EventTime]
+        [ReservedTimes] = [ReservedTime]
+        [Room] = [RoomDescription]
+        [Group] = [GroupName]
     End Enum
 
     Public Enum RoomClassification
@@ -2065,11 +5482,35 @@ Public Class Constants
         Combo
         OverrideDescription
         Pool
+        ' Names the other parts use for these values.
+        [TempRoom] = 5
+        [VirtualRoom] = 6
+        [Event] = 7
+        [Classroom] = 8
+        [NonLocation] = 9
+        [None] = 10
+        [TemporaryRoom] = 11
+        [Temporary] = 12
+        [BoardRoom] = 13
+        [RoomCombo] = 14
+        [Component] = 15
+        [Dedicated_Space] = 16
+        [Group] = 17
+        [ComboRoom] = [Combo]
+        [Override] = [OverrideDescription]
     End Enum
 
     Public Enum RoomDisplay
         RoomCode
         RoomDescription
+        ' Names the other parts use for these values.
+        [Description] = 2
+        [Code] = 3
+        [ID] = 4
+        [Name] = 5
+        [RoomNumber] = 6
+        [ComboComponents] = 7
+        [Room] = [RoomCode]
     End Enum
 
     Public Enum RoomParentType
@@ -2087,6 +5528,32 @@ Public Class Constants
         CampusScenario
         Resource
         NoShowNotificationRule
+        ' Names the other parts use for these values.
+        [AcademicUnit] = 14
+        [FinalExamSession] = 15
+        [Event] = 16
+        [FieldTrip] = 17
+        [InteractiveVideoNetwork] = 18
+        [ScheduledEvent] = 19
+        [Booking] = 20
+        [Request] = 21
+        [Building] = 22
+        [BuildingArea] = 23
+        [Reservation] = 24
+        [None] = 25
+        [Scenario] = 26
+        [WebLink] = 27
+        [CheckInNotificationRule] = 28
+        [Template] = 29
+        [Selection] = 30
+        [Global] = 31
+        [Campus_Domain] = [CampusDomain]
+        [RoomTypeXResourceCategory] = [Room]
+        [NoShowNotification] = [NoShowNotificationRule]
+        [KioskProfiles] = [Kiosk]
+        [ResourceExclusion] = [Resource]
+        [KioskProfile] = [Kiosk]
+        [Rooms] = [Room]
     End Enum
 
     ''' <summary>
@@ -2105,6 +5572,8 @@ Public Class Constants
         [Thursday]
         [Friday]
         [Saturday]
+        ' Names the other parts use for these values.
+        [All] = 8
     End Enum
 
     Public Enum SearchMethod
@@ -2112,6 +5581,10 @@ Public Class Constants
         SpecificRoom
         BestFit
         Conflict
+        ' Names the other parts use for these values.
+        [ByCriteria] = 4
+        [EverySelected] = 5
+        [BestFitFast] = [BestFit]
     End Enum
 
     ''' <summary>
@@ -2346,6 +5819,662 @@ Public Class Constants
         CampusPreassignScenarios = -370
         CampusConfigureSubjects = -371
         CampusCourseConflictsReport = -372
+        ' Names the other parts use for these values.
+        [ReservationsMultiDetail] = 1
+        [Reminders] = 2
+        [GroupBrowseCreate] = 3
+        [NavigatorFullAccess] = 4
+        [Browse_Shares_Space] = 5
+        [BookingDeskAccess] = 6
+        [EditBooking] = 7
+        [eClassScheduling_ClassDays] = 8
+        [GroupTools] = 9
+        [ChangeBookingDateTime] = 10
+        [EditCourseDatesDayOfWeek] = 11
+        [CreateContactFromAnotherGroup] = 12
+        [Browse_Author_Set_Preferences] = 13
+        [CampusChangeSharesSpace] = 14
+        [CourseUpdates] = 15
+        [CreateEverydayUserFromContact] = 16
+        [BookingServiceOrderNew] = 17
+        [EditBookingDetail] = 18
+        [CopyBookingDetails] = 19
+        [UnPublishSISBookings] = 20
+        [WebUserReservations] = 21
+        [GlanceAdminSettings] = 22
+        [UpdateStatus] = 23
+        [CAMPreassign] = 24
+        [CAMOptimize] = 25
+        [Browse_Change_Domain] = 26
+        [eCoursePreferencesSet] = 27
+        [AcademicUnitStatistics] = 28
+        [Wizard] = 29
+        [LanguageTranslater] = 30
+        [ReservationAdd] = 31
+        [CopyBookings] = 32
+        [SISPostPublishChanges2] = 33
+        [FullProcessAccess] = 34
+        [LimitedChangeAdvancedOptions] = 35
+        [CreateEditCourses] = 36
+        [EditCourse] = 37
+        [campusRooms] = 38
+        [eClassScheduling_ClassTimes] = 39
+        [AllowCrossDomain] = 40
+        [CampusDomain] = 41
+        [CAM_LockInRoomAssignments] = 42
+        [ManageWebUsers] = 43
+        [BookingEdit] = 44
+        [ReservationEditor] = 45
+        [IEEETransactionPayment] = 46
+        [ChangeBookingStatus] = 47
+        [Diary] = 48
+        [ReconfirmDates] = 49
+        [WebUserCreate] = 50
+        [AccessProviderCombo] = 51
+        [UpdateCampusRequestsPostPublish] = 52
+        [SynchronizeCourses] = 53
+        [CampusDomainEdit] = 54
+        [CreateEditCourseDates] = 55
+        [Frame_Course_Browse_Courses_Add_New_Sections] = 56
+        [Browse_Unpublish_Courses] = 57
+        [EditCourseDatesStartEndDate] = 58
+        [EditCourseDatesStartEndTime] = 59
+        [eClassScheduling_ClassDates] = 60
+        [POpen] = 61
+        [Domain] = 62
+        [CAM_AllUnits] = 63
+        [CampusUseGroup] = 64
+        [CampusCustomCodeExport] = 65
+        [TELLERARoomAttributes] = 66
+        [CampusCopyFromProductionToVirtualDatabase] = 67
+        [CampusEditBadges] = 68
+        [CampusMoveDates] = 69
+        [CampusRevert] = 70
+        [CampusEditOrderDetailsOnMultipleCourses] = 71
+        [CampusEditFeaturesOnMultipleCourses] = 72
+        [CampusFloorPlans] = 73
+        [CampusInfoView] = 74
+        [CampusRecordState] = 75
+        [AcademicProcesses] = 76
+        [WebGroupDetailsChargeInfoReadOnly] = 77
+        [ReservationWizard] = 78
+        [BookingCheckIn] = 79
+        [BillingWorksheet] = 80
+        [ARToGLDistribution] = 81
+        [WebTemplateBrowse] = 82
+        [WebTranslation] = 83
+        [AcademicBook] = 84
+        [CourseList] = 85
+        [CourseChanges] = 86
+        [CoursePreferences] = 87
+        [PreferencesSummary] = 88
+        [InstructorBackToBackReport] = 89
+        [InstructorSummary] = 90
+        [CourseConflicts] = 91
+        [TimeBlockViolationReport] = 92
+        [TimeBlockRoomUsageReport] = 93
+        [AcademicTimeBlockUtilization] = 94
+        [ClassroomUtilizationBySeatCapacityReport] = 95
+        [ClassroomUtilizationByHourReport] = 96
+        [OverUnderUtilizationReport] = 97
+        [PrimeTimeUsageReport] = 98
+        [CourseTypeAnalysis] = 99
+        [FinalExamCourseList] = 100
+        [FinalExamSchedule] = 101
+        [TrendReport] = 102
+        [RecurringReservations] = 103
+        [ViewAllDepartments] = 104
+        [ScheduleDepartmental] = 105
+        [Reservation_OpenCampusSwitch] = 106
+        [BookingEditAfterBillingDone] = 107
+        [ServiceOrderRequestPrint] = 108
+        [AccessBooking] = 109
+        [PrintConfirmationsMemosEtc] = 110
+        [EditSellingPrices] = 111
+        [IEEEReservation] = 112
+        [IEEEBooking] = 113
+        [IEEEServiceOrder] = 114
+        [GroupReservationCreate] = 115
+        [ServiceOrdersAllowServiceOrderOpen] = 116
+        [EditBookingCount] = 117
+        [AdministerUsers] = 118
+        [AdjustBooking] = 119
+        [ReservationReportsProduce] = 120
+        [AllowEditWebReservations] = 121
+        [AllowReconfirmReservations] = 122
+        [edtUserBaseEntities] = 123
+        [ViewBookingProperties] = 124
+        [SpecialDateHourEdit] = 125
+        [FacultyLoading] = 126
+        [FacultyView] = 127
+        [FacultyRoomsView] = 128
+        [SpaceCommitteeReviewAccess] = 129
+        [AdminHoursOfOperationEntity] = 130
+        [SetPublicRecordBit] = 131
+        [MRFMaintenanceUtilityRestaurantCoursesMaster] = 132
+        [MRFMaintenanceUtilityRestaurantMenuItemsMaster] = 133
+        [DomainEdit] = 134
+        [ChangeDepartmentRestricted] = 135
+        [BillingDepartmentAccess] = 136
+        [ChangeAnyDepartment] = 137
+        [SelectAllDepartments] = 138
+        [AllDepartments] = 139
+        [SelectOtherCampusDomain] = 140
+        [CopyActivitiesPreferences] = 141
+        [ResetSharedSpaceSettings] = 142
+        [BookingReservations] = 143
+        [AllowChangeDomain] = 144
+        [TELLERACampusMaintainAcademicUnitsOutsideOfUsersAcademicUnit] = 145
+        [EventCourseTitle] = 146
+        [EventCourseNumber] = 147
+        [EventCourseSection] = 148
+        [EventSubject] = 149
+        [EventInstructor] = 150
+        [EventEstimatedEnrollment] = 151
+        [EventCreditHours] = 152
+        [EventNotes] = 153
+        [NewCourseCourseTitle] = 154
+        [NewCourseCourseNumber] = 155
+        [NewCourseSection] = 156
+        [NewCourseSubject] = 157
+        [NewCourseInstructor] = 158
+        [NewCourseEstimatedEnrollment] = 159
+        [NewCourseCreditHours] = 160
+        [NewCourseNotes] = 161
+        [Navigator] = 162
+        [CopySectionPreferences] = 163
+        [AddCourseDate] = 164
+        [AddRequests] = 165
+        [SetTerms] = 166
+        [Frame_Course_Browse_Courses_View_SIS_ID] = 167
+        [Browse_New_Course] = 168
+        [EditCourseDatesCourseType] = 169
+        [UpdateScheduleParameters] = 170
+        [Room_Assign] = 171
+        [SetupDomains] = 172
+        [Bookings] = 173
+        [eCoursePreferencesEdit] = 174
+        [eClassScheduling_ClassCourseType] = 175
+        [eClassScheduling_ClassLoadFactor] = 176
+        [AssignBooking] = 177
+        [PostPublishProcess] = 178
+        [Campus_UnitBrowse_ManageAll] = 179
+        [CAM_Courses] = 180
+        [Campus_Domains] = 181
+        [GeneralCategories] = 182
+        [GroupUseRates] = 183
+        [GroupTypes] = 184
+        [RoomTypes] = 185
+        [KioskSetup] = 186
+        [FloorPlanSettings] = 187
+        [ImportExportUtility] = 188
+        [GroupsOrderCategory] = 189
+        [GroupsOrderCharge] = 190
+        [GroupTypeCancelled] = 191
+        [GroupTypeWaiting] = 192
+        [GroupProfiles] = 193
+        [GroupCheckinSetupCount] = 194
+        [GroupsSharingResources] = 195
+        [GroupsMoveDates] = 196
+        [GroupsConvert] = 197
+        [GroupsGenerate] = 198
+        [RateSchedules] = 199
+        [PricingPlans] = 200
+        [Accounts] = 201
+        [Calculations] = 202
+        [SalesCategories] = 203
+        [Attachments] = 204
+        [CreateDeleteSubjects] = 205
+        [Tickler] = 206
+        [ImportCampus] = 207
+        [ImportCampusAdvanced] = 208
+        [CampusCustomCodeImport] = 209
+        [ADAPanel] = 210
+        [ADARoom] = 211
+        [ADARoomToEvent] = 212
+        [ADAResourceExceptions] = 213
+        [ADAShowTrackRoom] = 214
+        [ADAUseResourceBlocking] = 215
+        [AutomaticAreaAssignment] = 216
+        [GroupsConversionException] = 217
+        [WebServiceOrderInfoPanelSetupCount] = 218
+        [WebGroupDetailsShowRoomDescriptionAlways] = 219
+        [WebAllowRatePlansInServiceOnlyMode] = 220
+        [WebGroupFeesAreEstimates] = 221
+        [NewGroupDeclineIsCancel] = 222
+        [WebRoomAttributes] = 223
+        [Alerts] = 224
+        [ImportExportBuildings] = 225
+        [ImportExportRooms] = 226
+        [CourseListAddCourse] = 227
+        [CourseListViewCampusProfile] = 228
+        [CourseListViewReservationSummary] = 229
+        [AutomatedReportDelivery] = 230
+        [ReservationBrowser] = 231
+        [ReservationNavigator] = 232
+        [GroupBrowse] = 233
+        [ReservationBook] = 234
+        [ServicesGrid] = 235
+        [DashboardReservations] = 236
+        [DashboardUnconfirmedBookings] = 237
+        [DashboardExceptions] = 238
+        [WaitListStatusBrowse] = 239
+        [ReconfirmStatusBrowse] = 240
+        [DashboardServices] = 241
+        [ConfirmationWizard] = 242
+        [VisitorBrowse] = 243
+        [CalendarReport] = 244
+        [DataExtraction] = 245
+        [PaymentEntry] = 246
+        [ReprintInvoices] = 247
+        [VoidInvoices] = 248
+        [RoomBrowse] = 249
+        [BuildingBrowse] = 250
+        [BuildingHoursBrowse] = 251
+        [AreaBrowse] = 252
+        [RoomTypeBrowse] = 253
+        [SetupTypeBrowse] = 254
+        [FeatureBrowse] = 255
+        [FloorBrowse] = 256
+        [FloorPlanDiagramBrowser] = 257
+        [FloorPlanIndicatorBrowser] = 258
+        [PublicViews] = 259
+        [RateScheduleBrowse] = 260
+        [RatePlanBrowse] = 261
+        [CalculationBrowse] = 262
+        [AccountBrowse] = 263
+        [PaymentTypeBrowse] = 264
+        [SalesCategoryBrowse] = 265
+        [BillingReferenceBrowse] = 266
+        [PONumberBrowse] = 267
+        [CurrencyBrowse] = 268
+        [CategoryBrowse] = 269
+        [DepartmentBrowse] = 270
+        [StatusBrowse] = 271
+        [NotificationRuleBrowse] = 272
+        [GroupNotificationRuleBrowse] = 273
+        [NoShowNotificationRuleBrowse] = 274
+        [RoomCardBrowse] = 275
+        [CalendarFormatBrowse] = 276
+        [ReservationWizardTemplateBrowse] = 277
+        [EventTypeBrowse] = 278
+        [GroupTypeBrowse] = 279
+        [ReminderTypeBrowse] = 280
+        [CommentTypeBrowse] = 281
+        [MessageBrowse] = 282
+        [SpecialDateBrowse] = 283
+        [UDFDefinitionBrowse] = 284
+        [ReservationSourceBrowse] = 285
+        [CancelReasonBrowse] = 286
+        [AttachmentTypeBrowse] = 287
+        [WordMergeDocumentBrowse] = 288
+        [CalendarStyleBrowse] = 289
+        [WebUserBrowse] = 290
+        [WebSecurityTemplate] = 291
+        [WebMenu] = 292
+        [WebText] = 293
+        [KioskProfileBrowse] = 294
+        [KioskMenu] = 295
+        [AIUSession] = 296
+        [CampusSyncBuildings] = 297
+        [CampusSyncRoomTypes] = 298
+        [CampusSyncRooms] = 299
+        [CampusSyncInstructors] = 300
+        [CampusSyncCourseType] = 301
+        [CampusSyncAcademicUnits] = 302
+        [CampusSyncSubjects] = 303
+        [CampusSyncTerms] = 304
+        [DomainBrowse] = 305
+        [AcademicUnitBrowse] = 306
+        [InstructorBrowse] = 307
+        [SubjectBrowse] = 308
+        [CourseTypeBrowse] = 309
+        [MatchCourseTypeRoomTypes] = 310
+        [TimeBlockTemplateBrowse] = 311
+        [AcademicBrowse] = 312
+        [RoomSearch] = 313
+        [TermBrowse] = 314
+        [ScenarioBrowse] = 315
+        [FinalExamScheduleTemplateBrowse] = 316
+        [FinalExamSessionBrowse] = 317
+        [BillingTransactions] = 318
+        [CampusStandardRates] = 319
+        [StandardRate] = 320
+        [Scenarios] = 321
+        [ManageDomains] = 322
+        [PersonalCalendar] = 323
+        [ReservationSearch] = 324
+        [AcademicScheduling] = 325
+        [AcademicSchedulingBrowse] = 326
+        [AcademicSchedulingManageTerms] = 327
+        [ServiceManagement] = 328
+        [ViewTELLERAMessages] = 329
+        [ProcessWaitList] = 330
+        [ProcessReconfirm] = 331
+        [SetTELLERANextPreference] = 332
+        [Flagging] = 333
+        [ManageTelleraGlance] = 334
+        [TMSActivity] = 335
+        [PolycomActivity] = 336
+        [ConferenceSchedules] = 337
+        [CreateBookingForEverydayUsers] = 338
+        [InventoryTicklerGoTo] = 339
+        [ReminderGoTo] = 340
+        [CrossListCrossDomains] = 341
+        [Contacts] = 342
+        [fncRESEditNavigatorHistoricalCounts] = 343
+        [EditOtherStatusBookings] = 344
+        [BookingNew] = 345
+        [ReservationSave] = 346
+        [ReservationsNavigator] = 347
+        [ReservationsEndNow] = 348
+        [EditBookings] = 349
+        [ExtendedInformation] = 350
+        [UpdatePricing] = 351
+        [Inquiries] = 352
+        [OnlineReservationAccess] = 353
+        [BookMoveNewBookings] = 354
+        [BookMoveBookings] = 355
+        [EditAttachmentDelete] = 356
+        [IEEETransactionInvoice] = 357
+        [EditReprintInvoice] = 358
+        [EditVoidInvoice] = 359
+        [ModifyEvent] = 360
+        [WebAccess] = 361
+        [View_Service_Management_Details] = 362
+        [Update_Service_Management] = 363
+        [RES_Bookings_Edit_Critical] = 364
+        [RES_Bookings_Edit_Other] = 365
+        [RES_Waitlist_Status] = 366
+        [ETCourseCatalog] = 367
+        [ReservationBrowseEdit] = 368
+        [GroupReservationDelete] = 369
+        [RoomBookingsAllowCheckInOut] = 370
+        [TELLERAWebUser_Requests] = 371
+        [BCheckIn] = 372
+        [AccessBookings] = 373
+        [CanOpenBookingDetail] = 374
+        [ServiceOrderManagement] = 375
+        [Service_Orders_Update] = 376
+        [Security_Display] = 377
+        [Scheduler_View_All_Campuses] = 378
+        [AssignReservationToGroup] = 379
+        [SelectAnyDepartment] = 380
+        [PricingInformation] = 381
+        [UpdateSIS] = 382
+        [EditSODCharge] = 383
+        [NewPayment] = 384
+        [NewSingleInvoice] = 385
+        [AdjustBookingResources] = 386
+        [PostCancelBooking] = 387
+        [AddBookings] = 388
+        [AdvancedCourseListingDetails] = 389
+        [MaintainReserve] = 390
+        [BookingAdd] = 391
+        [RemindersAdd] = 392
+        [StatementPrintPaymentTransactionRpt] = 393
+        [ServicesAndVendorsPrintServiceOrders] = 394
+        [EventReminderContacts] = 395
+        [AllowWaitListReservationEntry] = 396
+        [ManageBuildingHourExceptions] = 397
+        [ModifyCourseUpdates] = 398
+        [prcReservations] = 399
+        [pmnResvBookingExplorer] = 400
+        [CanChangeFilterDropDownLists] = 401
+        [ChangeBookingMiscelleous] = 402
+        [SubmitMainStatusChanges] = 403
+        [ClientNew] = 404
+        [ViewGroup] = 405
+        [ViewReservation] = 406
+        [BrowseAcademicOpenNavigator] = 407
+        [BrowseOpenNavigator] = 408
+        [PrintOrder] = 409
+        [HRCopy] = 410
+        [ChangeRoomInventory] = 411
+        [Process] = 412
+        [Create] = 413
+        [Costs] = 414
+        [RoomFeatures] = 415
+        [ConfigurationWebProcessingTemplates] = 416
+        [Links] = 417
+        [AcademicUnitLinks] = 418
+        [LDAPGroups] = 419
+        [spLogin_LDAP_Groups] = 420
+        [AdminSecurityUsersEntities] = 421
+        [AdminSecurityGroupsEntities] = 422
+        [AdminSecurityUserLimit] = 423
+        [AdminBuildingsRoomsEntities] = 424
+        [AdminScheduleSessionsEntities] = 425
+        [AdminRoomCategoriesEntities] = 426
+        [AdminSchoolsEntities] = 427
+        [AdminStateList] = 428
+        [AdminRapidListBox] = 429
+        [AdminHolidaysEntities] = 430
+        [AdminDatabaseAdminBackup] = 431
+        [AdminDatabaseAdminRestore] = 432
+        [AdminDatabaseAdminConfig] = 433
+        [AdminDatabaseAdminView] = 434
+        [AdminSecurityPassword] = 435
+        [AdminSpaceCommitteeReviewerAFM] = 436
+        [AdminSpaceCommitteeReviewerFPP] = 437
+        [AdminSpaceCommitteeReviewerSPC] = 438
+        [RoomsInventoryLoading] = 439
+        [RoomsInventoryView] = 440
+        [FacultyRoomsLoading] = 441
+        [FacultyRoomsApproveDeny] = 442
+        [ReportsAccess] = 443
+        [ReportsRaw] = 444
+        [ReportsDisputed] = 445
+        [ReportsErrors] = 446
+        [ReportsMASSFM] = 447
+        [ReportsMASSFPP] = 448
+        [ReportsMASSSPC] = 449
+        [ReportsReconfirm] = 450
+        [ReportsDeniedAFM] = 451
+        [ReportsDeniedFPP] = 452
+        [ReportsDeniedSPC] = 453
+        [ReportsPartial] = 454
+        [ReportsLocationsWITS] = 455
+        [ReportsPartialOccupancy] = 456
+        [ReportsRequestInProgressModified] = 457
+        [ReportsUtilizartionByDepartment] = 458
+        [SpaceCommitteeReviewViewOnly] = 459
+        [SpaceCommitteeReviewFunctionsPathYear3] = 460
+        [SpaceCommitteeReviewFunctionsPathYear4] = 461
+        [SpaceCommitteeReviewFunctionsPathSPC] = 462
+        [SpaceCommitteeReviewFunctionsPathOnling] = 463
+        [Reserve] = 464
+        [EditAllRequests] = 465
+        [AdminSecurityGroupEntitySecurityFunctionsModule] = 466
+        [AdminRoomDataElementTypesEntities] = 467
+        [AdminRoomDataElementsEntities] = 468
+        [AdminULUAreasEntities] = 469
+        [AdminRoomCategoryCodesEntities] = 470
+        [AdminSchedulingCommitteeFunctionsEntity] = 471
+        [AdminRoomTypeEntity] = 472
+        [AdminAdministrativeOwnersEntity] = 473
+        [AdminScheduleCategoryEntity] = 474
+        [AdminSchedulingCommitteeFunctions] = 475
+        [AdminPostingText] = 476
+        [AdminBusinessFunctionsEntity] = 477
+        [AdminPaceAsNonDefault] = 478
+        [AdminSecurityGroupEntityFacultyFacilities] = 479
+        [AdminFacultyFacilitiesStaffContact] = 480
+        [RoomsInventoryLoadingCensus] = 481
+        [AdminSecurityDefaultProfiles] = 482
+        [AcknowledgeContactReminders] = 483
+        [BookingNoticeStats] = 484
+        [CheckResourceAvailability] = 485
+        [CheckInBooking] = 486
+        [ConfigResWizardTemplates] = 487
+        [DefineEditGroupNotifications] = 488
+        [DefineEditSignInNotifications] = 489
+        [DefineEditNotifications] = 490
+        [DefineEditPricingPlans] = 491
+        [DefineEditRoomTypes] = 492
+        [DefineEditViews] = 493
+        [DefineEditWebAppMenus] = 494
+        [DefineEditWebProcessTemplates] = 495
+        [DefineEditSecurityTemplates] = 496
+        [DefineEditHelpText] = 497
+        [DefineEditEverydayUsers] = 498
+        [ExplodeComboRms] = 499
+        [GroupsWithMultiBKGS] = 500
+        [InactiveEverydayUserProcessTemp] = 501
+        [InvRefCodes] = 502
+        [ModifyPricing] = 503
+        [ModifyTELLERARoomSign] = 504
+        [ModifyReservationInfo] = 505
+        [ReprintInvoice] = 506
+        [ResourceAuditReport] = 507
+        [SalesByBillingCode] = 508
+        [ArrDeparturesReport] = 509
+        [HourlyRoomUtilization] = 510
+        [HourlyResourceInvUtil] = 511
+        [VEMSReservations] = 512
+        [SelectDepartment] = 513
+        [DefineEditPublicSavedReports] = 514
+        [VisitorLog] = 515
+        [AcademicBrowser] = 516
+        [CTDefineEditAcademicUnits] = 517
+        [CTDefineEditInstructors] = 518
+        [CTDefineEditSubjects] = 519
+        [CTDefineEditCourseTypes] = 520
+        [CTAllowDomainSelect] = 521
+        [CTSynchronizeBuildings] = 522
+        [CTSynchronizeInstructors] = 523
+        [CTSynchronizeRooms] = 524
+        [CTSynchronizeRoomTypes] = 525
+        [CTSynchronizeSubjects] = 526
+        [CTSynchronizeUnits] = 527
+        [CTSynchronizeTerms] = 528
+        [CTEditTerms] = 529
+        [CTDefineEditOptScenarios] = 530
+        [CTPreassignScenarios] = 531
+        [CTDefineEditFinalExamSess] = 532
+        [CTDefineEditFinalExamScheduleTemplates] = 533
+        [CTManagePublishedFlag] = 534
+        [CTListReport] = 535
+        [TBViolationReport] = 536
+        [TBRoomUsageReport] = 537
+        [CTTrendReport] = 538
+        [CTInstructorSummaryReport] = 539
+        [CTFinalExamSettings] = 540
+        [CTOverUnderUtilization] = 541
+        [CTMatchCourseTypesToRoomTypes] = 542
+        [CTSynchronizeCourseTypes] = 543
+        [CTChangeReport] = 544
+        [CTClassroomUtilization] = 545
+        [CTHourlyClassroomUtilization] = 546
+        [CTUnmetPreferences] = 547
+        [CTPreferencesSummaryReport] = 548
+        [CTUnitStatistics] = 549
+        [CTCourseTypeAnalysis] = 550
+        [CTPrimeTimeUsageReport] = 551
+        [CTCoursePreferencesReport] = 552
+        [CTOpenNavigator] = 553
+        [CTInstructorBTBReport] = 554
+        [CTMeetingUtilization] = 555
+        [CTFinalExamSchedule] = 556
+        [DefineEditTranslations] = 557
+        [ConfigWebTemplLDAPGroups] = 558
+        [CTSynchronizeCourses] = 559
+        [CTManuallyUpdateSIS] = 560
+        [CTSetPreferences] = 561
+        [CTAddCourse] = 562
+        [CTAddSection] = 563
+        [CTEditCancel] = 564
+        [CTWebAdmin] = 565
+        [ResChangeSummary] = 566
+        [BookingChangeSummary] = 567
+        [ViewBookAllRooms] = 568
+        [CTCopyTermPreferences] = 569
+        [CTDefineEditDomains] = 570
+        [CheckInStats] = 571
+        [MetricsReport] = 572
+        [CTShareSpace] = 573
+        [CTRoomPrefs] = 574
+        [CTEditCourseTitle] = 575
+        [CTEditCourseNumber] = 576
+        [CTEditCourseSection] = 577
+        [CTEditCourseSubject] = 578
+        [CTEditCourseInstructor] = 579
+        [CTEditCourseEnrollment] = 580
+        [CTEditCourseCreditHours] = 581
+        [CTEditCourseNotes] = 582
+        [CTEditCourseStartEndDates] = 583
+        [CTEditCourseStartEndTimes] = 584
+        [CTEditCourseDaysOfTheWeek] = 585
+        [CTEditTermType] = 586
+        [CTEditCourseSeatFill] = 587
+        [CTMultiDomainShareSpace] = 588
+        [WebDataTranslation] = 589
+        [DefineEditCurrencies] = 590
+        [TBDefineEditTemplates] = 591
+        [TBOverridePatterns] = 592
+        [CTSearchForRooms] = 593
+        [DefineEditWordDocuments] = 594
+        [DefineEditResourcePackages] = 595
+        [CTConflictReport] = 596
+        [DefineEditAutomatedDelivery] = 597
+        [DefineRecurringMeeting] = 598
+        [AffiliationCompany] = 599
+        [AffiliationPerson] = 600
+        [AffiliationUniversity] = 601
+        [ConversionRulesPro] = 602
+        [CustomFields] = 603
+        [DefineLockoutPeriod] = 604
+        [DefineBookingCodes] = 605
+        [DefineSpace] = 606
+        [DefineResearchLaboratories] = 607
+        [RecurrenceSkipDatePermission] = 608
+        [SurveySetupPermission] = 609
+        [RecurringMeeting] = 610
+        [MRFMaintenanceUtilityRestaurantMealPeriodsMaster] = 611
+        [ConferenceCenter_EaseSetupFileUtility] = 612
+        [ConferenceCenter_SalesLeadUtility] = 613
+        [TELLERADiagnosticCenter] = 614
+        [TELLERAIntegrationManager] = 615
+        [RoomStateCriteriaMaintenance] = 616
+        [ConferenceCenterClientOrganizationsMaster] = 617
+        [CatalogProductMasterMaintenance] = 618
+        [CatalogProductTypeMasterMaintenance] = 619
+        [MRFSetupUtilityRestaurantMealPeriodMaster] = 620
+        [DietaryRestrictionsMaintenanceUtility] = 621
+        [DietaryRestrictionGroupsMaintenanceUtility] = 622
+        [NutritionAndAllergenGroupsMaintenanceUtility] = 623
+        [NutritionAndAllergenFactorsMaintenanceUtility] = 624
+        [Reservations] = [ReservationSummary]
+        [WaitList] = [WaitListReport]
+        [Payments] = [PaymentsDepositsAdjustments]
+        [BuildingHours] = [BuildingHoursExceptions]
+        [Groups] = [GroupStatistics]
+        [Calendar] = [CalendarInquiry]
+        [Statement] = [Statements]
+        [Cancel] = [CancellationReport]
+        [Events] = [EventSchedule]
+        [ResourceCalendar] = [ResourceCalendarInquiry]
+        [RoomCard] = [RoomCards]
+        [ServiceOrders] = [ServiceOrderSchedule]
+        [AttendeeVisitor] = [AttendeeVisitorReport]
+        [StatusReminder] = [StatusReminderReport]
+        [ArrivalsDepartures] = [ArrivalsDeparturesReport]
+        [Browser] = [BrowseReservations]
+        [OpenReservation] = [OpenReservationWizard]
+        [Open] = [OpenReservationWizard]
+        [ConfirmationSetup] = [Confirmations]
+        [Confirm] = [Confirmations]
+        [Delete] = [DeleteAttachments]
+        [CancellationSummaryReport] = [CancellationSummary]
+        [DefineEditStatus] = [DefineEditStatusCodes]
+        [InactiveGroupsWithRes] = [InactiveGroups]
+        [InactiveRoomsWithBookings] = [InactiveRooms]
+        [ModifyCriticalBookingInfo] = [ModifyCriticalBookingInformation]
+        [ModifyNonCriticalBookingInfo] = [ModifyNonCriticalBookingInformation]
+        [ServiceOrder] = [ServiceOrderSchedule]
+        [RoomCards_QRCmb] = [RoomCards]
+        [Undefined] = [UndefinedSetups]
+        [None] = [NoneFullAccess]
     End Enum
 
     Public Enum SecurityProcessPro
@@ -2363,6 +6492,24 @@ Public Class Constants
         ConfigurationOther
         WebConfiguration
         AcademicImportUtility
+        ' Names the other parts use for these values.
+        [RecurringMeeting] = 14
+        [DefineRecurringMeeting] = 15
+        [BillingInvoicing] = 16
+        [CreateEditServices] = 17
+        [CreateEditGroups] = 18
+        [AffiliationCompany] = 19
+        [AffiliationPerson] = 20
+        [AffiliationUniversity] = 21
+        [DefineConversionRules] = 22
+        [CustomFields] = 23
+        [DefineLockoutPeriod] = 24
+        [LockRoomResourceSetup] = 25
+        [DefineBookingCodes] = 26
+        [DefineSpace] = 27
+        [DefineResearchLaboratories] = 28
+        [RecurrenceSkipDatePermission] = 29
+        [SurveySetupPermission] = 30
     End Enum
 
     Public Enum SecurityProcessType
@@ -2379,6 +6526,21 @@ Public Class Constants
         Courses
         Administrative
         CampusWebClient
+        ' Names the other parts use for these values.
+        [Group] = 13
+        [Financial] = 14
+        [Attachments] = 15
+        [CampusGroup] = 16
+        [CampusUtilities] = 17
+        [Misc] = 18
+        [SecurityAdmin] = 19
+        [UserInterface] = 20
+        [Settings] = 21
+        [Resources] = 22
+        [VEMSAdmin] = 23
+        [VEMSRequest] = 24
+        [VEMSAcademicBooking] = 25
+        [CampusScheduleClient] = 26
     End Enum
 
     ''' <summary>
@@ -2395,6 +6557,9 @@ Public Class Constants
     Public Enum ShowChangesMode
         All
         SinceLastSync
+        ' Names the other parts use for these values.
+        [AllChanges] = 2
+        [ShowLastSync] = 3
     End Enum
 
     Public Enum SISChangePostPublish
@@ -2402,23 +6567,51 @@ Public Class Constants
         Changed
         Reviewed
         CapacityViolation
+        ' Names the other parts use for these values.
+        [None] = 4
+        [NoFlag] = 5
     End Enum
 
     Public Enum SMTPMode
         Unauthenticated
         AuthenticatedSpecific
         AuthenticatedWindows
+        ' Names the other parts use for these values.
+        [None] = 3
+        [SMTP_with_Authentication] = 4
+        [Default] = 5
+        [Authentication] = 6
+        [TELLERAAuth] = 7
+        [AppAccount] = 8
+        [Credentials] = 9
+        [UseDefaultCredentials] = 10
+        [UserCredentials] = 11
+        [WindowsLogonCredentials] = 12
+        [NetworkCredential] = 13
+        [Windows] = 14
+        [ltSendMailMode_Credentials] = 15
+        [ltSendMailMode_UseDefaultCredentials] = 16
+        [UserName] = 17
+        [Authenticated] = [AuthenticatedSpecific]
     End Enum
 
     Public Enum SplitBillingMode
         BillingReference
         PONumber
+        ' Names the other parts use for these values.
+        [ReferenceAllocation] = 2
+        [BillingRef] = [BillingReference]
+        [PONumberAllocation] = [PONumber]
     End Enum
 
     Public Enum StatusParentType
         NotificationRule
         GroupNotificationRule
         NoShowNotificationRule
+        ' Names the other parts use for these values.
+        [CheckInNotificationRule] = 3
+        [NoShowNotification] = [NoShowNotificationRule]
+        [Notification] = [NotificationRule]
     End Enum
 
     ''' <summary>
@@ -2429,6 +6622,29 @@ Public Class Constants
         Wait
         Cancel
         [InfoOnly]
+        ' Names the other parts use for these values.
+        [Hold] = -10
+        [Tentative] = -9
+        [Request] = -8
+        [Space] = -7
+        [Confirmed] = -6
+        [Deleted] = -5
+        [Conflict] = -4
+        [AlteredWaitlist] = -3
+        [ProposedCombination] = -2
+        [TentativeCombination] = -1
+        [OnHold] = 0
+        [ChargeImminent] = 1
+        [Informational] = 2
+        [Closed] = 3
+        [Pending] = 4
+        [Proposed] = 5
+        [Cancelled] = [Cancel]
+        [Canceled] = [Cancel]
+        [WaitList] = [Wait]
+        [SpaceBooking] = [BookedSpace]
+        [BookedSpaceReservation] = [BookedSpace]
+        [BookedSpaceOnly] = [BookedSpace]
     End Enum
 
     ''' <summary>
@@ -2445,6 +6661,17 @@ Public Class Constants
         UnappliedDeposit = -100
         AppliedDeposit = -101
         [Refund] = -91
+        ' Names the other parts use for these values.
+        [Housing] = -80
+        [Suspension] = -79
+        [Credit] = -78
+        [Charge] = -77
+        [CreditMemo] = -76
+        [Deposit] = -75
+        [Hold] = -74
+        [Receipt] = -73
+        [TRANSFER] = -72
+        [PaymentEntry] = [Payment]
     End Enum
 
     Public Enum TranslationParentType
@@ -2481,6 +6708,13 @@ Public Class Constants
         WebText
         KioskProfile
         KioskMenu
+        ' Names the other parts use for these values.
+        [UDFDefinitionItem] = 33
+        [None] = 34
+        [UDFDefinition] = 35
+        [RatePlan] = 36
+        [CustomMessage] = 37
+        [WebTemplate] = 38
     End Enum
 
     ''' <summary>
@@ -2493,12 +6727,45 @@ Public Class Constants
         [Date]
         Numeric
         List
+        ' Names the other parts use for these values.
+        [DropDown] = 5
+        [Number] = 6
+        [Calendar] = 7
+        [Definition] = 8
+        [MultiSelect] = 9
+        [AlphaNum] = 10
+        [DropDownList] = 11
+        [AutoNumberControl] = 12
+        [String] = 13
+        [StateProvince] = 14
+        [Character] = 15
+        [username] = 16
+        [TimeZone] = 17
+        [ComboBox] = 18
+        [SingleItem] = 19
+        [IENumber] = 20
+        [DateTime] = [Date]
+        [DateType] = [Date]
+        [TextType] = [Text]
+        [NumericType] = [Numeric]
+        [ListOfValues] = [List]
+        [DateControl] = [Date]
+        [NumericControl] = [Numeric]
+        [ListType] = [List]
+        [DateField] = [Date]
+        [ListBox] = [List]
     End Enum
 
     Public Enum UDFRequiredType
         NotRequired
         RequiredOnWeb
         RequiredInClient
+        ' Names the other parts use for these values.
+        [Optional] = 3
+        [None] = 4
+        [OnlineReservation] = 5
+        [PrivateReservation] = 6
+        [Required] = [RequiredOnWeb]
     End Enum
 
     Public Enum UserSecurityType
@@ -2509,6 +6776,9 @@ Public Class Constants
         RoomViewOnly
         Query
         AcademicProcess
+        ' Names the other parts use for these values.
+        [ConferenceCenterHost] = 7
+        [ConferenceCenterHostViewOnly] = 8
     End Enum
 
     Public Enum UserParentType
@@ -2519,6 +6789,17 @@ Public Class Constants
         Room
         Status
         Query
+        ' Names the other parts use for these values.
+        [DataExtractionFilter] = 7
+        [Filter] = 8
+        [Templates] = 9
+        [Buildings] = 10
+        [BuildingRooms] = 11
+        [Person] = 12
+        [Notification] = [NotificationRule]
+        [NotificationRules] = [NotificationRule]
+        [Rooms] = [Room]
+        [Users] = [UserSecurity]
     End Enum
 
     Public Enum UserType
@@ -2526,6 +6807,46 @@ Public Class Constants
         Administrator
         Template
         Guest
+        ' Names the other parts use for these values.
+        [SysAdmin] = 4
+        [Supervisor] = 5
+        [Normal] = 6
+        [Everyone] = 7
+        [Super] = 8
+        [System] = 9
+        [Student] = 10
+        [Employee] = 11
+        [SystemAdministrator] = 12
+        [SystemAdmin] = 13
+        [User] = 14
+        [UserSecurity] = 15
+        [PublicUser] = 16
+        [Domain] = 17
+        [NonAggie] = 18
+        [SuperUser] = 19
+        [Manager] = 20
+        [WebAdministrator] = 21
+        [SystemSupport] = 22
+        [AcademicEvent] = 23
+        [Academic] = 24
+        [Viewer] = 25
+        [Full] = 26
+        [Developer] = 27
+        [TELLERAUser] = 28
+        [DomainSecondary] = 29
+        [Authenticated] = 30
+        [Personnel] = 31
+        [System_Admin] = 32
+        [Master] = 33
+        [Core] = 34
+        [Client] = 35
+        [Suite] = 36
+        [Event] = 37
+        [GeneralAdmin] = 38
+        [Admin] = [Administrator]
+        [UserTemplate] = [Template]
+        [AdministratorCampus] = [Administrator]
+        [eSystemAdministrator] = [Administrator]
     End Enum
 
     Public Enum VEMSLocationFormat
@@ -2536,6 +6857,14 @@ Public Class Constants
         BuildingDescriptionRoomCode
         BuildingDescriptionRoomDescription
         BuildingDescription
+        ' Names the other parts use for these values.
+        [PAMRoomCode] = 8
+        [PAMRoomDescription] = 9
+        [PAMRoomCodeBuildingCode] = 10
+        [PAMRoomDescriptionBuildingCode] = 11
+        [PAMBuildingDescription] = 12
+        [PAMRoomCodeBuildingDescription] = 13
+        [PAMRoomDescriptionBuildingDescription] = 14
     End Enum
 
     Public Enum Validation
@@ -2543,17 +6872,32 @@ Public Class Constants
         WarningForInvalid
         ValidOnly
         WarningForInvalidBlanksOK
+        ' Names the other parts use for these values.
+        [OptionalContingentList] = 4
+        [NotUsed] = 5
+        [None] = 6
+        [RequiredContingentList] = 7
+        [RequiredStrict] = 8
     End Enum
 
     Public Enum ViewType
         Room
         Building
+        ' Names the other parts use for these values.
+        [Area] = 2
+        [View] = 3
+        [Standard] = 4
+        [Combo] = 5
+        [AreaView] = 6
+        [BuildingView] = [Building]
     End Enum
 
     Public Enum WebLinkDisplayType
         DoNotDisplay
         DisplayOnTop
         DisplayOnBottom
+        ' Names the other parts use for these values.
+        [ServiceOrders] = 3
     End Enum
 
     Public Enum WebLinkSecureStatus
@@ -2567,11 +6911,25 @@ Public Class Constants
         Approved
         Declined
         InProgress
+        ' Names the other parts use for these values.
+        [Processed] = 4
+        [Booked] = 5
+        [All] = 6
     End Enum
 
     Public Enum WebSearchMethod
         UserName
         EmailAddress
+        ' Names the other parts use for these values.
+        [Name] = 2
+        [WebUserName] = 3
+        [Description] = 4
+        [DisplayNameSearch] = 5
+        [FirstName] = 6
+        [LastName] = 7
+        [WebUser] = 8
+        [LogonNameSearch] = 9
+        [Email] = [EmailAddress]
     End Enum
 
     Public Enum WebTemplateMode
@@ -2580,6 +6938,22 @@ Public Class Constants
         Request
         Reserve
         SORequest
+        ' Names the other parts use for these values.
+        [Reservations] = 4
+        [SetMode] = 5
+        [AddChange] = 6
+        [CreateEvent] = 7
+        [EventRequest] = 8
+        [Basic] = 9
+        [Unauthenticated] = 10
+        [AddChangeNotPending] = 11
+        [Exchange] = 12
+        [TELLERA] = 13
+        [EMSWO] = 14
+        [NotSet] = 15
+        [RequestReserve] = [Request]
+        [RequestProxy] = [Request]
+        [Requests] = [Request]
     End Enum
 
     ''' <summary>
@@ -2605,6 +6979,18 @@ Public Class Constants
         Categories
         Campus
         FloorPlans
+        ' Names the other parts use for these values.
+        [None] = 5
+        [AllTypes] = 6
+        [Web] = 7
+        [Category] = 8
+        [Default] = 9
+        [NotSet] = 10
+        [StandardType] = 11
+        [VEMS] = 12
+        [VEMSCategory] = 13
+        [FloorPlan] = [FloorPlans]
+        [KioskProfile] = [Kiosk]
     End Enum
 
     Public Enum WebUserStatus
@@ -2621,6 +7007,10 @@ Public Class Constants
         Time
         Number
         BuildingComboBox
+        ' Names the other parts use for these values.
+        [CurrentBuilding] = 5
+        [CurrentBuilding2] = 6
+        [Building] = [BuildingComboBox]
     End Enum
 
     ' ReSharper restore UnusedMember.Global

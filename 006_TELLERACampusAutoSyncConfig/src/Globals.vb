@@ -3,6 +3,7 @@ Option Strict On
 
 Public Class Globals
     Public Enum IntervalMinutes
+        Undefined = -1
         HoursOnly = 0
         FiveMinutes = 5
         TenMinutes = 10

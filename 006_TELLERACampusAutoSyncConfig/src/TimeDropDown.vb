@@ -176,7 +176,7 @@ Public Class TimeDropDown
             For intCounter As Integer = 0 To 23
                 ' One base entry per hour from 12:00 AM. The list ends up with 288 items at five
                 ' minutes, 144 at ten, 96 at fifteen, 48 at thirty and 24 for any other interval.
-                dteTime = DateAdd(DateInterval.Hour, intCounter, "12:00 am")
+                dteTime = DateAdd(DateInterval.Hour, intCounter, CDate("12:00 am"))
                 cboTime.Items.Add(Format(dteTime, TimeFormat))
 
                 Select Case intTimeInterval

@@ -80,7 +80,7 @@ Partial Public Class frmMain
             End Try
 
             'Try to find configuration file, if not create new dataset with defaults and load it
-            strFile = Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty), "CampusAutoSync.Config")
+            strFile = Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty).Replace("file:", String.Empty), "CampusAutoSync.Config")
             ' CodeBase is a URI, so the "file:\" prefix left by GetDirectoryName is stripped
             ' to get a local path.
             If File.Exists(strFile) Then

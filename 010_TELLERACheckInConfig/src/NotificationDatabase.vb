@@ -29,6 +29,9 @@ Public Class NotificationDatabase
 
 #Region "Declarations"
 
+    ' The encrypted default password is held by no file; left empty here
+    Friend Const DEFAULT_DATABASE_PASSWORD As String = ""
+
     Private stcCurrentDatabase As stcDatabase
     Private strSelectedFieldTag As String   'holds the control name of the field selected when an error occurs
     Private drvDatabase As DataRowView
@@ -117,7 +120,7 @@ Public Class NotificationDatabase
             If stcCurrentDatabase.ConnectionMode = DatabaseConnectionMode.WindowsAuthentication Then
                 strConnection = "Data Source=" & stcCurrentDatabase.Server & ";Integrated Security=SSPI;Initial Catalog=" & stcCurrentDatabase.Database
             Else
-                strConnection = "Server=" & stcCurrentDatabase.Server & ";Database=" & stcCurrentDatabase.Database & ";User ID=" & Decrypt("ZgM0QyQFAu4=") & ";Password=" & Decrypt("") & ";"
+                strConnection = "Server=" & stcCurrentDatabase.Server & ";Database=" & stcCurrentDatabase.Database & ";User ID=" & Functions.Decrypt("ZgM0QyQFAu4=") & ";Password=" & Functions.Decrypt("") & ";"
             End If
 
             Dim objConnection As New SqlConnection(strConnection)

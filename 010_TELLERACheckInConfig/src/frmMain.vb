@@ -135,7 +135,7 @@ Public Class frmMain
             Dim drwData As DataRow
             Dim blnUpgraded As Boolean
 
-            strFile = IO.Path.Combine(IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty), "NoShowNotification.Config")
+            strFile = IO.Path.Combine(IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty).Replace("file:", String.Empty), "NoShowNotification.Config")
 
             If IO.File.Exists(strFile) Then
                 dst.ReadXml(strFile)
@@ -359,7 +359,7 @@ Public Class frmMain
                 drwData.EndEdit()
                 drwData = Nothing
             End If
-            dst.WriteXml(strFile)
+            dst.WriteXml(strFile, XmlWriteMode.WriteSchema)
             dst.Dispose()
             dst = Nothing
             If Not blnUpgraded Then Me.Close()

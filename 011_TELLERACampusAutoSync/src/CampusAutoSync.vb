@@ -376,7 +376,7 @@ Public Class CampusAutoSync
             ' The INNER JOIN means even a Type 1 user needs at least one tblUserProcess row to be
             ' found. Only the first row is read.
             dtr = dac.ExecuteReader(cnn, "SELECT DISTINCT U.UserNameInternal, U.UserName, U.Password, U.Type, U.NetworkID FROM dbo.tblUser AS U INNER JOIN dbo.tblUserProcess AS UP ON U.ID = UP.UserID" & _
-                    " WHERE U.ID = " & intUserID & " AND (UP.ProcessID = " & Constants.Process.SynchronizeCourses & " OR U.Type = 1)")
+                    " WHERE U.ID = " & intUserID & " AND (UP.ProcessID = " & Constants.SecurityProcess.SynchronizeCourses & " OR U.Type = 1)")
 
             If dtr.Read Then
                 strUserNameInternal = Nz(dtr("UserNameInternal"), String.Empty)
@@ -423,7 +423,7 @@ Public Class CampusAutoSync
                 blnSuccess = True
             Else
                 dtr = dac.ExecuteReader(cnn, "SELECT U.ID FROM dbo.tblUser AS U INNER JOIN dbo.tblUserProcess AS UP ON U.ID = UP.UserID WHERE U.ID = " & intUserID &
-                                        " AND UP.ProcessID IN (" & Constants.Process.OpenReservationWizard & "," & Constants.Process.ModifyCriticalBookingInformation & ") GROUP BY U.ID HAVING COUNT(UP.ProcessID) = 2")
+                                        " AND UP.ProcessID IN (" & Constants.SecurityProcess.OpenReservationWizard & "," & Constants.SecurityProcess.ModifyCriticalBookingInformation & ") GROUP BY U.ID HAVING COUNT(UP.ProcessID) = 2")
                 blnSuccess = dtr.Read
                 dtr.Close()
             End If

@@ -147,7 +147,7 @@ Public Class frmMain
             Dim dtb As DataTable
             Dim row As DataRow
 
-            strFile = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty), "EmailNotification.Config")
+            strFile = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.CodeBase).Replace("file:\", String.Empty).Replace("file:", String.Empty), "EmailNotification.Config")
             If System.IO.File.Exists(strFile) Then
                 Dim blnUpgraded As Boolean
 
@@ -438,7 +438,7 @@ Public Class frmMain
                 rowSMTPSettings = Nothing
             End If
 
-            dst.WriteXml(strFile)
+            dst.WriteXml(strFile, XmlWriteMode.WriteSchema)
             dst.Dispose()
             dst = Nothing
 

@@ -4,6 +4,8 @@ Public Class frmNotificationDatabaseEdit
 
 #Region "Class Members"
     Private objCurrentDatabase As NotificationDatabase
+    ' The encrypted database password is held by no file; left empty here
+    Private Const DATABASE_PASSWORD As String = ""
 #End Region
 
 #Region "Constructors"

@@ -1370,7 +1370,7 @@ Public Class Functions
 
         For Each dteDate In adteDates
             drwDate = dsData.Tables("Data").NewRow
-            drwDate.Item("Date") = Month(dteDate) & "/" & Day(dteDate) & "/" & Year(dteDate)
+            drwDate.Item("Date") = Month(dteDate) & "/" & Microsoft.VisualBasic.Day(dteDate) & "/" & Year(dteDate)
             dsData.Tables("Data").Rows.Add(drwDate)
         Next
 

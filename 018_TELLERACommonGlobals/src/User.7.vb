@@ -40,14 +40,14 @@ Partial Public Class User
 		Dim objTable As DataTable = dsPreferences.Tables.Add("Data")
 
 		' Add Columns
-		objTable.Columns.Add("UserID", Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
+		objTable.Columns.Add("UserID", System.Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
 		' All four columns map as attributes, so one option is one element, not a nested
 		' structure. A DBNull value leaves its attribute out of that element.
-		objTable.Columns.Add("OptionName", Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
-		objTable.Columns.Add("OptionValue", Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
+		objTable.Columns.Add("OptionName", System.Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
+		objTable.Columns.Add("OptionValue", System.Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
 		' Only the signature at the SMTPEmailSignature call passes a fourth argument. Every
 		' other call gives just a name and a value.
-		objTable.Columns.Add("OptionMemoValue", Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
+		objTable.Columns.Add("OptionMemoValue", System.Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
 
 		' Rows come out in the order they are added here. The XML holds no more ordering or
 		' grouping than that sequence.
@@ -80,7 +80,7 @@ Partial Public Class User
 				AddPreference(objTable, "SMTPUserName", stcUser.SMTPUserName)
 				AddPreference(objTable, "SMTPPassword", stcUser.SMTPPassword)
 			End If
-		ElseIf Variables.TELLERASettings.EmailMode = Globals.Constants.EmailMode.Gmail Then
+		ElseIf Variables.TELLERASettings.EmailMode = Common.Constants.EmailMode.Gmail Then
 			AddPreference(objTable, "SMTPUserName", stcUser.SMTPUserName)
 			AddPreference(objTable, "SMTPPassword", stcUser.SMTPPassword)
 		End If
