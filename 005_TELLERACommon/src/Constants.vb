@@ -7013,6 +7013,92 @@ Public Class Constants
         [Building] = [BuildingComboBox]
     End Enum
 
+
+    ' Enums the other parts name that the members above do not hold.
+    Public Enum RoomType
+        All = RoomClassification.All
+        OverrideDescription = RoomClassification.OverrideDescription
+    End Enum
+
+    Public Enum ParentTypes
+        Group = ParentType.Group
+        Reservation = ParentType.Reservation
+        Booking = ParentType.Booking
+        ServiceOrder = ParentType.ServiceOrder
+    End Enum
+
+    Public Enum BookingStatusType
+        Cancel = StatusType.Cancel
+    End Enum
+
+    Public Enum OutlookVersion
+        [None]
+    End Enum
+
+    Public Enum CustomValue
+        All = -1
+        Selected = -2
+    End Enum
+
+    Public Enum CheckValues
+        MultipleSelected = -2
+    End Enum
+
+    Public Enum NumColumns
+        [Single] = 1
+        [Double] = 2
+    End Enum
+
+    Public Enum VisibleColumns
+        Both
+    End Enum
+
+    Public Enum ListMemberAction
+        Hidden
+        Show
+    End Enum
+
+    Public Enum ListItemSelected
+        Passive
+        Active
+    End Enum
+
+    Public Enum CourseDatePreferenceType
+        Building1
+        Building2
+        Building3
+        Room1
+        Room2
+        Room3
+        RoomType
+        Feature
+    End Enum
+
+    Public Enum TreeViewImageIndex
+        ActiveContact
+        DelinquentContact
+        ProspectContact
+        Reminder
+        PONumber
+    End Enum
+
+    Public Enum AnalysisColumn
+        Description
+        TotalBookings
+    End Enum
+
+    Public Enum UDFRequiredFields
+        RequiredClient
+    End Enum
+
+    Public Enum TicklerType
+        CarCancellation
+    End Enum
+
+    Public Enum SensitivityType
+        Common_Booking
+    End Enum
+
     ' ReSharper restore UnusedMember.Global
 
 End Class

@@ -241,8 +241,16 @@ Partial Public Class DataAccessComponent
         blnQuit = False
         ValidConnection = False
         If UseAppFacadeUrl() Then
-            ValidConnection = True
-            Exit Sub
+            Try
+                ReadServerInformation()
+                ValidConnection = True
+                Exit Sub
+            Catch ex As Exception
+                MessageBox.Show("Unable to reach the TELLERA service at '" & AppFacadeUrl & "'." & vbCrLf & vbCrLf & ex.Message, "Connection Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                blnQuit = True
+                ForceQuit = True
+                Exit Sub
+            End Try
         End If
         Do
             If String.IsNullOrEmpty(Server) OrElse String.IsNullOrEmpty(Database) Then
@@ -251,8 +259,8 @@ Partial Public Class DataAccessComponent
             Try
                 Using cnn As New SqlConnection(ConnectionString)
                     cnn.Open()
-                    ReadServerInformation(cnn)
                 End Using
+                ReadServerInformation()
                 ValidConnection = True
                 Exit Sub
             Catch ex As Exception
@@ -277,36 +285,49 @@ Partial Public Class DataAccessComponent
         Return True
     End Function
 
-    Private Shared Sub ReadServerInformation(ByVal cnn As SqlConnection)
-        SQLVersion = CInt(Val(cnn.ServerVersion.Split("."c)(0)))
-        Using cmd As New SqlCommand("SELECT * FROM dbo.tblServerVersion WHERE ID = 1", cnn)
-            Using rdr As SqlDataReader = cmd.ExecuteReader()
-                If rdr.Read() Then
-                    For i As Integer = 0 To rdr.FieldCount - 1
-                        If rdr.IsDBNull(i) Then Continue For
-                        Select Case rdr.GetName(i).ToLower
-                            Case "serverversion" : ServerVersion = CDbl(rdr(i))
-                            Case "clientsqlinterface" : ClientSQLInterface = CInt(rdr(i))
-                            Case "virtualsqlinterface" : VirtualSQLInterface = CInt(rdr(i))
-                            Case "servermajorversion" : ServerMajorVersion = CInt(rdr(i))
-                            Case "serverminorversion" : ServerMinorVersion = CInt(rdr(i))
-                            Case "patchnumber" : PatchNumber = CInt(rdr(i))
-                            Case "gmtconversion" : GMTConversion = CBool(rdr(i))
-                            Case "upgradeclient" : UpgradeClient = CBool(rdr(i))
-                            Case "databasescriptversion" : DatabaseScriptVersion = CStr(rdr(i))
-                        End Select
-                    Next
-                End If
-            End Using
-        End Using
+    ''' <summary>The server's major version, and the columns of tblServerVersion the program reads.</summary>
+    Private Sub ReadServerInformation()
+        Dim rdr As DataTableReader = ExecuteReader("SELECT CAST(PARSENAME(CAST(SERVERPROPERTY('ProductVersion') AS nvarchar(128)), 4) AS int) AS SQLVersion")
+        If rdr.Read() Then SQLVersion = CInt(rdr("SQLVersion"))
+        rdr.Close()
+        rdr = ExecuteReader("SELECT * FROM dbo.tblServerVersion WHERE ID = 1")
+        If rdr.Read() Then
+            For i As Integer = 0 To rdr.FieldCount - 1
+                If rdr.IsDBNull(i) Then Continue For
+                Select Case rdr.GetName(i).ToLower
+                    Case "serverversion" : ServerVersion = CDbl(rdr(i))
+                    Case "clientsqlinterface" : ClientSQLInterface = CInt(rdr(i))
+                    Case "virtualsqlinterface" : VirtualSQLInterface = CInt(rdr(i))
+                    Case "servermajorversion" : ServerMajorVersion = CInt(rdr(i))
+                    Case "serverminorversion" : ServerMinorVersion = CInt(rdr(i))
+                    Case "patchnumber" : PatchNumber = CInt(rdr(i))
+                    Case "gmtconversion" : GMTConversion = CBool(rdr(i))
+                    Case "upgradeclient" : UpgradeClient = CBool(rdr(i))
+                    Case "databasescriptversion" : DatabaseScriptVersion = CStr(rdr(i))
+                End Select
+            Next
+        End If
+        rdr.Close()
     End Sub
 
-    ''' <summary>Reads whether the server is SQL Server Express (engine edition 4).</summary>
+    ''' <summary>
+    ''' Reads whether the server is SQL Server Express (engine edition 4) and, on Express, whether
+    ''' the program's SQL login opens the database (SQLExpressUseOBBEVOSaUser).
+    ''' </summary>
     Public Sub CheckSQLExpress()
-        If UseAppFacadeUrl() Then Exit Sub
         Dim rdr As DataTableReader = ExecuteReader("SELECT CAST(SERVERPROPERTY('EngineEdition') AS int) AS EngineEdition")
         If rdr.Read() Then IsSQLExpress = (CInt(rdr("EngineEdition")) = 4)
         rdr.Close()
+        SQLExpressUseOBBEVOSaUser = False
+        If IsSQLExpress AndAlso Not UseAppFacadeUrl() Then
+            Try
+                Using cnn As New SqlConnection(TempConnectionString(Server, Database, True))
+                    cnn.Open()
+                End Using
+                SQLExpressUseOBBEVOSaUser = True
+            Catch ex As SqlException
+            End Try
+        End If
     End Sub
 
     Public Function LoginAppFacade(ByVal strUserName As String, ByVal strPassword As String) As Tuple(Of String, DateTime)

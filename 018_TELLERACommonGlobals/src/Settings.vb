@@ -223,12 +223,19 @@ Public Class Settings
         Finally
             dac.Dispose()
         End Try
+        ' The reservation fields the wizard must have filled: those marked Selected.
+        Dim dvwFields As DataView = List.ReservationRequiredFields()
+        dvwFields.RowFilter = "Selected <> 0"
+        ReservationWizardRequiredFields = New DataView(dvwFields.ToTable())
     End Sub
 
     Public Sub Load(ByVal cnn As SqlConnection)
         Dim dac As New DataAccessComponent
         Load(dac.ExecuteReader(cnn, RegistrySQL))
     End Sub
+
+    ''' <summary>The values the registration sets; the database's tblRegistry never overrides them.</summary>
+    Private Shared ReadOnly astrRegistrationValues() As String = {"CompanyName", "Edition", "LogoCode", "UserLimit", "BuildingLimit", "TimeZoneLimit", "CategoryByCategoryTypeLimit", "WebProcessTemplateLimit", "WebUserLimit", "KioskProfileLimit", "ExchangeRoomSyncLimit", "LicenseKeys"}
 
     Private Const RegistrySQL As String = "SELECT KeyValue, Number, Text, Memo FROM dbo.tblRegistry"
 
@@ -237,7 +244,7 @@ Public Class Settings
         Try
             While rdr.Read()
                 Dim prp As PropertyInfo = GetType(Settings).GetProperty(CStr(rdr("KeyValue")), BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
-                If prp Is Nothing OrElse Not prp.CanWrite Then Continue While
+                If prp Is Nothing OrElse Not prp.CanWrite OrElse astrRegistrationValues.Contains(prp.Name) Then Continue While
                 Dim objValue As Object = RegistryValue(prp.PropertyType, rdr("Number"), rdr("Text"), rdr("Memo"))
                 If objValue IsNot Nothing Then prp.SetValue(Me, objValue, Nothing)
             End While
