@@ -178,7 +178,7 @@ Public Class BrowseForm
     Protected Function ItemSelected() As Boolean
         Try
             If dgvBrowse.RowSelected Is Nothing Then
-                Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
+                Throw New Exception("Select (highlight) an item from the list.", Common.Globals.Variables.TELLERAException)
             Else
                 Return True
             End If

@@ -2,6 +2,7 @@ Imports TELLERA.Common.Globals
 Imports TELLERA.Common
 
 Public Class Functions
+  Inherits TELLERA.Common.Globals.Functions
 
   Public Shared Sub SetDisplayValues(dgv As Common.Controls.DataGridView)
     Try

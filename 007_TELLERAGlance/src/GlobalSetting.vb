@@ -62,7 +62,7 @@ Public Class GlobalSetting
 
     ' If validation fails nothing is sent and the function returns False by default.
     If Validated() = True Then
-      prms.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Update
+      prms.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Update
       prms.Add("@Setting", SqlDbType.NVarChar).Value = _Setting
       ' An empty password is written as a plain empty string, not encrypted. This matches the
       ' empty test Load makes before decrypting.

@@ -3,7 +3,7 @@
 ''' to the top, so the one made visible sits just under the setting label.
 ''' </summary>
 Public Class frmSettingEdit
-    Inherits TELLERA.Common.Controls.EditForm
+    Inherits EditForm
 
 #Region "Constructor"
 

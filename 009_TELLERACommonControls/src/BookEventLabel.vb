@@ -89,13 +89,13 @@ Public Class BookEventLabel
 
         Select Case StatusTypeID
 
-            Case StatusTypes.ConfirmedTentatively
+            Case Constants.StatusType.Tentative
                 Top = intTopDiff + (RoomLabel.Height / 6)
 
-            Case StatusTypes.ConfirmedWaitList
+            Case Constants.StatusType.WaitList
                 Top = intTopDiff + ((RoomLabel.Height / 6) * 2)
 
-            Case StatusTypes.VerballyConfirmed
+            Case Constants.StatusType.Confirmed
                 Top = intTopDiff
 
         End Select

@@ -11,7 +11,7 @@ Public Class ColorEditingControl
 
 #Region "IDataGridViewEditingControl Members"
 
-    Private dataGridViewControl As DataGridView
+    Private dataGridViewControl As System.Windows.Forms.DataGridView
     Private valueIsChanged As Boolean
     Private rowIndexNum As Integer
 
@@ -71,12 +71,12 @@ Public Class ColorEditingControl
         End Get
     End Property
 
-    Public Property EditingControlDataGridView() As DataGridView _
+    Public Property EditingControlDataGridView() As System.Windows.Forms.DataGridView _
         Implements IDataGridViewEditingControl.EditingControlDataGridView
         Get
             Return dataGridViewControl
         End Get
-        Set(ByVal value As DataGridView)
+        Set(ByVal value As System.Windows.Forms.DataGridView)
             dataGridViewControl = value
         End Set
     End Property

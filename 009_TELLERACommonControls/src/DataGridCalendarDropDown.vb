@@ -313,7 +313,7 @@ Public Class DataGridCalendarDropDown
     End Sub
 
     ' handle grid object data source change
-    Protected Overrides Sub SetDataGridInColumn(ByVal Value As DataGrid)
+    Protected Overrides Sub SetDataGridInColumn(ByVal Value As System.Windows.Forms.DataGrid)
         MyBase.SetDataGridInColumn(Value)
         ' The drop-down must be a child of the grid it serves so its Bounds are in that grid's
         ' coordinates; it is moved out of any earlier grid.

@@ -326,7 +326,7 @@ Public Class DataGridTimeDropDown
         End If
     End Sub
 
-    Protected Overrides Sub SetDataGridInColumn(ByVal Value As DataGrid)
+    Protected Overrides Sub SetDataGridInColumn(ByVal Value As System.Windows.Forms.DataGrid)
         MyBase.SetDataGridInColumn(Value)
 
         ' A control has only one parent, so it is removed from the previous grid first. A Nothing

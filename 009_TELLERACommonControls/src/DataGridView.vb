@@ -1799,7 +1799,9 @@ Public Class DataGridView
         MyBase.OnSelectionChanged(e)
 
         If Not RowSelected Is Nothing AndAlso SelectedRows.Count = 1 Then
-            If RowSelected.Cells(0).Visible Then Me.CurrentCell = RowSelected.Cells(0)
+            ' Moving to the cell that is already current is skipped: Mono reselects the row on
+            ' every CurrentCell assignment, which would raise SelectionChanged again without end.
+            If RowSelected.Cells(0).Visible AndAlso Me.CurrentCell IsNot RowSelected.Cells(0) Then Me.CurrentCell = RowSelected.Cells(0)
         End If
     End Sub
 

@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class DateSelected
     Private dteDateSelected As Date
-    Public Property ac() As Date
+    Public Property DateSelected() As Date
         Get
             Return dteDateSelected
         End Get

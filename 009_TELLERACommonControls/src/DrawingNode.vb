@@ -26,8 +26,8 @@ Public Class DrawingNode
     Public Sub New()
         InitializeComponent()
         Me.ForeColor = NavigatorOptionsTreeNodeColor
-        Me.ImageIndex = Constants.NodeImage.Drawings
-        Me.SelectedImageIndex = Constants.NodeImage.Drawings
+        Me.ImageIndex = Constants.NavigatorImages.Drawings
+        Me.SelectedImageIndex = Constants.NavigatorImages.Drawings
     End Sub
 
 

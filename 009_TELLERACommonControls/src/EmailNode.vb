@@ -69,7 +69,7 @@ Partial Public Class EmailNode
                     ' Remote rows are first shifted by the server offset before audit conversion,
                     ' e.g. an offset of -300 turns 15:00 into 10:00. A null date makes CDate
                     ' throw.
-                    r("Date Sent") = Globals.Functions.ConvertAuditDate(CDate(r("Date Sent")).AddMinutes(Common.Globals.Variables.TELLERASettings.ServerTimeZoneOffsetMinutes))
+                    r("Date Sent") = Common.Globals.Functions.ConvertAuditDate(CDate(r("Date Sent")).AddMinutes(Common.Globals.Variables.TELLERASettings.ServerTimeZoneOffsetMinutes))
                 Next
 
             Else
@@ -84,7 +84,7 @@ Partial Public Class EmailNode
                 dvwEmail = myDataAccessComponent.Retrieve("tellera_RES_EmailHistory", "DateSent DESC", param)
 
                 For Each r As DataRowView In dvwEmail
-                    r("DateSent") = Globals.Functions.ConvertAuditDate(CDate(r("DateSent")))
+                    r("DateSent") = Common.Globals.Functions.ConvertAuditDate(CDate(r("DateSent")))
                 Next
 
             End If

@@ -3,6 +3,7 @@
 ''' setting.
 ''' </summary>
 Public Class Functions
+	Inherits TELLERA.Common.Globals.Functions
 
 	''' <summary>
 	''' Column header clicks will no longer sort any current column.

@@ -38,6 +38,10 @@ Public Class Globals
         Daily
         Weekly
         Monthly
+        ' Names the book uses for these values.
+        [Day] = Daily
+        [Week] = Weekly
+        [Month] = Monthly
     End Enum
     ''' <summary>
     ''' Only Weekly and Monthly exist, so Daily has no hour interval here and must be handled

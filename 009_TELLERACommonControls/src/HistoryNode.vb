@@ -24,8 +24,8 @@ Public Class HistoryNode
 		ForeColor = TELLERA.Common.Globals.Variables.NavigatorOptionsTreeNodeColor
 		' The same image is used whether or not the node is selected, so the icon does not change
 		' on selection.
-		ImageIndex = CType(Constants.TreeImage.History, Integer)
-		SelectedImageIndex = CType(Constants.TreeImage.History, Integer)
+		ImageIndex = CType(Constants.NavigatorImages.History, Integer)
+		SelectedImageIndex = CType(Constants.NavigatorImages.History, Integer)
 	End Sub
 
 	'Required by the Component Designer

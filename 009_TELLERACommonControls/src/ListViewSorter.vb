@@ -79,7 +79,7 @@ Friend Class ListViewSorter
             ' and last when descending.
             Dim strString As String
             If item1.SubItems(intColumn).Text <> String.Empty Then
-                strString = CStr(Globals.Functions.Nz(item1.SubItems(intColumn).Text, String.Empty))
+                strString = CStr(Common.Globals.Functions.Nz(item1.SubItems(intColumn).Text, String.Empty))
                 ' In columns listed in the owning list's ColumnsDates, trailing non-digit
                 ' characters are trimmed until the text ends in a digit, so a suffix after the
                 ' date does not stop CDate. Text of four characters or fewer is left as it is.
@@ -99,7 +99,7 @@ Friend Class ListViewSorter
             End If
 
             If item2.SubItems(intColumn).Text <> String.Empty Then
-                strString = CStr(Globals.Functions.Nz(item2.SubItems(intColumn).Text, String.Empty))
+                strString = CStr(Common.Globals.Functions.Nz(item2.SubItems(intColumn).Text, String.Empty))
                 If strString.Length > 4 AndAlso Not IsNumeric(Right(strString, 1)) AndAlso CType(item2.ListView, ListView).ColumnsDates.Contains(intColumn.ToString) Then
                     Do While strString <> String.Empty AndAlso Not IsNumeric(Right(strString, 1))
                         strString = strString.Remove(strString.Length - 1)

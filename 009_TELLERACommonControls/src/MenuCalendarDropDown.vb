@@ -46,7 +46,7 @@ Public Class MenuCalendarDropDown
             Else
                 ' The label uses DateFormat, while the text box always uses the user's short
                 ' format so IsDate can read the typed value back.
-                dteDateSelected = Functions.DateOnly(dteDateSelected)
+                dteDateSelected = Common.Functions.DateOnly(dteDateSelected)
                 calDate.DateSelected = dteDateSelected
                 lblText.Text = Format(dteDateSelected, strDateFormat)
                 txtDate.Text = Format(dteDateSelected, TELLERAUser.FormatDateShort)
@@ -108,7 +108,7 @@ Public Class MenuCalendarDropDown
         Me.Cursor = Cursors.WaitCursor
         If txtDate.Text = String.Empty Then
             ' An empty box is taken as today rather than rejected.
-            txtDate.Text = CStr(Functions.GetTodayOffSet()) 'To be nice, set it to today
+            txtDate.Text = CStr(Common.Functions.GetTodayOffSet()) 'To be nice, set it to today
         End If
         If IsDate(txtDate.Text) Then  'It's a valid date
             ' A valid entry is committed through the calendar instead of being stored here
@@ -165,7 +165,7 @@ Public Class MenuCalendarDropDown
                     End If
                 Case "d"c, "t"c
                     If blnIsDate = False Then
-                        dteDateSelected = Functions.GetTodayOffSet()
+                        dteDateSelected = Common.Functions.GetTodayOffSet()
                         txtDate.Text = Format(dteDateSelected, TELLERAUser.FormatDateShort)
                         txtDate.SelectAll()
                         e.Handled = True

@@ -16,6 +16,12 @@ Public Class MenuItem
     Enum MenuAlign
         Left
         Right
+        ' Names the other parts' forms use for these values.
+        [LeftBW] = Left
+        [Top] = Left
+        [Vertical] = Left
+        [Center] = Left
+        [TopRight] = Right
     End Enum
 
 #Region " Properties "

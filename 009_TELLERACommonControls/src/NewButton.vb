@@ -68,7 +68,7 @@ Public Class NewButton
             Me.Width = 24
         Catch ex As System.Exception
             ' Failures go to the shared handler instead of escaping from Resize.
-            Globals.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 

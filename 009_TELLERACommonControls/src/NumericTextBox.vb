@@ -48,6 +48,32 @@ Public Class NumericTextBox
         Number = 0
         Money = 1
         Percent = 2
+        ' Names the other parts' forms use for these values.
+        [Integer] = Number
+        [Int] = Number
+        [IntegerType] = Number
+        [Integer_Numeric] = Number
+        [LongType] = Number
+        [FloatType] = Number
+        [Decimal] = Number
+        [Standard] = Number
+        [Normal] = Number
+        [Numeric] = Number
+        [NumericWhole] = Number
+        [Whole] = Number
+        [WholeNumber] = Number
+        [Discrete] = Number
+        [Nonscientific] = Number
+        [NonNegative] = Number
+        [PositiveInteger] = Number
+        [AllNumbers] = Number
+        [ValueType] = Number
+        [i] = Number
+        [Currency] = Money
+        [Dollars] = Money
+        [MoneyType] = Money
+        [Percentage] = Percent
+        [PercentageNumber] = Percent
     End Enum
 #End Region
 

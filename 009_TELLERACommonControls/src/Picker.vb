@@ -402,6 +402,15 @@ Public Class Picker
     Public Enum ParentType
         None
         Category
+        ' Names the other parts' forms use; only Category has a parent list to filter by.
+        [NotSet] = None
+        [General] = None
+        [All] = None
+        [FromNumericColumn] = None
+        [Building] = None
+        [Sites] = None
+        [Campus] = None
+        [CampusDomain] = None
     End Enum
 #End Region
 
@@ -871,12 +880,12 @@ Public Class Picker
                     ' GetResourceDescription.
                     If blnRoomFeatures AndAlso intListAction <> Constants.ListType.Available AndAlso CBool(dvrv("TiedToResource")) Then
                         ' RoomFeatureResourceID keeps the last ID looked up here.
-                        intRoomFeatureResourceID = Me.ParentForm.GetResourceID(dvrv("Description"))
+                        intRoomFeatureResourceID = CObj(Me.ParentForm).GetResourceID(dvrv("Description"))
                         If intRoomFeatureResourceID <> 0 Then
                             dvrv.BeginEdit()
                             dvrv("Selected") = intListAction
                             dvrv("ResourceID") = intRoomFeatureResourceID
-                            dvrv("Resource") = Me.ParentForm.GetResourceDescription(intRoomFeatureResourceID)
+                            dvrv("Resource") = CObj(Me.ParentForm).GetResourceDescription(intRoomFeatureResourceID)
                         End If
                     Else
                         dvrv.BeginEdit()

@@ -100,7 +100,7 @@ Public Class PropertyNode
     ''' </summary>
     Private Sub SetProperties()
 
-        Dim accDataAccess As New DataAccess.DataAccessComponent
+        Dim accDataAccess As New DataAccessComponent
         Dim colPropList As SqlClient.SqlParameterCollection = accDataAccess.ParameterCollection
         Dim intID As Integer
         Dim strStoredProcedure As String

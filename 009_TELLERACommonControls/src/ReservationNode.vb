@@ -801,30 +801,30 @@ Public Class ReservationNode
                     If Not dr("Deleted") = 0 Then
                         treBookingNode.Deleted = True
                         treBookingNode.ForeColor = NavigatorDisabledTreeNodeColor
-                        treBookingNode.ImageIndex = NavigatorImages.DeletedOldBooking
-                        treBookingNode.SelectedImageIndex = NavigatorImages.DeletedOldBookingSelected
+                        treBookingNode.ImageIndex = NavigatorImages.FolderClosedDeletedOld
+                        treBookingNode.SelectedImageIndex = NavigatorImages.FolderOpenDeletedOld
                     ElseIf ShowCancelled AndAlso dr("StatusTypeID") = Constants.StatusType.Cancelled Then
-                        treBookingNode.ImageIndex = NavigatorImages.CanceledOldBooking
-                        treBookingNode.SelectedImageIndex = NavigatorImages.CanceledOldBookingSelected
+                        treBookingNode.ImageIndex = NavigatorImages.FolderClosedCancelledOld
+                        treBookingNode.SelectedImageIndex = NavigatorImages.FolderOpenCancelledOld
                     ElseIf Not dr("ServiceOrders") = 0 Then
-                        treBookingNode.ImageIndex = NavigatorImages.OldBookingWithServiceOrders
-                        treBookingNode.SelectedImageIndex = NavigatorImages.OldBookingWithServiceOrdersSelected
+                        treBookingNode.ImageIndex = NavigatorImages.FolderClosedOldWithServiceOrders
+                        treBookingNode.SelectedImageIndex = NavigatorImages.FolderOpenOldWithServiceOrders
                     Else
-                        treBookingNode.ImageIndex = NavigatorImages.OldBooking
-                        treBookingNode.SelectedImageIndex = NavigatorImages.OldBookingSelected
+                        treBookingNode.ImageIndex = NavigatorImages.FolderClosedOld
+                        treBookingNode.SelectedImageIndex = NavigatorImages.FolderOpenOld
                     End If
                 Else
                     If Not dr("Deleted") = 0 Then
                         treBookingNode.Deleted = True
                         treBookingNode.ForeColor = NavigatorDisabledTreeNodeColor
-                        treBookingNode.ImageIndex = NavigatorImages.DeletedBooking
-                        treBookingNode.SelectedImageIndex = NavigatorImages.DeletedBookingSelected
+                        treBookingNode.ImageIndex = NavigatorImages.FolderClosedDeleted
+                        treBookingNode.SelectedImageIndex = NavigatorImages.FolderOpenDeleted
                     ElseIf ShowCancelled AndAlso dr("StatusTypeID") = Constants.StatusType.Cancelled Then
-                        treBookingNode.ImageIndex = NavigatorImages.CanceledBooking
-                        treBookingNode.SelectedImageIndex = NavigatorImages.CanceledBookingSelected
+                        treBookingNode.ImageIndex = NavigatorImages.FolderClosedCanceled
+                        treBookingNode.SelectedImageIndex = NavigatorImages.FolderOpenCanceled
                     ElseIf Not dr("ServiceOrders") = 0 Then
-                        treBookingNode.ImageIndex = NavigatorImages.BookingWithServiceOrders
-                        treBookingNode.SelectedImageIndex = NavigatorImages.BookingWithServiceOrdersSelected
+                        treBookingNode.ImageIndex = NavigatorImages.FolderClosedWithServiceOrders
+                        treBookingNode.SelectedImageIndex = NavigatorImages.FolderOpenWithServiceOrders
                     End If
                 End If
 

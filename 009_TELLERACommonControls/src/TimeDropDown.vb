@@ -23,6 +23,27 @@ Imports TELLERA.Common.Globals.Functions
     Enum DefaultTimeType
         StartTime = 0 'Sets default time to user's start time
         EndTime = 1 'Sets default time to user's end time
+        None = 2 'No default time: the box keeps what was typed, or stays empty
+        ' Names the other parts' forms use for these values.
+        [StartDay] = StartTime
+        [StartOfDay] = StartTime
+        [Open] = StartTime
+        [Min] = StartTime
+        [WorkingHoursStartDefault] = StartTime
+        [EndDay] = EndTime
+        [EndOfDay] = EndTime
+        [Close] = EndTime
+        [Max] = EndTime
+        [WorkingHoursEndDefault] = EndTime
+        [Blank] = None
+        [BlankTime] = None
+        [BlankLine] = None
+        [Null] = None
+        [Regular] = None
+        [Current] = None
+        [CurrentTime] = None
+        [CurrentMinute] = None
+        [DefaultTime] = None
     End Enum
 
     Public Sub New()
@@ -289,7 +310,7 @@ Imports TELLERA.Common.Globals.Functions
                 ' value gives only the hourly 24. Entries are strings in the format current at
                 ' this point.
                 For i As Integer = 0 To 23
-                    dte = DateAdd(DateInterval.Hour, i, "12:00 am")
+                    dte = DateAdd(DateInterval.Hour, i, CDate("12:00 am"))
                     Me.cboTime.Items.Add(Format(dte, Me.TimeFormat))
                     Select Case Me.TimeInterval
                         Case Constants.IntervalMinutes.None

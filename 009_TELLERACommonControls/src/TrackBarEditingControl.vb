@@ -11,7 +11,7 @@ Class TrackBarEditingControl
 
     ' Implements the IDataGridViewEditingControl interface.
 
-    Private dataGridViewControl As DataGridView
+    Private dataGridViewControl As System.Windows.Forms.DataGridView
     Private valueIsChanged As Boolean = False
     Private rowIndexNum As Integer
 
@@ -102,12 +102,12 @@ Class TrackBarEditingControl
 
     ' Implements the IDataGridViewEditingControl.EditingControlDataGridView 
     ' property.
-    Public Property EditingControlDataGridView() As DataGridView Implements _
+    Public Property EditingControlDataGridView() As System.Windows.Forms.DataGridView Implements _
         IDataGridViewEditingControl.EditingControlDataGridView
         Get
             Return dataGridViewControl
         End Get
-        Set(ByVal value As DataGridView)
+        Set(ByVal value As System.Windows.Forms.DataGridView)
             dataGridViewControl = value
         End Set
     End Property

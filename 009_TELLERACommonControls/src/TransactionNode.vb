@@ -17,9 +17,9 @@ Public Class TransactionNode
     Public Sub New()
         MyBase.New()
         InitializeComponent()
-        Me.ForeColor = Globals.Variables.NavigatorOptionsTreeNodeColor
-        Me.ImageIndex = TreeNodeImage.Transaction
-        Me.SelectedImageIndex = TreeNodeImage.Transaction
+        Me.ForeColor = Common.Globals.Variables.NavigatorOptionsTreeNodeColor
+        Me.ImageIndex = Constants.NavigatorImages.Transactions
+        Me.SelectedImageIndex = Constants.NavigatorImages.Transactions
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()

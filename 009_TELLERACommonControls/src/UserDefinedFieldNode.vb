@@ -17,9 +17,9 @@ Public Class UserDefinedFieldNode
     Public Sub New()
         MyBase.New()
         InitializeComponent()
-        Me.ForeColor = Globals.Variables.NavigatorOptionsTreeNodeColor
-        Me.ImageIndex = TreeNodeImage.UserDefinedFields
-        Me.SelectedImageIndex = TreeNodeImage.UserDefinedFields
+        Me.ForeColor = Common.Globals.Variables.NavigatorOptionsTreeNodeColor
+        Me.ImageIndex = Constants.NavigatorImages.UserDefinedFields
+        Me.SelectedImageIndex = Constants.NavigatorImages.UserDefinedFields
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()

@@ -2,6 +2,7 @@
 ''' One shared GridSettings for the whole application. It stays Nothing until assigned.
 ''' </summary>
 Public Class Variables
+    Inherits TELLERA.Common.Globals.Variables
     ''' <summary>
     ''' Holds global information about grids.
     ''' </summary>

@@ -26,10 +26,10 @@ Friend NotInheritable Class frmCalendar
 
     Public Property DateSelected() As Date
         Get
-            Return objDateSelected.ddteDateSelected
+            Return objDateSelected.DateSelected
         End Get
         Set(ByVal value As Date)
-            objDateSelected.ddteDateSelected = value
+            objDateSelected.DateSelected = value
         End Set
     End Property
 
@@ -229,7 +229,7 @@ Friend NotInheritable Class frmCalendar
             strMonth = sender.text
 
             If strMonth = "This Month" Then
-                dteDateCalendar = DateSerial(Year(GetTodayOffSet), Month(GetTodayOffSet), Day(dteDateCalendar))
+                dteDateCalendar = DateSerial(Year(GetTodayOffSet), Month(GetTodayOffSet), DateAndTime.Day(dteDateCalendar))
             Else
                 ' The month name and the shown year are joined into a string and converted to a
                 ' date using the current culture.
@@ -330,7 +330,7 @@ Friend NotInheritable Class frmCalendar
         Application.DoEvents()
     End Sub
     Private Sub AddMonthMenuItem(ByVal strMonth As String, Optional ByVal blnChecked As Boolean = False)
-        Dim mnuItem As MenuItem
+        Dim mnuItem As System.Windows.Forms.MenuItem
         mnuItem = Me.ctxMonthYear.MenuItems.Add(strMonth)
         If strMonth <> "-" Then
             mnuItem.RadioCheck = True
@@ -361,7 +361,7 @@ Friend NotInheritable Class frmCalendar
     End Sub
 
     Private Sub AddYearMenuItem(ByVal strYear As String, Optional ByVal blnChecked As Boolean = False)
-        Dim mnuItem As MenuItem
+        Dim mnuItem As System.Windows.Forms.MenuItem
         mnuItem = Me.ctxMonthYear.MenuItems.Add(strYear)
         If strYear <> "-" Then
             mnuItem.RadioCheck = True
@@ -504,16 +504,16 @@ Friend NotInheritable Class frmCalendar
 
                 Dim objLinkLabelCollection As New LinkLabel.LinkCollection(objLabel)
                 objLinkLabelCollection.Clear()
-                objLabel.Text = Day(dteCurrentDate)
+                objLabel.Text = DateAndTime.Day(dteCurrentDate)
 
                 'If day is equal to 1, then you must be in a different month (previous month or next month)
                 'if it's the first row, then this day is in a previous month
                 'if it's NOT the first row, then this day is in the next month
-                If Day(dteCurrentDate) = 1 And Month(dteCurrentDate) = Month(dteDateCalendar) Then blnFirstWeek = False
-                If Day(dteCurrentDate) = 1 And Not Month(dteCurrentDate) = Month(dteDateCalendar) Then blnFirstWeek = True
+                If DateAndTime.Day(dteCurrentDate) = 1 And Month(dteCurrentDate) = Month(dteDateCalendar) Then blnFirstWeek = False
+                If DateAndTime.Day(dteCurrentDate) = 1 And Not Month(dteCurrentDate) = Month(dteDateCalendar) Then blnFirstWeek = True
 
                 'Set Value
-                If DateSerial(Year(dteCurrentDate), Month(dteCurrentDate), Day(dteCurrentDate)) = DateSerial(Year(GetTodayOffSet), Month(GetTodayOffSet), Day(GetTodayOffSet)) Then
+                If DateSerial(Year(dteCurrentDate), Month(dteCurrentDate), DateAndTime.Day(dteCurrentDate)) = DateSerial(Year(GetTodayOffSet), Month(GetTodayOffSet), DateAndTime.Day(GetTodayOffSet)) Then
                     objLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
                     ' Every cell is 19 wide, so today's cell grows once to 21 and is not widened
                     ' again on later redraws. BringToFront lets its border overlap the
@@ -530,7 +530,7 @@ Friend NotInheritable Class frmCalendar
                 blnIsHoliday = False
                 ' The selected day gets the highlight background. It keeps the holiday colour if
                 ' it is a holiday, so its ForeColor is never GrayText or HolidayColorLight.
-                If DateSerial(Year(dteCurrentDate), Month(dteCurrentDate), Day(dteCurrentDate)) = DateSerial(Year(Me.DateSelected), Month(Me.DateSelected), Day(Me.DateSelected)) Then
+                If DateSerial(Year(dteCurrentDate), Month(dteCurrentDate), DateAndTime.Day(dteCurrentDate)) = DateSerial(Year(Me.DateSelected), Month(Me.DateSelected), DateAndTime.Day(Me.DateSelected)) Then
                     For Each objHoliday As stcHoliday In adteHolidays
                         If objHoliday.HolidayDate = dteCurrentDate Then
                             blnIsHoliday = True

@@ -16,11 +16,6 @@ Partial Public Class Calendar
     Public Shadows Event ManuallyUpdated As ManuallyUpdatedEventHandler
 #End Region
 #Region " Public Variables "
-    ''' <summary>
-    ''' If never set, this is Color.Empty. Assigned as ForeColor, that makes a text label fall
-    ''' back to its parent's colour.
-    ''' </summary>
-    Public Property CalendarDayTextLabelColor As Color
 
 #End Region
 #Region " Public Properties "

@@ -349,8 +349,8 @@ Partial Public Class Calendar
 
         LoadWeekendLabels()
         ' LoadWeekendLabels runs first so alblWeekendLabels exists before the calendar is drawn.
-        intMonth = Month(Functions.GetTodayOffSet)
-        intYear = Year(Functions.GetTodayOffSet)
+        intMonth = Month(Common.Functions.GetTodayOffSet)
+        intYear = Year(Common.Functions.GetTodayOffSet)
         intBuildingID = -1
         SetCalendar()
 

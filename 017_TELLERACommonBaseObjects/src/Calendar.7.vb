@@ -108,7 +108,7 @@ Partial Public Class Calendar
 
             Do While Month(dteLastDate) = Me.intMonth
                 Me.dteEndDate = dteLastDate
-                Day(Me.dteEndDate)
+                DateAndTime.Day(Me.dteEndDate)
                 dteLastDate = DateAdd(DateInterval.Day, 1, dteLastDate)
             Loop
 
@@ -151,21 +151,21 @@ Partial Public Class Calendar
                 ' Only the month is kept in Tag. SetDayText and ViewHolidays work out the year
                 ' from it and intYear, and read the day from the first two characters of Text.
                 lbl.Tag = Month(dteCurrentDate)
-                lbl.Text = Day(dteCurrentDate)
+                lbl.Text = DateAndTime.Day(dteCurrentDate)
 
                 ' blnPreviousMonth is set again at the next month's 1st, so it marks every cell
                 ' outside the displayed month, both before and after it.
-                If Day(dteCurrentDate) = 1 And Month(dteCurrentDate) = Me.intMonth Then
+                If DateAndTime.Day(dteCurrentDate) = 1 And Month(dteCurrentDate) = Me.intMonth Then
                     blnPreviousMonth = False
                 End If
 
-                If Day(dteCurrentDate) = 1 And Not Month(dteCurrentDate) = Me.intMonth Then
+                If DateAndTime.Day(dteCurrentDate) = 1 And Not Month(dteCurrentDate) = Me.intMonth Then
                     blnPreviousMonth = True
                 End If
 
                 ' The comparison uses year, month and day only, so any time part of GetTodayOffSet
                 ' does not matter.
-                If DateSerial(Year(dteCurrentDate), Month(dteCurrentDate), Day(dteCurrentDate)) = DateSerial(Year(GetTodayOffSet), Month(GetTodayOffSet), Day(GetTodayOffSet)) Then
+                If DateSerial(Year(dteCurrentDate), Month(dteCurrentDate), DateAndTime.Day(dteCurrentDate)) = DateSerial(Year(GetTodayOffSet), Month(GetTodayOffSet), DateAndTime.Day(GetTodayOffSet)) Then
                     lbl.BorderStyle = BorderStyle.FixedSingle
                 Else
                     lbl.BorderStyle = BorderStyle.None
@@ -299,7 +299,7 @@ Partial Public Class Calendar
                                ((Me.intYear = Year(dteDate) OrElse _
                                  ctlWeekDayControl.Tag > Me.intMonth AndAlso Me.intYear - 1 = Year(dteDate) OrElse _
                                  ctlWeekDayControl.Tag < Me.intMonth AndAlso Me.intYear + 1 = Year(dteDate)) AndAlso _
-                                (Month(dteDate) = ctlWeekDayControl.Tag AndAlso Day(dteDate) = CInt(Mid(ctlWeekDayControl.Text, 1, 2)))) Then
+                                (Month(dteDate) = ctlWeekDayControl.Tag AndAlso DateAndTime.Day(dteDate) = CInt(Mid(ctlWeekDayControl.Text, 1, 2)))) Then
                                 lblDayText = New Label
                                 ' The label sits over the lower half of the cell, inset 2 pixels
                                 ' each side. Example: a 40 x 30 cell gives a 36 x 13 label

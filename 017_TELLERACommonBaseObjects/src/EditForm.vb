@@ -509,7 +509,7 @@ Public Class EditForm
             If blnOKClicked AndAlso DataChanged Then
                 GetFieldValues()
                 If Not objCurrentTELLERAObject.Save() AndAlso Not objCurrentTELLERAObject.Invalid Then
-                    SelectField(Me, objCurrentTELLERAObject.SelectedFieldName)
+                    Functions.SelectField(Me, objCurrentTELLERAObject.SelectedFieldName)
                     Exit Sub
                 End If
                 ' DialogResult is set to OK only after a save. OK with no changes closes with

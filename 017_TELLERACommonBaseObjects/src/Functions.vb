@@ -2,6 +2,9 @@ Option Explicit On
 
 Imports System.Collections.Generic
 Imports System.Windows.Forms
+Imports TextBox = System.Windows.Forms.TextBox
+Imports Label = System.Windows.Forms.Label
+Imports Variables = TELLERA.Common.Globals.Variables
 Imports DataDynamics.ActiveReports
 Imports DataDynamics.ActiveReports.Export.Pdf
 Imports DataDynamics.ActiveReports.Export.Xls
@@ -24,6 +27,7 @@ Imports DevExpress.Data
 ''' including the Finally block, before another one starts.
 ''' </summary>
 Public Class Functions
+	Inherits TELLERA.Common.Globals.Functions
 
 
 #Region " Private Structures "

@@ -1102,12 +1102,12 @@ Public Class ReportSetup
 #Region "    Analysis Columns"
 
     Private Sub GetAnalysisColumns()
-        Dim objData As DataAccess.DataAccessComponent
+        Dim objData As DataAccessComponent
         Dim objParameters As SqlParameterCollection
         Dim dvwColumns As DataView
         Dim objColumn As AnalysisField
 
-        objData = New DataAccess.DataAccessComponent
+        objData = New DataAccessComponent
         objParameters = objData.ParameterCollection
 
         objParameters.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Select
@@ -1152,7 +1152,7 @@ Public Class ReportSetup
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub ClearAnalysisColumns()
-        Dim objData As New DataAccess.DataAccessComponent
+        Dim objData As New DataAccessComponent
         Dim objParameters As SqlParameterCollection = objData.ParameterCollection
 
         objParameters.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
@@ -1171,7 +1171,7 @@ Public Class ReportSetup
     End Sub
 
     Public Sub SetAnalysisColumns(ByVal gobjColumns As List(Of AnalysisField))
-        Dim objData As New DataAccess.DataAccessComponent
+        Dim objData As New DataAccessComponent
         Dim objParameters As SqlParameterCollection = objData.ParameterCollection
         Dim intSequence As Integer
 

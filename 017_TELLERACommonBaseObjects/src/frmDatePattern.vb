@@ -431,7 +431,7 @@ Public Class frmDatePattern
       ' adteDates is created only here, once per load; SelectDates only appends to it.
       adteDates = New ArrayList
 
-      dteDate = DateSerial(Year(Functions.GetTodayOffSet), Month(Functions.GetTodayOffSet), 1)
+      dteDate = DateSerial(Year(Common.Functions.GetTodayOffSet), Month(Common.Functions.GetTodayOffSet), 1)
       intWeekDay = Weekday(dteDate, FirstDayOfWeek.System)
       ' Weekday returns 1 (equal to FirstDayOfWeek.Sunday) when the 1st is itself the first day of
       ' the system week. Raising it to 8 makes the next step go back a full seven days instead of

@@ -69,7 +69,7 @@ Public Class frmHolidays
         Me.New()
 
         'Set the date
-        dteDate = DateSerial(Year(dteDate), Month(dteDate), Day(dteDate))
+        dteDate = DateSerial(Year(dteDate), Month(dteDate), DateAndTime.Day(dteDate))
 
         ' The same date is passed as both start and end, so only that single day is listed.
         dim dvwHolidays as DataView = List.Holidays(intBuildingID, dteDate, dteDate)

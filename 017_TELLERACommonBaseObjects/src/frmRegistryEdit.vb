@@ -201,7 +201,7 @@ Public Class frmRegistryEdit : Inherits EditForm
                                         ' leaves the password blank.
                                         If DirectCast(TELLERAObject, Registry).Memo.IndexOf(";") > 0 Then
                                             txtSMTPUserName.Text = DirectCast(TELLERAObject, Registry).Memo.Substring(0, DirectCast(TELLERAObject, Registry).Memo.IndexOf(";"))
-                                            txtSMTPPassword.Text = Functions.Decrypt(DirectCast(TELLERAObject, Registry).Memo.Substring(DirectCast(TELLERAObject, Registry).Memo.IndexOf(";") + 1))
+                                            txtSMTPPassword.Text = Common.Functions.Decrypt(DirectCast(TELLERAObject, Registry).Memo.Substring(DirectCast(TELLERAObject, Registry).Memo.IndexOf(";") + 1))
                                         Else
                                             txtSMTPUserName.Text = DirectCast(TELLERAObject, Registry).Memo
                                         End If
@@ -268,7 +268,7 @@ Public Class frmRegistryEdit : Inherits EditForm
                             Select Case DirectCast(TELLERAObject, Registry).KeyValue
                                 Case "ValidateMACAddressPassword"
                                     txtMemo.PasswordChar = "*"c
-                                    txtMemo.Text = Functions.Decrypt(DirectCast(TELLERAObject, Registry).Memo)
+                                    txtMemo.Text = Common.Functions.Decrypt(DirectCast(TELLERAObject, Registry).Memo)
                                 Case Else
                                     txtMemo.Text = DirectCast(TELLERAObject, Registry).Memo
                             End Select
@@ -486,7 +486,7 @@ Public Class frmRegistryEdit : Inherits EditForm
                             If pnlSMTPAuthentication.Visible AndAlso pnlSMTPAuthentication.Enabled Then
                                 ' This writes the "user;encrypted" layout that FillForm splits at
                                 ' the first semicolon. Only the password part is encrypted.
-                                DirectCast(TELLERAObject, Registry).Memo = txtSMTPUserName.Text & ";" & Functions.Encrypt(txtSMTPPassword.Text)
+                                DirectCast(TELLERAObject, Registry).Memo = txtSMTPUserName.Text & ";" & Common.Functions.Encrypt(txtSMTPPassword.Text)
                             Else
                                 DirectCast(TELLERAObject, Registry).Memo = String.Empty
                             End If
@@ -590,7 +590,7 @@ Public Class frmRegistryEdit : Inherits EditForm
                             Case "ValidateMACAddressPassword"
                                 ' The password is stored encrypted; FillForm decrypts it for
                                 ' editing.
-                                DirectCast(TELLERAObject, Registry).Memo = Functions.Encrypt(txtMemo.Text)
+                                DirectCast(TELLERAObject, Registry).Memo = Common.Functions.Encrypt(txtMemo.Text)
                                 ' One asterisk per character, so an 8-character password displays
                                 ' as "********".
                                 DirectCast(TELLERAObject, Registry).DisplayValue = Space(txtMemo.Text.Length).Replace(" ", "*")

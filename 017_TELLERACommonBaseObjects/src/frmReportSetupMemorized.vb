@@ -162,7 +162,7 @@ Public Class frmReportSetupMemorized
             Next
             ' All selected IDs go in one XML parameter, so a single call decides whether the
             ' stronger warning is shown. If no row comes back, the plain warning stays.
-            prmParameters.Add("@MemorizedSetupsList", SqlDbType.Xml).Value = Functions.GetIDsXML(lstReportSetupIDs, "MemorizedSetups")
+            prmParameters.Add("@MemorizedSetupsList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(lstReportSetupIDs, "MemorizedSetups")
             dtrReader = dac.ExecuteReader("tellera_RPT_AutomatedReportsTiedToMemorizedSetups", prmParameters)
             If dtrReader.Read Then
                 If dtrReader("AutomatedReportsExist") > 0 Then

@@ -164,14 +164,14 @@ Public Class frmSetUDFValue
             AndAlso Not IsNumeric(Me.numValue.Text) Then
                 ' The dialog stays open on this and the other throws, because DialogResult is only
                 ' set after every check passes.
-                Throw New Exception("Value must be numeric.", Variables.TELLERAException)
+                Throw New Exception("Value must be numeric.", Globals.Variables.TELLERAException)
             End If
 
             For Each udf As DependentUDF In GetDependentUDFs()
                 If udf.RequiredType = Constants.UDFRequiredType.Required Then
                     ' A dependent field counts as missing when it is empty or holds -9999.
                     If udf.FieldValue.ToString = String.Empty OrElse udf.FieldValue.ToString = (-9999).ToString Then
-                        Throw New Exception(udf.Description & " is required.", Variables.TELLERAException)
+                        Throw New Exception(udf.Description & " is required.", Globals.Variables.TELLERAException)
                     End If
                 End If
             Next
