@@ -4234,23 +4234,22 @@ Public Class Constants
         FifteenMinutes = 15
         ThirtyMinutes = 30
         ' Names the other parts use for these values.
-        [Minutes30] = 31
-        [Half_Hour] = 32
-        [HalfHour] = 33
-        [ThirtyMinuteInterval] = 34
-        [IntervalMinutes_30] = 35
-        [Half] = 36
-        [OneHour] = 37
-        [None] = 38
-        [Mins15] = 39
-        [Interval30] = 40
-        [_30] = 41
-        [IntervalsOf30] = 42
-        [Time30] = 43
-        [QuarterHr] = 44
-        [Sixty] = 45
-        [Undefined] = 46
-        [Minutes_30] = 47
+        [Minutes30] = [ThirtyMinutes]
+        [Half_Hour] = [ThirtyMinutes]
+        [HalfHour] = [ThirtyMinutes]
+        [ThirtyMinuteInterval] = [ThirtyMinutes]
+        [IntervalMinutes_30] = [ThirtyMinutes]
+        [Half] = [ThirtyMinutes]
+        [OneHour] = [HoursOnly]
+        [None] = [HoursOnly]
+        [Mins15] = [FifteenMinutes]
+        [Interval30] = [ThirtyMinutes]
+        [_30] = [ThirtyMinutes]
+        [IntervalsOf30] = [ThirtyMinutes]
+        [Time30] = [ThirtyMinutes]
+        [QuarterHr] = [FifteenMinutes]
+        [Sixty] = [HoursOnly]
+        [Minutes_30] = [ThirtyMinutes]
         [Thirty] = [ThirtyMinutes]
         [Fifteen] = [FifteenMinutes]
         [FiveMin] = [FiveMinutes]
@@ -7078,8 +7077,8 @@ Public Class Constants
         ActiveContact
         DelinquentContact
         ProspectContact
-        Reminder
-        PONumber
+        Reminder = 4
+        PONumber = 10
     End Enum
 
     Public Enum AnalysisColumn
