@@ -103,7 +103,7 @@ Partial Public Class List
     End Function
 
     ''' <summary>The room card formats; blnShowNone keeps the "(none)" row (ID 0).</summary>
-    Public Shared Function RoomCardFormats(ByVal blnShowNone As Boolean) As DataView
+    Public Shared Function RoomCardFormats(Optional ByVal blnShowNone As Boolean = False) As DataView
 
         Dim dac As New DataAccessComponent
         Dim strFilter As String = If(blnShowNone, String.Empty, "ID <> " & Constants.None)

@@ -140,19 +140,19 @@ Public Class Constants
         ServiceOrder
         ServiceOrderDetail
         ' Names the other parts use for these values.
-        [SecondSub] = 5
-        [MasterSub] = 6
-        [FirstSub] = 7
-        [Room] = 8
-        [RoomType] = 9
-        [FunctionSpaceID] = 10
-        [ID4] = 11
-        [ID2] = 12
-        [Categories] = 13
-        [Event] = 14
+        [SecondSub] = [ServiceOrderDetail]
+        [MasterSub] = [Booking]
+        [FirstSub] = [ServiceOrder]
+        [Room] = [Booking]
+        [RoomType] = [Booking]
+        [FunctionSpaceID] = [Booking]
+        [ID4] = [ServiceOrderDetail]
+        [ID2] = [Booking]
+        [Categories] = [ServiceOrderDetail]
+        [Event] = [Reservation]
         [Course_Section_Instructor] = 15
-        [Resource] = 16
-        [GroupTypeMinimum] = 17
+        [Resource] = [ServiceOrderDetail]
+        [GroupTypeMinimum] = [Booking]
         [ReservationMaster] = [Reservation]
         [BookingIDs] = [Booking]
     End Enum
@@ -171,12 +171,12 @@ Public Class Constants
         NumberOfDaysPriorToToday
         NumberOfDaysAfterToday
         ' Names the other parts use for these values.
-        [DayRangeEndingToday] = 12
-        [DayRangeEndingYesterday] = 13
-        [ReportProcessingDate] = 14
-        [EntireYear] = 15
-        [PreviousNumberOfDays] = 16
-        [FollowingNumberOfDays] = 17
+        [DayRangeEndingToday] = [NumberOfDaysPriorToToday]
+        [DayRangeEndingYesterday] = [NumberOfDaysAfterToday]
+        [ReportProcessingDate] = [Today]
+        [EntireYear] = [ThisYear]
+        [PreviousNumberOfDays] = [NumberOfDaysPriorToToday]
+        [FollowingNumberOfDays] = [NumberOfDaysAfterToday]
     End Enum
 
     ''' <summary>
@@ -223,8 +223,8 @@ Public Class Constants
         PositionalMondayFirst
         SpecificText
         ' Names the other parts use for these values.
-        [Monday] = 3
-        [Sunday] = 4
+        [Monday] = [PositionalMondayFirst]
+        [Sunday] = [PositionalSundayFirst]
         [Numeric] = 5
         [Specific] = [SpecificText]
     End Enum
@@ -234,10 +234,10 @@ Public Class Constants
         EventType
         CheckInStatus
         ' Names the other parts use for these values.
-        [Booking] = 3
-        [Admins] = 4
-        [CheckStatus] = 5
-        [Event] = [EventType]
+        [Booking] = [Status]
+        [Admins] = [Status]
+        [CheckStatus] = [CheckInStatus]
+        [Event] = [Status]
         [EventTypes] = [EventType]
     End Enum
 
@@ -246,8 +246,8 @@ Public Class Constants
         SetupType
         Group
         ' Names the other parts use for these values.
-        [Description] = 3
-        [SubjectCourse] = 4
+        [Description] = [EventName]
+        [SubjectCourse] = [Group]
         [EventNameCourse] = [EventName]
         [GroupInstructor] = [Group]
     End Enum
@@ -271,13 +271,13 @@ Public Class Constants
         Weekly
         Monthly
         ' Names the other parts use for these values.
-        [Day] = 3
+        [Day] = [Daily]
         [VWCal] = 4
         [VWWork] = 5
         [DayLong] = 6
-        [DayView] = 7
-        [WeekView] = 8
-        [MonthView] = 9
+        [DayView] = [Daily]
+        [WeekView] = [Weekly]
+        [MonthView] = [Monthly]
         [Month] = [Monthly]
         [Week] = [Weekly]
     End Enum
@@ -2215,10 +2215,10 @@ Public Class Constants
         [ReservationGroup] = [ReservationGroupUDF]
         [ReservationContact] = [ReservationContactAddress1]
         [Room] = [RoomDescription]
-        [DepartmentSearch] = [Department]
-        [ReservationUDFCharge] = [ReservationUDF]
-        [ReservationUDFControl] = [ReservationUDF]
-        [BuildingAbbreviation] = [Building]
+        [DepartmentSearch] = 7312
+        [ReservationUDFCharge] = 7313
+        [ReservationUDFControl] = 7314
+        [BuildingAbbreviation] = 7315
         [BuildingId] = [Building]
         [ResourceCategory] = [ResourceCategoryTypeCode]
         [ReservationUDFs_] = [ReservationUDF]
@@ -2229,28 +2229,28 @@ Public Class Constants
         [Contact] = [ContactID]
         [BookingStatusName] = [BookingStatus]
         [GroupEmail] = [GroupEmailAddress]
-        [BookingStatusColor] = [BookingStatus]
-        [AreaDescription] = [Area]
-        [AreaManager] = [Area]
+        [BookingStatusColor] = 7316
+        [AreaDescription] = 7317
+        [AreaManager] = 7318
         [BuildingDescription] = [Building]
-        [BuildingAddress1] = [Building]
-        [BuildingAddress2] = [Building]
-        [BuildingCity] = [Building]
-        [BuildingState] = [Building]
-        [BuildingZipCode] = [Building]
-        [BuildingCountry] = [Building]
-        [BuildingPhone] = [Building]
-        [BuildingWebSite] = [Building]
-        [BuildingHours] = [Building]
-        [BuildingContact] = [Building]
-        [BuildingEmail] = [Building]
-        [BuildingLatitude] = [Building]
-        [BuildingLongitude] = [Building]
-        [BuildingOpenTime] = [Building]
-        [BuildingCloseTime] = [Building]
+        [BuildingAddress1] = 7319
+        [BuildingAddress2] = 7320
+        [BuildingCity] = 7321
+        [BuildingState] = 7322
+        [BuildingZipCode] = 7323
+        [BuildingCountry] = 7324
+        [BuildingPhone] = 7325
+        [BuildingWebSite] = 7326
+        [BuildingHours] = 7327
+        [BuildingContact] = 7328
+        [BuildingEmail] = 7329
+        [BuildingLatitude] = 7330
+        [BuildingLongitude] = 7331
+        [BuildingOpenTime] = 7332
+        [BuildingCloseTime] = 7333
         [TimeZone] = [TimeZoneAbbreviation]
         [Status] = [StatusTypeID]
-        [BookingDateEnd] = [BookingDate]
+        [BookingDateEnd] = 7334
         [ServiceOrderDate] = [ServiceOrderDateAdded]
         [RoomSetup] = [RoomSetupHours]
         [GroupTypeDescription] = [GroupType]
@@ -2261,113 +2261,113 @@ Public Class Constants
         [GROUP_STATE] = [GroupState]
         [GROUP_PHONE] = [GroupPhone]
         [GROUP_EVENT_COORDINATOR_ID] = [GroupEventCoordinator]
-        [ReservationStatusType] = [ReservationStatus]
+        [ReservationStatusType] = 7335
         [ContactEmail] = [ContactEmailAddress]
         [ContactAddress] = [ContactAddress1]
-        [BookingStatusType] = [BookingStatus]
-        [BookingStatusDescription] = [BookingStatus]
-        [BookingStatusCode] = [BookingStatus]
-        [BookingStatusIsCancel] = [BookingStatus]
-        [BookingStatusIsCrossover] = [BookingStatus]
-        [BookingStatusIsDefault] = [BookingStatus]
-        [BookingStatusIsActive] = [BookingStatus]
-        [BookingStatusSortOrder] = [BookingStatus]
-        [BookingStatusDisplayOnWeb] = [BookingStatus]
-        [BookingStatusIsConflict] = [BookingStatus]
-        [BookingStatusIsTentative] = [BookingStatus]
-        [BookingStatusIsInfo] = [BookingStatus]
-        [BookingStatusIsWaitList] = [BookingStatus]
+        [BookingStatusType] = 7336
+        [BookingStatusDescription] = 7337
+        [BookingStatusCode] = 7338
+        [BookingStatusIsCancel] = 7339
+        [BookingStatusIsCrossover] = 7340
+        [BookingStatusIsDefault] = 7341
+        [BookingStatusIsActive] = 7342
+        [BookingStatusSortOrder] = 7343
+        [BookingStatusDisplayOnWeb] = 7344
+        [BookingStatusIsConflict] = 7345
+        [BookingStatusIsTentative] = 7346
+        [BookingStatusIsInfo] = 7347
+        [BookingStatusIsWaitList] = 7348
         [AreaName] = [Area]
         [RoomTeardown] = [RoomTeardownHours]
         [RoomDefaultSetup] = [RoomDefaultSetupType]
         [BuildingName] = [Building]
-        [BuildingSortOrder] = [Building]
-        [BuildingStatus] = [Building]
-        [BuildingCampus] = [Building]
-        [BuildingCampusCode] = [Building]
-        [BuildingIsResidential] = [Building]
-        [BuildingCapacity] = [Building]
+        [BuildingSortOrder] = 7349
+        [BuildingStatus] = 7350
+        [BuildingCampus] = 7351
+        [BuildingCampusCode] = 7352
+        [BuildingIsResidential] = 7353
+        [BuildingCapacity] = 7354
         [FloorName] = [Floor]
-        [FloorCode] = [Floor]
+        [FloorCode] = 7355
         [FloorDescription] = [Floor]
-        [FloorSortOrder] = [Floor]
+        [FloorSortOrder] = 7356
         [FloorID] = [Floor]
-        [FloorLevel] = [Floor]
-        [FloorDisplay] = [Floor]
-        [BuildingRegion] = [Building]
-        [AreaCode] = [Area]
-        [ReservationStatusFlag] = [ReservationStatus]
+        [FloorLevel] = 7357
+        [FloorDisplay] = 7358
+        [BuildingRegion] = 7359
+        [AreaCode] = 7360
+        [ReservationStatusFlag] = 7361
         [BookingDateStart] = [BookingDate]
-        [ServiceOrderCategoryGroup] = [ServiceOrderCategory]
-        [Service] = [ServiceOrderID]
-        [Build] = [Building]
-        [BookingDateRange] = [BookingDate]
+        [ServiceOrderCategoryGroup] = 7362
+        [Service] = 7363
+        [Build] = 7364
+        [BookingDateRange] = 7365
         [Booking] = [BookingID]
         [ServiceOrder] = [ServiceOrderID]
         [TransactionPaymentType_Description] = [TransactionPaymentType]
         [ReservationComment] = [ReservationCommentType]
         [ReservationEmail] = [ReservationEmailAddress]
         [WebUserName] = [WebUser]
-        [WebUserEmail] = [WebUser]
-        [WebUserPhone] = [WebUser]
-        [WebUserFax] = [WebUser]
-        [WebUserNetworkID] = [WebUser]
-        [WebUserAddress1] = [WebUser]
-        [WebUserAddress2] = [WebUser]
-        [WebUserCity] = [WebUser]
-        [WebUserState] = [WebUser]
-        [WebUserZipCode] = [WebUser]
-        [WebUserCountry] = [WebUser]
-        [WebUserExternalReference] = [WebUser]
-        [WebUserTimeZone] = [WebUser]
-        [WebUserIsActive] = [WebUser]
-        [WebUserDateAdded] = [WebUser]
-        [WebUserDateChanged] = [WebUser]
-        [WebUserLastLogin] = [WebUser]
-        [WebUserFirstName] = [WebUser]
-        [WebUserLastName] = [WebUser]
-        [WebUserTitle] = [WebUser]
-        [WebUserDepartmentName] = [WebUser]
-        [WebUserDepartmentCode] = [WebUser]
-        [WebUserDepartmentPhone] = [WebUser]
-        [WebUserDepartmentFax] = [WebUser]
-        [WebUserDepartmentEmail] = [WebUser]
-        [WebUserDepartmentAddress1] = [WebUser]
-        [WebUserDepartmentAddress2] = [WebUser]
-        [WebUserDepartmentCity] = [WebUser]
-        [WebUserDepartmentState] = [WebUser]
-        [WebUserDepartmentZipCode] = [WebUser]
-        [WebUserDepartmentCountry] = [WebUser]
-        [WebUserDepartmentExternalReference] = [WebUser]
-        [WebUserDepartmentNotes] = [WebUser]
-        [WebUserDepartmentIsActive] = [WebUser]
-        [WebUserTemplate] = [WebUser]
-        [WebUserTemplateDescription] = [WebUser]
-        [WebUserTemplateID] = [WebUser]
-        [WebUserTemplateIsActive] = [WebUser]
-        [WebUserTemplateDateAdded] = [WebUser]
-        [WebUserTemplateDateChanged] = [WebUser]
-        [WebUserTemplateNotes] = [WebUser]
-        [WebUserStatus] = [WebUser]
-        [RoomTypeCategory] = [RoomType]
-        [RoomTypeGroup] = [RoomType]
-        [BuildingFax] = [Building]
-        [BuildingDateAdded] = [Building]
-        [BuildingDateChanged] = [Building]
-        [BuildingIsActive] = [Building]
+        [WebUserEmail] = 7366
+        [WebUserPhone] = 7367
+        [WebUserFax] = 7368
+        [WebUserNetworkID] = 7369
+        [WebUserAddress1] = 7370
+        [WebUserAddress2] = 7371
+        [WebUserCity] = 7372
+        [WebUserState] = 7373
+        [WebUserZipCode] = 7374
+        [WebUserCountry] = 7375
+        [WebUserExternalReference] = 7376
+        [WebUserTimeZone] = 7377
+        [WebUserIsActive] = 7378
+        [WebUserDateAdded] = 7379
+        [WebUserDateChanged] = 7380
+        [WebUserLastLogin] = 7381
+        [WebUserFirstName] = 7382
+        [WebUserLastName] = 7383
+        [WebUserTitle] = 7384
+        [WebUserDepartmentName] = 7385
+        [WebUserDepartmentCode] = 7386
+        [WebUserDepartmentPhone] = 7387
+        [WebUserDepartmentFax] = 7388
+        [WebUserDepartmentEmail] = 7389
+        [WebUserDepartmentAddress1] = 7390
+        [WebUserDepartmentAddress2] = 7391
+        [WebUserDepartmentCity] = 7392
+        [WebUserDepartmentState] = 7393
+        [WebUserDepartmentZipCode] = 7394
+        [WebUserDepartmentCountry] = 7395
+        [WebUserDepartmentExternalReference] = 7396
+        [WebUserDepartmentNotes] = 7397
+        [WebUserDepartmentIsActive] = 7398
+        [WebUserTemplate] = 7399
+        [WebUserTemplateDescription] = 7400
+        [WebUserTemplateID] = 7401
+        [WebUserTemplateIsActive] = 7402
+        [WebUserTemplateDateAdded] = 7403
+        [WebUserTemplateDateChanged] = 7404
+        [WebUserTemplateNotes] = 7405
+        [WebUserStatus] = 7406
+        [RoomTypeCategory] = 7407
+        [RoomTypeGroup] = 7408
+        [BuildingFax] = 7409
+        [BuildingDateAdded] = 7410
+        [BuildingDateChanged] = 7411
+        [BuildingIsActive] = 7412
         [BuildingDisplayName] = [Building]
-        [FloorPlan] = [Floor]
-        [AreaType] = [Area]
-        [RoomTypeDescription] = [RoomType]
-        [WebUserUDF] = [WebUser]
-        [RoomFeatureQuantity] = [RoomFeature]
+        [FloorPlan] = 7413
+        [AreaType] = 7414
+        [RoomTypeDescription] = 7415
+        [WebUserUDF] = 7416
+        [RoomFeatureQuantity] = 7417
         [RoomFeatureDescription] = [RoomFeature]
-        [RoomFeatureNotes] = [RoomFeature]
-        [RoomFeatureIsActive] = [RoomFeature]
-        [RoomFeatureCode] = [RoomFeature]
-        [TransactionDateEnd] = [TransactionDate]
-        [TransactionDateStartTime] = [TransactionDate]
-        [GroupTypeOfGroup] = [GroupType]
+        [RoomFeatureNotes] = 7418
+        [RoomFeatureIsActive] = 7419
+        [RoomFeatureCode] = 7420
+        [TransactionDateEnd] = 7421
+        [TransactionDateStartTime] = 7422
+        [GroupTypeOfGroup] = 7423
         [CONTACT_TITLE] = [ContactTitle]
         [CONTACT_EMAIL] = [ContactEmailAddress]
         [CONTACT_PHONE] = [ContactPhone]
@@ -2378,13 +2378,13 @@ Public Class Constants
         [ResourceGroup] = [ResourceGrouping]
         [FirstBookingDate] = [FirstBooking]
         [LastBookingDate] = [LastBooking]
-        [WebUserAccessProfile_] = [WebUser]
-        [RoomFeatureCategory] = [RoomFeature]
-        [DepartmentRoomFeatures] = [Department]
-        [DepartmentAttributes] = [Department]
+        [WebUserAccessProfile_] = 7424
+        [RoomFeatureCategory] = 7425
+        [DepartmentRoomFeatures] = 7426
+        [DepartmentAttributes] = 7427
         [ReservationVIP] = [ReservationVIPEvent]
         [BookingChanged] = [BookingChangedBy]
-        [BuildingActive] = [Building]
+        [BuildingActive] = 7428
         [CalendarStyle] = [CalendarStyleID]
         [ReservationStatus_Name] = [ReservationStatus]
         [GroupTypes_Name] = [GroupType]
@@ -2404,7 +2404,7 @@ Public Class Constants
         ' Names the other parts use for these values.
         [RecursiveBooking] = 5
         [WorkOrders] = 6
-        [TransactionDetail] = 7
+        [TransactionDetail] = [Billing]
         [Employees] = 8
         [Locations] = 9
         [History] = 10
@@ -2414,9 +2414,9 @@ Public Class Constants
         [Archive] = 14
         [Vehicles] = 15
         [Request] = 16
-        [Statistics] = 17
+        [Statistics] = [Sales]
         [Usage] = 18
-        [Booking] = 19
+        [Booking] = [Reservation]
         [QuestionsAndAnswers] = 20
         [SearchMode] = 21
         [SchedulingObjects] = 22
@@ -2427,7 +2427,7 @@ Public Class Constants
         [Master] = 27
         [Reservations] = [Reservation]
         [BillingTransaction] = [Billing]
-        [AcademicCalendar] = [Academic]
+        [AcademicCalendar] = 28
         [AcademicCounts] = [Academic]
         [GroupBooking] = [Group]
         [AcademicActivity] = [Academic]
@@ -2453,30 +2453,30 @@ Public Class Constants
         IsNull
         IsNotNull
         ' Names the other parts use for these values.
-        [EqualTo] = 11
-        [Contains] = 12
-        [Equal_To] = 13
+        [EqualTo] = [Equals]
+        [Contains] = [Like]
+        [Equal_To] = [Equals]
         [range] = 14
         [all] = 15
-        [IsEquivalentTo] = 16
-        [IsEmpty] = 17
-        [IsNotEmpty] = 18
-        [DateBetween] = 19
-        [NotEqual] = 20
-        [Not_Equal_To] = 21
-        [IsSet] = 22
-        [IsNotSet] = 23
-        [DoesNotContain] = 24
+        [IsEquivalentTo] = [Equals]
+        [IsEmpty] = [IsNull]
+        [IsNotEmpty] = [IsNotNull]
+        [DateBetween] = [Between]
+        [NotEqual] = [DoesNotEqual]
+        [Not_Equal_To] = [DoesNotEqual]
+        [IsSet] = [IsNotNull]
+        [IsNotSet] = [IsNull]
+        [DoesNotContain] = [NotLike]
         [NotSet] = 25
-        [None] = 26
+        [None] = [NotSet]
         [EQUAL] = [Equals]
-        [LessThanEqual] = [LessThan]
-        [LessThanOrEqual] = [LessThan]
-        [GreaterThanOrEqual] = [GreaterThan]
-        [EqualsTemplateType] = [Equals]
-        [DoesNotEqualTemplateType] = [DoesNotEqual]
-        [GreaterThanEqualTo] = [GreaterThan]
-        [LessThanEqualTo] = [LessThan]
+        [LessThanEqual] = [LessThanOrEqualTo]
+        [LessThanOrEqual] = [LessThanOrEqualTo]
+        [GreaterThanOrEqual] = [GreaterThanOrEqualTo]
+        [EqualsTemplateType] = 26
+        [DoesNotEqualTemplateType] = 27
+        [GreaterThanEqualTo] = [GreaterThanOrEqualTo]
+        [LessThanEqualTo] = [LessThanOrEqualTo]
     End Enum
 
     Public Enum BrowseTableAcademic
@@ -2577,19 +2577,19 @@ Public Class Constants
         ' Names the other parts use for these values.
         [RoomOnlyBookingDetail] = 109
         [Occupancy] = 110
-        [Reservation] = 111
+        [Reservation] = [tblReservation]
         [TelleraRoomStandard] = 112
-        [Group] = 113
-        [Area] = 114
-        [Building] = 115
+        [Group] = [tblGroup]
+        [Area] = [tblArea]
+        [Building] = [tblBuilding]
         [EventType] = 116
         [Instructor] = 117
         [AcademicBooking] = 118
-        [Contact] = 119
+        [Contact] = [tblContact]
         [BookingStatus] = 120
-        [Course] = 121
+        [Course] = [tblCampusCourse]
         [TimeZone] = 122
-        [RoomFeature] = 123
+        [RoomFeature] = [tblRoomFeature]
         [tblCampusDates] = 124
         [tblCampusUnitUDF] = 125
         [tblCampusSubjectUDF] = 126
@@ -2598,9 +2598,9 @@ Public Class Constants
         [tblCampusSubjectCodeUDF] = 129
         [AcademicBuilding] = 130
         [AcademicArea] = 131
-        [Term] = 132
+        [Term] = [tblCampusTerm]
         [ReservationStatus] = 133
-        [ReservationSource] = 134
+        [ReservationSource] = [tblReservationSource]
         [BookingFlagType] = 135
         [Invoice] = 136
         [BookingStandardDetail] = 137
@@ -2628,12 +2628,12 @@ Public Class Constants
         [EventTypeCategory] = 159
         [AreaDetail] = 160
         [AreaManager] = 161
-        [Floor] = 162
+        [Floor] = [tblFloor]
         [BuildingAddress] = 163
         [Region] = 164
         [TimeZoneDetail] = 165
         [DaylightSaving] = 166
-        [SetupType] = 167
+        [SetupType] = [tblSetupType]
         [OrgStatus] = 168
         [PaidByLookup] = 169
         [Project] = 170
@@ -2643,7 +2643,7 @@ Public Class Constants
         [Account] = 174
         [ReservationFlagType] = 175
         [RoomPaidBy] = 176
-        [GroupType] = 177
+        [GroupType] = [tblGroupType]
         [UserDefinedFields] = 178
         [RoomUserDefinedFields] = 179
         [EventTypeUserDefinedFields] = 180
@@ -2662,22 +2662,22 @@ Public Class Constants
         [MealOrder] = 193
         [RoomConfigOptions] = 194
         [FeatureCategory] = 195
-        [CourseDates] = 196
-        [CourseDatesPreferencesExist] = 197
-        [CourseDatesPreferences] = 198
-        [CourseDatesPreferenceFeature] = 199
-        [CourseDatesRoom] = 200
-        [CourseDatesBuilding] = 201
-        [CourseDatesRoomType] = 202
-        [CourseDatesFinalExamRoom] = 203
-        [CourseDatesFinalExamBuilding] = 204
-        [CourseSubject] = 205
-        [CourseSubjectUnit] = 206
+        [CourseDates] = [tblCampusCourseDates]
+        [CourseDatesPreferencesExist] = [tblCampusCourseDatesPreferencesExist]
+        [CourseDatesPreferences] = [tblCampusCourseDatesPreference]
+        [CourseDatesPreferenceFeature] = [tblCampusCourseDatesPreferenceFeature]
+        [CourseDatesRoom] = [tblCampusCourseDatesRoom]
+        [CourseDatesBuilding] = [tblCampusCourseDatesBuilding]
+        [CourseDatesRoomType] = [tblCampusCourseDatesRoomType]
+        [CourseDatesFinalExamRoom] = [tblCampusCourseDatesFinalExamRoom]
+        [CourseDatesFinalExamBuilding] = [tblCampusCourseDatesFinalExamBuilding]
+        [CourseSubject] = [tblCampusCourseSubject]
+        [CourseSubjectUnit] = [tblCampusCourseUnitSubject]
         [Subject] = 207
         [SubjectDomain] = 208
-        [Domain] = 209
-        [CourseType] = 210
-        [Booking] = 211
+        [Domain] = [tblCampusDomain]
+        [CourseType] = [tblCampusCourseType]
+        [Booking] = [tblBooking]
         [BuildingView] = 212
         [AreaView] = 213
         [ServiceOrderResourceCategory] = 214
@@ -2692,14 +2692,14 @@ Public Class Constants
         [ServiceOrderResource] = 223
         [ServiceOrderResourceItem] = 224
         [Ol_ResourceItemValue] = 225
-        [ResourceAccount] = 226
-        [ResourceGrouping] = 227
+        [ResourceAccount] = [tblResourceAccount]
+        [ResourceGrouping] = [tblResourceGrouping]
         [BookingRoom] = 228
-        [RoomAccount] = 229
-        [RoomDefaultSetupType] = 230
+        [RoomAccount] = [tblRoomAccount]
+        [RoomDefaultSetupType] = [tblRoomDefaultSetupType]
         [RoomDefSetup] = 231
         [BookingServiceOrder] = 232
-        [ServiceOrderDetail] = 233
+        [ServiceOrderDetail] = [tblServiceOrderDetail]
         [BookingCancelReason] = 234
         [BuildingAlternateTimeZone] = 235
         [ReservationEventCoordinator] = 236
@@ -2721,20 +2721,20 @@ Public Class Constants
         [ReservationBillToContact] = 252
         [ReservationWebUser] = 253
         [ReservationCalendarStyle] = 254
-        [ReservationAttachment] = 255
-        [ReservationComment] = 256
-        [ReservationReminder] = 257
-        [BookingAttachment] = 258
-        [BookingComment] = 259
-        [BookingDrawing] = 260
-        [BookingReminder] = 261
-        [ServiceOrderComment] = 262
-        [ServiceOrderReminder] = 263
-        [ReservationReminderResponsibleUser] = 264
-        [BookingReminderResponsibleUser] = 265
-        [ServiceOrderReminderResponsibleUser] = 266
+        [ReservationAttachment] = [tblReservationAttachment]
+        [ReservationComment] = [tblReservationComment]
+        [ReservationReminder] = [tblReservationReminder]
+        [BookingAttachment] = [tblBookingAttachment]
+        [BookingComment] = [tblBookingComment]
+        [BookingDrawing] = [tblBookingDrawing]
+        [BookingReminder] = [tblBookingReminder]
+        [ServiceOrderComment] = [tblServiceOrderComment]
+        [ServiceOrderReminder] = [tblServiceOrderReminder]
+        [ReservationReminderResponsibleUser] = [tblReservationReminderResponsibleUser]
+        [BookingReminderResponsibleUser] = [tblBookingReminderResponsibleUser]
+        [ServiceOrderReminderResponsibleUser] = [tblServiceOrderReminderResponsibleUser]
         [ServiceOrderAttendeeCategory] = 267
-        [ReservationBillingReference] = 268
+        [ReservationBillingReference] = [tblReservationBillingReference]
         [ReservationPONum] = 269
         [tblCampusCourseDatesCrossList] = [tblCampusCourse]
         [tblCampusCourseDatesCrossListInherited] = [tblCampusCourse]
@@ -2764,23 +2764,23 @@ Public Class Constants
         ' Names the other parts use for these values.
         [BILL_LINE] = 17
         [BILL_LINE_INV] = 18
-        [btblTransaction] = 19
+        [btblTransaction] = [tblTransaction]
         [btblGeneralLedgerDistribution] = 20
-        [btblDepartment] = 21
-        [btblEventType] = 22
-        [btblGroup] = 23
-        [btblGroupType] = 24
-        [btblReservation] = 25
-        [btblRatePlan] = 26
-        [btblSalesCategory] = 27
-        [btblPaymentType] = 28
-        [btblSalesPerson] = 29
-        [btblBillToGroup] = 30
-        [btblBillToContact] = 31
-        [btblReservationGroup] = 32
-        [btblTransactionPaymentType] = 33
-        [btblReservationBillingReference] = 34
-        [btblReservationPONumber] = 35
+        [btblDepartment] = [tblDepartment]
+        [btblEventType] = [tblEventType]
+        [btblGroup] = [tblGroup]
+        [btblGroupType] = [tblGroupType]
+        [btblReservation] = [tblReservation]
+        [btblRatePlan] = [tblRatePlan]
+        [btblSalesCategory] = [tblSalesCategory]
+        [btblPaymentType] = [tblPaymentType]
+        [btblSalesPerson] = [tblSalesPerson]
+        [btblBillToGroup] = [tblBillToGroup]
+        [btblBillToContact] = [tblBillToContact]
+        [btblReservationGroup] = [tblReservationGroup]
+        [btblTransactionPaymentType] = [tblTransactionPaymentType]
+        [btblReservationBillingReference] = [tblReservationBillingReference]
+        [btblReservationPONumber] = [tblReservationPONumber]
         [BILL_HDR] = 36
         [BILL_DESCRIPTIVE] = 37
         [BILL_LINE_ADJ] = 38
@@ -2819,23 +2819,23 @@ Public Class Constants
         ' Names the other parts use for these values.
         [ADDR_OVER] = 17
         [DEFAULT_ADDRESS] = 18
-        [btblGroup] = 19
-        [btblContact] = 20
-        [btblGroupType] = 21
-        [btblEventCoordinator] = 22
-        [btblSalesCategory] = 23
-        [btblSalesPerson] = 24
-        [btblRatePlan] = 25
-        [btblPaymentType] = 26
-        [btblAccount] = 27
-        [btblUDF] = 28
-        [btblGroupComment] = 29
-        [btblGroupReminder] = 30
-        [btblGroupAttachment] = 31
-        [btblGroupAttachmentType] = 32
-        [btblGroupReminderResponsibleUser] = 33
-        [btblDefaultContact] = 34
-        [btblWebUserGroup] = 35
+        [btblGroup] = [tblGroup]
+        [btblContact] = [tblContact]
+        [btblGroupType] = [tblGroupType]
+        [btblEventCoordinator] = [tblEventCoordinator]
+        [btblSalesCategory] = [tblSalesCategory]
+        [btblSalesPerson] = [tblSalesperson]
+        [btblRatePlan] = [tblRatePlan]
+        [btblPaymentType] = [tblPaymentType]
+        [btblAccount] = [tblAccount]
+        [btblUDF] = [tblUserDefinedField]
+        [btblGroupComment] = [tblComment]
+        [btblGroupReminder] = [tblReminder]
+        [btblGroupAttachment] = [tblAttachment]
+        [btblGroupAttachmentType] = [tblAttachmentType]
+        [btblGroupReminderResponsibleUser] = [tblReminderResponsibleUser]
+        [btblDefaultContact] = [tblDefaultContact]
+        [btblWebUserGroup] = [tblWebUser]
         [BASIC] = 36
         [ADDRESSES] = 37
         [DESCRIPTIVE] = 38
@@ -2851,7 +2851,7 @@ Public Class Constants
         [PRIMARY_CONTACT] = 48
         [DEFAULT_COMMUNICATION] = 49
         [PARENT_GROUP] = 50
-        [tblGroupUDF] = [tblGroup]
+        [tblGroupUDF] = 51
     End Enum
 
     ''' <summary>
@@ -2927,27 +2927,27 @@ Public Class Constants
         tblReservationAttachmentType
         tblBookingAttachmentType
         ' Names the other parts use for these values.
-        [Reservation] = 66
-        [Room] = 67
-        [Group] = 68
-        [RoomType] = 69
-        [WebUser] = 70
-        [Building] = 71
-        [Booking] = 72
+        [Reservation] = [tblReservation]
+        [Room] = [tblRoom]
+        [Group] = [tblGroup]
+        [RoomType] = [tblRoomType]
+        [WebUser] = [tblWebUser]
+        [Building] = [tblBuilding]
+        [Booking] = [tblBooking]
         [GroupContact] = 73
         [tblOchAppointmentTypeUDF] = 74
         [Department] = 75
-        [Area] = 76
-        [ResourceItem] = 77
-        [ServiceOrder] = 78
+        [Area] = [tblArea]
+        [ResourceItem] = [tblResourceItem]
+        [ServiceOrder] = [tblServiceOrder]
         [tblCombinationRoom] = 79
-        [ReservationSource] = 80
+        [ReservationSource] = [tblReservationSource]
         [Template] = 81
-        [Floor] = 82
+        [Floor] = [tblFloor]
         [Contract] = 83
         [Payment] = 84
-        [PaymentType] = 85
-        [RoomFeature] = 86
+        [PaymentType] = [tblPaymentType]
+        [RoomFeature] = [tblRoomFeature]
         [RoomSetup] = 87
         [tblCalendarItem] = 88
         [BookingContact] = 89
@@ -2969,10 +2969,10 @@ Public Class Constants
         [FloorPlan] = 105
         [AreaType] = 106
         [AreaManager] = 107
-        [SetupType] = 108
-        [GroupType] = 109
+        [SetupType] = [tblSetupType]
+        [GroupType] = [tblGroupType]
         [BillingReference] = 110
-        [CancelReason] = 111
+        [CancelReason] = [tblCancelReason]
         [VipType] = 112
         [Terms] = 113
         [Currency] = 114
@@ -2999,60 +2999,60 @@ Public Class Constants
         [AreaBookView] = 135
         [CategoryParent] = 136
         [CategoryServeParent] = 137
-        [CategoryState] = 138
+        [CategoryState] = [tblCategoryState]
         [ContactParent] = 139
         [AlternateContactParent] = 140
         [EventTypeReservationParent] = 141
         [EventTypeBookingParent] = 142
         [GroupParent] = 143
         [GroupTypeParent] = 144
-        [Resource] = 145
+        [Resource] = [tblResource]
         [ServiceOrderItem] = 146
-        [ResourceAccount] = 147
-        [ResourceGrouping] = 148
-        [RoomAccount] = 149
-        [RoomDefaultSetupType] = 150
+        [ResourceAccount] = [tblResourceAccount]
+        [ResourceGrouping] = [tblResourceGrouping]
+        [RoomAccount] = [tblRoomAccount]
+        [RoomDefaultSetupType] = [tblRoomDefaultSetupType]
         [RoomDefSplit] = 151
-        [ServiceOrderDetail] = 152
-        [StatusReservation] = 153
-        [StatusBooking] = 154
+        [ServiceOrderDetail] = [tblServiceOrderDetail]
+        [StatusReservation] = [tblStatusReservation]
+        [StatusBooking] = [tblStatusBooking]
         [CancelReasonBooking] = 155
         [TimeZone] = 156
         [UserEventCoordinatorReservation] = 157
         [UserSalesPerson] = 158
         [TELLERAWebTemplates] = 159
-        [RatePlan] = 160
-        [SalesCategory] = 161
+        [RatePlan] = [tblRatePlan]
+        [SalesCategory] = [tblSalesCategory]
         [SetupTypeBooking] = 162
         [UDFReservation] = 163
         [ReservationUDFServiceOrder] = 164
         [UDFGroup] = 165
         [UDFRoom] = 166
         [UDFBuilding] = 167
-        [BillToGroup] = 168
-        [BillToContact] = 169
-        [CalendarStyle] = 170
-        [ReservationAttachment] = 171
-        [ReservationAttachmentType] = 172
-        [ReservationComment] = 173
-        [ReservationReminder] = 174
-        [BookingAttachment] = 175
-        [BookingAttachmentType] = 176
-        [BookingComment] = 177
-        [BookingDrawing] = 178
-        [BookingReminder] = 179
-        [ServiceOrderComment] = 180
-        [ServiceOrderReminder] = 181
-        [ReservationReminderResponsibleUser] = 182
-        [BookingReminderResponsibleUser] = 183
-        [ServiceOrderReminderResponsibleUser] = 184
+        [BillToGroup] = [tblBillToGroup]
+        [BillToContact] = [tblBillToContact]
+        [CalendarStyle] = [tblCalendarStyle]
+        [ReservationAttachment] = [tblReservationAttachment]
+        [ReservationAttachmentType] = [tblReservationAttachmentType]
+        [ReservationComment] = [tblReservationComment]
+        [ReservationReminder] = [tblReservationReminder]
+        [BookingAttachment] = [tblBookingAttachment]
+        [BookingAttachmentType] = [tblBookingAttachmentType]
+        [BookingComment] = [tblBookingComment]
+        [BookingDrawing] = [tblBookingDrawing]
+        [BookingReminder] = [tblBookingReminder]
+        [ServiceOrderComment] = [tblServiceOrderComment]
+        [ServiceOrderReminder] = [tblServiceOrderReminder]
+        [ReservationReminderResponsibleUser] = [tblReservationReminderResponsibleUser]
+        [BookingReminderResponsibleUser] = [tblBookingReminderResponsibleUser]
+        [ServiceOrderReminderResponsibleUser] = [tblServiceOrderReminderResponsibleUser]
         [AttendeeCategoryParent] = 185
-        [ReservationBillingReference] = 186
-        [ReservationPONumber] = 187
-        [tblServiceOrderUDF] = [tblServiceOrder]
-        [tblGroupBookingUDF] = [tblGroup]
-        [tblGroupReservationUDF] = [tblGroup]
-        [tblReservationUDF] = [tblReservation]
+        [ReservationBillingReference] = [tblReservationBillingReference]
+        [ReservationPONumber] = [tblReservationPONumber]
+        [tblServiceOrderUDF] = 186
+        [tblGroupBookingUDF] = 187
+        [tblGroupReservationUDF] = 188
+        [tblReservationUDF] = 189
     End Enum
 
     Public Enum BrowseType
@@ -3120,8 +3120,8 @@ Public Class Constants
         BuildingCode
         BuildingDescription
         ' Names the other parts use for these values.
-        [Code] = 2
-        [Description] = 3
+        [Code] = [BuildingCode]
+        [Description] = [BuildingDescription]
     End Enum
 
     Public Enum BuildingHoursValidation
@@ -3135,24 +3135,24 @@ Public Class Constants
         Areas
         ' Names the other parts use for these values.
         [All] = 3
-        [ViewList] = 4
+        [ViewList] = [Views]
         [DefaultBuilding] = 5
         [None] = 6
-        [AllBuildings] = 7
+        [AllBuildings] = [Buildings]
         [ID] = 8
-        [ByBuilding] = 9
+        [ByBuilding] = [Buildings]
         [OnlyBooked] = 10
         [Campus] = 11
         [ByBuildingSelected] = 12
         [Standard] = 13
-        [ByArea] = 14
-        [ByView] = 15
+        [ByArea] = [Areas]
+        [ByView] = [Views]
         [Full] = 16
         [HideBuilding] = 17
         [ShowArea] = 18
-        [AreaView] = 19
-        [BuildingView] = 20
-        [BuildingList] = 21
+        [AreaView] = [Areas]
+        [BuildingView] = [Buildings]
+        [BuildingList] = [Buildings]
         [Single] = 22
         [BasedOnPreference] = 23
         [ListAll] = 24
@@ -3164,8 +3164,8 @@ Public Class Constants
         [Regular] = 30
         [Room] = 31
         [AllLevels] = 32
-        [ViewView] = 33
-        [AreaList] = 34
+        [ViewView] = [Views]
+        [AreaList] = [Areas]
         [DisplayingAll] = 35
         [ActiveAll] = 36
         [Building] = [Buildings]
@@ -3199,18 +3199,18 @@ Public Class Constants
         ReservationEventName
         ReservationID
         ' Names the other parts use for these values.
-        [TimeEventStart] = 11
-        [Room] = 12
-        [TimeEventEnd] = 13
-        [EventName] = 14
-        [Coordinator] = 15
-        [TimeSetupStart] = 16
-        [TimeTeardownEnd] = 17
-        [TimeBookingStart] = 18
-        [TimeBookingEnd] = 19
-        [ReservedStartTime] = 20
-        [ReservedEndTime] = 21
-        [Event] = [EventStartTime]
+        [TimeEventStart] = [EventStartTime]
+        [Room] = [Location]
+        [TimeEventEnd] = [EventEndTime]
+        [EventName] = [BookingEventName]
+        [Coordinator] = [EventCoordinator]
+        [TimeSetupStart] = [BookingStartTime]
+        [TimeTeardownEnd] = [BookingEndTime]
+        [TimeBookingStart] = [BookingStartTime]
+        [TimeBookingEnd] = [BookingEndTime]
+        [ReservedStartTime] = [BookingStartTime]
+        [ReservedEndTime] = [BookingEndTime]
+        [Event] = [Group]
         [GroupName] = [Group]
         [EventCoordinatorInitials] = [EventCoordinator]
     End Enum
@@ -3229,7 +3229,7 @@ Public Class Constants
         Changed
         CapacityViolation
         ' Names the other parts use for these values.
-        [Added] = 5
+        [Added] = [NewCourse]
         [SizeChange] = 6
         [AllChanges] = 7
         [NonCapacityChange] = 8
@@ -3242,7 +3242,7 @@ Public Class Constants
         [ReviewCourse] = 15
         [DateBoth] = 16
         [DateEditStartEndTime] = 17
-        [DateAdd] = 18
+        [DateAdd] = [NewCourseDates]
         [RelaxRoomCapacityExceedsViolation] = 19
         [Removed] = 20
         [Dropped] = 21
@@ -3266,7 +3266,7 @@ Public Class Constants
         [Tentative] = 4
         [Confirmed] = 5
         [Cancelled] = 6
-        [ReadyToBePublished] = 7
+        [ReadyToBePublished] = [ReadyForPublish]
     End Enum
 
     ''' <summary>
@@ -3282,13 +3282,13 @@ Public Class Constants
         Friday
         Saturday
         ' Names the other parts use for these values.
-        [DayOfWeek_Sunday] = 7
-        [DayOfWeek_Monday] = 8
-        [DayOfWeek_Tuesday] = 9
-        [DayOfWeek_Wednesday] = 10
-        [DayOfWeek_Thursday] = 11
-        [DayOfWeek_Friday] = 12
-        [DayOfWeek_Saturday] = 13
+        [DayOfWeek_Sunday] = [Sunday]
+        [DayOfWeek_Monday] = [Monday]
+        [DayOfWeek_Tuesday] = [Tuesday]
+        [DayOfWeek_Wednesday] = [Wednesday]
+        [DayOfWeek_Thursday] = [Thursday]
+        [DayOfWeek_Friday] = [Friday]
+        [DayOfWeek_Saturday] = [Saturday]
     End Enum
 
     Public Enum CampusDomainTermProcess
@@ -3301,33 +3301,33 @@ Public Class Constants
         Preferred
         Required
         ' Names the other parts use for these values.
-        [Selected] = 3
-        [Unselected] = 4
-        [NotSelected] = 5
-        [Available] = 6
-        [eUnchecked] = 7
+        [Selected] = [Preferred]
+        [Unselected] = [DoNotUse]
+        [NotSelected] = [DoNotUse]
+        [Available] = [Preferred]
+        [eUnchecked] = [DoNotUse]
     End Enum
 
     Public Enum CampusFirstDayOfWeek
         Sunday
         Monday
         ' Names the other parts use for these values.
-        [FirstDayOfWeek_Monday] = 2
+        [FirstDayOfWeek_Monday] = [Monday]
     End Enum
 
     Public Enum CampusLocationDisplay
         BuildingCodeRoomCode
         BuildingDescriptionRoomCode
         ' Names the other parts use for these values.
-        [Code] = 2
-        [LongDescription] = 3
+        [Code] = [BuildingCodeRoomCode]
+        [LongDescription] = [BuildingDescriptionRoomCode]
     End Enum
 
     Public Enum CampusNotificationMode
         BumpedOnly
         All
         ' Names the other parts use for these values.
-        [CreateAndBump] = 2
+        [CreateAndBump] = [All]
     End Enum
 
     Public Enum CampusParentType
@@ -3366,19 +3366,19 @@ Public Class Constants
         [Area] = 26
         [Module_Set] = 27
         [Module] = 28
-        [SecondBuilding] = 29
-        [ThirdBuilding] = 30
-        [SecondRoom] = 31
-        [ThirdRoom] = 32
-        [FavoriteBuilding] = 33
-        [AvoidBuilding] = 34
-        [FavoriteRoom] = 35
-        [AvoidRoom] = 36
-        [BuildingAvoided] = [Building]
+        [SecondBuilding] = [Building2]
+        [ThirdBuilding] = [Building3]
+        [SecondRoom] = [Room2]
+        [ThirdRoom] = [Room3]
+        [FavoriteBuilding] = [Building]
+        [AvoidBuilding] = [BuildingAvoided]
+        [FavoriteRoom] = [Room]
+        [AvoidRoom] = [RoomAvoided]
+        [BuildingAvoided] = 37
         [BuildingPreferred] = [Building]
         [RoomPreferred] = [Room]
-        [RoomAvoided] = [Room]
-        [Room_Type] = [Room]
+        [RoomAvoided] = 38
+        [Room_Type] = [RoomType]
         [BuildingView] = [Building]
         [Room_Set] = [Room]
         [Room_Pool] = [Room]
@@ -3391,7 +3391,7 @@ Public Class Constants
         Cancelled
         ChangeNotMadeInSIS
         ' Names the other parts use for these values.
-        [Added] = 5
+        [Added] = [New]
         [CampusApprovedCancelled] = 6
         [CampusApprovedNotLoaded] = 7
         [Active] = 8
@@ -3401,18 +3401,18 @@ Public Class Constants
         [Missed] = 12
         [Pending] = 13
         [ReadyToSubmit] = 14
-        [NewlyAdded] = 15
-        [ModifiedLocally] = 16
+        [NewlyAdded] = [New]
+        [ModifiedLocally] = [Edited]
         [HaveChangesFromVirtualDatabase] = 17
         [None] = 18
         [Inactive] = 19
-        [Updated] = 20
-        [CreateNew] = 21
+        [Updated] = [Edited]
+        [CreateNew] = [New]
         [CourseSpaces_CourseSpaces_New] = 22
-        [NoChange] = 23
+        [NoChange] = [Unchanged]
         [SetupMode] = 24
         [NeedsUpdate] = 25
-        [New0] = 26
+        [New0] = [New]
         [New1] = 27
     End Enum
 
@@ -3453,14 +3453,14 @@ Public Class Constants
         [CompletedPPA] = 20
         [Closed] = 21
         [Added] = 22
-        [Synced] = 23
+        [Synced] = [Synchronized]
         [SyncedInTELLERA] = 24
         [Reimport] = 25
         [SIS_Only] = 26
         [DeleteFromSIS] = 27
         [NewEntry] = 28
         [NotSynchronizedUnsync] = 29
-        [AllNotSync] = 30
+        [AllNotSync] = [AllUnsychronized]
         [Warning] = 31
         [FlagUnsync] = 32
         [NewImport] = 33
@@ -3469,9 +3469,9 @@ Public Class Constants
         [ReadyforUnsync] = 36
         [NewCampus] = 37
         [Active] = 38
-        [AnyNotSynchronized] = 39
-        [New0] = 40
-        [New1] = 41
+        [AnyNotSynchronized] = [AllUnsychronized]
+        [New0] = [New]
+        [New1] = [NewAutoMatched]
         [Modified] = 42
         [Unsynchronized] = [Unsync]
         [DoNotim] = [DoNotImport]
@@ -3484,10 +3484,10 @@ Public Class Constants
         Domain
         Unit
         ' Names the other parts use for these values.
-        [AcademicUnit] = 2
-        [Campus_Domain] = 3
-        [District] = 4
-        [Department] = 5
+        [AcademicUnit] = [Unit]
+        [Campus_Domain] = [Domain]
+        [District] = [Domain]
+        [Department] = [Unit]
     End Enum
 
     Public Enum CampusWeightType
@@ -3510,11 +3510,11 @@ Public Class Constants
         GroupNotificationRule
         ' Names the other parts use for these values.
         [Resource] = 4
-        [Room] = 5
-        [tblBuilding] = 6
+        [Room] = [Building]
+        [tblBuilding] = [Building]
         [NotificationGroupRule] = [GroupNotificationRule]
         ' Names the other parts use for these values.
-        [Default] = 7
+        [Default] = [Building]
     End Enum
 
     Public Enum CategoryType
@@ -3531,11 +3531,11 @@ Public Class Constants
         [Miscellaneous] = 10
         [Equipment] = 11
         [None] = 12
-        [Activity] = 13
+        [Activity] = [Activities]
         [Furniture] = 14
-        [Reservation] = 15
+        [Reservation] = [ResourcesWithoutServiceOrders]
         [Food] = 16
-        [RentalServiceOrder] = 17
+        [RentalServiceOrder] = [ResourcesWithServiceOrders]
         [AVITServices] = 18
         [CheckInItem] = 19
         [CheckOutItem] = 20
@@ -3594,23 +3594,23 @@ Public Class Constants
         [NotSet] = 73
         [HousingEvent] = 74
         [Guest] = 75
-        [ATT] = 76
+        [ATT] = [Attendees]
         [DIS] = 77
-        [ActivityAttendees] = 78
-        [ActionItems] = 79
-        [Rooms] = 80
+        [ActivityAttendees] = [Activities]
+        [ActionItems] = [Notes]
+        [Rooms] = [RoomCharge]
         [Employee] = 81
         [Undefined] = 82
         [AttendeeRegistration] = 83
-        [CalendarType] = 84
-        [ResourceOrderGroup] = 85
+        [CalendarType] = [Catering]
+        [ResourceOrderGroup] = [ResourcesWithServiceOrders]
         [Attendee] = [Attendees]
         [Note] = [Notes]
         [Resource] = [ResourcesWithoutServiceOrders]
         [Room] = [RoomCharge]
         [CateringOrder] = [Catering]
         ' Names the other parts use for these values.
-        [NOT] = 86
+        [NOT] = [Notes]
     End Enum
 
     Public Enum ChangeType
@@ -3649,7 +3649,7 @@ Public Class Constants
         ' Names the other parts use for these values.
         [Arrow] = 6
         [sphere] = 7
-        [Dot] = 8
+        [Dot] = [Point]
         [Circles] = [Circle]
     End Enum
 
@@ -3667,13 +3667,13 @@ Public Class Constants
         Area2D
         Area3D
         ' Names the other parts use for these values.
-        [Bar] = 12
+        [Bar] = [Bar2D]
         [StackedBar] = 13
         [StackedLine] = 14
         [VBar] = 15
-        [Pie] = 16
+        [Pie] = [Pie2D]
         [Funnel] = 17
-        [Doughnut] = 18
+        [Doughnut] = [Donut2D]
         [ColorizedArea] = 19
         [Line] = [Line2D]
     End Enum
@@ -3704,8 +3704,8 @@ Public Class Constants
         Automatic
         Startup
         ' Names the other parts use for these values.
-        [NoDisplay] = 3
-        [None] = 4
+        [NoDisplay] = [Never]
+        [None] = [Never]
         [DisplayOnlyOnReminder] = 5
         [HideCheck] = 6
         [Manual] = 7
@@ -3724,21 +3724,21 @@ Public Class Constants
         LastQuarter
         [LastYear]
         ' Names the other parts use for these values.
-        [Monthly] = 9
-        [Specific] = 10
+        [Monthly] = [ThisMonth]
+        [Specific] = [Custom]
         [ChooseFromDatesList] = 11
-        [Quarterly] = 12
-        [Yearly] = 13
-        [SelectedDates] = 14
+        [Quarterly] = [ThisQuarter]
+        [Yearly] = [ThisYear]
+        [SelectedDates] = [Custom]
         [Snapshot] = 15
-        [PreviousMonth] = 16
-        [PreviousQuarter] = 17
-        [PreviousYear] = 18
-        [QuarterToDate] = 19
-        [YearToDate] = 20
-        [UserSpecified] = 21
-        [Current_Quarter] = 22
-        [Current_Year] = 23
+        [PreviousMonth] = [LastMonth]
+        [PreviousQuarter] = [LastQuarter]
+        [PreviousYear] = [LastYear]
+        [QuarterToDate] = [ThisQuarterToDate]
+        [YearToDate] = [ThisYearToDate]
+        [UserSpecified] = [Custom]
+        [Current_Quarter] = [ThisQuarterToDate]
+        [Current_Year] = [ThisYearToDate]
         [Last_Month] = [LastMonth]
         [Last_Quarter] = [LastQuarter]
         [Last_Year] = [LastYear]
@@ -3750,8 +3750,8 @@ Public Class Constants
         SetupCount
         EstimatedCount
         ' Names the other parts use for these values.
-        [Count] = 4
-        [OneTotal] = 5
+        [Count] = [One]
+        [OneTotal] = [One]
         [Setup] = [SetupCount]
         [Estimated] = [EstimatedCount]
     End Enum
@@ -3761,7 +3761,7 @@ Public Class Constants
         EventTime
         ReservedTime
         ' Names the other parts use for these values.
-        [Booking] = 3
+        [Booking] = [ReservedTime]
         [Event] = [EventTime]
     End Enum
 
@@ -3785,30 +3785,30 @@ Public Class Constants
         ReservationEstimatedCount
         ReservationActualCount
         ' Names the other parts use for these values.
-        [ActualAttendance] = 18
-        [Attendance] = 19
-        [AlternatePhone] = 20
-        [AlternateFax] = 21
-        [OrderingContactEmail] = 22
-        [Name] = 23
-        [TELLERAReservationID] = 24
-        [BillRef] = 25
-        [Status] = 26
-        [ReservationType] = 27
-        [EstimatedAttendance] = 28
-        [ConfirmationStatus] = 29
-        [AlternateContact] = 30
-        [AlternateEmail] = 31
-        [EstimatedCount] = 32
-        [AttendanceCount] = 33
-        [SecondContact] = 34
-        [SecondContactEmailAddress] = 35
-        [SecondContactFax] = 36
-        [SecondContactPhone] = 37
-        [GeneralLedgerCode] = 38
-        [ReservationNumber] = 39
-        [EventActualAttendance] = 40
-        [EventEstimatedAttendance] = 41
+        [ActualAttendance] = [ReservationActualCount]
+        [Attendance] = [ReservationEstimatedCount]
+        [AlternatePhone] = [AltPhone]
+        [AlternateFax] = [AltFax]
+        [OrderingContactEmail] = [EmailAddress]
+        [Name] = [EventName]
+        [TELLERAReservationID] = [ReservationID]
+        [BillRef] = [BillingReference]
+        [Status] = [ReservationStatus]
+        [ReservationType] = [SalesCategory]
+        [EstimatedAttendance] = [ReservationEstimatedCount]
+        [ConfirmationStatus] = [ReservationStatus]
+        [AlternateContact] = [AltContact]
+        [AlternateEmail] = [AltEmailAddress]
+        [EstimatedCount] = [ReservationEstimatedCount]
+        [AttendanceCount] = [ReservationActualCount]
+        [SecondContact] = [AltContact]
+        [SecondContactEmailAddress] = [AltEmailAddress]
+        [SecondContactFax] = [AltFax]
+        [SecondContactPhone] = [AltPhone]
+        [GeneralLedgerCode] = [BillingReference]
+        [ReservationNumber] = [ReservationID]
+        [EventActualAttendance] = [ReservationActualCount]
+        [EventEstimatedAttendance] = [ReservationEstimatedCount]
         [AltEmail] = [AltEmailAddress]
     End Enum
 
@@ -3892,7 +3892,7 @@ Public Class Constants
         OutlookGlobalAddressList
         OutlookAddressBook
         ' Names the other parts use for these values.
-        [GlobalAddressList] = 4
+        [GlobalAddressList] = [OutlookGlobalAddressList]
         [Groups] = [Group]
         [Contacts] = [Contact]
     End Enum
@@ -3902,7 +3902,7 @@ Public Class Constants
         PlainText
         ' Names the other parts use for these values.
         [RichText] = 2
-        [Text] = 3
+        [Text] = [PlainText]
     End Enum
 
     Public Enum EmailFrom
@@ -3922,13 +3922,13 @@ Public Class Constants
         Gmail
         ' Names the other parts use for these values.
         [Global] = 5
-        [MAPI] = 6
+        [MAPI] = [OutlookOnly]
         [ExchangeServer] = 7
         [None] = 8
         [ExchangeOAuth] = 9
-        [Standard] = 10
+        [Standard] = [OutlookOnly]
         [StandardSecure] = 11
-        [Notes] = 12
+        [Notes] = [LotusNotes]
         [GmailSMTP] = [Gmail]
         [GmailOAuthSettings] = [Gmail]
     End Enum
@@ -3956,7 +3956,7 @@ Public Class Constants
         NoShowNotificationRule
         ' Names the other parts use for these values.
         [CheckInNotificationRule] = 4
-        [Web] = 5
+        [Web] = [WebTemplate]
         [NoShowNotification] = [NoShowNotificationRule]
         [Notification] = [NotificationRule]
     End Enum
@@ -3976,12 +3976,12 @@ Public Class Constants
         ByCategory
         ' Names the other parts use for these values.
         [ServiceOrders] = 6
-        [Status] = 7
-        [EventType] = 8
-        [GroupType] = 9
-        [RoomType] = 10
-        [ReservationSource] = 11
-        [Category] = 12
+        [Status] = [ByStatus]
+        [EventType] = [ByEventType]
+        [GroupType] = [ByGroupType]
+        [RoomType] = [ByRoomType]
+        [ReservationSource] = [ByReservationSource]
+        [Category] = [ByCategory]
     End Enum
 
     Public Enum ExportType
@@ -3992,7 +3992,7 @@ Public Class Constants
         [TEXT]
         [TIFF]
         ' Names the other parts use for these values.
-        [TXT] = 6
+        [TXT] = [TEXT]
     End Enum
 
     Public Enum FeatureParent
@@ -4033,7 +4033,7 @@ Public Class Constants
         PONumbers
         WebUsers
         ' Names the other parts use for these values.
-        [GroupBrowseSpecial] = 13
+        [GroupBrowseSpecial] = [Groups]
         [AccountNumber] = 14
         [AccountName] = 15
         [EventName] = 16
@@ -4041,17 +4041,17 @@ Public Class Constants
         [ClosedBy] = 18
         [Preference] = 19
         [GroupID] = 20
-        [UserGroups] = 21
-        [UDF] = 22
-        [ServiceOrderList] = 23
-        [EventTransactions] = 24
-        [EventPONumbers] = 25
+        [UserGroups] = [Groups]
+        [UDF] = [UserDefinedFields]
+        [ServiceOrderList] = [Reservations]
+        [EventTransactions] = [BillingReferences]
+        [EventPONumbers] = [PONumbers]
         [EventPayments] = 26
-        [GroupProperites] = 27
-        [ContactBrowseSpecial] = 28
+        [GroupProperites] = [Properties]
+        [ContactBrowseSpecial] = [GroupsContacts]
         [None] = 29
         [NotSet] = 30
-        [User] = [UserDefinedFields]
+        [User] = [Groups]
         [Reminder] = [Reminders]
         [Comment] = [Comments]
         [Attachment] = [Attachments]
@@ -4101,7 +4101,7 @@ Public Class Constants
         NoShow
         ' Names the other parts use for these values.
         [GracePeriod] = 2
-        [GroupRuleMode] = 3
+        [GroupRuleMode] = [Standard]
         [Confirmation] = 4
         [NoShowNotification] = [NoShow]
     End Enum
@@ -4111,12 +4111,12 @@ Public Class Constants
         International
         LongFormat
         ' Names the other parts use for these values.
-        [German] = 3
-        [YYYY_MM_DD] = 4
-        [DD_MMM_YYYY] = 5
-        [gdDefault] = 6
-        [gdSimple] = 7
-        [gdMedium] = 8
+        [German] = [ShortFormat]
+        [YYYY_MM_DD] = [International]
+        [DD_MMM_YYYY] = [LongFormat]
+        [gdDefault] = [ShortFormat]
+        [gdSimple] = [International]
+        [gdMedium] = [LongFormat]
     End Enum
 
     Public Enum GroupParentType
@@ -4200,7 +4200,7 @@ Public Class Constants
         Unassigned
         DoNotImport
         ' Names the other parts use for these values.
-        [Ignore] = 4
+        [Ignore] = [DoNotImport]
     End Enum
 
     Public Enum ImportFormatType
@@ -4212,13 +4212,13 @@ Public Class Constants
         FinalExamTemplates
         Attendees
         ' Names the other parts use for these values.
-        [FinalExamScheduleTemplate] = 7
+        [FinalExamScheduleTemplate] = [FinalExamTemplates]
         [NavDetailListData] = 8
         [HousekeepingItem] = 9
         [Entree] = 10
         [CTSchedule] = 11
-        [Booking] = 12
-        [AttendeeVisitor] = 13
+        [Booking] = [Reservations]
+        [AttendeeVisitor] = [Attendees]
         [ReservationSession] = [Reservations]
         [Room] = [Rooms]
         [Group] = [Groups]
@@ -4268,10 +4268,10 @@ Public Class Constants
         ' Names the other parts use for these values.
         [InvoiceFormat] = 6
         [Standard] = 7
-        [ByPaidReservation] = 8
-        [ByUnpaidReservation] = 9
-        [ByPaidInvoice] = 10
-        [ByUnpaidInvoice] = 11
+        [ByPaidReservation] = [ByReservationPaid]
+        [ByUnpaidReservation] = [ByReservationUnPaid]
+        [ByPaidInvoice] = [ByInvoicePaid]
+        [ByUnpaidInvoice] = [ByInvoiceUnpaid]
         [BookingInvoiceNumberEvent] = 12
         [PaidBookingInvoiceNumberEvent] = 13
         [UnpaidBookingInvoiceNumberEvent] = 14
@@ -4309,41 +4309,41 @@ Public Class Constants
         [PaymentTypeSingular]
         [PaymentTypePlural]
         ' Names the other parts use for these values.
-        [Unit] = 25
-        [GroupTitlePlural] = 26
-        [AcademicUnitTitlePlural] = 27
-        [Category] = 28
+        [Unit] = [AcademicUnitPlural]
+        [GroupTitlePlural] = [GroupPlural]
+        [AcademicUnitTitlePlural] = [AcademicUnitPlural]
+        [Category] = [SalesCategoryPlural]
         [SingularLower] = 29
-        [RoomTitleSingular] = 30
-        [RoomTitlePlural] = 31
-        [BuildingTitleSingular] = 32
-        [BuildingTitlePlural] = 33
-        [BillingReferenceTitle] = 34
-        [BillingReferenceTitlePlural] = 35
-        [GroupTitleSingular] = 36
-        [SalesCategoryTitleSingular] = 37
-        [SalesCategoryTitlePlural] = 38
-        [AreaTitlePlural] = 39
-        [AreaTitleSingular] = 40
-        [AcademicUnitTitleSingular] = 41
-        [SubjectTitlePlural] = 42
-        [DomainTitleSingular] = 43
-        [DomainTitlePlural] = 44
-        [PaymentTypeTitleSingular] = 45
-        [PaymentTypeTitlePlural] = 46
+        [RoomTitleSingular] = [RoomSingular]
+        [RoomTitlePlural] = [RoomPlural]
+        [BuildingTitleSingular] = [BuildingSingular]
+        [BuildingTitlePlural] = [BuildingPlural]
+        [BillingReferenceTitle] = [BillingReferenceSingular]
+        [BillingReferenceTitlePlural] = [BillingReferencePlural]
+        [GroupTitleSingular] = [GroupSingular]
+        [SalesCategoryTitleSingular] = [SalesCategorySingular]
+        [SalesCategoryTitlePlural] = [SalesCategoryPlural]
+        [AreaTitlePlural] = [AreaPlural]
+        [AreaTitleSingular] = [AreaSingular]
+        [AcademicUnitTitleSingular] = [AcademicUnitSingular]
+        [SubjectTitlePlural] = [SubjectPlural]
+        [DomainTitleSingular] = [DomainSingular]
+        [DomainTitlePlural] = [DomainPlural]
+        [PaymentTypeTitleSingular] = [PaymentTypeSingular]
+        [PaymentTypeTitlePlural] = [PaymentTypePlural]
         [Room] = [RoomSingular]
         [Group] = [GroupSingular]
-        [Groups] = [GroupSingular]
-        [Rooms] = [RoomSingular]
-        [Buildings] = [BuildingSingular]
-        [BillingReferences] = [BillingReferenceSingular]
+        [Groups] = [GroupPlural]
+        [Rooms] = [RoomPlural]
+        [Buildings] = [BuildingPlural]
+        [BillingReferences] = [BillingReferencePlural]
         [BillingReference] = [BillingReferenceSingular]
         [Building] = [BuildingSingular]
         [Area] = [AreaSingular]
         [PaymentType] = [PaymentTypeSingular]
         [Subject] = [SubjectSingular]
         [Domain] = [DomainSingular]
-        [PONumberTitlePlural] = [PONumber]
+        [PONumberTitlePlural] = [PONumberPlural]
         [ExternalReferenceTitle] = [ExternalReference]
     End Enum
 
@@ -4354,18 +4354,18 @@ Public Class Constants
         RemoveAll
         ' Names the other parts use for these values.
         [Add] = 4
-        [All] = 5
-        [RemoveSource] = 6
-        [AddItem] = 7
-        [RemoveItem] = 8
-        [Selected] = 9
-        [ActionSelect] = 10
-        [ActionUnSelect] = 11
-        [ActionUnSelectAll] = 12
-        [RemoveFromSelected] = 13
+        [All] = [AddAll]
+        [RemoveSource] = [RemoveSelected]
+        [AddItem] = [AddSelected]
+        [RemoveItem] = [RemoveSelected]
+        [Selected] = [AddSelected]
+        [ActionSelect] = [AddSelected]
+        [ActionUnSelect] = [RemoveSelected]
+        [ActionUnSelectAll] = [RemoveAll]
+        [RemoveFromSelected] = [RemoveSelected]
         [Right] = 14
         [Left] = 15
-        [Remove] = [RemoveSelected]
+        [Remove] = 16
         [RemoveAllOverride] = [RemoveAll]
     End Enum
 
@@ -4381,11 +4381,11 @@ Public Class Constants
         ViewOnly = 2
         Secondary = 2
         ' Names the other parts use for these values.
-        [NotSelected] = 3
-        [Primary] = 4
-        [None] = 5
-        [ListTypeAvailable] = 6
-        [ListTypeSelected] = 7
+        [NotSelected] = [Available]
+        [Primary] = [Selected]
+        [None] = [Available]
+        [ListTypeAvailable] = [Available]
+        [ListTypeSelected] = [Selected]
         [Double] = 8
         [Regular] = 9
         [Selected2] = [Selected]
@@ -4408,8 +4408,8 @@ Public Class Constants
         OpenItem
         ExpandFolder
         ' Names the other parts use for these values.
-        [OpensTheItem] = 2
-        [ExpandsFolder] = 3
+        [OpensTheItem] = [OpenItem]
+        [ExpandsFolder] = [ExpandFolder]
         [ReservationsOnly] = 4
     End Enum
 
@@ -4486,7 +4486,7 @@ Public Class Constants
         PONumberAllocations
         WebRequestDetail
         ' Names the other parts use for these values.
-        [ServiceOrderList] = 17
+        [ServiceOrderList] = [ServiceOrders]
         [EventList] = 18
         [Building] = 19
         [Notification] = 20
@@ -4498,10 +4498,10 @@ Public Class Constants
         [ContactUs] = 26
         [Event] = 27
         [Contract] = 28
-        [BookingList] = 29
-        [UDF] = 30
-        [ChangeHistory] = 31
-        [EventTransactions] = 32
+        [BookingList] = [Bookings]
+        [UDF] = [UserDefinedFields]
+        [ChangeHistory] = [History]
+        [EventTransactions] = [Transactions]
         [BillingReferences] = 33
         [BillingReferencesWithDetails] = 34
         [WebRequests] = 35
@@ -4534,8 +4534,8 @@ Public Class Constants
         PrintPreview
         Print
         ' Names the other parts use for these values.
-        [Prompt] = 4
-        [Preview] = 5
+        [Prompt] = [AlwaysPrompt]
+        [Preview] = [PrintPreview]
     End Enum
 
     Public Enum NotificationRuleBookingTime
@@ -4562,13 +4562,13 @@ Public Class Constants
         [Group] = 9
         [Bookings] = 10
         [Application] = 11
-        [VirtualTELLERA] = 12
+        [VirtualTELLERA] = [Web]
         [Undefined] = 13
         [ReservationWizard] = 14
         [Navigator] = 15
-        [PC_Client] = 16
-        [Web_Client] = 17
-        [TELLERAClient] = 18
+        [PC_Client] = [Client]
+        [Web_Client] = [Web]
+        [TELLERAClient] = [Client]
         [EventsDiaryNavToolsChangeDateTime] = 19
     End Enum
 
@@ -4583,12 +4583,12 @@ Public Class Constants
         ' Names the other parts use for these values.
         [None] = 7
         [Deleted] = 8
-        [DateTimeChange] = 9
-        [RoomChange] = 10
-        [StatusChange] = 11
-        [DateTimeChanges] = 12
-        [ResourceChanges] = 13
-        [StatusChanges] = 14
+        [DateTimeChange] = [BookingDateTimeChange]
+        [RoomChange] = [BookingRoomChange]
+        [StatusChange] = [BookingStatusChange]
+        [DateTimeChanges] = [BookingDateTimeChange]
+        [ResourceChanges] = [BookingRoomChange]
+        [StatusChanges] = [BookingStatusChange]
         [ServiceOrderChanges] = [ServiceOrderChange]
         [ServiceOrderDeletion] = [ServiceOrderDeletionCancellation]
         [BookingDateTimeChanges] = [BookingDateTimeChange]
@@ -4609,34 +4609,34 @@ Public Class Constants
         [AttendanceChangeRequest] = 8
         [NewAV] = 9
         [Order] = 10
-        [NewBookings] = 11
+        [NewBookings] = [Booking]
         [Requests] = 12
         [Cancellations] = 13
         [Changes] = 14
-        [VIP_Guests] = 15
+        [VIP_Guests] = [VIP]
         [AttendeeNotProcessed] = 16
         [PreCheckInNotification] = 17
         [Rooms] = 18
         [Contact_Booking] = 19
-        [NewBooking] = 20
-        [NewServiceOrders] = 21
+        [NewBooking] = [Booking]
+        [NewServiceOrders] = [ServiceOrder]
         [Messages] = 22
         [None] = 23
         [NewAttendee] = 24
         [CateringDelivery] = 25
         [AttendeeChanged] = 26
         [VIPFeedbackDelivery] = 27
-        [Reservations] = 28
-        [VIPBookings] = 29
-        [UserDefinedField] = 30
+        [Reservations] = [BookingReservation]
+        [VIPBookings] = [VIP]
+        [UserDefinedField] = [UDF]
         [Unspecified] = 31
         [Asset_Booking] = 32
-        [UDF_Parent] = 33
+        [UDF_Parent] = [UDF]
         [Ending_Booking] = 34
-        [VIPEvent] = 35
+        [VIPEvent] = [VIP]
         [NewUserCreated] = 36
         [AttendingGuests] = 37
-        [WebRegistration] = 38
+        [WebRegistration] = [WebUser]
         [Service_Orders] = [ServiceOrder]
         [BookingChanges] = [Booking]
         [ServiceOrders] = [ServiceOrder]
@@ -4701,9 +4701,9 @@ Public Class Constants
         GroupNotificationRule = -67
         WebMenu = -68
         ' Names the other parts use for these values.
-        [Course] = 0
+        [Course] = [CampusCourse]
         [PublicReservationType] = 1
-        [CourseDates] = 2
+        [CourseDates] = [CampusCourseDates]
         [OchAppointment] = 3
         [AddOnService] = 4
         [Order] = 5
@@ -4712,7 +4712,7 @@ Public Class Constants
         [Organization] = 8
         [Contracts] = 9
         [Default] = 10
-        [tblBuilding] = 11
+        [tblBuilding] = [Building]
         [Employee] = 12
         [Vendor] = 13
         [Permit] = 14
@@ -4730,7 +4730,7 @@ Public Class Constants
         [Unknown] = 26
         [Team] = 27
         [Customer] = 28
-        [CourseUDF] = 29
+        [CourseUDF] = [CampusCourse]
         [KioskBuild] = 30
         [VendorPortal] = 31
         [Equipment] = 32
@@ -4738,44 +4738,44 @@ Public Class Constants
         [ConfComCheckout] = 34
         [EventManagerWebform] = 35
         [NotSet] = 36
-        [REReservation] = 37
-        [REBooking] = 38
-        [CPServiceOrder] = 39
-        [CourseDefinition] = 40
-        [UserDefinedField] = 41
-        [ACCourses] = 42
+        [REReservation] = [Reservation]
+        [REBooking] = [Booking]
+        [CPServiceOrder] = [ServiceOrder]
+        [CourseDefinition] = [CampusCourse]
+        [UserDefinedField] = [UDF]
+        [ACCourses] = [CampusCourse]
         [UserDefinedFieldValue] = 43
-        [TimeBlocking] = 44
+        [TimeBlocking] = [CampusCourse]
         [UserDefinedAttribute] = 45
         [WebProcessTemplate] = 46
         [Inventory] = 47
         [ProposalAttachment] = 48
         [AcademicGroup] = 49
         [Locale] = 50
-        [UDFReservation] = 51
-        [UDFBooking] = 52
+        [UDFReservation] = [Reservation]
+        [UDFBooking] = [Booking]
         [UDFBookingDetail] = 53
         [UDFBookingOverrides] = 54
-        [UDFCourse] = 55
+        [UDFCourse] = [CampusCourse]
         [FrontDeskOptions] = 56
-        [ParentUDF] = 57
+        [ParentUDF] = [Group]
         [EventCoordinator] = 58
         [Misc] = 59
         [DeletedComment] = 60
         [VIPFeedback] = 61
         [CleaningSchedule] = 62
         [SavedSearch] = 63
-        [CourseDetailOccurrence] = 64
-        [CourseDetails] = 65
+        [CourseDetailOccurrence] = [CampusCourseDates]
+        [CourseDetails] = [CampusCourse]
         [WebProcessTemplates] = 66
         [Event] = 67
         [CallComment] = 68
         [CallerAttribute] = 69
         [NotificationRule] = 70
         [SiteSettings] = 71
-        [Function_Room] = 72
+        [Function_Room] = [ServiceOrder]
         [EventItem] = 73
-        [BookingGroup] = [Booking]
+        [BookingGroup] = 74
         [KioskProfiles] = [KioskProfile]
         [GroupUDF] = [Group]
         [Groups] = [Group]
@@ -4796,7 +4796,7 @@ Public Class Constants
         [ReservationGroup] = [Reservation]
         [BookingDetail] = [Booking]
         [BookingLayout] = [Booking]
-        [ResourceItemServiceOrder] = [Resource]
+        [ResourceItemServiceOrder] = [ServiceOrder]
         [ReservationDetail] = [Reservation]
         [BookingTime] = [Booking]
     End Enum
@@ -4819,20 +4819,20 @@ Public Class Constants
         HalfDayFullDayEventTime
         HalfDayFullDayServiceOrderTime
         ' Names the other parts use for these values.
-        [HourlySpecific] = 9
-        [Undetermined] = 10
-        [FacilityDefault] = 11
-        [ResourceDefault] = 12
-        [ItemDefault] = 13
-        [PerInterval] = 14
-        [FacilityHalfDayFullDay] = 15
-        [ResourceHalfDayFullDay] = 16
-        [ItemHalfDayFullDay] = 17
+        [HourlySpecific] = [HourlySpecified]
+        [Undetermined] = [Unit]
+        [FacilityDefault] = [HourlyReservedTime]
+        [ResourceDefault] = [HourlyEventTime]
+        [ItemDefault] = [HourlyServiceOrderTime]
+        [PerInterval] = [HourlySpecified]
+        [FacilityHalfDayFullDay] = [HalfDayFullDayReservedTime]
+        [ResourceHalfDayFullDay] = [HalfDayFullDayEventTime]
+        [ItemHalfDayFullDay] = [HalfDayFullDayServiceOrderTime]
         [Flat] = 18
         [StandardUnitPrice] = 19
         [PerItemPricing] = 20
-        [HourlyServiceTime] = 21
-        [HalfDayFullDayServiceTime] = 22
+        [HourlyServiceTime] = [HourlyServiceOrderTime]
+        [HalfDayFullDayServiceTime] = [HalfDayFullDayServiceOrderTime]
         [PerGroupQuantity] = 23
         [PerSetupCount] = 24
         [PerServiceTime] = 25
@@ -4854,14 +4854,14 @@ Public Class Constants
         [TimeBaseHD] = 41
         [TimeBaseHDHrly] = 42
         [PerHour] = 43
-        [EventDayPartRate] = 44
-        [ReservedDayPartRate] = 45
-        [ServiceDayPartRate] = 46
-        [EventTimeRate] = 47
-        [ReservedTimeRate] = 48
-        [ServiceTimeRate] = 49
-        [HourlyRate] = 50
-        [PerUnitRate] = 51
+        [EventDayPartRate] = [HalfDayFullDayEventTime]
+        [ReservedDayPartRate] = [HalfDayFullDayReservedTime]
+        [ServiceDayPartRate] = [HalfDayFullDayServiceOrderTime]
+        [EventTimeRate] = [HourlyEventTime]
+        [ReservedTimeRate] = [HourlyReservedTime]
+        [ServiceTimeRate] = [HourlyServiceOrderTime]
+        [HourlyRate] = [HourlySpecified]
+        [PerUnitRate] = [Unit]
         [Actual] = 52
         [Complimentary] = 53
         [Normal] = 54
@@ -4877,13 +4877,13 @@ Public Class Constants
         [SetRatePerServiceHour] = 64
         [SetRatePerUnitOfMeasure] = 65
         [SetRateFlatAmount] = 66
-        [ResrvdHourly] = 67
-        [EventHourly] = 68
-        [ServiceHourly] = 69
-        [ResrvdHalfOrFullDay] = 70
-        [EventHalfOrFulLDay] = 71
-        [ServiceHalfOrFullDay] = 72
-        [ZeroPrice] = 73
+        [ResrvdHourly] = [HourlyReservedTime]
+        [EventHourly] = [HourlyEventTime]
+        [ServiceHourly] = [HourlyServiceOrderTime]
+        [ResrvdHalfOrFullDay] = [HalfDayFullDayReservedTime]
+        [EventHalfOrFulLDay] = [HalfDayFullDayEventTime]
+        [ServiceHalfOrFullDay] = [HalfDayFullDayServiceOrderTime]
+        [ZeroPrice] = [None]
         [DontApply] = 74
         [FlatAmount] = 75
         [Discount] = 76
@@ -4893,25 +4893,25 @@ Public Class Constants
         [HalfDayFullDayMin] = 80
         [HalfDayFullDayMax] = 81
         [NoCharge] = 82
-        [DayHour] = 83
-        [DayReservedHour] = 84
-        [DayServiceHour] = 85
-        [ReservedHour] = 86
-        [ServiceHour] = 87
-        [HourlySetupTeardown] = 88
-        [Daily] = 89
-        [HalfdaySetupTeardown] = 90
-        [NA] = 91
-        [Hourly] = [HourlyReservedTime]
+        [DayHour] = [HalfDayFullDayEventTime]
+        [DayReservedHour] = [HalfDayFullDayReservedTime]
+        [DayServiceHour] = [HalfDayFullDayServiceOrderTime]
+        [ReservedHour] = [HourlyReservedTime]
+        [ServiceHour] = [HourlyServiceOrderTime]
+        [HourlySetupTeardown] = [HourlyServiceOrderTime]
+        [Daily] = [HalfDayFullDayReservedTime]
+        [HalfdaySetupTeardown] = [HalfDayFullDayServiceOrderTime]
+        [NA] = [None]
+        [Hourly] = [HourlySpecified]
         [HourlyReserved] = [HourlyReservedTime]
         [HourlyEvent] = [HourlyEventTime]
         [HalfDayFullDay] = [HalfDayFullDayReservedTime]
-        [Hour] = [HourlyReservedTime]
+        [Hour] = [HourlyEventTime]
         [HourlyService] = [HourlyServiceOrderTime]
         [HalfDayFullDayReserved] = [HalfDayFullDayReservedTime]
         [HalfDayFullDayEvent] = [HalfDayFullDayEventTime]
         [HalfDayFullDayService] = [HalfDayFullDayServiceOrderTime]
-        [Halfday] = [HalfDayFullDayReservedTime]
+        [Halfday] = [HalfDayFullDayEventTime]
     End Enum
 
     Public Enum QuickModeQuantityFlag
@@ -4919,9 +4919,9 @@ Public Class Constants
         QuantityOne
         UseEstimatedCount
         ' Names the other parts use for these values.
-        [One] = 3
-        [None] = 4
-        [Attendance] = 5
+        [One] = [QuantityOne]
+        [None] = [QuantityBlank]
+        [Attendance] = [UseEstimatedCount]
         [Both] = 6
     End Enum
 
@@ -4930,7 +4930,7 @@ Public Class Constants
         OverrideGroup
         InAdditionToGroup
         ' Names the other parts use for these values.
-        [NotUsed] = 3
+        [NotUsed] = [None]
     End Enum
 
 
@@ -4965,8 +4965,8 @@ Public Class Constants
         EventDate
         DateAdded
         ' Names the other parts use for these values.
-        [ReminderAddedDate] = 2
-        [DateEntry] = 3
+        [ReminderAddedDate] = [DateAdded]
+        [DateEntry] = [DateAdded]
         [EventDateOffset] = [EventDate]
     End Enum
 
@@ -4988,20 +4988,20 @@ Public Class Constants
         Term
         Floor
         ' Names the other parts use for these values.
-        [Categories] = 15
-        [CampusBuilding] = 16
-        [CampusRoomType] = 17
-        [EventStatus] = 18
-        [eCategories] = 19
-        [ReservationTypes] = 20
-        [EventFilter] = 21
-        [GroupFilter] = 22
-        [Purposes] = 23
-        [Groups] = 24
-        [RoomCategory] = 25
-        [ContactType] = 26
-        [Locations] = 27
-        [Rooms] = 28
+        [Categories] = [Category]
+        [CampusBuilding] = [CourseBuilding]
+        [CampusRoomType] = [CourseRoomType]
+        [EventStatus] = [Status]
+        [eCategories] = [Category]
+        [ReservationTypes] = [GroupType]
+        [EventFilter] = [EventType]
+        [GroupFilter] = [GroupType]
+        [Purposes] = [Status]
+        [Groups] = [GroupType]
+        [RoomCategory] = [Category]
+        [ContactType] = [GroupType]
+        [Locations] = [Building]
+        [Rooms] = [RoomType]
         [Buildings] = [Building]
         [Statuses] = [Status]
         [EventTypes] = [EventType]
@@ -5282,7 +5282,7 @@ Public Class Constants
         [DailyReports_SetupWorksheet] = 74
         [FunctionReportInactiveRooms] = 75
         [rptSalesByGroupType] = 76
-        [ServiceOrders] = [ServiceOrderSchedule]
+        [ServiceOrders] = [ServiceOrderForms]
         [AttendeeVisitor] = [AttendeeVisitorReport]
         [BillingWorksheets] = [BillingWorksheet]
         [Campus_InstructorBackToBackReport] = [CampusInstructorBackToBackReport]
@@ -5290,15 +5290,15 @@ Public Class Constants
         [WaitList] = [WaitListReport]
         [Confirmation] = [Confirmations]
         [LabelsRoomCardsGridTopLite] = [Labels]
-        [ResourceScheduleByDate] = [ResourceSchedule]
+        [ResourceScheduleByDate] = 77
         [BuildingHours] = [BuildingHoursExceptions]
         [CancellationSummaryReport] = [CancellationSummary]
         [EarlyCheckOutReport] = [EarlyCheckOut]
         [InactiveGroupsWithRes] = [InactiveGroups]
         [InactiveRoomsWithBookings] = [InactiveRooms]
-        [ServiceOrder] = [ServiceOrderSchedule]
+        [ServiceOrder] = [ServiceOrderForms]
         [Statements] = [Statement]
-        [RoomCards_QRCmb] = [RoomCards]
+        [RoomCards_QRCmb] = [RoomCardQRCode]
         [ProductionArea] = [ProductionAreaReport]
         [BuildingHoursExceptionsReport] = [BuildingHoursExceptions]
     End Enum
@@ -5390,16 +5390,16 @@ Public Class Constants
         [PayType] = 60
         [ResSource] = 61
         [OwnerID] = 62
-        [FirstContactPhone] = [FirstContact]
-        [FirstContactFax] = [FirstContact]
-        [FirstContactEmailAddress] = [FirstContact]
+        [FirstContactPhone] = 63
+        [FirstContactFax] = 64
+        [FirstContactEmailAddress] = 65
         [PhoneLabel] = [Phone]
         [PhoneLabel2] = [Phone]
         [BillingReferenceNumber] = [BillingReference]
         [FirstContactPhoneFax] = [FirstContact]
         [FirstContactName] = [FirstContact]
         [SecondContactName] = [SecondContact]
-        [FirstContactEmail] = [FirstContact]
+        [FirstContactEmail] = [FirstContactEmailAddress]
         [SetupTypes] = [SetupTypeSearch]
         [Floors] = [Floor]
         [RoomTypes] = [RoomType]
@@ -5454,16 +5454,16 @@ Public Class Constants
         EventTime
         ReservedTime
         ' Names the other parts use for these values.
-        [NotSelected] = 7
+        [NotSelected] = [None]
         [CustomField] = 8
         [RoomTypeName] = 9
         [AttributeGroup1] = 10
         [CensusDefinedAttributes] = 11
         [DRGroup] = 12
         [BlockDate] = 13
-        [ServiceDate] = 14
-        [BkgEventName] = 15
-        [ResTime] = 16
+        [ServiceDate] = [Date]
+        [BkgEventName] = [EventName]
+        [ResTime] = [ReservedTime]
         [EventTimes] = [EventTime]
         [ReservedTimes] = [ReservedTime]
         [Room] = [RoomDescription]
@@ -5488,10 +5488,10 @@ Public Class Constants
         [Classroom] = 8
         [NonLocation] = 9
         [None] = 10
-        [TemporaryRoom] = 11
-        [Temporary] = 12
+        [TemporaryRoom] = [TempRoom]
+        [Temporary] = [TempRoom]
         [BoardRoom] = 13
-        [RoomCombo] = 14
+        [RoomCombo] = [Combo]
         [Component] = 15
         [Dedicated_Space] = 16
         [Group] = 17
@@ -5503,8 +5503,8 @@ Public Class Constants
         RoomCode
         RoomDescription
         ' Names the other parts use for these values.
-        [Description] = 2
-        [Code] = 3
+        [Description] = [RoomDescription]
+        [Code] = [RoomCode]
         [ID] = 4
         [Name] = 5
         [RoomNumber] = 6
@@ -5528,7 +5528,7 @@ Public Class Constants
         Resource
         NoShowNotificationRule
         ' Names the other parts use for these values.
-        [AcademicUnit] = 14
+        [AcademicUnit] = [CampusUnit]
         [FinalExamSession] = 15
         [Event] = 16
         [FieldTrip] = 17
@@ -5540,14 +5540,14 @@ Public Class Constants
         [BuildingArea] = 23
         [Reservation] = 24
         [None] = 25
-        [Scenario] = 26
-        [WebLink] = 27
+        [Scenario] = [CampusScenario]
+        [WebLink] = [WebTemplate]
         [CheckInNotificationRule] = 28
-        [Template] = 29
-        [Selection] = 30
-        [Global] = 31
+        [Template] = [WebTemplate]
+        [Selection] = [RoomConfigurationWizard]
+        [Global] = [User]
         [Campus_Domain] = [CampusDomain]
-        [RoomTypeXResourceCategory] = [Room]
+        [RoomTypeXResourceCategory] = [Resource]
         [NoShowNotification] = [NoShowNotificationRule]
         [KioskProfiles] = [Kiosk]
         [ResourceExclusion] = [Resource]
@@ -5572,7 +5572,7 @@ Public Class Constants
         [Friday]
         [Saturday]
         ' Names the other parts use for these values.
-        [All] = 8
+        [All] = [Everyday]
     End Enum
 
     Public Enum SearchMethod
@@ -6470,8 +6470,8 @@ Public Class Constants
         [InactiveRoomsWithBookings] = [InactiveRooms]
         [ModifyCriticalBookingInfo] = [ModifyCriticalBookingInformation]
         [ModifyNonCriticalBookingInfo] = [ModifyNonCriticalBookingInformation]
-        [ServiceOrder] = [ServiceOrderSchedule]
-        [RoomCards_QRCmb] = [RoomCards]
+        [ServiceOrder] = [ServiceOrderForms]
+        [RoomCards_QRCmb] = [RoomCardQRCode]
         [Undefined] = [UndefinedSetups]
         [None] = [NoneFullAccess]
     End Enum
@@ -6494,9 +6494,9 @@ Public Class Constants
         ' Names the other parts use for these values.
         [RecurringMeeting] = 14
         [DefineRecurringMeeting] = 15
-        [BillingInvoicing] = 16
-        [CreateEditServices] = 17
-        [CreateEditGroups] = 18
+        [BillingInvoicing] = [BillingInvoicesAndOther]
+        [CreateEditServices] = [CreateEditSOAndSOD]
+        [CreateEditGroups] = [CreateGroupsContacts]
         [AffiliationCompany] = 19
         [AffiliationPerson] = 20
         [AffiliationUniversity] = 21
@@ -6536,10 +6536,10 @@ Public Class Constants
         [UserInterface] = 20
         [Settings] = 21
         [Resources] = 22
-        [VEMSAdmin] = 23
-        [VEMSRequest] = 24
-        [VEMSAcademicBooking] = 25
-        [CampusScheduleClient] = 26
+        [VEMSAdmin] = [WebAdmin]
+        [VEMSRequest] = [WebRequest]
+        [VEMSAcademicBooking] = [Courses]
+        [CampusScheduleClient] = [CampusWebClient]
     End Enum
 
     ''' <summary>
@@ -6557,8 +6557,8 @@ Public Class Constants
         All
         SinceLastSync
         ' Names the other parts use for these values.
-        [AllChanges] = 2
-        [ShowLastSync] = 3
+        [AllChanges] = [All]
+        [ShowLastSync] = [SinceLastSync]
     End Enum
 
     Public Enum SISChangePostPublish
@@ -6567,8 +6567,8 @@ Public Class Constants
         Reviewed
         CapacityViolation
         ' Names the other parts use for these values.
-        [None] = 4
-        [NoFlag] = 5
+        [None] = [Unchanged]
+        [NoFlag] = [Unchanged]
     End Enum
 
     Public Enum SMTPMode
@@ -6576,20 +6576,20 @@ Public Class Constants
         AuthenticatedSpecific
         AuthenticatedWindows
         ' Names the other parts use for these values.
-        [None] = 3
-        [SMTP_with_Authentication] = 4
+        [None] = [Unauthenticated]
+        [SMTP_with_Authentication] = [AuthenticatedSpecific]
         [Default] = 5
-        [Authentication] = 6
-        [TELLERAAuth] = 7
-        [AppAccount] = 8
-        [Credentials] = 9
-        [UseDefaultCredentials] = 10
-        [UserCredentials] = 11
-        [WindowsLogonCredentials] = 12
-        [NetworkCredential] = 13
-        [Windows] = 14
-        [ltSendMailMode_Credentials] = 15
-        [ltSendMailMode_UseDefaultCredentials] = 16
+        [Authentication] = [AuthenticatedSpecific]
+        [TELLERAAuth] = [AuthenticatedSpecific]
+        [AppAccount] = [AuthenticatedWindows]
+        [Credentials] = [AuthenticatedSpecific]
+        [UseDefaultCredentials] = [AuthenticatedWindows]
+        [UserCredentials] = [AuthenticatedSpecific]
+        [WindowsLogonCredentials] = [AuthenticatedWindows]
+        [NetworkCredential] = [AuthenticatedSpecific]
+        [Windows] = [AuthenticatedWindows]
+        [ltSendMailMode_Credentials] = [AuthenticatedSpecific]
+        [ltSendMailMode_UseDefaultCredentials] = [AuthenticatedWindows]
         [UserName] = 17
         [Authenticated] = [AuthenticatedSpecific]
     End Enum
@@ -6598,7 +6598,7 @@ Public Class Constants
         BillingReference
         PONumber
         ' Names the other parts use for these values.
-        [ReferenceAllocation] = 2
+        [ReferenceAllocation] = [BillingReference]
         [BillingRef] = [BillingReference]
         [PONumberAllocation] = [PONumber]
     End Enum
@@ -6634,7 +6634,7 @@ Public Class Constants
         [TentativeCombination] = -1
         [OnHold] = 0
         [ChargeImminent] = 1
-        [Informational] = 2
+        [Informational] = [InfoOnly]
         [Closed] = 3
         [Pending] = 4
         [Proposed] = 5
@@ -6708,12 +6708,12 @@ Public Class Constants
         KioskProfile
         KioskMenu
         ' Names the other parts use for these values.
-        [UDFDefinitionItem] = 33
+        [UDFDefinitionItem] = [UDFListValue]
         [None] = 34
-        [UDFDefinition] = 35
-        [RatePlan] = 36
-        [CustomMessage] = 37
-        [WebTemplate] = 38
+        [UDFDefinition] = [UDF]
+        [RatePlan] = [PricingPlan]
+        [CustomMessage] = [Message]
+        [WebTemplate] = [WebProcessTemplate]
     End Enum
 
     ''' <summary>
@@ -6727,20 +6727,20 @@ Public Class Constants
         Numeric
         List
         ' Names the other parts use for these values.
-        [DropDown] = 5
-        [Number] = 6
-        [Calendar] = 7
+        [DropDown] = [List]
+        [Number] = [Numeric]
+        [Calendar] = [Date]
         [Definition] = 8
         [MultiSelect] = 9
-        [AlphaNum] = 10
-        [DropDownList] = 11
+        [AlphaNum] = [Text]
+        [DropDownList] = [List]
         [AutoNumberControl] = 12
-        [String] = 13
+        [String] = [Text]
         [StateProvince] = 14
         [Character] = 15
         [username] = 16
         [TimeZone] = 17
-        [ComboBox] = 18
+        [ComboBox] = [List]
         [SingleItem] = 19
         [IENumber] = 20
         [DateTime] = [Date]
@@ -6760,10 +6760,10 @@ Public Class Constants
         RequiredOnWeb
         RequiredInClient
         ' Names the other parts use for these values.
-        [Optional] = 3
-        [None] = 4
-        [OnlineReservation] = 5
-        [PrivateReservation] = 6
+        [Optional] = [NotRequired]
+        [None] = [NotRequired]
+        [OnlineReservation] = [RequiredOnWeb]
+        [PrivateReservation] = [RequiredInClient]
         [Required] = [RequiredOnWeb]
     End Enum
 
@@ -6789,12 +6789,12 @@ Public Class Constants
         Status
         Query
         ' Names the other parts use for these values.
-        [DataExtractionFilter] = 7
-        [Filter] = 8
-        [Templates] = 9
+        [DataExtractionFilter] = [Query]
+        [Filter] = [Query]
+        [Templates] = [WebTemplate]
         [Buildings] = 10
-        [BuildingRooms] = 11
-        [Person] = 12
+        [BuildingRooms] = [Room]
+        [Person] = [UserSecurity]
         [Notification] = [NotificationRule]
         [NotificationRules] = [NotificationRule]
         [Rooms] = [Room]
@@ -6807,22 +6807,22 @@ Public Class Constants
         Template
         Guest
         ' Names the other parts use for these values.
-        [SysAdmin] = 4
+        [SysAdmin] = [Administrator]
         [Supervisor] = 5
-        [Normal] = 6
+        [Normal] = [Standard]
         [Everyone] = 7
-        [Super] = 8
+        [Super] = [Administrator]
         [System] = 9
         [Student] = 10
         [Employee] = 11
-        [SystemAdministrator] = 12
-        [SystemAdmin] = 13
-        [User] = 14
+        [SystemAdministrator] = [Administrator]
+        [SystemAdmin] = [Administrator]
+        [User] = [Standard]
         [UserSecurity] = 15
         [PublicUser] = 16
         [Domain] = 17
         [NonAggie] = 18
-        [SuperUser] = 19
+        [SuperUser] = [Administrator]
         [Manager] = 20
         [WebAdministrator] = 21
         [SystemSupport] = 22
@@ -6835,7 +6835,7 @@ Public Class Constants
         [DomainSecondary] = 29
         [Authenticated] = 30
         [Personnel] = 31
-        [System_Admin] = 32
+        [System_Admin] = [Administrator]
         [Master] = 33
         [Core] = 34
         [Client] = 35
@@ -6857,13 +6857,13 @@ Public Class Constants
         BuildingDescriptionRoomDescription
         BuildingDescription
         ' Names the other parts use for these values.
-        [PAMRoomCode] = 8
-        [PAMRoomDescription] = 9
-        [PAMRoomCodeBuildingCode] = 10
-        [PAMRoomDescriptionBuildingCode] = 11
-        [PAMBuildingDescription] = 12
-        [PAMRoomCodeBuildingDescription] = 13
-        [PAMRoomDescriptionBuildingDescription] = 14
+        [PAMRoomCode] = [RoomCode]
+        [PAMRoomDescription] = [RoomDescription]
+        [PAMRoomCodeBuildingCode] = [BuildingCodeRoomCode]
+        [PAMRoomDescriptionBuildingCode] = [BuildingCodeRoomDescription]
+        [PAMBuildingDescription] = [BuildingDescription]
+        [PAMRoomCodeBuildingDescription] = [BuildingDescriptionRoomCode]
+        [PAMRoomDescriptionBuildingDescription] = [BuildingDescriptionRoomDescription]
     End Enum
 
     Public Enum Validation
@@ -6872,11 +6872,11 @@ Public Class Constants
         ValidOnly
         WarningForInvalidBlanksOK
         ' Names the other parts use for these values.
-        [OptionalContingentList] = 4
-        [NotUsed] = 5
-        [None] = 6
-        [RequiredContingentList] = 7
-        [RequiredStrict] = 8
+        [OptionalContingentList] = [WarningForInvalidBlanksOK]
+        [NotUsed] = [NoValidation]
+        [None] = [NoValidation]
+        [RequiredContingentList] = [WarningForInvalid]
+        [RequiredStrict] = [ValidOnly]
     End Enum
 
     Public Enum ViewType
@@ -6920,14 +6920,14 @@ Public Class Constants
         UserName
         EmailAddress
         ' Names the other parts use for these values.
-        [Name] = 2
-        [WebUserName] = 3
+        [Name] = [UserName]
+        [WebUserName] = [UserName]
         [Description] = 4
         [DisplayNameSearch] = 5
         [FirstName] = 6
         [LastName] = 7
         [WebUser] = 8
-        [LogonNameSearch] = 9
+        [LogonNameSearch] = [UserName]
         [Email] = [EmailAddress]
     End Enum
 
@@ -6938,11 +6938,11 @@ Public Class Constants
         Reserve
         SORequest
         ' Names the other parts use for these values.
-        [Reservations] = 4
+        [Reservations] = [Reserve]
         [SetMode] = 5
         [AddChange] = 6
         [CreateEvent] = 7
-        [EventRequest] = 8
+        [EventRequest] = [Request]
         [Basic] = 9
         [Unauthenticated] = 10
         [AddChangeNotPending] = 11
@@ -6950,8 +6950,8 @@ Public Class Constants
         [TELLERA] = 13
         [EMSWO] = 14
         [NotSet] = 15
-        [RequestReserve] = [Request]
-        [RequestProxy] = [Request]
+        [RequestReserve] = 16
+        [RequestProxy] = 17
         [Requests] = [Request]
     End Enum
 
@@ -6979,15 +6979,15 @@ Public Class Constants
         Campus
         FloorPlans
         ' Names the other parts use for these values.
-        [None] = 5
-        [AllTypes] = 6
-        [Web] = 7
-        [Category] = 8
+        [None] = [All]
+        [AllTypes] = [All]
+        [Web] = [Virtual]
+        [Category] = [Categories]
         [Default] = 9
         [NotSet] = 10
         [StandardType] = 11
-        [VEMS] = 12
-        [VEMSCategory] = 13
+        [VEMS] = [Virtual]
+        [VEMSCategory] = [Categories]
         [FloorPlan] = [FloorPlans]
         [KioskProfile] = [Kiosk]
     End Enum
@@ -7028,6 +7028,7 @@ Public Class Constants
 
     Public Enum BookingStatusType
         Cancel = StatusType.Cancel
+        Cancelled = StatusType.Cancel
     End Enum
 
     Public Enum OutlookVersion

@@ -20,6 +20,38 @@ Public Class BrowseForm
         Billing
         SystemAdministration
         Campus
+        ' Names the modules' browse forms use: each means the project of the module the form is in.
+        [Config] = Configuration
+        [Administration] = Configuration
+        [ApplicationSetup] = Configuration
+        [Category] = Configuration
+        [Content] = Configuration
+        [DefaultProject] = Configuration
+        [Encounters] = Configuration
+        [KioskProfile] = Configuration
+        [NoProject] = Configuration
+        [None] = Configuration
+        [Project] = Configuration
+        [ReportProject] = Configuration
+        [Sessions] = Configuration
+        [StandardSort] = Configuration
+        [System] = Configuration
+        [TELLERA] = Configuration
+        [Web] = Configuration
+        [WebMenu] = Configuration
+        [AcademicTemplate] = SystemAdministration
+        [Administrator] = SystemAdministration
+        [Administrator_Setup] = SystemAdministration
+        [ReservationImportSessions] = SystemAdministration
+        [SysAdmin] = SystemAdministration
+        [CAM] = Campus
+        [CampusCourseTypes] = Campus
+        [FinalExamScheduleTemplate] = Campus
+        [Scheduling] = Campus
+        [Subjects] = Campus
+        [TELLERACampus] = Campus
+        [DataExtraction] = Reservations
+        [Requests] = Reservations
     End Enum
 
     Public Property HideViewOptions() As Boolean

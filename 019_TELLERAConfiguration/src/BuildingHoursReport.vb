@@ -21,7 +21,7 @@ Public Class BuildingHoursReport
         Try
 
             MyBase.ReportType = Common.Constants.ReportType.BuildingHours
-            MyBase.Title = Globals.TELLERASettings.BuildingTitleSingular & " Hours"
+            MyBase.Title = Variables.TELLERASettings.BuildingTitleSingular & " Hours"
             MyBase.UseBuildings = True
             ' GetData is called last, so the report type, title and building flag are already
             ' set when it runs.
@@ -115,7 +115,7 @@ Public Class BuildingHoursReport
             cmd.Add("@ReportStartDate", SqlDbType.DateTime).Value = StartDate
             cmd.Add("@ReportEndDate", SqlDbType.DateTime).Value = EndDate
             cmd.Add("@ReportSetupID", SqlDbType.Int).Value = ReportSetupID
-            cmd.Add("@UserID", SqlDbType.Int).Value = Globals.TELLERAUser.ID
+            cmd.Add("@UserID", SqlDbType.Int).Value = Variables.TELLERAUser.ID
 
 
             Select Case CType(intFormatID, BuildingHoursFormat)

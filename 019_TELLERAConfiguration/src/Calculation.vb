@@ -203,7 +203,7 @@ Public Class Calculation
             cmd.Add("@CalcBase", SqlDbType.Bit).Value = stcCurrentCalculation.Base
             cmd.Add("@CalcIncludeInTotal", SqlDbType.Bit).Value = stcCurrentCalculation.IncludeInTotal
             cmd.Add("@CurrencySymbolID", SqlDbType.Int).Value = CurrencySymbolID
-            cmd.Add("@User", SqlDbType.NVarChar).Value = Globals.TELLERAUser.Name
+            cmd.Add("@User", SqlDbType.NVarChar).Value = Variables.TELLERAUser.Name
             cmd.Add("@Active", SqlDbType.Bit).Value = Active
             ' ChangeCounter comes from Load and goes back to the procedure. When the update
             ' reports Success 0, the save is rejected with the message that another user has

@@ -104,7 +104,7 @@ Public Class CommentType
             Active = CBool(sdrReader("Active"))
             ' DefaultNote and WebDescription may be NULL in the row. CStr on DBNull.Value throws,
             ' so both go through Nz first, and a NULL WebDescription becomes an empty string.
-            stcCurrentCommentType.DefaultNote = CStr(Common.Globals.Functions.Nz(sdrReader("DefaultNote")))
+            stcCurrentCommentType.DefaultNote = CStr(Common.Globals.Functions.Nz(sdrReader("DefaultNote"), String.Empty))
             stcCurrentCommentType.DisplayOnWeb = CBool(sdrReader("DisplayOnWeb"))
             stcCurrentCommentType.ConfirmationFooter = CBool(sdrReader("ConfirmationFooter"))
             stcCurrentCommentType.Editable = CBool(sdrReader("Editable"))

@@ -476,9 +476,9 @@ Public Class KioskProfile
         Select Case regEntry.Type
           Case Registry.RegistryType.Text
             regEntry.Text = drvParameter("ActualValue")
-          Case Registry.RegistryType.CheckBox, Registry.RegistryType.DropDown, Registry.RegistryType.Integer, Registry.RegistryType.EnterpriseParameter, Registry.RegistryType.LongID, Registry.RegistryType.LongInteger
+          Case Registry.RegistryType.YesNo, Registry.RegistryType.ComboBox, Registry.RegistryType.Number, Registry.RegistryType.Number, Registry.RegistryType.Number, Registry.RegistryType.Number
             regEntry.Number = drvParameter("ActualValue")
-          Case Registry.RegistryType.Decimal
+          Case Registry.RegistryType.DoubleValue
             regEntry.DoubleValue = drvParameter("ActualValue")
           Case Registry.RegistryType.Date
             regEntry.Date = drvParameter("ActualValue")

@@ -99,7 +99,7 @@ Public Class ProductionItem
         Dim prms As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection()
 
         'Add and set the parameter for edit type and ID
-        prms.Add("@EditType", SqlDbType.Int).Value = EDIT_SELECT
+        prms.Add("@EditType", SqlDbType.Int).Value = [SELECT]
         prms.Add("@ID", SqlDbType.Int).Value = intProductionItemID
 
         ' Execute the command in the form of a DataTableReader
@@ -118,9 +118,9 @@ Public Class ProductionItem
             Me.stcCurrentProductionItem.ResourceID = CInt(dtrReader("ResourceID"))
             ' Dates are kept as strings in the user's short date-time format, not as DateTime
             ' values.
-            Me.DateAdded = Format(dtrReader("DateAdded"), TELLERAUser.FormatDateTimeShort)
+            Me.DateAdded = Strings.Format(dtrReader("DateAdded"), TELLERAUser.FormatDateTimeShort)
             Me.AddedBy = CStr(dtrReader("AddedBy"))
-            Me.DateChanged = Format(dtrReader("DateChanged"), TELLERAUser.FormatDateTimeShort)
+            Me.DateChanged = Strings.Format(dtrReader("DateChanged"), TELLERAUser.FormatDateTimeShort)
             Me.ChangedBy = CStr(dtrReader("ChangedBy"))
             Me.Active = CBool(dtrReader("Active"))
             ' Save sends ChangeCounter back so the procedure can detect that another user changed
@@ -155,9 +155,9 @@ Public Class ProductionItem
             'Updating or adding
             If Me.ID = 0 Then
                 ' An ID of 0 marks a record not yet saved.
-                intEditType = EDIT_ADD
+                intEditType = INSERT
             Else
-                intEditType = EDIT_UPDATE
+                intEditType = UPDATE
             End If
             ' Add and set the parameters to pass
             prms.Add("@EditType", SqlDbType.Int).Value = intEditType
@@ -169,7 +169,7 @@ Public Class ProductionItem
             prms.Add("@ChangeCounter", SqlDbType.Int).Value = Me.ChangeCounter
             ' Execute the command as a DataTableReader 
             dtrReader = Me.dac.ExecuteReader(Me.StoredProcedure, prms)
-            If intEditType = EDIT_ADD Then
+            If intEditType = INSERT Then
                 ' Get the returned data if an add
                 If dtrReader.Read Then
                     Me.ID = CInt(dtrReader("NextCounter"))
@@ -222,7 +222,7 @@ Public Class ProductionItem
         If Messages.VerifyDelete(Me.Name) Then
 
             'Add and set the parameter for delete
-            prms.Add("@EditType", SqlDbType.Int).Value = EDIT_DELETE
+            prms.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.[DELETE]
             prms.Add("@ID", SqlDbType.Int).Value = intProductionItemID
 
             ' Zero affected rows is treated as failure and raises an exception instead of

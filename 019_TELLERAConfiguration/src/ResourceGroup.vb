@@ -124,7 +124,7 @@ Public Class ResourceGroup
         Dim prms As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection()
 
         'Add and set the parameter for edit type and ID
-        prms.Add("@EditType", SqlDbType.Int).Value = EDIT_SELECT
+        prms.Add("@EditType", SqlDbType.Int).Value = [SELECT]
         prms.Add("@ID", SqlDbType.Int).Value = intResourceGroupID
 
         ' Execute the command in the form of a DataTableReader
@@ -180,9 +180,9 @@ Public Class ResourceGroup
         If Me.Validated Then
             'Updating or adding
             If Me.ID = 0 Then
-                intEditType = EDIT_ADD
+                intEditType = INSERT
             Else
-                intEditType = EDIT_UPDATE
+                intEditType = UPDATE
             End If
             ' Add and set the parameters to pass
             prms.Add("@EditType", SqlDbType.Int).Value = intEditType
@@ -197,7 +197,7 @@ Public Class ResourceGroup
             prms.Add("@ChangeCounter", SqlDbType.Int).Value = Me.ChangeCounter
             ' Execute the command as a DataTableReader 
             dtrReader = Me.dac.ExecuteReader(Me.StoredProcedure, prms)
-            If intEditType = EDIT_ADD Then
+            If intEditType = INSERT Then
                 ' Get the returned data if an add
                 If dtrReader.Read Then
                     Me.ID = CInt(dtrReader("NextCounter"))
@@ -259,7 +259,7 @@ Public Class ResourceGroup
                 ' matches no branch and is not saved.
                 If rvwCurrent.Item("PreExisting") = 0 AndAlso (Functions.Nz(rvwCurrent.Item("Description"), Nothing) IsNot Nothing OrElse rvwCurrent.Item("Description").ToString.Length <> 0) Then
                     ' Add and set the parameters to pass
-                    prms.Add("@EditType", SqlDbType.Int).Value = EDIT_ADD
+                    prms.Add("@EditType", SqlDbType.Int).Value = INSERT
                     prms.Add("@ResourceGroupID", SqlDbType.Int).Value = Me.ID
                     prms.Add("@Description", SqlDbType.NVarChar).Value = rvwCurrent.Item("Description")
                     ' Item order comes from the row's Sequence column.
@@ -270,13 +270,13 @@ Public Class ResourceGroup
 
                     ' An existing row whose description was cleared is deleted rather than
                     ' updated.
-                    prms.Add("@EditType", SqlDbType.Int).Value = EDIT_DELETE
+                    prms.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.[DELETE]
                     prms.Add("@ID", SqlDbType.Int).Value = rvwCurrent.Item("ID")
 
                 ElseIf rvwCurrent.Item("PreExisting") <> 0 Then
 
                     ' An existing row that still has a description is updated in place.
-                    prms.Add("@EditType", SqlDbType.Int).Value = EDIT_UPDATE
+                    prms.Add("@EditType", SqlDbType.Int).Value = UPDATE
                     prms.Add("@ID", SqlDbType.Int).Value = rvwCurrent.Item("ID")
                     prms.Add("@Description", SqlDbType.NVarChar).Value = rvwCurrent.Item("Description")
                     prms.Add("@SeqNo", SqlDbType.Int).Value = rvwCurrent.Item("Sequence")
@@ -313,7 +313,7 @@ Public Class ResourceGroup
         If Messages.VerifyDelete(Me.Name) Then
 
             'Add and set the parameter for delete
-            prms.Add("@EditType", SqlDbType.Int).Value = EDIT_DELETE
+            prms.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.[DELETE]
             prms.Add("@ID", SqlDbType.Int).Value = intResourceGroupID
 
             If Me.dac.Execute(Me.StoredProcedure, prms) = 0 Then

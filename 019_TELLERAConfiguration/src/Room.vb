@@ -858,11 +858,11 @@ Public Class Room
 
             'save child objects
 
-            TELLERA.Common.SaveChildren.Calculations(Me)
-            TELLERA.Common.SaveChildren.Rooms(Me)
-            TELLERA.Common.SaveChildren.Images(Me)
-            TELLERA.Common.SaveChildren.Features(Me)
-            TELLERA.Common.SaveChildren.UserDefinedFields(Me)
+            SaveChildren.Calculations(Me)
+            SaveChildren.Rooms(Me)
+            SaveChildren.Images(Me)
+            SaveChildren.Features(Me)
+            SaveChildren.UserDefinedFields(Me)
             ' The private save steps below reuse Me.dac and key every row on Me.ID. They must run
             ' after the main row is written, because on an add Me.ID only now holds the new key.
             Me.SaveAttachments()

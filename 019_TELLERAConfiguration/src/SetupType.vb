@@ -83,9 +83,9 @@ Public Class SetupType
             stcSetupType.Description = CStr(drReader("Description"))
             ' The dates are stored as text, already formatted in the user's short date-time
             ' format.
-            Me.DateAdded = Format(drReader("DateAdded"), TELLERAUser.FormatDateTimeShort)
+            Me.DateAdded = Strings.Format(drReader("DateAdded"), TELLERAUser.FormatDateTimeShort)
             Me.AddedBy = CStr(drReader("AddedBy"))
-            Me.DateChanged = Format(drReader("DateChanged"), TELLERAUser.FormatDateTimeShort)
+            Me.DateChanged = Strings.Format(drReader("DateChanged"), TELLERAUser.FormatDateTimeShort)
             Me.ChangedBy = CStr(drReader("ChangedBy"))
             Me.Active = CBool(drReader("Active"))
             stcSetupType.AllowWebRequest = CBool(drReader("AllowWebRequest"))

@@ -203,7 +203,7 @@ Public Class WebIntent
     ''' </summary>
     Public Overrides Function Validated() As Boolean
         Me.ErrorList.Errors.Clear()
-        Me.ErrorList.ErrorType = ErrorList.Type.[Single]
+        Me.ErrorList.ErrorType = ErrorList.Type.[Error]
 
         ' The name is required and limited to 20 characters.
         ValidateFieldString(stcCurrentWebIntent.IntentName, "Intent Name", True, 20, Me.ErrorList)

@@ -1112,11 +1112,11 @@ Public Class WebTemplate
           Select Case .Type
             Case Registry.RegistryType.Text
               .Text = drvView("ActualValue") 'Value
-            Case Registry.RegistryType.FK, Registry.RegistryType.YesNo, Registry.RegistryType.PK, Registry.RegistryType.Number, Registry.RegistryType.TimeZone, Registry.RegistryType.File
+            Case Registry.RegistryType.Number, Registry.RegistryType.YesNo, Registry.RegistryType.Number, Registry.RegistryType.Number, Registry.RegistryType.Number, Registry.RegistryType.Number
               .Number = drvView("ActualValue")
-            Case Registry.RegistryType.Float
+            Case Registry.RegistryType.DoubleValue
               .DoubleValue = drvView("ActualValue")
-            Case Registry.RegistryType.Dates
+            Case Registry.RegistryType.[Date]
               .Date = drvView("ActualValue")
             Case Registry.RegistryType.Memo
               .Memo = drvView("ActualValue")

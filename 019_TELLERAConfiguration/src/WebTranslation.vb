@@ -156,7 +156,7 @@ Public Class WebTranslation
 
         ' ErrorList is not cleared here, so errors left over from an earlier validation block the
         ' delete and are shown instead.
-        Me.ErrorList.ErrorType = ErrorList.Type.[Single]
+        Me.ErrorList.ErrorType = ErrorList.Type.[Error]
         If Me.ErrorList.ErrorsExist Then
             Me.ErrorList.Show()
 

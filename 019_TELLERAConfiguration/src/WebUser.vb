@@ -563,7 +563,7 @@ Public Class WebUser
         End If
 
         ' Verify from the user that the record should be deleted
-        If Messages.VerifyDelete(Name) Then
+        If Common.Globals.Messages.VerifyDelete(Name) Then
             ' Set the appropriate stored procedure parameters
             Parameters.Clear()
             Parameters.Add("@EditType", SqlDbType.Int).Value = EditType.neDelete

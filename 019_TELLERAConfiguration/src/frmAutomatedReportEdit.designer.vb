@@ -365,7 +365,7 @@ Partial Class frmAutomatedReportEdit
         Me.numReportingPeriodDays.MinimumValue = 1.0R
         Me.numReportingPeriodDays.Name = "numReportingPeriodDays"
         Me.numReportingPeriodDays.Nullable = False
-        Me.numReportingPeriodDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numReportingPeriodDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numReportingPeriodDays.Size = New System.Drawing.Size(50, 20)
         Me.numReportingPeriodDays.TabIndex = 25
         Me.numReportingPeriodDays.Text = "1"
@@ -700,7 +700,7 @@ Partial Class frmAutomatedReportEdit
         '
         Me.timExecutionTime.BackColor = System.Drawing.SystemColors.Control
         Me.timExecutionTime.DefaultTime = New Date(CType(0, Long))
-        Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.NoDefault
+        Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
         Me.timExecutionTime.Location = New System.Drawing.Point(117, 212)
         Me.timExecutionTime.LockTimeSelection = False
         Me.timExecutionTime.Name = "timExecutionTime"
@@ -857,7 +857,7 @@ Partial Class frmAutomatedReportEdit
         Me.numWeeks.MinimumValue = 1.0R
         Me.numWeeks.Name = "numWeeks"
         Me.numWeeks.Nullable = False
-        Me.numWeeks.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numWeeks.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numWeeks.Size = New System.Drawing.Size(40, 20)
         Me.numWeeks.TabIndex = 10
         Me.numWeeks.Text = "1"
@@ -945,7 +945,7 @@ Partial Class frmAutomatedReportEdit
         Me.numSpecificDay.MinimumValue = 1.0R
         Me.numSpecificDay.Name = "numSpecificDay"
         Me.numSpecificDay.Nullable = False
-        Me.numSpecificDay.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numSpecificDay.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numSpecificDay.Size = New System.Drawing.Size(50, 20)
         Me.numSpecificDay.TabIndex = 21
         Me.numSpecificDay.Text = "1"

@@ -291,7 +291,7 @@ Partial Class frmBuildingEdit
 		Me.numCostPerSquareFoot.MinimumValue = 0R
 		Me.numCostPerSquareFoot.Name = "numCostPerSquareFoot"
 		Me.numCostPerSquareFoot.Nullable = False
-		Me.numCostPerSquareFoot.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Currency
+		Me.numCostPerSquareFoot.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Money
 		Me.numCostPerSquareFoot.Size = New System.Drawing.Size(100, 20)
 		Me.numCostPerSquareFoot.TabIndex = 8
 		Me.numCostPerSquareFoot.Text = "0"

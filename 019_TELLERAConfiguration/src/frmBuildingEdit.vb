@@ -413,7 +413,7 @@ Public Class frmBuildingEdit
 			If objBuilding.UDFs IsNot Nothing Then
 				Me.dvwUDFs = objBuilding.UDFs
 			Else
-				Me.dvwUDFs = LocalList.UserDefinedFields(-45)
+				Me.dvwUDFs = LocalList.UserDefinedFields(-45, 0)
 			End If
 			' Only show visible fields
 			If Me.dvwUDFs.RowFilter = String.Empty Then

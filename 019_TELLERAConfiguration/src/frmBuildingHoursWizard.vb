@@ -14,8 +14,8 @@ Public Class frmBuildingHoursWizard
     ''' Rows with ID of zero or below never show as available, and Add All uses the same filter, so
     ''' they can never be moved into the selected list.
     ''' </summary>
-    Private strFilterAvailable As String = "Selected = " & ListSelection.Available & " AND ID > 0"
-    Private strFilterSelected As String = "Selected = " & ListSelection.Selected
+    Private strFilterAvailable As String = "Selected = " & ListType.Available & " AND ID > 0"
+    Private strFilterSelected As String = "Selected = " & ListType.Selected
 
 #End Region
 
@@ -389,10 +389,10 @@ Public Class frmBuildingHoursWizard
             Select Case intAction
 
                 Case ListAction.AddAll
-                    intSelected = ListSelection.Selected
+                    intSelected = ListType.Selected
                     strFilter = strFilterAvailable
                 Case ListAction.Add
-                    intSelected = ListSelection.Selected
+                    intSelected = ListType.Selected
                     For Each dgvr As DataGridViewRow In dgvBuildingsAvailable.SelectedRows
                         strFilter = strFilter & dgvr.Cells(1).Value & ","
                     Next
@@ -401,10 +401,10 @@ Public Class frmBuildingHoursWizard
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
                     strFilter = "ID In (" & strFilter & ")"
                 Case ListAction.RemoveAll
-                    intSelected = ListSelection.Available
+                    intSelected = ListType.Available
                     strFilter = strFilterSelected
                 Case ListAction.Remove
-                    intSelected = ListSelection.Available
+                    intSelected = ListType.Available
                     For Each dgvr As DataGridViewRow In dgvBuildingsSelected.SelectedRows
                         strFilter = strFilter & dgvr.Cells(1).Value & ","
                     Next

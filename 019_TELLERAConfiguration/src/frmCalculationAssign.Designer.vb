@@ -268,20 +268,20 @@ Partial Class frmCalculationAssign
         Me.pikCalculations.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.pikCalculations.AvailableColumnsVisible = CType((TELLERA.Common.[Constants].AvailableColumnsVisibleConstants.Description_Visible Or TELLERA.Common.[Constants].AvailableColumnsVisibleConstants.Grouping_Invisible), TELLERA.Common.[Constants].AvailableColumnsVisibleConstants)
+        Me.pikCalculations.AvailableColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikCalculations.AvailableIDColumn = -9999
         Me.pikCalculations.FilterAddAll = "Selected <> 2 AND Active <> 0"
         Me.pikCalculations.FilterAvailable = "Selected = 0 AND Active <> 0"
         Me.pikCalculations.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikCalculations.FilterSelected = "Selected = 1"
-        Me.pikCalculations.ItemParentType = Common.Controls.Picker.ParentType.NotApplicable
+        Me.pikCalculations.ItemParentType = Common.Controls.Picker.ParentType.None
         Me.pikCalculations.Items = Nothing
         Me.pikCalculations.Location = New System.Drawing.Point(8, 95)
         Me.pikCalculations.LockSelection = False
         Me.pikCalculations.Name = "pikCalculations"
         Me.pikCalculations.PreSelectedHeaderText = Nothing
         Me.pikCalculations.PreSelectedItemsSelectable = False
-        Me.pikCalculations.SelectedColumnsVisible = CType((TELLERA.Common.[Constants].SelectedColumnsVisibleConstants.Description_Visible Or TELLERA.Common.[Constants].SelectedColumnsVisibleConstants.Grouping_Invisible), TELLERA.Common.[Constants].SelectedColumnsVisibleConstants)
+        Me.pikCalculations.SelectedColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikCalculations.SelectedHeaderText = "Selected"
         Me.pikCalculations.SelectedIDColumn = -9999
         Me.pikCalculations.ShowInactive = False

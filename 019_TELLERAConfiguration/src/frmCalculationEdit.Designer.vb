@@ -162,7 +162,7 @@ Partial Class frmCalculationEdit
         Me.txtMinimumCharge.MinimumValue = 0R
         Me.txtMinimumCharge.Name = "txtMinimumCharge"
         Me.txtMinimumCharge.Nullable = false
-        Me.txtMinimumCharge.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Currency
+        Me.txtMinimumCharge.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Money
         Me.txtMinimumCharge.Size = New System.Drawing.Size(72, 20)
         Me.txtMinimumCharge.TabIndex = 5
         Me.txtMinimumCharge.Tag = "CalcMinimumChg"
@@ -178,7 +178,7 @@ Partial Class frmCalculationEdit
         Me.txtSequence.MinimumValue = 0R
         Me.txtSequence.Name = "txtSequence"
         Me.txtSequence.Nullable = false
-        Me.txtSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtSequence.Size = New System.Drawing.Size(72, 20)
         Me.txtSequence.TabIndex = 4
         Me.txtSequence.Tag = "CalcSeq"
@@ -194,7 +194,7 @@ Partial Class frmCalculationEdit
         Me.txtTaxRate.MinimumValue = -100R
         Me.txtTaxRate.Name = "txtTaxRate"
         Me.txtTaxRate.Nullable = false
-        Me.txtTaxRate.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Percentage
+        Me.txtTaxRate.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Percent
         Me.txtTaxRate.Size = New System.Drawing.Size(72, 20)
         Me.txtTaxRate.TabIndex = 3
         Me.txtTaxRate.Tag = "TaxRate"

@@ -473,7 +473,7 @@ Partial Public Class frmCategoryEdit
             dgvStates.AllowUserToAddRows = True
             dgvStates.StandardTab = False
 
-            If Not TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.PerBuilding) Then
+            If Not TELLERASettings.LicenseKeys.Contains(Common.LicenseEnums.LicenseKey.PerBuilding) Then
                 chkAllBuildings.Visible = False
             End If
 
@@ -626,11 +626,11 @@ Partial Public Class frmCategoryEdit
             cboDefaultTimeInUseMethod.SelectedValue = DirectCast(TELLERAObject, Category).DefaultTimeInUseMethod
             cboDefaultQuantityType.SelectedValue = DirectCast(TELLERAObject, Category).DefaultQuantityType
 
-            If Not TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.SkedTrackEvents) Then
+            If Not TELLERASettings.LicenseKeys.Contains(Common.LicenseEnums.LicenseKey.SkedTrackEvents) Then
                 chkUseProductionItems.Visible = False
             End If
 
-            If Not TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.States) Then
+            If Not TELLERASettings.LicenseKeys.Contains(Common.LicenseEnums.LicenseKey.States) Then
                 chkUseStates.Visible = False
             End If
 

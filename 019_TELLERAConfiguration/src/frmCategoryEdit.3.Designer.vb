@@ -481,7 +481,7 @@ Partial Class frmCategoryEdit
         Me.txtPrintSequence.MinimumValue = 0.0R
         Me.txtPrintSequence.Name = "txtPrintSequence"
         Me.txtPrintSequence.Nullable = False
-        Me.txtPrintSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.WholeNumber
+        Me.txtPrintSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtPrintSequence.Size = New System.Drawing.Size(64, 20)
         Me.txtPrintSequence.TabIndex = 0
         Me.txtPrintSequence.Tag = "PrintSequence"
@@ -588,7 +588,7 @@ Partial Class frmCategoryEdit
         Me.numMinAmount.MinimumValue = 0.0R
         Me.numMinAmount.Name = "numMinAmount"
         Me.numMinAmount.Nullable = False
-        Me.numMinAmount.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.[Decimal]
+        Me.numMinAmount.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numMinAmount.Size = New System.Drawing.Size(64, 20)
         Me.numMinAmount.TabIndex = 13
         Me.numMinAmount.Tag = "WebSequence"
@@ -628,7 +628,7 @@ Partial Class frmCategoryEdit
         Me.numWebSequence.MinimumValue = 0.0R
         Me.numWebSequence.Name = "numWebSequence"
         Me.numWebSequence.Nullable = False
-        Me.numWebSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.WholeNumber
+        Me.numWebSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numWebSequence.Size = New System.Drawing.Size(64, 20)
         Me.numWebSequence.TabIndex = 12
         Me.numWebSequence.Tag = "WebSequence"
@@ -679,7 +679,7 @@ Partial Class frmCategoryEdit
         Me.numCutOffHours.MinimumValue = 0.0R
         Me.numCutOffHours.Name = "numCutOffHours"
         Me.numCutOffHours.Nullable = False
-        Me.numCutOffHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.WholeNumber
+        Me.numCutOffHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numCutOffHours.Size = New System.Drawing.Size(64, 20)
         Me.numCutOffHours.TabIndex = 4
         Me.numCutOffHours.Tag = "CutOffHours"
@@ -714,7 +714,7 @@ Partial Class frmCategoryEdit
         '
         Me.timCutOffTime.BackColor = System.Drawing.SystemColors.Control
         Me.timCutOffTime.DefaultTime = New Date(CType(0, Long))
-        Me.timCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
+        Me.timCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
         Me.timCutOffTime.Location = New System.Drawing.Point(76, 1)
         Me.timCutOffTime.LockTimeSelection = False
         Me.timCutOffTime.Name = "timCutOffTime"
@@ -756,7 +756,7 @@ Partial Class frmCategoryEdit
         Me.numCutOffDays.MinimumValue = 1.0R
         Me.numCutOffDays.Name = "numCutOffDays"
         Me.numCutOffDays.Nullable = False
-        Me.numCutOffDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.WholeNumber
+        Me.numCutOffDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numCutOffDays.Size = New System.Drawing.Size(64, 20)
         Me.numCutOffDays.TabIndex = 1
         Me.numCutOffDays.Tag = "CutOffDays"

@@ -385,7 +385,7 @@ Partial Public Class frmCategoryEdit
                         dvwStates.RowFilter = "LEN(TRIM(Description)) <> 0 AND ID <> " & 0
                      End If
                   End If
-                  SelectField(Me, CType(TELLERAObject, Category).SelectedFieldName)
+                  Common.BaseObjects.Functions.SelectField(Me, CType(TELLERAObject, Category).SelectedFieldName)
                   Exit Sub
                End If
                ' OK is returned only after a save that succeeded; Cancel, or OK with no changes,

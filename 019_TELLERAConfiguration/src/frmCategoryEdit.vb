@@ -51,6 +51,8 @@ Partial Public Class frmCategoryEdit
 	Private strCategoryType As String
 	Private dvwStates As DataView
 	Private blnSkipStatesCheck As Boolean
+	Private blnProcessingStates As Boolean
+	Private blnDisplaying As Boolean
 	Private intDefaultValue As Integer
 	Private intStateCounter As Integer
 	Private blnInitializeStatesTab As Boolean

@@ -118,7 +118,7 @@ Partial Class frmCategoryGroupEdit
         Me.txtWebSequence.MaximumValue = 999999R
         Me.txtWebSequence.MinimumValue = 0R
         Me.txtWebSequence.Name = "txtWebSequence"
-        Me.txtWebSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtWebSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtWebSequence.Size = New System.Drawing.Size(64, 20)
         Me.txtWebSequence.TabIndex = 0
         Me.txtWebSequence.Tag = "WebSequence"

@@ -139,7 +139,7 @@ Partial Class frmCategoryServiceEdit
 		Me.numSequence.MinimumValue = 0.0R
 		Me.numSequence.Name = "numSequence"
 		Me.numSequence.Nullable = False
-		Me.numSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Count
+		Me.numSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
 		Me.numSequence.Size = New System.Drawing.Size(76, 20)
 		Me.numSequence.TabIndex = 1
 		Me.numSequence.Text = "0"

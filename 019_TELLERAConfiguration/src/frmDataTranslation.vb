@@ -180,7 +180,7 @@ Public Class frmDataTranslation
     Private Sub FillTranslations()
         Try
             Dim objDA As New Common.DataAccessComponent
-            Dim prmsCollection As Common.DatabaseAccess.ParametersCollection = objDA.ParameterCollection()
+            Dim prmsCollection As SqlClient.SqlParameterCollection = objDA.ParameterCollection()
 
             Select Case CType(cboParentType.SelectedValue, TranslationParentType)
                 Case TranslationParentType.WebMenu
@@ -281,7 +281,7 @@ Public Class frmDataTranslation
                     ' Unless Show Old is checked, only holidays dated after GetTodayOffSet() are
                     ' kept. The value is turned into text with CStr to build the filter
                     ' expression.
-                    data.RowFilter = "Date > '" & CStr(GetTodayOffSet()) & "'"
+                    data.RowFilter = "Date > '" & CStr(Common.Functions.GetTodayOffSet()) & "'"
                 End If
             Case TranslationParentType.UDFDefinition
                 data = List.UDFDefinitions(ParentType.None)

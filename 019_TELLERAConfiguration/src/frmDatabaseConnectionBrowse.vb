@@ -59,6 +59,17 @@ Public Class frmDatabaseConnectionBrowse
 
 #Region " Private methods "
 
+  ''' <summary>
+  ''' True while a double-click on the list is being handled: the second press comes before the
+  ''' DoubleClick that makes the base form call EditItem.
+  ''' </summary>
+  Private ItemDoubleClicked As Boolean
+
+  Private Sub dgvBrowse_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvBrowse.MouseDown
+    ItemDoubleClicked = (e.Clicks = 2)
+  End Sub
+
+
   Protected Overrides Function EditItem() As Boolean
 
     ' A double-click is routed here by the base form. It connects instead of opening the editor.

@@ -191,7 +191,7 @@ Partial Class frmDepartmentEdit
         Me.numTransactionLockDays.MinimumValue = 0.0R
         Me.numTransactionLockDays.Name = "numTransactionLockDays"
         Me.numTransactionLockDays.Nullable = False
-        Me.numTransactionLockDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numTransactionLockDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numTransactionLockDays.Size = New System.Drawing.Size(92, 20)
         Me.numTransactionLockDays.TabIndex = 14
         Me.numTransactionLockDays.Tag = "TransactionLockDays"
@@ -221,7 +221,7 @@ Partial Class frmDepartmentEdit
         Me.txtNextInvoiceNo.MinimumValue = 0.0R
         Me.txtNextInvoiceNo.Name = "txtNextInvoiceNo"
         Me.txtNextInvoiceNo.Nullable = False
-        Me.txtNextInvoiceNo.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtNextInvoiceNo.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtNextInvoiceNo.Size = New System.Drawing.Size(92, 20)
         Me.txtNextInvoiceNo.TabIndex = 12
         Me.txtNextInvoiceNo.Tag = "NextInvoiceNo"
@@ -603,7 +603,7 @@ Partial Class frmDepartmentEdit
         Me.pikConfirmationHeaderFields.FilterPreselected = "Selected = 2 AND ReportID = 1"
         Me.pikConfirmationHeaderFields.FilterRemoveAll = "Selected <> 2 AND ReportID = 1"
         Me.pikConfirmationHeaderFields.FilterSelected = "Selected = 1 AND ReportID = 1"
-        Me.pikConfirmationHeaderFields.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Standard
+        Me.pikConfirmationHeaderFields.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikConfirmationHeaderFields.Items = Nothing
         Me.pikConfirmationHeaderFields.Location = New System.Drawing.Point(0, 0)
         Me.pikConfirmationHeaderFields.LockSelection = False
@@ -641,7 +641,7 @@ Partial Class frmDepartmentEdit
         Me.pikInvoiceHeaderFields.FilterPreselected = "Selected = 2 AND ReportID = 2"
         Me.pikInvoiceHeaderFields.FilterRemoveAll = "Selected <> 2 AND ReportID = 2"
         Me.pikInvoiceHeaderFields.FilterSelected = "Selected = 1 AND ReportID = 2"
-        Me.pikInvoiceHeaderFields.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Standard
+        Me.pikInvoiceHeaderFields.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikInvoiceHeaderFields.Items = Nothing
         Me.pikInvoiceHeaderFields.Location = New System.Drawing.Point(0, 0)
         Me.pikInvoiceHeaderFields.LockSelection = False

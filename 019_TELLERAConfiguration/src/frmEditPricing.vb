@@ -466,7 +466,7 @@ Public Class frmEditPricing
 
             Select Case intPricingType
                 Case PricingType.RateSchedule
-                    Dim objRateSchedule As New Classes.RateSchedule
+                    Dim objRateSchedule As New RateSchedule
                     objRateSchedule.Load(intPricingParentID)
                     strPricingDescription = objRateSchedule.Description
 
@@ -495,7 +495,7 @@ Public Class frmEditPricing
                     Me.cboBuilding.SelectedValue = -1
 
                 Case PricingType.Resource
-                    Dim objCategory As New Classes.Category
+                    Dim objCategory As New Category
                     objCategory.Load(intPricingParentID)
                     strCategoryTypeCode = objCategory.ResourceCategoryTypeCode
                     strPricingDescription = objCategory.Description
@@ -510,11 +510,11 @@ Public Class frmEditPricing
                 Case PricingType.Room
                     Select Case BuildingViewType
                         Case Common.Constants.BuildingViewType.Building
-                            Dim objBuilding As New Classes.Building
+                            Dim objBuilding As New Building
                             objBuilding.Load(intPricingParentID)
                             strPricingDescription = objBuilding.Description
                         Case Common.Constants.BuildingViewType.Area, Common.Constants.BuildingViewType.Views
-                            Dim objView As New Classes.View
+                            Dim objView As New View
                             objView.Load(intPricingParentID)
                             strPricingDescription = objView.Description
                     End Select

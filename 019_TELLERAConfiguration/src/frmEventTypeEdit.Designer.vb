@@ -293,7 +293,7 @@ Partial Class frmEventTypeEdit
         '
         Me.pikCommentTypes.AllowAddAll = True
         Me.pikCommentTypes.AllowRemoveAll = True
-        Me.pikCommentTypes.AvailableColumnsVisible = TELLERA.Common.Controls.Picker.Visibility.Visible
+        Me.pikCommentTypes.AvailableColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikCommentTypes.AvailableIDColumn = -9999
         Me.pikCommentTypes.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pikCommentTypes.FilterAddAll = "Selected <> 2 AND Active <> 0"
@@ -301,7 +301,7 @@ Partial Class frmEventTypeEdit
         Me.pikCommentTypes.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikCommentTypes.FilterRemoveAll = "Selected <> 2"
         Me.pikCommentTypes.FilterSelected = "Selected = 1"
-        Me.pikCommentTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.ParentView
+        Me.pikCommentTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikCommentTypes.Items = Nothing
         Me.pikCommentTypes.Location = New System.Drawing.Point(0, 0)
         Me.pikCommentTypes.LockSelection = False
@@ -311,7 +311,7 @@ Partial Class frmEventTypeEdit
         Me.pikCommentTypes.PreSelectedItemsSelectable = False
         Me.pikCommentTypes.PreSelectedItemsUnselectableOnly = False
         Me.pikCommentTypes.RoomFeatures = False
-        Me.pikCommentTypes.SelectedColumnsVisible = TELLERA.Common.Controls.Picker.Visibility.Visible
+        Me.pikCommentTypes.SelectedColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikCommentTypes.SelectedHeaderText = "Selected"
         Me.pikCommentTypes.SelectedIDColumn = -9999
         Me.pikCommentTypes.SequenceSelectedItems = False
@@ -333,7 +333,7 @@ Partial Class frmEventTypeEdit
         '
         Me.pikReminderTypes.AllowAddAll = True
         Me.pikReminderTypes.AllowRemoveAll = True
-        Me.pikReminderTypes.AvailableColumnsVisible = TELLERA.Common.Controls.Picker.Visibility.Visible
+        Me.pikReminderTypes.AvailableColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikReminderTypes.AvailableIDColumn = -9999
         Me.pikReminderTypes.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pikReminderTypes.FilterAddAll = "Selected <> 2 AND Active <> 0"
@@ -341,7 +341,7 @@ Partial Class frmEventTypeEdit
         Me.pikReminderTypes.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikReminderTypes.FilterRemoveAll = "Selected <> 2"
         Me.pikReminderTypes.FilterSelected = "Selected = 1"
-        Me.pikReminderTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.ParentView
+        Me.pikReminderTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikReminderTypes.Items = Nothing
         Me.pikReminderTypes.Location = New System.Drawing.Point(0, 0)
         Me.pikReminderTypes.LockSelection = False
@@ -351,7 +351,7 @@ Partial Class frmEventTypeEdit
         Me.pikReminderTypes.PreSelectedItemsSelectable = False
         Me.pikReminderTypes.PreSelectedItemsUnselectableOnly = False
         Me.pikReminderTypes.RoomFeatures = False
-        Me.pikReminderTypes.SelectedColumnsVisible = TELLERA.Common.Controls.Picker.Visibility.Visible
+        Me.pikReminderTypes.SelectedColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikReminderTypes.SelectedHeaderText = "Selected"
         Me.pikReminderTypes.SelectedIDColumn = -9999
         Me.pikReminderTypes.SequenceSelectedItems = False

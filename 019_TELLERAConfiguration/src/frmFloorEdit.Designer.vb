@@ -86,7 +86,7 @@ Partial Class frmFloorEdit
         Me.txtSeqNo.MaximumValue = 999999.0R
         Me.txtSeqNo.MinimumValue = 0.0R
         Me.txtSeqNo.Name = "txtSeqNo"
-        Me.txtSeqNo.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtSeqNo.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtSeqNo.Size = New System.Drawing.Size(68, 20)
         Me.txtSeqNo.TabIndex = 1
         Me.txtSeqNo.Tag = "SeqNo"

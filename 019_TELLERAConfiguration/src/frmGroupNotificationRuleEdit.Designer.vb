@@ -439,7 +439,7 @@ Partial Class frmGroupNotificationRuleEdit
     Me.numBookingDaySensitivity.MinimumValue = 0R
     Me.numBookingDaySensitivity.Name = "numBookingDaySensitivity"
     Me.numBookingDaySensitivity.Nullable = False
-    Me.numBookingDaySensitivity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.IntegerType
+    Me.numBookingDaySensitivity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numBookingDaySensitivity.Size = New System.Drawing.Size(50, 20)
     Me.numBookingDaySensitivity.TabIndex = 3
     Me.numBookingDaySensitivity.Text = "0"
@@ -477,7 +477,7 @@ Partial Class frmGroupNotificationRuleEdit
     Me.numDaysPriorToMonthEnd.MinimumValue = 0R
     Me.numDaysPriorToMonthEnd.Name = "numDaysPriorToMonthEnd"
     Me.numDaysPriorToMonthEnd.Nullable = False
-    Me.numDaysPriorToMonthEnd.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.IntegerType
+    Me.numDaysPriorToMonthEnd.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numDaysPriorToMonthEnd.Size = New System.Drawing.Size(70, 20)
     Me.numDaysPriorToMonthEnd.TabIndex = 1
     Me.numDaysPriorToMonthEnd.Text = "0"
@@ -652,7 +652,7 @@ Partial Class frmGroupNotificationRuleEdit
     '
     Me.timExecutionTime.BackColor = System.Drawing.SystemColors.Control
     Me.timExecutionTime.DefaultTime = New Date(CType(0, Long))
-    Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
+    Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
     Me.timExecutionTime.Location = New System.Drawing.Point(144, 268)
     Me.timExecutionTime.LockTimeSelection = False
     Me.timExecutionTime.Name = "timExecutionTime"
@@ -850,7 +850,7 @@ Partial Class frmGroupNotificationRuleEdit
     Me.numNoShowGracePeriod.MinimumValue = 0R
     Me.numNoShowGracePeriod.Name = "numNoShowGracePeriod"
     Me.numNoShowGracePeriod.Nullable = False
-    Me.numNoShowGracePeriod.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.IntegerType
+    Me.numNoShowGracePeriod.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numNoShowGracePeriod.Size = New System.Drawing.Size(63, 20)
     Me.numNoShowGracePeriod.TabIndex = 4
     Me.numNoShowGracePeriod.Text = "0"

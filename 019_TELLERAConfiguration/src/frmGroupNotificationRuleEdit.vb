@@ -268,8 +268,8 @@ Public Class frmGroupNotificationRuleEdit
                 ' the actual time of the run. For example, a run stamped 08:17 with ExecutionTime
                 ' 9:30 shows 9:30 on that day, followed by the zone abbreviation in parentheses if
                 ' there is one.
-                lblLastExecution.Text = "Last Executed: " & Format(DateOnly(CType(TELLERAObject, GroupNotificationRule).LastExecution).AddHours(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Hour).AddMinutes(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Minute), TELLERAUser.FormatDateTimeShort) & IIf(strAbbr = String.Empty, String.Empty, " (" & strAbbr & ")")
-                lblLastExecutedNoShow.Text = "Last Executed: " & Format(DateOnly(CType(TELLERAObject, GroupNotificationRule).LastExecution).AddHours(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Hour).AddMinutes(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Minute), TELLERAUser.FormatDateTimeShort) & IIf(strAbbr = String.Empty, String.Empty, " (" & strAbbr & ")")
+                lblLastExecution.Text = "Last Executed: " & Format(Common.Functions.DateOnly(CType(TELLERAObject, GroupNotificationRule).LastExecution).AddHours(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Hour).AddMinutes(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Minute), TELLERAUser.FormatDateTimeShort) & IIf(strAbbr = String.Empty, String.Empty, " (" & strAbbr & ")")
+                lblLastExecutedNoShow.Text = "Last Executed: " & Format(Common.Functions.DateOnly(CType(TELLERAObject, GroupNotificationRule).LastExecution).AddHours(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Hour).AddMinutes(CType(TELLERAObject, GroupNotificationRule).ExecutionTime.Minute), TELLERAUser.FormatDateTimeShort) & IIf(strAbbr = String.Empty, String.Empty, " (" & strAbbr & ")")
             End If
 
             ' ParentID must be set before LoadRooms below, which loads rooms for this rule.

@@ -246,7 +246,7 @@ Partial Class frmGroupTypeEdit
         Me.pikCalculations.FilterAvailable = "Selected = 0 AND Active <> 0"
         Me.pikCalculations.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikCalculations.FilterSelected = "Selected = 1"
-        Me.pikCalculations.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.NotSpecified
+        Me.pikCalculations.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikCalculations.Items = Nothing
         Me.pikCalculations.Location = New System.Drawing.Point(0, 0)
         Me.pikCalculations.LockSelection = False

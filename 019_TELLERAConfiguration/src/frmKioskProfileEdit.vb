@@ -503,21 +503,21 @@ Public Class frmKioskProfileEdit
                 objRegistry.DisplayValue = dgrRow.Cells("Value").Value
                 Select Case objRegistry.Type
 
-                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.stString
+                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.Text
                         objRegistry.Text = dgrRow.Cells("ActualValue").Value
 
-                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.stNumber,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.stRoomId,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.stSeatId,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.stUserID,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.stFlag,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.stTimeout
+                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.YesNo,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number
                         objRegistry.Number = dgrRow.Cells("ActualValue").Value
 
-                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.stDate
+                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.[Date]
                         objRegistry.Date = dgrRow.Cells("ActualValue").Value
 
-                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.stMemo
+                    Case TELLERA.Common.BaseObjects.Registry.RegistryType.Memo
                         objRegistry.Memo = dgrRow.Cells("ActualValue").Value
 
                 End Select
@@ -544,24 +544,24 @@ Public Class frmKioskProfileEdit
 
                     Select Case objRegistry.Type
 
-                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.stString
+                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.Text
                             .Item("ActualValue") = objRegistry.Text
 
-                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.stNumber,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.stRoomId,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.stSeatId,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.stUserID,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.stFlag,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.stTimeout
+                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.YesNo,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number
                             .Item("ActualValue") = objRegistry.Number
 
-                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.stDecimal
+                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.DoubleValue
                             .Item("ActualValue") = objRegistry.DoubleValue
 
-                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.stDate
+                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.[Date]
                             .Item("ActualValue") = objRegistry.Date
 
-                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.stMemo
+                        Case TELLERA.Common.BaseObjects.Registry.RegistryType.Memo
                             .Item("ActualValue") = objRegistry.Memo
 
                     End Select

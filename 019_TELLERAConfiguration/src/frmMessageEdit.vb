@@ -63,7 +63,7 @@ Public Class frmMessageEdit
             SetHTMLEditorControl(txtHTML)
 
             Me.txtDescription.Text = DirectCast(Me.TELLERAObject, Message).Description
-            Me.txtMessage.Text = DirectCast(Me.TELLERAObject, Message).aw
+            Me.txtMessage.Text = DirectCast(Me.TELLERAObject, Message).Message
             txtHTML.BodyHtml = DirectCast(Me.TELLERAObject, Message).HTMLMessage
             txtPlainText.Text = DirectCast(Me.TELLERAObject, Message).HTMLMessage
 
@@ -82,7 +82,7 @@ Public Class frmMessageEdit
     Protected Overloads Overrides Sub GetFieldValues()
         MyBase.GetFieldValues()
         DirectCast(Me.TELLERAObject, Message).Description = txtDescription.Text
-        DirectCast(Me.TELLERAObject, Message).aw = txtMessage.Text
+        DirectCast(Me.TELLERAObject, Message).Message = txtMessage.Text
         ' Save from whichever editor is currently selected.
         If rdoHTML.Checked Then
             DirectCast(Me.TELLERAObject, Message).HTMLMessage = txtHTML.BodyHtml

@@ -506,7 +506,7 @@ Partial Class frmNoShowNotificationRuleEdit
         Me.numMinutes.MinimumValue = 0.0R
         Me.numMinutes.Name = "numMinutes"
         Me.numMinutes.Nullable = False
-        Me.numMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.[Integer]
+        Me.numMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numMinutes.Size = New System.Drawing.Size(50, 20)
         Me.numMinutes.TabIndex = 1
         Me.numMinutes.Text = "0"

@@ -511,7 +511,7 @@ Partial Class frmNotificationRuleWizard
         Me.pikUsers.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikUsers.FilterRemoveAll = "Selected <> 2"
         Me.pikUsers.FilterSelected = "Selected = 1"
-        Me.pikUsers.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Undefined
+        Me.pikUsers.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikUsers.Items = Nothing
         Me.pikUsers.Location = New System.Drawing.Point(4, 17)
         Me.pikUsers.LockSelection = False
@@ -1014,7 +1014,7 @@ Partial Class frmNotificationRuleWizard
         Me.numDaySensitivity.MinimumValue = 0.0R
         Me.numDaySensitivity.Name = "numDaySensitivity"
         Me.numDaySensitivity.Nullable = False
-        Me.numDaySensitivity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numDaySensitivity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numDaySensitivity.Size = New System.Drawing.Size(53, 20)
         Me.numDaySensitivity.TabIndex = 4
         Me.numDaySensitivity.Text = "0"
@@ -1253,7 +1253,7 @@ Partial Class frmNotificationRuleWizard
         Me.pikStatuses.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikStatuses.FilterRemoveAll = "Selected <> 2"
         Me.pikStatuses.FilterSelected = "Selected = 1"
-        Me.pikStatuses.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Undefined
+        Me.pikStatuses.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikStatuses.Items = Nothing
         Me.pikStatuses.Location = New System.Drawing.Point(8, 20)
         Me.pikStatuses.LockSelection = False
@@ -1648,7 +1648,7 @@ Partial Class frmNotificationRuleWizard
         Me.pikEventTypes.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikEventTypes.FilterRemoveAll = "Selected <> 2"
         Me.pikEventTypes.FilterSelected = "Selected = 1"
-        Me.pikEventTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Undefined
+        Me.pikEventTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikEventTypes.Items = Nothing
         Me.pikEventTypes.Location = New System.Drawing.Point(8, 24)
         Me.pikEventTypes.LockSelection = False

@@ -265,7 +265,7 @@ Partial Public Class frmNotificationRuleWizard
 
                 EnableNext()
 
-                SelectField(Me, objCurrentNotificationRule.SelectedFieldName)
+                Common.BaseObjects.Functions.SelectField(Me, objCurrentNotificationRule.SelectedFieldName)
 
             Else
                 Me.DialogResult = System.Windows.Forms.DialogResult.OK

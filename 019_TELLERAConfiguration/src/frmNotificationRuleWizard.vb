@@ -67,6 +67,9 @@ Partial Public Class frmNotificationRuleWizard
     ''' </summary>
     Dim blnLoaded As Boolean
 
+    ' Blocks re-entry into rdoBookingInformation_CheckedChanged while it sets the radio buttons.
+    Dim ab As Boolean
+
     Public Sub New(objNotificationRule As NotificationRule)
         InitializeComponent()
         objCurrentNotificationRule = objNotificationRule

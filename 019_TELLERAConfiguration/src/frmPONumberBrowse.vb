@@ -213,7 +213,7 @@ Public Class frmPONumberBrowse
             If frmEdit.ShowDialog(MdiParent) = Windows.Forms.DialogResult.OK Then
                 ' Take the ID before FillList rebuilds the grid, so the saved entry can be
                 ' reselected afterwards.
-                Dim strID As String = CType(TELLERAObject, PONumber).au
+                Dim strID As String = CType(TELLERAObject, PONumber).ID
                 FillList()
                 dgvBrowse.SelectItem(strID)
             End If

@@ -65,7 +65,7 @@ Public Class frmProductionItemEdit
 
         Dim objProductionItem As ProductionItem = DirectCast(TELLERAObject, ProductionItem)
 
-        cboProductionArea.DataSource = List.ProductionAreas(objProductionItem.CategoryID, True, False, objProductionItem.ProductionAreaID)
+        cboProductionArea.DataSource = Common.List.ProductionAreas(objProductionItem.CategoryID, True, False, objProductionItem.ProductionAreaID)
     End Sub
 
 End Class

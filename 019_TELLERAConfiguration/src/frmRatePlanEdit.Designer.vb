@@ -156,7 +156,7 @@ Partial Class frmRatePlanEdit
         Me.pikCalculations.FilterAvailable = "Selected = 0 AND Active <> 0"
         Me.pikCalculations.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikCalculations.FilterSelected = "Selected = 1"
-        Me.pikCalculations.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.NotUsed
+        Me.pikCalculations.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikCalculations.Items = Nothing
         Me.pikCalculations.Location = New System.Drawing.Point(0, 0)
         Me.pikCalculations.LockSelection = False

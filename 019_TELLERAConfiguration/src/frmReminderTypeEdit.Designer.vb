@@ -102,7 +102,7 @@ Partial Class frmReminderTypeEdit
         Me.txtDaysAllowed.MaximumValue = 32767
         Me.txtDaysAllowed.MinimumValue = 0
         Me.txtDaysAllowed.Name = "txtDaysAllowed"
-        Me.txtDaysAllowed.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtDaysAllowed.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtDaysAllowed.Size = New System.Drawing.Size(72, 20)
         Me.txtDaysAllowed.TabIndex = 1
         Me.txtDaysAllowed.Tag = "DaysAllowed"

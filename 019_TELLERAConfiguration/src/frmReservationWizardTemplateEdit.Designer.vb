@@ -95,7 +95,7 @@ Partial Class frmReservationWizardTemplateEdit
     Me.numNumberOfDays.MinimumValue = 0.0R
     Me.numNumberOfDays.Name = "numNumberOfDays"
     Me.numNumberOfDays.Nullable = False
-    Me.numNumberOfDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.[Integer]
+    Me.numNumberOfDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numNumberOfDays.Size = New System.Drawing.Size(73, 20)
     Me.numNumberOfDays.TabIndex = 2
     Me.numNumberOfDays.Text = "0"
@@ -266,7 +266,7 @@ Partial Class frmReservationWizardTemplateEdit
     Me.pikFeatures.FilterPreselected = "Selected = 2"
     Me.pikFeatures.FilterRemoveAll = "Selected <> 2"
     Me.pikFeatures.FilterSelected = "Selected = 1"
-    Me.pikFeatures.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Room
+    Me.pikFeatures.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
     Me.pikFeatures.Items = Nothing
     Me.pikFeatures.Location = New System.Drawing.Point(0, 0)
     Me.pikFeatures.LockSelection = False
@@ -306,7 +306,7 @@ Partial Class frmReservationWizardTemplateEdit
     Me.pikUDFs.FilterPreselected = "Selected = 2 AND Active <> 0"
     Me.pikUDFs.FilterRemoveAll = "Selected <> 2"
     Me.pikUDFs.FilterSelected = "Selected = 1"
-    Me.pikUDFs.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Room
+    Me.pikUDFs.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
     Me.pikUDFs.Items = Nothing
     Me.pikUDFs.Location = New System.Drawing.Point(0, 0)
     Me.pikUDFs.LockSelection = False

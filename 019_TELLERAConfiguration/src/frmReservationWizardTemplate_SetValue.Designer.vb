@@ -149,7 +149,7 @@ Partial Class frmReservationWizardTemplate_SetValue
         '
         Me.timValue.BackColor = System.Drawing.SystemColors.Control
         Me.timValue.DefaultTime = New Date(CType(0, Long))
-        Me.timValue.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.Beginning
+        Me.timValue.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
         Me.timValue.Location = New System.Drawing.Point(3, 3)
         Me.timValue.LockTimeSelection = False
         Me.timValue.Name = "timValue"

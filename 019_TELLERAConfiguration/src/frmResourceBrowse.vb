@@ -50,7 +50,7 @@ Public Class frmResourceBrowse
             frmGroupings.MdiParent = Me.MdiParent
             frmGroupings.Show()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -67,7 +67,7 @@ Public Class frmResourceBrowse
             frmServiceBrowse.MdiParent = Me.MdiParent
             frmServiceBrowse.Show()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -88,7 +88,7 @@ Public Class frmResourceBrowse
             frmNewPricing.MdiParent = MdiParent
             frmNewPricing.Show()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -141,7 +141,7 @@ Public Class frmResourceBrowse
             ' Reload only when the groupings form reports that resources were affected.
             If frmGroupings.RefreshResourceList Then FillList()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -227,7 +227,7 @@ Public Class frmResourceBrowse
             ' again.
             SetFilter()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -287,7 +287,7 @@ Public Class frmResourceBrowse
             Dim ResourceEdit As New frmResourceEdit(TELLERAObject)
             OpenItem(ResourceEdit)
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -333,14 +333,14 @@ Public Class frmResourceBrowse
                     ReportDataSource = ReportData.ProductionAreas(TELLERAParentID, chkActive.Checked, chkInactive.Checked)
                 ' The import format does not depend on the category or the checkboxes.
                 Case "Import Format"
-                    ReportDataSource = Globals.Functions.ImportFormatData(ImportFormatType.Resources)
+                    ReportDataSource = Functions.ImportFormatData(ImportFormatType.Resources)
                 Case "Exchange Mailboxes"
                     CType(rpt, rptResourceExchangeMailboxes).Category = strCategoryDescription
                     ReportDataSource = ReportData.ResourceExchangeMailboxes(TELLERAParentID, chkActive.Checked, chkInactive.Checked)
             End Select
             RunReport()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -369,7 +369,7 @@ Public Class frmResourceBrowse
                 btnSubItems.Top = btnCopy.Top + btnCopy.Height + 2
             End If
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -386,7 +386,7 @@ Public Class frmResourceBrowse
             frmProductionItems.MdiParent = Me.MdiParent
             frmProductionItems.Show()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -407,7 +407,7 @@ Public Class frmResourceBrowse
             frmSubIitems.MdiParent = Me.MdiParent
             frmSubIitems.Show()
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -463,7 +463,7 @@ Public Class frmResourceBrowse
             DirectCast(TELLERAObject, Resource).CopyResourceID = sourceResource.ID
             OpenItem(New frmResourceEdit(TELLERAObject))
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -482,7 +482,7 @@ Public Class frmResourceBrowse
             frm = Nothing
         Catch ex As Exception
             ' Unlike the other handlers, errors here pass False to ErrorHandler.
-            Globals.ErrorHandler(ex, False)
+            Functions.ErrorHandler(ex, False)
         End Try
     End Sub
 
@@ -499,7 +499,7 @@ Public Class frmResourceBrowse
             newWizard.Dispose()
             newWizard = Nothing
         Catch ex As Exception
-            Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         End Try
     End Sub
 

@@ -152,7 +152,7 @@ Partial Class frmResourceConfigurationWizard
 		Me.numMinQuantity.MinimumValue = 0
 		Me.numMinQuantity.Name = "numMinQuantity"
 		Me.numMinQuantity.Nullable = False
-		Me.numMinQuantity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+		Me.numMinQuantity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
 		Me.numMinQuantity.Size = New System.Drawing.Size(68, 20)
 		Me.numMinQuantity.TabIndex = 7
 		Me.numMinQuantity.Tag = "MinQuantity"
@@ -169,7 +169,7 @@ Partial Class frmResourceConfigurationWizard
 		Me.numServes.MinimumValue = 0
 		Me.numServes.Name = "numServes"
 		Me.numServes.Nullable = False
-		Me.numServes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+		Me.numServes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
 		Me.numServes.Size = New System.Drawing.Size(68, 20)
 		Me.numServes.TabIndex = 5
 		Me.numServes.Tag = "Serves"
@@ -410,7 +410,7 @@ Partial Class frmResourceConfigurationWizard
 		Me.pikResources.FilterPreselected = "Selected = 2 AND Active <> 0"
 		Me.pikResources.FilterRemoveAll = "Selected <> 2"
 		Me.pikResources.FilterSelected = "Selected = 1"
-		Me.pikResources.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Company
+		Me.pikResources.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
 		Me.pikResources.Items = Nothing
 		Me.pikResources.Location = New System.Drawing.Point(0, 0)
 		Me.pikResources.LockSelection = False

@@ -231,7 +231,7 @@ Partial Class frmResourceEdit
         Me.numWebSequence.MinimumValue = 0
         Me.numWebSequence.Name = "numWebSequence"
         Me.numWebSequence.Nullable = False
-        Me.numWebSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.IntegerNumber
+        Me.numWebSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numWebSequence.Size = New System.Drawing.Size(68, 20)
         Me.numWebSequence.TabIndex = 3
         Me.numWebSequence.Tag = "WebSequence"
@@ -281,7 +281,7 @@ Partial Class frmResourceEdit
         Me.numMinQuantity.MinimumValue = 0
         Me.numMinQuantity.Name = "numMinQuantity"
         Me.numMinQuantity.Nullable = False
-        Me.numMinQuantity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.IntegerNumber
+        Me.numMinQuantity.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numMinQuantity.Size = New System.Drawing.Size(68, 20)
         Me.numMinQuantity.TabIndex = 12
         Me.numMinQuantity.Tag = "MinQuantity"
@@ -308,7 +308,7 @@ Partial Class frmResourceEdit
         Me.numServes.MinimumValue = 0
         Me.numServes.Name = "numServes"
         Me.numServes.Nullable = False
-        Me.numServes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.IntegerNumber
+        Me.numServes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numServes.Size = New System.Drawing.Size(68, 20)
         Me.numServes.TabIndex = 11
         Me.numServes.Tag = "Serves"
@@ -404,7 +404,7 @@ Partial Class frmResourceEdit
         Me.txtQuantityAvailable.MinimumValue = 0
         Me.txtQuantityAvailable.Name = "txtQuantityAvailable"
         Me.txtQuantityAvailable.Nullable = False
-        Me.txtQuantityAvailable.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.IntegerNumber
+        Me.txtQuantityAvailable.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtQuantityAvailable.Size = New System.Drawing.Size(68, 20)
         Me.txtQuantityAvailable.TabIndex = 8
         Me.txtQuantityAvailable.Tag = "QuantityAvailable"
@@ -589,7 +589,7 @@ Partial Class frmResourceEdit
         Me.pikCalculations.FilterPreSelectedSelected = "Selected <> 0"
         Me.pikCalculations.FilterRemoveAll = "Selected <> 2"
         Me.pikCalculations.FilterSelected = "Selected = 1"
-        Me.pikCalculations.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Resource
+        Me.pikCalculations.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikCalculations.Items = Nothing
         Me.pikCalculations.Location = New System.Drawing.Point(0, 0)
         Me.pikCalculations.LockSelection = False

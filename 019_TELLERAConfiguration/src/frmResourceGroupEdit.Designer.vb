@@ -115,7 +115,7 @@ Partial Class frmResourceGroupEdit
         Me.numMaxPick.MinimumValue = CType(0.0!, Double)
         Me.numMaxPick.Name = "numMaxPick"
         Me.numMaxPick.Nullable = False
-        Me.numMaxPick.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numMaxPick.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numMaxPick.Size = New System.Drawing.Size(64, 20)
         Me.numMaxPick.TabIndex = 3
         Me.numMaxPick.Text = "0"
@@ -141,7 +141,7 @@ Partial Class frmResourceGroupEdit
         Me.numMinPick.MinimumValue = CType(0.0!, Double)
         Me.numMinPick.Name = "numMinPick"
         Me.numMinPick.Nullable = False
-        Me.numMinPick.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numMinPick.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numMinPick.Size = New System.Drawing.Size(64, 20)
         Me.numMinPick.TabIndex = 2
         Me.numMinPick.Text = "0"
@@ -167,7 +167,7 @@ Partial Class frmResourceGroupEdit
         Me.numSequence.MinimumValue = CType(0.0!, Double)
         Me.numSequence.Name = "numSequence"
         Me.numSequence.Nullable = False
-        Me.numSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numSequence.Size = New System.Drawing.Size(64, 20)
         Me.numSequence.TabIndex = 1
         Me.numSequence.Text = "0"

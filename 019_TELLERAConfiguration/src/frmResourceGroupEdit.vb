@@ -259,7 +259,7 @@ Public Class frmResourceGroupEdit
                 If Not CType(TELLERAObject, ResourceGroup).Save AndAlso Not CType(TELLERAObject, ResourceGroup).Invalid Then
 
                     ' When the save fails, focus moves to the field the group reports.
-                    SelectField(Me, CType(TELLERAObject, ResourceGroup).SelectedFieldName)
+                    Common.BaseObjects.Functions.SelectField(Me, CType(TELLERAObject, ResourceGroup).SelectedFieldName)
                     If CType(TELLERAObject, ResourceGroup).SelectedFieldName = "Items" Then dvwItems.RowFilter = "LEN(Description) <> 0"
 
                 Else

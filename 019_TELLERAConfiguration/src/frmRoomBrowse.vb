@@ -652,7 +652,7 @@ Public Class frmRoomBrowse
             ' combo. The room code is not copied, so the user has to enter a new one.
             TELLERAObject = New Room(rm.BuildingID)
 
-            CType(TELLERAObject, Room).AcademicInventory = rm.AcademicInventory
+            CType(TELLERAObject, Room).Academic = rm.Academic
             CType(TELLERAObject, Room).Description = "Copy of " & rm.Description
             CType(TELLERAObject, Room).DefaultSetupTypeID = rm.DefaultSetupTypeID
             CType(TELLERAObject, Room).RoomType = rm.RoomType

@@ -173,7 +173,7 @@ Partial Class frmRoomCardFormatEdit
         Me.txtBodyTopMargin.MinimumValue = 0
         Me.txtBodyTopMargin.Name = "txtBodyTopMargin"
         Me.txtBodyTopMargin.Nullable = False
-        Me.txtBodyTopMargin.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+        Me.txtBodyTopMargin.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtBodyTopMargin.Size = New System.Drawing.Size(52, 20)
         Me.txtBodyTopMargin.TabIndex = 9
         Me.txtBodyTopMargin.Text = "0"
@@ -199,7 +199,7 @@ Partial Class frmRoomCardFormatEdit
         Me.txtHeaderTopMargin.MinimumValue = 0
         Me.txtHeaderTopMargin.Name = "txtHeaderTopMargin"
         Me.txtHeaderTopMargin.Nullable = False
-        Me.txtHeaderTopMargin.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+        Me.txtHeaderTopMargin.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtHeaderTopMargin.Size = New System.Drawing.Size(52, 20)
         Me.txtHeaderTopMargin.TabIndex = 2
         Me.txtHeaderTopMargin.Text = "0"

@@ -173,7 +173,7 @@ Partial Class frmRoomConfigurationWizard
         Me.numRoomSize.MinimumValue = CType(0, Double)
         Me.numRoomSize.Name = "numRoomSize"
         Me.numRoomSize.Nullable = False
-        Me.numRoomSize.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+        Me.numRoomSize.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numRoomSize.Size = New System.Drawing.Size(72, 20)
         Me.numRoomSize.TabIndex = 10
         Me.numRoomSize.Tag = "TeardownHours"
@@ -295,7 +295,7 @@ Partial Class frmRoomConfigurationWizard
         Me.numCheckInMinutes.MinimumValue = CType(0, Double)
         Me.numCheckInMinutes.Name = "numCheckInMinutes"
         Me.numCheckInMinutes.Nullable = False
-        Me.numCheckInMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+        Me.numCheckInMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numCheckInMinutes.Size = New System.Drawing.Size(72, 20)
         Me.numCheckInMinutes.TabIndex = 11
         Me.numCheckInMinutes.Tag = "SetupHours"
@@ -473,7 +473,7 @@ Partial Class frmRoomConfigurationWizard
         Me.pikFeatures.FilterPreSelectedSelected = "Selected <> 0"
         Me.pikFeatures.FilterRemoveAll = "Selected <> 2"
         Me.pikFeatures.FilterSelected = "Selected = 1"
-        Me.pikFeatures.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Room
+        Me.pikFeatures.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikFeatures.Items = Nothing
         Me.pikFeatures.Location = New System.Drawing.Point(0, 21)
         Me.pikFeatures.LockSelection = False
@@ -539,7 +539,7 @@ Partial Class frmRoomConfigurationWizard
         Me.pikExcludedResources.FilterPreSelectedSelected = "Selected <> 0"
         Me.pikExcludedResources.FilterRemoveAll = "Selected <> 2"
         Me.pikExcludedResources.FilterSelected = "Selected = 1"
-        Me.pikExcludedResources.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.Resource
+        Me.pikExcludedResources.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikExcludedResources.Items = Nothing
         Me.pikExcludedResources.Location = New System.Drawing.Point(0, 21)
         Me.pikExcludedResources.LockSelection = False
@@ -989,7 +989,7 @@ Partial Class frmRoomConfigurationWizard
         Me.numSetupHours.MinimumValue = CType(0, Double)
         Me.numSetupHours.Name = "numSetupHours"
         Me.numSetupHours.Nullable = False
-        Me.numSetupHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+        Me.numSetupHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numSetupHours.Size = New System.Drawing.Size(72, 20)
         Me.numSetupHours.TabIndex = 1
         Me.numSetupHours.Tag = "SetupHours"
@@ -1006,7 +1006,7 @@ Partial Class frmRoomConfigurationWizard
         Me.numTeardownHours.MinimumValue = CType(0, Double)
         Me.numTeardownHours.Name = "numTeardownHours"
         Me.numTeardownHours.Nullable = False
-        Me.numTeardownHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Decimal
+        Me.numTeardownHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numTeardownHours.Size = New System.Drawing.Size(72, 20)
         Me.numTeardownHours.TabIndex = 3
         Me.numTeardownHours.Tag = "TeardownHours"

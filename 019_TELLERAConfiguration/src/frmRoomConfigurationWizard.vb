@@ -13,8 +13,8 @@ Public Class frmRoomConfigurationWizard
     Private dvwSetupTypes As DataView
     Private dvwUDFs As DataView
 
-    Private strFilterAvailable As String = "Selected = " & CommonEnums.SelectionType.Unselected & " AND Active <> 0"
-    Private strFilterSelected As String = "Selected = " & CommonEnums.SelectionType.Selected
+    Private strFilterAvailable As String = "Selected = " & CommonEnums.ListType.Available & " AND Active <> 0"
+    Private strFilterSelected As String = "Selected = " & CommonEnums.ListType.Selected
 
 #End Region
 
@@ -337,7 +337,7 @@ Public Class frmRoomConfigurationWizard
             chkPromptForBillingReference.Text = "Prompt For " & Variables.TELLERASettings.BillingReferenceTitleSingular & ":"
 
             cboRoomType.DataSource = List.RoomTypes(True, False)
-            cboFloor.DataSource = List.Floors(True)
+            cboFloor.DataSource = List.Floors(True, False, -1)
             cboAccount.DataSource = List.Accounts(True)
 
             ' Databases below this patch number get neither the size box nor its tick box.
@@ -359,7 +359,7 @@ Public Class frmRoomConfigurationWizard
             pikFeatures.Items = List.Features()
             pikExcludedResources.Items = List.Resources()
 
-            dvwSetupTypes = List.SetupTypes()
+            dvwSetupTypes = List.SetupTypes(0)
 
             ' The grid is read-only in the designer and is opened here for capacity edits. With
             ' StandardTab off, Tab moves between cells instead of leaving the grid.
@@ -369,7 +369,7 @@ Public Class frmRoomConfigurationWizard
 
             Call FillSetupTypes()
 
-            dvwUDFs = LocalList.UserDefinedFields(CommonEnums.ParentType.ParentTypeNone)
+            dvwUDFs = LocalList.UserDefinedFields(CommonEnums.ParentType.Room, 0)
             dgvUDFs.DataSource = dvwUDFs
             Call Common.Controls.Functions.DisableSort(dgvUDFs)
 
@@ -951,7 +951,7 @@ Public Class frmRoomConfigurationWizard
                             dgrRow.Cells("Value").Value = String.Empty
                         End If
 
-                    Case CommonEnums.UDFFieldType.Text, CommonEnums.UDFFieldType.Integer
+                    Case CommonEnums.UDFFieldType.Text, CommonEnums.UDFFieldType.Numeric
 
                         dgrRow.Cells("ActualValue").Value = frmTemp.UDFValue
                         dgrRow.Cells("Value").Value = frmTemp.UDFValue

@@ -320,7 +320,7 @@ Partial Public Class frmRoomEdit
 
                     ' Retrieve the maximum Length for Description. No assumptions
 
-                    For Each drRow As DataRow In CType(TELLERAObject, SqlDtos.DtoModels.Configuration.Room).AttachmentColumnDefinition.Rows
+                    For Each drRow As DataRow In CType(TELLERAObject, Room).AttachmentColumnDefinition.Rows
                         If drRow("ColumnName") = "Description" Then
                             intLimit = drRow("ColumnSize")
                             Exit For

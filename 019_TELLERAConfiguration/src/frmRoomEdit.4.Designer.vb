@@ -466,7 +466,7 @@ Partial Class frmRoomEdit
         Me.numCheckInMinutes.MinimumValue = 0R
         Me.numCheckInMinutes.Name = "numCheckInMinutes"
         Me.numCheckInMinutes.Nullable = False
-        Me.numCheckInMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numCheckInMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.numCheckInMinutes.Size = New System.Drawing.Size(72, 20)
         Me.numCheckInMinutes.TabIndex = 11
         Me.numCheckInMinutes.Tag = "SetupHours"
@@ -632,7 +632,7 @@ Partial Class frmRoomEdit
         Me.txtSize.MinimumValue = 0R
         Me.txtSize.Name = "txtSize"
         Me.txtSize.Nullable = False
-        Me.txtSize.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtSize.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtSize.Size = New System.Drawing.Size(72, 20)
         Me.txtSize.TabIndex = 7
         Me.txtSize.Tag = "RoomSize"
@@ -708,7 +708,7 @@ Partial Class frmRoomEdit
         Me.txtRoomCards.MinimumValue = 0R
         Me.txtRoomCards.Name = "txtRoomCards"
         Me.txtRoomCards.Nullable = False
-        Me.txtRoomCards.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtRoomCards.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtRoomCards.Size = New System.Drawing.Size(72, 20)
         Me.txtRoomCards.TabIndex = 8
         Me.txtRoomCards.Tag = "RoomCards"
@@ -780,7 +780,7 @@ Partial Class frmRoomEdit
         Me.txtSetupHours.MinimumValue = 0R
         Me.txtSetupHours.Name = "txtSetupHours"
         Me.txtSetupHours.Nullable = False
-        Me.txtSetupHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtSetupHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtSetupHours.Size = New System.Drawing.Size(72, 20)
         Me.txtSetupHours.TabIndex = 4
         Me.txtSetupHours.Tag = "SetupHours"
@@ -807,7 +807,7 @@ Partial Class frmRoomEdit
         Me.txtSequence.MinimumValue = 0R
         Me.txtSequence.Name = "txtSequence"
         Me.txtSequence.Nullable = False
-        Me.txtSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtSequence.Size = New System.Drawing.Size(72, 20)
         Me.txtSequence.TabIndex = 6
         Me.txtSequence.Tag = "SeqNo"
@@ -872,7 +872,7 @@ Partial Class frmRoomEdit
         Me.txtTeardownHours.MinimumValue = 0R
         Me.txtTeardownHours.Name = "txtTeardownHours"
         Me.txtTeardownHours.Nullable = False
-        Me.txtTeardownHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtTeardownHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtTeardownHours.Size = New System.Drawing.Size(72, 20)
         Me.txtTeardownHours.TabIndex = 5
         Me.txtTeardownHours.Tag = "TeardownHours"
@@ -1713,7 +1713,7 @@ Partial Class frmRoomEdit
         Me.pikExcludedResources.FilterPreSelectedSelected = "Selected <> 0"
         Me.pikExcludedResources.FilterRemoveAll = "Selected <> 2"
         Me.pikExcludedResources.FilterSelected = "Selected = 1"
-        Me.pikExcludedResources.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.ResourceSubComponent
+        Me.pikExcludedResources.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikExcludedResources.Items = Nothing
         Me.pikExcludedResources.Location = New System.Drawing.Point(0, 0)
         Me.pikExcludedResources.LockSelection = False

@@ -13,7 +13,7 @@ Partial Public Class frmRoomEdit
             ' The base class fills its fields before the room-specific ones.
             MyBase.FillForm()
 
-            lblRoomID.Text = CStr(CType(TELLERAObject, Common.BaseObjects.Room).ID)
+            lblRoomID.Text = CStr(CType(TELLERAObject, Room).ID)
 
             'Setup Types Tab
             dgvSetupTypes.ReadOnly = False
@@ -50,33 +50,33 @@ Partial Public Class frmRoomEdit
             opnDrawing.InitialDirectory = Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)
 
             'General Tab
-            Me.txtRoomCode.Text = CType(TELLERAObject, Common.BaseObjects.Room).Code
-            Me.txtDescription.Text = CType(TELLERAObject, Common.BaseObjects.Room).Description
-            Me.cboRoomClassification.SelectedValue = CType(TELLERAObject, Common.BaseObjects.Room).Classification
-            Me.cboRoomType.SelectedValue = CType(TELLERAObject, Common.BaseObjects.Room).RoomType
-            Me.cboBuilding.SelectedValue = CType(TELLERAObject, Common.BaseObjects.Room).BuildingID
-            Me.cboFloor.SelectedValue = CType(TELLERAObject, Common.BaseObjects.Room).FloorID
-            Me.cboAccount.SelectedValue = CType(TELLERAObject, Common.BaseObjects.Room).AccountID
-            Me.cboDefaultSetupType.SelectedValue = CType(TELLERAObject, Common.BaseObjects.Room).DefaultSetupTypeID
-            Me.txtSize.Value = CType(TELLERAObject, Common.BaseObjects.Room).RoomSize
-            Me.txtSetupHours.Value = CType(TELLERAObject, Common.BaseObjects.Room).SetupHours
-            Me.txtTeardownHours.Value = CType(TELLERAObject, Common.BaseObjects.Room).TeardownHours
-            Me.txtPhone.Text = CType(TELLERAObject, Common.BaseObjects.Room).Phone
-            Me.txtHVACZone.Text = CType(TELLERAObject, Common.BaseObjects.Room).HVACZone
-            Me.txtURL.Text = CType(TELLERAObject, Common.BaseObjects.Room).URL
-            Me.txtExternalReference.Text = CType(TELLERAObject, Common.BaseObjects.Room).ExternalReference
-            Me.txtSequence.Value = CType(TELLERAObject, Common.BaseObjects.Room).Sequence
-            Me.txtRoomCards.Value = CType(TELLERAObject, Common.BaseObjects.Room).RoomCards
-            chkAcademicSpace.Checked = CType(TELLERAObject, Common.BaseObjects.Room).Academic
-            chkHideGroup.Checked = CType(TELLERAObject, Common.BaseObjects.Room).HideGroup
-            txtNotes.Text = CType(TELLERAObject, Common.BaseObjects.Room).Notes
-            txtConfirmationNotes.Text = CType(TELLERAObject, Common.BaseObjects.Room).ConfirmationNotes
-            txtAlert.Text = CType(TELLERAObject, Common.BaseObjects.Room).Alert
-            chkRoomAlertDisplayOnWeb.Checked = CType(TELLERAObject, Common.BaseObjects.Room).RoomAlertDisplayOnWeb
-            chkDisplayOnWeb.Checked = CType(TELLERAObject, Common.BaseObjects.Room).DisplayOnWeb
-            chkPromptForBillngReference.Checked = CType(TELLERAObject, Common.BaseObjects.Room).PromptForBillingReference
-            chkCalendaringTBDRoom.Checked = CType(TELLERAObject, Common.BaseObjects.Room).CalendaringTBDRoom
-            txtCalendaringTBDRoomDescription.Text = CType(TELLERAObject, Common.BaseObjects.Room).CalendaringTBDRoomDescription
+            Me.txtRoomCode.Text = CType(TELLERAObject, Room).Room
+            Me.txtDescription.Text = CType(TELLERAObject, Room).Description
+            Me.cboRoomClassification.SelectedValue = CType(TELLERAObject, Room).Classification
+            Me.cboRoomType.SelectedValue = CType(TELLERAObject, Room).RoomType
+            Me.cboBuilding.SelectedValue = CType(TELLERAObject, Room).BuildingID
+            Me.cboFloor.SelectedValue = CType(TELLERAObject, Room).FloorID
+            Me.cboAccount.SelectedValue = CType(TELLERAObject, Room).AccountID
+            Me.cboDefaultSetupType.SelectedValue = CType(TELLERAObject, Room).DefaultSetupTypeID
+            Me.txtSize.Value = CType(TELLERAObject, Room).RoomSize
+            Me.txtSetupHours.Value = CType(TELLERAObject, Room).SetupHours
+            Me.txtTeardownHours.Value = CType(TELLERAObject, Room).TeardownHours
+            Me.txtPhone.Text = CType(TELLERAObject, Room).Phone
+            Me.txtHVACZone.Text = CType(TELLERAObject, Room).HVACZone
+            Me.txtURL.Text = CType(TELLERAObject, Room).URL
+            Me.txtExternalReference.Text = CType(TELLERAObject, Room).ExternalReference
+            Me.txtSequence.Value = CType(TELLERAObject, Room).Sequence
+            Me.txtRoomCards.Value = CType(TELLERAObject, Room).RoomCards
+            chkAcademicSpace.Checked = CType(TELLERAObject, Room).Academic
+            chkHideGroup.Checked = CType(TELLERAObject, Room).HideGroup
+            txtNotes.Text = CType(TELLERAObject, Room).Notes
+            txtConfirmationNotes.Text = CType(TELLERAObject, Room).ConfirmationNotes
+            txtAlert.Text = CType(TELLERAObject, Room).Alert
+            chkRoomAlertDisplayOnWeb.Checked = CType(TELLERAObject, Room).RoomAlertDisplayOnWeb
+            chkDisplayOnWeb.Checked = CType(TELLERAObject, Room).DisplayOnWeb
+            chkPromptForBillngReference.Checked = CType(TELLERAObject, Room).PromptForBillingReference
+            chkCalendaringTBDRoom.Checked = CType(TELLERAObject, Room).CalendaringTBDRoom
+            txtCalendaringTBDRoomDescription.Text = CType(TELLERAObject, Room).CalendaringTBDRoomDescription
 
             ' For a room not flagged as TBD, the description is blanked and locked so a leftover
             ' value is neither shown nor edited.
@@ -87,7 +87,7 @@ Partial Public Class frmRoomEdit
 
             ' On databases below patch 201801260 the TBD-room controls are hidden.
             ' SetCalendaringTBDRoom still runs afterwards.
-            If PatchNumber < 201801260 Then
+            If DataAccessComponent.PatchNumber < 201801260 Then
                 chkCalendaringTBDRoom.Visible = False
                 lblCalendaringTBDDescription.Visible = False
                 txtCalendaringTBDRoomDescription.Visible = False
@@ -98,80 +98,80 @@ Partial Public Class frmRoomEdit
             ' With the TermsandStudentGroups licence, a room tied to an SIS room can't change
             ' building.
             If Variables.TELLERASettings.LicenseKeys.Contains(LicenseKey.TermsandStudentGroups) Then
-                cboBuilding.Enabled = Not CType(TELLERAObject, Common.BaseObjects.Room).TiedToSISRoom
+                cboBuilding.Enabled = Not CType(TELLERAObject, Room).TiedToSISRoom
             End If
 
             If Variables.TELLERASettings.LicenseKeys.Contains(LicenseKey.CheckInCheckOutofRooms) Then
                 ' use the "check in" settings
-                chkRequiresCheckIn.Checked = CType(TELLERAObject, Common.BaseObjects.Room).RequiresCheckIn
+                chkRequiresCheckIn.Checked = CType(TELLERAObject, Room).RequiresCheckIn
                 ' The check-in requirement is locked while the room is tied to a no-show rule.
-                chkRequiresCheckIn.Enabled = Not CType(TELLERAObject, Common.BaseObjects.Room).TiedToNoShowRule
+                chkRequiresCheckIn.Enabled = Not CType(TELLERAObject, Room).TiedToNoShowRule
             Else
                 gbCheckIn.Visible = False
             End If
 
             ' Loaded even when gbCheckIn is hidden for lack of the licence.
-            numCheckInMinutes.Value = CType(TELLERAObject, Common.BaseObjects.Room).CheckInMinutes
+            numCheckInMinutes.Value = CType(TELLERAObject, Room).CheckInMinutes
 
-            txtExchangeRoomMailbox1.Text = CType(TELLERAObject, Common.BaseObjects.Room).ExchangeRoomMailbox1
-            txtExchangeRoomMailbox2.Text = CType(TELLERAObject, Common.BaseObjects.Room).ExchangeRoomMailbox2
-            txtExchangeRoomMailbox3.Text = CType(TELLERAObject, Common.BaseObjects.Room).ExchangeRoomMailbox3
-            txtExchangeRoomMailbox4.Text = CType(TELLERAObject, Common.BaseObjects.Room).ExchangeRoomMailbox4
-            txtExchangeRoomMailbox5.Text = CType(TELLERAObject, Common.BaseObjects.Room).ExchangeRoomMailbox5
+            txtExchangeRoomMailbox1.Text = CType(TELLERAObject, Room).ExchangeRoomMailbox1
+            txtExchangeRoomMailbox2.Text = CType(TELLERAObject, Room).ExchangeRoomMailbox2
+            txtExchangeRoomMailbox3.Text = CType(TELLERAObject, Room).ExchangeRoomMailbox3
+            txtExchangeRoomMailbox4.Text = CType(TELLERAObject, Room).ExchangeRoomMailbox4
+            txtExchangeRoomMailbox5.Text = CType(TELLERAObject, Room).ExchangeRoomMailbox5
 
             AddSpellCheckControls(txtDescription, txtNotes, txtConfirmationNotes, txtAlert)
 
             'Calculations
-            If CType(TELLERAObject, Common.BaseObjects.Room).Calculations IsNot Nothing Then
-                pikCalculations.Items = CType(TELLERAObject, Common.BaseObjects.Room).Calculations
+            If CType(TELLERAObject, Room).Calculations IsNot Nothing Then
+                pikCalculations.Items = CType(TELLERAObject, Room).Calculations
             Else
-                pikCalculations.Items = List.Calculations(CalculationParentType.Room, 0, CType(TELLERAObject, Common.BaseObjects.Room).CurrencySymbolID)
+                pikCalculations.Items = List.Calculations(CalculationParentType.Room, 0, CType(TELLERAObject, Room).CurrencySymbolID)
             End If
 
             'Components Tab
-            rpRooms.ParentID = CType(TELLERAObject, Common.BaseObjects.Room).ID
-            If CType(TELLERAObject, Common.BaseObjects.Room).Components IsNot Nothing Then rpRooms.Rooms = CType(TELLERAObject, Common.BaseObjects.Room).Components
+            rpRooms.ParentID = CType(TELLERAObject, Room).ID
+            If CType(TELLERAObject, Room).Components IsNot Nothing Then rpRooms.Rooms = CType(TELLERAObject, Room).Components
 
             'Features
-            If CType(TELLERAObject, Common.BaseObjects.Room).Features IsNot Nothing Then
-                pikFeatures.Items = CType(TELLERAObject, Common.BaseObjects.Room).Features
+            If CType(TELLERAObject, Room).Features IsNot Nothing Then
+                pikFeatures.Items = CType(TELLERAObject, Room).Features
             Else
                 pikFeatures.Items = List.Features(FeatureParent.Room, Variables.Status.ActiveOnly)
             End If
 
             'Excluded Resources Tab
-            If CType(TELLERAObject, Common.BaseObjects.Room).ExcludedResources IsNot Nothing Then
-                pikExcludedResources.Items = CType(TELLERAObject, Common.BaseObjects.Room).ExcludedResources
+            If CType(TELLERAObject, Room).ExcludedResources IsNot Nothing Then
+                pikExcludedResources.Items = CType(TELLERAObject, Room).ExcludedResources
             Else
                 pikExcludedResources.Items = List.Resources(Variables.Status.ActiveOnly)
             End If
 
             'Web Process Templates
-            If CType(TELLERAObject, Common.BaseObjects.Room).WebTemplates IsNot Nothing Then
-                pikWebTemplates.Items = CType(TELLERAObject, Common.BaseObjects.Room).WebTemplates
+            If CType(TELLERAObject, Room).WebTemplates IsNot Nothing Then
+                pikWebTemplates.Items = CType(TELLERAObject, Room).WebTemplates
             Else
                 pikWebTemplates.Items = List.RoomWebTemplates(Variables.Status.ActiveOnly)
             End If
 
             'Setup Types Tab
-            If CType(TELLERAObject, Common.BaseObjects.Room).SetupTypes Is Nothing Then
+            If CType(TELLERAObject, Room).SetupTypes Is Nothing Then
                 dvwSetupTypes = List.SetupTypes(Variables.Status.ActiveOnly)
             Else
-                dvwSetupTypes = CType(TELLERAObject, Common.BaseObjects.Room).SetupTypes
+                dvwSetupTypes = CType(TELLERAObject, Room).SetupTypes
             End If
 
             'Pricing Tab
-            If CType(TELLERAObject, Common.BaseObjects.Room).Pricing Is Nothing Then
-                dvwPricing = List.RoomPricing(Variables.Status.ActiveOnly, CType(TELLERAObject, Common.BaseObjects.Room).BuildingID)
+            If CType(TELLERAObject, Room).Pricing Is Nothing Then
+                dvwPricing = List.RoomPricing(Variables.Status.ActiveOnly, CType(TELLERAObject, Room).BuildingID)
             Else
-                dvwPricing = CType(TELLERAObject, Common.BaseObjects.Room).Pricing
+                dvwPricing = CType(TELLERAObject, Room).Pricing
             End If
 
             'Attachments Tab
-            If CType(TELLERAObject, Common.BaseObjects.Room).Attachments Is Nothing Then
-                dvwAttachments = List.Attachments(Variables.Status.ActiveOnly, ParentType.Room, True, CType(TELLERAObject, Common.BaseObjects.Room).AttachmentColumnDefinition)
+            If CType(TELLERAObject, Room).Attachments Is Nothing Then
+                dvwAttachments = List.Attachments(Variables.Status.ActiveOnly, ParentType.Room, True, CType(TELLERAObject, Room).AttachmentColumnDefinition)
             Else
-                dvwAttachments = CType(TELLERAObject, Common.BaseObjects.Room).Attachments
+                dvwAttachments = CType(TELLERAObject, Room).Attachments
             End If
 
             ' FillAttachments adds the <> '' test only when StoredFile is a string column, so this
@@ -179,10 +179,10 @@ Partial Public Class frmRoomEdit
             blnAttachmentColumnIsString = (CStr(dvwAttachments.Table.Columns("StoredFile").DataType.ToString) = "System.String")
 
             'Images
-            If CType(TELLERAObject, Common.BaseObjects.Room).Images Is Nothing Then
-                dvwImages = List.Images(Variables.Status.ActiveOnly, ParentType.Room, True, CType(TELLERAObject, Common.BaseObjects.Room).ImageColumnDefinition)
+            If CType(TELLERAObject, Room).Images Is Nothing Then
+                dvwImages = List.Images(Variables.Status.ActiveOnly, ParentType.Room, True, CType(TELLERAObject, Room).ImageColumnDefinition)
             Else
-                dvwImages = CType(TELLERAObject, Common.BaseObjects.Room).Images
+                dvwImages = CType(TELLERAObject, Room).Images
             End If
 
             ' FillImages adds the <> '' test only when the Image column holds strings, so this
@@ -190,17 +190,17 @@ Partial Public Class frmRoomEdit
             blnImageColumnIsString = CStr(dvwImages.Table.Columns("Image").DataType.ToString) = "System.String"
 
             'Drawings
-            If CType(TELLERAObject, Common.BaseObjects.Room).Drawings Is Nothing Then
-                dvwDrawings = List.Drawings(ParentType.Room, Variables.Status.ActiveOnly, True, CType(TELLERAObject, Common.BaseObjects.Room).DrawingColumnDefinition)
+            If CType(TELLERAObject, Room).Drawings Is Nothing Then
+                dvwDrawings = List.Drawings(ParentType.Room, Variables.Status.ActiveOnly, True, CType(TELLERAObject, Room).DrawingColumnDefinition)
             Else
-                dvwDrawings = CType(TELLERAObject, Common.BaseObjects.Room).Drawings
+                dvwDrawings = CType(TELLERAObject, Room).Drawings
             End If
 
             'UDFs Tab
-            If CType(TELLERAObject, Common.BaseObjects.Room).UDFs Is Nothing Then
+            If CType(TELLERAObject, Room).UDFs Is Nothing Then
                 dvwUDFs = LocalList.UserDefinedFields(TELLERA.Common.Constants.ParentType.Room, Variables.Status.ActiveOnly)
             Else
-                dvwUDFs = CType(TELLERAObject, Common.BaseObjects.Room).UDFs
+                dvwUDFs = CType(TELLERAObject, Room).UDFs
             End If
             ' Adds the hidden-field test to any filter the view already carries rather than
             ' replacing it.
@@ -220,7 +220,7 @@ Partial Public Class frmRoomEdit
             ' The Exchange sync tab is removed only when the database is below patch 201705160 or
             ' the sync limit is 0, and the ExchangeSync licence key is also absent. Holding that
             ' key always keeps the tab.
-            If PatchNumber < 201705160 OrElse Variables.TELLERASettings.ExchangeRoomSyncLimit = 0 Then
+            If DataAccessComponent.PatchNumber < 201705160 OrElse Variables.TELLERASettings.ExchangeRoomSyncLimit = 0 Then
 
                 If tabItem.Contains(tabExchangeRoomSync) AndAlso Not Variables.TELLERASettings.LicenseKeys.Contains(TELLERA.Common.LicenseEnums.LicenseKey.ExchangeSync) Then
                     tabItem.TabPages.Remove(tabExchangeRoomSync)
@@ -251,7 +251,7 @@ Partial Public Class frmRoomEdit
 
             If drvRow IsNot Nothing Then
                 intCurrencySymbolID = CType(drvRow("CurrencySymbolID"), Int32)
-                intBuildingID = CType(TELLERAObject, Common.BaseObjects.Room).BuildingID
+                intBuildingID = CType(TELLERAObject, Room).BuildingID
             End If
 
         Catch ex As Exception
@@ -287,7 +287,7 @@ Partial Public Class frmRoomEdit
 
             ' Pricing is reloaded for this room and the building now selected. blnPricingSet is
             ' cleared before the grid is rebound.
-            dvwPricing = List.RoomPricing(CType(TELLERAObject, Common.BaseObjects.Room).ID, CInt(cboBuilding.SelectedValue))
+            dvwPricing = List.RoomPricing(CType(TELLERAObject, Room).ID, CInt(cboBuilding.SelectedValue))
             blnPricingSet = False
             FillPricing()
 
@@ -558,7 +558,7 @@ Partial Public Class frmRoomEdit
             If Recovery = False Then
                 ' Classification is locked once bookings exist or the room is itself a component,
                 ' except in recovery mode.
-                If CType(TELLERAObject, Common.BaseObjects.Room).BookingsExist OrElse CType(TELLERAObject, Common.BaseObjects.Room).IsComponent = True Then
+                If CType(TELLERAObject, Room).BookingsExist OrElse CType(TELLERAObject, Room).IsComponent = True Then
                     cboRoomClassification.Enabled = False
                 End If
             End If
@@ -582,7 +582,7 @@ Partial Public Class frmRoomEdit
 
                 tabItem.Controls.AddRange(New Control() {tabComponents, tabFeatures, tabExcludedResources, tabAttachments, tabImages, tabDrawings, tabUDFs, tabWebProcessTemplates, tabAudit})
                 If Not Recovery Then
-                    If CType(TELLERAObject, Common.BaseObjects.Room).BookingsExist Then
+                    If CType(TELLERAObject, Room).BookingsExist Then
                         ' Once bookings exist, the chosen component rooms can't be changed.
                         rpRooms.LockSelection = True
                     End If
@@ -628,18 +628,18 @@ Partial Public Class frmRoomEdit
         ' Once bookings exist, only buildings in the room's current time zone are offered, so the
         ' room can't move to a building in another zone. The test is ANDed onto any filter
         ' List.Buildings already set.
-        If CType(TELLERAObject, Common.BaseObjects.Room).BookingsExist Then
+        If CType(TELLERAObject, Room).BookingsExist Then
             If dvwBuildingsView.RowFilter = String.Empty Then
-                dvwBuildingsView.RowFilter = "TimeZoneID = " & CType(TELLERAObject, Common.BaseObjects.Room).BuildingTimeZoneID
+                dvwBuildingsView.RowFilter = "TimeZoneID = " & CType(TELLERAObject, Room).BuildingTimeZoneID
             Else
-                dvwBuildingsView.RowFilter = dvwBuildingsView.RowFilter & " AND TimeZoneID = " & CType(TELLERAObject, Common.BaseObjects.Room).BuildingTimeZoneID
+                dvwBuildingsView.RowFilter = dvwBuildingsView.RowFilter & " AND TimeZoneID = " & CType(TELLERAObject, Room).BuildingTimeZoneID
             End If
         End If
 
         cboBuilding.DataSource = dvwBuildingsView
         cboRoomClassification.DataSource = LocalList.RoomClassifications
         cboRoomType.DataSource = List.RoomTypes(True, Variables.Status.ActiveOnly)
-        cboFloor.DataSource = List.Floors(True, Variables.Status.ActiveOnly, -1, True, False, CType(TELLERAObject, Common.BaseObjects.Room).FloorID)
+        cboFloor.DataSource = List.Floors(True, Variables.Status.ActiveOnly, -1, True, False, CType(TELLERAObject, Room).FloorID)
         cboAccount.DataSource = List.Accounts(True)
 
     End Sub

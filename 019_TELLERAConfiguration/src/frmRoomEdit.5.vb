@@ -39,7 +39,7 @@ Partial Public Class frmRoomEdit
     Protected Overrides Sub GetFieldValues()
         MyBase.GetFieldValues()
 
-        CType(TELLERAObject, Room).RoomCode = Me.txtRoomCode.Text
+        CType(TELLERAObject, Room).Room = Me.txtRoomCode.Text
         CType(TELLERAObject, Room).Description = Me.txtDescription.Text
 
         CType(TELLERAObject, Room).Classification = CInt(Me.cboRoomClassification.CheckValueSelected)

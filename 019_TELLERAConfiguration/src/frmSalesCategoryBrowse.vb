@@ -24,7 +24,7 @@ Public Class frmSalesCategoryBrowse
 
     Protected Overrides Sub SetObjects()
         MyBase.SetObjects()
-        MyBase.EMSobject = New SalesCategory
+        MyBase.TELLERAObject = New SalesCategory
         MyBase.Project = BrowseForm.BrowseProject.Configuration
         ' Uses the configured plural title.
         MyBase.ListType = Variables.TELLERASettings.SalesCategoryTitlePlural
@@ -52,19 +52,19 @@ Public Class frmSalesCategoryBrowse
 
         ' A fresh SalesCategory is set before the base call; the edit form opens only when
         ' MyBase.EditItem returns True.
-        MyBase.EMSobject = New SalesCategory
+        MyBase.TELLERAObject = New SalesCategory
 
         If MyBase.EditItem Then
 
-            OpenItem(New frmSalesCategoryEdit(CType(MyBase.EMSobject, Common.BaseObjects.SalesCategory)))
+            OpenItem(New frmSalesCategoryEdit(CType(MyBase.TELLERAObject, SalesCategory)))
 
 
         End If
     End Function
     Protected Overrides Sub NewItem()
-        MyBase.EMSobject = New SalesCategory
+        MyBase.TELLERAObject = New SalesCategory
 
-        OpenItem(New frmSalesCategoryEdit(CType(MyBase.EMSobject, Common.BaseObjects.SalesCategory)))
+        OpenItem(New frmSalesCategoryEdit(CType(MyBase.TELLERAObject, SalesCategory)))
 
     End Sub
 

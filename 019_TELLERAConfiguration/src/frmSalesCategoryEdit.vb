@@ -22,7 +22,7 @@ Public Class frmSalesCategoryEdit
             ' instead of propagating.
             Me.Cursor = Cursors.WaitCursor
             MyBase.FillForm()
-            txtDescription.Text = CType(MyBase.EMSobject, SalesCategory).Description
+            txtDescription.Text = CType(MyBase.TELLERAObject, SalesCategory).Description
         Catch pException As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(pException)
         Finally
@@ -32,7 +32,7 @@ Public Class frmSalesCategoryEdit
 
     Protected Overrides Sub GetFieldValues()
         MyBase.GetFieldValues()
-        CType(MyBase.EMSobject, SalesCategory).Description = txtDescription.Text
+        CType(MyBase.TELLERAObject, SalesCategory).Description = txtDescription.Text
     End Sub
 
     Protected Overrides Sub SetLabels()

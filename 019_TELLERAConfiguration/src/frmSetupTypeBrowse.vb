@@ -23,7 +23,7 @@ Public Class frmSetupTypeBrowse
 
     Protected Overrides Sub SetObjects()
         MyBase.SetObjects()
-        MyBase.EMSobject = New SetupType
+        MyBase.TELLERAObject = New SetupType
         MyBase.Project = BrowseForm.BrowseProject.Configuration
         MyBase.ListType = "Setup Types"
     End Sub
@@ -49,19 +49,19 @@ Public Class frmSetupTypeBrowse
 
         ' Replaced with a fresh SetupType before the base call; the edit form opens only when
         ' MyBase.EditItem returns True.
-        MyBase.EMSobject = New SetupType
+        MyBase.TELLERAObject = New SetupType
 
         If MyBase.EditItem Then
 
-            OpenItem(New frmSetupTypeEdit(MyBase.EMSobject))
+            OpenItem(New frmSetupTypeEdit(MyBase.TELLERAObject))
 
 
         End If
     End Function
     Protected Overrides Sub NewItem()
-        MyBase.EMSobject = New SetupType
+        MyBase.TELLERAObject = New SetupType
 
-        OpenItem(New frmSetupTypeEdit(MyBase.EMSobject))
+        OpenItem(New frmSetupTypeEdit(MyBase.TELLERAObject))
 
     End Sub
 

@@ -34,8 +34,8 @@ Public Class frmSetupTypeEdit
                     ' Button2 (No) is the default, so Enter declines. With a RoomCount of 1 the
                     ' singular room title is used, otherwise the plural.
                     If MessageBox.Show("This Setup Type is the default Setup Type on " & _
-                        CType(EMSobject, SetupType).RoomCount & " " & _
-                        IIf(CType(EMSobject, SetupType).RoomCount = 1, Variables.TELLERASettings.RoomTitleSingular, Variables.TELLERASettings.RoomTitlePlural) & _
+                        CType(TELLERAObject, SetupType).RoomCount & " " & _
+                        IIf(CType(TELLERAObject, SetupType).RoomCount = 1, Variables.TELLERASettings.RoomTitleSingular, Variables.TELLERASettings.RoomTitlePlural) & _
                         ". Inactivating this Setup Type will set the default(s) to '(none)' and will remove any defined " & _
                         Variables.TELLERASettings.RoomTitleSingular & " Capacities for this Setup Type. Is it OK to inactivate this Setup Type?", _
                         "Inactivate Setup Type", _
@@ -76,8 +76,8 @@ Public Class frmSetupTypeEdit
             Me.Cursor = Cursors.WaitCursor
             MyBase.FillForm()
 
-            txtDescription.Text = CType(EMSobject, SetupType).Description
-            chkAllowWebRequest.Checked = CType(EMSobject, SetupType).AllowWebRequest
+            txtDescription.Text = CType(TELLERAObject, SetupType).Description
+            chkAllowWebRequest.Checked = CType(TELLERAObject, SetupType).AllowWebRequest
 
 
             ' Attached here rather than with Handles, after the base fill and field loading, so a
@@ -94,9 +94,9 @@ Public Class frmSetupTypeEdit
     Protected Overrides Sub GetFieldValues()
         MyBase.GetFieldValues()
 
-        CType(EMSobject, SetupType).Description = txtDescription.Text
+        CType(TELLERAObject, SetupType).Description = txtDescription.Text
         ' The self-service request flag is written back along with the description.
-        CType(EMSobject, SetupType).AllowWebRequest = chkAllowWebRequest.Checked
+        CType(TELLERAObject, SetupType).AllowWebRequest = chkAllowWebRequest.Checked
 
     End Sub
 #End Region

@@ -39,7 +39,7 @@ Public Class frmUDFDefinitionBrowse
         Me.ListType = "User Defined Fields"
         ' The last argument ties the type list to the school-scheduling licence, matching the rows
         ' hidden in the list and report.
-        cboType.DataSource = LocalList.ParentTypes(True, True, True, True, , True, , True, True, True, True, True, Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.SchoolScheduling))
+        cboType.DataSource = LocalList.ParentTypes(True, True, True, True, False, True, False, True, True, True, True, True, Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.SchoolScheduling))
     End Sub
 
 #End Region

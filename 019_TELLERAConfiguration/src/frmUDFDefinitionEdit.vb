@@ -802,7 +802,7 @@ Public Class frmUDFDefinitionEdit
                         End If
                         dvwItems.RowFilter = "LEN(Description) <> 0 AND ID <> " + CStr(0)
                     End If
-                    SelectField(Me, CType(TELLERAObject, UDFDefinition).SelectedFieldName)
+                    Common.BaseObjects.Functions.SelectField(Me, CType(TELLERAObject, UDFDefinition).SelectedFieldName)
                     Exit Sub
                 Else
                     ' Reached when Save succeeded or the object is Invalid. Without OK or without

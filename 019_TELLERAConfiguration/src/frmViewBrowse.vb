@@ -44,23 +44,23 @@ Partial Class frmViewBrowse
 
     Protected Overrides Function GetListData() As DataView
         If blnPublicViewMode Then
-            Return List.Views(False)
+            Return Common.List.Views(False)
         Else
-            Return List.Views(False, Common.Globals.TELLERAUser.ID, True, True)
+            Return Common.List.Views(False, Variables.TELLERAUser.ID, True, True)
         End If
     End Function
 
     Protected Overrides Sub Print()
         Try
             Cursor = Cursors.WaitCursor
-            Report = Common.Globals.GetReport("Configuration", ReportName)
+            Report = Functions.GetReport("Configuration", ReportName)
             Dim dsData As DataSet
             Dim dvViews As New DataView
             Dim dvRooms As New DataView
             If blnPublicViewMode Then
                 dsData = Common.ReportData.Views()
             Else
-                dsData = ReportData.Views(Common.Globals.TELLERAUser.ID)
+                dsData = Common.ReportData.Views(Variables.TELLERAUser.ID)
             End If
             ' Table 0 of the report data holds the views and table 1 their rooms.
             dvViews.Table = dsData.Tables(0)
@@ -77,7 +77,7 @@ Partial Class frmViewBrowse
             dvViews.Dispose()
             dvRooms.Dispose()
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -95,7 +95,7 @@ Partial Class frmViewBrowse
     Protected Overrides Sub NewItem()
         Try
             TELLERAObject = New View
-            CType(TELLERAObject, View).ViewType = Constants.ViewType.View
+            CType(TELLERAObject, View).ViewType = Common.Constants.ViewType.View
             If blnPublicViewMode Then
                 ' Only public views get PublicRecord, and the edit form shows the everyday-user
                 ' setting only for public records.
@@ -103,7 +103,7 @@ Partial Class frmViewBrowse
             End If
             OpenItem(New frmViewEdit(CType(TELLERAObject, View)))
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         End Try
     End Sub
 

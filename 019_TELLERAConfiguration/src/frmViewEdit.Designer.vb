@@ -222,7 +222,7 @@ Partial Class frmViewEdit
         Me.pikBuildings.FilterPreselected = "Selected = 2 AND Active <> 0"
         Me.pikBuildings.FilterRemoveAll = "Selected <> 2"
         Me.pikBuildings.FilterSelected = "Selected = 1"
-        Me.pikBuildings.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.NonRoom
+        Me.pikBuildings.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikBuildings.Items = Nothing
         Me.pikBuildings.Location = New System.Drawing.Point(0, 0)
         Me.pikBuildings.LockSelection = False

@@ -20,7 +20,7 @@ Partial Class frmViewEdit
             ' same value back unchanged.
             chkDisplayOnWeb.Checked = CType(TELLERAObject, View).DisplayOnWeb
             AddSpellCheckControls(txtDescription, txtNotes)
-            If CType(TELLERAObject, View).ViewType = Constants.ViewType.View Then
+            If CType(TELLERAObject, View).ViewType = Common.Constants.ViewType.View Then
                 rpRooms.ParentID = TELLERAObject.ID
                 ' Only public records show the everyday-user group; otherwise the notes box grows
                 ' by the group's height, 287 + 56 = 343, to fill the gap.
@@ -45,7 +45,7 @@ Partial Class frmViewEdit
                     pikBuildings.Items = CType(TELLERAObject, View).Rooms
                 Else
                     ' With no rooms on the object, the buildings are listed for this area's ID.
-                    pikBuildings.Items = List.Rooms(Constants.RoomParentType.BuildingArea, CType(TELLERAObject, View).ID, 0, Constants.ViewType.Area)
+                    pikBuildings.Items = Common.List.Rooms(Common.Constants.RoomParentType.BuildingArea, CType(TELLERAObject, View).ID, 0, Common.Constants.ViewType.Area)
                 End If
 
                 If tabItem.TabPages.Contains(tabRooms) Then
@@ -57,7 +57,7 @@ Partial Class frmViewEdit
             End If
             tabItem.SelectedTab = tabDescription
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Functions.ErrorHandler(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -70,7 +70,7 @@ Partial Class frmViewEdit
         CType(TELLERAObject, View).Notes = txtNotes.Text
         CType(TELLERAObject, View).DisplayOnWeb = chkDisplayOnWeb.Checked
         ' Reads back from the same picker that FillForm filled for this ViewType.
-        If CType(TELLERAObject, View).ViewType = Constants.ViewType.View Then
+        If CType(TELLERAObject, View).ViewType = Common.Constants.ViewType.View Then
             CType(TELLERAObject, View).Rooms = rpRooms.Rooms
         Else
             CType(TELLERAObject, View).Rooms = pikBuildings.Items

@@ -101,7 +101,7 @@ Partial Class frmWebIntentEdit
         Me.numMenuSequence.MinimumValue = 0.0R
         Me.numMenuSequence.Name = "numMenuSequence"
         Me.numMenuSequence.Nullable = False
-        Me.numMenuSequence.NumberType = Common.Controls.NumericTextBox.NumericType.Integer
+        Me.numMenuSequence.NumberType = Common.Controls.NumericTextBox.NumericType.Number
         Me.numMenuSequence.Size = New Size(100, 20)
         Me.numMenuSequence.TabIndex = 48
         Me.numMenuSequence.Text = "0"
@@ -111,7 +111,7 @@ Partial Class frmWebIntentEdit
         '
         Me.timEndTime.BackColor = SystemColors.Control
         Me.timEndTime.DefaultTime = New DateTime(CType(0, Long))
-        Me.timEndTime.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.Selected
+        Me.timEndTime.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.EndTime
         Me.timEndTime.Location = New Point(183, 60)
         Me.timEndTime.LockTimeSelection = False
         Me.timEndTime.Name = "timEndTime"
@@ -137,7 +137,7 @@ Partial Class frmWebIntentEdit
         '
         Me.timStartTime.BackColor = SystemColors.Control
         Me.timStartTime.DefaultTime = New DateTime(CType(0, Long))
-        Me.timStartTime.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.Selected
+        Me.timStartTime.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.StartTime
         Me.timStartTime.Location = New Point(183, 34)
         Me.timStartTime.LockTimeSelection = False
         Me.timStartTime.Name = "timStartTime"

@@ -132,7 +132,7 @@ Partial Class frmWebMenuEdit
         Me.txtSequence.MinimumValue = 0
         Me.txtSequence.Name = "txtSequence"
         Me.txtSequence.Nullable = False
-        Me.txtSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+        Me.txtSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
         Me.txtSequence.Size = New System.Drawing.Size(64, 20)
         Me.txtSequence.TabIndex = 2
         Me.txtSequence.Text = "0"

@@ -254,7 +254,7 @@ Public Class frmWebTemplateBrowse
 
             ' call EditItem to check for users editing object and user access.
             ' triggers one Login if security flag is set.
-            If MyBase.EditItem(AccessLevels.Maintenance) Then
+            If MyBase.EditItem() Then
 
                 OpenItem(New frmWebTemplateEdit(CType(TELLERAObject, WebTemplate)))
 

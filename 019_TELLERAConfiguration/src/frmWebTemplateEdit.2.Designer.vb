@@ -558,7 +558,7 @@ Partial Class frmWebTemplateEdit
     Me.numMenuSequence.MinimumValue = 0
     Me.numMenuSequence.Name = "numMenuSequence"
     Me.numMenuSequence.Nullable = False
-    Me.numMenuSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numMenuSequence.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numMenuSequence.Size = New System.Drawing.Size(100, 20)
     Me.numMenuSequence.TabIndex = 10
     Me.numMenuSequence.Text = "0"
@@ -738,7 +738,7 @@ Partial Class frmWebTemplateEdit
     Me.numNewBookingCutOffHours.MinimumValue = -999999
     Me.numNewBookingCutOffHours.Name = "numNewBookingCutOffHours"
     Me.numNewBookingCutOffHours.Nullable = False
-    Me.numNewBookingCutOffHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numNewBookingCutOffHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numNewBookingCutOffHours.Size = New System.Drawing.Size(64, 20)
     Me.numNewBookingCutOffHours.TabIndex = 2
     Me.numNewBookingCutOffHours.Tag = "CutOffHours"
@@ -761,7 +761,7 @@ Partial Class frmWebTemplateEdit
     '
     Me.timNewBookingCutOffTime.BackColor = System.Drawing.SystemColors.Control
     Me.timNewBookingCutOffTime.DefaultTime = New Date(CType(0, Long))
-    Me.timNewBookingCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.Today
+    Me.timNewBookingCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
     Me.timNewBookingCutOffTime.Location = New System.Drawing.Point(72, 0)
     Me.timNewBookingCutOffTime.LockTimeSelection = False
     Me.timNewBookingCutOffTime.Name = "timNewBookingCutOffTime"
@@ -803,7 +803,7 @@ Partial Class frmWebTemplateEdit
     Me.numNewBookingCutOffDays.MinimumValue = 1
     Me.numNewBookingCutOffDays.Name = "numNewBookingCutOffDays"
     Me.numNewBookingCutOffDays.Nullable = False
-    Me.numNewBookingCutOffDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numNewBookingCutOffDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numNewBookingCutOffDays.Size = New System.Drawing.Size(64, 20)
     Me.numNewBookingCutOffDays.TabIndex = 1
     Me.numNewBookingCutOffDays.Tag = "CutOffDays"
@@ -905,7 +905,7 @@ Partial Class frmWebTemplateEdit
     Me.numMaxBookingsPerDateRange.MinimumValue = 0
     Me.numMaxBookingsPerDateRange.Name = "numMaxBookingsPerDateRange"
     Me.numMaxBookingsPerDateRange.Nullable = False
-    Me.numMaxBookingsPerDateRange.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numMaxBookingsPerDateRange.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numMaxBookingsPerDateRange.Size = New System.Drawing.Size(64, 20)
     Me.numMaxBookingsPerDateRange.TabIndex = 42
     Me.numMaxBookingsPerDateRange.Tag = "MaxBookingsPerDateRange"
@@ -932,7 +932,7 @@ Partial Class frmWebTemplateEdit
     Me.numMaxBookingsPerDate.MinimumValue = 0
     Me.numMaxBookingsPerDate.Name = "numMaxBookingsPerDate"
     Me.numMaxBookingsPerDate.Nullable = False
-    Me.numMaxBookingsPerDate.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numMaxBookingsPerDate.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numMaxBookingsPerDate.Size = New System.Drawing.Size(64, 20)
     Me.numMaxBookingsPerDate.TabIndex = 40
     Me.numMaxBookingsPerDate.Tag = "MaxBookingsPerDate"
@@ -1024,7 +1024,7 @@ Partial Class frmWebTemplateEdit
     Me.txtMaxDays.MinimumValue = 0
     Me.txtMaxDays.Name = "txtMaxDays"
     Me.txtMaxDays.Nullable = False
-    Me.txtMaxDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.txtMaxDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.txtMaxDays.Size = New System.Drawing.Size(76, 20)
     Me.txtMaxDays.TabIndex = 1
     Me.txtMaxDays.Tag = "MaxDays"
@@ -1097,7 +1097,7 @@ Partial Class frmWebTemplateEdit
     Me.pikCategories.FilterPreselected = "Selected = 2 AND Active <> 0"
     Me.pikCategories.FilterRemoveAll = "Selected <> 2"
     Me.pikCategories.FilterSelected = "Selected = 1"
-    Me.pikCategories.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.NoParentType
+    Me.pikCategories.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
     Me.pikCategories.Items = Nothing
     Me.pikCategories.Location = New System.Drawing.Point(0, 0)
     Me.pikCategories.LockSelection = False
@@ -1171,7 +1171,7 @@ Partial Class frmWebTemplateEdit
     Me.numMaxNumberMinutes.MinimumValue = 0
     Me.numMaxNumberMinutes.Name = "numMaxNumberMinutes"
     Me.numMaxNumberMinutes.Nullable = False
-    Me.numMaxNumberMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numMaxNumberMinutes.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numMaxNumberMinutes.Size = New System.Drawing.Size(68, 20)
     Me.numMaxNumberMinutes.TabIndex = 1
     Me.numMaxNumberMinutes.Tag = "MaxNumberMinutes"
@@ -1221,7 +1221,7 @@ Partial Class frmWebTemplateEdit
     Me.numCancelCutOffHours.MinimumValue = 0
     Me.numCancelCutOffHours.Name = "numCancelCutOffHours"
     Me.numCancelCutOffHours.Nullable = False
-    Me.numCancelCutOffHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numCancelCutOffHours.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numCancelCutOffHours.Size = New System.Drawing.Size(64, 20)
     Me.numCancelCutOffHours.TabIndex = 4
     Me.numCancelCutOffHours.Tag = "CutOffHours"
@@ -1257,7 +1257,7 @@ Partial Class frmWebTemplateEdit
     '
     Me.timCancelCutOffTime.BackColor = System.Drawing.SystemColors.Control
     Me.timCancelCutOffTime.DefaultTime = New Date(CType(0, Long))
-    Me.timCancelCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.Today
+    Me.timCancelCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
     Me.timCancelCutOffTime.Location = New System.Drawing.Point(72, 0)
     Me.timCancelCutOffTime.LockTimeSelection = False
     Me.timCancelCutOffTime.Name = "timCancelCutOffTime"
@@ -1299,7 +1299,7 @@ Partial Class frmWebTemplateEdit
     Me.numCancelCutOffDays.MinimumValue = 1
     Me.numCancelCutOffDays.Name = "numCancelCutOffDays"
     Me.numCancelCutOffDays.Nullable = False
-    Me.numCancelCutOffDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numCancelCutOffDays.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numCancelCutOffDays.Size = New System.Drawing.Size(64, 20)
     Me.numCancelCutOffDays.TabIndex = 1
     Me.numCancelCutOffDays.Tag = "CutOffDays"
@@ -1315,7 +1315,7 @@ Partial Class frmWebTemplateEdit
     Me.numMaxBookings.MinimumValue = 0
     Me.numMaxBookings.Name = "numMaxBookings"
     Me.numMaxBookings.Nullable = False
-    Me.numMaxBookings.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Integer
+    Me.numMaxBookings.NumberType = TELLERA.Common.Controls.NumericTextBox.NumericType.Number
     Me.numMaxBookings.Size = New System.Drawing.Size(68, 20)
     Me.numMaxBookings.TabIndex = 0
     Me.numMaxBookings.Tag = "MaxBookings"
@@ -1483,7 +1483,7 @@ Partial Class frmWebTemplateEdit
     '
     Me.timEndTime.BackColor = System.Drawing.SystemColors.Control
     Me.timEndTime.DefaultTime = New Date(CType(0, Long))
-    Me.timEndTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.Today
+    Me.timEndTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.EndTime
     Me.timEndTime.Location = New System.Drawing.Point(274, 90)
     Me.timEndTime.LockTimeSelection = False
     Me.timEndTime.Name = "timEndTime"
@@ -1508,7 +1508,7 @@ Partial Class frmWebTemplateEdit
     '
     Me.timStartTime.BackColor = System.Drawing.SystemColors.Control
     Me.timStartTime.DefaultTime = New Date(CType(0, Long))
-    Me.timStartTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.Today
+    Me.timStartTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
     Me.timStartTime.Location = New System.Drawing.Point(163, 90)
     Me.timStartTime.LockTimeSelection = False
     Me.timStartTime.Name = "timStartTime"
@@ -1812,7 +1812,7 @@ Partial Class frmWebTemplateEdit
     Me.pikUDFs.FilterPreselected = "Selected = 2"
     Me.pikUDFs.FilterRemoveAll = "Selected <> 2"
     Me.pikUDFs.FilterSelected = "Selected = 1"
-    Me.pikUDFs.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.NoParentType
+    Me.pikUDFs.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
     Me.pikUDFs.Items = Nothing
     Me.pikUDFs.Location = New System.Drawing.Point(0, 0)
     Me.pikUDFs.LockSelection = False
@@ -2257,7 +2257,7 @@ Partial Class frmWebTemplateEdit
     Me.pikEventTypes.FilterPreselected = "Selected = 2 AND Active <> 0"
     Me.pikEventTypes.FilterRemoveAll = "Selected <> 2"
     Me.pikEventTypes.FilterSelected = "Selected = 1"
-    Me.pikEventTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.NoParentType
+    Me.pikEventTypes.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
     Me.pikEventTypes.Items = Nothing
     Me.pikEventTypes.Location = New System.Drawing.Point(0, 0)
     Me.pikEventTypes.LockSelection = False

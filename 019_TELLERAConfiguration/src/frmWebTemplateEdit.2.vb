@@ -49,4 +49,7 @@ Partial Public Class frmWebTemplateEdit
     'Main Form Filter
     Private strFilter As String = String.Empty
 
+    'LDAP group search text of the last load
+    Private strSearch As String = String.Empty
+
 End Class

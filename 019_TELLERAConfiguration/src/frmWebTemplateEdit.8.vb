@@ -43,13 +43,13 @@ Partial Public Class frmWebTemplateEdit
                     Select Case objRegistry.Type
                         Case BaseObjects.Registry.RegistryType.Text
                             objRegistry.Text = CType(i.Cells("ActualValue").Value, String)
-                        Case BaseObjects.Registry.RegistryType.IntNumber, BaseObjects.Registry.RegistryType.Money, _
-                             BaseObjects.Registry.RegistryType.Percent, BaseObjects.Registry.RegistryType.YesNo, _
-                             BaseObjects.Registry.RegistryType.Checkbox, BaseObjects.Registry.RegistryType.DropDown
+                        Case BaseObjects.Registry.RegistryType.Number, BaseObjects.Registry.RegistryType.Number, _
+                             BaseObjects.Registry.RegistryType.Number, BaseObjects.Registry.RegistryType.YesNo, _
+                             BaseObjects.Registry.RegistryType.YesNo, BaseObjects.Registry.RegistryType.ComboBox
                             objRegistry.Number = CType(i.Cells("ActualValue").Value, Int32)
-                        Case BaseObjects.Registry.RegistryType.DateTime
+                        Case BaseObjects.Registry.RegistryType.[Date]
                             objRegistry.Date = CType(i.Cells("ActualValue").Value, Date)
-                        Case BaseObjects.Registry.RegistryType.HTML
+                        Case BaseObjects.Registry.RegistryType.Memo
                             objRegistry.Memo = CType(i.Cells("ActualValue").Value, String)
                     End Select
                 End If
@@ -69,15 +69,15 @@ Partial Public Class frmWebTemplateEdit
                     Select Case objRegistry.Type
                         Case BaseObjects.Registry.RegistryType.Text
                             dvwRow("ActualValue") = objRegistry.Text
-                        Case BaseObjects.Registry.RegistryType.IntNumber, BaseObjects.Registry.RegistryType.Money, _
-                            BaseObjects.Registry.RegistryType.Percent, BaseObjects.Registry.RegistryType.YesNo, _
-                            BaseObjects.Registry.RegistryType.Checkbox, BaseObjects.Registry.RegistryType.DropDown
+                        Case BaseObjects.Registry.RegistryType.Number, BaseObjects.Registry.RegistryType.Number, _
+                            BaseObjects.Registry.RegistryType.Number, BaseObjects.Registry.RegistryType.YesNo, _
+                            BaseObjects.Registry.RegistryType.YesNo, BaseObjects.Registry.RegistryType.ComboBox
                             dvwRow("ActualValue") = objRegistry.Number
-                        Case BaseObjects.Registry.RegistryType.DblNumber
+                        Case BaseObjects.Registry.RegistryType.DoubleValue
                             dvwRow("ActualValue") = objRegistry.DoubleValue
-                        Case BaseObjects.Registry.RegistryType.DateTime
+                        Case BaseObjects.Registry.RegistryType.[Date]
                             dvwRow("ActualValue") = objRegistry.Date
-                        Case BaseObjects.Registry.RegistryType.HTML
+                        Case BaseObjects.Registry.RegistryType.Memo
                             dvwRow("ActualValue") = objRegistry.Memo
                     End Select
                     DataChanged = True

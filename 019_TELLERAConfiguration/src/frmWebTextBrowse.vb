@@ -72,7 +72,7 @@ Public Class frmWebTextBrowse
         Me.chkInactive.Visible = False
         Select Case intParentTypeID
             Case Common.Constants.ParentType.KioskBuild
-                cboType.DataSource = Common.LocalList.WebTextParentTypes(True)
+                cboType.DataSource = Common.LocalList.WebTextParentTypes(True, False)
                 cboType.SelectedValue = Common.Constants.WebTextParentType.Kiosk
             Case Common.Constants.ParentType.VendorPortal
                 cboType.DataSource = Common.LocalList.WebTextParentTypes(False, True)

@@ -131,7 +131,7 @@ Partial Class frmWebUserBrowse
         Me.mnuOptions.Image = Nothing
         Me.mnuOptions.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.mnuOptions.Location = New System.Drawing.Point(889, 0)
-        Me.mnuOptions.MenuAlignment = TELLERA.Common.Controls.MenuItem.MenuAlign.vbLeft
+        Me.mnuOptions.MenuAlignment = TELLERA.Common.Controls.MenuItem.MenuAlign.Left
         Me.mnuOptions.MenuText = "&Options"
         Me.mnuOptions.Name = "mnuOptions"
         Me.mnuOptions.ShowMenuOnMouseMove = False

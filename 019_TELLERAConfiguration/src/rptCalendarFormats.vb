@@ -3,7 +3,7 @@ Imports DataDynamics.ActiveReports.Document
 Imports TELLERA.Common
 Imports TELLERA.Common.Globals
 
-Public Class rptCalendarFormats
+Partial Public Class rptCalendarFormats
     Inherits DataDynamics.ActiveReports.ActiveReport
 
     Private strReportName As String = "Calendar Formats"

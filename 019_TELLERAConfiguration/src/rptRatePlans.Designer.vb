@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Public Class rptRatePlans
+Partial Public Class rptRatePlans
     Inherits DataDynamics.ActiveReports.ActiveReport
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)

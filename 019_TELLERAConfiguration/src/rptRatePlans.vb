@@ -5,7 +5,7 @@ Imports TELLERA.Common.ReportData
 Imports TELLERA.Common.DataAccessComponent
 
 
-Public Class rptRatePlans
+Partial Public Class rptRatePlans
     Private strRatePlan As String = String.Empty
     Private strReportName As String = "Pricing Plans"
     Private dvwRatePlanCalculations As DataView

@@ -259,7 +259,7 @@ Public Class Calendar
         ' The loop ends with dtmLastDay on the first day of the following month, not on the
         ' last day of the end month.
         Do While (Month(dtmLastDay) = EndDate.Month)
-            intDay = Day(dtmLastDay)
+            intDay = DateAndTime.Day(dtmLastDay)
             dtmLastDay = DateAdd(DateInterval.Day, 1, dtmLastDay)
         Loop
         ' This adds (6 - Weekday) + 35 days and then 1439 minutes, so EndDate ends at 23:59.

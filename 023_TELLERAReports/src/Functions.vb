@@ -4,6 +4,7 @@ Imports TELLERA.Common.BaseObjects
 Imports TELLERA.Common.Constants
 
 Public Class Functions
+    Inherits TELLERA.Common.Globals.Functions
 
     Private Shared ReportingDatabases As List(Of ReportingDatabase)
 

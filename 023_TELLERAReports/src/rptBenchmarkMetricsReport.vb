@@ -40,7 +40,7 @@ Public Partial Class rptBenchmarkMetricsReport
     Private Sub PageHeader_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageHeader.Format
         Try
             'Set the company name in the report's header
-            lblCompanyName.Text = Globals.TELLERASettings.CompanyName
+            lblCompanyName.Text = Globals.Variables.TELLERASettings.CompanyName
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -49,7 +49,7 @@ Public Partial Class rptBenchmarkMetricsReport
     Private Sub PageFooter_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
 
-            lblReportFooterDate.Text = Common.Globals.GetReportFooterDate()
+            lblReportFooterDate.Text = Common.Globals.Functions.GetReportFooterDate()
 
         Catch ex As Exception
             ErrorHandler(ex)

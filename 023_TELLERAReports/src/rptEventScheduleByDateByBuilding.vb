@@ -41,7 +41,7 @@ Public Class rptEventScheduleByDateByBuilding
             Me.lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName
             Me.lblGroup.Text = Common.Globals.Variables.TELLERASettings.GroupTitleSingular
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
 
         End Try
     End Sub
@@ -52,9 +52,9 @@ Public Class rptEventScheduleByDateByBuilding
                 Me.lblFooterLabel1.Visible = True
                 Me.lblFooterLabel2.Visible = True
             End If
-            Me.lblReportFooterDate.Text = Common.Globals.GetReportFooterDate
+            Me.lblReportFooterDate.Text = Common.Globals.Functions.GetReportFooterDate
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -64,19 +64,19 @@ Public Class rptEventScheduleByDateByBuilding
             ' label.
             Me.lblPages.Text = "Page " & txtPageNumber.Text & " of " & txtNumberOfPages.Text
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
     Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         Try
             'Format the start and end times and the booking date according to the user's locale.
-            Me.txtStart.OutputFormat = Common.Globals.TELLERAUser.FormatTime
-            Me.txtEnd.OutputFormat = Common.Globals.TELLERAUser.FormatTime
-            Me.txtBookingDate.OutputFormat = Common.Globals.TELLERAUser.FormatDateLong
+            Me.txtStart.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
+            Me.txtEnd.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
+            Me.txtBookingDate.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatDateLong
             Me.lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -88,7 +88,7 @@ Public Class rptEventScheduleByDateByBuilding
             ' OpenTime 08:00 and CloseTime 17:00 becomes "Open 8:00 AM - 5:00 PM" under a 12-hour
             ' user time format.
             If Me.txtBuildingHours.Text <> "" AndAlso Me.txtBuildingHours.Text.IndexOf("%Open%") <> -1 Then
-                Me.txtBuildingHours.Text = Me.txtBuildingHours.Text.Replace("%Open%", Format(Me.Fields("OpenTime").Value, Common.Globals.TELLERAUser.FormatTime)).Replace("%Close%", Format(Me.Fields("CloseTime").Value, Common.Globals.TELLERAUser.FormatTime))
+                Me.txtBuildingHours.Text = Me.txtBuildingHours.Text.Replace("%Open%", Format(Me.Fields("OpenTime").Value, Common.Globals.Variables.TELLERAUser.FormatTime)).Replace("%Close%", Format(Me.Fields("CloseTime").Value, Common.Globals.Variables.TELLERAUser.FormatTime))
             End If
             'Set Holiday values
             If Not dvwHolidays Is Nothing Then
@@ -113,7 +113,7 @@ Public Class rptEventScheduleByDateByBuilding
             End If
 
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -122,7 +122,7 @@ Public Class rptEventScheduleByDateByBuilding
             Me.ghBuilding.AddBookmark(Me.txtBuildingDescription.Text)
 
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -140,7 +140,7 @@ Public Class rptEventScheduleByDateByBuilding
                 Else
                     ' FontName, FontSize, the four style flags and the ForeColor name all come
                     ' from the row when calendar styles are on.
-                    objFont = New Font(Me.Fields("FontName").Value.ToString(), CType(Me.Fields("FontSize").Value, Single), Common.Globals.GetFontStyle(CType(Me.Fields("Bold").Value, Boolean), CType(Me.Fields("Italic").Value, Boolean), CType(Me.Fields("Underline").Value, Boolean), CType(Me.Fields("Strikeout").Value, Boolean)))
+                    objFont = New Font(Me.Fields("FontName").Value.ToString(), CType(Me.Fields("FontSize").Value, Single), Common.Globals.Functions.GetFontStyle(CType(Me.Fields("Bold").Value, Boolean), CType(Me.Fields("Italic").Value, Boolean), CType(Me.Fields("Underline").Value, Boolean), CType(Me.Fields("Strikeout").Value, Boolean)))
                     objForeColor = Color.FromName(CType(Me.Fields("ForeColor").Value, String))
                 End If
             Else
@@ -168,7 +168,7 @@ Public Class rptEventScheduleByDateByBuilding
             objFont = Nothing
             objForeColor = Nothing
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -176,20 +176,20 @@ Public Class rptEventScheduleByDateByBuilding
         Try
             ' This runs for each row before Detail formats it. A null display value hides the
             ' marker, while any other value both shows it and turns on the footer legend.
-            If Common.Globals.IsNull(Me.Fields("StartTimeDisplay").Value) Then
+            If Common.Globals.Functions.IsNull(Me.Fields("StartTimeDisplay").Value) Then
                 Me.txtPrevDay.Visible = False
             Else
                 Me.txtPrevDay.Visible = True
                 intFooter = 1
             End If
-            If Common.Globals.IsNull(Me.Fields("EndTimeDisplay").Value) Then
+            If Common.Globals.Functions.IsNull(Me.Fields("EndTimeDisplay").Value) Then
                 Me.txtNextDay.Visible = False
             Else
                 Me.txtNextDay.Visible = True
                 intFooter = 1
             End If
         Catch ex As Exception
-            Common.Globals.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 End Class

@@ -1,0 +1,11 @@
+''' <summary>
+''' The building list that frmBuildingBrowse prints from ReportData.Buildings.
+''' </summary>
+Public Class rptBuildings
+    Inherits ListReport
+
+    Public Sub New()
+        MyBase.New("Buildings")
+    End Sub
+
+End Class

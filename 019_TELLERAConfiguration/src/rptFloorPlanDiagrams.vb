@@ -1,0 +1,11 @@
+''' <summary>
+''' The floor plan diagram list that frmFloorPlanDiagramBrowse prints (the Configuration menu names it) from ReportData.FloorPlanDiagrams.
+''' </summary>
+Public Class rptFloorPlanDiagrams
+    Inherits ListReport
+
+    Public Sub New()
+        MyBase.New("Floor Plan Diagrams")
+    End Sub
+
+End Class

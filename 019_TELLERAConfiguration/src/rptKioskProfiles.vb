@@ -1,0 +1,11 @@
+''' <summary>
+''' The kiosk profile list that frmKioskProfileBrowse prints from ReportData.KioskProfiles.
+''' </summary>
+Public Class rptKioskProfiles
+    Inherits ListReport
+
+    Public Sub New()
+        MyBase.New("Kiosk Profiles")
+    End Sub
+
+End Class

@@ -1,0 +1,11 @@
+''' <summary>
+''' A category's production items (title: category and report name), printed by frmProdutionItemBrowse.
+''' </summary>
+Public Class rptProductionItems
+    Inherits ListReport
+
+    Public Sub New()
+        MyBase.New("Production Items")
+    End Sub
+
+End Class

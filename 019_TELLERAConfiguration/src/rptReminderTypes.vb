@@ -1,0 +1,11 @@
+''' <summary>
+''' The reminder type list that frmReminderTypeBrowse prints (the Configuration menu names it) from ReportData.ReminderTypes.
+''' </summary>
+Public Class rptReminderTypes
+    Inherits ListReport
+
+    Public Sub New()
+        MyBase.New("Reminder Types")
+    End Sub
+
+End Class

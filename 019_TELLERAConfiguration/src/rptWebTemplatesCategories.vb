@@ -1,0 +1,11 @@
+''' <summary>
+''' The categories of each process template, printed by frmWebTemplateBrowse from ReportData.WebTemplatesCategories.
+''' </summary>
+Public Class rptWebTemplatesCategories
+    Inherits ListReport
+
+    Public Sub New()
+        MyBase.New("Process Template Categories")
+    End Sub
+
+End Class

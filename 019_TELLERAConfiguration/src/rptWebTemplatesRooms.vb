@@ -1,0 +1,11 @@
+''' <summary>
+''' The rooms of each process template, printed by frmWebTemplateBrowse from ReportData.WebTemplatesRooms.
+''' </summary>
+Public Class rptWebTemplatesRooms
+    Inherits ListReport
+
+    Public Sub New()
+        MyBase.New("Process Template Rooms")
+    End Sub
+
+End Class

@@ -1,0 +1,137 @@
+Imports TELLERA.Reports
+
+''' <summary>
+''' Reports of the part run through the ActiveReports stand-in on tables made here; the values and
+''' totals are read from the pages.
+''' </summary>
+Public Class ReportRunTests
+
+    Public Sub New()
+        TestGlobals.SetUp()
+    End Sub
+
+    <Fact>
+    Public Sub CheckInStatisticsByRoomType_PrintsEachRoomTypeAndTakesTheTotalPercentFromTheTotals()
+        Dim dtb As New DataTable("Data")
+        dtb.Columns.Add("RoomType", GetType(String))
+        dtb.Columns.Add("BookingCount", GetType(Integer))
+        dtb.Columns.Add("CheckInActivity", GetType(Integer))
+        dtb.Rows.Add("Lecture Hall", 12, 3)
+        dtb.Rows.Add("Laboratory", 4, 4)
+        dtb.Rows.Add("Studio", 0, 0)
+
+        Dim rpt As New rptCheckInStatisticsByRoomType
+        rpt.DataSource = New DataView(dtb)
+        rpt.ReportComment = "Reporting Period: 3/1/2026 thru 3/31/2026"
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = TestGlobals.Lines(rpt)
+        Assert.Contains(lines, Function(l) l.Contains("Test College"))
+        Assert.Contains(lines, Function(l) l.Contains("Space Type"))
+        Assert.Contains(lines, Function(l) l.Contains("Reporting Period: 3/1/2026 thru 3/31/2026"))
+        ' 3 of 12 bookings checked in is 25 percent; 4 of 4 is 100; no bookings gives 0.
+        Assert.Matches("Lecture Hall\s+12\s+3\s+25\b", lines.Single(Function(l) l.Contains("Lecture Hall")))
+        Assert.Matches("Laboratory\s+4\s+4\s+100\b", lines.Single(Function(l) l.Contains("Laboratory")))
+        Assert.Matches("Studio\s+0\s+0\s+0\b", lines.Single(Function(l) l.Contains("Studio")))
+        ' The total percent is 7 of 16 check-ins, not the sum or mean of the row percents.
+        Assert.Matches("Grand Total\s+16\s+7\s+43\.75", lines.Single(Function(l) l.Contains("Grand Total")))
+        Assert.Contains(lines, Function(l) l.Contains("Page 1 of 1"))
+    End Sub
+
+    <Fact>
+    Public Sub NoShowReport_GroupsTheBookingsByDateAndPrintsEachBooking()
+        Dim dtb As New DataTable("Data")
+        dtb.Columns.Add("BookingDate", GetType(Date))
+        dtb.Columns.Add("TimeEventStart", GetType(Date))
+        dtb.Columns.Add("TimeEventEnd", GetType(Date))
+        dtb.Columns.Add("GroupName", GetType(String))
+        dtb.Columns.Add("EventName", GetType(String))
+        dtb.Columns.Add("RoomDescription", GetType(String))
+        dtb.Rows.Add(#3/2/2026#, #3/2/2026 9:00:00 AM#, #3/2/2026 10:30:00 AM#, "Chess Society", "Chess Open", "Room 101")
+        dtb.Rows.Add(#3/2/2026#, #3/2/2026 1:00:00 PM#, #3/2/2026 2:00:00 PM#, "Drama Club", "Rehearsal", "Theatre")
+        dtb.Rows.Add(#3/4/2026#, #3/4/2026 6:00:00 PM#, #3/4/2026 9:00:00 PM#, "Drama Club", "Spring Gala", "Ballroom")
+
+        Dim rpt As New rptNoShowReport
+        rpt.DataSource = New DataView(dtb)
+        rpt.ReportComment = "Reporting Period: 3/1/2026 thru 3/31/2026"
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = TestGlobals.Lines(rpt)
+        Assert.Contains(lines, Function(l) l.Contains("No Show"))
+        ' The group column takes the configured group title.
+        Assert.Contains(lines, Function(l) l.Contains("Club") AndAlso Not l.Contains("Drama"))
+        ' One date heading per booking date, each before its bookings.
+        Dim intFirstDate As Integer = lines.FindIndex(Function(l) l.Contains("March 2, 2026"))
+        Dim intSecondDate As Integer = lines.FindIndex(Function(l) l.Contains("March 4, 2026"))
+        Assert.True(intFirstDate >= 0 AndAlso intSecondDate > intFirstDate)
+        Dim intChess As Integer = lines.FindIndex(Function(l) l.Contains("Chess Open"))
+        Dim intGala As Integer = lines.FindIndex(Function(l) l.Contains("Spring Gala"))
+        Assert.InRange(intChess, intFirstDate + 1, intSecondDate - 1)
+        Assert.True(intGala > intSecondDate)
+        Dim strChess As String = lines(intChess)
+        Assert.Contains("9:00 AM", strChess)
+        Assert.Contains("10:30 AM", strChess)
+        Assert.Contains("Chess Society", strChess)
+        Assert.Contains("Room 101", strChess)
+    End Sub
+
+    <Fact>
+    Public Sub ResourceUtilizationByHour_PutsEachCategoryOnItsPage_LabelsTheHoursFromTheTimeframeStart_AndTotalsTheMinutes()
+        Dim dtb As New DataTable("Data")
+        dtb.Columns.Add("Category", GetType(String))
+        dtb.Columns.Add("Resource", GetType(String))
+        For intColumn As Integer = 0 To 14
+            dtb.Columns.Add("Column" & intColumn, GetType(Decimal))
+            dtb.Columns.Add("MinutesColumn" & intColumn, GetType(Decimal))
+        Next
+        dtb.Columns.Add("Total", GetType(Decimal))
+        dtb.Columns.Add("Days", GetType(Integer))
+        dtb.Columns.Add("ResultsCount", GetType(Integer))
+        For Each objRow As Object() In {New Object() {"Audio Visual", "Projector", 50D, 30D}, New Object() {"Audio Visual", "Screen", 25D, 15D}, New Object() {"Furniture", "Chairs", 100D, 60D}}
+            Dim dtr As DataRow = dtb.NewRow()
+            dtr("Category") = objRow(0)
+            dtr("Resource") = objRow(1)
+            For intColumn As Integer = 0 To 14
+                dtr("Column" & intColumn) = objRow(2)
+                dtr("MinutesColumn" & intColumn) = objRow(3)
+            Next
+            dtr("Total") = objRow(2)
+            dtr("Days") = 5
+            dtr("ResultsCount") = 3
+            dtb.Rows.Add(dtr)
+        Next
+
+        Dim rpt As New rptResourceUtilizationByHour
+        rpt.DataSource = New DataView(dtb)
+        rpt.ReportComment = "Reporting Period: 3/2/2026 thru 3/6/2026"
+        rpt.StartHour = 8
+        rpt.EndHour = 22
+        rpt.TimeframeStartHour = 8
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Assert.Equal(2, rpt.Document.Pages.Count)
+        Dim lstFirst As List(Of String) = rpt.Document.Pages(0).Lines
+        Dim lstSecond As List(Of String) = rpt.Document.Pages(1).Lines
+        ' The day count of the first row ends the comment.
+        Assert.Contains("Reporting Period: 3/2/2026 thru 3/6/2026 (5 days)", lstFirst)
+        Assert.Contains("Audio Visual", lstFirst)
+        Assert.Contains("Furniture", lstSecond)
+        Assert.Contains(lstFirst, Function(l) l.StartsWith("Resource" & vbTab & "8a" & vbTab & "9a") AndAlso l.Contains("12p") AndAlso l.EndsWith("10p"))
+        Assert.Contains(lstFirst, Function(l) l.StartsWith("Projector" & vbTab & "50"))
+        Assert.DoesNotContain(lstFirst, Function(l) l.StartsWith("Chairs"))
+        ' The report totals add the minutes of every row, with one decimal.
+        Dim strTotal As String = lstSecond.Single(Function(l) l.StartsWith("Total"))
+        Assert.StartsWith("Total" & vbTab & "105.0" & vbTab & "105.0", strTotal)
+        Assert.EndsWith(vbTab & "175.0", strTotal)
+    End Sub
+
+End Class

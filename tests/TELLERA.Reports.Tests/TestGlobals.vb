@@ -1,0 +1,36 @@
+Imports TELLERA.Common
+Imports TELLERA.Common.Globals
+
+''' <summary>
+''' The global state the reports read: a user with the en-US date and number formats, settings
+''' with the titles the reports print, and a data layer whose server does not answer, so each
+''' database call fails at once with the connection error.
+''' </summary>
+Friend NotInheritable Class TestGlobals
+
+    Private Sub New()
+    End Sub
+
+    Public Shared Sub SetUp()
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+        Globals.Variables.TELLERAException = New Exception("TELLERA Error")
+        ' A new User reads the settings, so they come first.
+        Globals.Variables.TELLERASettings = New Settings With {
+            .CompanyName = "Test College",
+            .GroupTitleSingular = "Club",
+            .RoomTitleSingular = "Space"}
+        Globals.Variables.TELLERAUser = New User()
+        Globals.Variables.TELLERAUser.SetDateTimeFormats()
+        DataAccessComponent.AppFacadeUrl = String.Empty
+        DataAccessComponent.UserTimeZoneOffsetMinutes = -1
+        ' Nothing listens on port 1 here.
+        DataAccessComponent.Server = "localhost,1"
+        DataAccessComponent.Database = "TELLERA"
+    End Sub
+
+    ''' <summary>The text lines of every page of a report that has run.</summary>
+    Public Shared Function Lines(ByVal rpt As DataDynamics.ActiveReports.ActiveReport) As List(Of String)
+        Return rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+    End Function
+
+End Class
