@@ -246,7 +246,7 @@ Partial Public Class Book
         For Each tickTimeInterval In alblHours
             If tickEarliestTime Is Nothing Then tickEarliestTime = tickTimeInterval
 
-            If DateSerial(Year(tickTimeInterval.DateTime), Month(tickTimeInterval.DateTime), Day(tickTimeInterval.DateTime)) = DateSerial(Year(dteDate), Month(dteDate), Day(dteDate)) Then
+            If DateSerial(Year(tickTimeInterval.DateTime), Month(tickTimeInterval.DateTime), DateAndTime.Day(tickTimeInterval.DateTime)) = DateSerial(Year(dteDate), Month(dteDate), DateAndTime.Day(dteDate)) Then
                 ' An 11 o'clock time may also match a 12:00 tick. The daily window check below
                 ' covers that case separately, comparing against the minute before the tick.
                 If (Hour(tickTimeInterval.DateTime) = intHour) OrElse

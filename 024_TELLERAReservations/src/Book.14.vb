@@ -103,7 +103,7 @@ Partial Public Class Book
 						If Hour(lblCurrent.DateTime) = 12 Then
 							intDateWidthTotal = lblCurrent.Width
 							If InStr(cntlBook.Name, "lblSubHeaderDay") = 0 Then
-								lblCurrent.Text = CType(Day(lblCurrent.DateTime), String)
+								lblCurrent.Text = CType(DateAndTime.Day(lblCurrent.DateTime), String)
 							Else
 								lblCurrent.Text = Mid(Format(lblCurrent.DateTime, "ddd"), 1, 1)
 							End If
@@ -141,7 +141,7 @@ Partial Public Class Book
 							lblBook.TextAlign = ContentAlignment.MiddleLeft
 							' Days left in the selected month, counting the selected day. The 20th
 							' of a 31-day month gives 12.
-							intDaysTotal = Date.DaysInMonth(Year(lblBook.DateTime), Month(lblBook.DateTime)) - Day(lblBook.DateTime) + 1
+							intDaysTotal = Date.DaysInMonth(Year(lblBook.DateTime), Month(lblBook.DateTime)) - DateAndTime.Day(lblBook.DateTime) + 1
 							lblBook.Width = (intDaysTotal * BookDayWidth) + BookLeftRightMarginWidth - 2
 							intTotalWidth = lblBook.Left + lblBook.Width
 						Else

@@ -173,7 +173,7 @@ Partial Public Class Book
                     End If
                 End If
             End If
-            Dim pt As Point = Me.GetAutoScrollPosition
+            Me.GetAutoScrollPosition()
             Me.mnuRefresh.Focus()
             Me.FillBook()
         Catch ex As Exception
@@ -333,13 +333,13 @@ Partial Public Class Book
                 If objBooking.TempRoomDescription <> String.Empty Then
                     ' When a temporary room description exists, it is passed as both the room code
                     ' and the description.
-                    objPAM.Room = TELLERA.Common.Functions.PAMRoom(objBooking.Building, objBooking.BuildingCode, objBooking.TempRoomDescription, objBooking.TempRoomDescription)
+                    objPAM.Room = TELLERA.Common.Globals.Functions.PAMRoom(objBooking.Building, objBooking.BuildingCode, objBooking.TempRoomDescription, objBooking.TempRoomDescription)
                 Else
-                    objPAM.Room = TELLERA.Common.Functions.PAMRoom(objBooking.Building, objBooking.BuildingCode, objBooking.RoomCode, objBooking.Room)
+                    objPAM.Room = TELLERA.Common.Globals.Functions.PAMRoom(objBooking.Building, objBooking.BuildingCode, objBooking.RoomCode, objBooking.Room)
                 End If
             End If
         Else
-            objPAM.Room = TELLERA.Common.Functions.PAMRoom(drvResult.Item("Building"), drvResult.Item("BuildingCode"), drvResult.Item("RoomCode"), drvResult.Item("RoomDescription"))
+            objPAM.Room = TELLERA.Common.Globals.Functions.PAMRoom(drvResult.Item("Building"), drvResult.Item("BuildingCode"), drvResult.Item("RoomCode"), drvResult.Item("RoomDescription"))
         End If
         ' The original and new GMT start are the same, because only the status changes and the
         ' times do not move.

@@ -5,9 +5,11 @@ Imports TELLERA.Common.Controls
 Imports TELLERA.Common.Globals
 Imports TELLERA.Common.Constants
 Imports TELLERA.Kernel
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class Book
     Inherits System.Windows.Forms.UserControl
+    Private aa As Boolean
 
 #Region " Code from Form Designer "
 

@@ -4,6 +4,7 @@ Imports TELLERA.Common
 Imports TELLERA.Common.Controls
 Imports TELLERA.Common.BaseObjects
 Imports TELLERA.Common.Config
+Imports Globals = TELLERA.Common.Globals
 
 Partial Public Class Book
     Inherits UserControl
@@ -59,7 +60,7 @@ Partial Public Class Book
         ' Check-in colours are requested only in the day view, even when the user chose
         ' check-in status.
         objParameters.Add("@UseCheckInStatusColors", SqlDbType.Bit).Value = (Globals.Variables.TELLERAUser.BookBookingColorsBasedOn = Constants.BookBookingColorsBasedOn.CheckStatus AndAlso _
-                                                                             CInt(mcbView.SelectedValue) = Controls.Globals.BookDisplayInterval.Day)
+                                                                             CInt(mcbView.SelectedValue) = Common.Controls.Globals.BookDisplayInterval.Day)
         objParameters.Add("@NumberOfRooms", SqlDbType.Int).Value = Globals.Variables.TELLERAUser.BookMaxRooms
         objParameters.Add("@BookRoomDisplay", SqlDbType.Int).Value = Globals.Variables.TELLERAUser.BookRoomDisplay
 

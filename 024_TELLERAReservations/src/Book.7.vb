@@ -30,7 +30,6 @@ Partial Public Class Book
     ''' </summary>
     Private boolMonthStartLabelIsPartOfWeek As Boolean
 
-    Private Property pnlBookingTemp As System.Windows.Forms.Panel
 
 #End Region
 
@@ -276,7 +275,7 @@ Partial Public Class Book
             ElseIf Hour(lblHour.DateTime) = 12 Then
 
                 If intView = Constants.BookView.Month Then
-                    lblSubHeaderLabel.Text = Day(lblHour.DateTime)
+                    lblSubHeaderLabel.Text = DateAndTime.Day(lblHour.DateTime)
                     If lblSubHeaderLabelDay Is Nothing = False Then
                         lblSubHeaderLabelDay.Text = Mid(Format(lblHour.DateTime, "ddd"), 1, 1)
                     End If

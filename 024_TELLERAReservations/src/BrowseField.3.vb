@@ -18,7 +18,7 @@ Partial Public MustInherit Class BrowseField
     Private Sub SetField()
         Select Case intField
 
-            Case Reservation
+            Case BrowseFieldType.ReservationID
                 ' ID fields are Numeric with EqualTo. Most free-text fields below default to
                 ' Contains, and lookups to List with EqualTo.
                 SetVariables(strReservation, "Reservation ID", "tblReservation.ID", "tblReservation.ID", FieldDataType.Numeric, BrowseOperator.EqualTo, True, True)
@@ -622,7 +622,7 @@ Partial Public MustInherit Class BrowseField
                                                                    ", tblServiceOrder.TimeStart, tblServiceOrder.TimeEnd, tblServiceOrderDetail.Hours, tblServiceOrderDetail.PricingMethodID" & _
                                                                    ", " & CInt(Variables.TELLERASettings.ServiceOrderEndTimeIfNone) & " ," & Variables.TELLERASettings.DefaultRoundingMethod & ", 1, 1)", _
                                                                    FieldDataType.Money, BrowseOperator.EqualTo, True, False, True, False)
-            Case Selection
+            Case BrowseFieldType.ServiceOrderDetailSelection
                 strLevel = strBookingDetailItem
                 SetVariables(strBookingDetailItem, "Selection", "tblResourceItem.Description", "tblResourceItem.ID", FieldDataType.ParentChildComboBox2, BrowseOperator.EqualTo, True)
             Case MonthAndYear

@@ -530,7 +530,7 @@ Public Class BrowseFilter
     ''' Starts with empty lists, the current user as owner, Active set and both transaction dates at
     ''' today's offset. The stored procedure named here is used by Load, Save and Delete.
     ''' </summary>
-    Public Sub New(ByVal intBrowseMode As BrowseMode)
+    Public Sub New(Optional ByVal intBrowseMode As BrowseMode = BrowseMode.Reservation)
         MyBase.New("Query Definition", "tellera_RES_DataExtractionFilter_Edit")
         aobjFields = New ArrayList
         aobjJoins = New ArrayList

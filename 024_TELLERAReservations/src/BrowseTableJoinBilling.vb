@@ -76,9 +76,9 @@ Public Class BrowseTableJoinBilling
                         ' The date is built from Month, Day and Year, so the current culture
                         ' cannot change the order. The time part is dropped. For example, 7
                         ' March 2024 at 14:30 becomes '3/7/2024'.
-                        sql = " INNER JOIN dbo.GeneralLedgerDistribution('" & Month(Me.dteTransactionStartDate) & "/" & Day(Me.dteTransactionStartDate) & "/" & Year(Me.dteTransactionStartDate) & "', '" & Month(Me.dteTransactionEndDate) & "/" & Day(Me.dteTransactionEndDate) & "/" & Year(Me.dteTransactionEndDate) & "') AS tblGeneralLedgerDistribution ON tblTransaction.ID = tblGeneralLedgerDistribution.ID "
+                        sql = " INNER JOIN dbo.GeneralLedgerDistribution('" & Month(Me.dteTransactionStartDate) & "/" & DateAndTime.Day(Me.dteTransactionStartDate) & "/" & Year(Me.dteTransactionStartDate) & "', '" & Month(Me.dteTransactionEndDate) & "/" & DateAndTime.Day(Me.dteTransactionEndDate) & "/" & Year(Me.dteTransactionEndDate) & "') AS tblGeneralLedgerDistribution ON tblTransaction.ID = tblGeneralLedgerDistribution.ID "
                     Case BrowseTableJoin.JoinType.LEFT
-                        sql = " LEFT JOIN dbo.GeneralLedgerDistribution('" & Month(Me.dteTransactionStartDate) & "/" & Day(Me.dteTransactionStartDate) & "/" & Year(Me.dteTransactionStartDate) & "', '" & Month(Me.dteTransactionEndDate) & "/" & Day(Me.dteTransactionEndDate) & "/" & Year(Me.dteTransactionEndDate) & "') AS tblGeneralLedgerDistribution ON tblTransaction.ID = tblGeneralLedgerDistribution.ID "
+                        sql = " LEFT JOIN dbo.GeneralLedgerDistribution('" & Month(Me.dteTransactionStartDate) & "/" & DateAndTime.Day(Me.dteTransactionStartDate) & "/" & Year(Me.dteTransactionStartDate) & "', '" & Month(Me.dteTransactionEndDate) & "/" & DateAndTime.Day(Me.dteTransactionEndDate) & "/" & Year(Me.dteTransactionEndDate) & "') AS tblGeneralLedgerDistribution ON tblTransaction.ID = tblGeneralLedgerDistribution.ID "
                     ' Any other join type adds nothing, so the ledger distribution columns are
                     ' left out of the query.
                     Case Else

@@ -322,7 +322,7 @@ Partial Public Class Confirmation
             Else
                 ' When no reporting connection is set up, the live database is queried and the XML
                 ' filter lists are not sent.
-                SetReportingDatabase(ReportType)
+                TELLERA.Reports.Functions.SetReportingDatabase(ReportType)
                 If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
                     dtst = objData.RetrieveDataset("tellera_RES_Confirmation", params)
                 Else

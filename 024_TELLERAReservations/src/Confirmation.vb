@@ -402,7 +402,7 @@ Partial Public Class Confirmation
 
                 Dim frm As New frmDXConfirmationPreview(rptConfirmation, strConfirmationTitle)
                 frm.ReportSetup = Me
-                frm.MdiParent = BaseForm
+                frm.MdiParent = DataAccessComponent.BaseForm
                 frm.Show()
 
             End If

@@ -61,7 +61,7 @@ Partial Public Class Functions
         Dim readyToSend = New ReadyToSendAndToday()
         Dim cnn As SqlClient.SqlConnection
 
-        If intConnectionMode = DatabaseConnectionMode.TempConnectionString Then
+        If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
             cnn = New SqlClient.SqlConnection(TELLERA.Common.DataAccessComponent.TempConnectionString(strServer, strDatabase))
         Else
             cnn = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
@@ -484,7 +484,7 @@ Partial Public Class Functions
             Case ReportType.Schedules
                 TELLERAReport = New EventSchedule(memorizedReportID, cnn)
             Case ReportType.Calendar
-                TELLERAReport = New Calendar(memorizedReportID, cnn)
+                TELLERAReport = New TELLERA.Reports.Calendar(memorizedReportID, cnn)
             Case ReportType.LabelsRoomCardsGridTopLite
                 TELLERAReport = New RoomCards(memorizedReportID, cnn)
             Case ReportType.EventSchedule

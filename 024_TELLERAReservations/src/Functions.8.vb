@@ -90,7 +90,7 @@ Partial Public Class Functions
 
         Dim sqlConn As SqlConnection = Nothing
 
-        If intConnectionMode = DatabaseConnectionMode.NTAuthentication Then
+        If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
             sqlConn = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
 
         Else

@@ -41,7 +41,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
             Dim virtualWebLink As String = "%VirtualWebLink%"
             Dim GroupEmail As String = String.Empty
 
-            If intConnectionMode = DatabaseConnectionMode.TELLERAUser Then
+            If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
                 Connection = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
             Else
                 Connection = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
@@ -289,7 +289,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
                     End If
 
                     If rule.ChangeStatus Then
-                        If rule.StatusTypeID = StatusTypes.Cancelled Then
+                        If rule.StatusTypeID = Constants.StatusType.Cancel Then
                             db.Execute(Connection, "UPDATE tblBooking SET StatusID = " & rule.StatusID & ", CancelDate = GETDATE(), CancelBy = 'TELLERA No Show Notification Service', CancelReasonID = " & rule.CancelReasonID & ", DateChanged = GETDATE(), ChangedBy = 'TELLERA No Show Notification Service' WHERE ID = " & drv("ID"))
                         Else
                             db.Execute(Connection, "UPDATE tblBooking SET StatusID = " & rule.StatusID & ", DateChanged = GETDATE(), ChangedBy = 'TELLERA No Show Notification Service' WHERE ID = " & drv("ID"))

@@ -2,6 +2,7 @@ Imports TELLERA.Common
 Imports TELLERA.Common.Globals
 
 Partial Public Class Functions
+    Inherits TELLERA.Common.BaseObjects.Functions
 
 #Region "Generic notification logic - Global Notification"
     ''' <summary>

@@ -84,7 +84,7 @@ Partial Public Class frmAttendanceEntry
                 calDate.DateSelected = Date.MinValue
                 Throw New Exception("Date must be after " & Format(BookingLockDate(), TELLERAUser.FormatDateShort) & ".", TELLERAException)
             End If
-            If calDate.DateSelected > Common.GetTodayOffSet() Then
+            If calDate.DateSelected > Common.Functions.GetTodayOffSet() Then
                 calDate.DateSelected = Date.MinValue
                 Throw New Exception("Date must be today or earlier.", TELLERAException)
             End If

@@ -382,14 +382,14 @@ Public Class frmBookingCheckIn
         Try
             If dgvBookings.RowSelected Is Nothing Then Throw New Exception("Select (highlight) an item from the list.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
 
-            Dim items As New List(Of Common.DataAccess.Objects.Booking)
-            Dim bookingItem As Common.DataAccess.Objects.Booking
+            Dim items As New List(Of Booking)
+            Dim bookingItem As Booking
             Dim dtNow As DateTime = DateTime.Now
             Dim utcNow As DateTime = dtNow.ToUniversalTime()
 
             'Load booking objects
             For Each itemRow As DataGridViewRow In dgvBookings.SelectedRows
-                bookingItem = New Common.DataAccess.Objects.Booking
+                bookingItem = New Booking
                 bookingItem.Load(CInt(itemRow.Cells("Booking ID").Value))
                 If bookingItem.GMTStartTime() >= utcNow Then Throw New Exception("One or more selected Bookings have not started yet.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
                 If bookingItem.GMTEndTime() <= utcNow Then Throw New Exception("One or more selected Bookings have already ended.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
@@ -447,7 +447,7 @@ Public Class frmBookingCheckIn
             ' FillBookings rebinds the grid, which loses the selection, so the ended bookings are
             ' selected again by ID.
             FillBookings()
-            For Each book As Common.DataAccess.Objects.Booking In items
+            For Each book As Booking In items
                 dgvBookings.SelectItem(book.ID)
             Next
 

@@ -29,8 +29,8 @@ Partial Public Class frmBrowse
 
 #Region " Delegates "
 
-    Protected Delegate Sub ResultsUpdatedEventHandler(ByVal blnResetMonth As Boolean)
-    Protected Delegate Sub AdvancedFilterUpdatedEventHandler()
+    Public Delegate Sub ResultsUpdatedEventHandler(ByVal blnResetMonth As Boolean)
+    Public Delegate Sub AdvancedFilterUpdatedEventHandler()
 
 #End Region
 
@@ -46,11 +46,6 @@ Partial Public Class frmBrowse
 
 #Region " Properties "
 
-    Protected ReadOnly Property BrowseFilter() As BrowseFilter
-        Get
-            Return objFilter
-        End Get
-    End Property
 
 #End Region
 

@@ -14,8 +14,11 @@ Imports System.Drawing.Printing
 Imports System.ComponentModel
 Imports TELLERA.Common.LocalData
 Imports DevExpress.XtraPrinting
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmBrowse : Inherits GenericForm
+    Private bb As Boolean
+    Private _Published As Boolean
 #Region "Methods (not including events)"
 #Region "Common Events"
     Private Sub chkUseSpecificTimes_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkUseSpecificTimes.CheckedChanged

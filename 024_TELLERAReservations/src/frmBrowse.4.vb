@@ -24,7 +24,7 @@ Imports System.Drawing
 Partial Public Class frmBrowse
     Inherits GenericForm
     Private blnPrevious As Boolean
-    Private intCurrentFilterMode As BrowseFilterMode
+    Protected intCurrentFilterMode As BrowseFilterMode
 
 #Region " Constructors "
 

@@ -17,7 +17,7 @@ Partial Public Class frmBrowse
     ''' the favourites grid and saved filters are left alone. Otherwise dvwFavoriteFields must
     ''' already be set, because its Count is read.
     ''' </summary>
-    Private Sub SetFieldList(ByVal blnFieldSearch As Boolean)
+    Private Overloads Sub SetFieldList(ByVal blnFieldSearch As Boolean)
 
         Dim dtbData As New DataTable("Data")
 

@@ -565,7 +565,7 @@ Public Class frmBrowseFilterList
             ElseIf dgvSelected.Rows.Count = 0 Then
 
                 ' No -- Throw an error
-                Throw New Exception(Messages.ValueIsRequired, TELLERAException)
+                Throw New Exception(TELLERA.Common.Globals.Messages.ValueIsRequired, TELLERAException)
 
             End If
 

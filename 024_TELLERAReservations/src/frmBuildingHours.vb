@@ -80,7 +80,7 @@ Public Class frmBuildingHours
             objDataRow = objDataSet.Tables("Data").NewRow
             ' Each date is sent as month/day/year with no leading zeros and no time part, so the
             ' 7th of March becomes "3/7/" followed by the four-digit year.
-            objDataRow.Item("Date") = Month(objrecDate) & "/" & Day(objrecDate) & "/" & Year(objrecDate)
+            objDataRow.Item("Date") = Month(objrecDate) & "/" & DateAndTime.Day(objrecDate) & "/" & Year(objrecDate)
             objDataSet.Tables("Data").Rows.Add(objDataRow)
         Next
 

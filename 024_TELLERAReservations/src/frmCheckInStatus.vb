@@ -5,6 +5,7 @@ Imports TELLERA.Common.Globals
 Imports TELLERA.Common.Data
 Imports TELLERA.Common
 Imports DataDynamics.ActiveReports
+Imports Globals = TELLERA.Common.Globals
 
 Public Class frmCheckInStatus
 

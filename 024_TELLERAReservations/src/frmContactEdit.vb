@@ -112,7 +112,7 @@ Public Class frmContactEdit : Inherits TELLERA.Common.BaseObjects.EditForm
             ' The external reference can be edited only when the setting allows it.
             lblExternalReference.Enabled = TELLERA.Common.Globals.Variables.TELLERASettings.AllowExternalReferenceChange
             txtExternalReference.Enabled = TELLERA.Common.Globals.Variables.TELLERASettings.AllowExternalReferenceChange
-            txtContact.Text = CType(Me.TELLERAObject, Contact).ix
+            txtContact.Text = CType(Me.TELLERAObject, Contact).Contact
             txtTitle.Text = CType(Me.TELLERAObject, Contact).Title
             ' This runs SetAddressFields when the value changes, which enables or disables the
             ' address fields. The address lines below then overwrite whatever text it copied from
@@ -169,7 +169,7 @@ Public Class frmContactEdit : Inherits TELLERA.Common.BaseObjects.EditForm
 
     Protected Overrides Sub GetFieldValues()
 
-        CType(Me.TELLERAObject, Contact).ix = txtContact.Text
+        CType(Me.TELLERAObject, Contact).Contact = txtContact.Text
         CType(Me.TELLERAObject, Contact).Title = txtTitle.Text
         CType(Me.TELLERAObject, Contact).UseGroupAddress = chkUseGroupAddress.Checked
         CType(Me.TELLERAObject, Contact).InternationalFormat = chkInternational.Checked

@@ -85,7 +85,7 @@ Partial Class frmDashboard
             End If
 
             'attached to
-            cboAttachedTo.DataSource = ParentTypes(True, True, True, True, False, False, True, True)
+            cboAttachedTo.DataSource = LocalList.ParentTypes(True, True, True, True, False, False, True, True)
             ' -1 means attached to anything; GetReminders adds no parent type filter for it.
             cboAttachedTo.SelectedValue = -1
 
@@ -271,7 +271,7 @@ Partial Class frmDashboard
                 End If
                 ' Only the due range is applied at load; every other criterion goes into RowFilter
                 ' below.
-                dvwReminders = Reminders(datDueStart, datDueEnd, Nothing)
+                dvwReminders = LocalList.Reminders(datDueStart, datDueEnd, Nothing)
 
                 For Each dgvr As DataGridViewRow In dgvUsers.Rows
                     ' EditedFormattedValue includes a checkbox edit that has not been committed
@@ -453,21 +453,21 @@ Partial Class frmDashboard
                 Dim dgvr As DataGridViewRow = dgvReminders.RowSelected
                 Select Case CType(dgvr.Cells("ParentTypeID").Value, ParentType)
                     Case ParentType.Group
-                        CType(MdiParent, frmMain).NewGroupBrowse(CInt(dgvr.Cells("ParentID").Value))
+                        CType(MdiParent, TELLERA.Common.BaseObjects.BaseForm).NewGroupBrowse(CInt(dgvr.Cells("ParentID").Value))
                     Case ParentType.Reservation
-                        CType(MdiParent, frmMain).NewNavigator(CInt(dgvr.Cells("ParentID").Value))
+                        CType(MdiParent, TELLERA.Common.BaseObjects.BaseForm).NewNavigator(CInt(dgvr.Cells("ParentID").Value))
                     Case ParentType.Booking
                         ' The booking is loaded only to get the ReservationID it belongs to.
                         Dim objBooking As New Booking
                         objBooking.Load(CInt(dgvr.Cells("ParentID").Value))
-                        CType(MdiParent, frmMain).NewNavigator(objBooking.ReservationID, objBooking.ID)
+                        CType(MdiParent, TELLERA.Common.BaseObjects.BaseForm).NewNavigator(objBooking.ReservationID, objBooking.ID)
                         objBooking = Nothing
                     Case ParentType.ServiceOrder
                         Dim objBooking As New Booking
                         Dim objServiceOrder As New ServiceOrder
                         objServiceOrder.Load(CInt(dgvr.Cells("ParentID").Value))
                         objBooking.Load(objServiceOrder.BookingID)
-                        CType(MdiParent, frmMain).NewNavigator(objBooking.ReservationID, objBooking.ID, objServiceOrder.ID)
+                        CType(MdiParent, TELLERA.Common.BaseObjects.BaseForm).NewNavigator(objBooking.ReservationID, objBooking.ID, objServiceOrder.ID)
                     Case Else
                         Throw New Exception("Reminder is unattached.", TELLERAException)
                 End Select

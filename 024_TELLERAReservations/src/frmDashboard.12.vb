@@ -11,6 +11,8 @@ Imports TELLERA.QueryRequestDtos
 
 Partial Public Class frmDashboard
     Inherits GenericForm
+    Private blnSetWebReservations As Boolean
+    Private blnSetWaitList As Boolean
 
 #Region " Public Methods "
 

@@ -370,7 +370,7 @@ Partial Public Class frmDashboard
             ' The term list is reloaded for the new domain. The previous term is restored by its
             ' text so the choice survives a domain change, and the user's default term is used
             ' when none was chosen.
-            Me.cboTerm.DataSource = CampusTerms(CInt(Me.cboDomain.SelectedValue), True, True, TELLERAUser.Type, TELLERAUser.AcademicType)
+            Me.cboTerm.DataSource = Common.List.CampusTerms(CInt(Me.cboDomain.SelectedValue), True, True, TELLERAUser.Type, TELLERAUser.AcademicType)
             If strTermName <> String.Empty Then
                 Me.cboTerm.Text = strTermName
             Else

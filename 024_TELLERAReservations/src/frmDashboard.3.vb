@@ -20,6 +20,8 @@ Imports System.Collections.Generic
 
 Partial Public Class frmDashboard
     Inherits GenericForm
+    Private an As Boolean
+    Private msgBoxCaption As String = "Reminders"
 
 #Region " Dashboard Types "
 
@@ -371,7 +373,7 @@ Partial Public Class frmDashboard
         Try
             ' In due-date view the grid stays filtered to ID -9999 and the header shows a count of
             ' 0 until a date range is entered. The date validation handlers then fill it.
-            If CInt(cboView.SelectedValue) = ReminderView.DueDate Then
+            If CInt(cboView.SelectedValue) = ReminderView.UserSpecified Then
                 lblDateDue.Enabled = True
                 lblDateDueTo.Enabled = True
                 calDateDueStart.Enabled = True
@@ -678,7 +680,7 @@ Partial Public Class frmDashboard
         Try
             ' In date-range view the grid shows a 0 count until a start date is validated. Other
             ' views clear the dates and reload straight away.
-            If CInt(cboWebReservationsView.SelectedValue) = WebReservationsView.DateRange Then
+            If CInt(cboWebReservationsView.SelectedValue) = ReminderView.UserSpecified Then
                 pnlWebReservationsDates.Enabled = True
 
                 calWebReservationsDateStart.Focus()
@@ -816,7 +818,7 @@ Partial Public Class frmDashboard
         Try
             ' Same pattern as the web reservations view. Unlike that handler, the chosen wait list
             ' view is not saved for the user.
-            If CInt(cboWaitListView.SelectedValue) = WaitListView.DateRange Then
+            If CInt(cboWaitListView.SelectedValue) = ReminderView.UserSpecified Then
                 pnlWaitListDates.Enabled = True
 
                 calWaitListDateStart.Focus()

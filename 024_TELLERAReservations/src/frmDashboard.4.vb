@@ -4,6 +4,11 @@ Imports TELLERA.Common.Constants
 
 Partial Public Class frmDashboard
     Inherits TELLERA.Common.BaseObjects.GenericForm
+    ' Columns of the Reconfirm Dates and Building Hours Exceptions grids; the date is the first.
+    Private Enum ColumnID
+        ReconfirmDate = 0
+        BuildingHoursExceptionDate = 0
+    End Enum
 
 #Region "Global Variables"
     'General
@@ -76,7 +81,7 @@ Partial Public Class frmDashboard
 
     Private Sub cboReconfirmDatesView_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            If CInt(cboReconfirmDatesView.SelectedValue) = DateRangeType.UseDateRange Then
+            If CInt(cboReconfirmDatesView.SelectedValue) = ReminderView.UserSpecified Then
                 pnlReconfirmDatesDates.Enabled = True
 
                 calReconfirmDatesDateStart.Focus()
@@ -161,7 +166,7 @@ Partial Public Class frmDashboard
         Try
             ' Same flow as Reconfirm Dates: choosing a date range empties the grid and waits for
             ' dates, and any other view clears the dates and refills at once.
-            If CInt(cboBuildingHoursExceptionsView.SelectedValue) = DateRangeType.UseDateRange Then
+            If CInt(cboBuildingHoursExceptionsView.SelectedValue) = ReminderView.UserSpecified Then
                 pnlBuildingHoursExceptionsDates.Enabled = True
                 calBuildingHoursExceptionsDateStart.Focus()
                 dvwBuildingHoursExceptions.RowFilter = "ID = " & -9999 'Force clear the grid

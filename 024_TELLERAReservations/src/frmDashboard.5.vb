@@ -124,12 +124,12 @@ Partial Public Class frmDashboard
             End If
 
             If Not btnReconfirmDates.Text.EndsWith("*") Then
-                If ReconfirmDatesExist() Then
+                If ReconfirmDatesExist Then
                     btnReconfirmDates.Text += "*"
                 Else
                     If blnReconfirmDateSecurity Then
                         CheckReconfirmDates()
-                        If ReconfirmDatesExist() Then btnReconfirmDates.Text += "*"
+                        If ReconfirmDatesExist Then btnReconfirmDates.Text += "*"
                     End If
                 End If
             End If

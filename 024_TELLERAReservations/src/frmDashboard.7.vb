@@ -161,7 +161,7 @@ Partial Public Class frmDashboard
                     Dim dvwStatuses As DataView = Me.ReportStatuses()
                     ' VB's & operator writes the enum's numeric value into the filter text. For
                     ' example, a WaitList value of 4 would give "StatusTypeID = 4".
-                    dvwStatuses.RowFilter = "ID = -1 OR (StatusTypeID = " & EnumStatusType.WaitList & " AND Active <> 0)"
+                    dvwStatuses.RowFilter = "ID = -1 OR (StatusTypeID = " & Constants.StatusType.Wait & " AND Active <> 0)"
                     Call SetStatuses(dvwStatuses)
                     Call SetBuildings(Me.ReportBuildings, 3)
 
@@ -229,7 +229,7 @@ Partial Public Class frmDashboard
                     Dim dvwStatuses As DataView = Me.ReportStatuses()
                     ' Every active status type except Scheduled is listed for building-hours
                     ' exceptions.
-                    dvwStatuses.RowFilter = "ID = -1 OR (StatusTypeID <> " & EnumStatusType.Scheduled & " AND Active <> 0)"
+                    dvwStatuses.RowFilter = "ID = -1 OR (StatusTypeID <> " & Constants.StatusType.BookedSpace & " AND Active <> 0)"
                     Call SetStatuses(dvwStatuses)
                     Call SetBuildings(Me.ReportBuildings, 3)
 

@@ -126,7 +126,7 @@ Partial Public Class frmDashboard
                 intSelectedID = dgvNotificationRule.RowSelected.Cells(2).Value
             End If
 
-            Dim dvwView As DataView = NotificationRules(Variables.TELLERAUser.ID)
+            Dim dvwView As DataView = Common.List.NotificationRules(Variables.TELLERAUser.ID)
 
             If chkShowNewOnly.Checked Then
                 ' Any filter already set by NotificationRules is kept by joining this one with

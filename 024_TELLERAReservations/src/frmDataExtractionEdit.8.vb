@@ -5,6 +5,15 @@ Imports TELLERA.Common.BaseObjects
 Partial Public Class frmDataExtractionEdit
     Inherits EditForm
 
+    ''' <summary>
+    ''' The definition this window edits, read as the BrowseFilter it is.
+    ''' </summary>
+    Private Shadows ReadOnly Property TELLERAObject() As BrowseFilter
+        Get
+            Return DirectCast(MyBase.TELLERAObject, BrowseFilter)
+        End Get
+    End Property
+
 #Region "Private Methods"
 
     ''' <summary>

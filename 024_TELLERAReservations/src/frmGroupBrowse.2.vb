@@ -256,9 +256,9 @@ Partial Public Class frmGroupBrowse
             If AlertsExist(Me.intGroupID) Then
                 '5/7/10 - User Story #30315 - alert if group is tentative or host option
                 If objGroup.GroupStatusID = Constants.GroupStatus.HostOption OrElse objGroup.GroupStatusID = Constants.GroupStatus.Tentative Then
-                    If DisplayAlerts(Me.intGroupID, , , , , True) = Windows.Forms.DialogResult.Cancel Then Exit Sub
+                    If DisplayAlerts(Me.intGroupID, 0, 0, 0, 0, True) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Else
-                    DisplayAlerts(Me.intGroupID, , , , , True, True)
+                    DisplayAlerts(Me.intGroupID, 0, 0, 0, 0, True, True)
                 End If
             End If
 

@@ -288,7 +288,7 @@ Partial Public Class frmGroupBrowse
                 With objContact
                     .ContactFromGroup = True
                     .UseGroupAddress = False
-                    .ContactName = objGroup.GroupName
+                    .Contact = objGroup.GroupName
                     .Address1 = objGroup.Address1
                     .Address2 = objGroup.Address2
                     .City = objGroup.City

@@ -4,6 +4,7 @@ Imports TELLERA.Configuration
 
 Partial Public Class frmGroupEdit
     Inherits Common.BaseObjects.EditForm
+    Private bt As Boolean
 
 #Region "Properties"
 

@@ -49,7 +49,7 @@ Public Class frmGroupInfo
 
             dgvProperties.ClearSelection()
         Catch ex As Exception
-            TELLERA.Common.Globals.ErrorHandler(ex)
+            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -136,7 +136,7 @@ Public Class frmGroupInfo
 
             Return dv2
         Catch ex As Exception
-            TELLERA.Common.Globals.ErrorHandler(ex)
+            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
             ' On failure the error is reported and the properties grid gets no data source.
             Return Nothing
         End Try

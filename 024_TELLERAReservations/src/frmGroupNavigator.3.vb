@@ -15,6 +15,7 @@ Imports System.Data.SqlClient
 
 Partial Public Class frmGroupNavigator
     Inherits GenericForm
+    Private intPreviousListTypeTab As GroupBrowseListType
 
 #Region " Private Methods "
 

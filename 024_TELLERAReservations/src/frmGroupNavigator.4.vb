@@ -492,7 +492,7 @@ Partial Public Class frmGroupNavigator
         Try
             ' This only sets RefreshList on each open frmGroupBrowse. Any reload is left to those
             ' forms.
-            For Each frmThis As Form In BaseForm.GetForms
+            For Each frmThis As Form In CType(BaseForm, TELLERA.Common.BaseObjects.BaseForm).GetForms
                 If TypeOf frmThis Is frmGroupBrowse Then
                     CType(frmThis, frmGroupBrowse).RefreshList = True
                 End If

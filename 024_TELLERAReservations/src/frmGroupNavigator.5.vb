@@ -299,7 +299,7 @@ Partial Public Class frmGroupNavigator
                 objContact.ContactFromGroup = True
                 ' Turned off so the contact keeps the address copied from the picked group.
                 objContact.UseGroupAddress = False
-                objContact.Name = objNewGroup.GroupName
+                objContact.Contact = objNewGroup.GroupName
                 objContact.Address1 = objNewGroup.Address1
                 objContact.Address2 = objNewGroup.Address2
                 objContact.City = objNewGroup.City

@@ -30,7 +30,6 @@ Partial Public Class frmNavigator
 
 #Region " Private Functions "
 
-    Private Declare Function SendMessage Lib "User32" Alias "SendMessageA" (ByVal hWnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Boolean
 
     ''' <summary>
     ''' Shows the children of treNode in the grid: bookings for a reservation, service orders for a

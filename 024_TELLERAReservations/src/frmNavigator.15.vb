@@ -4,7 +4,6 @@ Option Explicit On
 Partial Public Class frmNavigator
 	Inherits TELLERA.Common.BaseObjects.GenericForm
 
-    Private Declare Function SendMessage Lib "User32" Alias "SendMessageA" (ByVal hWnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Boolean
 
 	Private Sub FillTree()
 

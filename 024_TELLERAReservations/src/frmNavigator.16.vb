@@ -4,6 +4,7 @@ Imports TELLERA.Common
 Imports TELLERA.Common.BaseObjects
 Imports TELLERA.Common.Controls
 Imports TELLERA.Common.Globals
+Imports MenuItem = System.Windows.Forms.MenuItem
 #End Region
 
 Partial Public Class frmNavigator

@@ -11,6 +11,7 @@ Imports TELLERA.Common.Globals
 Imports TELLERA.Common.LicenseEnums
 Imports TELLERA.Common.BaseObjects
 Imports System.Drawing.Printing
+Imports PaperSize = TELLERA.Common.Constants.PaperSize
 Imports TELLERA.Kernel.Rooming
 Imports TELLERA.Client.Core
 Imports TELLERA.QueryRequestDtos

@@ -8,6 +8,7 @@ Imports TELLERA.Common.LicenseEnums
 Imports DevExpress.XtraEditors
 Imports TELLERA.Reports
 Imports DevExpress.XtraReports.UI
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmNavigator
     Inherits GenericForm

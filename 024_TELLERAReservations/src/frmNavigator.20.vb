@@ -24,6 +24,7 @@ Imports TELLERA.Kernel.Collections
 Imports TELLERA.Kernel.Context
 Imports TELLERA.Kernel.Data
 Imports TELLERA.Kernel.CustomExceptions
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmNavigator
     Inherits GenericForm

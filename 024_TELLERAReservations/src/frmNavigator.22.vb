@@ -14,6 +14,7 @@ Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraEditors.Controls
 Imports TELLERA.Common.Settings
 Imports TELLERA.Client.Core
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 
 Partial Public Class frmNavigator

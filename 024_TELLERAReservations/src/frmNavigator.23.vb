@@ -18,6 +18,7 @@ Imports DataDynamics.ActiveReports.Document
 
 Partial Public Class frmNavigator
 	Inherits GenericForm
+    Private Const MinutesPerDay As Integer = 1440
 
 #Region " Windows Form Designer generated code "
 

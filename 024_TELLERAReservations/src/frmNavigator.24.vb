@@ -65,7 +65,7 @@ Partial Public Class frmNavigator
 				If oConfirmation.Settings.Count <> 0 Then booAddReservationIdToFileName = CType(oConfirmation.Settings(0).Item("FieldValue"), Integer) <> 0
 
 				oConfirmation.Settings.RowFilter = "FieldName = 'FormatID'"
-				Dim enuFormatID As TELLERA.Common.Constants.ConfirmationFormat
+				Dim enuFormatID As Confirmation.ConfirmationFormat
 				If oConfirmation.Settings.Count <> 0 Then enuFormatID = CType(oConfirmation.Settings(0).Item("FieldValue"), Integer)
 
 				Dim booAttachICSFile As Boolean = False

@@ -18,6 +18,7 @@ Partial Public Class frmNavigator
     Private Enum CopyType As Integer
         ServiceOrder
         ServiceOrderDetail
+        Bookings
     End Enum
     Private Enum NodeType As Integer
         Reservation

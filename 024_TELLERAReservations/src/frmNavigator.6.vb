@@ -7,9 +7,11 @@ Imports TELLERA.Common.DataAccess
 Imports TELLERA.Common.Constants
 Imports DevExpress.XtraGrid.Views.Base
 Imports TELLERA.Common.Controls
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 
 Partial Public Class frmNavigator : Inherits GenericForm
+    Private bv As Boolean
 
 #Region "Member Variables"
 

@@ -15,8 +15,10 @@ Imports TELLERA.Client.Core
 Imports TELLERA.Common
 Imports TELLERA.Common.BaseObjects
 Imports TELLERA.Common.LocalData
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmNavigator : Inherits GenericForm
+    Private bw As Boolean
 
 #Region " Form Events "
 

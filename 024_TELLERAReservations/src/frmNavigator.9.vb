@@ -4,6 +4,7 @@ Imports TELLERA.Common.Globals
 Imports TELLERA.Common.BaseObjects
 Imports TELLERA.Common.Controls
 Imports System.Text
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmNavigator
     Inherits GenericForm

@@ -511,7 +511,7 @@ Partial Public Class frmNavigatorTools
                                 frmSelect.CancelButtonEnabled = False
 
                                 If frmSelect.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                                    For Each sel As Selection In frmSelect.Selections
+                                    For Each sel As Selection In frmSelect.Selections.Items
                                         dsSubItems = sel.Items
                                         ' Only sub-items marked as selected are recorded. Each
                                         ' record ties a sub-item to both its package and its

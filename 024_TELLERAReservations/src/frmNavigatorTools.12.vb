@@ -5,6 +5,7 @@ Imports TELLERA.Common.LicenseEnums
 
 Partial Public Class frmNavigatorTools
     Inherits TELLERA.Common.BaseObjects.GenericForm
+    Private intID As Integer
 
     Private Function ReservationCategoriesUsed(ByVal blnShowAll As Boolean, ByVal intID As Integer) As System.Data.DataView
         ' -9999 means "no compare reservation". The full overload sends @CompareReservationID only
@@ -251,7 +252,7 @@ Partial Public Class frmNavigatorTools
                 drw = dsDates.Tables("Data").NewRow
                 ' Dates are written as month/day/year with no zero padding. For example, month 3
                 ' and day 7 become "3/7/" followed by the four-digit year.
-                drw.Item("Date") = Month(dtmDate) & "/" & Day(dtmDate) & "/" & Year(dtmDate)
+                drw.Item("Date") = Month(dtmDate) & "/" & DateAndTime.Day(dtmDate) & "/" & Year(dtmDate)
                 dsDates.Tables("Data").Rows.Add(drw)
             Next
             Dim strDates As String = dsDates.GetXml

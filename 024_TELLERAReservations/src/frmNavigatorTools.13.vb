@@ -21,13 +21,6 @@ Partial Public Class frmNavigatorTools
 
 #End Region
 
-    ''' <summary>
-    ''' Win32 SendMessage is used only to send WM_SETREDRAW: a wParam of 0 stops a panel from
-    ''' painting and 1 lets it paint again.
-    ''' </summary>
-    <Runtime.InteropServices.DllImport("User32", EntryPoint:="SendMessageA")> _
-    Private Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Boolean
-    End Function
 
 #Region "Set Routines"
 
@@ -591,13 +584,6 @@ Partial Public Class frmNavigatorTools
 
 #End Region
 #Region "ReadOnly Properties"
-    ' Adding an outside way to find out what the reservation is at
-    Public ReadOnly Property ReservationID() As Integer
-        Get
-            ' Lets callers outside the form read which reservation the wizard is working on.
-            Return Me.intReservationID
-        End Get
-    End Property
 #End Region
 
 

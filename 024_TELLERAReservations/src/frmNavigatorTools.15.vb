@@ -3,6 +3,7 @@ Imports TELLERA.Common.Globals.Variables
 Imports TELLERA.Common.Globals.Functions
 Imports TELLERA.Common.BaseObjects
 Imports TELLERA.AppFacadeTranslator
+Imports List = TELLERA.Common.List
 
 Partial Public Class frmNavigatorTools
     Inherits GenericForm

@@ -21,6 +21,7 @@ Imports TELLERA.AppFacadeTranslator.SecurityAreaHelper
 Imports TELLERA.Kernel
 Imports System.Linq
 Imports TELLERA.AppFacadeTranslator
+Imports List = TELLERA.Common.List
 
 Partial Public Class frmNavigatorTools
 	Inherits TELLERA.Common.BaseObjects.GenericForm

@@ -9,6 +9,8 @@ Imports System.Data.SqlClient
 Partial Public Class frmNavigatorTools
 
     Inherits TELLERA.Common.BaseObjects.GenericForm
+    Private blnFirstTimeThrough As Boolean
+    Private blnFlag As Boolean
 
 #Region " Public Properties "
 

@@ -22,6 +22,8 @@ Imports TELLERA.Common.ReservationManager
 
 Partial Public Class frmNavigatorTools
     Inherits GenericForm
+    Private ce As Boolean
+    Private cf As Boolean
 
     Private ersSODIDs As New List(Of Integer)
 

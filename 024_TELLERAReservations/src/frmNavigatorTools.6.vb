@@ -18,35 +18,6 @@ Partial Public Class frmNavigatorTools
 
 #Region " Private Member Variables "
 
-    Private intReservationID As Integer
-    Private intRoomID As Integer
-
-    Private dvwResults As DataView
-
-    Private blnPAMID As Boolean
-    Private blnCampusCourse As Boolean
-
-    Friend WithEvents dgvItems As TELLERA.Common.Controls.DataGridView
-    Friend WithEvents chkChangeBookingEventName As TELLERA.Common.Controls.CheckBox
-    Friend WithEvents chkChangeBookingEventType As TELLERA.Common.Controls.CheckBox
-    Friend WithEvents chkChangeBookingSetupType As TELLERA.Common.Controls.CheckBox
-    Friend WithEvents chkChangeBookingSetupCount As TELLERA.Common.Controls.CheckBox
-    Friend WithEvents chkChangeBookingAttendance As TELLERA.Common.Controls.CheckBox
-    Friend WithEvents cboChangeBookingStatus As TELLERA.Common.Controls.ComboBox
-    Friend WithEvents txtChangeBookingEventName As System.Windows.Forms.TextBox
-    Friend WithEvents cboChangeBookingEventType As TELLERA.Common.Controls.ComboBox
-    Friend WithEvents cboChangeBookingSetupType As TELLERA.Common.Controls.ComboBox
-    Friend WithEvents chkChangeBookingUpdateReservationStatus As TELLERA.Common.Controls.CheckBox
-    Friend WithEvents calChangeBookingReconfirmDate As TELLERA.Common.Controls.CalendarDropDown
-    Friend WithEvents txtChangeBookingSetupCount As TELLERA.Common.Controls.NumericTextBox
-    Friend WithEvents txtChangeBookingAttendance As TELLERA.Common.Controls.NumericTextBox
-    Friend WithEvents txtCanceledBy As System.Windows.Forms.TextBox
-    Friend WithEvents txtCancelReason As System.Windows.Forms.TextBox
-    Friend WithEvents dgvChangeRoomTimes As TELLERA.Common.Controls.DataGridView
-    Friend WithEvents chkHideCanceledBookings As TELLERA.Common.Controls.CheckBox
-    Friend WithEvents cboCancelReason As TELLERA.Common.Controls.ComboBox
-    Friend WithEvents txtTempRoomDescription As TELLERA.Common.Controls.RichTextBox
-    Friend WithEvents chkHideOldBookings As TELLERA.Common.Controls.CheckBox
 
 #End Region
 

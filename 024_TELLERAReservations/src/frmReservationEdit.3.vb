@@ -26,7 +26,7 @@ Partial Public Class frmReservationEdit
     ''' or the combo. Without it, the browse dialog is always shown and the group appears as text. A
     ''' cancelled browse exits with nothing changed.
     ''' </summary>
-    Private Sub GetGroup(ByVal blnGroupBrowse As Boolean, ByVal blnCheckGroupAlerts As Boolean) Handles btnGroupSearch.Click, cboGroup.SelectionChangeCommitted
+    Private Sub GetGroup(ByVal blnGroupBrowse As Boolean, ByVal blnCheckGroupAlerts As Boolean)
         Try
             'display wait cursor
             Cursor.Current = Cursors.WaitCursor

@@ -91,7 +91,7 @@ Partial Public Class frmReservationWizard
                     ' The date is rewritten as month/day/year without padding, so month 3 and day
                     ' 7 give "3/7/" followed by the year. The invariant-culture parse below
                     ' expects this form.
-                    drowDateList("Date") = Month(datDate) & "/" & Day(datDate) & "/" & Year(datDate)
+                    drowDateList("Date") = Month(datDate) & "/" & DateAndTime.Day(datDate) & "/" & Year(datDate)
                     If lstRoomDescriptions.Count = 0 Then
                         ' Only the first row's room is used as the location text, with its first
                         ' and last characters cut off. The value must be at least two characters
@@ -138,7 +138,7 @@ Partial Public Class frmReservationWizard
                     For Each drowsSelected As DataGridViewRow In dgvSelected.Rows
                         Dim datDate As Date = drowsSelected.Cells.Item(0).Value
                         drowDate = dsDates.Tables(0).NewRow
-                        drowDate("Date") = Month(datDate) & "/" & Day(datDate) & "/" & Year(datDate)
+                        drowDate("Date") = Month(datDate) & "/" & DateAndTime.Day(datDate) & "/" & Year(datDate)
                         dsDates.Tables(0).Rows.Add(drowDate)
                     Next
 

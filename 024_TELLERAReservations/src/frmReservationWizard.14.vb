@@ -11,6 +11,7 @@ Imports TELLERA.Common.Constants
 Imports TELLERA.Common.Controls.CheckComboBox
 Imports TELLERA.Common.Globals
 Imports TELLERA.Common.List
+Imports ReservationRequiredFields = TELLERA.Common.Constants.ReservationRequiredFields
 Imports TELLERA.Common.Data.ReservationsData
 Imports TELLERA.Outlook
 Imports TELLERA.Utilities
@@ -24,6 +25,13 @@ Imports TELLERA.ServiceDataContracts.v1.Configuration
 
 Partial Public Class frmReservationWizard
     Inherits GenericForm
+    ' The selection values the required-field markers test: nothing picked in the box, the
+    ' (none) and default rows of the lists, the (none) contact row, and an ID not yet set.
+    Private Const GlobalDefault As Integer = Constants.EMSIDNothing
+    Private Const NoDefault As Integer = Constants.EMSIDNone
+    Private Const CurrentDefault As Integer = Constants.EMSIDOther
+    Private Const NoContact As Integer = -1
+    Private Const Nothingness As Integer = 0
 
 #Region "Validation"
     ''' <summary>

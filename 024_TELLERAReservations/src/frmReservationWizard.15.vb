@@ -78,7 +78,7 @@ Partial Public Class frmReservationWizard
             ' Cleared dependents stay in the table but do not appear in the grid.
             dvwUDFs.RowFilter = "Hidden = 0"
             dgvUDFs.DataSource = dvwUDFs
-            DisableSort(dgvUDFs)
+            TELLERA.Common.Controls.Functions.DisableSort(dgvUDFs)
             ' Counts only the visible rows; for example, seven unhidden fields give "Sequence
             ' (7)".
             dgvUDFs.Columns(0).HeaderText = "Sequence (" & dgvUDFs.Rows.Count & ")"
@@ -400,7 +400,7 @@ Partial Public Class frmReservationWizard
             For Each drwRec In dsRoomDates.Tables(0).Rows
                 ' Do for all dates in the collection
                 dtmDate = drwRec.Item("Date")
-                drwRec.Item("Date") = Month(dtmDate) & "/" & Day(dtmDate) & "/" & Year(dtmDate)
+                drwRec.Item("Date") = Month(dtmDate) & "/" & DateAndTime.Day(dtmDate) & "/" & Year(dtmDate)
             Next
 
             ' Pass in list of dates in the rooms
@@ -429,7 +429,7 @@ Partial Public Class frmReservationWizard
                     dtmDate = dgvRec.Cells(0).Value
 
                     drwRec = dsDates.Tables(0).NewRow
-                    drwRec.Item("Date") = Month(dtmDate) & "/" & Day(dtmDate) & "/" & Year(dtmDate)
+                    drwRec.Item("Date") = Month(dtmDate) & "/" & DateAndTime.Day(dtmDate) & "/" & Year(dtmDate)
                     dsDates.Tables(0).Rows.Add(drwRec)
                 Next
                 strDateGrid = dsDates.GetXml

@@ -188,7 +188,7 @@ Partial Public Class frmReservationWizard
                 ' through this step a second time.
                 For Each row In dsRoomDates.Tables(0).Rows
                     bookingDate = CType(row("Date"), DateTime)
-                    row("Date") = Month(bookingDate) & "/" & Day(bookingDate) & "/" & Year(bookingDate)
+                    row("Date") = Month(bookingDate) & "/" & DateAndTime.Day(bookingDate) & "/" & Year(bookingDate)
                 Next
                 ' The Room column is dropped so the XML sent as @RoomDateList does not carry it.
                 dsRoomDates.Tables(0).Columns.Remove("Room")
@@ -218,7 +218,7 @@ Partial Public Class frmReservationWizard
                     For Each dgvr As DataGridViewRow In dgvSelected.Rows
                         bookingDate = (CType(dgvr.Cells(0).Value, DateTime))
                         row = dsDates.Tables(0).NewRow()
-                        row("Date") = Month(bookingDate) & "/" & Day(bookingDate) & "/" & Year(bookingDate)
+                        row("Date") = Month(bookingDate) & "/" & DateAndTime.Day(bookingDate) & "/" & Year(bookingDate)
                         dsDates.Tables(0).Rows.Add(row)
                     Next
                     strDateList = dsDates.GetXml

@@ -19,8 +19,6 @@ Partial Public Class frmReservationWizard
 	#End Region
 
     ' Single Vars
-    Private PamRecurrencyStartDate As DateTime = DateTime.MinValue
-    Private PamRecurrencyEndDate As DateTime = DateTime.MinValue
 
 	#End Region
 

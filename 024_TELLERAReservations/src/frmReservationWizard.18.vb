@@ -16,6 +16,7 @@ Imports System.Data.SqlClient
 
 Partial Public Class frmReservationWizard
 	Inherits TELLERA.Common.BaseObjects.GenericForm
+    Private co As Boolean
 
 	Private Sub GetRoomDateList(ByVal intSearchMethod As SearchMethod)
 		Dim dtrRow As DataRow

@@ -12,6 +12,7 @@ Imports Panel = System.Windows.Forms.Panel
 Imports RadioButton = TELLERA.Common.Controls.RadioButton
 Imports TabControl = System.Windows.Forms.TabControl
 Imports TabPage = System.Windows.Forms.TabPage
+Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmReservationWizard
     Inherits GenericForm

@@ -150,7 +150,7 @@ Partial Public Class frmReservationWizard
                         ' DataView filter syntax reads #M/D/YYYY# date literals in the same way
                         ' under any culture, so the list is built in that form rather than with
                         ' the user's date format.
-                        strDateList &= "#" & Month(dt) & "/" & Day(dt) & "/" & Year(dt) & "#" & ","
+                        strDateList &= "#" & Month(dt) & "/" & DateAndTime.Day(dt) & "/" & Year(dt) & "#" & ","
                     Next
                     ' This drops the trailing comma. With no rows selected the string is empty,
                     ' Mid is given a length of -1 and throws, and the error goes to ErrorHandler.
@@ -166,7 +166,7 @@ Partial Public Class frmReservationWizard
                             strDate = strDate.Remove(strDate.Length - 1)
                         End While
                         Dim dt As Date = CDate(strDate)
-                        strDateList &= "#" & Month(dt) & "/" & Day(dt) & "/" & Year(dt) & "#" & ","
+                        strDateList &= "#" & Month(dt) & "/" & DateAndTime.Day(dt) & "/" & Year(dt) & "#" & ","
                     Next
                     strDateList = Mid(strDateList, 1, strDateList.Length - 1)
                     dvw.RowFilter = "Date In (" & strDateList & ")"

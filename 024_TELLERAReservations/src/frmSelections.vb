@@ -159,7 +159,7 @@ Public Class frmSelections
 			objSelections.ServiceOrderDetailID = intSODID
 			objSelections.Load()
 
-			For Each objSelection As Selection In objSelections.iy
+			For Each objSelection As Selection In objSelections.Items
 				Dim lblDescription As New TELLERA.Common.Controls.Label
 				lblDescription.AutoSize = False
 				lblDescription.TextAlign = ContentAlignment.MiddleLeft

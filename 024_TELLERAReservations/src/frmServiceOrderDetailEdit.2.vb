@@ -31,7 +31,7 @@ Partial Public Class frmServiceOrderDetailEdit
                 objSelections.ServiceOrderDetailID = CType(TELLERAObject, ServiceOrderDetail).ID
                 objSelections.Load()
 
-                For Each objSelection As Selection In objSelections.List
+                For Each objSelection As Selection In objSelections.Items
 
                     Dim lblSelection As New TELLERA.Common.Controls.Label
 

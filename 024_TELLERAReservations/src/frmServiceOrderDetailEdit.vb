@@ -2,6 +2,7 @@
 
 Imports System.Web.Services.Protocols
 Imports TELLERA.AppFacadeTranslator
+Imports List = TELLERA.Common.List
 Imports TELLERA.Common
 Imports TELLERA.Common.BaseObjects
 Imports TELLERA.Common.Constants

@@ -230,7 +230,7 @@ Partial Public Class rptBookWeeklyBookings
                         dteTempTime = lnTempTick.Tag
 
                         'Does the starting time label have to be on the first tick?
-                        If DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteStartTime), Month(dteStartTime), Day(dteStartTime)) Then
+                        If DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteStartTime), Month(dteStartTime), DateAndTime.Day(dteStartTime)) Then
                             ' A start in the 11 o'clock hour also matches a 12:00 tick. Because
                             ' only the first match is kept, an earlier 11 tick still wins.
                             If Hour(dteTempTime) = intHour OrElse _
@@ -241,8 +241,8 @@ Partial Public Class rptBookWeeklyBookings
                         End If
 
                         'Find the right-most tick for this time bar.
-                        If DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, Day(dteEndTime.AddDays(1)), Day(dteEndTime))) OrElse _
-                              DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, Day(dteEndTime.AddDays(1)), Day(dteEndTime))).AddMonths(1) Then
+                        If DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, DateAndTime.Day(dteEndTime.AddDays(1)), DateAndTime.Day(dteEndTime))) OrElse _
+                              DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, DateAndTime.Day(dteEndTime.AddDays(1)), DateAndTime.Day(dteEndTime))).AddMonths(1) Then
                             ' The day test above also accepts the same day one month later. When
                             ' the end rolls past a month's last day, Day(AddDays(1)) is 1 but the
                             ' month stays the same. For example, Jan 31 with hour 24 gives
@@ -277,7 +277,7 @@ Partial Public Class rptBookWeeklyBookings
                         ' the end falls on that tick's day but no hour matched, the bar runs to
                         ' the last tick. Otherwise the end lies outside the ticks and falls back
                         ' to the first one.
-                        If DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), Day(dteEndTime)) Then
+                        If DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), DateAndTime.Day(dteEndTime)) Then
                             lnBookingRight = lnTempTick
                         Else
                             ' The end lies before the ticks' days, so the bar collapses onto the
@@ -363,7 +363,7 @@ Partial Public Class rptBookWeeklyBookings
                     dteTempTime = lnTempTick.Tag
 
                     'Does the starting time label have to be on the first tick?
-                    If DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteStartTime), Month(dteStartTime), Day(dteStartTime)) Then
+                    If DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteStartTime), Month(dteStartTime), DateAndTime.Day(dteStartTime)) Then
                         If Hour(dteTempTime) = intHour OrElse _
                               (intHour = 11 AndAlso Hour(dteTempTime) = 12 AndAlso Minute(dteTempTime) = 0) Then
                             If lnBookingLeft Is Nothing Then lnBookingLeft = lnTempTick
@@ -371,8 +371,8 @@ Partial Public Class rptBookWeeklyBookings
                     End If
 
                     'Find the right-most tick for this time bar.
-                    If DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, Day(dteEndTime.AddDays(1)), Day(dteEndTime))) OrElse _
-                          DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, Day(dteEndTime.AddDays(1)), Day(dteEndTime))).AddMonths(1) Then
+                    If DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, DateAndTime.Day(dteEndTime.AddDays(1)), DateAndTime.Day(dteEndTime))) OrElse _
+                          DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), IIf(intEndHour = 24, DateAndTime.Day(dteEndTime.AddDays(1)), DateAndTime.Day(dteEndTime))).AddMonths(1) Then
                         If Hour(dteTempTime) = IIf(intEndHour = 24, 0, intEndHour) OrElse _
                               (intEndHour = 11 AndAlso Hour(dteTempTime) = 12 AndAlso Minute(dteTempTime) = 0) Then
                             If lnBookingRight Is Nothing Then lnBookingRight = lnTempTick
@@ -397,7 +397,7 @@ Partial Public Class rptBookWeeklyBookings
 
                 'Was the rightmost tick found?
                 If lnBookingRight Is Nothing Then
-                    If DateSerial(Year(dteTempTime), Month(dteTempTime), Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), Day(dteEndTime)) Then
+                    If DateSerial(Year(dteTempTime), Month(dteTempTime), DateAndTime.Day(dteTempTime)) = DateSerial(Year(dteEndTime), Month(dteEndTime), DateAndTime.Day(dteEndTime)) Then
                         lnBookingRight = lnTempTick
                     Else
                         lnBookingRight = lnStartingTick

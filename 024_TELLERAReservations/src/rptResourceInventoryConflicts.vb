@@ -19,7 +19,7 @@ Partial Public Class rptResourceInventoryConflicts
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
         Try
             ' Replaces the designer placeholder text on every page.
-            lblCompanyName.Text = Common.Globals.TELLERASettings.CompanyName
+            lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName
 
         Catch eh As Exception
             'ignore errors in the page header.
@@ -53,11 +53,11 @@ Partial Public Class rptResourceInventoryConflicts
         Try
             ' Set in ReportStart so every row uses the user's formats. If any step throws, the
             ' remaining fields keep the designer's Nothing format and print unformatted.
-            txtBookingDate.OutputFormat = Common.Globals.TELLERAUser.FormatDateShort
-            txtTimeBookingStart.OutputFormat = Common.Globals.TELLERAUser.FormatTime
-            txtTimeBookingEnd.OutputFormat = Common.Globals.TELLERAUser.FormatTime
-            txtTimeInUseStart.OutputFormat = Common.Globals.TELLERAUser.FormatTime
-            txtTimeInUseEnd.OutputFormat = Common.Globals.TELLERAUser.FormatTime
+            txtBookingDate.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatDateShort
+            txtTimeBookingStart.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
+            txtTimeBookingEnd.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
+            txtTimeInUseStart.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
+            txtTimeInUseEnd.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
 
             ' Set once per run; the footer shows this text instead of the designer text.
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct
