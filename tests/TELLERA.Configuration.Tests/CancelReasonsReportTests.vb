@@ -1,0 +1,37 @@
+Imports TELLERA.Configuration
+
+''' <summary>
+''' A configuration list report run through the ActiveReports stand-in on rows made here.
+''' </summary>
+Public Class CancelReasonsReportTests
+
+    Public Sub New()
+        TestGlobals.SetUp()
+    End Sub
+
+    <Fact>
+    Public Sub Run_OnATable_PrintsTitleCompanyEachReasonAndThePageCount()
+        Dim dtb As New DataTable("Data")
+        dtb.Columns.Add("Description", GetType(String))
+        dtb.Columns.Add("RequireNotes", GetType(Boolean))
+        dtb.Rows.Add("Weather", False)
+        dtb.Rows.Add("Speaker unavailable", True)
+
+        Dim rpt As New rptCancelReasons
+        rpt.DataSource = New DataView(dtb)
+
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+        Assert.Contains(lines, Function(l) l.Contains("Cancel Reasons"))
+        Assert.Contains(lines, Function(l) l.Contains("Test College"))
+        Assert.Contains(lines, Function(l) l.Contains("Weather"))
+        Assert.Contains(lines, Function(l) l.Contains("Speaker unavailable") AndAlso l.Contains("True"))
+        Assert.Contains(lines, Function(l) l.Contains("Page 1 of 1"))
+        Assert.Equal("Cancel Reasons", rpt.ReportName)
+    End Sub
+
+End Class
