@@ -437,7 +437,7 @@ Partial Public Class LocalList
 			AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular, 0)
 		End If
 
-		If TELLERAUser.SecurityAccess(Constants.SecurityProcess.GroupTypes) Then
+		If TELLERAUser.SecurityAccess(Constants.SecurityProcess.[DefineEditGroupTypes]) Then
 			AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular & " Type", 4)
 		End If
 
@@ -2836,7 +2836,7 @@ Partial Public Class LocalList
 					Select Case intCurrent
 						Case Constants.SecurityProcess.GroupsOrderCategory, Constants.SecurityProcess.GroupsOrderCharge, Constants.SecurityProcess.GroupTypeCancelled, Constants.SecurityProcess.GroupTypeWaiting, Constants.SecurityProcess.GroupProfiles, Constants.SecurityProcess.GroupCheckinSetupCount, Constants.SecurityProcess.GroupsSharingResources, Constants.SecurityProcess.GroupsMoveDates, Constants.SecurityProcess.GroupsConvert, Constants.SecurityProcess.GroupsGenerate
 							drwRow(0) = Globals.Functions.GetSecurityProcessType(Constants.SecurityProcessType.Group)
-						Case Constants.SecurityProcess.RateSchedules, Constants.SecurityProcess.PricingPlans, Constants.SecurityProcess.Accounts, Constants.SecurityProcess.Calculations, Constants.SecurityProcess.Payments, Constants.SecurityProcess.SalesCategories
+						Case Constants.SecurityProcess.[DefineEditRateSchedules], Constants.SecurityProcess.PricingPlans, Constants.SecurityProcess.[DefineEditAccounts], Constants.SecurityProcess.[DefineEditCalculations], Constants.SecurityProcess.[PaymentsDepositsAdjustments], Constants.SecurityProcess.[DefineEditSalesCategories]
 							drwRow(0) = Globals.Functions.GetSecurityProcessType(Constants.SecurityProcessType.Financial)
 						Case Constants.SecurityProcess.Attachments, Constants.SecurityProcess.CreateDeleteSubjects, Constants.SecurityProcess.Tickler
 							drwRow(0) = Globals.Functions.GetSecurityProcessType(Constants.SecurityProcessType.Attachments)
@@ -2848,7 +2848,7 @@ Partial Public Class LocalList
 							drwRow(0) = Globals.Functions.GetSecurityProcessType(Constants.SecurityProcessType.CampusUtilities)
 						Case Constants.SecurityProcess.ADAPanel, Constants.SecurityProcess.ADARoom, Constants.SecurityProcess.ADARoomToEvent, Constants.SecurityProcess.ADAResourceExceptions, Constants.SecurityProcess.ADAShowTrackRoom, Constants.SecurityProcess.ADAUseResourceBlocking, Constants.SecurityProcess.AutomaticAreaAssignment, Constants.SecurityProcess.TELLERARoomAttributes, Constants.SecurityProcess.GroupsConversionException, Constants.SecurityProcess.WebGroupDetailsChargeInfoReadOnly, Constants.SecurityProcess.WebGroupDetailsChargeInfoReadOnly, Constants.SecurityProcess.WebServiceOrderInfoPanelSetupCount, Constants.SecurityProcess.WebGroupDetailsShowRoomDescriptionAlways, Constants.SecurityProcess.WebAllowRatePlansInServiceOnlyMode, Constants.SecurityProcess.WebGroupFeesAreEstimates, Constants.SecurityProcess.NewGroupDeclineIsCancel, Constants.SecurityProcess.WebRoomAttributes
 							drwRow(0) = Globals.Functions.GetSecurityProcessType(Constants.SecurityProcessType.Misc)
-						Case Constants.SecurityProcess.Alerts, Constants.SecurityProcess.Events, Constants.SecurityProcess.ImportExportBuildings, Constants.SecurityProcess.ImportExportRooms, Constants.SecurityProcess.DataTranslation
+						Case Constants.SecurityProcess.Alerts, Constants.SecurityProcess.[EventSchedule], Constants.SecurityProcess.ImportExportBuildings, Constants.SecurityProcess.ImportExportRooms, Constants.SecurityProcess.DataTranslation
 							drwRow(0) = Globals.Functions.GetSecurityProcessType(Constants.SecurityProcessType.SecurityAdmin)
 						Case Constants.SecurityProcess.AcademicProcesses, Constants.SecurityProcess.CourseListAddCourse, Constants.SecurityProcess.CourseListViewCampusProfile, Constants.SecurityProcess.CourseListViewReservationSummary
 							drwRow(0) = Globals.Functions.GetSecurityProcessType(Constants.SecurityProcessType.UserInterface)

@@ -1,6 +1,7 @@
 Imports TELLERA.Common
 Imports TELLERA.Common.BaseObjects
 Imports TELLERA.Common.Globals
+Imports Variables = TELLERA.Common.Globals.Variables
 Imports TELLERA.Common.Controls
 Imports TELLERA.Common.DataAccess
 Imports TELLERA.Common.LocalData

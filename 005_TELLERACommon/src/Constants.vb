@@ -103,23 +103,23 @@ Public Class Constants
         Registrar
         Template
         ' Names the other parts use for these values.
-        [Department] = 3
+        [Department] = [Standard]
         [None] = 4
         [Sports] = 5
-        [Administrator] = 6
-        [AcademicAdmin] = 7
+        [Administrator] = [Registrar]
+        [AcademicAdmin] = [Registrar]
         [Instructor] = 8
-        [User] = 9
+        [User] = [Standard]
         [Campus] = 10
         [System] = 11
         [CampusAuthor] = 12
         [Head] = 13
         [FacultyBuildingAdmin] = 14
-        [GenericUser] = 15
+        [GenericUser] = [Standard]
         [AcademicAffairs] = 16
         [DataAuthorized] = 17
         [AcademicUnitAdmin] = 18
-        [Master] = 19
+        [Master] = [Registrar]
         [eAdmin] = [Registrar]
     End Enum
 
@@ -820,7 +820,6 @@ Public Class Constants
         [Subject] = 5918
         [Unit] = 5919
         [CourseNumberComboTest] = 5920
-        [CourseNumber] = 5921
         [SubjectComboTest] = 5922
         [StartingDateNoLimit] = 5923
         [EventName] = 5924
@@ -844,9 +843,6 @@ Public Class Constants
         [EventType] = 5942
         [GroupReservationUDF] = 5943
         [UDF] = 5944
-        [CourseUDF] = 5945
-        [Term_ID] = 5946
-        [CourseID] = 5947
         [Frozen] = 5948
         [BillingBalance] = 5949
         [TotalReservationAmount] = 5950
@@ -865,7 +861,6 @@ Public Class Constants
         [ReservationDateCreated] = 5963
         [HistoryReservationStart] = 5964
         [AcademicTerm] = 5965
-        [ID] = 5966
         [RoomComponents] = 5967
         [RoomSearch] = 5968
         [SetupType] = 5969
@@ -928,7 +923,6 @@ Public Class Constants
         [BookingUDFs_] = 6026
         [BookingDetailUDFs_] = 6027
         [BookingDetailChangedOverrides_] = 6028
-        [CourseUDFs_] = 6029
         [EventStartDate] = 6030
         [UserDefined1] = 6031
         [EventDetails_UDF1_Text] = 6032
@@ -936,10 +930,8 @@ Public Class Constants
         [SpaceScheduleAssignments_LayoutUDF1] = 6034
         [SpaceScheduleAssignments_LayoutUDF2] = 6035
         [CourseDetailFromDate] = 6036
-        [InvoiceNo] = 6037
         [Instructor_ID] = 6038
         [Published] = 6039
-        [Domain_ID] = 6040
         [Setup_Exists] = 6041
         [Preferences_Exist] = 6042
         [BillingBookingDate] = 6043
@@ -985,7 +977,6 @@ Public Class Constants
         [CreationDateTime] = 6083
         [RoomID] = 6084
         [Date] = 6085
-        [CourseSubject] = 6086
         [BookingOpenTime] = 6087
         [GroupTaxExempt] = 6088
         [Currency] = 6089
@@ -1411,13 +1402,11 @@ Public Class Constants
         [AcademicYear] = 6509
         [AnalysisID] = 6510
         [FMSCode] = 6511
-        [CourseTitle] = 6512
         [FacultyName] = 6513
         [EstimatedCapacity] = 6514
         [ActualCapacity] = 6515
         [LoadRatio] = 6516
         [MeetingPattern] = 6517
-        [CourseDatesID] = 6518
         [SectionNumberComboTest] = 6519
         [PublishInSISRoomName] = 6520
         [DurationDates] = 6521
@@ -1429,17 +1418,6 @@ Public Class Constants
         [GroupByMainKey] = 6527
         [SeatsRequested] = 6528
         [RoomsRequested] = 6529
-        [CourseDatesStartDate] = 6530
-        [CourseDatesStartTime] = 6531
-        [CourseDatesEndDate] = 6532
-        [CourseDatesEndTime] = 6533
-        [CourseDatesMonday] = 6534
-        [CourseDatesTuesday] = 6535
-        [CourseDatesWednesday] = 6536
-        [CourseDatesThursday] = 6537
-        [CourseDatesFriday] = 6538
-        [CourseDatesSaturday] = 6539
-        [CourseDatesSunday] = 6540
         [HoursPerWeek] = 6541
         [CourseDatesType] = 6542
         [DatesIgnoreCrossListing] = 6543
@@ -1529,7 +1507,6 @@ Public Class Constants
         [Course_OverrideCrosslisting] = 6627
         [CourseGroup] = 6628
         [CourseDates_Dates] = 6629
-        [CourseDates_Days] = 6630
         [GLDistribution_Amount] = 6631
         [CheckNo] = 6632
         [ChargeCode] = 6633
@@ -2070,7 +2047,6 @@ Public Class Constants
         [CourseDepartment] = 7168
         [MeetingDays] = 7169
         [MeetingEndTime] = 7170
-        [TermDescription] = 7171
         [SectionEnrollment] = 7172
         [SectionStatus] = 7173
         [SectionComments] = 7174
@@ -2125,7 +2101,6 @@ Public Class Constants
         [TransactionPosted] = 7223
         [GroupAttachmentPublic] = 7224
         [GroupAttachmentPrintable] = 7225
-        [CourseCrossListed] = 7226
         [CourseScheduled] = 7227
         [CourseCancelled] = 7228
         [CourseRequiresAV] = 7229
@@ -2161,7 +2136,6 @@ Public Class Constants
         [CategoryXfer] = 7259
         [EventXfer] = 7260
         [RecordState] = 7261
-        [CourseRecordState] = 7262
         [CampusUnit] = 7263
         [CampusEventCoordinator] = 7264
         [CampusSubject] = 7265
@@ -2211,28 +2185,13 @@ Public Class Constants
         [ReservationScheduleGroups_GroupName] = 7309
         [BookingDetailVirtualMeetingCode_ComboListText] = 7310
         [ReservationScheduleDates_CalendarItem] = 7311
-        [Resource] = [ResourceID]
-        [ReservationGroup] = [ReservationGroupUDF]
-        [ReservationContact] = [ReservationContactAddress1]
-        [Room] = [RoomDescription]
         [DepartmentSearch] = 7312
         [ReservationUDFCharge] = 7313
         [ReservationUDFControl] = 7314
         [BuildingAbbreviation] = 7315
-        [BuildingId] = [Building]
-        [ResourceCategory] = [ResourceCategoryTypeCode]
-        [ReservationUDFs_] = [ReservationUDF]
-        [Reservation] = [ReservationID]
-        [GROUP_NAME] = [GroupName]
-        [GROUP_ACTIVE] = [GroupActive]
-        [CONTACT_ACTIVE] = [ContactActive]
-        [Contact] = [ContactID]
-        [BookingStatusName] = [BookingStatus]
-        [GroupEmail] = [GroupEmailAddress]
         [BookingStatusColor] = 7316
         [AreaDescription] = 7317
         [AreaManager] = 7318
-        [BuildingDescription] = [Building]
         [BuildingAddress1] = 7319
         [BuildingAddress2] = 7320
         [BuildingCity] = 7321
@@ -2248,22 +2207,8 @@ Public Class Constants
         [BuildingLongitude] = 7331
         [BuildingOpenTime] = 7332
         [BuildingCloseTime] = 7333
-        [TimeZone] = [TimeZoneAbbreviation]
-        [Status] = [StatusTypeID]
         [BookingDateEnd] = 7334
-        [ServiceOrderDate] = [ServiceOrderDateAdded]
-        [RoomSetup] = [RoomSetupHours]
-        [GroupTypeDescription] = [GroupType]
-        [GROUP_EMAIL_ADDRESS] = [GroupEmailAddress]
-        [GROUP_EXTERNAL_REFERENCE] = [GroupExternalReference]
-        [GROUP_TYPE_ID] = [GroupType]
-        [GROUP_CITY] = [GroupCity]
-        [GROUP_STATE] = [GroupState]
-        [GROUP_PHONE] = [GroupPhone]
-        [GROUP_EVENT_COORDINATOR_ID] = [GroupEventCoordinator]
         [ReservationStatusType] = 7335
-        [ContactEmail] = [ContactEmailAddress]
-        [ContactAddress] = [ContactAddress1]
         [BookingStatusType] = 7336
         [BookingStatusDescription] = 7337
         [BookingStatusCode] = 7338
@@ -2277,37 +2222,23 @@ Public Class Constants
         [BookingStatusIsTentative] = 7346
         [BookingStatusIsInfo] = 7347
         [BookingStatusIsWaitList] = 7348
-        [AreaName] = [Area]
-        [RoomTeardown] = [RoomTeardownHours]
-        [RoomDefaultSetup] = [RoomDefaultSetupType]
-        [BuildingName] = [Building]
         [BuildingSortOrder] = 7349
         [BuildingStatus] = 7350
         [BuildingCampus] = 7351
         [BuildingCampusCode] = 7352
         [BuildingIsResidential] = 7353
         [BuildingCapacity] = 7354
-        [FloorName] = [Floor]
         [FloorCode] = 7355
-        [FloorDescription] = [Floor]
         [FloorSortOrder] = 7356
-        [FloorID] = [Floor]
         [FloorLevel] = 7357
         [FloorDisplay] = 7358
         [BuildingRegion] = 7359
         [AreaCode] = 7360
         [ReservationStatusFlag] = 7361
-        [BookingDateStart] = [BookingDate]
         [ServiceOrderCategoryGroup] = 7362
         [Service] = 7363
         [Build] = 7364
         [BookingDateRange] = 7365
-        [Booking] = [BookingID]
-        [ServiceOrder] = [ServiceOrderID]
-        [TransactionPaymentType_Description] = [TransactionPaymentType]
-        [ReservationComment] = [ReservationCommentType]
-        [ReservationEmail] = [ReservationEmailAddress]
-        [WebUserName] = [WebUser]
         [WebUserEmail] = 7366
         [WebUserPhone] = 7367
         [WebUserFax] = 7368
@@ -2355,40 +2286,276 @@ Public Class Constants
         [BuildingDateAdded] = 7410
         [BuildingDateChanged] = 7411
         [BuildingIsActive] = 7412
-        [BuildingDisplayName] = [Building]
         [FloorPlan] = 7413
         [AreaType] = 7414
         [RoomTypeDescription] = 7415
         [WebUserUDF] = 7416
         [RoomFeatureQuantity] = 7417
-        [RoomFeatureDescription] = [RoomFeature]
         [RoomFeatureNotes] = 7418
         [RoomFeatureIsActive] = 7419
         [RoomFeatureCode] = 7420
         [TransactionDateEnd] = 7421
         [TransactionDateStartTime] = 7422
         [GroupTypeOfGroup] = 7423
-        [CONTACT_TITLE] = [ContactTitle]
-        [CONTACT_EMAIL] = [ContactEmailAddress]
-        [CONTACT_PHONE] = [ContactPhone]
-        [CONTACT_FAX] = [ContactFax]
-        [GROUP_ID] = [GroupID]
-        [Departments] = [Department]
-        [Group] = [GroupType]
-        [ResourceGroup] = [ResourceGrouping]
-        [FirstBookingDate] = [FirstBooking]
-        [LastBookingDate] = [LastBooking]
         [WebUserAccessProfile_] = 7424
         [RoomFeatureCategory] = 7425
         [DepartmentRoomFeatures] = 7426
         [DepartmentAttributes] = 7427
-        [ReservationVIP] = [ReservationVIPEvent]
-        [BookingChanged] = [BookingChangedBy]
         [BuildingActive] = 7428
-        [CalendarStyle] = [CalendarStyleID]
-        [ReservationStatus_Name] = [ReservationStatus]
-        [GroupTypes_Name] = [GroupType]
-        [Departments_Name] = [Department]
+        ' Names BrowseField.3.vb uses: those that name a member above point at it; the rest follow.
+        [ActualAttendance] = [BookingActualAttendance]
+        [ActualEnrollment] = [CampusCourseActualEnrollment]
+        [AddedBy] = [CampusCourseAddedBy]
+        [AppliedType] = [TransactionAppliedType]
+        [BillAtCompletion] = [ReservationBillAtCompletion]
+        [CRN] = [CampusCRN]
+        [ChangedBy] = [CampusCourseChangedBy]
+        [Course] = [CampusCourse]
+        [CoursePreferencesExist] = [CampusCoursePreferencesExist]
+        [CreditHours] = [CampusCourseCreditHours]
+        [CrossListed] = [CampusCourseCrossListed]
+        [DateChanged] = [CampusCourseDateChanged]
+        [DiscountPercent] = [ServiceOrderDetailDiscountPercent]
+        [EstimatedEnrollment] = [CampusCourseEstimatedEnrollment]
+        [EventCoordID] = [GroupBrowseEventCoordID]
+        [Feature] = [CampusPreferenceFeature]
+        [FinalExamRequireCurrentRoom] = [CampusFinalExamRequireCurrentRoom]
+        [FirstContact] = [ReservationFirstContact]
+        [FirstContactAddress12] = [ReservationContactAddress1]
+        [FirstContactAddress22] = [ReservationContactAddress2]
+        [FirstContactCity2] = [ReservationContactCity]
+        [FirstContactCountry2] = [ReservationContactCountry]
+        [FirstContactEmailAddress] = [ReservationEmailAddress]
+        [FirstContactNotes2] = [ReservationContactNotes]
+        [FirstContactPhone1] = [ReservationPhone]
+        [FirstContactPhone1Label] = [PhoneLabel]
+        [FirstContactPhone2] = [ReservationFax]
+        [FirstContactPhone2Label] = [FaxLabel]
+        [FirstContactState2] = [ReservationContactState]
+        [FirstContactZipCode2] = [ReservationContactZipCode]
+        [GroupPhone1Label] = [GroupPhoneLabel]
+        [GroupPhone2Label] = [GroupFaxLabel]
+        [GroupTypeID] = [GroupBrowseGroupTypeID]
+        [GuaranteedCount] = [ServiceOrderGuaranteedCount]
+        [IgnoreExcludedDates] = [CampusCourseDatesIgnoreExcludedDates]
+        [LoadFactor] = [CampusCourseDatesLoadFactor]
+        [PayTypeID] = [GroupBrowsePayTypeID]
+        [PreferencesExist] = [CampusCourseDatesPreferencesExist]
+        [RatePlanID] = [GroupBrowseRatePlanID]
+        [SalesCategoryID] = [GroupBrowseSalesCategoryID]
+        [SalesRepID] = [GroupBrowseSalesRepID]
+        [SecondContact] = [ReservationSecondContact]
+        [SecondContactAddress1] = [ReservationAltAddress1]
+        [SecondContactAddress2] = [ReservationAltAddress2]
+        [SecondContactCity] = [ReservationAltCity]
+        [SecondContactCountry] = [ReservationAltCountry]
+        [SecondContactEmailAddress] = [ReservationAltEmailAddress]
+        [SecondContactNotes] = [ReservationAltNotes]
+        [SecondContactPhone1] = [ReservationAltPhone]
+        [SecondContactPhone1Label] = [AltPhoneLabel]
+        [SecondContactPhone2] = [ReservationAltFax]
+        [SecondContactPhone2Label] = [AltFaxLabel]
+        [SecondContactState] = [ReservationAltState]
+        [SecondContactZipCode] = [ReservationAltZipCode]
+        [Section] = [CampusCourseSection]
+        [SpecialInstructions] = [ServiceOrderDetailSpecialInstructions]
+        [TermActive] = [CampusTermActive]
+        [TotalActualEnrollment] = [CampusTotalActualEnrollment]
+        [TotalEstimatedEnrollment] = [CampusTotalEstimatedEnrollment]
+        [TotalNumberOfCourseDates] = [CampusTotalNumberOfCourseDates]
+        [TotalNumberOfCourses] = [CampusTotalNumberOfCourses]
+        [VIP] = [GroupBrowseVIP]
+        [VIPEvent] = [ReservationVIPEvent]
+        [VideoConference] = [ReservationVideoConference]
+        [VoidComment] = [TransactionVoidComment]
+        [VoidDate] = [TransactionVoidDate]
+        [AccountNo] = 7429
+        [ActivityTimeEnd]
+        [ActivityTimeStart]
+        [AddressLine1]
+        [AddressLine2]
+        [AttendeeCompanyName]
+        [AttendeeNotes]
+        [AttendeeVisitor]
+        [AvailableToAcademicUnits]
+        [BFEndTime]
+        [BFEventName]
+        [BFGroup]
+        [BFGroupType]
+        [BFRoom]
+        [BFStartTime]
+        [BillTo]
+        [BillToContact]
+        [BillToGroup]
+        [BookingCommitInventory]
+        [BookingDetailCurrency]
+        [BookingDetailReviewed]
+        [BookingDetailState]
+        [BookingDetailsExist]
+        [BookingFirstBooking]
+        [BookingLastBooking]
+        [BookingRoomAccount]
+        [BookingRoomFeature]
+        [BookingStatusReconfirmDate]
+        [CampusAddedBy]
+        [CampusChangedBy]
+        [CampusCourseType]
+        [CampusDateAdded]
+        [CampusDateChanged]
+        [CampusDatesState]
+        [CampusDayNames]
+        [CampusDays_DN]
+        [CampusEndDate]
+        [CampusEndTime]
+        [CampusFriday_DN]
+        [CampusInstructor_DN]
+        [CampusLocation]
+        [CampusLocationType]
+        [CampusMonday_DN]
+        [CampusNotes]
+        [CampusRequirementArea_DN]
+        [CampusRequirementBuilding]
+        [CampusRequirementBuilding_DN]
+        [CampusRequirementFeature_DN]
+        [CampusRequirementNotes]
+        [CampusRequirementRoom]
+        [CampusRequirementRoomType]
+        [CampusRequirementRoomType_DN]
+        [CampusRequirementRoom_DN]
+        [CampusRequirementView]
+        [CampusReservationID]
+        [CampusSameRoomSet]
+        [CampusSameRoomSetDesc]
+        [CampusSaturday_DN]
+        [CampusStartDate]
+        [CampusStartTime]
+        [CampusState]
+        [CampusSubject_DN]
+        [CampusTermDomainTermID]
+        [CampusThursday_DN]
+        [CampusTuesday_DN]
+        [CampusUnitSecurity]
+        [CampusUnit_DN]
+        [CampusWednesday_DN]
+        [CancelBy]
+        [CancelReasonText]
+        [CheckNumber]
+        [City]
+        [ConferenceCall]
+        [ContactPhone1]
+        [ContactPhone2]
+        [Country]
+        [DayOfTheWeek]
+        [DefaultContactName]
+        [DefaultContactPhone1]
+        [DefaultContactPhone2]
+        [DefineContact]
+        [DistributionAmount]
+        [EmailAddress]
+        [Fax]
+        [FinalExamLoadFactor_DN]
+        [FinalExamLocation_DN]
+        [FinalExamNotRequired_DN]
+        [FirstContactAddress1]
+        [FirstContactAddress2]
+        [FirstContactCity]
+        [FirstContactCountry]
+        [FirstContactNotes]
+        [FirstContactState]
+        [FirstContactZipCode]
+        [GCActive]
+        [GCAddedBy]
+        [GCChangedBy]
+        [GCContact]
+        [GCDateAdded]
+        [GCDateChanged]
+        [GCExternalReference]
+        [GCTitle]
+        [GroupDefineContact]
+        [GroupPaymentType]
+        [GroupPricingPlan]
+        [GroupStatusID]
+        [GroupStatusPIC]
+        [ItemAmountCharged]
+        [ItemFullDayPrice]
+        [ItemHalfDayPrice]
+        [ItemID]
+        [ItemMaximumCharge]
+        [ItemMinimumCharge]
+        [ItemResource]
+        [ItemTotalCharge]
+        [ItemUnitPrice]
+        [ItemsExist]
+        [MeetingInvitation]
+        [MonthAndYear]
+        [NoRoomRequired]
+        [OrderAccount]
+        [OrderAccountNo]
+        [Phone]
+        [PricingPlan]
+        [PublishInSIS]
+        [ReservationEverydayProcessTemplate]
+        [ReservationEverydayUser]
+        [ReservationEverydayUserEmailAddress]
+        [ReservationServiceOrdersExist]
+        [RoomDisplayToEverydayUsers]
+        [RoomNumberOfCards]
+        [SODActualCount]
+        [SODAddedBy]
+        [SODCAddedBy]
+        [SODCChangedBy]
+        [SODCDateAdded]
+        [SODCDateChanged]
+        [SODCNotes]
+        [SODCType]
+        [SODChangedBy]
+        [SODDateAdded]
+        [SODDateChanged]
+        [SODEndTime]
+        [SODEstimatedCount]
+        [SODIAddedBy]
+        [SODIChangedBy]
+        [SODIDateAdded]
+        [SODIDateChanged]
+        [SODRAddedBy]
+        [SODRChangedBy]
+        [SODRDateAdded]
+        [SODRDateChanged]
+        [SODRDateCompleted]
+        [SODRDateDue]
+        [SODRNotes]
+        [SODRResponsibleUser]
+        [SODRType]
+        [SODStartTime]
+        [SODStateColor]
+        [SharesSpace]
+        [SharesSpaceParent]
+        [Source]
+        [SpecialExamDate_DN]
+        [SpecialExamEndTime_DN]
+        [SpecialExamStartTime_DN]
+        [SpecialExam_DN]
+        [State]
+        [TermDomainID]
+        [TimeBlockViolation]
+        [TotalBookingActualAttendance]
+        [TotalBookingDetailActualCount]
+        [TotalBookingDetailDiscount]
+        [TotalBookingDetailEstimatedCount]
+        [TotalBookingDetailGrossSales]
+        [TotalBookingDetailGuaranteedCount]
+        [TotalBookingDetailItemQuantity]
+        [TotalBookingDetailSales]
+        [TotalCampusNumberOfBookings]
+        [TotalEventHours]
+        [TotalNumberOfBookingDetails]
+        [TotalReservationActualAttendance]
+        [TotalReservationEstimatedAttendance]
+        [TotalReservedHours]
+        [TransactionDepartment]
+        [TransactionDescription]
+        [TransactionStatus]
+        [WebURL]
     End Enum
 
     ''' <summary>
@@ -2404,7 +2571,6 @@ Public Class Constants
         ' Names the other parts use for these values.
         [RecursiveBooking] = 5
         [WorkOrders] = 6
-        [TransactionDetail] = [Billing]
         [Employees] = 8
         [Locations] = 9
         [History] = 10
@@ -2414,9 +2580,7 @@ Public Class Constants
         [Archive] = 14
         [Vehicles] = 15
         [Request] = 16
-        [Statistics] = [Sales]
         [Usage] = 18
-        [Booking] = [Reservation]
         [QuestionsAndAnswers] = 20
         [SearchMode] = 21
         [SchedulingObjects] = 22
@@ -2425,15 +2589,7 @@ Public Class Constants
         [CustomQuery] = 25
         [Standard] = 26
         [Master] = 27
-        [Reservations] = [Reservation]
-        [BillingTransaction] = [Billing]
         [AcademicCalendar] = 28
-        [AcademicCounts] = [Academic]
-        [GroupBooking] = [Group]
-        [AcademicActivity] = [Academic]
-        [AcademicTerm] = [Academic]
-        [GroupBrowse] = [Group]
-        [GroupTotal] = [Group]
     End Enum
 
     Public Enum BrowseOperator
@@ -2736,11 +2892,11 @@ Public Class Constants
         [ServiceOrderAttendeeCategory] = 267
         [ReservationBillingReference] = [tblReservationBillingReference]
         [ReservationPONum] = 269
-        [tblCampusCourseDatesCrossList] = [tblCampusCourse]
-        [tblCampusCourseDatesCrossListInherited] = [tblCampusCourse]
-        [tblCampusCourseDatesFlags] = [tblCampusCourse]
-        [tblCampusCourseDatesReservationLink] = [tblCampusCourse]
-        [tblCampusCourseUDF] = [tblCampusCourse]
+        [tblCampusCourseDatesCrossList] = 270
+        [tblCampusCourseDatesCrossListInherited] = 271
+        [tblCampusCourseDatesFlags] = 272
+        [tblCampusCourseDatesReservationLink] = 273
+        [tblCampusCourseUDF] = 274
     End Enum
 
     Public Enum BrowseTableBilling
@@ -3818,51 +3974,51 @@ Public Class Constants
         UPDATE
         [DELETE]
         ' Names the other parts use for these values.
-        [Read] = 4
-        [Change] = 5
-        [Save] = 6
+        [Read] = [SELECT]
+        [Change] = [UPDATE]
+        [Save] = [UPDATE]
         [All] = 7
         [Normal] = 8
-        [NewItem] = 9
-        [neInsert] = 10
-        [neDelete] = 11
+        [NewItem] = [INSERT]
+        [neInsert] = [INSERT]
+        [neDelete] = [DELETE]
         [EditCounts] = 12
-        [Modify] = 13
+        [Modify] = [UPDATE]
         [Reservations] = 14
-        [ReadOption] = 15
-        [AddOnly] = 16
-        [Lookup] = 17
-        [dtSelect] = 18
-        [dtDelete] = 19
-        [dtInsert] = 20
-        [LoadItem] = 21
-        [AddMode] = 22
-        [GetRow] = 23
+        [ReadOption] = [SELECT]
+        [AddOnly] = [INSERT]
+        [Lookup] = [SELECT]
+        [dtSelect] = [SELECT]
+        [dtDelete] = [DELETE]
+        [dtInsert] = [INSERT]
+        [LoadItem] = [SELECT]
+        [AddMode] = [INSERT]
+        [GetRow] = [SELECT]
         [Resource] = 24
-        [neSelect] = 25
-        [AddWithReturn] = 26
+        [neSelect] = [SELECT]
+        [AddWithReturn] = [INSERT]
         [Reassign] = 27
-        [ReadMe] = 28
+        [ReadMe] = [SELECT]
         [AddDeleteEditList] = 29
         [Write] = 30
         [SaveOn] = 31
-        [AddNoDialog] = 32
-        [GetValues] = 33
-        [LoadRecord] = 34
+        [AddNoDialog] = [INSERT]
+        [GetValues] = [SELECT]
+        [LoadRecord] = [SELECT]
         [Any] = 35
         [Browse] = 36
-        [ReadOnly] = 37
+        [ReadOnly] = [SELECT]
         [Reset] = 38
-        [LoadMode] = 39
-        [ChangeMode] = 40
+        [LoadMode] = [SELECT]
+        [ChangeMode] = [UPDATE]
         [Include] = 41
         [Details] = 42
-        [LoadForEdit] = 43
-        [neUpdate] = 44
+        [LoadForEdit] = [SELECT]
+        [neUpdate] = [UPDATE]
         [Display] = 45
         [eBook] = 46
         [Detail] = 47
-        [GET] = 48
+        [GET] = [SELECT]
         [PROCESS] = 49
         [Add] = [INSERT]
         [Load] = [SELECT]
@@ -3909,9 +4065,7 @@ Public Class Constants
         User
         Department
         ' Names the other parts use for these values.
-        [IndexOf] = 2
-        [DefaultUserEmailAddress] = 3
-        [Substring] = 4
+        [DefaultUserEmailAddress] = [User]
     End Enum
 
     Public Enum EmailMode
@@ -4647,6 +4801,9 @@ Public Class Constants
         Anonymous
         UseDefaultCredentials
         UseNetworkCredentials
+        ' Names the other parts use for these values.
+        [AD] = [UseDefaultCredentials]
+        [BASIC] = [UseNetworkCredentials]
     End Enum
 
     Public Enum PaperSize
@@ -4988,38 +5145,6 @@ Public Class Constants
         Term
         Floor
         ' Names the other parts use for these values.
-        [Categories] = [Category]
-        [CampusBuilding] = [CourseBuilding]
-        [CampusRoomType] = [CourseRoomType]
-        [EventStatus] = [Status]
-        [eCategories] = [Category]
-        [ReservationTypes] = [GroupType]
-        [EventFilter] = [EventType]
-        [GroupFilter] = [GroupType]
-        [Purposes] = [Status]
-        [Groups] = [GroupType]
-        [RoomCategory] = [Category]
-        [ContactType] = [GroupType]
-        [Locations] = [Building]
-        [Rooms] = [RoomType]
-        [Buildings] = [Building]
-        [Statuses] = [Status]
-        [EventTypes] = [EventType]
-        [GroupTypes] = [GroupType]
-        [RoomTypes] = [RoomType]
-        [BuildingConstraint] = [Building]
-        [StatusConstraint] = [Status]
-        [EventTypeConstraint] = [EventType]
-        [GroupTypeConstraint] = [GroupType]
-        [CategoryConstraint] = [Category]
-        [eBuildings] = [Building]
-        [eStatuses] = [Status]
-        [eGroupTypes] = [GroupType]
-        [Group] = [GroupType]
-        [BuildingFilter] = [Building]
-        [StatusFilter] = [Status]
-        [CategoryFilter] = [Category]
-        [BuildingDescription] = [Building]
     End Enum
 
     ''' <summary>
@@ -5205,102 +5330,16 @@ Public Class Constants
         CampusInstructorSummary = -318
         CampusCourseConflictsReport = -319
         ' Names the other parts use for these values.
-        [CourseTypeAnalysis] = 0
-        [UnmetPreferences] = 1
-        [AcademicUnitStatistics] = 2
-        [TrendReport] = 3
-        [PreferencesSummary] = 4
-        [FinalExamCourseList] = 5
-        [CoursePreferences] = 6
-        [CourseChanges] = 7
-        [CourseList] = 8
         [Calendar] = 9
-        [PrimeTimeUsageReport] = 10
         [Invoicing] = 11
-        [ClassroomUtilization] = 12
-        [InstructorBackToBackReport] = 13
-        [InstructorSummary] = 14
-        [CourseConflicts] = 15
-        [TimeBlockViolationReport] = 16
-        [TimeBlockRoomUsageReport] = 17
-        [AcademicTimeBlockUtilization] = 18
         [ClassroomUtilizationBySeatCapacity] = 19
-        [ClassroomUtilizationByHour] = 20
-        [OverUnderUtilizationRep] = 21
-        [FinalExamSchedule] = 22
-        [VoidedTransactionList] = 23
-        [TransactionList] = 24
-        [CampusRoomTimeBlockViolations] = 25
-        [RoomRequest_FinalsSchedule] = 26
-        [CourseConflictsReport] = 27
-        [USA_PrimeTimeUsage] = 28
-        [OverUnderUtilization] = 29
-        [ClassroomUtilizatioByHourReport] = 30
-        [StatusReminders] = 31
         [Schedules] = 32
         [ResourceCalendar] = 33
-        [ServiceOrderChangesReport] = 34
         [DisplayGridAvailability] = 35
-        [SetupCounts] = 36
         [CalendarFormat] = 37
         [CTMeetingUtilization] = 38
-        [CTFinalExamSchedule] = 39
-        [ChangeReport] = 40
-        [CourseListReport] = 41
-        [ConflictReport] = 42
-        [TBViolationReport] = 43
-        [TBRoomUsageReport] = 44
-        [CTStatistics1] = 45
-        [CTStatistics2] = 46
         [CTFinalExamSettings] = 47
-        [HourlyClassroomUtilization] = 48
-        [PreferencesSummaryReport] = 49
-        [CoursePreferencesReport] = 50
-        [CTInstructorBTBReport] = 51
-        [UnderOverUtilizationReport] = 52
-        [GroupsWithMultiBKGS] = 53
-        [InactiveEverydayUserProcessTemp] = 54
-        [InvRefCodes] = 55
-        [Reminders] = 56
-        [ResourceAuditReport] = 57
-        [HourlyRoomUtilization] = 58
-        [HourlyResourceInvUtilization] = 59
-        [SalesByBillingCode] = 60
-        [ArrDeparturesReport] = 61
-        [ResChangeSummary] = 62
-        [BookingChangeSummary] = 63
-        [CheckInStats] = 64
-        [MetricsReport] = 65
-        [rptTransistionReport] = 66
-        [rptUndefinedSetups] = 67
-        [rptStatusReminders] = 68
-        [FunctionReportInvalidBillingRefs] = 69
-        [InactiveEventTemplate] = 70
-        [utilization] = 71
-        [FunctionReportInvalidServiceOrders] = 72
-        [FunctionReportInactiveGroups] = 73
-        [DailyReports_SetupWorksheet] = 74
-        [FunctionReportInactiveRooms] = 75
-        [rptSalesByGroupType] = 76
-        [ServiceOrders] = [ServiceOrderForms]
-        [AttendeeVisitor] = [AttendeeVisitorReport]
-        [BillingWorksheets] = [BillingWorksheet]
-        [Campus_InstructorBackToBackReport] = [CampusInstructorBackToBackReport]
-        [RoomCard] = [RoomCards]
-        [WaitList] = [WaitListReport]
-        [Confirmation] = [Confirmations]
-        [LabelsRoomCardsGridTopLite] = [Labels]
         [ResourceScheduleByDate] = 77
-        [BuildingHours] = [BuildingHoursExceptions]
-        [CancellationSummaryReport] = [CancellationSummary]
-        [EarlyCheckOutReport] = [EarlyCheckOut]
-        [InactiveGroupsWithRes] = [InactiveGroups]
-        [InactiveRoomsWithBookings] = [InactiveRooms]
-        [ServiceOrder] = [ServiceOrderForms]
-        [Statements] = [Statement]
-        [RoomCards_QRCmb] = [RoomCardQRCode]
-        [ProductionArea] = [ProductionAreaReport]
-        [BuildingHoursExceptionsReport] = [BuildingHoursExceptions]
     End Enum
 
     ''' <summary>
@@ -5348,28 +5387,19 @@ Public Class Constants
         [URL]
         HostLocation
         ' Names the other parts use for these values.
-        [RatePlan] = 21
         [Views] = 22
         [Buildings] = 23
         [ReservationCategoryID] = 24
-        [Source] = 25
         [NoRequired] = 26
-        [FaxLabel] = 27
-        [FaxLabel2] = 28
-        [RoomSetupType] = 29
         [MasterAccount] = 30
         [MeetingManager] = 31
         [CateringCoordinator] = 32
         [ExhibitHallCoordinator] = 33
         [SetupCoordinator] = 34
-        [ReadOnlySalesperson] = 35
         [Days] = 36
         [SetupCheck] = 37
         [VCLocation] = 38
         [Contact1Method] = 39
-        [AddBookingsSetupCount] = 40
-        [AddBookingsEventType] = 41
-        [AddBookingsSetupType] = 42
         [Resources] = 43
         [None] = 44
         [UserDefinedField1] = 45
@@ -5387,27 +5417,10 @@ Public Class Constants
         [UserDefinedField13] = 57
         [UserDefinedField14] = 58
         [UserDefinedField15] = 59
-        [PayType] = 60
-        [ResSource] = 61
         [OwnerID] = 62
         [FirstContactPhone] = 63
         [FirstContactFax] = 64
         [FirstContactEmailAddress] = 65
-        [PhoneLabel] = [Phone]
-        [PhoneLabel2] = [Phone]
-        [BillingReferenceNumber] = [BillingReference]
-        [FirstContactPhoneFax] = [FirstContact]
-        [FirstContactName] = [FirstContact]
-        [SecondContactName] = [SecondContact]
-        [FirstContactEmail] = [FirstContactEmailAddress]
-        [SetupTypes] = [SetupTypeSearch]
-        [Floors] = [Floor]
-        [RoomTypes] = [RoomType]
-        [TimeZone] = [TimeZoneID]
-        [FirstContactTempName] = [FirstContactTemp]
-        [SecondContactTempName] = [SecondContactTemp]
-        [EventCoord] = [EventCoordinator]
-        [SalesCat] = [SalesCategory]
     End Enum
 
     Public Enum ReservationSource
@@ -5820,7 +5833,6 @@ Public Class Constants
         CampusCourseConflictsReport = -372
         ' Names the other parts use for these values.
         [ReservationsMultiDetail] = 1
-        [Reminders] = 2
         [GroupBrowseCreate] = 3
         [NavigatorFullAccess] = 4
         [Browse_Shares_Space] = 5
@@ -5842,11 +5854,9 @@ Public Class Constants
         [WebUserReservations] = 21
         [GlanceAdminSettings] = 22
         [UpdateStatus] = 23
-        [CAMPreassign] = 24
         [CAMOptimize] = 25
         [Browse_Change_Domain] = 26
         [eCoursePreferencesSet] = 27
-        [AcademicUnitStatistics] = 28
         [Wizard] = 29
         [LanguageTranslater] = 30
         [ReservationAdd] = 31
@@ -5871,7 +5881,6 @@ Public Class Constants
         [WebUserCreate] = 50
         [AccessProviderCombo] = 51
         [UpdateCampusRequestsPostPublish] = 52
-        [SynchronizeCourses] = 53
         [CampusDomainEdit] = 54
         [CreateEditCourseDates] = 55
         [Frame_Course_Browse_Courses_Add_New_Sections] = 56
@@ -5896,31 +5905,9 @@ Public Class Constants
         [CampusRecordState] = 75
         [AcademicProcesses] = 76
         [WebGroupDetailsChargeInfoReadOnly] = 77
-        [ReservationWizard] = 78
         [BookingCheckIn] = 79
         [BillingWorksheet] = 80
-        [ARToGLDistribution] = 81
-        [WebTemplateBrowse] = 82
-        [WebTranslation] = 83
-        [AcademicBook] = 84
-        [CourseList] = 85
-        [CourseChanges] = 86
-        [CoursePreferences] = 87
-        [PreferencesSummary] = 88
-        [InstructorBackToBackReport] = 89
-        [InstructorSummary] = 90
-        [CourseConflicts] = 91
-        [TimeBlockViolationReport] = 92
-        [TimeBlockRoomUsageReport] = 93
-        [AcademicTimeBlockUtilization] = 94
         [ClassroomUtilizationBySeatCapacityReport] = 95
-        [ClassroomUtilizationByHourReport] = 96
-        [OverUnderUtilizationReport] = 97
-        [PrimeTimeUsageReport] = 98
-        [CourseTypeAnalysis] = 99
-        [FinalExamCourseList] = 100
-        [FinalExamSchedule] = 101
-        [TrendReport] = 102
         [RecurringReservations] = 103
         [ViewAllDepartments] = 104
         [ScheduleDepartmental] = 105
@@ -5980,7 +5967,6 @@ Public Class Constants
         [NewCourseEstimatedEnrollment] = 159
         [NewCourseCreditHours] = 160
         [NewCourseNotes] = 161
-        [Navigator] = 162
         [CopySectionPreferences] = 163
         [AddCourseDate] = 164
         [AddRequests] = 165
@@ -6002,7 +5988,6 @@ Public Class Constants
         [Campus_Domains] = 181
         [GeneralCategories] = 182
         [GroupUseRates] = 183
-        [GroupTypes] = 184
         [RoomTypes] = 185
         [KioskSetup] = 186
         [FloorPlanSettings] = 187
@@ -6017,11 +6002,7 @@ Public Class Constants
         [GroupsMoveDates] = 196
         [GroupsConvert] = 197
         [GroupsGenerate] = 198
-        [RateSchedules] = 199
         [PricingPlans] = 200
-        [Accounts] = 201
-        [Calculations] = 202
-        [SalesCategories] = 203
         [Attachments] = 204
         [CreateDeleteSubjects] = 205
         [Tickler] = 206
@@ -6048,11 +6029,6 @@ Public Class Constants
         [CourseListAddCourse] = 227
         [CourseListViewCampusProfile] = 228
         [CourseListViewReservationSummary] = 229
-        [AutomatedReportDelivery] = 230
-        [ReservationBrowser] = 231
-        [ReservationNavigator] = 232
-        [GroupBrowse] = 233
-        [ReservationBook] = 234
         [ServicesGrid] = 235
         [DashboardReservations] = 236
         [DashboardUnconfirmedBookings] = 237
@@ -6061,82 +6037,10 @@ Public Class Constants
         [ReconfirmStatusBrowse] = 240
         [DashboardServices] = 241
         [ConfirmationWizard] = 242
-        [VisitorBrowse] = 243
         [CalendarReport] = 244
         [DataExtraction] = 245
-        [PaymentEntry] = 246
-        [ReprintInvoices] = 247
-        [VoidInvoices] = 248
-        [RoomBrowse] = 249
-        [BuildingBrowse] = 250
-        [BuildingHoursBrowse] = 251
-        [AreaBrowse] = 252
         [RoomTypeBrowse] = 253
-        [SetupTypeBrowse] = 254
-        [FeatureBrowse] = 255
-        [FloorBrowse] = 256
-        [FloorPlanDiagramBrowser] = 257
-        [FloorPlanIndicatorBrowser] = 258
-        [PublicViews] = 259
-        [RateScheduleBrowse] = 260
-        [RatePlanBrowse] = 261
-        [CalculationBrowse] = 262
-        [AccountBrowse] = 263
-        [PaymentTypeBrowse] = 264
-        [SalesCategoryBrowse] = 265
-        [BillingReferenceBrowse] = 266
-        [PONumberBrowse] = 267
-        [CurrencyBrowse] = 268
-        [CategoryBrowse] = 269
-        [DepartmentBrowse] = 270
-        [StatusBrowse] = 271
-        [NotificationRuleBrowse] = 272
-        [GroupNotificationRuleBrowse] = 273
-        [NoShowNotificationRuleBrowse] = 274
-        [RoomCardBrowse] = 275
-        [CalendarFormatBrowse] = 276
-        [ReservationWizardTemplateBrowse] = 277
-        [EventTypeBrowse] = 278
-        [GroupTypeBrowse] = 279
-        [ReminderTypeBrowse] = 280
-        [CommentTypeBrowse] = 281
-        [MessageBrowse] = 282
-        [SpecialDateBrowse] = 283
-        [UDFDefinitionBrowse] = 284
-        [ReservationSourceBrowse] = 285
-        [CancelReasonBrowse] = 286
-        [AttachmentTypeBrowse] = 287
-        [WordMergeDocumentBrowse] = 288
-        [CalendarStyleBrowse] = 289
-        [WebUserBrowse] = 290
-        [WebSecurityTemplate] = 291
-        [WebMenu] = 292
-        [WebText] = 293
-        [KioskProfileBrowse] = 294
-        [KioskMenu] = 295
         [AIUSession] = 296
-        [CampusSyncBuildings] = 297
-        [CampusSyncRoomTypes] = 298
-        [CampusSyncRooms] = 299
-        [CampusSyncInstructors] = 300
-        [CampusSyncCourseType] = 301
-        [CampusSyncAcademicUnits] = 302
-        [CampusSyncSubjects] = 303
-        [CampusSyncTerms] = 304
-        [DomainBrowse] = 305
-        [AcademicUnitBrowse] = 306
-        [InstructorBrowse] = 307
-        [SubjectBrowse] = 308
-        [CourseTypeBrowse] = 309
-        [MatchCourseTypeRoomTypes] = 310
-        [TimeBlockTemplateBrowse] = 311
-        [AcademicBrowse] = 312
-        [RoomSearch] = 313
-        [TermBrowse] = 314
-        [ScenarioBrowse] = 315
-        [FinalExamScheduleTemplateBrowse] = 316
-        [FinalExamSessionBrowse] = 317
-        [BillingTransactions] = 318
         [CampusStandardRates] = 319
         [StandardRate] = 320
         [Scenarios] = 321
@@ -6146,7 +6050,6 @@ Public Class Constants
         [AcademicScheduling] = 325
         [AcademicSchedulingBrowse] = 326
         [AcademicSchedulingManageTerms] = 327
-        [ServiceManagement] = 328
         [ViewTELLERAMessages] = 329
         [ProcessWaitList] = 330
         [ProcessReconfirm] = 331
@@ -6165,7 +6068,6 @@ Public Class Constants
         [EditOtherStatusBookings] = 344
         [BookingNew] = 345
         [ReservationSave] = 346
-        [ReservationsNavigator] = 347
         [ReservationsEndNow] = 348
         [EditBookings] = 349
         [ExtendedInformation] = 350
@@ -6176,8 +6078,6 @@ Public Class Constants
         [BookMoveBookings] = 355
         [EditAttachmentDelete] = 356
         [IEEETransactionInvoice] = 357
-        [EditReprintInvoice] = 358
-        [EditVoidInvoice] = 359
         [ModifyEvent] = 360
         [WebAccess] = 361
         [View_Service_Management_Details] = 362
@@ -6225,7 +6125,6 @@ Public Class Constants
         [ClientNew] = 404
         [ViewGroup] = 405
         [ViewReservation] = 406
-        [BrowseAcademicOpenNavigator] = 407
         [BrowseOpenNavigator] = 408
         [PrintOrder] = 409
         [HRCopy] = 410
@@ -6302,120 +6201,17 @@ Public Class Constants
         [RoomsInventoryLoadingCensus] = 481
         [AdminSecurityDefaultProfiles] = 482
         [AcknowledgeContactReminders] = 483
-        [BookingNoticeStats] = 484
         [CheckResourceAvailability] = 485
         [CheckInBooking] = 486
-        [ConfigResWizardTemplates] = 487
-        [DefineEditGroupNotifications] = 488
         [DefineEditSignInNotifications] = 489
-        [DefineEditNotifications] = 490
         [DefineEditPricingPlans] = 491
         [DefineEditRoomTypes] = 492
-        [DefineEditViews] = 493
-        [DefineEditWebAppMenus] = 494
-        [DefineEditWebProcessTemplates] = 495
-        [DefineEditSecurityTemplates] = 496
         [DefineEditHelpText] = 497
         [DefineEditEverydayUsers] = 498
-        [ExplodeComboRms] = 499
-        [GroupsWithMultiBKGS] = 500
-        [InactiveEverydayUserProcessTemp] = 501
-        [InvRefCodes] = 502
-        [ModifyPricing] = 503
-        [ModifyTELLERARoomSign] = 504
-        [ModifyReservationInfo] = 505
-        [ReprintInvoice] = 506
-        [ResourceAuditReport] = 507
-        [SalesByBillingCode] = 508
-        [ArrDeparturesReport] = 509
-        [HourlyRoomUtilization] = 510
-        [HourlyResourceInvUtil] = 511
         [VEMSReservations] = 512
-        [SelectDepartment] = 513
-        [DefineEditPublicSavedReports] = 514
         [VisitorLog] = 515
-        [AcademicBrowser] = 516
-        [CTDefineEditAcademicUnits] = 517
-        [CTDefineEditInstructors] = 518
-        [CTDefineEditSubjects] = 519
-        [CTDefineEditCourseTypes] = 520
-        [CTAllowDomainSelect] = 521
-        [CTSynchronizeBuildings] = 522
-        [CTSynchronizeInstructors] = 523
-        [CTSynchronizeRooms] = 524
-        [CTSynchronizeRoomTypes] = 525
-        [CTSynchronizeSubjects] = 526
-        [CTSynchronizeUnits] = 527
-        [CTSynchronizeTerms] = 528
-        [CTEditTerms] = 529
-        [CTDefineEditOptScenarios] = 530
-        [CTPreassignScenarios] = 531
-        [CTDefineEditFinalExamSess] = 532
-        [CTDefineEditFinalExamScheduleTemplates] = 533
-        [CTManagePublishedFlag] = 534
-        [CTListReport] = 535
-        [TBViolationReport] = 536
-        [TBRoomUsageReport] = 537
-        [CTTrendReport] = 538
-        [CTInstructorSummaryReport] = 539
         [CTFinalExamSettings] = 540
-        [CTOverUnderUtilization] = 541
-        [CTMatchCourseTypesToRoomTypes] = 542
-        [CTSynchronizeCourseTypes] = 543
-        [CTChangeReport] = 544
-        [CTClassroomUtilization] = 545
-        [CTHourlyClassroomUtilization] = 546
-        [CTUnmetPreferences] = 547
-        [CTPreferencesSummaryReport] = 548
-        [CTUnitStatistics] = 549
-        [CTCourseTypeAnalysis] = 550
-        [CTPrimeTimeUsageReport] = 551
-        [CTCoursePreferencesReport] = 552
-        [CTOpenNavigator] = 553
-        [CTInstructorBTBReport] = 554
-        [CTMeetingUtilization] = 555
-        [CTFinalExamSchedule] = 556
-        [DefineEditTranslations] = 557
-        [ConfigWebTemplLDAPGroups] = 558
-        [CTSynchronizeCourses] = 559
-        [CTManuallyUpdateSIS] = 560
-        [CTSetPreferences] = 561
-        [CTAddCourse] = 562
-        [CTAddSection] = 563
-        [CTEditCancel] = 564
-        [CTWebAdmin] = 565
-        [ResChangeSummary] = 566
-        [BookingChangeSummary] = 567
-        [ViewBookAllRooms] = 568
-        [CTCopyTermPreferences] = 569
-        [CTDefineEditDomains] = 570
-        [CheckInStats] = 571
-        [MetricsReport] = 572
-        [CTShareSpace] = 573
-        [CTRoomPrefs] = 574
-        [CTEditCourseTitle] = 575
-        [CTEditCourseNumber] = 576
-        [CTEditCourseSection] = 577
-        [CTEditCourseSubject] = 578
-        [CTEditCourseInstructor] = 579
-        [CTEditCourseEnrollment] = 580
-        [CTEditCourseCreditHours] = 581
-        [CTEditCourseNotes] = 582
-        [CTEditCourseStartEndDates] = 583
-        [CTEditCourseStartEndTimes] = 584
-        [CTEditCourseDaysOfTheWeek] = 585
-        [CTEditTermType] = 586
-        [CTEditCourseSeatFill] = 587
-        [CTMultiDomainShareSpace] = 588
         [WebDataTranslation] = 589
-        [DefineEditCurrencies] = 590
-        [TBDefineEditTemplates] = 591
-        [TBOverridePatterns] = 592
-        [CTSearchForRooms] = 593
-        [DefineEditWordDocuments] = 594
-        [DefineEditResourcePackages] = 595
-        [CTConflictReport] = 596
-        [DefineEditAutomatedDelivery] = 597
         [DefineRecurringMeeting] = 598
         [AffiliationCompany] = 599
         [AffiliationPerson] = 600
@@ -6443,37 +6239,9 @@ Public Class Constants
         [DietaryRestrictionGroupsMaintenanceUtility] = 622
         [NutritionAndAllergenGroupsMaintenanceUtility] = 623
         [NutritionAndAllergenFactorsMaintenanceUtility] = 624
-        [Reservations] = [ReservationSummary]
-        [WaitList] = [WaitListReport]
-        [Payments] = [PaymentsDepositsAdjustments]
-        [BuildingHours] = [BuildingHoursExceptions]
-        [Groups] = [GroupStatistics]
-        [Calendar] = [CalendarInquiry]
-        [Statement] = [Statements]
-        [Cancel] = [CancellationReport]
-        [Events] = [EventSchedule]
-        [ResourceCalendar] = [ResourceCalendarInquiry]
-        [RoomCard] = [RoomCards]
-        [ServiceOrders] = [ServiceOrderSchedule]
-        [AttendeeVisitor] = [AttendeeVisitorReport]
-        [StatusReminder] = [StatusReminderReport]
-        [ArrivalsDepartures] = [ArrivalsDeparturesReport]
-        [Browser] = [BrowseReservations]
-        [OpenReservation] = [OpenReservationWizard]
-        [Open] = [OpenReservationWizard]
-        [ConfirmationSetup] = [Confirmations]
-        [Confirm] = [Confirmations]
-        [Delete] = [DeleteAttachments]
-        [CancellationSummaryReport] = [CancellationSummary]
-        [DefineEditStatus] = [DefineEditStatusCodes]
-        [InactiveGroupsWithRes] = [InactiveGroups]
-        [InactiveRoomsWithBookings] = [InactiveRooms]
-        [ModifyCriticalBookingInfo] = [ModifyCriticalBookingInformation]
-        [ModifyNonCriticalBookingInfo] = [ModifyNonCriticalBookingInformation]
-        [ServiceOrder] = [ServiceOrderForms]
-        [RoomCards_QRCmb] = [RoomCardQRCode]
-        [Undefined] = [UndefinedSetups]
-        [None] = [NoneFullAccess]
+        [Cancel] = 625
+        [Confirm] = 627
+        [Delete] = 626
     End Enum
 
     Public Enum SecurityProcessPro
@@ -6494,9 +6262,6 @@ Public Class Constants
         ' Names the other parts use for these values.
         [RecurringMeeting] = 14
         [DefineRecurringMeeting] = 15
-        [BillingInvoicing] = [BillingInvoicesAndOther]
-        [CreateEditServices] = [CreateEditSOAndSOD]
-        [CreateEditGroups] = [CreateGroupsContacts]
         [AffiliationCompany] = 19
         [AffiliationPerson] = 20
         [AffiliationUniversity] = 21
@@ -6764,7 +6529,7 @@ Public Class Constants
         [None] = [NotRequired]
         [OnlineReservation] = [RequiredOnWeb]
         [PrivateReservation] = [RequiredInClient]
-        [Required] = [RequiredOnWeb]
+        [Required] = [RequiredInClient]
     End Enum
 
     Public Enum UserSecurityType
@@ -7024,12 +6789,53 @@ Public Class Constants
         Reservation = ParentType.Reservation
         Booking = ParentType.Booking
         ServiceOrder = ParentType.ServiceOrder
+        NotificationRule = ParentType.GroupNotificationRule
     End Enum
 
     Public Enum BookingStatusType
         Cancel = StatusType.Cancel
         Cancelled = StatusType.Cancel
+        Definite = StatusType.BookedSpace
     End Enum
+
+    Public Enum GroupStatusEnum
+        Canceled = GroupStatus.Cancelled
+    End Enum
+
+    Public Enum GroupStatusDefault
+        TentativeID = GroupStatus.Tentative
+    End Enum
+
+    Public Enum GroupStatuses
+        WarmLead = GroupStatus.Tentative
+    End Enum
+
+    Public Enum ApplicationName
+        None = OutlookVersion.None
+    End Enum
+
+    Public Enum BookViewType
+        Building = ViewType.Building
+        Area = ViewType.Area
+    End Enum
+
+    ''' <summary>NotSet is the 0 the List.Statuses overloads pass for no user.</summary>
+    Public Enum ActionType
+        NotSet
+    End Enum
+
+    Public Enum UserFieldRequired
+        Required = UDFRequiredType.Required
+    End Enum
+
+    Public Enum DropDownListItem
+        Rate_Plan = ReservationRequiredFields.PricingPlan
+    End Enum
+
+    ''' <summary>The text grid cells show for a set flag.</summary>
+    Public Class YesNo
+        Public Const Yes As String = "Yes"
+    End Class
 
     Public Enum OutlookVersion
         [None]
@@ -7050,7 +6856,7 @@ Public Class Constants
     End Enum
 
     Public Enum VisibleColumns
-        Both
+        Both = NumColumns.Double
     End Enum
 
     Public Enum ListMemberAction
@@ -7064,14 +6870,14 @@ Public Class Constants
     End Enum
 
     Public Enum CourseDatePreferenceType
-        Building1
-        Building2
-        Building3
-        Room1
-        Room2
-        Room3
-        RoomType
-        Feature
+        Building1 = CampusPreferenceType.Building
+        Building2 = CampusPreferenceType.Building2
+        Building3 = CampusPreferenceType.Building3
+        Room1 = CampusPreferenceType.Room
+        Room2 = CampusPreferenceType.Room2
+        Room3 = CampusPreferenceType.Room3
+        RoomType = CampusPreferenceType.RoomType
+        Feature = CampusPreferenceType.Feature
     End Enum
 
     Public Enum TreeViewImageIndex
@@ -7088,7 +6894,7 @@ Public Class Constants
     End Enum
 
     Public Enum UDFRequiredFields
-        RequiredClient
+        RequiredClient = UDFRequiredType.RequiredInClient
     End Enum
 
     Public Enum TicklerType

@@ -72,12 +72,19 @@ Partial Public Class DataAccessComponent
 
 #Region "Properties"
 
-    Public Shared ReadOnly Property TELLERAProduct() As String
+    Private Shared strTELLERAProduct As String
+
+    ''' <summary>The product name the licence sets; until then the name and version of the running program.</summary>
+    Public Shared Property TELLERAProduct() As String
         Get
+            If strTELLERAProduct IsNot Nothing Then Return strTELLERAProduct
             Dim asm As Reflection.Assembly = If(Reflection.Assembly.GetEntryAssembly(), GetType(DataAccessComponent).Assembly)
             Dim ver As Version = asm.GetName().Version
             Return "TELLERA Software V" & ver.Major & "." & ver.Minor
         End Get
+        Set(ByVal value As String)
+            strTELLERAProduct = value
+        End Set
     End Property
 
     ''' <summary>Keeps one connection open between calls until it is set to False or DestroyConnection.</summary>
@@ -236,8 +243,9 @@ Partial Public Class DataAccessComponent
     ''' Makes sure a server and database are set and a connection opens: prompts with
     ''' frmPromptForServer where none is set or the connection fails, saves the choice to the
     ''' registry, and reads the server's version information. Quit is set when the user cancels.
+    ''' blnChangeDatabase asks for another server and database first (Change Database).
     ''' </summary>
-    Public Sub VerifyConnectionSettings()
+    Public Sub VerifyConnectionSettings(Optional ByVal blnChangeDatabase As Boolean = False)
         blnQuit = False
         ValidConnection = False
         If UseAppFacadeUrl() Then
@@ -251,6 +259,10 @@ Partial Public Class DataAccessComponent
                 ForceQuit = True
                 Exit Sub
             End Try
+        End If
+        If blnChangeDatabase AndAlso Not PromptForServer() Then
+            blnQuit = True
+            Exit Sub
         End If
         Do
             If String.IsNullOrEmpty(Server) OrElse String.IsNullOrEmpty(Database) Then

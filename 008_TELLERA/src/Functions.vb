@@ -1,4 +1,5 @@
 Public Class Functions
+  Inherits TELLERA.Common.Globals.Functions
 
 #Region "Change Database"
 

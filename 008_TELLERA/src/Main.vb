@@ -255,19 +255,19 @@ Public Class Main
       'So, check if the license key is present first and if yes then if the user has the permission for that widget.
       TELLERAUser.DashboardCheckEnabled = If(TELLERAUser.NotificationRulesExist AndAlso TELLERAUser.NotificationsDisplayType <> DashboardDisplayType.None, True,
                                          If(TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.CourseScheduling) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.ConferenceSchedules) AndAlso TELLERAUser.CourseUpdatesDisplayType <> 0, True,
-                                            If(TELLERAUser.SecurityAccess(SecurityProcess.Reminders) AndAlso TELLERAUser.RemindersDisplayType <> DashboardDisplayType.None, True,
+                                            If(TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders]) AndAlso TELLERAUser.RemindersDisplayType <> DashboardDisplayType.None, True,
                                                If(TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebReservations) AndAlso TELLERAUser.WebReservationsDisplayType <> DashboardDisplayType.None, True,
                                                   If(((TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.WebReservations) OrElse TELLERASettings.WebUserLimit > 0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebReservations) AndAlso TELLERAUser.WebRequestsDisplayType <> DashboardDisplayType.None), True,
-                                                     If((TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WaitList) AndAlso TELLERAUser.WaitListDisplayType <> DashboardDisplayType.None), True,
-                                                        If((TELLERAUser.ReconfirmStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.Reservations) AndAlso TELLERAUser.ReconfirmDatesDisplayType <> DashboardDisplayType.None), True,
-                                                           If(TELLERAUser.SecurityAccess(SecurityProcess.BuildingHours), CBool(TELLERAUser.BuildingHoursExceptionsDisplayType), False))))))))
+                                                     If((TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WaitListReport]) AndAlso TELLERAUser.WaitListDisplayType <> DashboardDisplayType.None), True,
+                                                        If((TELLERAUser.ReconfirmStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso TELLERAUser.ReconfirmDatesDisplayType <> DashboardDisplayType.None), True,
+                                                           If(TELLERAUser.SecurityAccess(SecurityProcess.[BuildingHoursExceptions]), CBool(TELLERAUser.BuildingHoursExceptionsDisplayType), False))))))))
 
       view.Dispose()
 
       ' Created only when missing, so settings already loaded survive a restart.
       If TELLERAWindowSettings Is Nothing Then TELLERAWindowSettings = New Common.Globals.WindowSettings
       If TELLERAReportSetupDefaults Is Nothing Then TELLERAReportSetupDefaults = New Common.Globals.ReportSetupDefaults
-      If TELLERAGridSettings Is Nothing Then TELLERAGridSettings = New Common.Controls.GridSettings
+      If Common.Controls.Variables.TELLERAGridSettings Is Nothing Then Common.Controls.Variables.TELLERAGridSettings = New Common.Controls.GridSettings
 
       'TFS 127-129
       InactiveFont = New Font("Microsoft Sans Serif", 8, (System.Drawing.FontStyle.Italic))

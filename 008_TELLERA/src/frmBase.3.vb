@@ -170,7 +170,7 @@ Partial Public Class frmBase
                         End If
                     Case "&Web Process Template"
                         Dim template As New WebTemplate
-                        template.Load()
+                        template.Load(template.ID)
                         Dim frm As New frmWebTemplateEdit(template)
                         frm.ShowDialog(Me)
                         ' ShowDialog does not dispose the form, so each dialog is disposed by hand
@@ -178,7 +178,7 @@ Partial Public Class frmBase
                         frm.Dispose()
                     Case "&Web Security Template"
                         Dim template As New WebSecurityTemplate
-                        template.Load()
+                        template.Load(template.ID)
                         Dim frm As New frmWebSecurityTemplateEdit(template)
                         frm.ShowDialog(Me)
                         frm.Dispose()
@@ -398,19 +398,19 @@ Partial Public Class frmBase
         Try
             ' A report type not listed here does nothing.
             Select Case intType
-                Case GroupReports.BillingStatement
+                Case GroupReports.Statements
                     Dim report As New Billing.Statement(intGroupID, strGroup)
                     report.ShowForm(Me)
-                Case GroupReports.TransactionDetail
+                Case GroupReports.TransactionReport
                     Dim report As New Billing.TransactionReport(intGroupID, strGroup)
                     report.ShowForm(Me)
-                Case GroupReports.VoidedDetail
+                Case GroupReports.VoidedTransactionReport
                     Dim report As New Billing.VoidedTransactionReport(intGroupID, strGroup)
                     report.ShowForm(Me)
                 Case GroupReports.AgeingReport
                     Dim report As New Billing.AgeingReport(intGroupID, strGroup)
                     report.ShowForm(Me)
-                Case GroupReports.GLDistribution
+                Case GroupReports.GeneralLedgerDistribution
                     Dim report As New Billing.GeneralLedgerDistribution(intGroupID, strGroup)
                     report.ShowForm(Me)
             End Select
@@ -585,7 +585,7 @@ Partial Public Class frmBase
             ' BillingTransactions access right. They also need either the item's own process or a
             ' parent ID of 0.
             If Not TELLERAUser.DepartmentIsValid AndAlso strProject = "Billing" Then
-                MenuToolStripMenuItem.Enabled = TELLERAUser.Type = UserType.SuperUser OrElse (TELLERAUser.SecurityAccess(SecurityProcess.BillingTransactions) AndAlso (gintProcesses.Contains(CType(intTELLERAParentID, SecurityProcess)) OrElse intTELLERAParentID = 0))
+                MenuToolStripMenuItem.Enabled = TELLERAUser.Type = UserType.SuperUser OrElse (TELLERAUser.SecurityAccess(SecurityProcess.[BrowseTransactions]) AndAlso (gintProcesses.Contains(CType(intTELLERAParentID, SecurityProcess)) OrElse intTELLERAParentID = 0))
             Else
                 ' Campus standard rates are also enabled by the general StandardRate process.
                 If intTELLERAParentID = SecurityProcess.CampusStandardRates Then

@@ -41,7 +41,7 @@ Partial Public Class frmBase
         DataAccessComponent.CurrentDomainID = TELLERAUser.DomainID
       End If
 
-      Dim objSProc As New SecurityProcess
+      Dim objSProc As New SecurityProcessMenu
       Dim dvwSProc As DataView = objSProc.SecurityProcesses
       Dim drv As DataRowView
       dvwSProc.RowFilter = "Menu >= 0"
@@ -256,20 +256,20 @@ Partial Public Class frmBase
 
       ' In the Enabled checks, SysAdmin bypasses the rights list. As a rule, a licence decides
       ' whether a button is visible and a right decides whether it is enabled.
-      tbnBook.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.Reservations)
+      tbnBook.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[WebReservations])
 
       tbnWizard.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.Wizard)
 
       ' Either the Groups right or the Wizard right enables Groups.
       tbnGroups.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse
-                          gintProcesses.Contains(Common.Constants.SecurityProcess.Groups) OrElse
+                          gintProcesses.Contains(Common.Constants.SecurityProcess.[DefineEditGroups]) OrElse
                           gintProcesses.Contains(Common.Constants.SecurityProcess.Wizard)
 
       tbnOpenReservation.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.ReservationSearch)
 
-      tbnBrowser.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.Browser)
+      tbnBrowser.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[BrowseReservations])
 
-      tbnCalendar.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.Calendar)
+      tbnCalendar.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[CalendarInquiry])
 
       ' A WebUserLimit of 0 hides this button for every user, SysAdmin included.
       tbnWebReservations.Visible = TELLERASettings.WebUserLimit > 0 AndAlso
@@ -295,7 +295,7 @@ Partial Public Class frmBase
       tbnHotelingWizard.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.Wizard)
 
       tbnServiceManagement.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.ServiceManagement)
-      tbnServiceManagement.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.ServiceManagement)
+      tbnServiceManagement.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[ManageServices])
 
       ' Email needs the global setting plus at least one way to send: Outlook, Lotus Notes or a
       ' non-empty SMTP server.

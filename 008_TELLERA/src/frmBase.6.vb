@@ -233,18 +233,18 @@ Partial Public Class frmBase
                 blnEventKeyGenerated = True
                 SetDashboardIndicator((TELLERAUser.NotificationRulesExist AndAlso TELLERAUser.NotificationsDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.NotificationsExist) _
                                     OrElse (TELLERASettings.LicenseKeys.Contains(4) AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.CourseUpdates) AndAlso TELLERAUser.CourseUpdatesDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.CourseUpdatesExist) _
-                                    OrElse (TELLERAUser.RemindersDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.RemindersExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reminders)) _
-                                    OrElse (TELLERAUser.WebReservationsDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.WebReservationsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservations)) _
-                                    OrElse (TELLERAUser.WebRequestsDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.WebRequestsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservations)) _
-                                    OrElse (TELLERAUser.WaitListDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.WaitListExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.WaitList)) _
+                                    OrElse (TELLERAUser.RemindersDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.RemindersExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[AccessReminders])) _
+                                    OrElse (TELLERAUser.WebReservationsDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.WebReservationsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WebReservations])) _
+                                    OrElse (TELLERAUser.WebRequestsDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.WebRequestsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WebReservations])) _
+                                    OrElse (TELLERAUser.WaitListDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.WaitListExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WaitListReport])) _
                                     OrElse (TELLERAUser.ReconfirmDatesDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.ReconfirmDatesExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.RecurringReservations)) _
-                                    OrElse (TELLERAUser.BuildingHoursExceptionsDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.BuildingHoursExceptionsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.BuildingHours)))
+                                    OrElse (TELLERAUser.BuildingHoursExceptionsDisplayType <> Constants.DashboardDisplayType.NoDisplay AndAlso DataAccessComponent.BuildingHoursExceptionsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[BuildingHoursExceptions])))
             Else
                 SetDashboardIndicator((TELLERAUser.NotificationRulesExist AndAlso TELLERAUser.NotificationsDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.NotificationsExist) _
                                     OrElse (TELLERASettings.LicenseKeys.Contains(4) AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.CourseUpdates) AndAlso TELLERAUser.CourseUpdatesDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.CourseUpdatesExist) _
-                                    OrElse (TELLERAUser.RemindersDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.RemindersExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reminders)) _
-                                    OrElse (TELLERAUser.WebReservationsDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.WebReservationsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservations)) _
-                                    OrElse (TELLERAUser.WebRequestsDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.WebRequestsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservations)))
+                                    OrElse (TELLERAUser.RemindersDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.RemindersExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[AccessReminders])) _
+                                    OrElse (TELLERAUser.WebReservationsDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.WebReservationsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WebReservations])) _
+                                    OrElse (TELLERAUser.WebRequestsDisplayType = Constants.DashboardDisplayType.DisplayOnlyOnReminder AndAlso DataAccessComponent.WebRequestsExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WebReservations])))
             End If
 
 
@@ -369,12 +369,12 @@ Partial Public Class frmBase
             ' any new flag above that call as well.
             DataAccessComponent.NotificationCheck = TELLERAUser.NotificationRulesExist AndAlso TELLERAUser.NotificationsDisplayType <> Constants.DashboardDisplayType.NoDisplay
             DataAccessComponent.CourseUpdatesCheck = TELLERASettings.LicenseKeys.Contains(4) AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.CourseUpdates) AndAlso TELLERAUser.CourseUpdatesDisplayType <> Constants.DashboardDisplayType.NoDisplay
-            DataAccessComponent.RemindersCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reminders) AndAlso TELLERAUser.RemindersDisplayType <> Constants.DashboardDisplayType.NoDisplay
-            DataAccessComponent.WebReservationsCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservations) AndAlso TELLERAUser.WebReservationsDisplayType <> Constants.DashboardDisplayType.NoDisplay
-            DataAccessComponent.WebRequestsCheck = (TELLERASettings.LicenseKeys.Contains(2) OrElse TELLERASettings.WebUserLimit > 0) AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservations) AndAlso TELLERAUser.WebRequestsDisplayType <> Constants.DashboardDisplayType.NoDisplay
-            DataAccessComponent.WaitListCheck = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.WaitList) AndAlso TELLERAUser.WaitListDisplayType <> Constants.DashboardDisplayType.NoDisplay
+            DataAccessComponent.RemindersCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[AccessReminders]) AndAlso TELLERAUser.RemindersDisplayType <> Constants.DashboardDisplayType.NoDisplay
+            DataAccessComponent.WebReservationsCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WebReservations]) AndAlso TELLERAUser.WebReservationsDisplayType <> Constants.DashboardDisplayType.NoDisplay
+            DataAccessComponent.WebRequestsCheck = (TELLERASettings.LicenseKeys.Contains(2) OrElse TELLERASettings.WebUserLimit > 0) AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WebReservations]) AndAlso TELLERAUser.WebRequestsDisplayType <> Constants.DashboardDisplayType.NoDisplay
+            DataAccessComponent.WaitListCheck = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WaitListReport]) AndAlso TELLERAUser.WaitListDisplayType <> Constants.DashboardDisplayType.NoDisplay
             DataAccessComponent.ReconfirmDatesCheck = TELLERAUser.ReconfirmStatusesExist AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.RecurringReservations) AndAlso TELLERAUser.ReconfirmDatesDisplayType <> Constants.DashboardDisplayType.NoDisplay
-            DataAccessComponent.BuildingHoursExceptionsCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.BuildingHours) AndAlso TELLERAUser.BuildingHoursExceptionsDisplayType <> Constants.DashboardDisplayType.NoDisplay
+            DataAccessComponent.BuildingHoursExceptionsCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[BuildingHoursExceptions]) AndAlso TELLERAUser.BuildingHoursExceptionsDisplayType <> Constants.DashboardDisplayType.NoDisplay
 
             DataAccessComponent.CheckDashboardItems(True)
 

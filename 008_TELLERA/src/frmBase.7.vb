@@ -87,7 +87,7 @@ Partial Public Class frmBase
                 dvwDetail.Table = dstInvoice.Tables(0)
                 dvwDetail.Sort = "ReservationID, Sequence"
 
-                Reservations.PrepareConfirmationDetail(dvwDetail, True)
+                Reservations.Functions.PrepareConfirmationDetail(dvwDetail, True)
 
                 dvwHeader.Table = dstInvoice.Tables(1)
                 ' Format values not listed here leave the header view in table order.
@@ -133,11 +133,11 @@ Partial Public Class frmBase
                     ' appended as pages, so the output follows dataset order. Only the first
                     ' report carries the email address and reservation ID.
                     If rptDXInvoicesPreview Is Nothing Then
-                        rptDXInvoicesPreview = CType(Reservations.GetDXConfirmationReport(Nothing, lstInvoicesPerDataset, dvwHeader, dvwDepartmentHeader, dvwDetail, dvwTransactions, arlHeaderFields, False, "Invoice", True, True, blnRepeatHeader, blnShowTransactions), Reservations.rptDXConfirmation)
+                        rptDXInvoicesPreview = CType(Reservations.Functions.GetDXConfirmationReport(Nothing, lstInvoicesPerDataset, dvwHeader, dvwDepartmentHeader, dvwDetail, dvwTransactions, arlHeaderFields, False, "Invoice", True, True, blnRepeatHeader, blnShowTransactions), Reservations.rptDXConfirmation)
                         rptDXInvoicesPreview.EmailAddress = strEmailAddress
                         rptDXInvoicesPreview.ReservationID = intReservationID
                     Else
-                        rptDXInvoicesRAM = CType(Reservations.GetDXConfirmationReport(Nothing, lstInvoicesPerDataset, dvwHeader, dvwDepartmentHeader, dvwDetail, dvwTransactions, arlHeaderFields, False, "Invoice", True, True, blnRepeatHeader, blnShowTransactions), Reservations.rptDXConfirmation)
+                        rptDXInvoicesRAM = CType(Reservations.Functions.GetDXConfirmationReport(Nothing, lstInvoicesPerDataset, dvwHeader, dvwDepartmentHeader, dvwDetail, dvwTransactions, arlHeaderFields, False, "Invoice", True, True, blnRepeatHeader, blnShowTransactions), Reservations.rptDXConfirmation)
                         rptDXInvoicesPreview.Pages.AddRange(rptDXInvoicesRAM.Pages)
                     End If
 
@@ -339,7 +339,7 @@ Partial Public Class frmBase
 
             ' Only receipts have their linked bookings loaded and marked void along with the
             ' payment.
-            If objPayment.TransactionType = Billing.Constants.TransactionType.Receipt Then
+            If objPayment.TransactionType = Common.Constants.TransactionType.Receipt Then
 
                 colParams.Add("@TransactionID", SqlDbType.Int).Value = intTransactionID
                 objPayment.Bookings = dcmAccess.Retrieve("tellera_BIL_PaymentEntry_Bookings", colParams)
@@ -578,7 +578,7 @@ Partial Public Class frmBase
                         ' all its locations; otherwise the room comes from that last booking.
                         If drvResults("MultiLocationPAM") <> 0 Then
                             If drvResults("MultiLocationPAMLastBookingID") = 0 Then
-                                objUpdate.Room = Reservations.GetPAMLocations(drvResults("ID"))
+                                objUpdate.Room = Reservations.Functions.GetPAMLocations(drvResults("ID"))
                             Else
                                 Dim objBooking As Reservations.Booking = New Reservations.Booking()
                                 objBooking.Load(drvResults("MultiLocationPAMLastBookingID"))

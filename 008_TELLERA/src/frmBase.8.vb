@@ -69,7 +69,7 @@ Partial Public Class frmBase
             Dim frmChooseGroup As TELLERA.Reservations.frmGroupBrowse = New TELLERA.Reservations.frmGroupBrowse
             If frmChooseGroup.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim errors As TELLERA.Common.Globals.ErrorList = New TELLERA.Common.Globals.ErrorList
-                TELLERA.Common.Globals.Functions.CheckForDuplicates("tblContact", "EmailAddress", strEmailAddress, "ID", 0, errors, "GroupID = " & frmChooseGroup.GroupID)
+                TELLERA.Common.Globals.Functions.CheckForDuplicates("tblContact", "EmailAddress", strEmailAddress, "ID", "0", errors, "GroupID = " & frmChooseGroup.GroupID)
                 If errors.ErrorsExist Then
                     If strEmailAddress <> String.Empty Then
                         MessageBox.Show("Contact already exists.", "Contact", _
@@ -124,7 +124,7 @@ Partial Public Class frmBase
 
     Private Function HasDBConnectionsDefined(ByVal userId As Integer) As Boolean
 
-        Dim alResult As ArrayList = TELLERA.Common.List.DatabaseConnections(Common.Globals.Variables.TELLERAUser.ID, Common.Globals.Variables.TELLERAUser.Type)
+        Dim alResult As DataView = TELLERA.Common.List.DatabaseConnections(Common.Globals.Variables.TELLERAUser.ID, Common.Globals.Variables.TELLERAUser.Type)
 
         If alResult.Count = 0 Then
             Return False

@@ -90,6 +90,7 @@ Partial Public Class frmBase
     Private mnuNotificationMenuItem As TELLERAMenuItem
     Private blnToolBarButtonClicked As Boolean
     Private blnDashboardIndicatorOn As Boolean
+    Private intIteration As Integer
     Private strTELLERATitle As String
     Private _glanceInstance As Form
 

@@ -376,7 +376,7 @@ Public Class CampusAutoSync
             ' The INNER JOIN means even a Type 1 user needs at least one tblUserProcess row to be
             ' found. Only the first row is read.
             dtr = dac.ExecuteReader(cnn, "SELECT DISTINCT U.UserNameInternal, U.UserName, U.Password, U.Type, U.NetworkID FROM dbo.tblUser AS U INNER JOIN dbo.tblUserProcess AS UP ON U.ID = UP.UserID" & _
-                    " WHERE U.ID = " & intUserID & " AND (UP.ProcessID = " & Constants.SecurityProcess.SynchronizeCourses & " OR U.Type = 1)")
+                    " WHERE U.ID = " & intUserID & " AND (UP.ProcessID = " & Constants.SecurityProcess.[CampusSyncCourses] & " OR U.Type = 1)")
 
             If dtr.Read Then
                 strUserNameInternal = Nz(dtr("UserNameInternal"), String.Empty)

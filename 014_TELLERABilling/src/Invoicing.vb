@@ -116,7 +116,7 @@ Public Class Invoicing
             If Me.blnBillingWorksheet Then
                 SetFormats()
 
-                Me.ReportType = Common.Constants.ReportType.BillingWorksheets
+                Me.ReportType = Common.Constants.ReportType.[BillingWorksheet]
                 Me.Title = "Billing Worksheet"
             Else
                 Me.ReportType = Common.Constants.ReportType.Invoicing
@@ -186,7 +186,7 @@ Public Class Invoicing
     ''' Worksheets reload data here. The invoice branch does not call LoadReportData and uses
     ''' whatever it last loaded.
     ''' </summary>
-    Public Function GetReport(ByVal blnInvoice As Boolean) As DataDynamics.ActiveReports.ActiveReport
+    Public Overloads Function GetReport(ByVal blnInvoice As Boolean) As DataDynamics.ActiveReports.ActiveReport
 
         Try
             Dim rptReport As DataDynamics.ActiveReports.ActiveReport = Nothing
@@ -394,10 +394,10 @@ Public Class Invoicing
             If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
                 dtsReport = Database.RetrieveDataset("tellera_RES_Confirmation", ParameterList)
             Else
-                ParameterList.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.eBuildings)
-                ParameterList.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.eStatuses)
-                ParameterList.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.eGroupTypes)
-                ParameterList.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.eCategories)
+                ParameterList.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.[Building])
+                ParameterList.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.[Status])
+                ParameterList.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.[GroupType])
+                ParameterList.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Common.Constants.ReportConstraintType.[Category])
                 dtsReport = Database.RetrieveDataset(Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RES_Confirmation", ParameterList)
             End If
 

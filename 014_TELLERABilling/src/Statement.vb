@@ -84,7 +84,7 @@ Public Class Statement
     Private Function BuildReportComment(ByVal strDateType As String) As String
         Dim strComment As String
 
-        strComment = "Reporting Period: " & Format(Me.StartDate, Variables.TELLERAUser.FormatDateShort)
+        strComment = "Reporting Period: " & Strings.Format(Me.StartDate, Variables.TELLERAUser.FormatDateShort)
 
         If strDateType <> String.Empty Then
             strComment = strComment & " " & strDateType
@@ -293,7 +293,7 @@ Public Class Statement
 
             End Select
 
-            Reports.SetReportingDatabase(Me.ReportType)
+            Reports.Functions.SetReportingDatabase(Me.ReportType)
 
             ' If there is no reporting database this will be null need to pull
             ' data from live TELLERA database

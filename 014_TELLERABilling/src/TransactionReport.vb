@@ -55,10 +55,10 @@ Public Class TransactionReport
             strGroup = strGroupName
             If blnVoidedTransactions Then
                 Me.Title = "Voided Transaction Report"
-                Me.ReportType = ReportType.VoidedTransactionList
+                Me.ReportType = ReportType.[VoidedTransactionReport]
             Else
                 Me.Title = "Transaction Report"
-                Me.ReportType = ReportType.TransactionList
+                Me.ReportType = ReportType.[TransactionReport]
             End If
 
             Me.UseTransactionTypes = True
@@ -249,7 +249,7 @@ Public Class TransactionReport
             prmCollection.Add("@ByVoidDate", SqlDbType.Bit).Value = CInt(intFormatID = 2)
             prmCollection.Add("@CurrencySymbolID", SqlDbType.Int).Value = DirectCast(Me.Form, frmReportSetupBilling).cboCurrency.SelectedValue
 
-            Reports.SetReportingDatabase(Me.ReportType)
+            Reports.Functions.SetReportingDatabase(Me.ReportType)
 
             If blnVoidedTransactions Then
                 Select Case CType(intFormatID, ReportFormats)

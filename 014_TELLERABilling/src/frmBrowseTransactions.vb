@@ -143,14 +143,14 @@ Public Class frmBrowseTransactions
         Try
             Dim objField As BrowseField
 
-            objField = BrowseFilter.FindField(BrowseFieldType.InvoiceNo, True)
+            objField = BrowseFilter.FindField(BrowseFieldType.[TransactionInvoiceNo], True)
 
             ' An empty box removes the filter; any other text matches invoice numbers containing
             ' it, so "12" also matches "A1203".
             If Not txtInvoiceNo.Text = String.Empty Then
                 ' Make changes
                 If objField Is Nothing Then
-                    objField = BrowseFilter.AddField(New Reservations.BrowseFieldBilling(BrowseFilter, BrowseFieldType.InvoiceNo, False), False)
+                    objField = BrowseFilter.AddField(New Reservations.BrowseFieldBilling(BrowseFilter, BrowseFieldType.[TransactionInvoiceNo], False), False)
                     objField.AdvancedFilter = True
                 End If
                 objField.SetFilter(BrowseOperator.Contains, txtInvoiceNo.Text)
@@ -168,13 +168,13 @@ Public Class frmBrowseTransactions
         Try
             Dim objField As BrowseField
 
-            objField = BrowseFilter.FindField(BrowseFieldType.Reservation, True)
+            objField = BrowseFilter.FindField(BrowseFieldType.[ReservationID], True)
 
             ' 0 means ignored, as the hidden hint says; the box takes 0 to 99999999 with no
             ' decimals.
             If Not txtReservationID.Value = 0 Then
                 If objField Is Nothing Then
-                    objField = BrowseFilter.AddField(New Reservations.BrowseFieldBilling(BrowseFilter, BrowseFieldType.Reservation, False), False)
+                    objField = BrowseFilter.AddField(New Reservations.BrowseFieldBilling(BrowseFilter, BrowseFieldType.[ReservationID], False), False)
                     objField.AdvancedFilter = True
                 End If
                 objField.SetFilter(BrowseOperator.IsEquivalentTo, txtReservationID.Value)

@@ -376,12 +376,12 @@ Partial Public Class AcademicBook
 
     Private Sub Display_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim objSender As MenuItem = DirectCast(sender, MenuItem)
+            Dim objSender As System.Windows.Forms.MenuItem = DirectCast(sender, System.Windows.Forms.MenuItem)
             objSender.Checked = True
             strDisplayText = objSender.Text
             ' Makes the display items behave as a single choice: only the clicked item stays
             ' checked.
-            For Each objDisplayText As MenuItem In objSender.Parent.MenuItems
+            For Each objDisplayText As System.Windows.Forms.MenuItem In objSender.Parent.MenuItems
                 If objDisplayText IsNot objSender Then
                     objDisplayText.Checked = False
                 End If

@@ -19,7 +19,7 @@ Partial Public Class AcademicBook
         Try
             Dim dvwTerm As DataRowView = mcbTerm.SelectedItem
 
-            If TELLERA.Common.Globals.IsNull(dvwTerm("Start Date")) Then
+            If TELLERA.Common.Globals.Functions.IsNull(dvwTerm("Start Date")) Then
                 mdtDate.DateSelected = GetTodayOffSet()
             Else
                 Dim dteBaseDate As DateTime
@@ -199,7 +199,7 @@ Partial Public Class AcademicBook
 
             Dim dvwTerm As DataRowView = mcbTerm.SelectedItem
             If Not dvwTerm Is Nothing Then
-                If TELLERA.Common.Globals.IsNull(dvwTerm("Start Date")) = False AndAlso TELLERA.Common.Globals.IsNull(dvwTerm("EndDate")) = False Then
+                If TELLERA.Common.Globals.Functions.IsNull(dvwTerm("Start Date")) = False AndAlso TELLERA.Common.Globals.Functions.IsNull(dvwTerm("EndDate")) = False Then
                     Dim dteBaseDate As DateTime
                     If (GetTodayOffSet() > dvwTerm("Start Date")) AndAlso (GetTodayOffSet() < Nz(dvwTerm("EndDate"), GetTodayOffSet.AddDays(1))) Then
                         dteBaseDate = GetTodayOffSet()

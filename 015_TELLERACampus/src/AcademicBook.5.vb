@@ -8,7 +8,6 @@ Partial Public Class AcademicBook
 
 #Region " Declarations "
 
-    Private Declare Function SendMessage Lib "User32" Alias "SendMessageA" (ByVal hWnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Boolean
 
 #End Region
 

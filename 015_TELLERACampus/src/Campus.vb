@@ -23,7 +23,7 @@ Public Class FinalExamCourseList
     Public Sub New()
         Try
             MyBase.Title = "Final Exam Settings"
-            MyBase.ReportType = ReportType.FinalExamCourseList
+            MyBase.ReportType = ReportType.[CampusFinalExamCourseList]
             MyBase.UseBuildings = False
             MyBase.UseCategories = False
             MyBase.UseEventTypes = False
@@ -175,7 +175,7 @@ Public Class CoursePreferences
     Public Sub New()
         Try
             MyBase.Title = "Course Preferences Report"
-            MyBase.ReportType = ReportType.CoursePreferences
+            MyBase.ReportType = ReportType.[CampusCoursePreferences]
             MyBase.UseBuildings = False
             MyBase.UseCategories = False
             MyBase.UseEventTypes = False

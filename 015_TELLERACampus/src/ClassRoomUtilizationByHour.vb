@@ -28,7 +28,7 @@ Public Class ClassRoomUtilizationByHour
                 .Title = "Hourly Classroom Utilization"
 
                 '// Set Report Type Value
-                .ReportType = Common.Constants.ReportType.ClassroomUtilizatioByHourReport
+                .ReportType = Common.Constants.ReportType.[CampusClassroomUtilizationByHour]
 
                 ' The base setup filters are turned off. Filtering comes from the term, scenario,
                 ' weekday and time controls on frmReportSetupRoomUtilizationByHour.
@@ -47,7 +47,7 @@ Public Class ClassRoomUtilizationByHour
 
             End With
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
 
     End Sub
@@ -72,7 +72,7 @@ Public Class ClassRoomUtilizationByHour
             MyBase.Formats = New DataView(dtbClass)
 
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -115,7 +115,7 @@ Public Class ClassRoomUtilizationByHour
             GetReport = rptReport
 
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
         End Try
     End Function
@@ -163,10 +163,10 @@ Public Class ClassRoomUtilizationByHour
 
         ' Dates are compared in short date format, so a start and end on the same day with
         ' different times print as a single date.
-        If Format(Me.StartDate, TELLERA.Common.Variables.TELLERAUser.FormatDateShort) = Format(Me.EndDate, TELLERA.Common.Variables.TELLERAUser.FormatDateShort) Then
-            BuildReportComment = "Reporting Period: " & strRecurrence & Format(StartDate, TELLERA.Common.Variables.TELLERAUser.FormatDateShort)
+        If Format(Me.StartDate, TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShort) = Format(Me.EndDate, TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShort) Then
+            BuildReportComment = "Reporting Period: " & strRecurrence & Format(StartDate, TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShort)
         Else
-            BuildReportComment = "Reporting Period: " & strRecurrence & Format(StartDate, TELLERA.Common.Variables.TELLERAUser.FormatDateShort) & " thru " & Format(EndDate, TELLERA.Common.Variables.TELLERAUser.FormatDateShort)
+            BuildReportComment = "Reporting Period: " & strRecurrence & Format(StartDate, TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShort) & " thru " & Format(EndDate, TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShort)
         End If
 
         ' A user comment is added after one blank line, and only when it is non-empty.
@@ -184,7 +184,7 @@ Public Class ClassRoomUtilizationByHour
             CType(MyBase.Form, Campus.frmReportSetupRoomUtilizationByHour).Show()
 
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -205,7 +205,7 @@ Public Class ClassRoomUtilizationByHour
             prmParams.Add("@ReportStartDate", SqlDbType.DateTime).Value = StartDate
             prmParams.Add("@ReportEndDate", SqlDbType.DateTime).Value = EndDate
             prmParams.Add("@ReportSetupID", SqlDbType.Int).Value = MyBase.ReportSetupID
-            prmParams.Add("@UserID", SqlDbType.Int).Value = Common.Variables.TELLERAUser.ID
+            prmParams.Add("@UserID", SqlDbType.Int).Value = Common.Globals.Variables.TELLERAUser.ID
             prmParams.Add("@DomainTermID", SqlDbType.Int).Value = CType(Form, Campus.frmReportSetupRoomUtilizationByHour).cboTerm.SelectedValue
             prmParams.Add("@ScenarioID", SqlDbType.Int).Value = CType(Form, Campus.frmReportSetupRoomUtilizationByHour).cboScenario.SelectedValue
             prmParams.Add("@Sunday", SqlDbType.Bit).Value = CType(Form, Campus.frmReportSetupRoomUtilizationByHour).chkSunday.Checked
@@ -250,7 +250,7 @@ Public Class ClassRoomUtilizationByHour
             prmParams = Nothing
 
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
         End Try
 

@@ -23,7 +23,7 @@ Public Class ClassroomUtilization
 		Try
 
 			Me.Title = "Classroom Utilization"
-			Me.ReportType = Common.Constants.ReportType.ClassroomUtilization
+			Me.ReportType = Common.Constants.ReportType.[CampusClassroomUtilization]
 			Me.UseBuildings = False
 			Me.UseCategories = False
 			Me.UseEventTypes = False
@@ -253,7 +253,7 @@ Public Class AcademicUnitStatistics
 		Try
 
 			Me.Title = Common.Globals.Variables.TELLERASettings.AcademicUnitTitleSingular & " Statistics"
-			Me.ReportType = Common.Constants.ReportType.AcademicUnitStatistics
+			Me.ReportType = Common.Constants.ReportType.[CampusAcademicUnitStatistics]
 			Me.UseBuildings = False
 			Me.UseCategories = False
 			Me.UseEventTypes = False

@@ -35,7 +35,7 @@ Public Class CourseChanges : Inherits ReportSetupCampus
     Public Sub New()
         Try
             Title = "Course Changes"
-            ReportType = Common.Constants.ReportType.CourseChanges
+            ReportType = Common.Constants.ReportType.[CampusCourseChanges]
 
             ' Disable the Options we dont use
             UseBuildings = False

@@ -21,7 +21,7 @@ Public Class CourseConflicts
         Try
             SetFormats()
 
-            MyBase.ReportType = Common.Constants.ReportType.CourseConflictsReport
+            MyBase.ReportType = Common.Constants.ReportType.[CampusCourseConflictsReport]
             MyBase.Title = "Course Conflicts"
             MyBase.UseBuildings = False
             MyBase.UseCategories = False
@@ -31,7 +31,7 @@ Public Class CourseConflicts
             MyBase.UseStatuses = False
             MyBase.GetData()
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
 
     End Sub
@@ -82,7 +82,7 @@ Public Class CourseConflicts
             Return rptReport
 
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
         End Try
     End Function
@@ -102,7 +102,7 @@ Public Class CourseConflicts
 
             MyBase.Formats = New DataView(dtbClass)
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 #End Region
@@ -132,7 +132,7 @@ Public Class CourseConflicts
             CType(MyBase.Form, Campus.frmReportSetupCourses).Show()
 
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 #End Region
@@ -151,7 +151,7 @@ Public Class CourseConflicts
 
             'Add Parameters 
             prmParams.Add("@ReportSetupID", SqlDbType.Int).Value = MyBase.ReportSetupID
-            prmParams.Add("@UserID", SqlDbType.Int).Value = Common.Variables.TELLERAUser.ID
+            prmParams.Add("@UserID", SqlDbType.Int).Value = Common.Globals.Variables.TELLERAUser.ID
             prmParams.Add("@DomainTermID", SqlDbType.Int).Value = CType(Form, Campus.frmReportSetupCourses).cboTerm.SelectedValue
             prmParams.Add("@ScenarioID", SqlDbType.Int).Value = CType(Form, Campus.frmReportSetupCourses).cboScenario.SelectedValue
 
@@ -184,7 +184,7 @@ Public Class CourseConflicts
             prmParams = Nothing
 
         Catch ex As Exception
-            Common.Functions.ErrorHandler(ex)
+            Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
         End Try
     End Function

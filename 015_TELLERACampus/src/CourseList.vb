@@ -32,7 +32,7 @@ Public Class CourseList
 
         Try
             MyBase.Title = "Course List"
-            MyBase.ReportType = TELLERA.Common.Constants.ReportType.CourseList
+            MyBase.ReportType = TELLERA.Common.Constants.ReportType.[CampusCourseList]
             MyBase.UseBuildings = False
             MyBase.UseCategories = False
             MyBase.UseEventTypes = False

@@ -33,7 +33,7 @@ Public Class CourseTypeAnalysis
 
 		Try
 			Title = "Course Type Analysis"
-			ReportType = ReportType.CourseTypeAnalysis
+			ReportType = ReportType.[CampusCourseTypeAnalysis]
 			' This report filters by term, scenario, date range and weekdays, so the building,
 			' category, event, group, room and status lists are switched off.
 			UseBuildings = False

@@ -34,7 +34,7 @@ Public Class FinalExamSchedule
     Public Sub New()
         Try
             Title = "Final Exam Schedule"
-            ReportType = ReportType.RoomRequest_FinalsSchedule
+            ReportType = ReportType.[CampusFinalExamSchedule]
             UseBuildings = False
             UseCategories = False
             UseEventTypes = False
@@ -62,23 +62,23 @@ Public Class FinalExamSchedule
                     rptInstance = New rptFinalExam
                     ' The heading uses the term's display text, while LoadReportData sends the
                     ' selected value as @DomainTermID.
-                    DirectCast(rptInstance, rptFinalExam).Term = CType(DirectCast(Form, Forms.frmReportSetupCourses).cboTerm, ComboBox).Text
+                    DirectCast(rptInstance, rptFinalExam).Term = CType(DirectCast(Form, frmReportSetupCourses).cboTerm, ComboBox).Text
                     DirectCast(rptInstance, rptFinalExam).ReportComment = Form.ReportComment
                 Case ReportFormats.ByInstructor
                     rptInstance = New rptFinalExamByInstructor
-                    DirectCast(rptInstance, rptFinalExamByInstructor).Term = CType(DirectCast(Form, Forms.frmReportSetupCourses).cboTerm, ComboBox).Text
+                    DirectCast(rptInstance, rptFinalExamByInstructor).Term = CType(DirectCast(Form, frmReportSetupCourses).cboTerm, ComboBox).Text
                     DirectCast(rptInstance, rptFinalExamByInstructor).ReportComment = Form.ReportComment
                 Case ReportFormats.ByUnit
                     rptInstance = New rptFinalExamByUnit
-                    DirectCast(rptInstance, rptFinalExamByUnit).Term = CType(DirectCast(Form, Forms.frmReportSetupCourses).cboTerm, ComboBox).Text
+                    DirectCast(rptInstance, rptFinalExamByUnit).Term = CType(DirectCast(Form, frmReportSetupCourses).cboTerm, ComboBox).Text
                     DirectCast(rptInstance, rptFinalExamByUnit).ReportComment = Form.ReportComment
                 Case ReportFormats.ByBuilding
                     rptInstance = New rptFinalExamByBuilding
-                    DirectCast(rptInstance, rptFinalExamByBuilding).Term = CType(DirectCast(Form, Forms.frmReportSetupCourses).cboTerm, ComboBox).Text
+                    DirectCast(rptInstance, rptFinalExamByBuilding).Term = CType(DirectCast(Form, frmReportSetupCourses).cboTerm, ComboBox).Text
                     DirectCast(rptInstance, rptFinalExamByBuilding).ReportComment = Form.ReportComment
                 Case ReportFormats.ByRoom
                     rptInstance = New rptFinalExamByRoom
-                    DirectCast(rptInstance, rptFinalExamByRoom).Term = CType(DirectCast(Form, Forms.frmReportSetupCourses).cboTerm, ComboBox).Text
+                    DirectCast(rptInstance, rptFinalExamByRoom).Term = CType(DirectCast(Form, frmReportSetupCourses).cboTerm, ComboBox).Text
                     DirectCast(rptInstance, rptFinalExamByRoom).ReportComment = Form.ReportComment
             End Select
 
@@ -123,15 +123,15 @@ Public Class FinalExamSchedule
         Try
             Form = New frmReportSetupCourses(Me)
             Form.MdiParent = frmBase
-            DirectCast(Form, Forms.frmReportSetupCourses).UseShowAllChanges = False
-            DirectCast(Form, Forms.frmReportSetupCourses).UseShowCourseDates = False
-            DirectCast(Form, Forms.frmReportSetupCourses).UseShowAllCourses = False
-            DirectCast(Form, Forms.frmReportSetupCourses).UseScenario = False
-            DirectCast(Form, Forms.frmReportSetupCourses).UseShowUnassignedRooms = False
+            DirectCast(Form, frmReportSetupCourses).UseShowAllChanges = False
+            DirectCast(Form, frmReportSetupCourses).UseShowCourseDates = False
+            DirectCast(Form, frmReportSetupCourses).UseShowAllCourses = False
+            DirectCast(Form, frmReportSetupCourses).UseScenario = False
+            DirectCast(Form, frmReportSetupCourses).UseShowUnassignedRooms = False
 
-            DirectCast(Form, Forms.frmReportSetupCourses).UseShowUDFs = False
-            DirectCast(Form, Forms.frmReportSetupCourses).UseShowFEDifferentRooms = True
-            DirectCast(Form, Forms.frmReportSetupCourses).UseShowFinalExamOptions = True
+            DirectCast(Form, frmReportSetupCourses).UseShowUDFs = False
+            DirectCast(Form, frmReportSetupCourses).UseShowFEDifferentRooms = True
+            DirectCast(Form, frmReportSetupCourses).UseShowFinalExamOptions = True
             Form.Show()
         Catch ex As System.Exception
             Functions.ErrorHandler(ex)
@@ -174,13 +174,13 @@ Public Class FinalExamSchedule
             ' The filter is applied to the returned DataView, not in the procedure. The
             ' different-rooms option is checked first, so it wins over unassigned. An empty filter
             ' keeps every row.
-            If DirectCast(Form, Forms.frmReportSetupCourses).rdoFEDifferentRooms.Checked Then
+            If DirectCast(Form, frmReportSetupCourses).rdoFEDifferentRooms.Checked Then
                 strRowFilter = "DifferentRoom <> 0"
-            ElseIf DirectCast(Form, Forms.frmReportSetupCourses).rdoFEUnassigned.Checked Then
+            ElseIf DirectCast(Form, frmReportSetupCourses).rdoFEUnassigned.Checked Then
                 strRowFilter = "Unassigned <> 0"
             End If
 
-            If DirectCast(Form, Forms.frmReportSetupCourses).rdoFEUnassigned.Checked Then
+            If DirectCast(Form, frmReportSetupCourses).rdoFEUnassigned.Checked Then
                 If strRowFilter <> String.Empty Then
                     strRowFilter &= (" AND Unassigned <> 0")
                 End If

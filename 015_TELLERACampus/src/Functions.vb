@@ -7,6 +7,7 @@ Imports TELLERA.Common.Globals
 ''' conflicts.
 ''' </summary>
 Public Class Functions
+    Inherits TELLERA.Common.Globals.Functions
 
     ''' <summary>
     ''' Defaults to prompting for empty times.

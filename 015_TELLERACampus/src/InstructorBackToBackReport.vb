@@ -17,7 +17,7 @@ Public Class InstructorBackToBackReport
   Try
 
    Title = "Instructor Back To Back Report"
-   ReportType = Constants.ReportType.Campus_InstructorBackToBackReport
+   ReportType = Constants.ReportType.[CampusInstructorBackToBackReport]
 
    ' These filters do not apply to back-to-back teaching, so they are turned off.
    UseBuildings = False

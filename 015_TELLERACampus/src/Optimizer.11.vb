@@ -64,7 +64,7 @@ Partial Public Class Optimizer
 
                     ' FirstOrDefault gives 0 when the room type has no configured weight, so an
                     ' unweighted room type counts as weight 0.
-                    Dim weight As Integer = (From rt In scenarioSettings.RoomTypeWeights Where rt.Id = preference.PreferenceValue Select rtWeight = rt.Weight).FirstOrDefault()
+                    Dim weight As Integer = (From rt In scenarioSettings.RoomTypeWeights Where rt.RoomTypeID = preference.PreferenceValue Select rtWeight = rt.Weight).FirstOrDefault()
 
                     If (Not foundOne OrElse weight < lowestWeight) Then
                         lowestPreference.WeightType = CampusWeightType.RoomType
@@ -77,7 +77,7 @@ Partial Public Class Optimizer
 
                 Case CampusPreferenceType.Feature
 
-                    Dim weight As Integer = (From f In scenarioSettings.FeatureWeights Where f.Id = preference.PreferenceValue Select fWeight = f.Weight).FirstOrDefault()
+                    Dim weight As Integer = (From f In scenarioSettings.FeatureWeights Where f.FeatureID = preference.PreferenceValue Select fWeight = f.Weight).FirstOrDefault()
                     ' A feature also replaces the current pick whenever the lowest weight so far
                     ' is zero, even if its own weight is higher.
                     If (Not foundOne OrElse weight < lowestWeight OrElse lowestWeight = 0) Then
@@ -98,22 +98,22 @@ Partial Public Class Optimizer
         Dim result As Boolean = True
 
         'not for meeting if clasroom on hold
-        Dim associatedRoomIds As List(Of Integer) = (From rm In rooms Where rm.RoomId = roomId AndAlso rm.Rank = rank Select rmAssociatedRoomIds = rm.AssociatedRoomIds).FirstOrDefault()
+        Dim associatedRoomIds As List(Of Integer) = (From rm In rooms Where rm.RoomId = roomId Select rmAssociatedRoomIds = rm.AssociatedRoomIds).FirstOrDefault()
 
         Dim classOnHold As List(Of OptimizeBooked) = (From b In booked Where associatedRoomIds.Contains(b.RoomId) Select b).ToList
 
         If classOnHold.Count > 0 Then
             ' Half-open overlap test: a hold from 9:00 to 10:00 does not block a course from 10:00
             ' to 11:00.
-            result = Not (From b In classOnHold Where b.Start < courseDate.EndTime AndAlso courseDate.StartTime < b.Finish Select b).Any
+            result = Not (From b In classOnHold Where b.StartTime < courseDate.EndTime AndAlso courseDate.StartTime < b.EndTime Select b).Any
         End If
 
-        ' Assignments are checked only if no hold conflicts. Only assignments of the same rank on
-        ' any associated room count.
+        ' Assignments are checked only if no hold conflicts. Assignments of another rank (not this
+        ' course date or its same-room group) on any associated room count.
         If result Then
 
             'not for assigned dates
-            result = Not (From cd In courseDates Join ra In roomAssignments On cd.CourseDatesId Equals ra.CourseDatesId Where ra.Rank = rank AndAlso cd.StartTime < courseDate.EndTime AndAlso courseDate.StartTime < cd.EndTime AndAlso associatedRoomIds.Contains(ra.RoomId) Select ra).Any
+            result = Not (From cd In courseDates Join ra In roomAssignments On cd.CourseDatesId Equals ra.CourseDatesId Where ra.InitialRank <> rank AndAlso cd.StartTime < courseDate.EndTime AndAlso courseDate.StartTime < cd.EndTime AndAlso associatedRoomIds.Contains(ra.RoomId) Select ra).Any
         End If
 
         Return result

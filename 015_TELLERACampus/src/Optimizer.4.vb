@@ -243,25 +243,25 @@ Partial Public Class Optimizer
         ' carries dte as its date.
         Return (From cd In courseDates
                 Join r In rooms On cd.RoomId Equals r.RoomId
-                Where cd.StartDate - TimeOnly(cd.StartTime) <= dte AndAlso cd.EndDate - TimeOnly(cd.EndTime) >= dte AndAlso
-                    ((cd.StartDate - TimeOnly(cd.StartTime) = endDate AndAlso cd.Sunday AndAlso dte.DayOfWeek = DayOfWeek.Sunday) OrElse (cd.StartDate - TimeOnly(cd.StartTime) <> endDate AndAlso cd.Sunday)) AndAlso
+                Where cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <= dte AndAlso cd.EndDate - TimeOnly(cd.EndTime).TimeOfDay >= dte AndAlso
+                    ((cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay = endDate AndAlso cd.Sunday AndAlso dte.DayOfWeek = DayOfWeek.Sunday) OrElse (cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <> endDate AndAlso cd.Sunday)) AndAlso
                     (dte.DayOfWeek <> DayOfWeek.Sunday OrElse (dte.DayOfWeek = DayOfWeek.Sunday AndAlso cd.Sunday)) AndAlso
-                    ((cd.StartDate - TimeOnly(cd.StartTime) = endDate AndAlso cd.Monday AndAlso dte.DayOfWeek = DayOfWeek.Monday) OrElse (cd.StartDate - TimeOnly(cd.StartTime) <> endDate AndAlso cd.Monday)) AndAlso
+                    ((cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay = endDate AndAlso cd.Monday AndAlso dte.DayOfWeek = DayOfWeek.Monday) OrElse (cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <> endDate AndAlso cd.Monday)) AndAlso
                     (dte.DayOfWeek <> DayOfWeek.Monday OrElse (dte.DayOfWeek = DayOfWeek.Monday AndAlso cd.Monday)) AndAlso
-                    ((cd.StartDate - TimeOnly(cd.StartTime) = endDate AndAlso cd.Tuesday AndAlso dte.DayOfWeek = DayOfWeek.Tuesday) OrElse (cd.StartDate - TimeOnly(cd.StartTime) <> endDate AndAlso cd.Tuesday)) AndAlso
+                    ((cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay = endDate AndAlso cd.Tuesday AndAlso dte.DayOfWeek = DayOfWeek.Tuesday) OrElse (cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <> endDate AndAlso cd.Tuesday)) AndAlso
                     (dte.DayOfWeek <> DayOfWeek.Tuesday OrElse (dte.DayOfWeek = DayOfWeek.Tuesday AndAlso cd.Tuesday)) AndAlso
-                    ((cd.StartDate - TimeOnly(cd.StartTime) = endDate AndAlso cd.Wednesday AndAlso dte.DayOfWeek = DayOfWeek.Wednesday) OrElse (cd.StartDate - TimeOnly(cd.StartTime) <> endDate AndAlso cd.Wednesday)) AndAlso
+                    ((cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay = endDate AndAlso cd.Wednesday AndAlso dte.DayOfWeek = DayOfWeek.Wednesday) OrElse (cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <> endDate AndAlso cd.Wednesday)) AndAlso
                     (dte.DayOfWeek <> DayOfWeek.Wednesday OrElse (dte.DayOfWeek = DayOfWeek.Wednesday AndAlso cd.Wednesday)) AndAlso
-                    ((cd.StartDate - TimeOnly(cd.StartTime) = endDate AndAlso cd.Thursday AndAlso dte.DayOfWeek = DayOfWeek.Thursday) OrElse (cd.StartDate - TimeOnly(cd.StartTime) <> endDate AndAlso cd.Thursday)) AndAlso
+                    ((cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay = endDate AndAlso cd.Thursday AndAlso dte.DayOfWeek = DayOfWeek.Thursday) OrElse (cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <> endDate AndAlso cd.Thursday)) AndAlso
                     (dte.DayOfWeek <> DayOfWeek.Thursday OrElse (dte.DayOfWeek = DayOfWeek.Thursday AndAlso cd.Thursday)) AndAlso
-                    ((cd.StartDate - TimeOnly(cd.StartTime) = endDate AndAlso cd.Friday AndAlso dte.DayOfWeek = DayOfWeek.Friday) OrElse (cd.StartDate - TimeOnly(cd.StartTime) <> endDate AndAlso cd.Friday)) AndAlso
+                    ((cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay = endDate AndAlso cd.Friday AndAlso dte.DayOfWeek = DayOfWeek.Friday) OrElse (cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <> endDate AndAlso cd.Friday)) AndAlso
                     (dte.DayOfWeek <> DayOfWeek.Friday OrElse (dte.DayOfWeek = DayOfWeek.Friday AndAlso cd.Friday)) AndAlso
-                    ((cd.StartDate - TimeOnly(cd.StartTime) = endDate AndAlso cd.Saturday AndAlso dte.DayOfWeek = DayOfWeek.Saturday) OrElse (cd.StartDate - TimeOnly(cd.StartTime) <> endDate AndAlso cd.Saturday)) AndAlso
+                    ((cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay = endDate AndAlso cd.Saturday AndAlso dte.DayOfWeek = DayOfWeek.Saturday) OrElse (cd.StartDate - TimeOnly(cd.StartTime).TimeOfDay <> endDate AndAlso cd.Saturday)) AndAlso
                     (dte.DayOfWeek <> DayOfWeek.Saturday OrElse (dte.DayOfWeek = DayOfWeek.Saturday AndAlso cd.Saturday))
                 Select New OptimizeBooked With {
                     .BookingDate = dte,
-                    .BookingStartDateTime = dte - TimeOnly(cd.StartTime),
-                    .BookingEndDateTime = dte - TimeOnly(cd.EndTime),
+                    .BookingStartDateTime = dte.Date + TimeOnly(cd.StartTime).TimeOfDay,
+                    .BookingEndDateTime = dte.Date + TimeOnly(cd.EndTime).TimeOfDay,
                     .RoomId = cd.RoomId,
                     .StartTime = TimeOnly(cd.StartTime),
                     .EndTime = TimeOnly(cd.EndTime)

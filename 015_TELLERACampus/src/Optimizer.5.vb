@@ -25,13 +25,13 @@ Partial Public Class Optimizer
     End Function
 
     Public Function GetBackToBackMatching(ByVal courseDate As OptimizeCourseDate, ByVal rank As Integer, ByVal courseDates As List(Of OptimizeCourseDate), ByVal roomAssignments As List(Of OptimizeRoomAssignment), preferences As List(Of OptimizePreference)) As List(Of OptimizeCourseDate)
-        ' Candidates are other sessions of the same rank that have a room assignment and meet on
+        ' Candidates are other sessions of the same instructor that have a room assignment and meet on
         ' at least one of this session's days. They are ordered by end time, and that order
         ' decides which room preference wins in the exclusions.
         Dim list = (From cd In courseDates
                     Join ra In roomAssignments
                     On cd.CourseDatesId Equals ra.CourseDatesId
-                    Where ra IsNot Nothing AndAlso (cd.CourseDatesId <> courseDate.CourseDatesId AndAlso cd.Rank = rank) AndAlso ((cd.Sunday AndAlso courseDate.Sunday) OrElse (cd.Monday AndAlso courseDate.Monday) OrElse (cd.Tuesday AndAlso courseDate.Tuesday) OrElse (cd.Wednesday AndAlso courseDate.Wednesday) OrElse (cd.Thursday AndAlso courseDate.Thursday) OrElse (cd.Friday AndAlso courseDate.Friday) OrElse (cd.Saturday AndAlso courseDate.Saturday))
+                    Where ra IsNot Nothing AndAlso (cd.CourseDatesId <> courseDate.CourseDatesId AndAlso cd.InstructorId = courseDate.InstructorId) AndAlso ((cd.Sunday AndAlso courseDate.Sunday) OrElse (cd.Monday AndAlso courseDate.Monday) OrElse (cd.Tuesday AndAlso courseDate.Tuesday) OrElse (cd.Wednesday AndAlso courseDate.Wednesday) OrElse (cd.Thursday AndAlso courseDate.Thursday) OrElse (cd.Friday AndAlso courseDate.Friday) OrElse (cd.Saturday AndAlso courseDate.Saturday))
                     Order By cd.EndTime
                     Select cd).ToList()
 

@@ -37,7 +37,7 @@ Partial Public Class Optimizer
             ' Keeps only rooms tied to every academic unit in the group. With units 3 and 7, a
             ' room linked to both has Count 2 and is kept; a room linked only to unit 3 is
             ' dropped.
-            currentRoomIds = (From ur In unitRooms Where commonAcademicUnitsIds.Contains(ur.UnitId) Group ur By ur.RoomId Into Count() Where Count = commonAcademicUnitsIds.Count Select RoomId).ToList
+            currentRoomIds = (From ur In unitRooms Where commonAcademicUnitsIds.Contains(ur.AcademicUnitId) Group ur By ur.RoomId Into Count() Where Count = commonAcademicUnitsIds.Count Select RoomId).ToList
         End If
 
         ' Meetings that share one room cannot satisfy conflicting preferences. If they name more
@@ -64,7 +64,7 @@ Partial Public Class Optimizer
             ' stay free, then rooms already in roomsUtilized first (0 sorts before 1). GetRooms
             ' gets only room types allowed for every course type, while IsMatch checks against the
             ' union of types.
-            commonRooms = (From r In GetRooms(rooms, commonPreferences, roomTypeCourseTypeCount, roomsTried, lockUnitRooms, currentRoomIds) Where IsMatch(r, minCapacity, maxCapacity, commonRoomTypeIDs) Order By GetPreferenceRank(r, specificRoomId, specificParentRoomID, specificChildRoomId), r.MaxCapacity, IIf(roomsUtilized.Contains(r.RoomId), 0, 1) Select r).ToList
+            commonRooms = (From r In GetRooms(rooms, commonPreferences, roomTypeCourseTypeCount, roomsTried, lockUnitRooms, currentRoomIds) Where IsMatch(r, minCapacity, maxCapacity, commonRoomTypeIDs) Order By GetFirstRoomSort(r.RoomId, specificRoomId, specificParentRoomID, specificChildRoomId), r.MaxCapacity, IIf(roomsUtilized.Contains(r.RoomId), 0, 1) Select r).ToList
             Return commonRooms 'normal
 
         End If
@@ -102,11 +102,11 @@ Partial Public Class Optimizer
         If unitRooms IsNot Nothing Then
             ' Unlike the group case, any room linked to this meeting's unit counts; there is no
             ' shared-by-all rule.
-            currentRoomIds = (From ur In unitRooms Where ur.UnitId = courseDate.AcademicUnitId).Select(Function(ur) ur.RoomId).ToList
+            currentRoomIds = (From ur In unitRooms Where ur.AcademicUnitId = courseDate.AcademicUnitId).Select(Function(ur) ur.RoomId).ToList
         End If
 
         'order rooms
-        Dim orderedRooms = (From r In GetRooms(rooms, courseDatesPreferences, courseDateCourseTypeRoomTypeIDs, roomsTried, lockUnitRooms, currentRoomIds) Where IsMatch(r, courseDate) Order By GetPreferenceRank(r, specificRoomId, specificParentRoomID, specificChildRoomId), r.MaxCapacity, IIf(roomsUtilized.Contains(r.RoomId), 0, 1) Select r).ToList
+        Dim orderedRooms = (From r In GetRooms(rooms, courseDatesPreferences, courseDateCourseTypeRoomTypeIDs, roomsTried, lockUnitRooms, currentRoomIds) Where IsMatch(r, courseDate) Order By GetFirstRoomSort(r.RoomId, specificRoomId, specificParentRoomID, specificChildRoomId), r.MaxCapacity, IIf(roomsUtilized.Contains(r.RoomId), 0, 1) Select r).ToList
         Return orderedRooms
 
     End Function

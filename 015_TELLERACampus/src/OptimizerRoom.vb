@@ -92,7 +92,7 @@ Partial Public Class Optimizer
                     End If
 
                     ' The feature list is sent even when it is empty.
-                    sqlParameterCollection.Add("@RequiredFeatureList", SqlDbType.Xml).Value = Functions.GetIDsXML(featureIds, "Features")
+                    sqlParameterCollection.Add("@RequiredFeatureList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(featureIds, "Features")
 
                     With dataAccess.ExecuteReader("tellera_CAM_Optimize_RoomMeetsRequirements", sqlParameterCollection)
                         Do While .Read

@@ -23,7 +23,7 @@ Public Class OverUnderUtilization
     Public Sub New()
         Try
             Me.Title = "Over/Under Utilization Report"
-            MyBase.ReportType = Common.Constants.ReportType.OverUnderUtilization
+            MyBase.ReportType = Common.Constants.ReportType.[CampusOverUnderUtilization]
             MyBase.UseBuildings = False
             MyBase.UseCategories = False
             MyBase.UseEventTypes = False

@@ -18,7 +18,7 @@ Public Class PreferencesSummary
     Public Sub New()
         Try
             MyBase.Title = "Preferences Summary"
-            MyBase.ReportType = Common.Constants.ReportType.PreferencesSummary
+            MyBase.ReportType = Common.Constants.ReportType.[CampusPreferencesSummary]
             MyBase.UseBuildings = False
             MyBase.UseCategories = False
             MyBase.UseEventTypes = False

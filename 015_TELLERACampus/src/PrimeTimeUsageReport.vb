@@ -24,7 +24,7 @@ Public Class PrimeTimeUsageReport
 		Try
 
 			Me.Title = "Prime Time Usage Report"
-			Me.ReportType = Common.Constants.ReportType.USA_PrimeTimeUsage
+			Me.ReportType = Common.Constants.ReportType.[CampusPrimeTimeUsageReport]
 			Me.UseBuildings = False
 			Me.UseCategories = False
 			Me.UseEventTypes = False

@@ -98,7 +98,7 @@ Public Class ReportSetupCampus
             .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.All
             .Add("@ReportSetupID", SqlDbType.Int).Value = ReportSetupID
             .Add("@UserID", SqlDbType.Int).Value = Common.Globals.Variables.TELLERAUser.ID
-            .Add("@ConstraintType", SqlDbType.Int).Value = Common.Constants.ReportConstraintType.CampusBuilding
+            .Add("@ConstraintType", SqlDbType.Int).Value = Common.Constants.ReportConstraintType.[CourseBuilding]
             Me.dvwBuildings = dac.Retrieve("tellera_RPT_Constraints", " Description", prm)
 
             'Campus Room Type Constraints
@@ -106,7 +106,7 @@ Public Class ReportSetupCampus
             .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.All
             .Add("@ReportSetupID", SqlDbType.Int).Value = ReportSetupID
             .Add("@UserID", SqlDbType.Int).Value = Common.Globals.Variables.TELLERAUser.ID
-            .Add("@ConstraintType", SqlDbType.Int).Value = Common.Constants.ReportConstraintType.CampusRoomType
+            .Add("@ConstraintType", SqlDbType.Int).Value = Common.Constants.ReportConstraintType.[CourseRoomType]
             Me.dvwRoomTypes = dac.Retrieve("tellera_RPT_Constraints", " Description", prm)
 
         End With
@@ -139,15 +139,15 @@ Public Class ReportSetupCampus
             ' are saved in one pass.
             strFilter = "Selected = 0"
             MyBase.SaveSettings(Me.dvwUnits, Common.Constants.ReportConstraintType.Unit, strFilter)
-            MyBase.SaveSettings(Me.dvwBuildings, Common.Constants.ReportConstraintType.CampusBuilding, strFilter)
-            MyBase.SaveSettings(Me.dvwRoomTypes, Common.Constants.ReportConstraintType.CampusRoomType, strFilter)
+            MyBase.SaveSettings(Me.dvwBuildings, Common.Constants.ReportConstraintType.[CourseBuilding], strFilter)
+            MyBase.SaveSettings(Me.dvwRoomTypes, Common.Constants.ReportConstraintType.[CourseRoomType], strFilter)
 
             ' Their selected rows are saved only for the current domain. Example: DomainID 3 gives
             ' "Selected <> 0 AND DomainID = 3".
             strFilter = "Selected <> 0 AND DomainID = " & Me.DomainID
             MyBase.SaveSettings(Me.dvwUnits, Common.Constants.ReportConstraintType.Unit, strFilter)
-            MyBase.SaveSettings(Me.dvwBuildings, Common.Constants.ReportConstraintType.CampusBuilding, strFilter)
-            MyBase.SaveSettings(Me.dvwRoomTypes, Common.Constants.ReportConstraintType.CampusRoomType, strFilter)
+            MyBase.SaveSettings(Me.dvwBuildings, Common.Constants.ReportConstraintType.[CourseBuilding], strFilter)
+            MyBase.SaveSettings(Me.dvwRoomTypes, Common.Constants.ReportConstraintType.[CourseRoomType], strFilter)
 
         End If
 

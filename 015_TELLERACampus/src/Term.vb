@@ -497,7 +497,7 @@ Public Class Term
         ' Create dataset here based on items in excluded dates arraylist
         For Each dat In ExcludedDates
             dtr = dtb.NewRow
-            dtr("Date") = GetUSDateTimeSQL(dat)
+            dtr("Date") = Reservations.Functions.GetUSDateTimeSQL(dat)
             dtb.Rows.Add(dtr)
         Next
 

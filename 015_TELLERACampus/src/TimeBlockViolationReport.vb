@@ -53,7 +53,7 @@ Public Class TimeBlockViolationReport : Inherits ReportSetupCampus
 
             ' Set the base class properties.
             MyBase.Title = "Time Block Violations"
-            MyBase.ReportType = Common.Constants.ReportType.CampusRoomTimeBlockViolations
+            MyBase.ReportType = Common.Constants.ReportType.[CampusTimeBlockViolations]
             MyBase.UseBuildings = False
             MyBase.UseCategories = False
             MyBase.UseEventTypes = False

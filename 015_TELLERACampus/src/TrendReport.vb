@@ -32,7 +32,7 @@ Public Class TrendReport
         Try
 
             Me.Title = "Trend Report"
-            Me.ReportType = Constants.ReportType.TrendReport
+            Me.ReportType = Constants.ReportType.[CampusTrendReport]
             Me.UseBuildings = False
             Me.UseCategories = False
             Me.UseEventTypes = False

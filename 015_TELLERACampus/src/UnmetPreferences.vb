@@ -32,7 +32,7 @@ Public Class UnmetPreferences
         Try
 
             Me.Title = "Unmet Preferences"
-            Me.ReportType = Constants.ReportType.UnmetPreferences
+            Me.ReportType = Constants.ReportType.[CampusUnmetPreferences]
             Me.UseBuildings = False
             Me.UseCategories = False
             Me.UseEventTypes = False

@@ -10,6 +10,15 @@ Imports TELLERA.Common.Globals
 Partial Public Class frmCourseDatesEdit
     Inherits TELLERA.Common.BaseObjects.EditForm
 
+    ''' <summary>
+    ''' The object this form edits, as the course dates it is.
+    ''' </summary>
+    Public Shadows ReadOnly Property TELLERAObject() As CourseDates
+        Get
+            Return CType(MyBase.TELLERAObject, CourseDates)
+        End Get
+    End Property
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -34,6 +43,7 @@ Partial Public Class frmCourseDatesEdit
     ''' </summary>
     Friend WithEvents tabDescription As System.Windows.Forms.TabPage
     Friend WithEvents chkTuesday As TELLERA.Common.Controls.CheckBox
+    Friend WithEvents object_231b7d51_14bf_4cc3_82e8_8e91ad34b479 As TELLERA.Common.Controls.ComboBox
     Friend WithEvents chkMonday As TELLERA.Common.Controls.CheckBox
     Friend WithEvents chkSunday As TELLERA.Common.Controls.CheckBox
     Friend WithEvents chkSaturday As TELLERA.Common.Controls.CheckBox

@@ -39,7 +39,7 @@ Public Class frmCourseEdit
             cboInstructor.DataSource = CampusInstructors(CType(TELLERAObject, Course).DomainTermID, True, False, CType(TELLERAObject, Course).InstructorID)
 
             cboSubject.SelectedValue = CType(TELLERAObject, Course).SubjectID
-            txtCourse.Text = CType(TELLERAObject, Course).Course
+            txtCourse.Text = CType(TELLERAObject, Course).CourseNumber
             txtSection.Text = CType(TELLERAObject, Course).Section
             txtCourseTitle.Text = CType(TELLERAObject, Course).CourseTitle
             cboInstructor.SelectedValue = CType(TELLERAObject, Course).InstructorID
@@ -78,7 +78,7 @@ Public Class frmCourseEdit
 
         CType(TELLERAObject, Course).SubjectID = cboSubject.CheckValueSelected
         CType(TELLERAObject, Course).Subject = cboSubject.Text
-        CType(TELLERAObject, Course).Course = txtCourse.Text
+        CType(TELLERAObject, Course).CourseNumber = txtCourse.Text
         CType(TELLERAObject, Course).Section = txtSection.Text
         CType(TELLERAObject, Course).CourseTitle = txtCourseTitle.Text
         CType(TELLERAObject, Course).InstructorID = cboInstructor.CheckValueSelected

@@ -8,6 +8,12 @@ Imports TELLERA.Common.BaseObjects
 Partial Public Class frmCourseNavigator
     Inherits TELLERA.Common.BaseObjects.GenericForm
 
+    ''' <summary>
+    ''' dg guards the grids' SelectionChanged against re-entry; dh is set once the user-defined fields are loaded.
+    ''' </summary>
+    Private dg As Boolean
+    Private dh As Boolean
+
 #Region "Declarations.. Public"
 
     Public Sub New(ByVal intCourseID As Integer, ByVal intCourseDateID As Integer, ByVal intScenarioID As Integer, ByVal strScenarioDescription As String)
@@ -314,7 +320,7 @@ Partial Public Class frmCourseNavigator
 
             ' A ReservationID of 0 means no linked reservation, so the navigator button stays off
             ' even when the user has the right.
-            btnNavigator.Enabled = objCourse.ReservationID <> 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.Navigator)
+            btnNavigator.Enabled = objCourse.ReservationID <> 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[OpenNavigator])
 
             ' Users who are neither administrators nor academic administrators, and who have no
             ' access to the course's unit, get every action disabled.
@@ -371,7 +377,7 @@ Partial Public Class frmCourseNavigator
         Try
             lblCourseTitle.Text = objCourse.CourseTitle
             lblTerm.Text = objCourse.TermCode & " - " & objCourse.TermDescription
-            lblCourse.Text = objCourse.Subject & " " & objCourse.afg & " " & objCourse.Section
+            lblCourse.Text = objCourse.Subject & " " & objCourse.CourseNumber & " " & objCourse.Section
             lblCRN.Text = objCourse.CRN
             lblInstructor.Text = objCourse.Instructor
 

@@ -75,7 +75,7 @@ Public Class frmFinalExamSessionBrowse
         MyBase.SetObjects()
 
         TELLERAObject = New FinalExamSession
-        Project = MdiProject.FinalExam
+        Project = BrowseProject.Campus
         ListType = "Final Exam Sessions"
         HideViewOptions = True
 

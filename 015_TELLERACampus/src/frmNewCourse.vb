@@ -150,7 +150,7 @@ Public Class frmNewCourse
             If objCopyCourse IsNot Nothing Then
                 Me.Text = "New Section"
                 Me.txtCourseTitle.Text = objCopyCourse.CourseTitle
-                Me.txtCourse.Text = objCopyCourse.afg
+                Me.txtCourse.Text = objCopyCourse.CourseNumber
                 Me.txtSection.Text = objCopyCourse.Section
                 Me.cboSubject.SelectNothingFlag = False
                 Me.cboSubject.SelectedValue = objCopyCourse.SubjectID
@@ -295,7 +295,7 @@ Public Class frmNewCourse
                 objCourse = New Course
                 objCourse.TermID = intTermID
                 objCourse.SubjectID = CInt(Me.cboSubject.CheckValueSelected)
-                objCourse.afg = Me.txtCourse.Text
+                objCourse.CourseNumber = Me.txtCourse.Text
                 objCourse.Section = Me.txtSection.Text
                 objCourse.CourseTitle = Me.txtCourseTitle.Text
                 objCourse.InstructorID = CInt(Me.cboInstructor.CheckValueSelected)

@@ -39,7 +39,7 @@ Partial Class frmOptimize
         Me.pikUnits.FilterAvailable = "Selected = 0"
         Me.pikUnits.FilterPreselected = "Selected = 2"
         Me.pikUnits.FilterSelected = "Selected = 1"
-        Me.pikUnits.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.[Single]
+        Me.pikUnits.ItemParentType = TELLERA.Common.Controls.Picker.ParentType.None
         Me.pikUnits.Items = Nothing
         Me.pikUnits.Location = New System.Drawing.Point(3, 25)
         Me.pikUnits.LockSelection = False

@@ -1388,7 +1388,7 @@ Public Class frmPostPublishSyncCourses
             CourseDates.DefineEditCourses = Course.DefineEditCourses
             CourseDates.SetCoursePreferences = Course.SetCoursePreferences
 
-            Dim frmEditCourseDates As New TELLERA.Reservations.frmCourseDatesEdit(CourseDates)
+            Dim frmEditCourseDates As New frmCourseDatesEdit(CourseDates)
             ' For consistancy routines
             frmEditCourseDates.ScenarioID = 0
             frmEditCourseDates.Scenario = TELLERA.Common.Globals.Variables.TELLERASettings.SISTitle

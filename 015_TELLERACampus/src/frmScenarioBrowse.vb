@@ -52,11 +52,11 @@ Public Class frmScenarioBrowse
                     Me.btnPreassign.Enabled = False
                     Me.btnOptimize.Enabled = False
                 Else
-                    Me.btnPreassign.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMPreassign)
+                    Me.btnPreassign.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusPreassignScenarios])
                     Me.btnOptimize.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMOptimize)
                 End If
             Else
-                Me.btnPreassign.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMPreassign)
+                Me.btnPreassign.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusPreassignScenarios])
                 Me.btnOptimize.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMOptimize)
             End If
 
@@ -207,7 +207,7 @@ Public Class frmScenarioBrowse
         Dim drv As DataRowView = Me.cboTerm.SelectedItem
         If Not drv Is Nothing Then
             GetListData = List.CampusScenarios(drv("DomainTermID"), False)
-            Me.btnNew.Enabled = (Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMOptimize) OrElse Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMPreassign))
+            Me.btnNew.Enabled = (Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMOptimize) OrElse Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusPreassignScenarios]))
         Else
             GetListData = List.CampusScenarios(0, False)
             Me.btnNew.Enabled = False
@@ -481,7 +481,7 @@ Public Class frmScenarioBrowse
 
             ' A scenario with conflicts is refused before any field is copied, so no edit form
             ' opens for it.
-            If ScenarioConflictsExist(scen.ID) Then
+            If Functions.ScenarioConflictsExist(scen.ID) Then
                 Throw New Exception("Selected Scenario is invalid due to conflicts and cannot be copied." + vbCrLf + _
                             "For more information, please search the Knowledge Base on www.vendor.example for 'Scenario conflicts' or " + _
                             "contact our Customer Support Department at 555-0100 or email support@vendor.example.", Variables.TELLERAException)
@@ -548,7 +548,7 @@ Public Class frmScenarioBrowse
             ' nor the preassign right get New, Edit, Delete, Print and Copy disabled, whatever the
             ' base decided.
             If Not Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMOptimize) AndAlso _
-               Not Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CAMPreassign) Then
+               Not Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusPreassignScenarios]) Then
                 Me.btnNew.Enabled = False
                 Me.btnEdit.Enabled = False
                 Me.btnDelete.Enabled = False

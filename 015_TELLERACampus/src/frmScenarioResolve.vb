@@ -330,7 +330,7 @@ Public Class frmScenarioResolve
 			gvData.Columns.ColumnByFieldName("Notes").MinWidth = 175
 			gvData.Columns.ColumnByFieldName("Exception").MinWidth = 150
 
-			BaseObjects.SetGridView(gvData, GetGridSettings)
+			BaseObjects.Functions.SetGridView(gvData, GetGridSettings)
 			' Saved user settings are applied after the defaults from GetGridSettings, so the
 			' saved layout takes precedence.
 			TELLERAGridSettings.SetGrid(Me, gvData, String.Empty, 0, CategoryType.None)

@@ -209,7 +209,7 @@ Partial Class frmSetCourseFinalExamSettings
         '
         Me.timSpecialExamEndTime.BackColor = System.Drawing.SystemColors.Control
         Me.timSpecialExamEndTime.DefaultTime = New Date(CType(0,Long))
-        Me.timSpecialExamEndTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.[Nothing]
+        Me.timSpecialExamEndTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timSpecialExamEndTime.ForeColor = System.Drawing.SystemColors.ControlText
         Me.timSpecialExamEndTime.Location = New System.Drawing.Point(169, 79)
         Me.timSpecialExamEndTime.LockTimeSelection = false
@@ -225,7 +225,7 @@ Partial Class frmSetCourseFinalExamSettings
         '
         Me.timSpecialExamStartTime.BackColor = System.Drawing.SystemColors.Control
         Me.timSpecialExamStartTime.DefaultTime = New Date(CType(0,Long))
-        Me.timSpecialExamStartTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.[Nothing]
+        Me.timSpecialExamStartTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timSpecialExamStartTime.ForeColor = System.Drawing.SystemColors.ControlText
         Me.timSpecialExamStartTime.Location = New System.Drawing.Point(169, 53)
         Me.timSpecialExamStartTime.LockTimeSelection = false

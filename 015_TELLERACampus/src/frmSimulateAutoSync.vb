@@ -564,7 +564,7 @@ Public Class frmSimulateAutoSync
         ' run at 06:40, it stores today 06:00, so tomorrow at 06:00 the 24-hour test in the row
         ' filter passes again.
         If dteAutoSyncExecutionTime <> Nothing Then
-            cmdCommand.Add("@AutoSyncLastExecuted", SqlDbType.DateTime).Value = GetUSDateTimeSQL(CombineDateTime(GetTodayOffSet(), dteAutoSyncExecutionTime))
+            cmdCommand.Add("@AutoSyncLastExecuted", SqlDbType.DateTime).Value = Reservations.Functions.GetUSDateTimeSQL(CombineDateTime(GetTodayOffSet(), dteAutoSyncExecutionTime))
         Else
             cmdCommand.Add("@AutoSyncLastExecuted", SqlDbType.DateTime).Value = GetNowOffSet()
         End If

@@ -160,7 +160,7 @@ Public Class frmTermBrowse
         ' New and Delete are hidden, and AlignControls closes the gap they leave.
         btnNew.Visible = False
         btnDelete.Visible = False
-        btnSync.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.SynchronizeCourses)
+        btnSync.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusSyncCourses])
         btnCopyPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyActivitiesPreferences)
         UnsyncToolStripMenuItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UnPublishSISBookings)
         ResetSharedSpaceSettingsToolStripMenuItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.ResetSharedSpaceSettings)
@@ -538,7 +538,7 @@ Public Class frmTermBrowse
             strAutoSyncUserName = String.Empty
             strAutoSyncPassword = String.Empty
             strAutoSyncNetworkID = String.Empty
-            dtr = dac.ExecuteReader("SELECT DISTINCT U.UserNameInternal, U.UserName, U.Password, U.Type, U.NetworkID FROM dbo.tblUser AS U INNER JOIN dbo.tblUserProcess AS UP ON U.ID = UP.UserID WHERE U.ID = " & Variables.TELLERASettings.CampusAutoSyncUserID & " AND (UP.ProcessID = " & CInt(SecurityProcess.SynchronizeCourses) & " OR U.Type = 1)")
+            dtr = dac.ExecuteReader("SELECT DISTINCT U.UserNameInternal, U.UserName, U.Password, U.Type, U.NetworkID FROM dbo.tblUser AS U INNER JOIN dbo.tblUserProcess AS UP ON U.ID = UP.UserID WHERE U.ID = " & Variables.TELLERASettings.CampusAutoSyncUserID & " AND (UP.ProcessID = " & CInt(SecurityProcess.[CampusSyncCourses]) & " OR U.Type = 1)")
             If dtr.Read Then
                 strAutoSyncUserNameInternal = CStr(Nz(dtr.Item("UserNameInternal"), String.Empty))
                 strAutoSyncUserName = CStr(Nz(dtr.Item("UserName"), String.Empty))

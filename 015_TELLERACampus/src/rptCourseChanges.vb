@@ -177,7 +177,7 @@ Public Class rptCourseChanges
             ' history move up into the UDF position.
             If blnShowUDFs = True Then
                 'dynamically populate sub report with UDFs based on the user selected UDFs
-                edtCurrent = TELLERA.Common.LocalList.UserDefinedFields(CampusParentTypes.Course, intCourseID)
+                edtCurrent = TELLERA.Common.LocalList.UserDefinedFields(TELLERA.Common.Constants.ParentType.CampusCourse, intCourseID)
 
                 ' A new subreport is built for each detail row, so rows never share UDF data.
                 Dim subUDFsReport As New rptUDFs With {
@@ -337,9 +337,9 @@ Public Class rptCourseChanges
                             HighlightField(txtLocation)
                         Case "Notes"
                             'Course notes and course dates notes are highlighted separately
-                            If dr("Type") = CampusParentTypes.Course Then
+                            If dr("Type") = TELLERA.Common.Constants.ParentType.CampusCourse Then
                                 HighlightField(txtNotes)
-                            ElseIf dr("Type") = CampusParentTypes.CourseDates Then
+                            ElseIf dr("Type") = TELLERA.Common.Constants.ParentType.CampusCourseDates Then
                                 HighlightField(txtCourseDatesNotes)
                             End If
                     End Select

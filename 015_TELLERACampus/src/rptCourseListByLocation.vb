@@ -74,7 +74,7 @@ Public Class rptCourseListByLocation
     Private Sub rptCourseList_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
-            lblTELLERA.Text = TELLERAProduct
+            lblTELLERA.Text = DataAccessComponent.TELLERAProduct
             ' Formats come from the current user's settings and are applied once, before any row
             ' prints.
             txtStartTime.OutputFormat = TELLERAUser.FormatTime

@@ -75,7 +75,7 @@ Public Class rptCourseListByUnitByInstructor
     Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
-            lblTELLERA.Text = TELLERAProduct
+            lblTELLERA.Text = DataAccessComponent.TELLERAProduct
             txtStartTime.OutputFormat = TELLERAUser.FormatTime
             txtEndTime.OutputFormat = TELLERAUser.FormatTime
             txtStartDate.OutputFormat = TELLERAUser.FormatDateShort

@@ -102,7 +102,7 @@ Public Class rptOverUnderUtilization
 
       lblCompanyName.Text = TELLERASettings.CompanyName
       lblTELLERA.Text = DataAccessComponent.TELLERAProduct
-      txtStartTime.OutputFormat = TELLERA.Common.Globals.TELLERAUser.FormatTime
+      txtStartTime.OutputFormat = TELLERA.Common.Globals.Variables.TELLERAUser.FormatTime
 
     Catch ex As Exception
 

@@ -341,15 +341,15 @@ Public Class rptTimeBlockTemplates
             ' the header and ReportName.
             Me.lblReportTitle.Text = Me.strReportName
         Catch Exp As Exception
-            TELLERA.Common.Globals.ErrorHandler(Exp)
+            TELLERA.Common.Globals.Functions.ErrorHandler(Exp)
         End Try
 
     End Sub
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
-            Me.lblReportFooterDate.Text = TELLERA.Common.Globals.GetReportFooterDate()
+            Me.lblReportFooterDate.Text = TELLERA.Common.Globals.Functions.GetReportFooterDate()
         Catch Exp As Exception
-            TELLERA.Common.Globals.ErrorHandler(Exp)
+            TELLERA.Common.Globals.Functions.ErrorHandler(Exp)
         End Try
     End Sub
 
@@ -359,7 +359,7 @@ Public Class rptTimeBlockTemplates
             ' values are read here, in BeforePrint, rather than in Format.
             Me.lblPages.Text = "Page " & Me.txtPageNumber.Text & " of " & Me.txtNumberOfPages.Text
         Catch Exp As Exception
-            TELLERA.Common.Globals.ErrorHandler(Exp)
+            TELLERA.Common.Globals.Functions.ErrorHandler(Exp)
         End Try
     End Sub
 
@@ -370,14 +370,14 @@ Public Class rptTimeBlockTemplates
             ' Integer without a cast.
             Me.intTemplateID = Me.Fields.Item("ID").Value
         Catch Exp As Exception
-            TELLERA.Common.Globals.ErrorHandler(Exp)
+            TELLERA.Common.Globals.Functions.ErrorHandler(Exp)
         End Try
     End Sub
     Private Sub rptTimeBlockTemplates_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.lblTELLERA.Text = TELLERAProduct
         Catch Exp As Exception
-            TELLERA.Common.Globals.ErrorHandler(Exp)
+            TELLERA.Common.Globals.Functions.ErrorHandler(Exp)
         End Try
     End Sub
 
@@ -391,7 +391,7 @@ Public Class rptTimeBlockTemplates
             Me.subDays.Report = New rptTimeBlockTemplateDays
             Me.subDays.Report.DataSource = Me.dvwDays
         Catch Exp As Exception
-            TELLERA.Common.Globals.ErrorHandler(Exp)
+            TELLERA.Common.Globals.Functions.ErrorHandler(Exp)
         End Try
     End Sub
 #End Region

@@ -91,7 +91,7 @@ Public Class rptTimeBlockViolations
 
         Try
             Me.lblCompanyName.Text = TELLERASettings.CompanyName
-            Me.lblTELLERA.Text = TELLERAProduct
+            Me.lblTELLERA.Text = DataAccessComponent.TELLERAProduct
             ' Set at report start so every detail row formats with the user's time and date
             ' formats.
             Me.txtStartTime.OutputFormat = TELLERAUser.FormatTime

@@ -12,6 +12,12 @@ Public Class BaseForm
         VoidedTransactionReport = 2
         AgeingReport = 3
         GeneralLedgerDistribution = 4
+        ' Names the other parts use for these values.
+        eTransactions = TransactionReport
+        eStatements = Statements
+        eVoided = VoidedTransactionReport
+        eAgeing = AgeingReport
+        eGeneralLedgerDistribution = GeneralLedgerDistribution
 
     End Enum
 

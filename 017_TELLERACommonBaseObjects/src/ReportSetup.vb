@@ -714,7 +714,7 @@ Public Class ReportSetup
             End If
 
             If Me.blnUseBuildings Then
-                SaveSettings(Me.dvwBuildings, Constants.ReportConstraintType.Buildings, strFilter)
+                SaveSettings(Me.dvwBuildings, Constants.ReportConstraintType.[Building], strFilter)
             End If
 
             If Me.blnUseStatuses Then
@@ -726,11 +726,11 @@ Public Class ReportSetup
             End If
 
             If Me.blnUseEventTypes Then
-                SaveSettings(Me.dvwEventTypes, Constants.ReportConstraintType.EventTypes, strFilter)
+                SaveSettings(Me.dvwEventTypes, Constants.ReportConstraintType.[EventType], strFilter)
             End If
 
             If Me.blnUseGroupTypes Then
-                SaveSettings(Me.dvwGroupTypes, Constants.ReportConstraintType.GroupTypes, strFilter)
+                SaveSettings(Me.dvwGroupTypes, Constants.ReportConstraintType.[GroupType], strFilter)
             End If
 
             If Me.blnUseRoomTypes Then
@@ -824,7 +824,7 @@ Public Class ReportSetup
             oParams.Add("@ConstraintType", SqlDbType.Int).Value = intKey
 
             Select Case intKey
-                Case Constants.ReportConstraintType.Buildings
+                Case Constants.ReportConstraintType.[Building]
                     If Me.blnUseBuildings Then
                         If cnnTemp Is Nothing Then
                             ' Buildings are sorted by Type and then Description. The other lists
@@ -838,7 +838,7 @@ Public Class ReportSetup
                 Case Constants.ReportConstraintType.Category
                     SetCategories()
 
-                Case Constants.ReportConstraintType.EventTypes
+                Case Constants.ReportConstraintType.[EventType]
                     If Me.blnUseEventTypes Then
                         If cnnTemp Is Nothing Then
                             Me.dvwEventTypes = oData.Retrieve("tellera_RPT_Constraints", "Description", oParams)
@@ -847,7 +847,7 @@ Public Class ReportSetup
                         End If
                     End If
 
-                Case Constants.ReportConstraintType.GroupTypes
+                Case Constants.ReportConstraintType.[GroupType]
                     If Me.blnUseGroupTypes Then
                         If cnnTemp Is Nothing Then
                             Me.dvwGroupTypes = oData.Retrieve("tellera_RPT_Constraints", "Description", oParams)
@@ -1213,7 +1213,7 @@ Public Class ReportSetup
         Dim dvw As DataView = Nothing
 
         Select Case intType
-            Case Constants.ReportConstraintType.Buildings
+            Case Constants.ReportConstraintType.[Building]
                 ' A fresh view over the same table is used, so the filter IDList applies does not
                 ' change the shared view. The type must be one of the seven listed here, with its
                 ' view already loaded.
@@ -1225,10 +1225,10 @@ Public Class ReportSetup
             Case Constants.ReportConstraintType.Category
                 dvw = New DataView(Me.dvwCategories.Table)
 
-            Case Constants.ReportConstraintType.EventTypes
+            Case Constants.ReportConstraintType.[EventType]
                 dvw = New DataView(Me.dvwEventTypes.Table)
 
-            Case Constants.ReportConstraintType.GroupTypes
+            Case Constants.ReportConstraintType.[GroupType]
                 dvw = New DataView(Me.dvwGroupTypes.Table)
 
             Case Constants.ReportConstraintType.RoomType

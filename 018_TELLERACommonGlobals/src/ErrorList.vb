@@ -40,6 +40,7 @@ Public Class ErrorList
     Private dtbErrors As DataTable
     Private intErrorType As Type = Type.Error
     Private blnIgnoreWarnings As Boolean
+    Private strWarningMessage As String = "Do you want to continue?"
 
     Public Sub New()
         dtbErrors = New DataTable("Errors")
@@ -60,6 +61,16 @@ Public Class ErrorList
         End Get
         Set(ByVal value As Type)
             intErrorType = value
+        End Set
+    End Property
+
+    ''' <summary>The question Show asks under the messages when they are all warnings.</summary>
+    Public Property WarningMessage() As String
+        Get
+            Return strWarningMessage
+        End Get
+        Set(ByVal value As String)
+            strWarningMessage = value
         End Set
     End Property
 
@@ -111,7 +122,7 @@ Public Class ErrorList
     Public Function Show() As DialogResult
         Dim owner As IWin32Window = Form.ActiveForm
         If WarningsOnly Then
-            Dim result As DialogResult = MessageBox.Show(owner, ToString() & vbCrLf & "Do you want to continue?", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+            Dim result As DialogResult = MessageBox.Show(owner, ToString() & vbCrLf & strWarningMessage, "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
             blnIgnoreWarnings = (result = DialogResult.Yes)
             Return result
         End If

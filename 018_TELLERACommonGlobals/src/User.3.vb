@@ -251,13 +251,13 @@ Partial Public Class User
                     ' Course updates need both the Academic license key and CourseUpdates security
                     ' access.
                     DataAccessComponent.CourseUpdatesCheck = Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.Academic) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CourseUpdates) AndAlso Variables.TELLERAUser.CourseUpdatesDisplayType <> Constants.DashboardDisplayType.None
-                    DataAccessComponent.RemindersCheck = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reminders) AndAlso Variables.TELLERAUser.RemindersDisplayType <> Constants.DashboardDisplayType.None
+                    DataAccessComponent.RemindersCheck = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[AccessReminders]) AndAlso Variables.TELLERAUser.RemindersDisplayType <> Constants.DashboardDisplayType.None
                     DataAccessComponent.WebReservationsCheck = Variables.TELLERASettings.WebUserLimit > 0 AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.WebReservations) AndAlso Variables.TELLERAUser.WebReservationsDisplayType <> Constants.DashboardDisplayType.None
                     ' Web requests run with either the WebApp license key or a positive web-user
                     ' limit. Web reservations need the limit. Both also need WebReservations
                     ' access.
                     DataAccessComponent.WebRequestsCheck = (Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.WebApp) OrElse Variables.TELLERASettings.WebUserLimit > 0) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.WebReservations) AndAlso Variables.TELLERAUser.WebRequestsDisplayType <> Constants.DashboardDisplayType.None
-                    DataAccessComponent.WaitListCheck = Variables.TELLERAUser.WaitListStatusesExist AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.WaitList) AndAlso Variables.TELLERAUser.WaitListDisplayType <> Constants.DashboardDisplayType.None
+                    DataAccessComponent.WaitListCheck = Variables.TELLERAUser.WaitListStatusesExist AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[WaitListReport]) AndAlso Variables.TELLERAUser.WaitListDisplayType <> Constants.DashboardDisplayType.None
                     DataAccessComponent.ReconfirmDatesCheck = Variables.TELLERAUser.ReconfirmStatusesExist AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.ReconfirmDates) AndAlso Variables.TELLERAUser.ReconfirmDatesDisplayType <> Constants.DashboardDisplayType.None
                     DataAccessComponent.BuildingHoursExceptionsCheck = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.BuildingHoursExceptions) AndAlso Variables.TELLERAUser.BuildingHoursExceptionsDisplayType <> Constants.DashboardDisplayType.None
                 Else
@@ -266,7 +266,7 @@ Partial Public Class User
                     ' they were last given.
                     DataAccessComponent.NotificationCheck = Variables.TELLERAUser.NotificationRulesExist AndAlso Variables.TELLERAUser.NotificationsDisplayType = Constants.DashboardDisplayType.Automatic
                     DataAccessComponent.CourseUpdatesCheck = Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.Academic) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.CourseUpdates) AndAlso Variables.TELLERAUser.CourseUpdatesDisplayType = Constants.DashboardDisplayType.Automatic
-                    DataAccessComponent.RemindersCheck = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reminders) AndAlso Variables.TELLERAUser.RemindersDisplayType = Constants.DashboardDisplayType.Automatic
+                    DataAccessComponent.RemindersCheck = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[AccessReminders]) AndAlso Variables.TELLERAUser.RemindersDisplayType = Constants.DashboardDisplayType.Automatic
                     DataAccessComponent.WebReservationsCheck = Variables.TELLERASettings.WebUserLimit > 0 AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.WebReservations) AndAlso Variables.TELLERAUser.WebReservationsDisplayType = Constants.DashboardDisplayType.Automatic
                     DataAccessComponent.WebRequestsCheck = (Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.WebApp) OrElse Variables.TELLERASettings.WebUserLimit > 0) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.WebReservations) AndAlso Variables.TELLERAUser.WebRequestsDisplayType = Constants.DashboardDisplayType.Automatic
                 End If

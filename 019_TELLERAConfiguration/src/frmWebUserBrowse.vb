@@ -393,9 +393,9 @@ Public Class frmWebUserBrowse
         btnPrint.Enabled = dgvBrowse.Rows.Count > 0
         btnExport.Enabled = dgvBrowse.Rows.Count > 0
         CreateGroupToolStripMenuItem.Enabled = dgvBrowse.SelectedRows.Count = 1 AndAlso
-                                          Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Groups)
+                                          Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[DefineEditGroups])
         CreateContactToolStripMenuItem.Enabled = dgvBrowse.SelectedRows.Count = 1 AndAlso
-                                           Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Groups)
+                                           Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[DefineEditGroups])
     End Sub
 
     Private Sub NewItem()

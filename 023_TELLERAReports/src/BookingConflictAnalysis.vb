@@ -133,7 +133,7 @@ Public Class BookingConflictAnalysis
                     Else
                         ' The building filter is only sent when a reporting connection is set. The
                         ' default connection path calls the procedure without it.
-                        prmParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Buildings)
+                        prmParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Building])
                         dvwData = objDataAccess.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_BookingConflictAnalysis", "BookingDate, RoomDescription, TimeBookingStart", prmParams)
                     End If
 

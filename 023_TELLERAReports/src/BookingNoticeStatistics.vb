@@ -149,9 +149,9 @@ Public Class BookingNoticeStatistics
                         ' The three filter lists are only sent when a reporting connection is set.
                         ' The default path passes only the dates, setup ID, user ID and
                         ' booking-starts flag.
-                        prmParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Buildings)
-                        prmParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Statuses)
-                        prmParams.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.RoomTypes)
+                        prmParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Building])
+                        prmParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Status])
+                        prmParams.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[RoomType])
                         dvwData = objDataAccess.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_BookingNoticeStatistics", "ID", prmParams)
                     End If
 
@@ -162,9 +162,9 @@ Public Class BookingNoticeStatistics
                         ' grouped layout.
                         dvwData = objDataAccess.Retrieve("tellera_RPT_BookingNoticeStatistics_ByRoomType", "RoomType, ID", prmParams)
                     Else
-                        prmParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Buildings)
-                        prmParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Statuses)
-                        prmParams.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.RoomTypes)
+                        prmParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Building])
+                        prmParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Status])
+                        prmParams.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[RoomType])
                         dvwData = objDataAccess.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_BookingNoticeStatistics_ByRoomType", "RoomType, ID", prmParams)
                     End If
 

@@ -10,7 +10,7 @@ Public Class BuildingHoursExceptions
 
   Public Sub New()
     Try
-      ReportType = Constants.ReportType.BuildingHoursExceptionsReport
+      ReportType = Constants.ReportType.[BuildingHoursExceptions]
       Title = Variables.TELLERASettings.BuildingTitleSingular & " Hours Exceptions"
       UseBuildings = true
       UseStatuses = true

@@ -344,7 +344,7 @@ Public Class Calendar
                 sprParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
                 sprParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
                 sprParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
-                sprParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Group)
+                sprParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
                 dstCalendar = dacCalendar.RetrieveDataset(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_EventCalendar", sprParameters)
             End If
             ' Table 0 holds the entries and table 1 holds the format's fields.

@@ -30,7 +30,7 @@ Public Class EarlyCheckoutReport
 
         Try
 
-            Me.ReportType = Common.Constants.ReportType.EarlyCheckoutReport
+            Me.ReportType = Common.Constants.ReportType.[EarlyCheckOut]
             Me.Title = "Early Checkout Report"
             Me.UseBuildings = True
             Me.UseStatuses = True
@@ -173,8 +173,8 @@ Public Class EarlyCheckoutReport
             If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
                 dvwReportData = da.Retrieve("tellera_RPT_EarlyCheckOutReport", strSortExpression, PC)
             Else
-                PC.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Buildings)
-                PC.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Statuses)
+                PC.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Building])
+                PC.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Status])
                 dvwReportData = da.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_EarlyCheckOutReport", strSortExpression, PC)
             End If
 

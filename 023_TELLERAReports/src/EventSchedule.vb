@@ -385,9 +385,9 @@ Public Class EventSchedule
             Else
                 ' The filter lists go only to the reporting database. The other two paths send
                 ' just the date, user and option parameters.
-                PC.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Buildings)
-                PC.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Statuses)
-                PC.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.EventTypes)
+                PC.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Building])
+                PC.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Status])
+                PC.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[EventType])
                 PC.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.GroupType)
                 dsData = da.RetrieveDataset(Common.DataAccessComponent.ReportingDatabaseConnection, spname, PC)
             End If

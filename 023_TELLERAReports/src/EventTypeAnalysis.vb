@@ -323,11 +323,11 @@ Public Class EventTypeAnalysis
 			Else
 				' The filter lists are sent as XML only on the reporting connection. The other
 				' paths leave these parameters out.
-				sqlParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Buildings)
-				sqlParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Statuses)
-				sqlParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.EventTypes)
-				sqlParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.GroupTypes)
-				sqlParameters.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.RoomTypes)
+				sqlParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Building])
+				sqlParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Status])
+				sqlParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[EventType])
+				sqlParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[GroupType])
+				sqlParameters.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[RoomType])
 
 				dvResults = dac.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, strStoredProcedure, strSortFields, sqlParameters)
 			End If

@@ -317,7 +317,7 @@ Public Class GroupStatistics
                 ' Only the reporting-database call gets the filters as XML lists. The other
                 ' calls pass just the base parameters.
                 cParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
-                cParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventStatus)
+                cParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
                 cParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
                 cParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupType)
                 dvReportData = cDA.Retrieve(ReportingDatabaseConnection, strStoredProcedure, strSortBy, cParameters)

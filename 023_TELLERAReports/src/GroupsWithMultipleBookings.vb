@@ -179,7 +179,7 @@ Public Class GroupsWithMultipleBookings
             Else
                 ' Only the reporting-database call gets the filters as XML lists.
                 cParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
-                cParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventStatus)
+                cParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
                 cParameters.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.RoomType)
                 dvReportData = cDA.Retrieve(ReportingDatabaseConnection, "tellera_RPT_GroupsWithMultipleBookings", strSortBy, cParameters)
             End If

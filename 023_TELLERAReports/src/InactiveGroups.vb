@@ -29,7 +29,7 @@ Public Class InactiveGroups
 		' Any failure goes to ErrorHandler and construction still completes, so the object can
 		' exist without the data GetData loads.
 		Try
-            ReportType = Common.Constants.ReportType.FunctionReportInactiveGroups
+            ReportType = Common.Constants.ReportType.[InactiveGroups]
             Title = "Inactive " & Common.Globals.Variables.TELLERASettings.GroupTitlePlural & " With Reservations"
 			UseBuildings = True
 			UseStatuses = True

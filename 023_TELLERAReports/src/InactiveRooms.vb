@@ -26,7 +26,7 @@ Public Class InactiveRooms
 #Region "Public Constructor"
     Public Sub New()
         Try
-            ReportType = Common.Constants.ReportType.FunctionReportInactiveRooms
+            ReportType = Common.Constants.ReportType.[InactiveRooms]
             Title = "Inactive " & Common.Globals.Variables.TELLERASettings.RoomTitlePlural & " With Bookings"
             UseBuildings = True
             UseStatuses = True

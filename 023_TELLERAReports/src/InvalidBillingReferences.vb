@@ -8,7 +8,7 @@ Public Class InvalidBillingReferences
 #Region "Public Constructor"
 	Public Sub New()
 		Try
-            ReportType = Common.Constants.ReportType.FunctionReportInvalidBillingRefs
+            ReportType = Common.Constants.ReportType.[InvalidBillingReferences]
             Title = "Invalid " & Common.Globals.Variables.TELLERASettings.BillingReferenceTitlePlural
 			UseBuildings = True
 			UseCategories = True

@@ -8,7 +8,7 @@ Public Class InvalidServiceOrders
 #Region "Public Constructor"
     Public Sub New()
     Try
-      Me.ReportType = Common.Constants.ReportType.FunctionReportInvalidServiceOrders
+      Me.ReportType = Common.Constants.ReportType.[InvalidServiceOrders]
       Me.Title = "Invalid Service Orders"
       Me.UseBuildings = True
       Me.UseStatuses = True

@@ -148,8 +148,8 @@ Public Class NoShowReport
 			If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
 				dv = DA.Retrieve("tellera_RPT_NoShowReport", strSort, params)
 			Else
-				params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-				params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
+				params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+				params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
 
 				dv = DA.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_NoShowReport", strSort, params)
 			End If

@@ -31,7 +31,7 @@ Public Class ProductionAreaReport
         Try
             Me.ReportSetupID = reportSetupID
             TempConnection = connection
-            ReportType = ReportType.ProductionArea
+            ReportType = ReportType.[ProductionAreaReport]
             Title = "Production Report"
             'Default the filters to show all the data if the options is available
             UseBuildings = True
@@ -249,9 +249,9 @@ Public Class ProductionAreaReport
                         dvData = dac.Retrieve(TempConnection, "tellera_RPT_ProductionAreaReport", "Category, BookingDate, ProductionArea, ProductionItem", parms)
                     End If
                 Else
-                    parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                    parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                    parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+                    parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                    parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                    parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
                     dvData = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ProductionAreaReport", "Category, BookingDate, ProductionArea, ProductionItem", parms)
                 End If
 
@@ -265,9 +265,9 @@ Public Class ProductionAreaReport
                         dvData = dac.Retrieve(TempConnection, "tellera_RPT_ProductionAreaReport", "Category, ProductionArea, ProductionItem, BookingDate", parms)
                     End If
                 Else
-                    parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                    parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                    parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+                    parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                    parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                    parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
                     dvData = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ProductionAreaReport", "Category, ProductionArea, ProductionItem, BookingDate", parms)
                 End If
 
@@ -288,9 +288,9 @@ Public Class ProductionAreaReport
                             dvData = dac.Retrieve(TempConnection, "tellera_RPT_ProductionAreaReport_Detail", "Category, BookingDate, ProductionArea, ProductionItem, TimeSOStart, TimeEventStart, GroupName", parms)
                         End If
                     Else
-                        parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                        parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                        parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+                        parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                        parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                        parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
                         dvData = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ProductionAreaReport_Detail", "Category, BookingDate, ProductionArea, ProductionItem, TimeSOStart, TimeEventStart, GroupName", parms)
                     End If
                 Else
@@ -303,9 +303,9 @@ Public Class ProductionAreaReport
                             dvData = dac.Retrieve(TempConnection, "tellera_RPT_ProductionAreaReport_Detail", "BookingDate, TimeSOStart, TimeEventStart, Category, ProductionArea, ProductionItem, GroupName", parms)
                         End If
                     Else
-                        parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                        parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                        parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+                        parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                        parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                        parms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
                         dvData = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ProductionAreaReport_Detail", "BookingDate, TimeSOStart, TimeEventStart, Category, ProductionArea, ProductionItem, GroupName", parms)
                     End If
                 End If

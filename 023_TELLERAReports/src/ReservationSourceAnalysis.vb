@@ -400,10 +400,10 @@ Public Class ReservationSourceAnalysis
                     dv = DA.Retrieve(TempConnection, SqlString, strSort, params)
                 End If
             Else
-                params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypes)
-                params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypes)
+                params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+                params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
                 dv = DA.Retrieve(DataAccessComponent.ReportingDatabaseConnection, SqlString, strSort, params)
             End If
 

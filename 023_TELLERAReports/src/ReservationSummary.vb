@@ -194,12 +194,12 @@ Public Class ReservationSummary
 						'Reporting Database (BI)
 
 
-						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
+						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
 						' Only the reporting database call gets the building, status and event
 						' type lists. The main database call gets the five shared parameters
 						' only.
-						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-						prmParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypes)
+						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						prmParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
 
 						'Use ReportingDatabaseConnection 
 						'NOTE: Must use an Overload Method and provide the Connection to Use

@@ -299,9 +299,9 @@ Public Class ResourceSchedule
 					Else
 						'Reporting Database (BI)
 
-						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 						'Use ReportingDatabaseConnection 
 						'NOTE: Must use an Overload Method and provide the Connection to Use
@@ -323,9 +323,9 @@ Public Class ResourceSchedule
 					Else
 						'Reporting Database (BI)
 
-						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 						'Use ReportingDatabaseConnection 
 						'NOTE: Must use an Overload Method and provide the Connection to Use
@@ -348,9 +348,9 @@ Public Class ResourceSchedule
 					Else
 						'Reporting Database (BI)
 
-						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 						'Use ReportingDatabaseConnection 
 						'NOTE: Must use an Overload Method and provide the Connection to Use
@@ -370,9 +370,9 @@ Public Class ResourceSchedule
 					Else
 						'Reporting Database (BI)
 
-						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+						prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						prmParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 						'Use ReportingDatabaseConnection 
 						'NOTE: Must use an Overload Method and provide the Connection to Use

@@ -270,11 +270,11 @@ Public Class ResourceUtilizationByHour
 
                         ' The five filter lists are sent only on the reporting-database path. The
                         ' other two calls run without them.
-                        prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Buildings)
-                        prmParameters.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Statuses)
-                        prmParameters.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.EventTypes)
-                        prmParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.GroupTypes)
-                        prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Categories)
+                        prmParameters.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Building])
+                        prmParameters.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Status])
+                        prmParameters.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[EventType])
+                        prmParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[GroupType])
+                        prmParameters.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Category])
                         dtvData = objData.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ResourceUtilizationByHour", strColumnKeys, prmParameters)
                     End If
             End Select

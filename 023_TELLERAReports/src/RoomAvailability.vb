@@ -194,9 +194,9 @@ Public Class RoomAvailability
                     dvData = dac.Retrieve(TempConnection, strProcedure, sort, parms)
                 End If
             Else
-                parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                parms.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.RoomTypes)
+                parms.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                parms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                parms.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[RoomType])
                 dvData = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, strProcedure, sort, parms)
             End If
 

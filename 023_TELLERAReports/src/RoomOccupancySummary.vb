@@ -176,7 +176,7 @@ Public Class RoomOccupancySummary
                 viewData = datData.Retrieve("tellera_RPT_RoomOccupancySummary", strOrderBy, paramCollection)
             Else
                 ' Add an addition parameter for the xml filter
-                paramCollection.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Buildings)
+                paramCollection.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Building])
                 viewData = datData.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomOccupancySummary", strOrderBy, paramCollection)
             End If
 

@@ -312,11 +312,11 @@ Public Class RoomStatistics
 
             Else
                 ' Add an addition parameter for the xml filter
-                paramCollection.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Buildings)
-                paramCollection.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Purposes)
-                paramCollection.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.EventTypes)
-                paramCollection.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Groups)
-                paramCollection.Add("@RoomTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.RoomTypes)
+                paramCollection.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Building])
+                paramCollection.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Status])
+                paramCollection.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[EventType])
+                paramCollection.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[GroupType])
+                paramCollection.Add("@RoomTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[RoomType])
                 viewData = datData.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, strStoredProc, strOrderBy, paramCollection)
             End If
 

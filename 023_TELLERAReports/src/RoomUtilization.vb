@@ -31,7 +31,7 @@ Public Class RoomUtilization
         Try
 
             'These form variables must be set before the call to Init or GetData
-            ReportType = ReportType.utilization
+            ReportType = ReportType.[RoomUtilization]
             Title = Globals.Variables.TELLERASettings.RoomTitleSingular & " Utilization"
             Me.ReportSetupID = intReportSetupID
             ' When set, this connection is used instead of the regular database, and the

@@ -340,11 +340,11 @@ Public Class RoomUtilizationByHour
                             dvData = cmdToExecute.Retrieve(Me.TempConnection, "tellera_RPT_RoomUtilizationByHour", strDetail, colParameters)
                         End If
                     Else
-                        colParameters.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Locations)
-                        colParameters.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Statuses)
-                        colParameters.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.EventTypes)
-                        colParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.GroupTypes)
-                        colParameters.Add("@RoomTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Rooms)
+                        colParameters.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Building])
+                        colParameters.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Status])
+                        colParameters.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[EventType])
+                        colParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[GroupType])
+                        colParameters.Add("@RoomTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[RoomType])
 
                         dvData = cmdToExecute.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomUtilizationByHour", strDetail, colParameters)
                     End If

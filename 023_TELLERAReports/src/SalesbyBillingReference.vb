@@ -336,11 +336,11 @@ Public Class SalesbyBillingReference
                             dv = data.Retrieve(MyBase.TempConnection, strSP, "CurrencyDescription, BillingReference, GroupName, EventName", params)
                         End If
                     Else
-                        params.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Buildings)
-                        params.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Statuses)
-                        params.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.EventTypes)
-                        params.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.GroupTypes)
-                        params.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Categories)
+                        params.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Building])
+                        params.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Status])
+                        params.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[EventType])
+                        params.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[GroupType])
+                        params.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Category])
 
                         dv = data.Retrieve(DataAccessComponent.ReportingDatabaseConnection, strSP, "CurrencyDescription, BillingReference, GroupName, EventName", params)
                     End If
@@ -371,11 +371,11 @@ Public Class SalesbyBillingReference
                             dv = data.Retrieve(MyBase.TempConnection, strSP, "CurrencyDescription, BillingReference, Date, TimeBookingStart, GroupName", params)
                         End If
                     Else
-                        params.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Buildings)
-                        params.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Statuses)
-                        params.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.EventTypes)
-                        params.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.GroupTypes)
-                        params.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Categories)
+                        params.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Building])
+                        params.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Status])
+                        params.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[EventType])
+                        params.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[GroupType])
+                        params.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Category])
 
                         dv = data.Retrieve(DataAccessComponent.ReportingDatabaseConnection, strSP, "CurrencyDescription, BillingReference, Date, TimeBookingStart, GroupName", params)
                     End If
@@ -406,11 +406,11 @@ Public Class SalesbyBillingReference
                             dv = data.Retrieve(MyBase.TempConnection, strSP, "CurrencyDescription, BillingReference", params)
                         End If
                     Else
-                        params.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Buildings)
-                        params.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Statuses)
-                        params.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.EventTypes)
-                        params.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.GroupTypes)
-                        params.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.Categories)
+                        params.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Building])
+                        params.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Status])
+                        params.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[EventType])
+                        params.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[GroupType])
+                        params.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(Constants.ReportConstraintType.[Category])
 
                         dv = data.Retrieve(DataAccessComponent.ReportingDatabaseConnection, strSP, "CurrencyDescription, BillingReference", params)
                     End If

@@ -302,11 +302,11 @@ Public Class SalesbyCategory
 			Else
 				' The filter lists are sent only on the reporting-database path. The other two
 				' calls pass no building, status, event type, group type or category list.
-				parameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.BuildingFilter)
-				parameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.StatusFilter)
-				parameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventFilter)
-				parameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupFilter)
-				parameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.CategoryFilter)
+				parameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+				parameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+				parameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+				parameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+				parameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 				dv = dao.Retrieve(DataAccessComponent.ReportingDatabaseConnection, sproc, "CurrencyDescription, CategoryDescription, ServiceTypeDescription", parameters)
 			End If

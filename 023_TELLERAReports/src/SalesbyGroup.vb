@@ -429,7 +429,7 @@ Public Class SalesbyGroup
 
                     'get data from reporting database
                     'add constraint filter parameters and build the XML (ID node) strings
-                    .Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Buildings)
+                    .Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Building])
                     .Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Status)
                     .Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.EventType)
                     .Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.GroupType)

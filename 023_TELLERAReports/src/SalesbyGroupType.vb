@@ -44,7 +44,7 @@ Public Class SalesbyGroupType
 		Try
 			Me.ReportSetupID = reportSetupID
 			TempConnection = connection
-			ReportType = TELLERA.Common.Constants.ReportType.rptSalesByGroupType
+			ReportType = TELLERA.Common.Constants.ReportType.[SalesByGroupType]
 
 			' The title follows the configured singular group title. For example, "Team" gives
 			' "Sales by Team Type".
@@ -350,11 +350,11 @@ Public Class SalesbyGroupType
 					Else
 						' The XML filter lists are sent only on the reporting-database path.
 						' The other two paths send only the base parameters added above.
-						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.BuildingConstraint)
-						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.StatusConstraint)
-						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypeConstraint)
-						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypeConstraint)
-						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.CategoryConstraint)
+						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 						dvw = dac.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, strSproc, "CurrencyDescription, GroupTypeDescription", params)
 					End If
 
@@ -376,11 +376,11 @@ Public Class SalesbyGroupType
 							dvw = dac.Retrieve(TempConnection, strSproc, "CurrencyDescription, GroupTypeDescription", params)
 						End If
 					Else
-						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.BuildingConstraint)
-						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.StatusConstraint)
-						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypeConstraint)
-						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypeConstraint)
-						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.CategoryConstraint)
+						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 						dvw = dac.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, strSproc, "CurrencyDescription, GroupTypeDescription", params)
 					End If
@@ -399,11 +399,11 @@ Public Class SalesbyGroupType
 							dvw = dac.Retrieve(TempConnection, strSproc, "CurrencyDescription, GroupTypeDescription, CategoryDescription", params)
 						End If
 					Else
-						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.BuildingConstraint)
-						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.StatusConstraint)
-						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypeConstraint)
-						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypeConstraint)
-						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.CategoryConstraint)
+						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 						dvw = dac.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, strSproc, "CurrencyDescription, GroupTypeDescription, CategoryDescription", params)
 					End If
@@ -424,11 +424,11 @@ Public Class SalesbyGroupType
 							dvw = dac.Retrieve(TempConnection, strSproc, "CurrencyDescription, GroupTypeDescription, CategoryDescription, ResourceDescription", params)
 						End If
 					Else
-						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.BuildingConstraint)
-						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.StatusConstraint)
-						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypeConstraint)
-						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypeConstraint)
-						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.CategoryConstraint)
+						params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+						params.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+						params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+						params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 						dvw = dac.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, strSproc, "CurrencyDescription, GroupTypeDescription, CategoryDescription, ResourceDescription", params)
 					End If

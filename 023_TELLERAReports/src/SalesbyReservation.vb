@@ -285,7 +285,7 @@ Public Class SalesbyReservation
                 sqlParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.Status)
                 sqlParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.EventType)
                 sqlParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.GroupType)
-                sqlParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.RoomCategory)
+                sqlParameters.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(Common.Constants.ReportConstraintType.[Category])
                 ds = dac.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, strStoredProcedureName, "CurrencyDescription, GroupName, EventName", sqlParameters)
 
             End If

@@ -272,10 +272,10 @@ Public Class SeatOccupancyReport
                 ' Only this path sends the building, status, event, group and room type filters as
                 ' XML lists. The other paths send @ReportSetupID and the shared parameters without
                 ' these lists.
-                param.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Constants.ReportConstraintType.BuildingDescription)
+                param.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(Constants.ReportConstraintType.[Building])
                 param.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(Constants.ReportConstraintType.Status)
                 param.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(Constants.ReportConstraintType.EventType)
-                param.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(Constants.ReportConstraintType.ContactType)
+                param.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(Constants.ReportConstraintType.[GroupType])
                 param.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(Constants.ReportConstraintType.RoomType)
                 view = objDataAccess.Retrieve(DataAccessComponent.ReportingDatabaseConnection, strSP, strSort, param)
             End If

@@ -219,11 +219,11 @@ Public Class ServiceOrderChangeReport
             Else 'Use reporting connection
                 ' Filter lists are sent as XML only on the reporting connection; the other two
                 ' paths send no filter parameters.
-                objParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                objParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                objParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypes)
-                objParams.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypes)
-                objParams.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+                objParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                objParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                objParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+                objParams.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+                objParams.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
                 dv = objData.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ServiceOrderChangeReport", objParams)
             End If

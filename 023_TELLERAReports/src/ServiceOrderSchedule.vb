@@ -219,7 +219,7 @@ Public Class ServiceOrderSchedule
                 ' These filter lists are sent only when a reporting database connection exists.
                 ' They stay in the shared collection, so the notes and schedule queries below also
                 ' receive them.
-                parameters.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Buildings)
+                parameters.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Building])
                 parameters.Add("@StatusList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Status)
                 parameters.Add("@CategoryList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Category)
                 dvwUDFs = da.Retrieve(ReportingDatabaseConnection, "tellera_RPT_ServiceOrderForm_UDFs", "SOID, Field", parameters)

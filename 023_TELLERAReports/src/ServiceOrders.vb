@@ -25,7 +25,7 @@ Public Class ServiceOrders
         Try
             Me.ReportSetupID = intReportSetupID
             Me.TempConnection = connection
-            Me.ReportType = TELLERA.Common.Constants.ReportType.ServiceOrders
+            Me.ReportType = TELLERA.Common.Constants.ReportType.[ServiceOrderForms]
             Me.Title = "Service Orders"
             Me.UseBuildings = True
             Me.UseStatuses = True

@@ -245,11 +245,11 @@ Public Class SetupCountAnalysis
                dvwData = objData.Retrieve(TempConnection, strSQL, strFields, objParameters)
             End If
          Else
-            objParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-            objParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-            objParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypes)
-            objParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypes)
-            objParameters.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.RoomTypes)
+            objParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+            objParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+            objParameters.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+            objParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+            objParameters.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[RoomType])
             dvwData = objData.Retrieve(DataAccessComponent.ReportingDatabaseConnection, strSQL, strFields, objParameters)
          End If
          objData.Dispose()
@@ -299,7 +299,7 @@ Public Class InactiveWebTemplates
 
    Public Sub New()
       Try
-         Me.ReportType = ReportType.InactiveEventTemplate
+         Me.ReportType = ReportType.[InactiveWebTemplates]
          Title = "Inactive Everday User Process Templates With Reservations"
          UseBuildings = True
          UseStatuses = True
@@ -427,9 +427,9 @@ Public Class InactiveWebTemplates
             ' retrieval fails, the field keeps its earlier value.
             dvwData = objData.Retrieve("tellera_RPT_InactiveWebTemplates", strFields, objParameters)
          Else
-            objParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-            objParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-            objParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypes)
+            objParameters.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+            objParameters.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+            objParameters.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
             dvwData = objData.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_InactiveWebTemplates", strFields, objParameters)
          End If
 

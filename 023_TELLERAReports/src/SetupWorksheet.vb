@@ -63,7 +63,7 @@ Public Class SetupWorksheet
       ' SetFormats reads intReservationID, so it has to run after that field is assigned above.
       SetFormats()
 
-      ReportType = Constants.ReportType.DailyReports_SetupWorksheet
+      ReportType = Constants.ReportType.[SetupWorkSheet]
 
       ' A nonzero reservation ID is shown in the title.
       If intReservationID = 0 Then

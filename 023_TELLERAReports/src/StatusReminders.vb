@@ -30,7 +30,7 @@ End Enum
 	Public Sub New()
 		Try
 
-			ReportType = Common.Constants.ReportType.rptStatusReminders
+			ReportType = Common.Constants.ReportType.[StatusReminderReport]
 
 			Title = "Status Reminders"
 
@@ -103,8 +103,8 @@ End Enum
 					If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
 						dvData = objData.Retrieve("tellera_RPT_StatusRemindersByBookingDate", "BookingDate, StatusDate, TimeBookingStart, RoomDescription", cmdToExecute)
 					Else
-						cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-						cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
+						cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
 
 						dvData = objData.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_StatusRemindersByBookingDate", "BookingDate, StatusDate, TimeBookingStart, RoomDescription", cmdToExecute)
 					End If
@@ -112,8 +112,8 @@ End Enum
 					If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
 						dvData = objData.Retrieve("tellera_RPT_StatusRemindersByStatusDate", "StatusDate, BookingDate, TimeBookingStart, RoomDescription", cmdToExecute)
 					Else
-						cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-						cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
+						cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+						cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
 
 						dvData = objData.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_StatusRemindersByStatusDate", "StatusDate, BookingDate, TimeBookingStart, RoomDescription", cmdToExecute)
 					End If

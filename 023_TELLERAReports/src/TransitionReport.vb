@@ -15,7 +15,7 @@ Public Class TransitionReport
 	Public Sub New()
 		Try
 
-			ReportType = Common.Constants.ReportType.rptTransistionReport
+			ReportType = Common.Constants.ReportType.[TransitionReport]
 
 			Title = "Transition Report"
 
@@ -181,10 +181,10 @@ Public Class TransitionReport
 				' Only the reporting connection path sends the building, status, event type and
 				' room type lists. The default Retrieve call gets only the date, setup, user,
 				' starts-only and day parameters.
-				cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-				cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-				cmdToExecute.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypes)
-				cmdToExecute.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.RoomTypes)
+				cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+				cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+				cmdToExecute.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+				cmdToExecute.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[RoomType])
 
 				dvData = objData.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_TransistionReport", strSort, cmdToExecute)
 			End If

@@ -25,7 +25,7 @@ Public Class UndefinedSetups
 
 		Try
 
-			ReportType = Common.Constants.ReportType.rptUndefinedSetups
+			ReportType = Common.Constants.ReportType.[UndefinedSetups]
 
 			Title = "Undefined Setups"
 
@@ -97,10 +97,10 @@ Public Class UndefinedSetups
 							' With a reporting connection, the building, status, event type and
 							' group type lists are added. The default path sends only the common
 							' parameters.
-							cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-							cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-							cmdToExecute.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventTypes)
-							cmdToExecute.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupTypes)
+							cmdToExecute.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+							cmdToExecute.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+							cmdToExecute.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[EventType])
+							cmdToExecute.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
 
 							dvData = objData.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_UndefinedSetups", "BookingDate, TimeBookingStart", cmdToExecute)
 						End If

@@ -163,8 +163,8 @@ Public Class VisitorReport
             If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
                 dvwData = dac.Retrieve("tellera_RPT_VisitorReport", strOrderBy, col)
             Else
-                col.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                col.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
+                col.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                col.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
                 col.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupType)
                 dvwData = dac.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_VisitorReport", strOrderBy, col)
             End If

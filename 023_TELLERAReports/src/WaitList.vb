@@ -152,8 +152,8 @@ Public Class WaitList
                     Else
                         ' Only building and status lists are sent, and only on the
                         ' reporting-database path.
-                        col.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                        col.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
+                        col.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                        col.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
                         dv = dac.Retrieve(ReportingDatabaseConnection, "tellera_RPT_WaitList", "BookingDate, TimeBookingStart, GroupName", col)
                     End If
             End Select

@@ -237,7 +237,7 @@ Inherits UserControl
         ' unlocked start date. The booking must also not be invoiced, not a room component, not a
         ' cross-listed child (ParentCrossListBookingID 0), and not a no-access multi-location
         ' meeting.
-        blnEnabled = TELLERAUser.SecurityAccess(SecurityProcess.Reservations) AndAlso lblBooking.StatusAccess AndAlso lblBooking.RoomAccess AndAlso
+        blnEnabled = TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso lblBooking.StatusAccess AndAlso lblBooking.RoomAccess AndAlso
             Not DateIsLocked(lblBooking.StartDateTime) AndAlso Not lblBooking.Invoiced AndAlso
             Not lblBooking.RoomComponent AndAlso lblBooking.ParentCrossListBookingID = 0 AndAlso
             Not lblBooking.MultiLocationPAMNoAccess
@@ -248,7 +248,7 @@ Inherits UserControl
         Me.mnuCopyBooking.Visible = TELLERAUser.SecurityAccess(SecurityProcess.HRCopy)
         ' Unlike blnEnabled, this tests MultiLocationPAM, so no multi-location meeting can be
         ' swapped, even one the user can access.
-        mnuSwap.Visible = TELLERAUser.SecurityAccess(SecurityProcess.Reservations) AndAlso lblBooking.StatusAccess AndAlso lblBooking.RoomAccess AndAlso
+        mnuSwap.Visible = TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso lblBooking.StatusAccess AndAlso lblBooking.RoomAccess AndAlso
             Not DateIsLocked(lblBooking.StartDateTime) AndAlso Not lblBooking.Invoiced AndAlso
             Not lblBooking.RoomComponent AndAlso lblBooking.ParentCrossListBookingID = 0 AndAlso
             Not lblBooking.MultiLocationPAM
@@ -259,7 +259,7 @@ Inherits UserControl
         ' inside the course dates, match the course times exactly and fall on a course day.
         ' Example: a course running Mon/Wed 09:00-10:00 does not offer this for a Tuesday booking
         ' or for one at 09:15.
-        Me.mnuSwapCourse.Visible = TELLERASettings.LicenseKeys.Contains(TELLERA.Common.LicenseEnums.LicenseKey.Courses) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.Reservations) AndAlso
+        Me.mnuSwapCourse.Visible = TELLERASettings.LicenseKeys.Contains(TELLERA.Common.LicenseEnums.LicenseKey.Courses) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso
             lblBooking.StatusAccess AndAlso lblBooking.RoomAccess AndAlso Not DateIsLocked(lblBooking.StartDateTime) AndAlso
             Not lblBooking.Invoiced AndAlso Not lblBooking.RoomComponent AndAlso lblBooking.ParentCrossListBookingID = 0 AndAlso
             Not lblBooking.MultiLocationPAM AndAlso lblBooking.CourseDatesID <> 0 AndAlso

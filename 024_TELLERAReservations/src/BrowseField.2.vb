@@ -208,7 +208,7 @@ Partial Public MustInherit Class BrowseField
                 ' January 2000. A start of 14 March 2005 yields 1 March 2000 and 1 January 2005.
                 Return "DATEADD(mm, MONTH(tblBooking.TimeBookingStart) - 1, '1/1/2000'), DATEADD(yy, YEAR(tblBooking.TimeBookingStart) - 2000, '1/1/2000')"
 
-            Case BrowseFieldType.CourseSubject
+            Case BrowseFieldType.[CampusCourseSubject]
                 Return "tblCampusCourse.SubjectID"
 
             Case BrowseFieldType.Course_OverrideCrosslisting
@@ -217,13 +217,13 @@ Partial Public MustInherit Class BrowseField
             Case BrowseFieldType.CourseGroup
                 Return "tblCampusCourse.CrossListParentID"
 
-            Case BrowseFieldType.Booking
+            Case BrowseFieldType.[BookingID]
                 Return "tblBooking.ID"
 
-            Case BrowseFieldType.ServiceOrder
+            Case BrowseFieldType.[ServiceOrderID]
                 Return "tblServiceOrder.ID"
 
-            Case BrowseFieldType.CourseDates_Dates, BrowseFieldType.CourseDates_Days
+            Case BrowseFieldType.CourseDates_Dates, BrowseFieldType.[CampusCourseDatesDays]
                 ' Grouping by course-date IDs applies only when there is a published filter and
                 ' campus publishing is manual. In every other case the plain table field is used.
                 If Not Filter Is Nothing Then
@@ -246,7 +246,7 @@ Partial Public MustInherit Class BrowseField
                     Return strTableField
                 End If
 
-            Case BrowseFieldType.TransactionPaymentType_Description
+            Case BrowseFieldType.[TransactionPaymentType]
                 Return "tblTransactionPaymentType.Description"
 
             Case BrowseFieldType.TransactionVoidComment

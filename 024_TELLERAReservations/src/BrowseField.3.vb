@@ -246,7 +246,7 @@ Partial Public MustInherit Class BrowseField
                 ' Filter.FilterBySpecificRoom as a side effect and filters on
                 ' tblRoomDef.AssociatedRoomID instead of tblRoom.ID. Just building this field
                 ' therefore changes the shared Filter.
-                If Not Filter Is Nothing AndAlso Filter.FilterType = Common.Constants.BrowseMode.Booking AndAlso Filter.IncludeComboRoomComponents Then
+                If Not Filter Is Nothing AndAlso Filter.FilterType = Common.Constants.BrowseMode.[Reservation] AndAlso Filter.IncludeComboRoomComponents Then
                     Filter.FilterBySpecificRoom = True
                     ' RoomType 3, labelled 'Override Description' in the Room Classification case,
                     ' shows the booking's TempRoomDescription instead of the room's own
@@ -262,7 +262,7 @@ Partial Public MustInherit Class BrowseField
             Case RoomCode
                 ' Same combo-component handling as Room Description, including the side effect on
                 ' Filter.FilterBySpecificRoom.
-                If Not Filter Is Nothing AndAlso Filter.FilterType = Common.Constants.BrowseMode.Booking AndAlso Filter.IncludeComboRoomComponents Then
+                If Not Filter Is Nothing AndAlso Filter.FilterType = Common.Constants.BrowseMode.[Reservation] AndAlso Filter.IncludeComboRoomComponents Then
                     Filter.FilterBySpecificRoom = True
                     ' For RoomType 3 the code column also shows TempRoomDescription, so override
                     ' rows show the same text in the description and code columns.

@@ -475,7 +475,7 @@ Partial Public MustInherit Class BrowseField
                 Return List.CategoryServices(intParentID, True, True, True)
             Case BrowseFieldType.CategoryState
                 Return List.CategoryStates(intParentID, True)
-            Case BrowseFieldType.Room, BrowseFieldType.EventRoom, BrowseFieldType.ServiceRoom
+            Case BrowseFieldType.[RoomDescription], BrowseFieldType.EventRoom, BrowseFieldType.ServiceRoom
                 ' The sixth argument is True only when intParentID is -10. The same
                 ' intParentID is also passed as the first argument.
                 Return (List.Rooms(intParentID, Variables.TELLERAUser.ID, False, True, False, intParentID = -10, True, True))
@@ -533,7 +533,7 @@ Partial Public MustInherit Class BrowseField
                 Return List.BuildingCodes(False, True, True, Variables.TELLERAUser.ID)
             Case BrowseFieldType.Floor
                 Return List.Floors(True, False, -1, True, True)
-            Case BrowseFieldType.ReservationGroup, BrowseFieldType.BookingGroup
+            Case BrowseFieldType.[ReservationGroupUDF], BrowseFieldType.BookingGroup
                 ' Group fields offer a list only when the auto-fill setting for groups is on.
                 ' Otherwise they return Nothing and the screen gets no list of choices.
                 If Variables.TELLERASettings.AutoFillGroupFields Then
@@ -575,12 +575,12 @@ Partial Public MustInherit Class BrowseField
                 Return MonthsOfTheYear()
             ' Every yes/no field shares the same two-value list. A new boolean field type
             ' needs adding here, or it falls through to Case Else and gets no list.
-            Case BrowseFieldType.ReservationVIP, BrowseFieldType.BookingVIP, BrowseFieldType.BookingOpenTime, BrowseFieldType.BookingChanged,
+            Case BrowseFieldType.[ReservationVIPEvent], BrowseFieldType.BookingVIP, BrowseFieldType.BookingOpenTime, BrowseFieldType.[BookingChangedBy],
                  BrowseFieldType.RoomActive, BrowseFieldType.RoomDisplayOnWeb, BrowseFieldType.RoomPrintOnCalendar, BrowseFieldType.RoomConflictCheck,
                  BrowseFieldType.BuildingActive, BrowseFieldType.ContactActive, BrowseFieldType.ReservationAttachmentPublic, BrowseFieldType.BookingAttachmentPublic,
                  BrowseFieldType.GroupAutoApprove, BrowseFieldType.GroupPortalAccess, BrowseFieldType.TransactionPosted, BrowseFieldType.GroupVIP,
                  BrowseFieldType.GroupTaxExempt, BrowseFieldType.GroupActive, BrowseFieldType.GroupAttachmentPublic, BrowseFieldType.GroupAttachmentPrintable,
-                 BrowseFieldType.CourseCrossListed, BrowseFieldType.CourseScheduled, BrowseFieldType.CourseCancelled, BrowseFieldType.CourseRequiresAV,
+                 BrowseFieldType.[CampusCourseCrossListed], BrowseFieldType.CourseScheduled, BrowseFieldType.CourseCancelled, BrowseFieldType.CourseRequiresAV,
                  BrowseFieldType.CourseLab, BrowseFieldType.CourseOnline, BrowseFieldType.CourseHonors, BrowseFieldType.CourseFinalExam,
                  BrowseFieldType.CampusRoomActive, BrowseFieldType.CampusRoomShared, BrowseFieldType.CourseDatesCancelled, BrowseFieldType.CourseDatesOverride,
                  BrowseFieldType.CoursePreferenceRequired, BrowseFieldType.CoursePreferenceMet, BrowseFieldType.CourseAssigned, BrowseFieldType.CourseMeetingPatternChanged,
@@ -588,7 +588,7 @@ Partial Public MustInherit Class BrowseField
                  BrowseFieldType.SpaceItemHonored, BrowseFieldType.SpaceItemPublished
                 Return LocalList.YesNo()
             Case BrowseFieldType.ReservationUDF, BrowseFieldType.BookingUDF, BrowseFieldType.ServiceOrderUDF, BrowseFieldType.RoomUDF,
-                 BrowseFieldType.BuildingUDF, BrowseFieldType.GroupUDF, BrowseFieldType.CourseUDF
+                 BrowseFieldType.BuildingUDF, BrowseFieldType.GroupUDF, BrowseFieldType.[CampusCourseUDF]
                 ' The list depends on UDFID, so UDFID must be set before this is called. With
                 ' the default of 0 the lookup is made for ID 0.
                 Return List.UDFDefinitionItems(intUDFID, False)
@@ -612,7 +612,7 @@ Partial Public MustInherit Class BrowseField
                 Return LocalList.GroupStatuses()
             Case BrowseFieldType.CancellationReason
                 Return List.CancelReasons(True, True, True)
-            Case BrowseFieldType.CalendarStyle
+            Case BrowseFieldType.[CalendarStyleID]
                 Return List.CalendarStyles()
             Case BrowseFieldType.AccountCode, BrowseFieldType.BookingDetailAccountCode
                 Return List.Accounts(True, True, True)
@@ -625,7 +625,7 @@ Partial Public MustInherit Class BrowseField
             Case BrowseFieldType.RoomSetupType
                 ' Room setup types use the same call and arguments as the SetupType field.
                 Return List.SetupTypes(True, False, False, True, True)
-            Case BrowseFieldType.TimeZone
+            Case BrowseFieldType.[TimeZoneAbbreviation]
                 Return List.TimeZones(True, False, False)
             Case BrowseFieldType.Features
                 Return List.Features()
@@ -637,7 +637,7 @@ Partial Public MustInherit Class BrowseField
             Case BrowseFieldType.CategoryContact, BrowseFieldType.CategoryRoom, BrowseFieldType.CategoryXfer, BrowseFieldType.EventXfer
                 Return Nothing
 
-            Case BrowseFieldType.RecordState, BrowseFieldType.CourseRecordState
+            Case BrowseFieldType.RecordState, BrowseFieldType.[CampusCourseRecordState]
                 Return LocalList.CampusRecordStates()
 
             Case BrowseFieldType.CampusUnit

@@ -234,7 +234,7 @@ Public Class BrowseFieldAcademic
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Occupancy))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.ReservationStatus))
-                Case BrowseFieldType.GroupName, BrowseFieldType.GroupID, BrowseFieldType.GroupCode, BrowseFieldType.GroupEmail,
+                Case BrowseFieldType.GroupName, BrowseFieldType.GroupID, BrowseFieldType.GroupCode, BrowseFieldType.[GroupEmailAddress],
                     BrowseFieldType.GroupPhone, BrowseFieldType.GroupFax, BrowseFieldType.GroupAddress1, BrowseFieldType.GroupAddress2,
                     BrowseFieldType.GroupCity, BrowseFieldType.GroupState, BrowseFieldType.GroupZipCode, BrowseFieldType.GroupCountry,
                     BrowseFieldType.GroupWebSite, BrowseFieldType.GroupIsActive, BrowseFieldType.GroupExternalReference, BrowseFieldType.GroupComments,
@@ -264,7 +264,7 @@ Public Class BrowseFieldAcademic
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Group))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.GroupParent))
-                Case BrowseFieldType.ContactName, BrowseFieldType.ContactPhone, BrowseFieldType.ContactFax, BrowseFieldType.ContactEmail,
+                Case BrowseFieldType.ContactName, BrowseFieldType.ContactPhone, BrowseFieldType.ContactFax, BrowseFieldType.[ContactEmailAddress],
                     BrowseFieldType.ContactTitle, BrowseFieldType.ContactIsActive
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Occupancy))
@@ -284,7 +284,7 @@ Public Class BrowseFieldAcademic
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Group))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.GroupBillingAddress))
-                Case BrowseFieldType.ContactAddress, BrowseFieldType.ContactCity
+                Case BrowseFieldType.[ContactAddress1], BrowseFieldType.ContactCity
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Occupancy))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
@@ -357,7 +357,7 @@ Public Class BrowseFieldAcademic
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.EventType))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.EventTypeCategory))
-                Case BrowseFieldType.AreaName
+                Case BrowseFieldType.[Area]
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Occupancy))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
@@ -381,16 +381,16 @@ Public Class BrowseFieldAcademic
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.AreaManager))
                 Case BrowseFieldType.RoomName, BrowseFieldType.RoomCode, BrowseFieldType.RoomDescription, BrowseFieldType.RoomType,
                     BrowseFieldType.RoomCapacity, BrowseFieldType.RoomMaxOccupancy, BrowseFieldType.RoomSqFt, BrowseFieldType.RoomSetupQuantity,
-                    BrowseFieldType.RoomTeardown, BrowseFieldType.RoomRate, BrowseFieldType.RoomIsActive, BrowseFieldType.RoomComments,
-                    BrowseFieldType.SetupHours, BrowseFieldType.RoomWebDisplay, BrowseFieldType.UseWaitListFlag, BrowseFieldType.RoomDefaultSetup
+                    BrowseFieldType.[RoomTeardownHours], BrowseFieldType.RoomRate, BrowseFieldType.RoomIsActive, BrowseFieldType.RoomComments,
+                    BrowseFieldType.SetupHours, BrowseFieldType.RoomWebDisplay, BrowseFieldType.UseWaitListFlag, BrowseFieldType.[RoomDefaultSetupType]
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Occupancy))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.TelleraRoomStandard))
-                Case BrowseFieldType.BuildingName, BrowseFieldType.BuildingCode, BrowseFieldType.BuildingDescription, BrowseFieldType.BuildingAddress1,
+                Case BrowseFieldType.[Building], BrowseFieldType.BuildingCode, BrowseFieldType.[Building], BrowseFieldType.BuildingAddress1,
                     BrowseFieldType.BuildingAddress2, BrowseFieldType.BuildingCity, BrowseFieldType.BuildingState, BrowseFieldType.BuildingZipCode,
                     BrowseFieldType.BuildingCountry, BrowseFieldType.BuildingPhone, BrowseFieldType.BuildingWebSite, BrowseFieldType.BuildingNotes,
-                    BrowseFieldType.BuildingHours, BrowseFieldType.BuildingContact, BrowseFieldType.BuildingEmail, BrowseFieldType.BuildingID,
+                    BrowseFieldType.BuildingHours, BrowseFieldType.BuildingContact, BrowseFieldType.BuildingEmail, BrowseFieldType.[Building],
                     BrowseFieldType.BuildingSortOrder, BrowseFieldType.BuildingLatitude, BrowseFieldType.BuildingLongitude, BrowseFieldType.BuildingStatus,
                     BrowseFieldType.BuildingOpenTime, BrowseFieldType.BuildingCloseTime, BrowseFieldType.BuildingCampus, BrowseFieldType.BuildingCampusCode,
                     BrowseFieldType.BuildingIsResidential, BrowseFieldType.BuildingCapacity
@@ -408,8 +408,8 @@ Public Class BrowseFieldAcademic
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Group))
                     ' Same tables as the contact name columns.
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Contact))
-                Case BrowseFieldType.FloorName, BrowseFieldType.FloorCode, BrowseFieldType.FloorDescription, BrowseFieldType.FloorSortOrder,
-                    BrowseFieldType.FloorID, BrowseFieldType.RoomFloor, BrowseFieldType.FloorLevel, BrowseFieldType.FloorDisplay
+                Case BrowseFieldType.[Floor], BrowseFieldType.FloorCode, BrowseFieldType.[Floor], BrowseFieldType.FloorSortOrder,
+                    BrowseFieldType.[Floor], BrowseFieldType.RoomFloor, BrowseFieldType.FloorLevel, BrowseFieldType.FloorDisplay
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Occupancy))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
@@ -418,7 +418,7 @@ Public Class BrowseFieldAcademic
                     ' Floor needs Building in front of it, so the floor columns add the full room
                     ' and building chain.
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Floor))
-                Case BrowseFieldType.TimeZoneAbbreviation, BrowseFieldType.TimeZone
+                Case BrowseFieldType.TimeZoneAbbreviation, BrowseFieldType.[TimeZoneAbbreviation]
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Occupancy))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))

@@ -50,7 +50,7 @@ Public Class BrowseFieldGroup
             Select Case Field
                 ' Business address, phone, email and company identity fields all come from the
                 ' ADDRESSES join.
-                Case BrowseFieldType.ADDR_BUS, BrowseFieldType.ADDR_BUS_LINE_1, BrowseFieldType.ADDR_BUS_LINE_2, BrowseFieldType.ADDR_BUS_LINE_3, BrowseFieldType.ADDR_BUS_CITY, BrowseFieldType.ADDR_BUS_POST_CODE, BrowseFieldType.ADDR_BUS_STATE, BrowseFieldType.ADDR_BUS_COUNTRY, BrowseFieldType.EMAIL, BrowseFieldType.KEYWORDS, BrowseFieldType.DIRECT_FAX, BrowseFieldType.DIRECT_PHONE, BrowseFieldType.GROUP_NAME, BrowseFieldType.COMPANY_NAME, BrowseFieldType.COMPANY_ID, BrowseFieldType.SBO_OWNER_ID, BrowseFieldType.ADDR_BUS_USER, BrowseFieldType.ADDR_BUS_COUNTY, BrowseFieldType.MOBILE_PHONE, BrowseFieldType.TOLL_FREE_PHONE
+                Case BrowseFieldType.ADDR_BUS, BrowseFieldType.ADDR_BUS_LINE_1, BrowseFieldType.ADDR_BUS_LINE_2, BrowseFieldType.ADDR_BUS_LINE_3, BrowseFieldType.ADDR_BUS_CITY, BrowseFieldType.ADDR_BUS_POST_CODE, BrowseFieldType.ADDR_BUS_STATE, BrowseFieldType.ADDR_BUS_COUNTRY, BrowseFieldType.EMAIL, BrowseFieldType.KEYWORDS, BrowseFieldType.DIRECT_FAX, BrowseFieldType.DIRECT_PHONE, BrowseFieldType.[GroupName], BrowseFieldType.COMPANY_NAME, BrowseFieldType.COMPANY_ID, BrowseFieldType.SBO_OWNER_ID, BrowseFieldType.ADDR_BUS_USER, BrowseFieldType.ADDR_BUS_COUNTY, BrowseFieldType.MOBILE_PHONE, BrowseFieldType.TOLL_FREE_PHONE
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ADDRESSES))
                 Case BrowseFieldType.GROUP_SOURCE_NAME, BrowseFieldType.SINGSDIV_CODE, BrowseFieldType.SINGSDIV_DESC, BrowseFieldType.CHAIN_CODE, BrowseFieldType.CHAIN_NAME, BrowseFieldType.CATEGGROUP_VALUE, BrowseFieldType.GROUP_SOURCE_CODE, BrowseFieldType.SINGSDIV_ID, BrowseFieldType.CHAIN_ID, BrowseFieldType.CATEGGROUP_CODE, BrowseFieldType.CATEGGROUP_DESC
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.DESCRIPTIVE))
@@ -86,7 +86,7 @@ Public Class BrowseFieldGroup
                 Case BrowseFieldType.ADDR_OVER_STATE
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ADDR_OVER))
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ADDR_OVER_STATE))
-                Case BrowseFieldType.CONTACT_NAME, BrowseFieldType.CONTACT_TITLE, BrowseFieldType.CONTACT_EMAIL, BrowseFieldType.CONTACT_PHONE, BrowseFieldType.CONTACT_FAX, BrowseFieldType.CONTACT_USER
+                Case BrowseFieldType.CONTACT_NAME, BrowseFieldType.[ContactTitle], BrowseFieldType.[ContactEmailAddress], BrowseFieldType.[ContactPhone], BrowseFieldType.[ContactFax], BrowseFieldType.CONTACT_USER
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.PRIMARY_CONTACT))
                 Case BrowseFieldType.DEFAULT_ADDR_ADDRESS_TYPE_1, BrowseFieldType.DEFAULT_ADDR_ADDRESS_TYPE_2, BrowseFieldType.DEFAULT_ADDR_LINE_1, BrowseFieldType.DEFAULT_ADDR_LINE_2, BrowseFieldType.DEFAULT_ADDR_LINE_3, BrowseFieldType.DEFAULT_ADDR_CITY, BrowseFieldType.DEFAULT_ADDR_COUNTRY, BrowseFieldType.DEFAULT_ADDR_EMAIL
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.DEFAULT_ADDRESS))
@@ -98,7 +98,7 @@ Public Class BrowseFieldGroup
                 Case BrowseFieldType.PARENT_GROUP_NAME
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.PARENT_GROUP))
                 ' Adds nothing beyond BASIC, the same as a type missing from every case.
-                Case BrowseFieldType.COMPANYGROUP_TEXT01, BrowseFieldType.COMPANYGROUP_TEXT02, BrowseFieldType.COMPANYGROUP_TEXT03, BrowseFieldType.COMPANYGROUP_TEXT04, BrowseFieldType.COMPANYGROUP_TEXT05, BrowseFieldType.COMPANYGROUP_TEXT06, BrowseFieldType.COMPANYGROUP_TEXT07, BrowseFieldType.COMPANYGROUP_TEXT08, BrowseFieldType.COMPANYGROUP_TEXT09, BrowseFieldType.COMPANYGROUP_TEXT10, BrowseFieldType.COMPANYGROUP_NUMBER01, BrowseFieldType.COMPANYGROUP_NUMBER02, BrowseFieldType.COMPANYGROUP_NUMBER03, BrowseFieldType.COMPANYGROUP_NUMBER04, BrowseFieldType.COMPANYGROUP_NUMBER05, BrowseFieldType.GROUP_ID, BrowseFieldType.GROUP_CREATED_ON, BrowseFieldType.GROUP_CREATED_BY, BrowseFieldType.GROUP_LAST_UPDATED, BrowseFieldType.GROUP_LAST_UPDATED_BY, BrowseFieldType.GROUP_NOTES, BrowseFieldType.WEB_SITE, BrowseFieldType.TAX_EXEMPT, BrowseFieldType.COMMISSIONABLE
+                Case BrowseFieldType.COMPANYGROUP_TEXT01, BrowseFieldType.COMPANYGROUP_TEXT02, BrowseFieldType.COMPANYGROUP_TEXT03, BrowseFieldType.COMPANYGROUP_TEXT04, BrowseFieldType.COMPANYGROUP_TEXT05, BrowseFieldType.COMPANYGROUP_TEXT06, BrowseFieldType.COMPANYGROUP_TEXT07, BrowseFieldType.COMPANYGROUP_TEXT08, BrowseFieldType.COMPANYGROUP_TEXT09, BrowseFieldType.COMPANYGROUP_TEXT10, BrowseFieldType.COMPANYGROUP_NUMBER01, BrowseFieldType.COMPANYGROUP_NUMBER02, BrowseFieldType.COMPANYGROUP_NUMBER03, BrowseFieldType.COMPANYGROUP_NUMBER04, BrowseFieldType.COMPANYGROUP_NUMBER05, BrowseFieldType.[GroupID], BrowseFieldType.GROUP_CREATED_ON, BrowseFieldType.GROUP_CREATED_BY, BrowseFieldType.GROUP_LAST_UPDATED, BrowseFieldType.GROUP_LAST_UPDATED_BY, BrowseFieldType.GROUP_NOTES, BrowseFieldType.WEB_SITE, BrowseFieldType.TAX_EXEMPT, BrowseFieldType.COMMISSIONABLE
                     ' These fields need only the basic group table.
             End Select
 

@@ -86,8 +86,8 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 ' These are columns of the reservation row, so Reservation is the only extra
                 ' join.
                 Case TELLERA.Common.Constants.BrowseFieldType.ReservationID, TELLERA.Common.Constants.BrowseFieldType.ReservationDateAdded, TELLERA.Common.Constants.BrowseFieldType.ReservationDateChanged, _
-                    TELLERA.Common.Constants.BrowseFieldType.ReservationComment, TELLERA.Common.Constants.BrowseFieldType.ReservationContactName, TELLERA.Common.Constants.BrowseFieldType.ReservationPhone, _
-                    TELLERA.Common.Constants.BrowseFieldType.ReservationFax, TELLERA.Common.Constants.BrowseFieldType.ReservationEmail, TELLERA.Common.Constants.BrowseFieldType.ReservationCustomerReference, _
+                    TELLERA.Common.Constants.BrowseFieldType.[ReservationCommentType], TELLERA.Common.Constants.BrowseFieldType.ReservationContactName, TELLERA.Common.Constants.BrowseFieldType.ReservationPhone, _
+                    TELLERA.Common.Constants.BrowseFieldType.ReservationFax, TELLERA.Common.Constants.BrowseFieldType.[ReservationEmailAddress], TELLERA.Common.Constants.BrowseFieldType.ReservationCustomerReference, _
                     TELLERA.Common.Constants.BrowseFieldType.ReservationAuthorization, TELLERA.Common.Constants.BrowseFieldType.ReservationTotal, TELLERA.Common.Constants.BrowseFieldType.ReservationStartDate, _
                     TELLERA.Common.Constants.BrowseFieldType.ReservationEndDate, TELLERA.Common.Constants.BrowseFieldType.ReservationBookingCount, TELLERA.Common.Constants.BrowseFieldType.ReservationEstimatedAttendance, _
                     TELLERA.Common.Constants.BrowseFieldType.ReservationNotes, TELLERA.Common.Constants.BrowseFieldType.ReservationExternalReference, TELLERA.Common.Constants.BrowseFieldType.ReservationCancelDate, _
@@ -111,7 +111,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 ' Group columns are added without the Reservation join. Every Group case in
                 ' this Select does the same.
                 Case TELLERA.Common.Constants.BrowseFieldType.GroupName, TELLERA.Common.Constants.BrowseFieldType.GroupPhone, TELLERA.Common.Constants.BrowseFieldType.GroupFax, _
-                    TELLERA.Common.Constants.BrowseFieldType.GroupEmail, TELLERA.Common.Constants.BrowseFieldType.GroupAddress1, TELLERA.Common.Constants.BrowseFieldType.GroupAddress2, _
+                    TELLERA.Common.Constants.BrowseFieldType.[GroupEmailAddress], TELLERA.Common.Constants.BrowseFieldType.GroupAddress1, TELLERA.Common.Constants.BrowseFieldType.GroupAddress2, _
                     TELLERA.Common.Constants.BrowseFieldType.GroupCity, TELLERA.Common.Constants.BrowseFieldType.GroupState, TELLERA.Common.Constants.BrowseFieldType.GroupZipCode, _
                     TELLERA.Common.Constants.BrowseFieldType.GroupCountry, TELLERA.Common.Constants.BrowseFieldType.GroupWebSite, TELLERA.Common.Constants.BrowseFieldType.GroupExternalReference, _
                     TELLERA.Common.Constants.BrowseFieldType.GroupNotes, TELLERA.Common.Constants.BrowseFieldType.GroupDateAdded, TELLERA.Common.Constants.BrowseFieldType.GroupDateChanged, _
@@ -160,7 +160,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ReservationSource))
                 ' Web user fields are reached through the reservation, so Reservation is added
                 ' before WebUser.
-                Case TELLERA.Common.Constants.BrowseFieldType.WebUserName, TELLERA.Common.Constants.BrowseFieldType.WebUserEmail, TELLERA.Common.Constants.BrowseFieldType.WebUserPhone, _
+                Case TELLERA.Common.Constants.BrowseFieldType.[WebUser], TELLERA.Common.Constants.BrowseFieldType.WebUserEmail, TELLERA.Common.Constants.BrowseFieldType.WebUserPhone, _
                     TELLERA.Common.Constants.BrowseFieldType.WebUserFax, TELLERA.Common.Constants.BrowseFieldType.WebUserNetworkID, TELLERA.Common.Constants.BrowseFieldType.WebUserAddress1, _
                     TELLERA.Common.Constants.BrowseFieldType.WebUserAddress2, TELLERA.Common.Constants.BrowseFieldType.WebUserCity, TELLERA.Common.Constants.BrowseFieldType.WebUserState, _
                     TELLERA.Common.Constants.BrowseFieldType.WebUserZipCode, TELLERA.Common.Constants.BrowseFieldType.WebUserCountry, TELLERA.Common.Constants.BrowseFieldType.WebUserExternalReference, _
@@ -218,7 +218,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.RoomType))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.RoomTypeGroup))
                 ' Room columns need only the Room join.
-                Case TELLERA.Common.Constants.BrowseFieldType.Room, TELLERA.Common.Constants.BrowseFieldType.RoomCode, TELLERA.Common.Constants.BrowseFieldType.RoomDescription, _
+                Case TELLERA.Common.Constants.BrowseFieldType.[RoomDescription], TELLERA.Common.Constants.BrowseFieldType.RoomCode, TELLERA.Common.Constants.BrowseFieldType.RoomDescription, _
                     TELLERA.Common.Constants.BrowseFieldType.RoomCapacity, TELLERA.Common.Constants.BrowseFieldType.RoomPhone, TELLERA.Common.Constants.BrowseFieldType.RoomFloor, _
                     TELLERA.Common.Constants.BrowseFieldType.RoomNotes, TELLERA.Common.Constants.BrowseFieldType.RoomSquareFeet, TELLERA.Common.Constants.BrowseFieldType.RoomExternalReference, _
                     TELLERA.Common.Constants.BrowseFieldType.RoomDateAdded, TELLERA.Common.Constants.BrowseFieldType.RoomDateChanged, TELLERA.Common.Constants.BrowseFieldType.RoomIsActive, _
@@ -227,7 +227,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Room))
                 ' Building is reached through the room, so a building field also brings in the
                 ' Room join.
-                Case TELLERA.Common.Constants.BrowseFieldType.Building, TELLERA.Common.Constants.BrowseFieldType.BuildingCode, TELLERA.Common.Constants.BrowseFieldType.BuildingDescription, _
+                Case TELLERA.Common.Constants.BrowseFieldType.Building, TELLERA.Common.Constants.BrowseFieldType.BuildingCode, TELLERA.Common.Constants.BrowseFieldType.[Building], _
                     TELLERA.Common.Constants.BrowseFieldType.BuildingAddress1, TELLERA.Common.Constants.BrowseFieldType.BuildingAddress2, TELLERA.Common.Constants.BrowseFieldType.BuildingCity, _
                     TELLERA.Common.Constants.BrowseFieldType.BuildingState, TELLERA.Common.Constants.BrowseFieldType.BuildingZipCode, TELLERA.Common.Constants.BrowseFieldType.BuildingCountry, _
                     TELLERA.Common.Constants.BrowseFieldType.BuildingPhone, TELLERA.Common.Constants.BrowseFieldType.BuildingFax, TELLERA.Common.Constants.BrowseFieldType.BuildingContact, _
@@ -235,7 +235,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     TELLERA.Common.Constants.BrowseFieldType.BuildingTimeZone, TELLERA.Common.Constants.BrowseFieldType.BuildingDateAdded, TELLERA.Common.Constants.BrowseFieldType.BuildingDateChanged, _
                     TELLERA.Common.Constants.BrowseFieldType.BuildingIsActive, TELLERA.Common.Constants.BrowseFieldType.BuildingWebSite, TELLERA.Common.Constants.BrowseFieldType.BuildingOpenTime, _
                     TELLERA.Common.Constants.BrowseFieldType.BuildingCloseTime, TELLERA.Common.Constants.BrowseFieldType.BuildingLatitude, TELLERA.Common.Constants.BrowseFieldType.BuildingLongitude, _
-                    TELLERA.Common.Constants.BrowseFieldType.BuildingDisplayName, TELLERA.Common.Constants.BrowseFieldType.BuildingHours
+                    TELLERA.Common.Constants.BrowseFieldType.[Building], TELLERA.Common.Constants.BrowseFieldType.BuildingHours
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Room))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Building))
                 ' This needs the same joins as the other group contact fields above, Group
@@ -404,14 +404,14 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.PaymentType))
                 ' Resource items hang off the booking, not the reservation. Booking was
                 ' already added before the Select and is added again here.
-                Case TELLERA.Common.Constants.BrowseFieldType.Resource, TELLERA.Common.Constants.BrowseFieldType.ResourceQuantity, TELLERA.Common.Constants.BrowseFieldType.ResourcePrice, _
+                Case TELLERA.Common.Constants.BrowseFieldType.[ResourceID], TELLERA.Common.Constants.BrowseFieldType.ResourceQuantity, TELLERA.Common.Constants.BrowseFieldType.ResourcePrice, _
                     TELLERA.Common.Constants.BrowseFieldType.ResourceTotal, TELLERA.Common.Constants.BrowseFieldType.ResourceNotes, TELLERA.Common.Constants.BrowseFieldType.ResourceStartTime, _
                     TELLERA.Common.Constants.BrowseFieldType.ResourceEndTime, TELLERA.Common.Constants.BrowseFieldType.ResourceIsActive
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Booking))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceItem))
                 ' Resource category sits under the resource item, so Booking and ResourceItem
                 ' come first.
-                Case TELLERA.Common.Constants.BrowseFieldType.ResourceCategory
+                Case TELLERA.Common.Constants.BrowseFieldType.[ResourceCategoryTypeCode]
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Booking))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceItem))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceCategory))
@@ -434,7 +434,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     TELLERA.Common.Constants.BrowseFieldType.ChargeAmount, TELLERA.Common.Constants.BrowseFieldType.ChargeNotes, TELLERA.Common.Constants.BrowseFieldType.ChargeDate
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.BookingCharge))
                 ' Room features are reached from the room.
-                Case TELLERA.Common.Constants.BrowseFieldType.RoomFeature, TELLERA.Common.Constants.BrowseFieldType.RoomFeatureQuantity, TELLERA.Common.Constants.BrowseFieldType.RoomFeatureDescription, _
+                Case TELLERA.Common.Constants.BrowseFieldType.RoomFeature, TELLERA.Common.Constants.BrowseFieldType.RoomFeatureQuantity, TELLERA.Common.Constants.BrowseFieldType.[RoomFeature], _
                     TELLERA.Common.Constants.BrowseFieldType.RoomFeatureNotes, TELLERA.Common.Constants.BrowseFieldType.RoomFeatureIsActive, TELLERA.Common.Constants.BrowseFieldType.RoomFeatureCode
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Room))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.RoomFeature))

@@ -580,7 +580,7 @@ Public Class BrowseFilter
         ' list has its filter dropped.
         Select Case objField.Field
             'Aggregate fields are filtered in the HAVING clause
-            Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.CourseNumber, BrowseFieldType.SubjectComboTest
+            Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
                 If objField.FilterDescription <> String.Empty Then
                     blnHaving = True
                     ' CheckOrFields runs after the insert, so the field being added is already in
@@ -609,7 +609,7 @@ Public Class BrowseFilter
                       BrowseFieldType.ReservationTimeEnd,
                       BrowseFieldType.Duration,
                       BrowseFieldType.Description,
-                      BrowseFieldType.Status,
+                      BrowseFieldType.[StatusTypeID],
                       BrowseFieldType.ConfirmationNumber,
                       BrowseFieldType.ChangeCounter,
                       BrowseFieldType.ModifiedBy,
@@ -633,7 +633,7 @@ Public Class BrowseFilter
 
                     Case BrowseFieldType.BookingID,
                          BrowseFieldType.ArrivalDate,
-                         BrowseFieldType.BookingDateStart,
+                         BrowseFieldType.[BookingDate],
                          BrowseFieldType.ArrivalTime,
                          BrowseFieldType.BookingTimeStart,
                          BrowseFieldType.BookingTimeEnd,
@@ -641,7 +641,7 @@ Public Class BrowseFilter
                          BrowseFieldType.EventTimeStart,
                          BrowseFieldType.EventDateEnd,
                          BrowseFieldType.EventTimeEnd,
-                         BrowseFieldType.Room,
+                         BrowseFieldType.[RoomDescription],
                          BrowseFieldType.BookingDescription,
                          BrowseFieldType.TempRoomDescription,
                          BrowseFieldType.Capacity,
@@ -677,7 +677,7 @@ Public Class BrowseFilter
                         BrowseFieldType.FMSCode,
                         BrowseFieldType.ReservationStatus,
                         BrowseFieldType.SectionNumber,
-                        BrowseFieldType.CourseTitle,
+                        BrowseFieldType.[CampusCourseTitle],
                         BrowseFieldType.FacultyName,
                         BrowseFieldType.SetupType,
                         BrowseFieldType.EstimatedCapacity,
@@ -685,7 +685,7 @@ Public Class BrowseFilter
                         BrowseFieldType.LoadRatio,
                         BrowseFieldType.RoomCapacity,
                         BrowseFieldType.MeetingPattern,
-                        BrowseFieldType.CourseDatesID,
+                        BrowseFieldType.[CampusCourseDatesID],
                         BrowseFieldType.SectionNumberComboTest,
                         BrowseFieldType.PublishInSISRoomName,
                         BrowseFieldType.DurationDates,
@@ -702,20 +702,20 @@ Public Class BrowseFilter
                         BrowseFieldType.SeatsRequested,
                         BrowseFieldType.RoomsRequested,
                         BrowseFieldType.Scenario,
-                        BrowseFieldType.CourseID
+                        BrowseFieldType.[CampusCourseID]
                         blnGroupByCourseID = True
                     'Course Dates
-                    Case BrowseFieldType.CourseDatesStartDate,
-                        BrowseFieldType.CourseDatesStartTime,
-                        BrowseFieldType.CourseDatesEndDate,
-                        BrowseFieldType.CourseDatesEndTime,
-                        BrowseFieldType.CourseDatesMonday,
-                        BrowseFieldType.CourseDatesTuesday,
-                        BrowseFieldType.CourseDatesWednesday,
-                        BrowseFieldType.CourseDatesThursday,
-                        BrowseFieldType.CourseDatesFriday,
-                        BrowseFieldType.CourseDatesSaturday,
-                        BrowseFieldType.CourseDatesSunday,
+                    Case BrowseFieldType.[CampusCourseDatesStartDate],
+                        BrowseFieldType.[CampusCourseDatesStartTime],
+                        BrowseFieldType.[CampusCourseDatesEndDate],
+                        BrowseFieldType.[CampusCourseDatesEndTime],
+                        BrowseFieldType.[CampusCourseDatesMonday],
+                        BrowseFieldType.[CampusCourseDatesTuesday],
+                        BrowseFieldType.[CampusCourseDatesWednesday],
+                        BrowseFieldType.[CampusCourseDatesThursday],
+                        BrowseFieldType.[CampusCourseDatesFriday],
+                        BrowseFieldType.[CampusCourseDatesSaturday],
+                        BrowseFieldType.[CampusCourseDatesSunday],
                         BrowseFieldType.HoursPerWeek,
                         BrowseFieldType.CourseDatesType,
                         BrowseFieldType.DatesSeatsOffered,
@@ -1202,7 +1202,7 @@ Public Class BrowseFilter
 
         ' In transaction detail mode every field must be a BrowseFieldBilling. Each field sets the
         ' tblTransaction join type and date range before the joins are written.
-        If BrowseMode = BrowseMode.TransactionDetail Then
+        If BrowseMode = BrowseMode.[Billing] Then
             For Each objField In aobjFields
                 SetTransactionTableJoin(DirectCast(objField, BrowseFieldBilling))
             Next
@@ -1509,14 +1509,14 @@ Public Class BrowseFilter
             ' Group and transaction detail modes always open a WHERE, so user filters follow with
             ' AND.
             objSQL.Append(" WHERE tblGroup.ID > 0  ")
-        ElseIf BrowseMode = BrowseMode.TransactionDetail Then
+        ElseIf BrowseMode = BrowseMode.[Billing] Then
             objSQL.Append(" WHERE tblTransaction.Type <> -83 ")
         End If
 
         ' Where must be true only when at least one enabled non-HAVING filter will be written.
         ' Otherwise the statement ends in a bare WHERE or AND.
         If Where = True Then
-            If BrowseMode = BrowseMode.Group OrElse BrowseMode = BrowseMode.TransactionDetail Then
+            If BrowseMode = BrowseMode.Group OrElse BrowseMode = BrowseMode.[Billing] Then
                 objSQL.Append(" AND ")
             Else
                 objSQL.Append(" WHERE ")
@@ -1526,7 +1526,7 @@ Public Class BrowseFilter
                 If Not objField.Disabled AndAlso objField.FilterDescription <> String.Empty Then
                     ' Aggregate fields are filtered in the HAVING clause
                     Select Case objField.Field
-                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.CourseNumber, BrowseFieldType.SubjectComboTest
+                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
                             Continue For
                     End Select
 
@@ -1662,7 +1662,7 @@ Public Class BrowseFilter
                         BrowseFieldType.Subject,
                         BrowseFieldType.Unit,
                         BrowseFieldType.CourseNumberComboTest,
-                        BrowseFieldType.CourseNumber,
+                        BrowseFieldType.[CampusCourseNumber],
                         BrowseFieldType.SubjectComboTest,
                         BrowseFieldType.LastUpdate,
                         BrowseFieldType.EarliestApply,
@@ -1712,11 +1712,11 @@ Public Class BrowseFilter
             ' Groups by course ID when CourseID, GLCodeHeader or Scenario is used, as display or
             ' advanced field. It also groups by course ID when none of Unit, Subject,
             ' SubjectComboTest, CourseNumber or CourseNumberComboTest is used.
-            If FindField(BrowseFieldType.CourseID) IsNot Nothing OrElse FindField(BrowseFieldType.GLCodeHeader) IsNot Nothing OrElse FindField(BrowseFieldType.Scenario) IsNot Nothing OrElse _
-                FindField(BrowseFieldType.CourseID, False) IsNot Nothing OrElse FindField(BrowseFieldType.GLCodeHeader, False) IsNot Nothing OrElse FindField(BrowseFieldType.Scenario, False) IsNot Nothing Then
+            If FindField(BrowseFieldType.[CampusCourseID]) IsNot Nothing OrElse FindField(BrowseFieldType.GLCodeHeader) IsNot Nothing OrElse FindField(BrowseFieldType.Scenario) IsNot Nothing OrElse _
+                FindField(BrowseFieldType.[CampusCourseID], False) IsNot Nothing OrElse FindField(BrowseFieldType.GLCodeHeader, False) IsNot Nothing OrElse FindField(BrowseFieldType.Scenario, False) IsNot Nothing Then
                 objSQL.Append(" , tblCampusCourse.ID ")
-            ElseIf FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumber) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
-               FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumber, False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
+            ElseIf FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber]) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
+               FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber], False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
                 objSQL.Append(" , tblCampusCourse.ID ")
             End If
         End If
@@ -1724,14 +1724,14 @@ Public Class BrowseFilter
         'Course Dates
         If blnGroupByCourseDatesID Then
             ' Same five-field test decides grouping by course date ID.
-            If FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumber) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
-              FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumber, False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
+            If FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber]) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
+              FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber], False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
                 objSQL.Append(" , tblCampusCourseDates.ID ")
             End If
         End If
 
         ' Transaction detail always groups by the transaction and its parent transaction.
-        If BrowseMode = BrowseMode.TransactionDetail Then
+        If BrowseMode = BrowseMode.[Billing] Then
             objSQL.Append(" , tblTransaction.ID, tblTransaction.ParentTransactionID ")
         End If
 
@@ -1748,7 +1748,7 @@ Public Class BrowseFilter
                 If Not objField.Disabled AndAlso objField.FilterDescription <> String.Empty Then
                     ' Only add filters for having fields
                     Select Case objField.Field
-                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.CourseNumber, BrowseFieldType.SubjectComboTest
+                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
                         Case Else
                             Continue For
                     End Select
@@ -2005,7 +2005,7 @@ Public Class BrowseFilter
                 ' UDF rows get an empty filter description. Non-UDF rows use the saved
                 ' ValueDescription.
                 Select Case Me.stcCurrentFilter.FilterType
-                    Case BrowseMode.TransactionDetail
+                    Case BrowseMode.[Billing]
                         objField = AddField(New BrowseFieldBilling(Me, objDataReader("FieldID"), objDataReader("Show"), String.Empty), objDataReader("Show"))
                     Case BrowseMode.Reservation, BrowseMode.RecursiveBooking
                         objField = AddField(New BrowseFieldReservation(Me, objDataReader("FieldID"), objDataReader("Show"), String.Empty), objDataReader("Show"))
@@ -2016,7 +2016,7 @@ Public Class BrowseFilter
                 End Select
             Else
                 Select Case stcCurrentFilter.FilterType
-                    Case BrowseMode.TransactionDetail
+                    Case BrowseMode.[Billing]
                         objField = AddField(New BrowseFieldBilling(Me, objDataReader("FieldID"), objDataReader("Show"), TELLERA.Common.Globals.Functions.Nz(objDataReader("ValueDescription"), String.Empty)), objDataReader("Show"))
                     Case BrowseMode.Reservation, BrowseMode.RecursiveBooking
                         objField = AddField(New BrowseFieldReservation(Me, objDataReader("FieldID"), objDataReader("Show"), TELLERA.Common.Globals.Functions.Nz(objDataReader("ValueDescription"), String.Empty)), objDataReader("Show"))
@@ -2137,7 +2137,7 @@ Public Class BrowseFilter
                 End If
 
                 Select Case objUnboundField.Field
-                    Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.CourseNumber, BrowseFieldType.SubjectComboTest
+                    Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
                         If objUnboundField.FilterDescription <> String.Empty Then
                             blnHaving = True
                         End If
@@ -2218,7 +2218,7 @@ Public Class BrowseFilter
                             'temporary and is for the "where"  clause.
 
                             Select Case BrowseMode
-                                Case BrowseMode.TransactionDetail
+                                Case BrowseMode.[Billing]
                                     objTempField = New BrowseFieldBilling(Me, objField.Field, objField.Show)
                                 Case BrowseMode.Reservation, BrowseMode.RecursiveBooking
                                     objTempField = New BrowseFieldReservation(Me, objField.Field, objField.Show)
@@ -2637,7 +2637,7 @@ Public Class BrowseFilter
                 ' fails the check below.
                 If (FilterType = BrowseMode.RecursiveBooking) AndAlso ChartType <> ChartType.None Then
                     Select Case objField.Field
-                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.CourseNumber, BrowseFieldType.SubjectComboTest
+                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
                             intDisplayMarkerCount += 1
                         Case Else
                             intDisplayMarkerCount = 0

@@ -329,10 +329,10 @@ Partial Public Class Confirmation
                     ' Filters for Reporting database move from old customers that have built reports that launch from Reservation
                     ' Filters recieved are multi select Combo Lists from the Form.  We are getting rid of multiselect ComboLists in 16.1
                     ' For the 16.0 customers that are still using the old reports - the filters are passed in as XML so the reporting db can be above or below v51
-                    params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Buildings)
-                    params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Statuses)
-                    params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.ReservationTypes)
-                    params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Categories)
+                    params.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Building])
+                    params.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Status])
+                    params.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[GroupType])
+                    params.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.[Category])
 
 
                     dtst = objData.RetrieveDataset(DataAccessComponent.ReportingDatabaseConnection, "tellera_RES_Confirmation", params)

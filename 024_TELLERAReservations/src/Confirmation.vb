@@ -115,7 +115,7 @@ Partial Public Class Confirmation
 
         Try
 
-            ReportType = ReportType.Confirmation
+            ReportType = ReportType.[Confirmations]
 
             Title = "Confirmation"
 

@@ -485,7 +485,7 @@ Partial Public Class Functions
                 TELLERAReport = New EventSchedule(memorizedReportID, cnn)
             Case ReportType.Calendar
                 TELLERAReport = New TELLERA.Reports.Calendar(memorizedReportID, cnn)
-            Case ReportType.LabelsRoomCardsGridTopLite
+            Case ReportType.[Labels]
                 TELLERAReport = New RoomCards(memorizedReportID, cnn)
             Case ReportType.EventSchedule
                 TELLERAReport = New ActivitySchedule(memorizedReportID, cnn)
@@ -499,7 +499,7 @@ Partial Public Class Functions
                 TELLERAReport = New BanquetEventOrder(memorizedReportID, cnn)
             Case ReportType.ResourceCalendar
                 TELLERAReport = New ResourceSchedule(memorizedReportID, cnn)
-            Case ReportType.ServiceOrderChangesReport
+            Case ReportType.[ServiceOrderChangeReport]
                 TELLERAReport = New ServiceOrderChangeReport(memorizedReportID, cnn)
             Case ReportType.AttendeeVisitorReport
                 TELLERAReport = New AttendeeVisitorReport(memorizedReportID, cnn)
@@ -541,7 +541,7 @@ Partial Public Class Functions
                 TELLERAReport = New ResourceStatistics(memorizedReportID, cnn)
             Case ReportType.DisplayGridAvailability
                 TELLERAReport = New RoomAvailability(memorizedReportID, cnn)
-            Case ReportType.SetupCounts
+            Case ReportType.[SetupCountAnalysis]
                 TELLERAReport = New SetupCountAnalysis(memorizedReportID, cnn)
             Case ReportType.SeatOccupancyReport
                 TELLERAReport = New SeatOccupancyReport(memorizedReportID, cnn)

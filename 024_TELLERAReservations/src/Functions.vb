@@ -14,6 +14,15 @@ Partial Public Class Functions
     Public Shared NoShowNotificationIDs As List(Of Integer)
     Public Shared NoShowNotificationIDs_Bookings As List(Of Integer)
 
+    ''' <summary>The licence logo codes, as TELLERALicense.LogoCode gives them.</summary>
+    Private Enum TELLERAProduct
+        ltProductEnterprise = LicenseEnums.LogoCode.Enterprise
+        ltProductCampus = LicenseEnums.LogoCode.Campus
+        ltProductLegal = LicenseEnums.LogoCode.Legal
+        ltProductPro = LicenseEnums.LogoCode.Professional
+        ltProductWorkplace = LicenseEnums.LogoCode.Workplace
+        ltProductDistrict = LicenseEnums.LogoCode.District
+    End Enum
 
 #End Region
 

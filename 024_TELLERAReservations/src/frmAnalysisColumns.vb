@@ -382,10 +382,10 @@ Public Class frmAnalysisColumns
             End If
 
             Select Case FieldId
-                Case Constants.BrowseFieldType.ReservationUDFs_, Constants.BrowseFieldType.ChangeGroup_, Constants.BrowseFieldType.BookingUDFs_, _
-                Constants.BrowseFieldType.BookingDetailUDFs_, Constants.BrowseFieldType.BookingDetailChangedOverrides_, Constants.BrowseFieldType.CourseUDFs_
+                Case Constants.BrowseFieldType.[ReservationUDF], Constants.BrowseFieldType.ChangeGroup_, Constants.BrowseFieldType.BookingUDFs_, _
+                Constants.BrowseFieldType.BookingDetailUDFs_, Constants.BrowseFieldType.BookingDetailChangedOverrides_, Constants.BrowseFieldType.[CampusCourseUDF]
                     Select Case FieldId
-                        Case Constants.BrowseFieldType.ReservationUDFs_
+                        Case Constants.BrowseFieldType.[ReservationUDF]
                             dtView = UDFDefinitions(Constants.ParentType.UDFReservation)
                         Case Constants.BrowseFieldType.ChangeGroup_
                             dtView = UDFDefinitions(Constants.ParentType.GroupErrors)
@@ -395,7 +395,7 @@ Public Class frmAnalysisColumns
                             dtView = UDFDefinitions(Constants.ParentType.UDFBookingDetail)
                         Case Constants.BrowseFieldType.BookingDetailChangedOverrides_
                             dtView = UDFDefinitions(Constants.ParentType.UDFBookingOverrides)
-                        Case Constants.BrowseFieldType.CourseUDFs_
+                        Case Constants.BrowseFieldType.[CampusCourseUDF]
                             dtView = UDFDefinitions(Constants.ParentType.UDFCourse)
                         Case Else
                             dtView = Nothing
@@ -404,7 +404,7 @@ Public Class frmAnalysisColumns
                     For Each dvRow As DataRowView In dtView
                         objRow = objData.NewRow
                         Select Case FieldId
-                            Case Constants.BrowseFieldType.ReservationUDFs_
+                            Case Constants.BrowseFieldType.[ReservationUDF]
                                 objRow("Level") = "Reservation"
                             Case Constants.BrowseFieldType.BookingUDFs_
                                 ' Booking custom fields use the configurable group title as their
@@ -414,7 +414,7 @@ Public Class frmAnalysisColumns
                                 objRow("Level") = "Booking Detail"
                             Case Constants.BrowseFieldType.BookingDetailChangedOverrides_, Constants.BrowseFieldType.ChangeGroup_
                                 objRow("Level") = "Booking"
-                            Case Constants.BrowseFieldType.CourseUDFs_
+                            Case Constants.BrowseFieldType.[CampusCourseUDF]
                                 objRow("Level") = "Course"
                             Case Else
                                 objRow("Level") = String.Empty

@@ -161,7 +161,7 @@ Public Class frmAnalyze
                     If objAnalysisField.UDFID <> 0 Then objBrowseField.SetFieldUDF(objAnalysisField.UDFID, objAnalysisField.UDFDescription, objAnalysisField.UDFType, 0, objAnalysisField.MultiSelectUDF)
                 Next
             Else
-                objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ID))
+                objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ReservationID]))
                 objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.Number))
 
                 ' The default detail columns grow with the level. For example, MasterSub adds the
@@ -169,14 +169,14 @@ Public Class frmAnalyze
                 ' and actual attendees.
                 Select Case objCurrentAnalysisSettings.IDLevel
                     Case AnalysisIDLevel.MasterSub, AnalysisIDLevel.FirstSub, AnalysisIDLevel.SecondSub
-                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ServiceOrderDate, "Date"))
+                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ServiceOrderDateAdded], "Date"))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ItemCode))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ItemType))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.Quantity))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.UnitPrice))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ExtendedPrice))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.Hours))
-                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.Status))
+                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[StatusTypeID]))
                 End Select
 
                 Select Case objCurrentAnalysisSettings.IDLevel
@@ -194,7 +194,7 @@ Public Class frmAnalyze
             If objCurrentAnalysisSettings Is Nothing Then
                 objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ServiceOrderID))
                 objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.BookingID))
-                objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ID))
+                objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ReservationID]))
                 objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.CreationDateTime))
                 ' Key columns are appended after the detail columns. Their count is subtracted
                 ' below so that only detail columns count as visible.
@@ -202,19 +202,19 @@ Public Class frmAnalyze
             Else
                 Select Case objCurrentAnalysisSettings.IDLevel
                     Case AnalysisIDLevel.ReservationMaster
-                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ID))
+                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ReservationID]))
                         intSummaryColumns = 1
                     Case AnalysisIDLevel.MasterSub
-                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ID))
+                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ReservationID]))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.BookingID))
                         intSummaryColumns = 2
                     Case AnalysisIDLevel.FirstSub
-                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ID))
+                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ReservationID]))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.BookingID))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ServiceOrderID))
                         intSummaryColumns = 3
                     Case AnalysisIDLevel.SecondSub
-                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ID))
+                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ReservationID]))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.BookingID))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ServiceOrderID))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.CreationDateTime))

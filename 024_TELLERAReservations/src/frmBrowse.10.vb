@@ -217,11 +217,11 @@ Partial Public Class frmBrowse
                 If objField IsNot Nothing Then objField.ResetFilter()
             End If
 
-            objField = objFilter.FindField(Common.Constants.BrowseFieldType.Contact, False)
+            objField = objFilter.FindField(Common.Constants.BrowseFieldType.[ContactID], False)
             ' Contact and event name match with Contains, so partial text matches. Empty text
             ' resets the field.
             If txtContact.Text <> String.Empty Then
-                If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.Contact, False), False)
+                If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.[ContactID], False), False)
                 objField.SetFilter(Common.Constants.BrowseOperator.Contains, txtContact.Text)
             Else
                 If objField IsNot Nothing Then objField.ResetFilter()
@@ -244,7 +244,7 @@ Partial Public Class frmBrowse
                 objField = Nothing
             End If
 
-            objField = objFilter.FindField(Common.Constants.BrowseFieldType.BuildingId, False)
+            objField = objFilter.FindField(Common.Constants.BrowseFieldType.[Building], False)
             If objField IsNot Nothing Then
                 objField.ResetFilter()
                 Me.BrowseFilter.RemoveField(objField)
@@ -262,11 +262,11 @@ Partial Public Class frmBrowse
                         objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboRoom.SelectedValue, Nothing, cboRoom.Text)
                     Else
                         If objField IsNot Nothing Then objField.ResetFilter()
-                        objField = objFilter.FindField(Common.Constants.BrowseFieldType.BuildingId, False) ' 191
+                        objField = objFilter.FindField(Common.Constants.BrowseFieldType.[Building], False) ' 191
                         ' A building filters only when it is chosen and the room value is -1 or
                         ' -9999. A room and a building are never both written here.
                         If Not cboBuilding.SelectedValue = -9999 AndAlso Not cboBuilding.SelectedValue = -1 AndAlso (cboRoom.CheckValueSelected() = -1 OrElse cboRoom.CheckValueSelected() = -9999) Then
-                            If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.BuildingId, False), False)
+                            If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.[Building], False), False)
                             objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboBuilding.SelectedValue, Nothing, cboBuilding.Text)
                         Else
                             If objField IsNot Nothing Then objField.ResetFilter()
@@ -330,9 +330,9 @@ Partial Public Class frmBrowse
             End If
 
 
-            objField = objFilter.FindField(Common.Constants.BrowseFieldType.BookingStatusName, False)
+            objField = objFilter.FindField(Common.Constants.BrowseFieldType.[BookingStatus], False)
             If Not cboBookingStatus.CheckValueSelected() = -9999 AndAlso Not cboBookingStatus.SelectedValue = -1 Then
-                If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.BookingStatusName, False), False)
+                If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.[BookingStatus], False), False)
                 objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboBookingStatus.SelectedValue, Nothing, cboBookingStatus.Text)
             Else
                 If objField IsNot Nothing Then objField.ResetFilter()

@@ -404,7 +404,7 @@ Partial Public Class frmBrowse : Inherits GenericForm
                 If gvData.SelectedRowsCount > 1 OrElse (gvData.SelectedRowsCount = 0 AndAlso gvData.GetFocusedDataRow Is Nothing) Then
                     btnGetData.Enabled = False
                 ElseIf blnAcademicMode AndAlso Not Published Then
-                    btnGetData.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.BrowseAcademicOpenNavigator)
+                    btnGetData.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusOpenNavigator])
                 Else
                     btnGetData.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.BrowseOpenNavigator)
                 End If

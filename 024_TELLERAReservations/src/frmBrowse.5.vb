@@ -289,10 +289,10 @@ Partial Public Class frmBrowse
                                 settings.MultiSelect = True
                             Case BrowseFilter.OpenNavigatorMode.Course
                                 settings.MultiSelect = True
-                                objFilter.AddField(New BrowseFieldAcademic(objFilter, BrowseFieldType.CourseID))
+                                objFilter.AddField(New BrowseFieldAcademic(objFilter, BrowseFieldType.[CampusCourseID]))
                             Case BrowseFilter.OpenNavigatorMode.CourseDates
                                 settings.MultiSelect = True
-                                objFilter.AddField(New BrowseFieldAcademic(objFilter, BrowseFieldType.CourseID))
+                                objFilter.AddField(New BrowseFieldAcademic(objFilter, BrowseFieldType.[CampusCourseID]))
                                 objFilter.AddField(New BrowseFieldAcademic(objFilter, BrowseFieldType.CourseDate))
                         End Select
                     Else

@@ -319,7 +319,7 @@ Partial Public Class frmBrowse
                                 txtContact.Text = String.Empty
                             Case BrowseFieldType.EventName
                                 txtEventName.Text = String.Empty
-                            Case BrowseFieldType.BuildingID, BrowseFieldType.RoomID, BrowseFieldType.DefaultBuilding, BrowseFieldType.DefaultRoom
+                            Case BrowseFieldType.[Building], BrowseFieldType.RoomID, BrowseFieldType.DefaultBuilding, BrowseFieldType.DefaultRoom
                                 cboBuilding.SelectedValue = -1
                                 SetRoomList()
                             Case BrowseFieldType.CategoryID, BrowseFieldType.ResourceID

@@ -168,10 +168,10 @@ Partial Public Class frmBrowse
                     Case BrowseFieldType.ActivityType, BrowseFieldType.Category, BrowseFieldType.ConflictType, _
                             BrowseFieldType.DistributionsStatus, BrowseFieldType.EventReservationType, BrowseFieldType.EventCateringServiceCarts, BrowseFieldType.EventCateringServiceSupplies, _
                             BrowseFieldType.EventCateringServiceEquipment, BrowseFieldType.EventConferenceServiceSupplies, BrowseFieldType.EventConferenceServiceEquipment, BrowseFieldType.EventCleaningLinen, _
-                            BrowseFieldType.Frequency, BrowseFieldType.Functions, BrowseFieldType.Group, BrowseFieldType.MarketingStatus, _
+                            BrowseFieldType.Frequency, BrowseFieldType.Functions, BrowseFieldType.[GroupType], BrowseFieldType.MarketingStatus, _
                             BrowseFieldType.MenuSystemType, BrowseFieldType.Organizations, BrowseFieldType.RecurrencePattern, BrowseFieldType.RecurringGroupType, _
-                            BrowseFieldType.RequirementsStatus, BrowseFieldType.RequisitionStatus, BrowseFieldType.Resource, BrowseFieldType.ResourceGroup, _
-                            BrowseFieldType.ResourceState, BrowseFieldType.Room, BrowseFieldType.RoomColor, BrowseFieldType.Setup, _
+                            BrowseFieldType.RequirementsStatus, BrowseFieldType.RequisitionStatus, BrowseFieldType.[ResourceID], BrowseFieldType.[ResourceGrouping], _
+                            BrowseFieldType.ResourceState, BrowseFieldType.[RoomDescription], BrowseFieldType.RoomColor, BrowseFieldType.Setup, _
                             BrowseFieldType.SpaceTemplates, BrowseFieldType.SpecialCharacteristics, BrowseFieldType.Zipcode, BrowseFieldType.EventWorkOrderStatus, _
                             BrowseFieldType.EventWorkOrderResource, BrowseFieldType.EventWorkOrderResourceGroup, BrowseFieldType.EventWorkOrderResourceState, BrowseFieldType.EventWorkOrderRoom, _
                             BrowseFieldType.EventType, BrowseFieldType.WorkOrderPriority, BrowseFieldType.WorkOrderStatus, _

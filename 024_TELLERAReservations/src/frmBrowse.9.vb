@@ -74,9 +74,9 @@ Partial Public Class frmBrowse
             If blnBillingMode Then
                 Select Case objBrowseFieldType
                     Case Constants.BrowseFieldType.ReservationDates_StartDate,
-                        Constants.BrowseFieldType.ReservationStatus_Name,
+                        Constants.BrowseFieldType.[ReservationStatus],
                         Constants.BrowseFieldType.Groups_Name,
-                        Constants.BrowseFieldType.GroupTypes_Name To Constants.BrowseFieldType.Groups_BillingReference,
+                        Constants.BrowseFieldType.[GroupType] To Constants.BrowseFieldType.Groups_BillingReference,
                         Constants.BrowseFieldType.Contacts_Name,
                         Constants.BrowseFieldType.EventTypes_Name,
                         Constants.BrowseFieldType.BookingDetails_ResourceName,
@@ -100,7 +100,7 @@ Partial Public Class frmBrowse
                                 Constants.BrowseFieldType.Courses_Enrollment,
                                 Constants.BrowseFieldType.CourseSections_Number To Constants.BrowseFieldType.CourseSections_Notes,
                                 Constants.BrowseFieldType.Instructors_Name To Constants.BrowseFieldType.Instructors_Notes,
-                                Constants.BrowseFieldType.Departments_Name,
+                                Constants.BrowseFieldType.[Department],
                                 Constants.BrowseFieldType.CourseMeetings_StartDate To Constants.BrowseFieldType.CourseMeetings_Notes,
                                 Constants.BrowseFieldType.CourseMeetingTypes_Name To Constants.BrowseFieldType.CourseMeetingPatterns_Days,
                                 Constants.BrowseFieldType.CourseSubjects_Name,

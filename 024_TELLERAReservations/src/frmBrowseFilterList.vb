@@ -283,7 +283,7 @@ Public Class frmBrowseFilterList
                     dvwAvailable = objBrowseField.GetListData
 
                     ' Will the department security be applied?
-                    If objBrowseField.Field = BrowseFieldType.Departments Then
+                    If objBrowseField.Field = BrowseFieldType.[Department] Then
 
                         ' Yes -- Security Access Override?
                         If TELLERAUser.Type <> UserType.SystemSupport AndAlso Not TELLERAUser.SecurityAccess(SecurityProcess.SelectAnyDepartment) Then

@@ -631,7 +631,7 @@ Public Class frmCheckInStatus
             End If
 
             With dgvBookings.RowSelected
-                btnGoToBookings.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.ReservationsNavigator)
+                btnGoToBookings.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[OpenNavigator])
                 ' End Now needs all of these: an unlocked date, End Now access, no invoice, room
                 ' and status access, no cross-list parent (ID 0), and a booking running now in
                 ' UTC.

@@ -265,7 +265,7 @@ Partial Public Class frmDashboard
             'Enable Go-To button.
             btnGoToWebReservations.Enabled = _
              dgvWebReservations.SelectedRows.Count = 1 AndAlso _
-             TELLERAUser.SecurityAccess(SecurityProcess.Reservations)
+             TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations])
         Catch ex As Exception
             ErrorHandler(ex)
         End Try

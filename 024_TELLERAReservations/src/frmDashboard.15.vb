@@ -255,7 +255,7 @@ Partial Public Class frmDashboard
                     If fldDateTimeFilter Is Nothing Then
                         fldDateTimeFilter = objCurrentFilter.FindField(BrowseFieldType.HistoryReservationStart, False)
                     End If
-                Case BrowseMode.Reservations, BrowseMode.Archive
+                Case BrowseMode.[Reservation], BrowseMode.Archive
                     fldDateTimeFilter = objCurrentFilter.FindField(BrowseFieldType.ReservationDateCreated)
                     If fldDateTimeFilter Is Nothing Then
                         fldDateTimeFilter = objCurrentFilter.FindField(BrowseFieldType.ReservationDateCreated, False)
@@ -287,7 +287,7 @@ Partial Public Class frmDashboard
                     If fldDateTimeFilter Is Nothing Then
                         fldDateTimeFilter = objCurrentFilter.FindField(BrowseFieldType.HistoryReservationStart, False)
                     End If
-                Case BrowseMode.Reservations, BrowseMode.Archive
+                Case BrowseMode.[Reservation], BrowseMode.Archive
                     fldDateTimeFilter = objCurrentFilter.FindField(BrowseFieldType.ReservationDateCreated)
                     If fldDateTimeFilter Is Nothing Then
                         fldDateTimeFilter = objCurrentFilter.FindField(BrowseFieldType.ReservationDateCreated, False)
@@ -296,7 +296,7 @@ Partial Public Class frmDashboard
 
             ' Without the menu item, only History, Reservations and Archive get a Between filter.
             ' Other modes get no date filter from here.
-            If objCurrentFilter.BrowseMode = BrowseMode.History OrElse objCurrentFilter.BrowseMode = BrowseMode.Reservations _
+            If objCurrentFilter.BrowseMode = BrowseMode.History OrElse objCurrentFilter.BrowseMode = BrowseMode.[Reservation] _
                 OrElse objCurrentFilter.BrowseMode = BrowseMode.Archive Then
 
                 If Me.calDateStart.DateSelected <> Nothing AndAlso Me.calDateStart.DateSelected <> #1/2/1900# AndAlso _
@@ -306,7 +306,7 @@ Partial Public Class frmDashboard
                         Select Case objCurrentFilter.BrowseMode
                             Case BrowseMode.History
                                 fldDateTimeFilter = objCurrentFilter.AddField(New BrowseFieldBilling(objCurrentFilter, BrowseFieldType.HistoryReservationStart, False), False)
-                            Case BrowseMode.Reservations, BrowseMode.Archive
+                            Case BrowseMode.[Reservation], BrowseMode.Archive
                                 fldDateTimeFilter = objCurrentFilter.AddField(New BrowseFieldReservation(objCurrentFilter, BrowseFieldType.ReservationDateCreated, False), False)
                         End Select
                     End If

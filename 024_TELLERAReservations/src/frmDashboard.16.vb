@@ -47,7 +47,7 @@ Partial Public Class frmDashboard
 
 					pnlDates.Visible = False
 
-				Case BrowseMode.AcademicActivity
+				Case BrowseMode.[Academic]
 
 					pnlAcademic.Visible = True
 					lblDomain.Text = TELLERASettings.DomainTitleSingular & ":"
@@ -78,7 +78,7 @@ Partial Public Class frmDashboard
 
 					' AndAlso binds tighter than Or, so this reads as (Normal or AcademicTerm with
 					' a BookingStartDateTime field) Or (Usage with a UsageDate field).
-					If (objCurrentFilter.BrowseMode = BrowseMode.Normal Or objCurrentFilter.BrowseMode = BrowseMode.AcademicTerm) AndAlso bf.Field = BrowseFieldType.BookingStartDateTime _
+					If (objCurrentFilter.BrowseMode = BrowseMode.Normal Or objCurrentFilter.BrowseMode = BrowseMode.[Academic]) AndAlso bf.Field = BrowseFieldType.BookingStartDateTime _
 					  Or
 					   objCurrentFilter.BrowseMode = BrowseMode.Usage AndAlso bf.Field = BrowseFieldType.UsageDate Then
 

@@ -50,7 +50,7 @@ Partial Public Class frmDashboard
             DataAccessComponent.NotificationCheck = TELLERAUser.NotificationRulesExist AndAlso TELLERAUser.NotificationsDisplayType = Constants.DashboardDisplayType.HideCheck
 
             DataAccessComponent.CourseUpdatesCheck = TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.CourseUpdates) AndAlso TELLERAUser.SecurityAccess(Constants.SecurityProcess.CourseUpdates) AndAlso TELLERAUser.CourseUpdatesDisplayType = Constants.DashboardDisplayType.HideCheck
-            DataAccessComponent.RemindersCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reminders) AndAlso TELLERAUser.RemindersDisplayType = Constants.DashboardDisplayType.HideCheck
+            DataAccessComponent.RemindersCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[AccessReminders]) AndAlso TELLERAUser.RemindersDisplayType = Constants.DashboardDisplayType.HideCheck
 
             DataAccessComponent.WebReservationsCheck = TELLERAUser.SecurityAccess(Constants.SecurityProcess.WebReservations) AndAlso TELLERAUser.WebReservationsDisplayType = Constants.DashboardDisplayType.HideCheck
             ' Web requests need either the events license key or a web user limit above zero, plus

@@ -327,7 +327,7 @@ Partial Public Class frmDashboard
         pcl.Add("@EditType", SqlDbType.Int).Value = EditType.Retrieve
         pcl.Add("@ReportSetupID", SqlDbType.Int).Value = 0
         pcl.Add("@UserID", SqlDbType.Int).Value = TELLERA.Common.Globals.Variables.TELLERAUser.ID
-        pcl.Add("@ConstraintType", SqlDbType.Int).Value = ReportConstraintType.Buildings
+        pcl.Add("@ConstraintType", SqlDbType.Int).Value = ReportConstraintType.[Building]
         pcl.Add("@IncludeAll", SqlDbType.Bit).Value = True
         Dim dvw As DataView = dac.Retrieve("tellera_RPT_Constraints", "Type, Description", pcl)
         dac.Dispose()
@@ -346,7 +346,7 @@ Partial Public Class frmDashboard
         pcl.Add("@EditType", SqlDbType.Int).Value = EditType.Retrieve
         pcl.Add("@ReportSetupID", SqlDbType.Int).Value = 0
         pcl.Add("@UserID", SqlDbType.Int).Value = TELLERA.Common.Globals.Variables.TELLERAUser.ID
-        pcl.Add("@ConstraintType", SqlDbType.Int).Value = ReportConstraintType.Statuses
+        pcl.Add("@ConstraintType", SqlDbType.Int).Value = ReportConstraintType.[Status]
         pcl.Add("@IncludeAll", SqlDbType.Bit).Value = True
         Dim dvw As DataView = dac.Retrieve("tellera_RPT_Constraints", "Description", pcl)
         dac.Dispose()

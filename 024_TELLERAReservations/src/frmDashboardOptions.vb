@@ -171,7 +171,7 @@ Public Class frmDashboardOptions
                                      0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebUserReservations)
             gbWaitList.Visible = True
             ' Enabled only if wait-list statuses exist and the user has wait-list security.
-            gbWaitList.Enabled = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WaitList)
+            gbWaitList.Enabled = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WaitListReport])
 
             gbReconfirmDates.Visible = True
             gbReconfirmDates.Enabled = TELLERAUser.ReconfirmStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.ReconfirmDates)
@@ -187,7 +187,7 @@ Public Class frmDashboardOptions
             chkShowWebReservations.Visible = True
             chkShowWebReservations.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebUserReservations)
             chkShowWaitList.Visible = True
-            chkShowWaitList.Enabled = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WaitList)
+            chkShowWaitList.Enabled = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WaitListReport])
 
             chkShowReconfirmDates.Visible = True
             chkShowReconfirmDates.Enabled = TELLERAUser.ReconfirmStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.ReconfirmDates)

@@ -29,7 +29,7 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
             For Each row As DataGridViewRow In dgvAvailable.SelectedRows
                 With row
                     Select Case CType(cboFilterType.SelectedValue, BrowseMode)
-                        Case BrowseMode.Reservations, BrowseMode.Statistics
+                        Case BrowseMode.[Reservation], BrowseMode.[Sales]
                             Select Case CType(.Cells(2).Value, BrowseFieldType)
                                 Case BrowseFieldType.ReservationUDFCharge
                                     iNewField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Reservation, CType(.Cells(3).Value, Integer))
@@ -106,7 +106,7 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
                             ' a new field.
                             iNewField = CType(TELLERAObject, BrowseFilter).AddField(New BrowseFieldBilling(CType(TELLERAObject, BrowseFilter), CType(.Cells(2).Value, BrowseFieldType), True))
 
-                        Case BrowseMode.GroupBooking
+                        Case BrowseMode.[Group]
                             ' This type value goes through the same find-or-number path as the UDF
                             ' types, looked up as a reservation control UDF. Every other group
                             ' type always adds a new field.
@@ -165,13 +165,13 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
         'Reservations
         drwRow = dtaTable.NewRow
         drwRow(0) = "Reservations"
-        drwRow(1) = BrowseMode.Reservations
+        drwRow(1) = BrowseMode.[Reservation]
         dtaTable.Rows.Add(drwRow)
 
         'Group Bookings
         drwRow = dtaTable.NewRow
         drwRow(0) = Variables.TELLERASettings.GroupTitleSingular
-        drwRow(1) = BrowseMode.GroupBooking
+        drwRow(1) = BrowseMode.[Group]
         dtaTable.Rows.Add(drwRow)
 
         ' Billing and Sales/Statistics are both offered only with the Billing license key.
@@ -186,7 +186,7 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
             'Sales/Statistics
             drwRow = dtaTable.NewRow
             drwRow(0) = "Sales/Statistics"
-            drwRow(1) = BrowseMode.Statistics
+            drwRow(1) = BrowseMode.[Sales]
             dtaTable.Rows.Add(drwRow)
 
         End If
@@ -327,7 +327,7 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
 
             Select Case CType(CType(TELLERAObject, BrowseFilter).BrowseMode, BrowseMode)
 
-                Case BrowseMode.Reservations, BrowseMode.Academic
+                Case BrowseMode.[Reservation], BrowseMode.Academic
                     chkDisplayInBrowser.Enabled = True
                     lblDisplayInBrowser.Enabled = True
 
@@ -352,7 +352,7 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
             'If the filter is a Sales/Statistics then enable the chart controls
             Select Case CType(CType(TELLERAObject, BrowseFilter).BrowseMode, BrowseMode)
 
-                Case BrowseMode.Statistics
+                Case BrowseMode.[Sales]
                     pnlChartType.Enabled = True
 
                 Case Else
@@ -448,7 +448,7 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
 
                         Select Case .Field
 
-                            Case BrowseFieldType.RestrictReservation, BrowseFieldType.ReservationCreationDate, BrowseFieldType.LastUpdateDate, BrowseFieldType.BookingDate, BrowseFieldType.FirstBookingDate, BrowseFieldType.LastBookingDate, BrowseFieldType.CancelDate, BrowseFieldType.InvoiceDate, BrowseFieldType.InvoiceDueDate, BrowseFieldType.PaymentDate, BrowseFieldType.TermStartDate, BrowseFieldType.TermEndDate, BrowseFieldType.CourseStartDate, BrowseFieldType.CourseEndDate, BrowseFieldType.MeetingStartDate, BrowseFieldType.MeetingEndDate
+                            Case BrowseFieldType.RestrictReservation, BrowseFieldType.ReservationCreationDate, BrowseFieldType.LastUpdateDate, BrowseFieldType.BookingDate, BrowseFieldType.[FirstBooking], BrowseFieldType.[LastBooking], BrowseFieldType.CancelDate, BrowseFieldType.InvoiceDate, BrowseFieldType.InvoiceDueDate, BrowseFieldType.PaymentDate, BrowseFieldType.TermStartDate, BrowseFieldType.TermEndDate, BrowseFieldType.CourseStartDate, BrowseFieldType.CourseEndDate, BrowseFieldType.MeetingStartDate, BrowseFieldType.MeetingEndDate
                                 dgvResults.DateColumns.Add(iCount)
                             Case BrowseFieldType.ReservationSetupTime, BrowseFieldType.ReservationStartTime, BrowseFieldType.ReservationEndTime, BrowseFieldType.ReservationTeardownTime, BrowseFieldType.ReservationLastUpdateTime, BrowseFieldType.TotalTime, BrowseFieldType.CourseStartTime, BrowseFieldType.CourseEndTime
                                 dgvResults.TimeColumns.Add(iCount)

@@ -71,13 +71,13 @@ Partial Public Class frmDataExtractionEdit
             Select Case OptionType
                 Case BrowseFieldType.ReservationUDF, BrowseFieldType.GroupUDF, _
                      BrowseFieldType.BookingDetailUDF, BrowseFieldType.BookingUDF, BrowseFieldType.BookingResourceUDF, _
-                     BrowseFieldType.CourseUDF
+                     BrowseFieldType.[CampusCourseUDF]
                     ' In ResourceGroup mode only ResourceGroupUDF survives among the UDF types,
                     ' because it is not in this list.
                     If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.ResourceGroup Then RemoveField = True
             End Select
 
-            If OptionType = BrowseFieldType.CourseUDF AndAlso DirectCast(TELLERAObject, BrowseFilter).BrowseMode <> BrowseMode.Academic Then RemoveField = True
+            If OptionType = BrowseFieldType.[CampusCourseUDF] AndAlso DirectCast(TELLERAObject, BrowseFilter).BrowseMode <> BrowseMode.Academic Then RemoveField = True
             If OptionType = BrowseFieldType.ResourceGroupUDF AndAlso DirectCast(TELLERAObject, BrowseFilter).BrowseMode <> BrowseMode.ResourceGroup Then RemoveField = True
 
             If OptionType = BrowseFieldType.BLICourseLevel AndAlso TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.Calendar) = False Then RemoveField = True
@@ -93,10 +93,10 @@ Partial Public Class frmDataExtractionEdit
                           BrowseFieldType.GroupUDF, _
                           BrowseFieldType.ResourceGroupUDF, _
                           BrowseFieldType.BookingDetailUDF, BrowseFieldType.BookingUDF, BrowseFieldType.BookingResourceUDF, _
-                          BrowseFieldType.CourseUDF
+                          BrowseFieldType.[CampusCourseUDF]
 
                         'show udf's
-                        If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.Reservations OrElse _
+                        If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.[Reservation] OrElse _
                             DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.AcademicCalendar OrElse _
                             DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.Academic Then
 
@@ -111,7 +111,7 @@ Partial Public Class frmDataExtractionEdit
                                     UdfDV = Common.List.UDFDefinitions(ParentType.BookingUDF)
                                 Case BrowseFieldType.BookingResourceUDF
                                     UdfDV = Common.List.UDFDefinitions(ParentType.BookingResourceUDF)
-                                Case BrowseFieldType.CourseUDF
+                                Case BrowseFieldType.[CampusCourseUDF]
                                     UdfDV = Common.List.UDFDefinitions(ParentType.CourseUDF)
                                 Case Else
                                     UdfDV = Nothing
@@ -129,7 +129,7 @@ Partial Public Class frmDataExtractionEdit
                             ' Billing and any other mode add no UDF rows, although the definitions
                             ' are still enumerated.
                             Select Case DirectCast(TELLERAObject, BrowseFilter).BrowseMode
-                                Case BrowseMode.Reservations, BrowseMode.ResourceGroup, BrowseMode.AcademicCalendar, BrowseMode.Academic
+                                Case BrowseMode.[Reservation], BrowseMode.ResourceGroup, BrowseMode.AcademicCalendar, BrowseMode.Academic
 
                                     If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.ResourceGroup Then
                                         ' This object is used only for its Field value, which
@@ -143,7 +143,7 @@ Partial Public Class frmDataExtractionEdit
 
                                     Dim BrowseFieldUDF As BrowseField
 
-                                    If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.Reservations OrElse _
+                                    If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.[Reservation] OrElse _
                                         DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.AcademicCalendar OrElse _
                                         DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.Academic Then
 
@@ -160,7 +160,7 @@ Partial Public Class frmDataExtractionEdit
                                                 BrowseFieldUDF = DirectCast(TELLERAObject, BrowseFilter).FindFieldUDFShow(ParentType.BookingUDF, CType(UdfDR("ID"), Int32))
                                             Case BrowseFieldType.BookingResourceUDF
                                                 BrowseFieldUDF = DirectCast(TELLERAObject, BrowseFilter).FindFieldUDFShow(ParentType.BookingResourceUDF, CType(UdfDR("ID"), Int32))
-                                            Case BrowseFieldType.CourseUDF
+                                            Case BrowseFieldType.[CampusCourseUDF]
                                                 BrowseFieldUDF = DirectCast(TELLERAObject, BrowseFilter).FindFieldUDFShow(ParentType.CourseUDF, CType(UdfDR("ID"), Int32))
                                             Case Else
                                                 BrowseFieldUDF = Nothing
@@ -174,7 +174,7 @@ Partial Public Class frmDataExtractionEdit
 
                                     NewRow = BrowseFieldTable.NewRow
 
-                                    If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.Reservations OrElse DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.AcademicCalendar OrElse DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.Academic Then
+                                    If DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.[Reservation] OrElse DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.AcademicCalendar OrElse DirectCast(TELLERAObject, BrowseFilter).BrowseMode = BrowseMode.Academic Then
 
                                         Select Case OptionType
                                             Case BrowseFieldType.ReservationUDF
@@ -185,7 +185,7 @@ Partial Public Class frmDataExtractionEdit
                                                 NewRow("Level") = "Booking Detail"
                                             Case BrowseFieldType.BookingUDF, BrowseFieldType.BookingResourceUDF
                                                 NewRow("Level") = "Booking"
-                                            Case BrowseFieldType.CourseUDF
+                                            Case BrowseFieldType.[CampusCourseUDF]
                                                 NewRow("Level") = "Course"
                                             Case Else
                                                 NewRow("Level") = String.Empty
@@ -248,7 +248,7 @@ Partial Public Class frmDataExtractionEdit
 
             Select Case DirectCast(TELLERAObject, BrowseFilter).BrowseMode
 
-                Case BrowseMode.Reservations, BrowseMode.Academic
+                Case BrowseMode.[Reservation], BrowseMode.Academic
 
                     ' In these modes, values from FirstNonReservationField upward are listed only
                     ' if they appear in the case list below.
@@ -259,14 +259,14 @@ Partial Public Class frmDataExtractionEdit
                             ' These To ranges compare enum values, so membership depends on
                             ' BrowseFieldType's declaration order. Inserting a new enum member
                             ' inside a range adds it to the academic-only list.
-                            Case BrowseFieldType.CourseID To BrowseFieldType.CourseDescription, _
+                            Case BrowseFieldType.[CampusCourseID] To BrowseFieldType.CourseDescription, _
                                 BrowseFieldType.CourseCredits, _
                                 BrowseFieldType.SectionNumber To BrowseFieldType.SectionEndDate, _
                                 BrowseFieldType.InstructorName To BrowseFieldType.InstructorEmailAddress, _
                                 BrowseFieldType.CourseDepartment, _
                                 BrowseFieldType.MeetingDays To BrowseFieldType.MeetingEndTime, _
-                                BrowseFieldType.TermDescription To BrowseFieldType.TermEndDate, _
-                                BrowseFieldType.CourseSubject, _
+                                BrowseFieldType.[CampusTermDescription] To BrowseFieldType.TermEndDate, _
+                                BrowseFieldType.[CampusCourseSubject], _
                                 BrowseFieldType.SectionEnrollment, _
                                 BrowseFieldType.SectionStatus To BrowseFieldType.SectionComments, _
                                 BrowseFieldType.CrossListedCode To BrowseFieldType.CrossListedEnrollment
@@ -298,7 +298,7 @@ Partial Public Class frmDataExtractionEdit
 
                     If RemoveField = False Then
                         Select Case DirectCast(TELLERAObject, BrowseFilter).BrowseMode
-                            Case BrowseMode.Reservations
+                            Case BrowseMode.[Reservation]
                                 BrowseField = New BrowseFieldReservation(Nothing, OptionType)
                             Case BrowseMode.Academic
                                 BrowseField = New BrowseFieldAcademic(Nothing, OptionType)
@@ -325,7 +325,7 @@ Partial Public Class frmDataExtractionEdit
                             BrowseFieldType.EventType, _
                             BrowseFieldType.BookingDate To BrowseFieldType.BookingEndTime, _
                             BrowseFieldType.RoomCode, _
-                            BrowseFieldType.GroupTypeDescription, _
+                            BrowseFieldType.[GroupType], _
                             BrowseFieldType.BillingAmount, BrowseFieldType.BillingDate, _
                             BrowseFieldType.InvoiceNumber To BrowseFieldType.InvoiceTotal, _
                             BrowseFieldType.InvoicePaymentDate To BrowseFieldType.InvoiceNotes
@@ -343,7 +343,7 @@ Partial Public Class frmDataExtractionEdit
                             ' This is the ResourceGroup whitelist, and its To ranges depend on
                             ' enum order as well.
                             Case BrowseFieldType.GroupName, _
-                                BrowseFieldType.GroupTypeDescription, _
+                                BrowseFieldType.[GroupType], _
                                 BrowseFieldType.GroupAddress1 To BrowseFieldType.GroupEmailAddress, _
                                 BrowseFieldType.ContactName To BrowseFieldType.ContactEmailAddress, _
                                 BrowseFieldType.GroupCreatedDate, BrowseFieldType.GroupChangedDate, _

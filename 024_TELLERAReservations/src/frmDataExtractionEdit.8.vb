@@ -45,7 +45,7 @@ Partial Public Class frmDataExtractionEdit
                     clsField = New BrowseFieldBilling(Me.TELLERAObject, intSelectedField, False)
                 Case BrowseMode.Academic
                     clsField = New BrowseFieldAcademic(Me.TELLERAObject, intSelectedField, False)
-                Case BrowseMode.GroupTotal
+                Case BrowseMode.[Group]
                     clsField = New BrowseFieldGroup(Me.TELLERAObject, intSelectedField, False)
             End Select
 

@@ -368,7 +368,7 @@ Public Class frmDataExtractionView
         Case 1000 : Me.mnu100.Checked = False : Me.mnu250.Checked = False : Me.mnu500.Checked = False : Me.mnu1000.Checked = True : Me.mnuUnlimited.Checked = False
       End Select
       Select Case Me.objCurrentFilter.BrowseMode
-        Case BrowseMode.BillingTransaction
+        Case BrowseMode.[Billing]
           Me.chkUseSpecificTimes.Visible = False
           Me.mnuFilterBySpecificRoom.Visible = False
           Me.lblDateTime.Text = "Transaction Date"
@@ -380,7 +380,7 @@ Public Class frmDataExtractionView
         Case BrowseMode.Reservation
           Me.mnuFilterBySpecificRoom.Text = "When Filtering By Specific " & TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitleSingular
           Me.mnuIncludeComboRoomComponents.Text = "Include Related Combo " & TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitlePlural
-        Case BrowseMode.AcademicCounts
+        Case BrowseMode.[Academic]
           Me.pnlAcademic.Visible = True
           Me.lblDomain.Text = TELLERA.Common.Globals.Variables.TELLERASettings.DomainTitleSingular & ":"
           Me.lblDateTime.Text = TELLERA.Common.Globals.Variables.TELLERASettings.DomainTitleSingular & "/Term"
@@ -418,7 +418,7 @@ Public Class frmDataExtractionView
                 Me.calDateEnd.DateSelected = objField.Value2
               End If
             End If
-          ElseIf Me.objCurrentFilter.BrowseMode = TELLERA.Common.Constants.BrowseMode.BillingTransaction Then
+          ElseIf Me.objCurrentFilter.BrowseMode = TELLERA.Common.Constants.BrowseMode.[Billing] Then
             If objField.Field = TELLERA.Common.Constants.BrowseFieldType.TransactionDate Then
               Me.calDateStart.DateSelected = objField.Value1
               If TELLERA.Common.Globals.Functions.Nz(objField.Value2, Nothing) = Nothing Then
@@ -481,7 +481,7 @@ Public Class frmDataExtractionView
       ' The user's cap applies only when it is nonzero, the filter has no TopRecords of its own,
       ' and the mode is neither Questions and Answers nor Academic Counts. Otherwise the filter's
       ' own TopRecords is used, where 0 means no cap.
-      If TELLERAUser.QueryBuilderNumberOfRecords <> 0 AndAlso Me.objCurrentFilter.TopRecords = 0 AndAlso Not Me.objCurrentFilter.BrowseMode = BrowseMode.QuestionsAndAnswers AndAlso objCurrentFilter.BrowseMode <> BrowseMode.AcademicCounts Then
+      If TELLERAUser.QueryBuilderNumberOfRecords <> 0 AndAlso Me.objCurrentFilter.TopRecords = 0 AndAlso Not Me.objCurrentFilter.BrowseMode = BrowseMode.QuestionsAndAnswers AndAlso objCurrentFilter.BrowseMode <> BrowseMode.[Academic] Then
         Me.objCurrentFilter.NumberOfRecords = TELLERAUser.QueryBuilderNumberOfRecords
         Me.objCurrentFilter.Preview = True
         Me.lblNumberOfRecords.Text = "Only first " & TELLERAUser.QueryBuilderNumberOfRecords & " records are shown"
@@ -598,7 +598,7 @@ Public Class frmDataExtractionView
   Private Sub SetFilterSimple()
 
     Dim objField As BrowseField = Nothing
-    If Me.objCurrentFilter.BrowseMode = BrowseMode.AcademicCounts Then
+    If Me.objCurrentFilter.BrowseMode = BrowseMode.[Academic] Then
       objField = Me.objCurrentFilter.FindField(TELLERA.Common.Constants.BrowseFieldType.BookingStartsWithinDateRange)
       If objField Is Nothing Then objField = Me.objCurrentFilter.FindField(BrowseFieldType.BookingStartsWithinDateRange, True)
       If Not objField Is Nothing Then
@@ -623,7 +623,7 @@ Public Class frmDataExtractionView
     ' In starts-or-ends mode the range becomes two separate bounds: a BookingEnds field on or
     ' before the end, and a start field on or after the start. Billing transactions never use this
     ' mode.
-    If Me.mnuBookingStartsOrEnds.Checked AndAlso Me.objCurrentFilter.BrowseMode <> TELLERA.Common.Constants.BrowseMode.BillingTransaction Then
+    If Me.mnuBookingStartsOrEnds.Checked AndAlso Me.objCurrentFilter.BrowseMode <> TELLERA.Common.Constants.BrowseMode.[Billing] Then
       objField = Me.objCurrentFilter.FindField(TELLERA.Common.Constants.BrowseFieldType.BookingEnds, False)
       If Me.calDateStart.DateSelected <> Nothing AndAlso Me.calDateStart.DateSelected <> #1/2/1900# AndAlso Me.calDateEnd.DateSelected <> Nothing AndAlso Me.calDateEnd.DateSelected <> #1/2/1900# Then
         If objField Is Nothing Then
@@ -645,7 +645,7 @@ Public Class frmDataExtractionView
       End If
 
       Select Case Me.objCurrentFilter.BrowseMode
-        Case BrowseMode.BillingTransaction
+        Case BrowseMode.[Billing]
           objField = Me.objCurrentFilter.FindField(TELLERA.Common.Constants.BrowseFieldType.TransactionDate)
           If objField Is Nothing Then objField = Me.objCurrentFilter.FindField(BrowseFieldType.TransactionDate, False)
         Case BrowseMode.Reservation, BrowseMode.WorkOrders
@@ -668,7 +668,7 @@ Public Class frmDataExtractionView
       End If
     Else
       Select Case Me.objCurrentFilter.BrowseMode
-        Case BrowseMode.BillingTransaction
+        Case BrowseMode.[Billing]
           objField = Me.objCurrentFilter.FindField(TELLERA.Common.Constants.BrowseFieldType.TransactionDate)
           If objField Is Nothing Then objField = Me.objCurrentFilter.FindField(BrowseFieldType.TransactionDate, False)
         Case BrowseMode.Reservation, BrowseMode.WorkOrders
@@ -677,10 +677,10 @@ Public Class frmDataExtractionView
       End Select
       ' Only these three modes get a date-range field; other modes keep the fields they loaded
       ' with.
-      If Me.objCurrentFilter.BrowseMode = BrowseMode.BillingTransaction OrElse Me.objCurrentFilter.BrowseMode = BrowseMode.Reservation OrElse Me.objCurrentFilter.BrowseMode = BrowseMode.WorkOrders Then
+      If Me.objCurrentFilter.BrowseMode = BrowseMode.[Billing] OrElse Me.objCurrentFilter.BrowseMode = BrowseMode.Reservation OrElse Me.objCurrentFilter.BrowseMode = BrowseMode.WorkOrders Then
         If Me.calDateStart.DateSelected <> Nothing AndAlso Me.calDateStart.DateSelected <> #1/2/1900# AndAlso Me.calDateEnd.DateSelected <> Nothing AndAlso Me.calDateEnd.DateSelected <> #1/2/1900# Then
           If objField Is Nothing Then
-            If Me.objCurrentFilter.BrowseMode = TELLERA.Common.Constants.BrowseMode.BillingTransaction Then
+            If Me.objCurrentFilter.BrowseMode = TELLERA.Common.Constants.BrowseMode.[Billing] Then
               objField = Me.objCurrentFilter.AddField(New BrowseFieldBilling(Me.objCurrentFilter, TELLERA.Common.Constants.BrowseFieldType.TransactionDate, False), False)
             ElseIf Me.objCurrentFilter.BrowseMode = TELLERA.Common.Constants.BrowseMode.Reservation OrElse Me.objCurrentFilter.BrowseMode = TELLERA.Common.Constants.BrowseMode.WorkOrders Then
               objField = Me.objCurrentFilter.AddField(New BrowseFieldReservation(Me.objCurrentFilter, TELLERA.Common.Constants.BrowseFieldType.BookingStartsWithinDateRange, False), False)

@@ -369,7 +369,7 @@ Partial Public Class frmGroupBrowse
         ' retrieve this so we can set buttons after data is loaded
         Dim intSearchMethod As TELLERA.Common.Constants.GroupSearchMethod = GetSearchMethod()
 
-        Dim objBrowseFilter As New BrowseFilter(TELLERA.Common.Constants.BrowseMode.GroupBrowse)
+        Dim objBrowseFilter As New BrowseFilter(TELLERA.Common.Constants.BrowseMode.[Group])
         objBrowseFilter.CountOnly = blnCountOnly
         objBrowseFilter.TopRecords = TELLERA.Common.Globals.Variables.TELLERAUser.GroupBrowseNumberOfRecords
         objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupID))

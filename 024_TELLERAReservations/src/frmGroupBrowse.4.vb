@@ -31,31 +31,31 @@ Partial Public Class frmGroupBrowse
             If cboEventCoordinator.CheckValueSelected() = -9999 Then cboEventCoordinator.SelectedValue = -1
 
             If txtGroupName.Text <> String.Empty Then
-                Dim filGroupName As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_NAME, False), False)
+                Dim filGroupName As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupName], False), False)
                 filGroupName.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupName.Text)
             End If
             If txtGroupEmailAddress.Text <> String.Empty Then
-                Dim filGroupEmailAddress As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_EMAIL_ADDRESS, False), False)
+                Dim filGroupEmailAddress As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupEmailAddress], False), False)
                 filGroupEmailAddress.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupEmailAddress.Text)
             End If
             If txtGroupExternalReference.Text <> String.Empty Then
-                Dim filGroupExternalReference As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_EXTERNAL_REFERENCE, False), False)
+                Dim filGroupExternalReference As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupExternalReference], False), False)
                 filGroupExternalReference.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupExternalReference.Text)
             End If
             If cboGroupType.SelectedValue <> -1 Then
-                Dim filGroupType As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_TYPE_ID, False), False)
+                Dim filGroupType As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupType], False), False)
                 filGroupType.SetFilter(BrowseOperator.EQUAL, cboGroupType.SelectedValue)
             End If
             If txtGroupCity.Text <> String.Empty Then
-                Dim filGroupCity As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_CITY, False), False)
+                Dim filGroupCity As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupCity], False), False)
                 filGroupCity.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupCity.Text)
             End If
             If txtGroupState.Text <> String.Empty Then
-                Dim filGroupState As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_STATE, False), False)
+                Dim filGroupState As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupState], False), False)
                 filGroupState.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupState.Text)
             End If
             If txtGroupPhone.Text <> String.Empty Then
-                Dim filGroupPhone As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_PHONE, False), False)
+                Dim filGroupPhone As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupPhone], False), False)
                 filGroupPhone.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupPhone.Text)
             End If
             If cboSalesperson.SelectedValue <> -1 Then
@@ -63,18 +63,18 @@ Partial Public Class frmGroupBrowse
                 filGroupSalesperson.SetFilter(BrowseOperator.EQUAL, cboSalesperson.SelectedValue)
             End If
             If cboEventCoordinator.SelectedValue <> -1 Then
-                Dim filGroupEventCoordinator As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_EVENT_COORDINATOR_ID, False), False)
+                Dim filGroupEventCoordinator As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupEventCoordinator], False), False)
                 filGroupEventCoordinator.SetFilter(BrowseOperator.EQUAL, cboEventCoordinator.SelectedValue)
             End If
             ' If both boxes or neither box is checked, no active filter is added and both states
             ' are returned. Only one box checked adds a single GROUP_ACTIVE filter of 1 or 0.
             If Not (chkGroupActive.Checked AndAlso chkGroupInactive.Checked) Then
                 If chkGroupActive.Checked Then
-                    Dim filGroupActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_ACTIVE, False), False)
+                    Dim filGroupActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupActive], False), False)
                     filGroupActive.SetFilter(BrowseOperator.EQUAL, 1)
                 End If
                 If chkGroupInactive.Checked Then
-                    Dim filGroupActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GROUP_ACTIVE, False), False)
+                    Dim filGroupActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupActive], False), False)
                     filGroupActive.SetFilter(BrowseOperator.EQUAL, 0)
                 End If
             End If
@@ -115,11 +115,11 @@ Partial Public Class frmGroupBrowse
             If rdoContacts.Checked = True Then
                 If Not (chkContactActive.Checked AndAlso chkContactInactive.Checked) Then
                     If chkContactActive.Checked Then
-                        Dim filContactActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.CONTACT_ACTIVE, False), False)
+                        Dim filContactActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[ContactActive], False), False)
                         filContactActive.SetFilter(BrowseOperator.EQUAL, 1)
                     End If
                     If chkContactInactive.Checked Then
-                        Dim filContactInActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.CONTACT_ACTIVE, False), False)
+                        Dim filContactInActive As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[ContactActive], False), False)
                         filContactInActive.SetFilter(BrowseOperator.EQUAL, 0)
                     End If
                 End If

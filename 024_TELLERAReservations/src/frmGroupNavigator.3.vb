@@ -265,7 +265,7 @@ Partial Public Class frmGroupNavigator
                     ' A new booking needs all four conditions: the form is not modal, the group is
                     ' not canceled, the group is active, and the user has booking permission.
                     btnParentNew.Enabled = Not Me.Modal AndAlso objGroup.GroupStatusID <> GroupStatusEnum.Canceled AndAlso objGroup.Active AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateBookingForEverydayUsers)
-                    btnOpenReservation.Enabled = Not Me.Modal AndAlso TELLERAUser.SecurityAccess(SecurityProcess.OpenReservation)
+                    btnOpenReservation.Enabled = Not Me.Modal AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[OpenReservationWizard])
                     btnParentEdit.Enabled = False
                     btnParentDelete.Enabled = False
                     btnParentEdit.Visible = False
@@ -405,7 +405,7 @@ Partial Public Class frmGroupNavigator
             ' saved only when a previous list type is set to a non-default value and a save was
             ' flagged.
             If intPreviousListTypeTab <> Nothing AndAlso blnSaveGridView Then
-                TELLERAGridSettings.Save(Me, gvParentList, String.Empty, intPreviousListTypeTab, 0)
+                Variables.TELLERAGridSettings.Save(Me, gvParentList, String.Empty, intPreviousListTypeTab, 0)
             End If
 
             blnSaveGridView = False
@@ -429,7 +429,7 @@ Partial Public Class frmGroupNavigator
 
             SetGridView(gvParentList, settings)
 
-            TELLERAGridSettings.SetGrid(Me, gvParentList, String.Empty, intListType, 0)
+            Variables.TELLERAGridSettings.SetGrid(Me, gvParentList, String.Empty, intListType, 0)
 
             AddHandler gvParentList.ColumnPositionChanged, AddressOf gvParentList_ColumnPositionChanged
             AddHandler gvParentList.ColumnWidthChanged, AddressOf gvParentList_ColumnPositionChanged

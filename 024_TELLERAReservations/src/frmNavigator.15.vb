@@ -482,7 +482,7 @@ Partial Public Class frmNavigator
 		mnuTransactionReport.Enabled = (Common.Globals.Variables.TELLERAUser.Type = Common.Constants.UserType.SystemAdmin OrElse Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationReportsProduce) OrElse Common.Globals.Variables.TELLERAUser.DepartmentIsValid) AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.StatementPrintPaymentTransactionRpt)
 		mnuSetupWorksheet.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.SetupWorksheet)
 		mnuServiceOrders.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ServicesAndVendorsPrintServiceOrders)
-		mnuBanquetEventOrder.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ConfirmationSetup)
+		mnuBanquetEventOrder.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[Confirmations])
 
 		' The booking and service order print items mirror the reservation-level rights set just
 		' above.

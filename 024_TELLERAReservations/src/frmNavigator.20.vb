@@ -64,7 +64,7 @@ Partial Public Class frmNavigator
 
         ' Without Reservations access no Edit item is added and all edit and pricing buttons are
         ' off.
-        If TELLERAUser.SecurityAccess(SecurityProcess.Reservations) Then
+        If TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) Then
 
             ' Edit is offered when the reservation's first booking is still ahead of
             ' GetNowOffset(), when occurring reservations are not locked, or for administrators.
@@ -153,7 +153,7 @@ Partial Public Class frmNavigator
 
         ' SetNewMenu has already filled mnuReservationNew. New is shown to users with either
         ' inquiry or reservation access.
-        If (TELLERAUser.SecurityAccess(SecurityProcess.Inquiries) OrElse TELLERAUser.SecurityAccess(SecurityProcess.Reservations)) Then
+        If (TELLERAUser.SecurityAccess(SecurityProcess.Inquiries) OrElse TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations])) Then
             If intSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
             Me.ctxReservation.MenuItems.Add(mnuReservationNew.CloneMenu)
             intSeparatorFlag = True
@@ -177,8 +177,8 @@ Partial Public Class frmNavigator
         If intSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
 
         'Reminders / Comments
-        If TELLERAUser.SecurityAccess(SecurityProcess.Reservations) AndAlso _
-            TELLERAUser.SecurityAccess(SecurityProcess.Reminders) Then
+        If TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso _
+            TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders]) Then
             ' Reminders need both the Reservations and the Reminders permission.
             Me.ctxReservation.MenuItems.Add(mnuReservationAddRemindersComments.CloneMenu)
         End If
@@ -289,7 +289,7 @@ Partial Public Class frmNavigator
 
             For Each mnuContext In Me.ctxCommonNew.MenuItems
                 If mnuContext Is Me.mnuNewReminder AndAlso (DateIsLocked(treNode.StartDate) = False) AndAlso _
-                TELLERAUser.SecurityAccess(SecurityProcess.BookingDeskAccess) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.Reminders) AndAlso _
+                TELLERAUser.SecurityAccess(SecurityProcess.BookingDeskAccess) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders]) AndAlso _
                 treNode.RoomAccess AndAlso treNode.StatusAccess Then
                     Me.mnuBookingNew.MenuItems.Add(mnuContext.CloneMenu)
                 ElseIf (DateIsLocked(treNode.StartDate) = False) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.BookingDeskAccess) AndAlso treNode.RoomAccess AndAlso treNode.StatusAccess Then
@@ -384,7 +384,7 @@ Partial Public Class frmNavigator
         'Reminders / Comments
         If treNode.Deleted = False AndAlso DateIsLocked(treNode.StartDate) = False AndAlso _
         TELLERAUser.SecurityAccess(SecurityProcess.BookingDeskAccess) AndAlso _
-        TELLERAUser.SecurityAccess(SecurityProcess.Reminders) AndAlso treNode.RoomAccess AndAlso treNode.StatusAccess AndAlso treNode.ParentCrossListBookingID = 0 Then
+        TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders]) AndAlso treNode.RoomAccess AndAlso treNode.StatusAccess AndAlso treNode.ParentCrossListBookingID = 0 Then
             Me.ctxBooking.MenuItems.Add(Me.mnuBookingAddRemindersComments.CloneMenu)
         End If
 

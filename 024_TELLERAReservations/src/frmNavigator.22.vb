@@ -168,7 +168,7 @@ Partial Public Class frmNavigator
 						AndAlso (Variables.TELLERAUser.Type = UserType.Super OrElse Variables.TELLERAUser.DepartmentID = dgvTransactions.RowSelected.Cells("DepartmentID").Value _
 							OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.LanguageTranslater)))
 
-				btnReprintInvoice.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditReprintInvoice) AndAlso dgvTransactions.RowSelected IsNot Nothing
+				btnReprintInvoice.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ReprintAnInvoice]) AndAlso dgvTransactions.RowSelected IsNot Nothing
 
 				' Voiding needs one selected row that is not a transfer and whose Void cell is
 				' empty. The user must also either have the payment right on a non-invoice row or
@@ -178,7 +178,7 @@ Partial Public Class frmNavigator
 					AndAlso dgvTransactions.SelectedRows.Count = 1 _
 					AndAlso CInt(dgvTransactions.RowSelected.Cells("TransactionType").Value) <> TransactionType.TRANSFER _
 					AndAlso ((CInt(dgvTransactions.RowSelected.Cells("TransactionType").Value) <> TransactionType.INVOICE AndAlso Variables.TELLERAUser.SecurityAccess(SecurityProcess.IEEETransactionPayment)) _
-						   OrElse (Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditVoidInvoice) AndAlso dgvTransactions.RowSelected.Cells("HasPayments").Value = 0)) _
+						   OrElse (Variables.TELLERAUser.SecurityAccess(SecurityProcess.[VoidAnInvoice]) AndAlso dgvTransactions.RowSelected.Cells("HasPayments").Value = 0)) _
 					AndAlso dgvTransactions.RowSelected.Cells("Void").Value = String.Empty _
 					AndAlso (Variables.TELLERAUser.Type = UserType.Super OrElse Variables.TELLERAUser.DepartmentID = dgvTransactions.RowSelected.Cells("DepartmentID").Value _
 					   OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.LanguageTranslater)) _

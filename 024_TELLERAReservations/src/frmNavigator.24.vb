@@ -234,7 +234,7 @@ Partial Public Class frmNavigator
 
 				' Supervisors and users with Payments access take the row's department. Other
 				' users get the invoice only when the row is in their own department.
-				If Variables.TELLERAUser.Type = Common.Constants.UserType.Supervisor OrElse Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.Payments) Then
+				If Variables.TELLERAUser.Type = Common.Constants.UserType.Supervisor OrElse Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[PaymentsDepositsAdjustments]) Then
 
 					strInvoiceNo = CType(dgvTransactions.RowSelected.Cells("Invoice No.").Value, String)
 					intDepartmentID = CType(dgvTransactions.RowSelected.Cells("DepartmentID").Value, Integer)
@@ -308,7 +308,7 @@ Partial Public Class frmNavigator
 						' Supervisors, users with Payments access, and users in the invoice's own
 						' department may reprint it. Rows failing this check form no group and are
 						' not printed.
-						If Variables.TELLERAUser.Type = Common.Constants.UserType.Supervisor OrElse Variables.TELLERAUser.DepartmentID = dgvrRow.Cells("DepartmentID").Value OrElse Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.Payments) Then
+						If Variables.TELLERAUser.Type = Common.Constants.UserType.Supervisor OrElse Variables.TELLERAUser.DepartmentID = dgvrRow.Cells("DepartmentID").Value OrElse Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[PaymentsDepositsAdjustments]) Then
 
 							Dim voiceInvoice As New ReprintInvoice()
 							voiceInvoice.DepartmentID = CType(dgvrRow.Cells("DepartmentID").Value, Integer)

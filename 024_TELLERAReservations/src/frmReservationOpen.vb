@@ -134,7 +134,7 @@ Public Class frmReservationOpen
             SetType()
             ' Browse uses MdiParent and closes this form, so it is disabled when modal and also
             ' needs Open access.
-            btnBrowse.Enabled = (Not Me.Modal) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Open)
+            btnBrowse.Enabled = (Not Me.Modal) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[OpenReservationWizard])
             If CInt(cboType.SelectedValue) = Constants.NavigatorOpenType.Course Then Me.ActiveControl = txtCRN Else Me.ActiveControl = txtID
         Catch ex As Exception
             ErrorHandler(ex)

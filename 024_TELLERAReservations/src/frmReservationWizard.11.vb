@@ -494,7 +494,7 @@ Partial Public Class frmReservationWizard
 			SetRequiredField(ReservationRequiredFields.PaymentType)
 			SetRequiredField(ReservationRequiredFields.FirstContact)
 			SetRequiredField(ReservationRequiredFields.SecondContact)
-			SetRequiredField(ReservationRequiredFields.FirstContactPhoneFax)
+			SetRequiredField(ReservationRequiredFields.[FirstContact])
 			EnableGroupInfoButton()
 		Catch ex As Exception
 			Functions.ErrorHandler(ex)

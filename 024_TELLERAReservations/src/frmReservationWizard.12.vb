@@ -97,8 +97,8 @@ Partial Public Class frmReservationWizard
             ' The panel is enabled in both branches, unlike the second-contact panel, which is
             ' disabled when nothing is selected.
             pnlFirstContactInfo.Enabled = True
-            Me.SetRequiredField(CType(ReservationRequiredFields.PhoneLabel, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.FaxLabel, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
 
         Catch ex As Exception
             ErrorHandler(ex)
@@ -175,10 +175,10 @@ Partial Public Class frmReservationWizard
             ' Required fields are reapplied whether or not the group check ran, so the markers
             ' match the current contact and group state.
             Me.SetRequiredField(CType(ReservationRequiredFields.Contact1Method, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.PhoneLabel, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.FaxLabel, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.PhoneLabel2, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.FaxLabel2, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
 
             Me.SetRequiredField(CType(ReservationRequiredFields.Group, ReservationRequiredFields))
             Me.SetRequiredField(CType(ReservationRequiredFields.ReservationSource, ReservationRequiredFields))
@@ -209,10 +209,10 @@ Partial Public Class frmReservationWizard
             End If
             DataAccessComponent.PersistConnection = False
 
-            Me.SetRequiredField(CType(ReservationRequiredFields.AddBookingsSetupCount, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.AddBookingsEventType, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.RoomSetupType, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.AddBookingsSetupType, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[SetupCount], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[EventType], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[SetupType], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[SetupType], ReservationRequiredFields))
             Me.SetRequiredField(CType(ReservationRequiredFields.Resources, ReservationRequiredFields))
 
             Me.blnPanel3DataIsSet = True
@@ -368,7 +368,7 @@ Partial Public Class frmReservationWizard
                     End If
                 End If
 
-                Me.SetRequiredField(CType(ReservationRequiredFields.RoomSetupType, ReservationRequiredFields))
+                Me.SetRequiredField(CType(ReservationRequiredFields.[SetupType], ReservationRequiredFields))
 
             End If
 
@@ -446,8 +446,8 @@ Partial Public Class frmReservationWizard
 
             End If
 
-            Me.SetRequiredField(CType(ReservationRequiredFields.PhoneLabel2, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.FaxLabel2, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
 
         Catch ex As Exception
             ErrorHandler(ex)

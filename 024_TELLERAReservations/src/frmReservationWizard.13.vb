@@ -191,7 +191,7 @@ Partial Public Class frmReservationWizard
             ' PO number optional check: at most 100 characters, and empty is allowed.
             If dv.Count = 0 Then Functions.ValidateFieldString(Me.txtPONumber.Text, Common.Globals.Variables.TELLERASettings.PONumberTitle, False, 100, ErrorList)
 
-            dv.RowFilter = "ID = " & ReservationRequiredFields.BillingReferenceNumber
+            dv.RowFilter = "ID = " & ReservationRequiredFields.[BillingReference]
             If dv.Count = 0 Then Functions.ValidateFieldString(Me.txtBillingReference.Text, Common.Globals.Variables.TELLERASettings.BillingReferenceTitleSingular, False, 100, ErrorList)
 
             dv.RowFilter = "ID = " & ReservationRequiredFields.Phone
@@ -230,7 +230,7 @@ Partial Public Class frmReservationWizard
                             SetSelectedField(ErrorList, "EstimatedCount")
                         End If
 
-                    Case ReservationRequiredFields.EventCoord
+                    Case ReservationRequiredFields.[EventCoordinator]
                         If Me.cboEventCoordinator.CheckValueSelected = 0 Then
                             ErrorList.Add(Common.Globals.Variables.TELLERASettings.EventCoordinatorTitle & " is required.")
                             SetSelectedField(ErrorList, "EventCoordID")
@@ -242,7 +242,7 @@ Partial Public Class frmReservationWizard
                             SetSelectedField(ErrorList, "EventTypeID")
                         End If
 
-                    Case ReservationRequiredFields.PayType
+                    Case ReservationRequiredFields.[PaymentType]
                         If Me.cboPaymentType.CheckValueSelected = 0 Then
                             ErrorList.Add(Common.Globals.Variables.TELLERASettings.PaymentTypeTitleSingular & " is required.")
                             SetSelectedField(ErrorList, "PayTypeID")
@@ -255,25 +255,25 @@ Partial Public Class frmReservationWizard
                             SetSelectedField(ErrorList, "PONumber")
                         End If
 
-                    Case ReservationRequiredFields.BillingReferenceNumber
+                    Case ReservationRequiredFields.[BillingReference]
                         If Me.txtBillingReference.Text = String.Empty Then
                             Functions.ValidateFieldString(Me.txtBillingReference.Text, Common.Globals.Variables.TELLERASettings.BillingReferenceTitleSingular, True, 100, ErrorList)
                             SetSelectedField(ErrorList, "BillingReference")
                         End If
 
-                    Case ReservationRequiredFields.RatePlan
+                    Case ReservationRequiredFields.[PricingPlan]
                         If Me.cboRatePlan.CheckValueSelected = 0 Then
                             ErrorList.Add("Pricing Plan is required.")
                             SetSelectedField(ErrorList, "RatePlanID")
                         End If
 
-                    Case ReservationRequiredFields.ResSource
+                    Case ReservationRequiredFields.[ReservationSource]
                         If Me.cboReservationSource.CheckValueSelected = 0 Then
                             ErrorList.Add("Reservation Source is required.")
                             SetSelectedField(ErrorList, "ReservationSourceID")
                         End If
 
-                    Case ReservationRequiredFields.SalesCat
+                    Case ReservationRequiredFields.[SalesCategory]
                         If Me.cboSalesCategory.CheckValueSelected = 0 Then
                             ErrorList.Add(Common.Globals.Variables.TELLERASettings.SalesCategoryTitleSingular & " is required.")
                             SetSelectedField(ErrorList, "SalesCategoryID")

@@ -205,7 +205,7 @@ Partial Public Class frmReservationWizard
                     ' Same empty-time rule as the start time.
                     picEndTime.Visible = timEndTime.TimeSelected = DateTime.MinValue OrElse timEndTime.TimeSelected = New DateTime(1900, 1, 1)
 
-                Case ReservationRequiredFields.TimeZone
+                Case ReservationRequiredFields.[TimeZoneID]
                     picTimeZone.Visible = cboTimeZone.Visible AndAlso cboTimeZone.CheckValueSelected = GlobalDefault
 
                 Case ReservationRequiredFields.TempRoomDescription
@@ -247,9 +247,9 @@ Partial Public Class frmReservationWizard
                     picAddBookingVCHost.Visible = cboAddBookingsVCHost.CheckValueSelected = GlobalDefault OrElse
                                               (cboAddBookingsVCHost.SelectedValue = NoDefault AndAlso Not (vcAddBookingSettings Is Nothing))
 
-                Case ReservationRequiredFields.Source
+                Case ReservationRequiredFields.[ReservationSource]
                     picReservationSource.Visible = cboReservationSource.CheckValueSelected = GlobalDefault OrElse
-                                                   (cboReservationSource.SelectedValue = NoDefault AndAlso FieldIsRequired(ReservationRequiredFields.Source))
+                                                   (cboReservationSource.SelectedValue = NoDefault AndAlso FieldIsRequired(ReservationRequiredFields.[ReservationSource]))
 
                 Case ReservationRequiredFields.Group
                     ' AndAlso binds tighter than OrElse, so AutoFillGroupFields gates only the
@@ -264,7 +264,7 @@ Partial Public Class frmReservationWizard
                                               (cboFirstContact.CheckValueSelected = GlobalDefault OrElse
                                                (blnContactRequired AndAlso cboFirstContact.SelectedValue = NoContact))
 
-                Case ReservationRequiredFields.FirstContactTempName
+                Case ReservationRequiredFields.[FirstContactTemp]
                     picFirstContactTemp.Visible = txtFirstContactTemp.Enabled AndAlso
                                                   txtFirstContactTemp.Text = String.Empty
 
@@ -281,7 +281,7 @@ Partial Public Class frmReservationWizard
                     picSecondContact.Visible = cboSecondContact.Visible AndAlso _
                                                cboSecondContact.CheckValueSelected = GlobalDefault
 
-                Case ReservationRequiredFields.SecondContactTempName
+                Case ReservationRequiredFields.[SecondContactTemp]
                     picSecondContactTemp.Visible = txtSecondContactTemp.Visible AndAlso _
                                                    txtSecondContactTemp.Enabled AndAlso _
                                                    txtSecondContactTemp.Text = String.Empty
@@ -305,10 +305,10 @@ Partial Public Class frmReservationWizard
                     picAddBookingsSetupCount.Visible = txtAddBookingsSetupCount.Value = 0 AndAlso
                                             FieldIsRequired(ReservationRequiredFields.SetupCount)
 
-                Case ReservationRequiredFields.RatePlan
+                Case ReservationRequiredFields.[PricingPlan]
                     picRatePlan.Visible = cboRatePlan.CheckValueSelected = GlobalDefault OrElse
                                           (cboRatePlan.SelectedValue = NoDefault AndAlso _
-                                           FieldIsRequired(ReservationRequiredFields.RatePlan))
+                                           FieldIsRequired(ReservationRequiredFields.[PricingPlan]))
 
                 Case ReservationRequiredFields.BillingReference
                     picBillingReference.Visible = txtBillingReference.Text = String.Empty AndAlso _

@@ -156,7 +156,7 @@ Partial Public Class frmReservationWizard
 		SetRequiredField(ReservationRequiredFields.UserDefinedField4)
 		SetRequiredField(ReservationRequiredFields.UserDefinedField5)
 
-		SetRequiredField(ReservationRequiredFields.RatePlan)
+		SetRequiredField(ReservationRequiredFields.[PricingPlan])
 		SetRequiredField(ReservationRequiredFields.PaymentType)
 		SetRequiredField(ReservationRequiredFields.EventCoordinator)
 		SetRequiredField(ReservationRequiredFields.SalesPerson)

@@ -614,9 +614,9 @@ Partial Public Class frmReservationWizard
       pnlRoomSpecifications.Enabled = Not rdoSpecificRoom.Checked
       pnlRoom.Enabled = rdoSpecificRoom.Checked
 
-      SetRequiredField(ReservationRequiredFields.SetupTypes)
-      SetRequiredField(ReservationRequiredFields.Floors)
-      SetRequiredField(ReservationRequiredFields.RoomTypes)
+      SetRequiredField(ReservationRequiredFields.[SetupTypeSearch])
+      SetRequiredField(ReservationRequiredFields.[Floor])
+      SetRequiredField(ReservationRequiredFields.[RoomType])
       SetRequiredField(ReservationRequiredFields.Views)
       SetRequiredField(ReservationRequiredFields.Buildings)
 

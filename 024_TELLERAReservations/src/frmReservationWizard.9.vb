@@ -258,11 +258,11 @@ Partial Public Class frmReservationWizard
   End Sub
 
   Private Sub txtFirstContactTemp_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFirstContactTemp.TextChanged
-    SetRequiredField(ReservationRequiredFields.FirstContactName)
+    SetRequiredField(ReservationRequiredFields.[FirstContact])
   End Sub
 
   Private Sub txtSecondContactTemp_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSecondContactTemp.TextChanged
-    SetRequiredField(ReservationRequiredFields.SecondContactName)
+    SetRequiredField(ReservationRequiredFields.[SecondContact])
   End Sub
 
   Private Sub txtFirstContactPhone_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFirstContactPhone.TextChanged
@@ -274,7 +274,7 @@ Partial Public Class frmReservationWizard
   End Sub
 
   Private Sub txtFirstContactEmail_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFirstContactEmail.TextChanged
-    SetRequiredField(ReservationRequiredFields.FirstContactEmail)
+    SetRequiredField(ReservationRequiredFields.[FirstContactEmailAddress])
   End Sub
 
   Private Sub cboRoomSetupType_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRoomSetupType.SelectionChangeCommitted, cboRoomSetupType.SelectedValueValidated, cboAddBookingsSetupType.SelectionChangeCommitted, cboAddBookingsSetupType.SelectedValueValidated
@@ -297,7 +297,7 @@ Partial Public Class frmReservationWizard
   End Sub
 
   Private Sub cboRatePlan_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboRatePlan.SelectionChangeCommitted, cboRatePlan.SelectedValueValidated
-    SetRequiredField(ReservationRequiredFields.RatePlan)
+    SetRequiredField(ReservationRequiredFields.[PricingPlan])
   End Sub
 
   Private Sub cboSalesCategory_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSalesCategory.SelectionChangeCommitted, cboSalesCategory.SelectedValueValidated
@@ -305,7 +305,7 @@ Partial Public Class frmReservationWizard
   End Sub
 
   Private Sub cboSalesPerson_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSalesPerson.SelectionChangeCommitted, cboSalesPerson.SelectedValueValidated
-    SetRequiredField(ReservationRequiredFields.ReadOnlySalesperson)
+    SetRequiredField(ReservationRequiredFields.[Salesperson])
   End Sub
 
   Private Sub txtPONumber_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPONumber.TextChanged

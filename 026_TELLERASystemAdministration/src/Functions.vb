@@ -16,6 +16,7 @@ Imports System.Text
 #Region "Global Functions"
 
 Public Class Functions
+    Inherits TELLERA.Common.Globals.Functions
 
 #Region "Events"
 

@@ -81,7 +81,7 @@ Public Class VideoDisplayInterface
 	Protected Overrides Sub GetReportID()
 		Dim dac As New TELLERA.Common.DataAccessComponent
 		Dim coll As SqlParameterCollection = dac.ParameterCollection
-		coll.Add("@Mode", SqlDbType.Int).Value = ReportSetup.SettingsMode.GetNextReportID
+		coll.Add("@Mode", SqlDbType.Int).Value = ReportSetup.SettingsMode.Load
 		coll.Add("@UserID", SqlDbType.Int).Value = -99
 		coll.Add("@ReportID", SqlDbType.Int).Value = Me.ReportType
 		Dim dr As DataTableReader
@@ -99,7 +99,7 @@ Public Class VideoDisplayInterface
 	Protected Overrides Sub SaveReportID()
 		Dim dac As New TELLERA.Common.DataAccessComponent
 		Dim coll As SqlParameterCollection = dac.ParameterCollection
-		coll.Add("@Mode", SqlDbType.Int).Value = ReportSetup.SettingsMode.SaveReportSetup
+		coll.Add("@Mode", SqlDbType.Int).Value = ReportSetup.SettingsMode.Save
 		coll.Add("@UserID", SqlDbType.Int).Value = -99
 		coll.Add("@ReportID", SqlDbType.Int).Value = Me.ReportType
 		coll.Add("@Description", SqlDbType.NVarChar).Value = Me.Description

@@ -46,7 +46,7 @@ Partial Class frmCreateCalendaringTBDRooms
         '
         Me.pikBuildings.AllowAddAll = True
         Me.pikBuildings.AllowRemoveAll = True
-        Me.pikBuildings.AvailableColumnsVisible = TELLERA.Common.Controls.Picker.VisibleColumn.Name
+        Me.pikBuildings.AvailableColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikBuildings.AvailableIDColumn = -9999
         Me.pikBuildings.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pikBuildings.FilterAddAll = "Selected <> 2"
@@ -66,7 +66,7 @@ Partial Class frmCreateCalendaringTBDRooms
         Me.pikBuildings.PreSelectedItemsSelectable = False
         Me.pikBuildings.PreSelectedItemsUnselectableOnly = False
         Me.pikBuildings.RoomFeatures = False
-        Me.pikBuildings.SelectedColumnsVisible = TELLERA.Common.Controls.Picker.VisibleColumn.Name
+        Me.pikBuildings.SelectedColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikBuildings.SelectedHeaderText = "Selected"
         Me.pikBuildings.SelectedIDColumn = -9999
         Me.pikBuildings.SequenceSelectedItems = False

@@ -201,9 +201,9 @@ Public Class frmCurrencyConfigurationWizard
             ' EnableNext keeps Finish disabled until a currency is chosen, so SelectedValue is set
             ' here.
             parameters.Add("@CurrencyID", SqlDbType.Int).Value = cboCurrency.SelectedValue
-            parameters.Add("@BuildingList", SqlDbType.Xml).Value = Functions.GetIDsXML(buildings, "Buildings")
-            parameters.Add("@CategoryList", SqlDbType.Xml).Value = Functions.GetIDsXML(categories, "Categories")
-            parameters.Add("@CalculationList", SqlDbType.Xml).Value = Functions.GetIDsXML(calculations, "Calculations")
+            parameters.Add("@BuildingList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(buildings, "Buildings")
+            parameters.Add("@CategoryList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(categories, "Categories")
+            parameters.Add("@CalculationList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(calculations, "Calculations")
 
             ' All three lists go to one stored procedure call as XML ID lists, so the update is a
             ' single database round trip.

@@ -168,6 +168,24 @@ Public Class frmReportSetupVDI
             ' ReportSetup must be a VideoDisplayInterface. Otherwise the cast throws and
             ' ErrorHandler reports it.
             Dim dvVideoDisplay As DataView = CType(Me.ReportSetup, VideoDisplayInterface).ExportData
+            WriteExportFile(dvVideoDisplay)
+
+            ' Shown only when no step above threw.
+            MessageBox.Show("Export File created successfully.", "Export", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+
+        Catch ex As Exception
+            ErrorHandler(ex)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the export file of the format chosen on the form, at its export file path, from the
+    ''' given bookings.
+    ''' </summary>
+    Public Sub WriteExportFile(ByVal dvVideoDisplay As DataView)
             Dim sData As New System.Text.StringBuilder
 
             Dim SelectedFormat As VideoDisplayInterface.ExportFormat = CType(Me.cboFormat.SelectedValue, VideoDisplayInterface.ExportFormat)
@@ -193,9 +211,9 @@ Public Class frmReportSetupVDI
                         ' date is MM/dd/yyyy, which is 10 characters for four-digit years.
                         sData.Append(Mid(dr.Item("GroupName"), 1, 50) & Space(50 - Mid(dr.Item("GroupName"), 1, 50).Length))
                         sData.Append(Mid(dr.Item("RoomDescription"), 1, 50) & Space(50 - Mid(dr.Item("RoomDescription"), 1, 50).Length))
-                        sData.Append(Format(Month(dr("TimeEventStart")), "00") & "/" & Format(Day(dr("TimeEventStart")), "00") & "/" & Year(dr("TimeEventStart")))
+                        sData.Append(Format(Month(dr("TimeEventStart")), "00") & "/" & Format(DateAndTime.Day(dr("TimeEventStart")), "00") & "/" & Year(dr("TimeEventStart")))
                         sData.Append(Format(Hour(dr("TimeEventStart")), "00") & Format(Minute(dr("TimeEventStart")), "00") & Space(4))
-                        sData.Append(Format(Month(dr("TimeEventEnd")), "00") & "/" & Format(Day(dr("TimeEventEnd")), "00") & "/" & Year(dr("TimeEventEnd")))
+                        sData.Append(Format(Month(dr("TimeEventEnd")), "00") & "/" & Format(DateAndTime.Day(dr("TimeEventEnd")), "00") & "/" & Year(dr("TimeEventEnd")))
                         sData.Append(Format(Hour(dr("TimeEventEnd")), "00") & Format(Minute(dr("TimeEventEnd")), "00") & Space(4))
                         sData.Append(Mid(dr.Item("EventName"), 1, 50) & Space(50 - Mid(dr.Item("EventName"), 1, 50).Length))
                         sData.Append(vbCrLf)
@@ -300,17 +318,6 @@ Public Class frmReportSetupVDI
                 osw.Write(sData.ToString)
                 osw.Close()
             End If
-
-
-            ' Shown only when no step above threw.
-            MessageBox.Show("Export File created successfully.", "Export", MessageBoxButtons.OK, MessageBoxIcon.Information)
-
-
-        Catch ex As Exception
-            ErrorHandler(ex)
-        Finally
-            Me.Cursor = Cursors.Default
-        End Try
     End Sub
 
     Protected Overloads Overrides Sub AlignControls()

@@ -48,7 +48,7 @@ Public Class frmUserBrowse
         Try
             ' If nothing is selected, fall back to the event view, because GetListData returns
             ' Nothing for any other text.
-            If cboDisplayProperties.CheckValueSelected() = Constants.Value.SelectNothingValue Then
+            If cboDisplayProperties.CheckValueSelected() = Constants.EMSIDNothing Then
                 cboDisplayProperties.Text = "Event Properties"
             End If
             ' The two views have different column counts (5 and 7), so the grid is cleared before
@@ -124,7 +124,7 @@ Public Class frmUserBrowse
             dvData = clsDataAccess.Retrieve("tellera_ADM_User_EmailList", Nothing)
             'Create a ListView with the DataView
             Dim lstListView = New TELLERA.Common.Controls.ListView
-            lstListView.ColumnsVisible = TELLERA.Common.Controls.ListView.ColumnsVisibleType.VisibleOnly
+            lstListView.ColumnsVisible = dvData.Table.Columns.Count
             lstListView.DataSource = dvData
 
             BaseObjects.Functions.OutputToExcel(lstListView, "User List")

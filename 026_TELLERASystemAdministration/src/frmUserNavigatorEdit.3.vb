@@ -479,8 +479,8 @@ Partial Public Class frmUserNavigatorEdit
             strSelectedFilter = "Selected = 1"
             strPreselectedFilter = "Selected = 2"
 
-            pikPicker.AvailableColumnsVisible = PickerControl.ColumnView.One
-            pikPicker.SelectedColumnsVisible = PickerControl.ColumnView.One
+            pikPicker.AvailableColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
+            pikPicker.SelectedColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
 
             Dim strExtension As String = String.Empty
 
@@ -491,8 +491,8 @@ Partial Public Class frmUserNavigatorEdit
                 ' but already selected still shows and can be removed.
                 pikPicker.FilterAvailable = strAvailableFilter & " AND Active <> 0"
             ElseIf dvw Is dvwProcesses Then
-                pikPicker.AvailableColumnsVisible = PickerControl.ColumnView.Two
-                pikPicker.SelectedColumnsVisible = PickerControl.ColumnView.Two
+                pikPicker.AvailableColumnsVisible = TELLERA.Common.Constants.NumColumns.Double
+                pikPicker.SelectedColumnsVisible = TELLERA.Common.Constants.NumColumns.Double
 
                 If treSelectedNode Is treAcademicProcesses Then
                     ' Campus splits the shared process view: nonzero rows are academic processes,

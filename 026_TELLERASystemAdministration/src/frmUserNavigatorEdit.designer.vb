@@ -1055,7 +1055,7 @@ Partial Class frmUserNavigatorEdit
         Me.pikPicker.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.pikPicker.AvailableColumnsVisible = TELLERA.Common.Controls.Picker.ColumnsVisible.Description
+        Me.pikPicker.AvailableColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikPicker.AvailableIDColumn = -9999
         Me.pikPicker.FilterAddAll = "Selected <> 2 AND Active <> 0"
         Me.pikPicker.FilterAvailable = "Selected = 0 AND Active <> 0"
@@ -1072,7 +1072,7 @@ Partial Class frmUserNavigatorEdit
         Me.pikPicker.PreSelectedItemsSelectable = False
         Me.pikPicker.PreSelectedItemsUnselectableOnly = False
         Me.pikPicker.RoomFeatures = False
-        Me.pikPicker.SelectedColumnsVisible = TELLERA.Common.Controls.Picker.ColumnsVisible.Description
+        Me.pikPicker.SelectedColumnsVisible = TELLERA.Common.Constants.NumColumns.Single
         Me.pikPicker.SelectedHeaderText = "Selected"
         Me.pikPicker.SelectedIDColumn = -9999
         Me.pikPicker.SequenceSelectedItems = False

@@ -664,7 +664,7 @@ Public Class frmUserSecurity
 
             Select Case intProcess
 
-                Case SecurityProcess.None,
+                Case SecurityProcess.[NoneFullAccess],
                      SecurityProcess.MRFMaintenanceUtilityRestaurantCoursesMaster,
                      SecurityProcess.MRFMaintenanceUtilityRestaurantMealPeriodsMaster,
                      SecurityProcess.MRFMaintenanceUtilityRestaurantMenuItemsMaster,

@@ -1,0 +1,31 @@
+Imports TELLERA.Common
+Imports TELLERA.Common.Globals
+
+''' <summary>
+''' The global state the System Administration screens read: a user with the en-US date and
+''' number formats, settings with the titles they show, and a data layer whose server does not
+''' answer, so each database call fails at once with the connection error.
+''' </summary>
+Friend NotInheritable Class TestGlobals
+
+    Private Sub New()
+    End Sub
+
+    Public Shared Sub SetUp()
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+        Globals.Variables.TELLERAException = New Exception("TELLERA Error")
+        ' A new User reads the settings, so they come first.
+        Globals.Variables.TELLERASettings = New Settings With {
+            .CompanyName = "Test College", .Edition = "TELLERA",
+            .GroupTitleSingular = "Club",
+            .RoomTitleSingular = "Space"}
+        Globals.Variables.TELLERAUser = New TELLERA.Common.Globals.User()
+        Globals.Variables.TELLERAUser.SetDateTimeFormats()
+        DataAccessComponent.AppFacadeUrl = String.Empty
+        DataAccessComponent.UserTimeZoneOffsetMinutes = -1
+        ' Nothing listens on port 1 here.
+        DataAccessComponent.Server = "localhost,1"
+        DataAccessComponent.Database = "TELLERA"
+    End Sub
+
+End Class
