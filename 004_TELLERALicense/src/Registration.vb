@@ -512,14 +512,14 @@ Public Class Registration
 #Region "Verify Registration"
 
     Public Function ExceedsRegistration() As Boolean
-        ' AndAlso stops at the first check that returns True. The later checks, and their dialogs,
-        ' run only while every earlier check has returned False. The web user check runs whenever
-        ' the whole condition is False.
+        ' Any failed check means the registration is exceeded. OrElse stops at the first failed
+        ' check, so the later checks, and their dialogs, run only while every earlier check has
+        ' passed. The web user check runs only when all of them pass.
         If Not ValidateExpirationDate() _
-                AndAlso Not VerifyLicenseCounts() _
-                AndAlso Not VerifyBuildingCount() _
-                AndAlso Not VerifyTimeZoneCount() _
-                AndAlso Not VerifyKioskProfileCount() Then
+                OrElse Not VerifyLicenseCounts() _
+                OrElse Not VerifyBuildingCount() _
+                OrElse Not VerifyTimeZoneCount() _
+                OrElse Not VerifyKioskProfileCount() Then
 
             Return True
 
@@ -690,6 +690,38 @@ Public Class Registration
     End Function
 
     Private Function VerifyTimeZoneCount() As Boolean
+        ' VerifyBuildingCount records each building's time zone in sBuildingLimit. The distinct
+        ' zones recorded over every database are held against the licence, as it does, and the
+        ' limit is not enforced when OBBEVODomain is set.
+        If TimeZoneLimit = 9999 OrElse TELLERA.Common.DataAccessComponent.OBBEVODomain Then Return True
+
+        Dim objDB As New DataAccessComponent
+        Dim dtrTimeZones As DataTableReader
+        Dim intTimeZoneCount As Integer
+        Dim intLimitTimeZoneCount As Integer
+
+        dtrTimeZones = objDB.ExecuteReader("SELECT COUNT(DISTINCT TimeZoneID) AS TimeZoneCount FROM tblBuilding WHERE ID > 0")
+        If dtrTimeZones.Read Then
+            intTimeZoneCount = DirectCast(dtrTimeZones("TimeZoneCount"), Integer)
+        End If
+        dtrTimeZones.Close()
+
+        dtrTimeZones = objDB.ExecuteReader("SELECT COUNT(DISTINCT TimeZoneID) AS TimeZoneCount FROM sBuildingLimit")
+        If dtrTimeZones.Read Then
+            intLimitTimeZoneCount = dtrTimeZones("TimeZoneCount")
+        End If
+        dtrTimeZones.Close()
+
+        objDB.Dispose()
+        objDB = Nothing
+        dtrTimeZones = Nothing
+
+        If intLimitTimeZoneCount > TimeZoneLimit Then
+            BuildingCountExceeded(intTimeZoneCount, intTimeZoneCount > TimeZoneLimit, True)
+            Return False
+        End If
+
+        Return True
     End Function
 
     Public Function VerifyBuildingCount() As Boolean

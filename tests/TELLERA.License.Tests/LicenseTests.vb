@@ -181,4 +181,48 @@ Public Class LicenseTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ExceedsRegistration_WithAnExpiredLicence_IsExceededBeforeAnyCountCheck()
+        Dim objRegistration As New Registration With {.ExpirationDate = Date.Today.AddDays(-1)}
+
+        Using watcher As New MessageWatcher()
+            Assert.True(objRegistration.ExceedsRegistration())
+
+            Assert.Single(watcher.Messages)
+            Assert.StartsWith("Your license has expired.", watcher.Messages(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CreateRegistration_WithAnExpiredLicence_SavesNothing()
+        Dim objRegistration As New Registration With {.LicenseData = "not a licence", .ExpirationDate = Date.Today.AddDays(-1)}
+
+        Using watcher As New MessageWatcher()
+            objRegistration.CreateRegistration()
+
+            ' Only the expiry message: nothing went on to the count checks or the database.
+            Assert.Single(watcher.Messages)
+            Assert.StartsWith("Your license has expired.", watcher.Messages(0))
+        End Using
+        Assert.False(objRegistration.Validated)
+    End Sub
+
+    <Fact>
+    Public Sub VerifyTimeZoneCount_WithATimeZoneLimitAndNoDatabase_DoesNotPass()
+        Dim objRegistration As New Registration With {.TimeZoneLimit = 2}
+        Dim mth As MethodInfo = GetType(Registration).GetMethod("VerifyTimeZoneCount", BindingFlags.Instance Or BindingFlags.NonPublic)
+
+        Dim ex As Exception = Assert.Throws(Of TargetInvocationException)(Function() mth.Invoke(objRegistration, Nothing))
+
+        Assert.IsType(Of SqlClient.SqlException)(ex.InnerException)
+    End Sub
+
+    <Fact>
+    Public Sub VerifyTimeZoneCount_WithUnlimitedTimeZones_PassesWithoutTheDatabase()
+        Dim objRegistration As New Registration With {.TimeZoneLimit = 9999}
+        Dim mth As MethodInfo = GetType(Registration).GetMethod("VerifyTimeZoneCount", BindingFlags.Instance Or BindingFlags.NonPublic)
+
+        Assert.True(CBool(mth.Invoke(objRegistration, Nothing)))
+    End Sub
+
 End Class
