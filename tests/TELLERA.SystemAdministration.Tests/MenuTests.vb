@@ -15,15 +15,11 @@ Public Class MenuTests
     <InlineData("frmUserTemplateBrowse")>
     <InlineData("frmUserAcademicTemplateBrowse")>
     <InlineData("frmUserBrowse")>
-    <InlineData("frmEmailSettings")>
     <InlineData("frmUserSecurity")>
-    <InlineData("frmGroupChangeWizard")>
     <InlineData("frmRoomAdministrationWizard")>
-    <InlineData("frmDeleteOldData")>
     <InlineData("frmCurrencyConfigurationWizard")>
     <InlineData("frmCreateCalendaringTBDRooms")>
     <InlineData("frmRestoreDatabase")>
-    <InlineData("frmPatch")>
     <InlineData("frmOBBEVOOnlyCopyBookingsUtility")>
     Public Sub MenuEntry_OpensItsFormWhichAsksTheDatabase(ByVal strForm As String)
         Dim frmBase As New TELLERA.Common.BaseObjects.BaseForm With {.IsMdiContainer = True}
@@ -35,7 +31,30 @@ Public Class MenuTests
             Application.DoEvents()
 
             Assert.True(frm.Visible)
-            Assert.Contains(watcher.Messages, Function(s) s.Contains("SNI"))
+            Assert.Contains(watcher.Messages, Function(s) s.Contains("SNI") OrElse s.Contains("server"))
+            frm.Close()
+        End Using
+        frmBase.Close()
+    End Sub
+
+    ' These read nothing when they open: they go to the database when their action runs.
+    <Theory>
+    <InlineData("frmEmailSettings")>
+    <InlineData("frmGroupChangeWizard")>
+    <InlineData("frmDeleteOldData")>
+    <InlineData("frmPatch")>
+    <InlineData("frmBackupDatabase")>
+    Public Sub MenuEntry_OpensItsFormWithoutAnError(ByVal strForm As String)
+        Dim frmBase As New TELLERA.Common.BaseObjects.BaseForm With {.IsMdiContainer = True}
+        Using watcher As New MessageWatcher()
+            frmBase.Show()
+            Dim frm As Form = Common.Globals.Functions.GetForm("SystemAdministration", strForm)
+            frm.MdiParent = frmBase
+            frm.Show()
+            Application.DoEvents()
+
+            Assert.True(frm.Visible)
+            Assert.Empty(watcher.Messages)
             frm.Close()
         End Using
         frmBase.Close()

@@ -16,11 +16,14 @@ Friend NotInheritable Class TestGlobals
         Globals.Variables.TELLERAException = New Exception("TELLERA Error")
         ' A new User reads the settings, so they come first.
         Globals.Variables.TELLERASettings = New Settings With {
-            .CompanyName = "Test College", .Edition = "TELLERA",
+            .CompanyName = "Test College",
             .GroupTitleSingular = "Club",
             .RoomTitleSingular = "Space"}
         Globals.Variables.TELLERAUser = New TELLERA.Common.Globals.User()
         Globals.Variables.TELLERAUser.SetDateTimeFormats()
+        ' The login loads the user's window settings from the server; here the user keeps no
+        ' window positions, so an empty one stands in (its constructor would ask the server).
+        Globals.Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
         DataAccessComponent.AppFacadeUrl = String.Empty
         DataAccessComponent.UserTimeZoneOffsetMinutes = -1
         ' Nothing listens on port 1 here.
