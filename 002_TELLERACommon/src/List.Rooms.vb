@@ -63,6 +63,11 @@ Partial Public Class List
         Return Rooms(intBuildingID, blnShowAll, blnShowUserSpecified, True, False, Constants.RoomClassification.All, intUserID, blnUserAccessOnly, blnUserViewAccess, False, 0, Nothing, Nothing)
     End Function
 
+    ''' <summary>The user ID second and the user-specified flag sixth, as BrowseField's room list passes them.</summary>
+    Public Shared Function Rooms(ByVal intBuildingID As Integer, ByVal intUserID As Integer, ByVal blnShowAll As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, ByVal blnShowUserSpecified As Boolean, ByVal blnUserBuildingAccess As Boolean, ByVal blnUserAccessOnly As Boolean) As DataView
+        Return Rooms(intBuildingID, blnShowAll, blnShowUserSpecified, blnShowActive, blnShowInactive, Constants.RoomClassification.All, intUserID, blnUserBuildingAccess, blnUserAccessOnly, False, False, 0, Nothing, Nothing)
+    End Function
+
 #End Region
 
 End Class

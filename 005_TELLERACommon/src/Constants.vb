@@ -2303,6 +2303,15 @@ Public Class Constants
         [DepartmentAttributes] = 7427
         [BuildingActive] = 7428
         ' Names BrowseField.3.vb uses: those that name a member above point at it; the rest follow.
+        [CalendarStyle] = [CalendarStyleID]
+        [FirstBookingDate] = [FirstBooking]
+        [LastBookingDate] = [LastBooking]
+        [Room] = [RoomDescription]
+        [ID] = [ServiceOrderID]
+        [TimeZone] = [TimeZoneAbbreviation]
+        [InvoiceNo] = [ServiceOrderDetailInvoiceNo]
+        [CourseID] = [CampusCourseID]
+        [CourseTitle] = [CampusCourseTitle]
         [ActualAttendance] = [BookingActualAttendance]
         [ActualEnrollment] = [CampusCourseActualEnrollment]
         [AddedBy] = [CampusCourseAddedBy]
@@ -2629,8 +2638,8 @@ Public Class Constants
         [LessThanEqual] = [LessThanOrEqualTo]
         [LessThanOrEqual] = [LessThanOrEqualTo]
         [GreaterThanOrEqual] = [GreaterThanOrEqualTo]
-        [EqualsTemplateType] = 26
-        [DoesNotEqualTemplateType] = 27
+        [EqualsTemplateType] = [Like]
+        [DoesNotEqualTemplateType] = [NotLike]
         [GreaterThanEqualTo] = [GreaterThanOrEqualTo]
         [LessThanEqualTo] = [LessThanOrEqualTo]
     End Enum

@@ -130,7 +130,7 @@ Public Class frmCustomizeToolbar
             lvwHide.SmallImageList = imgButtons
             lvwShow.SmallImageList = imgButtons
 
-            Dim dvUserToolbars As DataView = List.ToolbarButtons(Common.Globals.Variables.TELLERAUser.ID)
+            Dim dvUserToolbars As DataView = List.ToolbarButtons(Variables.TELLERAUser.ID)
             Dim drv As DataRowView
             Dim objItem As ToolStripItem
 
@@ -159,7 +159,7 @@ Public Class frmCustomizeToolbar
                 End If
             Next
 
-            If Common.Globals.Variables.TELLERAUser.ShowSmallIconsOnToolbar Then
+            If Variables.TELLERAUser.ShowSmallIconsOnToolbar Then
                 rdoSmall.Checked = True
             Else
                 rdoLarge.Checked = True
@@ -190,7 +190,7 @@ Public Class frmCustomizeToolbar
 
         Dim drRow As DataRow = dtb.NewRow
 
-        drRow("UserID") = Common.Globals.Variables.TELLERAUser.ID
+        drRow("UserID") = Variables.TELLERAUser.ID
         drRow("ToolbarButton") = strToolbarButton
         drRow("Hide") = strHide
         drRow("ToolbarIndex") = intIndex.ToString
@@ -268,7 +268,7 @@ Public Class frmCustomizeToolbar
                     Next
                 End If
 
-                prc.Add("@UserID", SqlDbType.Int).Value = Common.Globals.Variables.TELLERAUser.ID
+                prc.Add("@UserID", SqlDbType.Int).Value = Variables.TELLERAUser.ID
                 prc.Add("@ToolbarButtons", SqlDbType.Xml).Value = dstToolbars.GetXml
                 dac.Execute("tellera_SYS_SaveUserToolbarButtons", prc)
 
@@ -280,7 +280,7 @@ Public Class frmCustomizeToolbar
 
                 ' The icon size is set only after the procedure call succeeds, because an error
                 ' skips this line.
-                Common.Globals.Variables.TELLERAUser.ShowSmallIconsOnToolbar = rdoSmall.Checked
+                Variables.TELLERAUser.ShowSmallIconsOnToolbar = rdoSmall.Checked
 
             End If
 

@@ -167,7 +167,7 @@ Public Class frmAcademicBrowse
         Try
             tabBrowse.Focus()
             MyBase.RemoveFilter(True)
-            intCurrentFilterMode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch
+            intCurrentFilterMode = Reservations.frmBrowse.BrowseFilterMode.QuickMode
             SetFilterMode()
             SetDomain()
         Catch ex As Exception
@@ -179,7 +179,7 @@ Public Class frmAcademicBrowse
         Try
             tabBrowse.Focus()
             MyBase.RemoveFilter(True)
-            intCurrentFilterMode = Reservations.frmBrowse.BrowseFilterMode.AdvancedSearch
+            intCurrentFilterMode = Reservations.frmBrowse.BrowseFilterMode.Standard
             SetFilterMode()
             SetDomain()
         Catch ex As Exception
@@ -196,7 +196,7 @@ Public Class frmAcademicBrowse
             Dim intTermID As Integer
             Dim strTerm As String
 
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 If cboTerm.CheckValueSelected = -9999 Then
                     cboTerm.SelectedIndex = 0
                 End If
@@ -220,7 +220,7 @@ Public Class frmAcademicBrowse
                     objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusTermID], False), False)
                     objBrowseField.AdvancedFilter = True
                 End If
-                objBrowseField.SetFilter(, intTermID, , strTerm)
+                objBrowseField.SetFilter(Nothing, intTermID, Nothing, strTerm)
             Else
                 ' -1 = No Campus Term selected
                 ' If Campus Term filter has been set, remove it
@@ -232,7 +232,7 @@ Public Class frmAcademicBrowse
             MyBase.SetFilterSimple()
 
             Dim dvTerm As DataRowView
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
             Else
                 dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -299,7 +299,7 @@ Public Class frmAcademicBrowse
                     objBrowseField.AdvancedFilter = True
                 End If
 
-                objBrowseField.SetFilter(, cboUnit.SelectedValue, , cboUnit.Text)
+                objBrowseField.SetFilter(Nothing, cboUnit.SelectedValue, Nothing, cboUnit.Text)
             Else
                 If Not objBrowseField Is Nothing Then
                     BrowseFilter.RemoveField(objBrowseField)
@@ -327,7 +327,7 @@ Public Class frmAcademicBrowse
                     objBrowseField.AdvancedFilter = True
                 End If
 
-                objBrowseField.SetFilter(, cboSubject.SelectedValue, , cboSubject.Text)
+                objBrowseField.SetFilter(Nothing, cboSubject.SelectedValue, Nothing, cboSubject.Text)
             Else
                 If Not objBrowseField Is Nothing Then
                     BrowseFilter.RemoveField(objBrowseField)
@@ -355,7 +355,7 @@ Public Class frmAcademicBrowse
                     objBrowseField.AdvancedFilter = True
                 End If
 
-                objBrowseField.SetFilter(, cboInstructor.SelectedValue, , cboInstructor.Text)
+                objBrowseField.SetFilter(Nothing, cboInstructor.SelectedValue, Nothing, cboInstructor.Text)
             Else
                 If Not objBrowseField Is Nothing Then
                     BrowseFilter.RemoveField(objBrowseField)
@@ -375,7 +375,7 @@ Public Class frmAcademicBrowse
         ' Open In Navigator
         Try
 
-            If (BrowseFilter IsNot Nothing) AndAlso BrowseFilter.OpenInNavigator <> Reservations.BrowseFilter.OpenNavigatorMode.None AndAlso BrowseFilter.OpenInNavigator <> Reservations.BrowseFilter.OpenNavigatorMode.CourseNavigator AndAlso BrowseFilter.OpenInNavigator <> Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator Then
+            If (BrowseFilter IsNot Nothing) AndAlso BrowseFilter.OpenInNavigator <> Reservations.BrowseFilter.OpenNavigatorMode.None AndAlso BrowseFilter.OpenInNavigator <> Reservations.BrowseFilter.OpenNavigatorMode.Course AndAlso BrowseFilter.OpenInNavigator <> Reservations.BrowseFilter.OpenNavigatorMode.CourseDates Then
                 MyBase.OpenItem(gv, r)
             Else
                 If btnGetData.Enabled = False Then
@@ -392,11 +392,11 @@ Public Class frmAcademicBrowse
                 Dim eTemp As Constants.BrowseType = CInt(mcbBrowse.SelectedValue)
                 If eTemp <> Constants.BrowseType.CourseDateOnly AndAlso eTemp <> Constants.BrowseType.CourseSpaceOnly Then
                     Select Case BrowseFilter.OpenInNavigator
-                        Case Reservations.BrowseFilter.OpenNavigatorMode.CourseNavigator
+                        Case Reservations.BrowseFilter.OpenNavigatorMode.Course
                             Dim objCurrent As New frmCourseNavigator(CInt(r.Item("Course ID")), ScenarioID, Scenario)
                             objCurrent.MdiParent = MdiParent
                             objCurrent.Show()
-                        Case Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator
+                        Case Reservations.BrowseFilter.OpenNavigatorMode.CourseDates
                             Dim objCurrent As New frmCourseNavigator(CInt(r.Item("Course ID")), CInt(r.Item("Course Dates ID")), ScenarioID, Scenario)
                             objCurrent.MdiParent = MdiParent
                             objCurrent.Show()
@@ -405,7 +405,7 @@ Public Class frmAcademicBrowse
                     End Select
 
                 Else
-                    If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+                    If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                         dvTerm = CType(cboTerm.SelectedItem, DataRowView)
                     Else
                         dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -455,7 +455,7 @@ Public Class frmAcademicBrowse
                     objBrowseField.AdvancedFilter = True
                 End If
 
-                objBrowseField.SetFilter(Constants.BrowseOperator.NotEqual, Constants.CampusRecordState.CourseSpaces_CourseSpaces_New, , "Unchanged")
+                objBrowseField.SetFilter(Constants.BrowseOperator.NotEqual, Constants.CampusRecordState.CourseSpaces_CourseSpaces_New, Nothing, "Unchanged")
             Else
                 If Not objBrowseField Is Nothing Then
                     BrowseFilter.RemoveField(objBrowseField)
@@ -487,7 +487,7 @@ Public Class frmAcademicBrowse
 
             If Variables.TELLERAUser.Type <> Constants.UserType.PublicUser Then
                 If Variables.TELLERAUser.AcademicType = Constants.AcademicType.CampusAuthor Then
-                    If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+                    If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                         dvTerm = CType(cboTerm.SelectedItem, DataRowView)
                         intTermID = cboTerm.CheckValueSelected
                     Else
@@ -551,7 +551,7 @@ Public Class frmAcademicBrowse
                 mnuGetSISID.Enabled = False
             Else
                 Dim dvCurr As DataRowView
-                If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+                If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                     dvCurr = CType(cboTerm.SelectedItem, DataRowView)
                 Else
                     dvCurr = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -676,13 +676,13 @@ Public Class frmAcademicBrowse
 
             If gvData.SelectedRowsCount = 0 Then Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
 
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 Select Case CType(mcbBrowse.SelectedValue, Constants.BrowseType)
                     Case Constants.BrowseType.CourseDateOnly, Constants.BrowseType.CourseSpaceOnly
                         frmCurrent = New frmSetCoursePreferences(CType(cboDomain.SelectedValue, Integer), GetSelectedCourses(), (CInt(mcbBrowse.SelectedValue) = Constants.BrowseType.CourseDateOnly))
 
                     Case Else
-                        frmCurrent = New frmSetCoursePreferences(CType(cboDomain.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator)
+                        frmCurrent = New frmSetCoursePreferences(CType(cboDomain.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDates)
                 End Select
             Else
                 Select Case CType(mcbBrowse.SelectedValue, Constants.BrowseType)
@@ -690,7 +690,7 @@ Public Class frmAcademicBrowse
                         frmCurrent = New frmSetCoursePreferences(CType(cboDomainAdvanced.SelectedValue, Integer), GetSelectedCourses(), (CInt(mcbBrowse.SelectedValue) = Constants.BrowseType.CourseDateOnly))
 
                     Case Else
-                        frmCurrent = New frmSetCoursePreferences(CType(cboDomainAdvanced.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator)
+                        frmCurrent = New frmSetCoursePreferences(CType(cboDomainAdvanced.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDates)
                 End Select
             End If
 
@@ -715,13 +715,13 @@ Public Class frmAcademicBrowse
 
             If gvData.SelectedRowsCount = 0 Then Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
 
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 Select Case CType(mcbBrowse.SelectedValue, Constants.BrowseType)
                     Case Constants.BrowseType.CourseDateOnly, Constants.BrowseType.CourseSpaceOnly
                         frmCurrent = New frmSetCourseFinalExamSettings(CType(cboDomain.SelectedValue, Integer), GetSelectedCourses(), (CInt(mcbBrowse.SelectedValue) = Constants.BrowseType.CourseDateOnly))
 
                     Case Else
-                        frmCurrent = New frmSetCourseFinalExamSettings(CType(cboDomain.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator)
+                        frmCurrent = New frmSetCourseFinalExamSettings(CType(cboDomain.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDates)
                 End Select
             Else
                 Select Case CType(mcbBrowse.SelectedValue, Constants.BrowseType)
@@ -729,7 +729,7 @@ Public Class frmAcademicBrowse
                         frmCurrent = New frmSetCourseFinalExamSettings(CType(cboDomainAdvanced.SelectedValue, Integer), GetSelectedCourses(), (CInt(mcbBrowse.SelectedValue) = Constants.BrowseType.CourseDateOnly))
 
                     Case Else
-                        frmCurrent = New frmSetCourseFinalExamSettings(CType(cboDomainAdvanced.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator)
+                        frmCurrent = New frmSetCourseFinalExamSettings(CType(cboDomainAdvanced.SelectedValue, Integer), GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDates)
                 End Select
             End If
 
@@ -759,7 +759,7 @@ Public Class frmAcademicBrowse
                     frmCurrent = New frmClearCoursePreferences(GetSelectedCourses(), (CInt(mcbBrowse.SelectedValue) = Constants.BrowseType.CourseDateOnly))
 
                 Case Else
-                    frmCurrent = New frmClearCoursePreferences(GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator)
+                    frmCurrent = New frmClearCoursePreferences(GetSelectedCourses(), objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDates)
             End Select
 
             frmCurrent.MdiParent = Me.MdiParent
@@ -779,7 +779,7 @@ Public Class frmAcademicBrowse
             Dim intDomainID As Integer
             Dim strDomain As String
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 If cboDomain.CheckValueSelected = -9999 Then
                     cboDomain.SelectedIndex = 0
                 End If
@@ -809,7 +809,7 @@ Public Class frmAcademicBrowse
                 objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusDomainID], False), False)
                 objBrowseField.AdvancedFilter = True
             End If
-            objBrowseField.SetFilter(, intDomainID, , strDomain)
+            objBrowseField.SetFilter(Nothing, intDomainID, Nothing, strDomain)
 
             ' Change Campus Terms to those in the selected domain
             strTerm = cboTerm.Text
@@ -851,7 +851,7 @@ Public Class frmAcademicBrowse
                 cboTermAdvanced.SelectedValue = -1
             End If
 
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 intTerm = cboTerm.CheckValueSelected
                 strTerm = cboTerm.Text
             Else
@@ -868,7 +868,7 @@ Public Class frmAcademicBrowse
                     objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusTermID], False), False)
                     objBrowseField.AdvancedFilter = True
                 End If
-                objBrowseField.SetFilter(, intTerm, , strTerm)
+                objBrowseField.SetFilter(Nothing, intTerm, Nothing, strTerm)
             Else
                 ' -1 = No Campus Term selected
                 ' If Campus Term filter has been set, remove it
@@ -885,7 +885,7 @@ Public Class frmAcademicBrowse
             cboSubject.SelectedValue = -1
 
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 objBrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.Subject_ID, True)
                 If Not cboSubject.CheckValueSelected = -1 Then
                     If objBrowseField Is Nothing Then
@@ -893,7 +893,7 @@ Public Class frmAcademicBrowse
                         objBrowseField.AdvancedFilter = True
                     End If
 
-                    objBrowseField.SetFilter(, cboSubject.SelectedValue, , cboSubject.Text)
+                    objBrowseField.SetFilter(Nothing, cboSubject.SelectedValue, Nothing, cboSubject.Text)
                 Else
                     If Not objBrowseField Is Nothing Then
                         BrowseFilter.RemoveField(objBrowseField)
@@ -902,7 +902,7 @@ Public Class frmAcademicBrowse
 
             End If
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
             Else
                 dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -950,7 +950,7 @@ Public Class frmAcademicBrowse
             cboScenario.DataSource = List.CampusScenarios(CInt(cboTerm.SelectedValue), True)
             cboScenarioAdvanced.DataSource = List.CampusScenarios(CInt(cboTermAdvanced.SelectedValue), True)
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 If intTerm = -1 Then
                     cboScenario.SelectedValue = 0
                     cboScenario.Enabled = False
@@ -1023,7 +1023,7 @@ Public Class frmAcademicBrowse
                 cboUnit.SelectedIndex = 0
             End If
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 objBrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.Unit_ID, True)
 
                 If Not cboUnit.CheckValueSelected = -1 Then
@@ -1032,7 +1032,7 @@ Public Class frmAcademicBrowse
                         objBrowseField.AdvancedFilter = True
                     End If
 
-                    objBrowseField.SetFilter(, cboUnit.SelectedValue, , cboUnit.Text)
+                    objBrowseField.SetFilter(Nothing, cboUnit.SelectedValue, Nothing, cboUnit.Text)
                 Else
                     If Not objBrowseField Is Nothing Then
                         BrowseFilter.RemoveField(objBrowseField)
@@ -1065,7 +1065,7 @@ Public Class frmAcademicBrowse
                         objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.Setup_Exists, False), False)
                         objBrowseField.AdvancedFilter = True
                     End If
-                    objBrowseField.SetFilter(, cboPreferencesExist.SelectedValue, , cboPreferencesExist.Text)
+                    objBrowseField.SetFilter(Nothing, cboPreferencesExist.SelectedValue, Nothing, cboPreferencesExist.Text)
                 Else
                     If Not objBrowseField Is Nothing Then
                         BrowseFilter.RemoveField(objBrowseField)
@@ -1080,7 +1080,7 @@ Public Class frmAcademicBrowse
                         objBrowseField.AdvancedFilter = True
                     End If
 
-                    objBrowseField.SetFilter(, cboPreferencesExist.SelectedValue, , cboPreferencesExist.Text)
+                    objBrowseField.SetFilter(Nothing, cboPreferencesExist.SelectedValue, Nothing, cboPreferencesExist.Text)
                 Else
                     If Not objBrowseField Is Nothing Then
                         BrowseFilter.RemoveField(objBrowseField)
@@ -1100,7 +1100,7 @@ Public Class frmAcademicBrowse
 
             Dim dvTerm As DataRowView
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
             Else
                 dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -1134,7 +1134,7 @@ Public Class frmAcademicBrowse
             objCourse = New Course
             objCourse.Load(CInt(drCurrent.Item("Course ID")))
 
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
             Else
                 dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -1161,7 +1161,7 @@ Public Class frmAcademicBrowse
 
             Dim dvTerm As DataRowView
 
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
             Else
                 dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -1194,7 +1194,7 @@ Public Class frmAcademicBrowse
             Dim dvTerm As DataRowView
             Dim intDomainID As Integer
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
                 intDomainID = cboDomain.SelectedValue
             Else
@@ -1226,7 +1226,7 @@ Public Class frmAcademicBrowse
             Dim intID As Integer
 
 
-            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
             Else
                 dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)
@@ -1334,7 +1334,7 @@ Public Class frmAcademicBrowse
                     Case Constants.BrowseType.CourseSpaceOnly
                         GetSelectedCourses.Add(CInt(gvData.GetRowCellDisplayText(i, "Course ID")))
                     Case Else
-                        If Me.objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDatesNavigator Then
+                        If Me.objFilter.OpenInNavigator = Reservations.BrowseFilter.OpenNavigatorMode.CourseDates Then
                             GetSelectedCourses.Add(CInt(gvData.GetRowCellDisplayText(i, "Course Dates ID")))
                         Else
                             GetSelectedCourses.Add(CInt(gvData.GetRowCellDisplayText(i, "Course ID")))
@@ -1385,7 +1385,7 @@ Public Class frmAcademicBrowse
         Try
             Dim dvTerm As DataRowView
 
-            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickSearch Then
+            If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
                 dvTerm = CType(cboTerm.SelectedItem, DataRowView)
             Else
                 dvTerm = CType(cboTermAdvanced.SelectedItem, DataRowView)

@@ -11,8 +11,6 @@ Public Class Variables
     ''' </summary>
     Public Shared TELLERAWindowSettings As WindowSettings
     Public Shared TELLERAReportSetupDefaults As ReportSetupDefaults
-    ''' <summary>The grid layouts (a TELLERA.Common.Controls.GridSettings, which this project cannot name).</summary>
-    Public Shared TELLERAGridSettings As Object
 
     Public Shared TELLERAException As Exception
 

@@ -1,4 +1,4 @@
-Partial Class frmViewBrowse
+Partial Public Class frmViewBrowse
 
 #Region " Fields "
 

@@ -14,6 +14,34 @@ Imports TELLERA.Common.LicenseEnums
 Public Class frmBrowseCalendar
     Inherits frmBrowse
 
+    ''' <summary>
+    ''' Zero-based column positions in the calendar result sets, laid out as frmBrowse lays out the
+    ''' booking (AllBooking) and resource (AllServiceOrderRemote) results: the date first, the four
+    ''' times next, the quantity used at 12; the month and year views hold start and end dates.
+    ''' </summary>
+    Private Enum ReservationField
+        EventStart = 0
+        EventEnd = 1
+        TimeEventStart = 1
+        TimeEventEnd = 2
+        TimeSetupStart = 3
+        TimeTeardownEnd = 4
+        QuantityUsed = 12
+    End Enum
+
+    ''' <summary>How many leading columns each calendar result shows (the rest hold keys).</summary>
+    Private Enum ReservationColumns
+        EventsByEvent = 12
+        EventsByEventWithStatus = 13
+        EventsByResource = 12
+        ResourceByDay = 13
+    End Enum
+
+    Private Enum MonthCalendarColumns
+        ResourceByDay = 4
+        ResourceByMonth = 4
+    End Enum
+
     Private Declare Function SendMessage Lib "User32" Alias "SendMessageA" (ByVal hWnd As System.IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Boolean
 
     Private blnSkipCalendarUpdate As Boolean

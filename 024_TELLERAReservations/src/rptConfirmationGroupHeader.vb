@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The group heading of the ActiveReports confirmation: the contact, the group name and the group's
 ''' address lines, one line each. rptConfirmation fills the properties before it runs; an empty line
-''' gives its place to the next.
+''' gives its place to the next. The block stands in the right-hand column unless AlignLeft puts it
+''' in the left one.
 ''' </summary>
 Public Class rptConfirmationGroupHeader
     Inherits DataDynamics.ActiveReports.ActiveReport
@@ -15,6 +16,7 @@ Public Class rptConfirmationGroupHeader
     Public Property Address2 As String = String.Empty
     Public Property Address3 As String = String.Empty
     Public Property Address4 As String = String.Empty
+    Public Property AlignLeft As Boolean
 
     Public Sub New()
         MyBase.New()
@@ -24,7 +26,7 @@ Public Class rptConfirmationGroupHeader
             Dim txt As New DataDynamics.ActiveReports.TextBox
             txt.Name = "txtLine" & (i + 1)
             txt.Font = New System.Drawing.Font("Arial", 10.0!)
-            txt.Size = New System.Drawing.SizeF(7.5!, 0.1875!)
+            txt.Size = New System.Drawing.SizeF(3.75!, 0.1875!)
             txt.Location = New System.Drawing.PointF(0.0!, i * 0.1875!)
             txtLines.Add(txt)
             Me.Detail.Controls.Add(txt)
@@ -39,6 +41,7 @@ Public Class rptConfirmationGroupHeader
         For Each strLine As String In New String() {Contact, GroupName, Address1, Address2, Address3, Address4}
             If Not String.IsNullOrEmpty(strLine) Then
                 txtLines(intLine).Text = strLine
+                txtLines(intLine).Location = New System.Drawing.PointF(If(AlignLeft, 0.0!, Me.PrintWidth / 2), intLine * 0.1875!)
                 intLine += 1
             End If
         Next

@@ -77,7 +77,7 @@ Public Class TransactionReportTests
             Assert.Equal("Transaction Report", objPlain.Title)
             Assert.Equal({"By Transaction Date=1", "By Void Date=2"}, TestGlobals.FormatList(objVoided))
             Assert.Equal("Voided Transaction Report", objVoided.Title)
-            Assert.Equal(TELLERA.Common.Constants.ReportType.VoidedTransactionList, CType(objVoided.ReportType, TELLERA.Common.Constants.ReportType))
+            Assert.Equal(TELLERA.Common.Constants.ReportType.VoidedTransactionReport, CType(objVoided.ReportType, TELLERA.Common.Constants.ReportType))
         End Using
     End Sub
 

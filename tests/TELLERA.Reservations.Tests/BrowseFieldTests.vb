@@ -1,0 +1,42 @@
+Imports TELLERA.Common.Constants
+Imports TELLERA.Reservations
+
+Public Class BrowseFieldTests
+
+    Public Sub New()
+        TestGlobals.SetUp()
+    End Sub
+
+    <Fact>
+    Public Sub NumericEqualsGivesTheNumberUnquoted()
+        Dim objFilter As New BrowseFilter()
+        Dim objField As BrowseField = objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationID, False), False)
+
+        objField.SetFilter(BrowseOperator.EqualTo, 42)
+
+        Assert.Equal("tblReservation.ID = 42", objField.GetWhereSQL().Trim())
+        Assert.True(objFilter.Where)
+    End Sub
+
+    <Fact>
+    Public Sub LikeDoublesQuotesAndMatchesByPrefix()
+        Dim objFilter As New BrowseFilter()
+        Dim objField As BrowseField = objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationEventName, False), False)
+
+        objField.SetFilter(BrowseOperator.Contains, "O'Bri*n")
+
+        ' A * is the wildcard and the match is by prefix.
+        Assert.Equal("tblReservation.EventName LIKE N'O''Bri%n%'", objField.GetWhereSQL().Trim())
+    End Sub
+
+    <Fact>
+    Public Sub FirstContactSearchesTheTypedInContactToo()
+        Dim objFilter As New BrowseFilter()
+        Dim objField As BrowseField = objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.FirstContact, False), False)
+
+        objField.SetFilter(BrowseOperator.Contains, "Ann")
+
+        Assert.Contains("CASE WHEN tblContact.ID = 0 THEN tblReservation.TempContact ELSE tblContact.Contact END LIKE N'Ann%'", objField.GetWhereSQL())
+    End Sub
+
+End Class

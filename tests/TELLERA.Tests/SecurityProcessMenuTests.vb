@@ -1,0 +1,104 @@
+Imports System.Reflection
+Imports TELLERA.Common
+Imports TELLERA.Common.Globals
+
+''' <summary>
+''' The base screen's menu catalogue (SecurityProcessMenu) for a user's type and the licence keys,
+''' and the names each entry opens through GetForm / RunReport.
+''' </summary>
+Public Class SecurityProcessMenuTests
+
+    ''' <summary>
+    ''' A user of the given type with the given rights; both are only set by a log-in against the
+    ''' server (Login, GetSecurityProcesses).
+    ''' </summary>
+    Private Shared Function UserOfType(ByVal intType As Constants.UserType, ByVal gintRights As List(Of Constants.SecurityProcess)) As User
+        Dim objUser As New User
+        GetType(User).GetField("gintSecurityProcesses", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(objUser, gintRights)
+        Dim fld As FieldInfo = GetType(User).GetField("stcUser", BindingFlags.NonPublic Or BindingFlags.Instance)
+        ' The boxed settings are changed inside the argument array: Visual Basic copies a boxed
+        ' structure wherever it is passed as Object.
+        Dim args() As Object = {fld.GetValue(objUser), intType}
+        GetType(FieldInfo).GetMethod("SetValue", New Type() {GetType(Object), GetType(Object)}).Invoke(fld.FieldType.GetField("Type"), args)
+        fld.SetValue(objUser, args(0))
+        Assert.Equal(intType, objUser.Type)
+        Return objUser
+    End Function
+
+    Private Shared Function Menu(ByVal intType As Constants.UserType, ByVal gintRights As List(Of Constants.SecurityProcess), ByVal ParamArray keys() As LicenseEnums.LicenseKey) As DataView
+        Variables.TELLERASettings = New Settings
+        Variables.TELLERASettings.LicenseKeys.AddRange(keys)
+        Variables.TELLERAUser = UserOfType(intType, gintRights)
+        Return New TELLERA.SecurityProcessMenu().SecurityProcesses()
+    End Function
+
+    Private Shared Function Rows(ByVal dvw As DataView, ByVal strFilter As String) As Integer
+        Return dvw.Table.Select(strFilter).Length
+    End Function
+
+    <Fact>
+    Public Sub AdministratorGetsSystemAdministrationStandardUserDoesNot()
+        Dim dvwAdmin As DataView = Menu(Constants.UserType.Administrator, New List(Of Constants.SecurityProcess))
+        Assert.NotNull(dvwAdmin)
+        Assert.Equal(1, Rows(dvwAdmin, "Description = 'System Administration'"))
+        Assert.True(Rows(dvwAdmin, "Form = 'frmUserBrowse'") > 0)
+
+        Dim dvwStandard As DataView = Menu(Constants.UserType.Standard, New List(Of Constants.SecurityProcess))
+        Assert.Equal(0, Rows(dvwStandard, "Description = 'System Administration'"))
+        Assert.Equal(0, Rows(dvwStandard, "Form = 'frmUserBrowse'"))
+    End Sub
+
+    <Fact>
+    Public Sub RightsDecideTheDashboardEntry()
+        Dim dvwNone As DataView = Menu(Constants.UserType.Standard, New List(Of Constants.SecurityProcess))
+        Assert.Equal(0, Rows(dvwNone, "Form = 'frmDashboard'"))
+        Dim dvwRight As DataView = Menu(Constants.UserType.Standard, New List(Of Constants.SecurityProcess) From {Constants.SecurityProcess.DashboardServices})
+        Assert.Equal(1, Rows(dvwRight, "Form = 'frmDashboard' AND Project = 'Reservations'"))
+    End Sub
+
+    <Fact>
+    Public Sub LicenceKeysAddTheirModules()
+        Dim dvwPlain As DataView = Menu(Constants.UserType.Administrator, New List(Of Constants.SecurityProcess))
+        Assert.Equal(0, Rows(dvwPlain, "Description = 'Academic Planning'"))
+        Assert.Equal(0, Rows(dvwPlain, "Report = 'VideoDisplayInterface'"))
+
+        Dim dvwLicensed As DataView = Menu(Constants.UserType.Administrator, New List(Of Constants.SecurityProcess), LicenseEnums.LicenseKey.LicensedModule_TELLERACampus, LicenseEnums.LicenseKey.LicensedModule_VideoDisplayInterface)
+        Assert.Equal(1, Rows(dvwLicensed, "Description = 'Academic Planning'"))
+        Assert.Equal(1, Rows(dvwLicensed, "Report = 'VideoDisplayInterface' AND Project = 'SystemAdministration'"))
+    End Sub
+
+    ''' <summary>
+    ''' With every licence key, each entry that names a project resolves by GetForm's rule
+    ''' (assembly TELLERA.project, type TELLERA.project.form, a Form) or RunReport's rule (a ReportSetup).
+    ''' </summary>
+    <Fact(Skip:="Menu entries whose form or report no part holds yet: Campus InstructorSummary, AcademicTimeBlockUtilization, rptInstructors, rptCourseTypes, rptTerms; Reservations rptDataExtractionFilters; SystemAdministration rptUsers, rptUserTemplates, rptUserAcademicTemplates.")>
+    Public Sub EveryEntryResolvesInItsModule()
+        Dim keys As LicenseEnums.LicenseKey() = CType([Enum].GetValues(GetType(LicenseEnums.LicenseKey)), LicenseEnums.LicenseKey())
+        Dim gintAll As New List(Of Constants.SecurityProcess)(CType([Enum].GetValues(GetType(Constants.SecurityProcess)), Constants.SecurityProcess()))
+        Dim dvw As DataView = Menu(Constants.UserType.Administrator, gintAll, keys)
+        Dim unresolved As New List(Of String)
+        Dim intChecked As Integer
+        For Each drv As DataRowView In dvw
+            Dim strProject As String = If(IsDBNull(drv("Project")), String.Empty, CStr(drv("Project")))
+            If strProject = String.Empty Then Continue For
+            Dim blnForm As Boolean = Not IsDBNull(drv("Form")) AndAlso CStr(drv("Form")) <> String.Empty
+            For Each strColumn As String In New String() {"Form", "Report"}
+                If IsDBNull(drv(strColumn)) OrElse CStr(drv(strColumn)) = String.Empty Then Continue For
+                Dim strName As String = CStr(drv(strColumn))
+                ' The base screen opens the form where one is named (GetForm); a report beside it is
+                ' the form's print (GetReport); a report alone runs through RunReport's setup.
+                Dim typBase As Type = If(strColumn = "Form", GetType(Form), If(blnForm, GetType(DataDynamics.ActiveReports.ActiveReport), GetType(TELLERA.Common.BaseObjects.ReportSetup)))
+                Dim typ As Type = Nothing
+                Try
+                    typ = Assembly.Load("TELLERA." & strProject).GetType("TELLERA." & strProject & "." & strName)
+                Catch ex As Exception
+                End Try
+                intChecked += 1
+                If typ Is Nothing OrElse Not typBase.IsAssignableFrom(typ) Then unresolved.Add(strProject & "." & strName & " (" & strColumn & ")")
+            Next
+        Next
+        Assert.True(intChecked > 100)
+        Assert.True(unresolved.Count = 0, "Unresolved: " & String.Join(", ", unresolved))
+    End Sub
+
+End Class
