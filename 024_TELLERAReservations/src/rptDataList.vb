@@ -112,3 +112,15 @@ Public Class rptCheckInStatus
         Me.ReportName = "Check In Status"
     End Sub
 End Class
+
+''' <summary>
+''' The saved query definitions that the query builder's browser prints (tellera_RPT_List_DataExtractionFilters).
+''' </summary>
+Public Class rptDataExtractionFilters
+    Inherits rptDataList
+
+    Public Sub New()
+        MyBase.New()
+        Me.ReportName = "Query Definitions"
+    End Sub
+End Class

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class rptUsersLite
+Partial Class rptUsers
     Inherits DataDynamics.ActiveReports.ActiveReport
 
     Public Sub New()
@@ -24,7 +24,7 @@ Partial Class rptUsersLite
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(rptUsersLite))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(rptUsers))
         Me.PageHeader = New DataDynamics.ActiveReports.PageHeader
         Me.Detail = New DataDynamics.ActiveReports.Detail
         Me.PageFooter = New DataDynamics.ActiveReports.PageFooter
@@ -318,7 +318,7 @@ Partial Class rptUsersLite
         Me.txtNumberOfPages.Text = "##"
         Me.txtNumberOfPages.Visible = False
         '
-        'rptUsersLite
+        'rptUsers
         '
         Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Portrait
         Me.PageSettings.PaperHeight = 11.0!

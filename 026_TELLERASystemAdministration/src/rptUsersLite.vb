@@ -1,5 +1,5 @@
 Imports TELLERA.Common.Globals
-Public Class rptUsersLite
+Public Class rptUsers
     Dim strReportName As String = "Users"
 
     Public ReadOnly Property ReportName() As String

@@ -71,7 +71,7 @@ Public Class SecurityProcessMenuTests
     ''' With every licence key, each entry that names a project resolves by GetForm's rule
     ''' (assembly TELLERA.project, type TELLERA.project.form, a Form) or RunReport's rule (a ReportSetup).
     ''' </summary>
-    <Fact(Skip:="Menu entries whose form or report no part holds yet: Campus InstructorSummary, AcademicTimeBlockUtilization, rptInstructors, rptCourseTypes, rptTerms; Reservations rptDataExtractionFilters; SystemAdministration rptUsers, rptUserTemplates, rptUserAcademicTemplates.")>
+    <Fact>
     Public Sub EveryEntryResolvesInItsModule()
         Dim keys As LicenseEnums.LicenseKey() = CType([Enum].GetValues(GetType(LicenseEnums.LicenseKey)), LicenseEnums.LicenseKey())
         Dim gintAll As New List(Of Constants.SecurityProcess)(CType([Enum].GetValues(GetType(Constants.SecurityProcess)), Constants.SecurityProcess()))

@@ -1,0 +1,12 @@
+''' <summary>
+''' The academic user templates that the academic template browser prints
+''' (tellera_RPT_List_UserAcademicTemplates), sorted by description.
+''' </summary>
+Public Class rptUserAcademicTemplates
+    Inherits TELLERA.Reservations.rptDataList
+
+    Public Sub New()
+        MyBase.New()
+        Me.ReportName = "Academic User Templates"
+    End Sub
+End Class

@@ -1,0 +1,11 @@
+''' <summary>
+''' The user templates that the template browser prints (tellera_RPT_List_UserTemplates), sorted by description.
+''' </summary>
+Public Class rptUserTemplates
+    Inherits TELLERA.Reservations.rptDataList
+
+    Public Sub New()
+        MyBase.New()
+        Me.ReportName = "User Templates"
+    End Sub
+End Class
