@@ -65,6 +65,7 @@ Public Class Main
     If blnRestart = False Then Application.SetCompatibleTextRenderingDefault(False)
 
     Dim handler As New CustomExceptionHandler()
+    AddHandler Application.ThreadException, AddressOf handler.OnThreadException
 
     Dim blnLogonSuccess As Boolean
     Dim frmBase As TELLERA.frmBase = Nothing
@@ -416,7 +417,7 @@ Public Class Main
           End If
         End If
       End If
-      Dim clientNumber() As String = Application.ProductVersion.Split(CType(".", Char))
+      Dim clientNumber() As Integer = Application.ProductVersion.Split(CType(".", Char)).Select(Function(s) CInt(s)).ToArray()
       Dim gridNumber() As String = gridClientVersion.Split(CType(".", Char))
       object_reader.Close()
       Dim blnInstances As Boolean
@@ -427,7 +428,7 @@ Public Class Main
         blnInstances = True
       End If
       If blnInstances = False Then
-        ' Both version strings must have four dot-separated fields here.
+        ' Both version strings must have four dot-separated fields here; they compare as numbers.
         If gridNumber(0) < clientNumber(0) OrElse
            gridNumber(1) < clientNumber(1) OrElse
            gridNumber(2) < clientNumber(2) OrElse

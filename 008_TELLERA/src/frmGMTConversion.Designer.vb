@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class frmGMTConversion
     Inherits Common.BaseObjects.GenericForm
 

@@ -110,11 +110,12 @@ Partial Public Class frmGMTConversion
                 Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
             End If
 
-            For Each dgrSelected As System.Windows.Forms.DataGridViewRow In dgvBuildings.SelectedRows
+            ' The selected IDs are read first: narrowing the grid's own view rebinds its rows.
+            For Each objID As Object In dgvBuildings.SelectedRows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(dgr) dgr.Cells(2).Value).ToList()
                 ' Cells(2) is the ID column, the third column of the Buildings query. The
                 ' shared RowFilter is narrowed per row here. It is cleared afterwards so the
                 ' grid shows all buildings again.
-                dvwBuildings.RowFilter = "ID = " & dgrSelected.Cells(2).Value
+                dvwBuildings.RowFilter = "ID = " & objID
 
                 If dvwBuildings.Count <> 0 Then
                     ' Only the in-memory view changes; nothing is written until Finish.

@@ -30,33 +30,33 @@ Partial Public MustInherit Class BrowseField
                                             "CASE tblReservation.ReservationSource WHEN 0 THEN 'TELLERA Web Client' WHEN 1 THEN 'TELLERA Client' WHEN 3 THEN 'Virtual TELLERA' WHEN 4 THEN 'TELLERA for Outlook' WHEN 5 THEN 'TELLERA Campus' " & _
                                             "WHEN 6 THEN 'TELLERA Kiosk' WHEN 7 THEN 'Reservation Import Utility' WHEN 8 THEN 'Academic Import Utility' WHEN 9 THEN 'TELLERA Room Sign' ELSE '' END", "tblReservation.ReservationSource", FieldDataType.List, BrowseOperator.EqualTo, True)
 
-            Case FirstContact
+            Case ReservationFirstContact
                 ' A contact ID of 0 means the typed-in TempContact is shown and searched instead
                 ' of the linked contact's name. The same CASE is the filter, so Contains searches
                 ' both kinds.
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle, _
                                 "CASE WHEN tblContact.ID = 0 THEN tblReservation.TempContact ELSE tblContact.Contact END", _
                                   "CASE WHEN tblContact.ID = 0 THEN tblReservation.TempContact ELSE tblContact.Contact END", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContact
+            Case ReservationSecondContact
                 ' Second contact follows the same rule as the first: tblAltContact.ID 0 switches
                 ' to AltTempContact.
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle, _
                                 "CASE WHEN tblAltContact.ID = 0 THEN tblReservation.AltTempContact ELSE tblAltContact.Contact END", _
                                   "CASE WHEN tblAltContact.ID = 0 THEN tblReservation.AltTempContact ELSE tblAltContact.Contact END", FieldDataType.Text, BrowseOperator.Contains)
 
-            Case FirstContactPhone1
+            Case ReservationPhone
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Phone 1", "tblReservation.Phone", "tblReservation.Phone", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactPhone2
+            Case ReservationFax
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Phone 2", "tblReservation.Fax", "tblReservation.Fax", FieldDataType.Text, BrowseOperator.Contains)
 
-            Case FirstContactPhone1Label
+            Case PhoneLabel
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Phone 1 Label", "tblReservation.PhoneLabel", "tblReservation.PhoneLabel", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactPhone2Label
+            Case FaxLabel
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Phone 2 Label", "tblReservation.FaxLabel", "tblReservation.FaxLabel", FieldDataType.Text, BrowseOperator.Contains)
 
             Case ReservationEventName
                 SetVariables(strReservation, "Reservation Event Name", "tblReservation.EventName", "tblReservation.EventName", FieldDataType.Text, BrowseOperator.Contains)
-            Case VIPEvent
+            Case ReservationVIPEvent
                 ' A flag of 0 displays as NULL, which shows blank, while the filter compares the
                 ' raw column. The other 'Yes' flag fields below follow the same pattern.
                 SetVariables(strReservation, "VIP Event", "CASE WHEN tblReservation.VIPEvent = 0 THEN NULL ELSE 'Yes' END", "tblReservation.VIPEvent", FieldDataType.List, BrowseOperator.EqualTo, True)
@@ -65,9 +65,9 @@ Partial Public MustInherit Class BrowseField
                 ' LEN(ISNULL(..., '')). The filter is the matching 0 or 1.
                 SetVariables(strReservation, "Skype Meeting", "CASE WHEN LEN(ISNULL(tblReservation.ConferenceCode, '')) = 0 THEN NULL ELSE 'Yes' END", _
                                                          "CASE WHEN LEN(ISNULL(tblReservation.ConferenceCode, '')) = 0 THEN 0 ELSE 1 END", FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case VideoConference
+            Case ReservationVideoConference
                 SetVariables(strReservation, "Video Conference", "CASE WHEN tblReservation.VideoConference = 0 THEN NULL ELSE 'Yes' END", "tblReservation.VideoConference", FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case BillAtCompletion
+            Case ReservationBillAtCompletion
                 SetVariables(strReservation, "Bill At Completion", "CASE WHEN tblReservation.BillAtCompletion = 0 THEN NULL ELSE 'Yes' END", "tblReservation.BillAtCompletion", FieldDataType.List, BrowseOperator.EqualTo, True)
             Case ReservationEventType
                 SetVariables(strReservation, "Reservation Event Type", "tblEventTypeReservation.Description", "tblEventTypeReservation.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
@@ -134,17 +134,17 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strReservation, Variables.TELLERASettings.SalesCategoryTitleSingular, "tblSalesCategory.Description", "tblSalesCategory.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
             Case WebURL
                 SetVariables(strReservation, "URL", "tblReservation.URL", "tblReservation.URL", FieldDataType.Text, BrowseOperator.Contains)
-            Case CalendarStyle
+            Case CalendarStyleID
                 SetVariables(strReservation, "Calendar Style", "tblCalendarStyle.Description", "tblCalendarStyle.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
             Case MeetingInvitation
                 ' An empty or NULL PAMID displays as blank, and any value displays as 'Yes'.
                 SetVariables(strReservation, "Meeting Invitation", "CASE WHEN LEN(ISNULL(tblReservation.PAMID, '')) = 0 THEN NULL ELSE 'Yes' END", "LEN(ISNULL(tblReservation.PAMID, ''))", FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case FirstBookingDate
+            Case FirstBooking
                 ' Correlated subquery over the reservation's bookings, so a reservation with no
                 ' bookings shows NULL. It compares date only, because dbo.DateOnly is applied
                 ' before MIN.
                 SetVariables(strReservation, "First Booking Date", "(SELECT MIN(dbo.DateOnly(tblBooking.TimeBookingStart)) FROM dbo.tblBooking WHERE ReservationID = dbo.tblReservation.ID)", "(SELECT MIN(dbo.DateOnly(tblBooking.TimeBookingStart)) FROM dbo.tblBooking WHERE ReservationID = dbo.tblReservation.ID)", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
-            Case LastBookingDate
+            Case LastBooking
                 ' The MAX counterpart of First Booking Date, with the same NULL result when there
                 ' are no bookings.
                 SetVariables(strReservation, "Last Booking Date", "(SELECT MAX(dbo.DateOnly(tblBooking.TimeBookingStart)) FROM dbo.tblBooking WHERE ReservationID = dbo.tblReservation.ID)", "(SELECT MAX(dbo.DateOnly(tblBooking.TimeBookingStart)) FROM dbo.tblBooking WHERE ReservationID = dbo.tblReservation.ID)", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
@@ -241,7 +241,7 @@ Partial Public MustInherit Class BrowseField
                     SetVariables(strBooking, "Booking Date", "dbo.DateOnly(tblBooking.TimeBookingStart)", "tblBooking.TimeBookingStart", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
                 End If
 
-            Case Room
+            Case RoomDescription
                 ' With a booking filter that includes combo room components, this sets
                 ' Filter.FilterBySpecificRoom as a side effect and filters on
                 ' tblRoomDef.AssociatedRoomID instead of tblRoom.ID. Just building this field
@@ -363,7 +363,7 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strBooking, "CommitInventory", "tblStatusBooking.CommitInventory", "tblStatusBooking.CommitInventory", FieldDataType.Text, BrowseOperator.EqualTo, True)
             Case StatusTypeID
                 SetVariables(strBooking, "StatusTypeID", "tblStatusBooking.StatusTypeID", "tblStatusBooking.StatusTypeID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case ActualAttendance
+            Case BookingActualAttendance
                 SetVariables(strBooking, "Actual Attendance", "tblBooking.ActualAttendance", "tblBooking.ActualAttendance", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
             Case BookingVCHost
                 SetVariables(strBooking, "Video Conference Host", "CASE WHEN tblBooking.VCHost = 0 THEN NULL ELSE 'Yes' END", "tblBooking.VCHost", FieldDataType.List, BrowseOperator.EqualTo, True)
@@ -385,7 +385,7 @@ Partial Public MustInherit Class BrowseField
             Case CancelReasonText
                 SetVariables(strBooking, "Cancel Reason Notes", "tblBooking.CancelReason", "tblBooking.CancelReason", FieldDataType.Text, BrowseOperator.Contains)
 
-            Case ID
+            Case ServiceOrderID
                 SetVariables(strBookingDetail, "Service Order ID", "tblServiceOrder.ID", "tblServiceOrder.ID", FieldDataType.Numeric, BrowseOperator.EqualTo, True, True)
             Case Category
                 SetVariables(strBookingDetail, "Category", "tblCategory.Description", "tblCategory.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
@@ -405,7 +405,7 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strBookingDetail, "Time End", "tblServiceOrder.TimeEnd", "tblServiceOrder.TimeEnd", FieldDataType.Time, BrowseOperator.EqualTo, False, True, True)
             Case SODEstimatedCount
                 SetVariables(strBookingDetail, "Estimated Count", "tblServiceOrder.EstimatedCount", "tblServiceOrder.EstimatedCount", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
-            Case GuaranteedCount
+            Case ServiceOrderGuaranteedCount
                 SetVariables(strBookingDetail, "Guaranteed Count", "tblServiceOrder.GuaranteedCount", "tblServiceOrder.GuaranteedCount", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
             Case SODActualCount
                 SetVariables(strBookingDetail, "Actual Count", "tblServiceOrder.ActualCount", "tblServiceOrder.ActualCount", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
@@ -439,7 +439,7 @@ Partial Public MustInherit Class BrowseField
                                 "FROM tblBooking AS A " & _
                                 "WHERE tblReservation.ID = A.ReservationID" & _
                              ")", String.Empty)
-            Case TimeZone
+            Case TimeZoneAbbreviation
                 ' Uses the three-argument overload with no level and an empty filter expression.
                 SetVariables("Time Zone", "zstblTimeZone.Abbreviation", String.Empty)
             Case BFRoom
@@ -507,7 +507,7 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strBookingDetailItem, "Item Half Day Price", "tblServiceOrderDetail.HalfDayPrice", "tblServiceOrderDetail.HalfDayPrice", FieldDataType.Money, BrowseOperator.EqualTo, True, False, True, False)
             Case ItemFullDayPrice
                 SetVariables(strBookingDetailItem, "Item Full Day Price", "tblServiceOrderDetail.FullDayPrice", "tblServiceOrderDetail.FullDayPrice", FieldDataType.Money, BrowseOperator.EqualTo, True, False, True, False)
-            Case DiscountPercent
+            Case ServiceOrderDetailDiscountPercent
                 ' The combined discount is capped at 1. For example 0.15 + 0.10 gives 0.25, but
                 ' 0.8 + 0.3 gives 1 rather than 1.1. Display and filter use the same capped value.
                 SetVariables(strBookingDetailItem, "Discount Percent", "CASE WHEN tblServiceOrderDetail.DiscountPercent + tblServiceOrderDetail.ReservationDiscount > 1 THEN 1 ELSE tblServiceOrderDetail.DiscountPercent + tblServiceOrderDetail.ReservationDiscount END", "CASE WHEN tblServiceOrderDetail.DiscountPercent + tblServiceOrderDetail.ReservationDiscount > 1 THEN 1 ELSE tblServiceOrderDetail.DiscountPercent + tblServiceOrderDetail.ReservationDiscount END", FieldDataType.Percent, BrowseOperator.EqualTo, True, False, False, True)
@@ -551,9 +551,9 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strBookingDetailItem, "Date Changed", "tblServiceOrderDetail.DateChanged", "tblServiceOrderDetail.DateChanged", FieldDataType.DateTime, BrowseOperator.EqualTo, False, True, True)
             Case AttendeeNotes
                 SetVariables(strBookingDetailItem, Variables.TELLERASettings.SODAttendeeNotes, "tblServiceOrderDetail.Notes", "tblServiceOrderDetail.Notes", FieldDataType.Text, BrowseOperator.Contains)
-            Case SpecialInstructions
+            Case ServiceOrderDetailSpecialInstructions
                 SetVariables(strBookingDetailItem, "Special Instructions", "tblServiceOrderDetail.SpecialInstructions", "tblServiceOrderDetail.SpecialInstructions", FieldDataType.Text, BrowseOperator.Contains)
-            Case InvoiceNo
+            Case ServiceOrderDetailInvoiceNo
                 SetVariables(strBookingDetailItem, "Invoice No.", "tblServiceOrderDetail.InvoiceNo", "tblServiceOrderDetail.InvoiceNo", FieldDataType.Text, BrowseOperator.Contains)
             Case AttendeePhone
                 SetVariables(strBookingDetailItem, Variables.TELLERASettings.SODAttendeePhone, "tblServiceOrderDetail.Phone", "tblServiceOrderDetail.Phone", FieldDataType.Text, BrowseOperator.Contains)
@@ -574,19 +574,19 @@ Partial Public MustInherit Class BrowseField
             Case ActivityTimeEnd
                 SetVariables(strBookingDetailItem, "Activity Time End", "tblServiceOrderDetail.TimeEnd", "tblServiceOrderDetail.TimeEnd", FieldDataType.Time, BrowseOperator.EqualTo, False, True, True)
 
-            Case FirstContactEmailAddress
+            Case ReservationEmailAddress
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Email Address", "tblReservation.EmailAddress", "tblReservation.EmailAddress", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactPhone1
+            Case ReservationAltPhone
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Phone 1", "tblReservation.AltPhone", "tblReservation.AltPhone", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactPhone2
+            Case ReservationAltFax
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Phone 2", "tblReservation.AltFax", "tblReservation.AltFax", FieldDataType.Text, BrowseOperator.Contains)
 
-            Case SecondContactPhone1Label
+            Case AltPhoneLabel
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Phone 1 Label", "tblReservation.AltPhoneLabel", "tblReservation.AltPhoneLabel", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactPhone2Label
+            Case AltFaxLabel
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Phone 2 Label", "tblReservation.AltFaxLabel", "tblReservation.AltFaxLabel", FieldDataType.Text, BrowseOperator.Contains)
 
-            Case SecondContactEmailAddress
+            Case ReservationAltEmailAddress
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Email Address", "tblReservation.AltEmailAddress", "tblReservation.AltEmailAddress", FieldDataType.Text, BrowseOperator.Contains)
             Case BillToGroup
                 ' The AutoFillGroupFields setting decides between List and Search, as it does for
@@ -759,19 +759,19 @@ Partial Public MustInherit Class BrowseField
                              "ISNULL(SUM(dbo.ComputeRoomCost(tblBuilding.CostPerSquareFoot, tblBuilding.AnnualOperatingHours, tblRoom.RoomSize, DATEDIFF(mi, tblBooking.TimeBookingStart" & _
                              ", tblBooking.TimeBookingEnd) / 60.00)), 0)", "ISNULL(SUM(dbo.ComputeRoomCost(tblBuilding.CostPerSquareFoot, tblBuilding.AnnualOperatingHours, tblRoom.RoomSize, DATEDIFF(mi, tblBooking.TimeBookingStart" & _
                              ", tblBooking.TimeBookingEnd) / 60.00)), 0)", FieldDataType.Money, BrowseOperator.EqualTo, True, False, True, False)
-            Case TotalActualEnrollment
+            Case CampusTotalActualEnrollment
                 ' SUM(DISTINCT) adds each distinct enrollment value once.
                 SetVariables(strSalesCalculated, "Total Actual Enrollment", "SUM(DISTINCT tblCampusCourse.ActualEnrollment)", "SUM(DISTINCT tblCampusCourse.ActualEnrollment)", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
-            Case TotalEstimatedEnrollment
+            Case CampusTotalEstimatedEnrollment
                 ' SUM(DISTINCT) over estimated enrollment values, in the same form as the actual
                 ' enrollment total.
                 SetVariables(strSalesCalculated, "Total Estimated Enrollment", "SUM(DISTINCT tblCampusCourse.EstimatedEnrollment)", "SUM(DISTINCT tblCampusCourse.EstimatedEnrollment)", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
             Case TotalCampusNumberOfBookings
                 SetVariables(strSalesCalculated, "Total Number Of Bookings", "COUNT(DISTINCT tblBooking.ID)", "COUNT(DISTINCT tblBooking.ID)", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
-            Case TotalNumberOfCourses
+            Case CampusTotalNumberOfCourses
                 ' Counts each course once across repeated date and booking rows.
                 SetVariables(strSalesCalculated, "Total Number Of Courses", "COUNT(DISTINCT tblCampusCourse.ID)", "COUNT(DISTINCT tblCampusCourse.ID)", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
-            Case TotalNumberOfCourseDates
+            Case CampusTotalNumberOfCourseDates
                 ' Counts each course date row once.
                 SetVariables(strSalesCalculated, "Total Number Of Course Dates", "COUNT(DISTINCT tblCampusCourseDates.ID)", "COUNT(DISTINCT tblCampusCourseDates.ID)", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
 
@@ -804,7 +804,7 @@ Partial Public MustInherit Class BrowseField
                 ' through the parent's Type joined to tblTransactionType, and the filter uses the
                 ' parent's Type value directly.
                 SetVariables(strTransaction, "Type", "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT XTT.Description FROM tblTransactionType AS XTT INNER JOIN tblTransaction AS XT ON XTT.ID = XT.Type WHERE XT.ID = tblTransaction.ParentTransactionID) ELSE tblTransactionType.Description END", "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT XT.Type FROM tblTransaction AS XT WHERE XT.ID = tblTransaction.ParentTransactionID) ELSE tblTransactionType.ID END", FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case AppliedType
+            Case TransactionAppliedType
                 ' Only rows whose tblTransactionType.TransactionType is -84 get an 'Applied ' or
                 ' 'Unapplied ' prefix. The prefix is 'Applied ' when
                 ' dbo.GetReportFilterTransactionType returns less than -100. The label text checks
@@ -820,7 +820,7 @@ Partial Public MustInherit Class BrowseField
                                                                                                     "THEN (SELECT XT.PayTypeID FROM tblTransaction AS XT WHERE XT.ID = tblTransaction.ParentTransactionID) ELSE tblTransaction.PayTypeID END", FieldDataType.List, BrowseOperator.EqualTo, True)
             Case TransactionStatus
                 SetVariables(strTransaction, "Void", "CASE tblTransaction.Void WHEN 0 THEN NULL ELSE 'Yes' END", "tblTransaction.Void", FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case VoidComment
+            Case TransactionVoidComment
                 ' Void comment also comes from the parent transaction for child rows.
                 SetVariables(strTransaction, "Void Comment", "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT XT.VoidComment FROM tblTransaction AS XT WHERE XT.ID = tblTransaction.ParentTransactionID) ELSE tblTransaction.VoidComment END", _
                              "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT XT.VoidComment FROM tblTransaction AS XT WHERE XT.ID = tblTransaction.ParentTransactionID) ELSE tblTransaction.VoidComment END", FieldDataType.Text, BrowseOperator.Contains)
@@ -828,7 +828,7 @@ Partial Public MustInherit Class BrowseField
                 ' Notes also come from the parent transaction for child rows.
                 SetVariables(strTransaction, "Notes", "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT XT.Notes FROM tblTransaction AS XT WHERE XT.ID = tblTransaction.ParentTransactionID) ELSE tblTransaction.Notes END", _
                              "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT XT.Notes FROM tblTransaction AS XT WHERE XT.ID = tblTransaction.ParentTransactionID) ELSE tblTransaction.Notes END", FieldDataType.Text, BrowseOperator.Contains)
-            Case VoidDate
+            Case TransactionVoidDate
                 SetVariables(strTransaction, "Void Date", "tblTransaction.VoidDate", "tblTransaction.VoidDate", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
             Case TransactionCurrency
                 ' As for detail currency, the description and the filter value come from two
@@ -1041,7 +1041,7 @@ Partial Public MustInherit Class BrowseField
                         SetVariables(strReservation, Variables.TELLERASettings.GroupTitleSingular & " Network ID", "tblGroup.NetworkID", "tblGroup.NetworkID", FieldDataType.Text, BrowseOperator.Contains)
                     End If
                 End If
-            Case GroupPhone1Label
+            Case GroupPhoneLabel
                 If Filter Is Nothing Then
                     If TypeOf Me Is BrowseFieldGroup Then
                         SetVariables(strGroup, "Phone 1 Label", "tblGroup.PhoneLabel", "tblGroup.PhoneLabel", FieldDataType.Text, BrowseOperator.Contains)
@@ -1056,7 +1056,7 @@ Partial Public MustInherit Class BrowseField
                     End If
                 End If
 
-            Case GroupPhone2Label
+            Case GroupFaxLabel
                 If Filter Is Nothing Then
                     If TypeOf Me Is BrowseFieldGroup Then
                         SetVariables(strGroup, "Phone 2 Label", "tblGroup.FaxLabel", "tblGroup.FaxLabel", FieldDataType.Text, BrowseOperator.Contains)
@@ -1089,19 +1089,19 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strGroup, "ID", "tblGroup.ID", "tblGroup.ID", FieldDataType.Text, BrowseOperator.EqualTo, True)
             Case GroupStatusID
                 SetVariables(strGroup, "GroupStatusID", "tblGroup.GroupStatusID", "tblGroup.GroupStatusID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case GroupTypeID
+            Case GroupBrowseGroupTypeID
                 SetVariables(strGroup, "GroupTypeID", "tblGroup.GroupTypeID", "tblGroup.GroupTypeID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case RatePlanID
+            Case GroupBrowseRatePlanID
                 SetVariables(strGroup, "RatePlanID", "tblGroup.RatePlanID", "tblGroup.RatePlanID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case EventCoordID
+            Case GroupBrowseEventCoordID
                 SetVariables(strGroup, "EventCoordID", "tblGroup.EventCoordID", "tblGroup.EventCoordID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case SalesCategoryID
+            Case GroupBrowseSalesCategoryID
                 SetVariables(strGroup, "SalesCategoryID", "tblGroup.SalesCategoryID", "tblGroup.SalesCategoryID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case SalesRepID
+            Case GroupBrowseSalesRepID
                 SetVariables(strGroup, "SalesRepID", "tblGroup.SalesRepID", "tblGroup.SalesRepID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case PayTypeID
+            Case GroupBrowsePayTypeID
                 SetVariables(strGroup, "PayTypeID", "tblGroup.PayTypeID", "tblGroup.PayTypeID", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case VIP
+            Case GroupBrowseVIP
                 SetVariables(strGroup, "VIP", "tblGroup.VIP", "tblGroup.VIP", FieldDataType.Text, BrowseOperator.EqualTo, True)
             Case Active
                 SetVariables(strGroup, "Active", "tblGroup.Active", "tblGroup.Active", FieldDataType.Text, BrowseOperator.EqualTo, True)
@@ -1285,59 +1285,59 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strContact, "Default Contact Email Address", "tblDefaultContact.EmailAddress", "tblDefaultContact.EmailAddress", FieldDataType.Text, BrowseOperator.Contains)
             ' The '2'-suffixed first-contact fields are always at reservation level, whatever the
             ' subclass.
-            Case FirstContactAddress12
+            Case ReservationContactAddress1
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Address Line 1", _
                                 "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.Address1 ELSE tblGroup.Address1 END", _
                                     "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.Address1 ELSE tblGroup.Address1 END", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactAddress22
+            Case ReservationContactAddress2
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Address Line 2", _
                                 "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.Address2 ELSE tblGroup.Address2 END", _
                                  "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.Address2 ELSE tblGroup.Address2 END", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactCity2
+            Case ReservationContactCity
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " City", _
                             "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.City ELSE tblGroup.City END", _
                              "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.City ELSE tblGroup.City END", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactState2
+            Case ReservationContactState
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " State", _
                                  "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.State ELSE tblGroup.State END", _
                                    "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.State ELSE tblGroup.State END", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactZipCode2
+            Case ReservationContactZipCode
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Zip Code", _
                                "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.ZipCode ELSE tblGroup.ZipCode END", _
                                  "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.ZipCode ELSE tblGroup.ZipCode END", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactCountry2
+            Case ReservationContactCountry
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Country", _
                                   "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.Country ELSE tblGroup.Country END", _
                                     "CASE WHEN tblContact.UseGroupAddress = 0 THEN tblContact.Country ELSE tblGroup.Country END", FieldDataType.Text, BrowseOperator.Contains)
-            Case FirstContactNotes2
+            Case ReservationContactNotes
                 SetVariables(strReservation, Variables.TELLERASettings.FirstContactTitle & " Notes", "tblContact.Notes", "tblContact.Notes", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactAddress1
+            Case ReservationAltAddress1
                 ' The second contact uses the tblAltContact alias, with the same UseGroupAddress
                 ' fallback to the group's address.
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Address Line 1", _
                                 "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.Address1 ELSE tblGroup.Address1 END", _
                                  "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.Address1 ELSE tblGroup.Address1 END", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactAddress2
+            Case ReservationAltAddress2
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Address Line 2", _
                              "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.Address2 ELSE tblGroup.Address2 END", _
                               "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.Address2 ELSE tblGroup.Address2 END", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactCity
+            Case ReservationAltCity
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " City", _
                              "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.City ELSE tblGroup.City END", _
                               "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.City ELSE tblGroup.City END", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactState
+            Case ReservationAltState
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " State", _
                             "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.State ELSE tblGroup.State END", _
                              "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.State ELSE tblGroup.State END", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactZipCode
+            Case ReservationAltZipCode
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Zip Code", _
                           "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.ZipCode ELSE tblGroup.ZipCode END", _
                            "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.ZipCode ELSE tblGroup.ZipCode END", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactCountry
+            Case ReservationAltCountry
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Country", _
                              "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.Country ELSE tblGroup.Country END", _
                               "CASE WHEN tblAltContact.UseGroupAddress = 0 THEN tblAltContact.Country ELSE tblGroup.Country END", FieldDataType.Text, BrowseOperator.Contains)
-            Case SecondContactNotes
+            Case ReservationAltNotes
                 SetVariables(strReservation, Variables.TELLERASettings.SecondContactTitle & " Notes", "tblAltContact.Notes", "tblAltContact.Notes", FieldDataType.Text, BrowseOperator.Contains)
 
             Case GCExternalReference
@@ -1353,22 +1353,22 @@ Partial Public MustInherit Class BrowseField
             Case GCChangedBy
                 SetVariables(strContact, "Changed By", "tblContact.ChangedBy", "tblContact.ChangedBy", FieldDataType.Text, BrowseOperator.Contains)
 
-            Case CourseID
+            Case CampusCourseID
                 SetVariables(strCourse, "Course ID", "tblCampusCourse.ID", "tblCampusCourse.ID", FieldDataType.Numeric, BrowseOperator.EqualTo, True, True)
             Case CampusUnit_DN
                 SetVariables(strCourse, Variables.TELLERASettings.AcademicUnitTitleSingular, "tblCampusUnit.UnitDescription", "tblCampusUnit.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case CRN
+            Case CampusCRN
                 SetVariables(strCourse, "CRN", "tblCampusCourse.CRN", "tblCampusCourse.CRN", FieldDataType.Text, BrowseOperator.Contains)
             Case CampusSubject_DN
                 ' ISNULL on each part stops one missing piece from turning the whole string NULL.
                 ' A course with no section gives 'MATH 101 ' with a trailing space.
                 SetVariables(strCourse, strCourse, "ISNULL(tblCampusSubject.SubjectCode, '') + ' ' + ISNULL(tblCampusCourse.Course, '') + ' ' + ISNULL(tblCampusCourse.Section, '')", _
                                                        "ISNULL(tblCampusSubject.SubjectCode, '') + ' ' + ISNULL(tblCampusCourse.Course, '') + ' ' + ISNULL(tblCampusCourse.Section, '')", FieldDataType.Text, BrowseOperator.Contains)
-            Case Course
+            Case CampusCourse
                 SetVariables(strCourse, "Course Number", "tblCampusCourse.Course", "tblCampusCourse.Course", FieldDataType.Text, BrowseOperator.Contains)
-            Case Section
+            Case CampusCourseSection
                 SetVariables(strCourse, "Section", "tblCampusCourse.Section", "tblCampusCourse.Section", FieldDataType.Text, BrowseOperator.Contains)
-            Case CourseTitle
+            Case CampusCourseTitle
                 SetVariables(strCourse, "Course Title", "tblCampusCourse.CourseTitle", "tblCampusCourse.CourseTitle", FieldDataType.Text, BrowseOperator.Contains)
             Case CampusNotes
                 SetVariables(strCourse, "Notes", "tblCampusCourse.Notes", "tblCampusCourse.Notes", FieldDataType.Text, BrowseOperator.Contains)
@@ -1377,11 +1377,11 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strCourse, "Instructor", "tblCampusInstructor.Description", "tblCampusCourse.InstructorID", FieldDataType.List, BrowseOperator.EqualTo, True)
             Case CampusSubject
                 SetVariables(strCourse, Variables.TELLERASettings.SubjectTitleSingular, "tblCampusSubject.SubjectDescription", "tblCampusSubject.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case EstimatedEnrollment
+            Case CampusCourseEstimatedEnrollment
                 SetVariables(strCourse, "Est Enroll", "tblCampusCourse.EstimatedEnrollment", "tblCampusCourse.EstimatedEnrollment", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
-            Case ActualEnrollment
+            Case CampusCourseActualEnrollment
                 SetVariables(strCourse, "Act Enroll", "tblCampusCourse.ActualEnrollment", "tblCampusCourse.ActualEnrollment", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
-            Case CreditHours
+            Case CampusCourseCreditHours
                 SetVariables(strCourse, "Credit Hours", "tblCampusCourse.CreditHours", "tblCampusCourse.CreditHours", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
             Case CampusState
                 ' RecordState 0 to 3 maps to blank, New, Edited and Cancelled, and anything else
@@ -1400,7 +1400,7 @@ Partial Public MustInherit Class BrowseField
                     "CASE WHEN EXISTS (SELECT tblCampusUnitSubject.SubjectID FROM tblCampusUnitSubject INNER JOIN dbo.tblUser ON tblCampusUnitSubject.UnitID = tblUser.AcademicUnitID WHERE tblCampusUnitSubject.SubjectID = tblCampusCourse.SubjectID AND tblUser.ID = " & Variables.TELLERAUser.ID & ") THEN 1 ELSE 0 END", _
                     "CASE WHEN EXISTS (SELECT tblCampusUnitSubject.SubjectID FROM tblCampusUnitSubject INNER JOIN dbo.tblUser ON tblCampusUnitSubject.UnitID = tblUser.AcademicUnitID WHERE tblCampusUnitSubject.SubjectID = tblCampusCourse.SubjectID AND tblUser.ID = " & Variables.TELLERAUser.ID & ") THEN 1 ELSE 0 END", _
                     FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
-            Case CrossListed
+            Case CampusCourseCrossListed
                 ' A child course (nonzero SISCrossListParentID) shows 'Yes', and a course that
                 ' other courses point to as parent shows '*Yes'. The filter treats both as 1, so
                 ' the list cannot tell parent from child.
@@ -1419,11 +1419,11 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strCourse, "CrossListParentID", "tblCampusCourse.CrossListParentID", "tblCampusCourse.CrossListParentID", FieldDataType.Numeric, BrowseOperator.EqualTo)
             Case DateAdded
                 SetVariables(strCourse, "Date Added", "tblCampusCourse.DateAdded", "tblCampusCourse.DateAdded", FieldDataType.DateTime, BrowseOperator.EqualTo, False, True, True)
-            Case AddedBy
+            Case CampusCourseAddedBy
                 SetVariables(strCourse, "Added By", "tblCampusCourse.AddedBy", "tblCampusCourse.AddedBy", FieldDataType.Text, BrowseOperator.Contains)
-            Case DateChanged
+            Case CampusCourseDateChanged
                 SetVariables(strCourse, "Date Changed", "tblCampusCourse.DateChanged", "tblCampusCourse.DateChanged", FieldDataType.DateTime, BrowseOperator.EqualTo, False, True, True)
-            Case ChangedBy
+            Case CampusCourseChangedBy
                 SetVariables(strCourse, "Changed By", "tblCampusCourse.ChangedBy", "tblCampusCourse.ChangedBy", FieldDataType.Text, BrowseOperator.Contains)
 
             Case CampusCourseDatesID
@@ -1741,16 +1741,16 @@ Partial Public MustInherit Class BrowseField
                 Else
                     SetVariables(strCourseDates, "Publish In " & Variables.TELLERASettings.SISTitle & " " & Variables.TELLERASettings.RoomTitleSingular, "CASE WHEN tblCampusCourseDates.PublishInSISRoom = 0 THEN NULL ELSE 'Yes' END", "tblCampusCourseDates.PublishInSISRoom", FieldDataType.List, BrowseOperator.EqualTo, True)
                 End If
-            Case LoadFactor
+            Case CampusCourseDatesLoadFactor
                 SetVariables(strCourseDates, "Seat Fill Percentage", "tblCampusCourseDates.LoadFactor", "tblCampusCourseDates.LoadFactor", FieldDataType.Percent, BrowseOperator.EqualTo, True, False, False, True)
-            Case PreferencesExist
+            Case CampusCourseDatesPreferencesExist
                 ' 'Yes' when the PreferencesExist join found a row. The filter gives 0 or 1 for
                 ' the same test.
                 SetVariables(strCourseDates, "Preferences Exist", _
                  "CASE WHEN tblCampusCourseDatesPreferencesExist.ParentID Is Null THEN '' ELSE 'Yes' END", _
                  "CASE WHEN tblCampusCourseDatesPreferencesExist.ParentID Is Null THEN 0 ELSE 1 END", _
                  FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case CoursePreferencesExist
+            Case CampusCoursePreferencesExist
                 ' Only course date rows with nonzero Active that have at least one
                 ' tblCampusPreference row count. Inactive date rows never make a course show
                 ' 'Yes'.
@@ -1765,7 +1765,7 @@ Partial Public MustInherit Class BrowseField
                  "CASE dbo.TimeBlockViolation(tblCampusCourseDates.ID) WHEN 1 THEN 'Yes' ELSE '' END", _
                  "dbo.TimeBlockViolation(tblCampusCourseDates.ID)", _
                  FieldDataType.List, BrowseOperator.EqualTo, True)
-            Case IgnoreExcludedDates
+            Case CampusCourseDatesIgnoreExcludedDates
                 ' Only the value 1 counts as 'Yes'. Any other nonzero value shows an empty string.
                 SetVariables(strCourseDates, "Ignore Term Excluded Dates", _
                              "CASE tblCampusCourseDates.IgnoreExcludedDates WHEN 1 THEN 'Yes' ELSE '' END", _
@@ -1783,7 +1783,7 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strCoursePreferences, "Same " & Variables.TELLERASettings.RoomTitleSingular & " Description", "ISNULL((SELECT tblRoom.Description FROM tblCampusPreferenceSameRoom INNER JOIN tblRoom ON tblCampusPreferenceSameRoom.RoomID = tblRoom.ID WHERE tblCampusPreferenceSameRoom.CourseDatesID = dbo.tblCampusCourseDates.ID), NULL)", _
                              "ISNULL((SELECT tblCampusPreferenceSameRoom.RoomID FROM tblCampusPreferenceSameRoom WHERE tblCampusPreferenceSameRoom.CourseDatesID = dbo.tblCampusCourseDates.ID), NULL)", _
                              FieldDataType.ParentChildComboBox, BrowseOperator.EqualTo, True)
-            Case FinalExamRequireCurrentRoom
+            Case CampusFinalExamRequireCurrentRoom
                 ' Only the value 1 counts as 'Yes'.
                 SetVariables(strCourseDates, "Final Exam Require Current " & Variables.TELLERASettings.RoomTitleSingular, _
                              "CASE tblCampusCourseDates.FinalExamRequireCurrentRoom WHEN 1 THEN 'Yes' ELSE '' END", _
@@ -1868,7 +1868,7 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strCoursePreferences, "Notes", "tblCampusCourseDates.Notes", "tblCampusCourseDates.Notes", FieldDataType.Text, BrowseOperator.Contains)
             Case CampusFinalExamNotes
                 SetVariables(strCourseDates, "Final Exam Notes", "tblCampusCourseDates.FinalExamNotes", "tblCampusCourseDates.FinalExamNotes", FieldDataType.Text, BrowseOperator.Contains)
-            Case Feature
+            Case CampusPreferenceFeature
                 SetVariables(strCoursePreferences, "Feature", "tblCampusPreferenceFeatureDescription.Description", "tblCampusPreferenceFeatureDescription.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
 
             Case CampusTermCode
@@ -1878,7 +1878,7 @@ Partial Public MustInherit Class BrowseField
             Case CampusTermDomainTermID
                 ' The caption is the strTerm constant itself.
                 SetVariables(strTerm, strTerm, "tblCampusDomainTerm.ID", "tblCampusDomainTerm.ID", FieldDataType.Numeric, BrowseOperator.EqualTo, True, True)
-            Case TermActive
+            Case CampusTermActive
                 ' The value comes from whether tblCampusDomainTerm.Active is NULL, not from its
                 ' value. Any non-null Active, including 0, shows 'Yes'.
                 SetVariables(strTerm, "Active", "CASE WHEN tblCampusDomainTerm.Active Is Null THEN '' ELSE 'Yes' END", "CASE WHEN tblCampusDomainTerm.Active Is Null THEN 0 ELSE 1 END", FieldDataType.List, BrowseOperator.EqualTo, True)

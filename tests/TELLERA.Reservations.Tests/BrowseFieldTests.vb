@@ -32,7 +32,7 @@ Public Class BrowseFieldTests
     <Fact>
     Public Sub FirstContactSearchesTheTypedInContactToo()
         Dim objFilter As New BrowseFilter()
-        Dim objField As BrowseField = objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.FirstContact, False), False)
+        Dim objField As BrowseField = objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationFirstContact, False), False)
 
         objField.SetFilter(BrowseOperator.Contains, "Ann")
 

@@ -1,0 +1,140 @@
+Imports System.Reflection
+Imports TELLERA.Common.Constants
+Imports TELLERA.Common.Controls
+Imports TELLERA.Reservations
+
+''' <summary>
+''' The book lays a room's bookings over its time ticks: the daily view of the user's defaults
+''' (from 07:00, 15-minute intervals, so an hour is 48 pixels wide and the day starts 10 pixels in).
+''' The rooms and bookings come from the server in FillBook; here they are handed to the book as
+''' the server would, and the book draws its ticks and the room's booking labels itself.
+''' </summary>
+Public Class BookLayoutTests
+    Implements IDisposable
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+    Private ReadOnly dteDay As New Date(2026, 3, 10)
+    Private ReadOnly bk As Book
+    Private ReadOnly lblRoom As BookRoomLabel
+    Private ReadOnly watcher As New MessageWatcher()
+    Private ReadOnly frm As New Form()
+
+    Public Sub New()
+        TestGlobals.SetUp()
+        bk = New Book()
+        ' The book's pickers bind their lists through the form that holds the book.
+        frm.Controls.Add(bk)
+        ' What InitializeBook and SetupBook set before the book is drawn.
+        Dim mcbView As MenuComboBox = CType([Get]("mcbView"), MenuComboBox)
+        mcbView.DataSource = Invoke("BookIntervals")
+        mcbView.DisplayMember = "Description"
+        mcbView.ValueMember = "ID"
+        ' Given as the ID column's Integer: Mono's list controls match a value by Equals, and an
+        ' enum value never equals the Integer that the .NET Framework converts it to.
+        mcbView.SelectedValue = CInt(BookView.Daily)
+        [Set]("intView", BookView.Daily)
+        Invoke("InitializeBookVariables")
+        [Set]("dteStartDate", dteDay)
+        [Set]("dteEndDate", dteDay.AddDays(1))
+        Invoke("ResetBook")
+
+        lblRoom = CType(Invoke("NewRoomLabel"), BookRoomLabel)
+        lblRoom.RoomID = 5
+        lblRoom.Top = 40
+        lblRoom.Text = "Room 101"
+    End Sub
+
+    <Fact>
+    Public Sub BookingSitsOnItsStartTickAndSpansItsLength()
+        AddBookings(New Date(2026, 3, 10, 9, 0, 0), New Date(2026, 3, 10, 10, 30, 0), StatusType.Tentative)
+
+        Invoke("FillBookings", lblRoom)
+
+        Assert.Empty(watcher.Messages)
+        Dim lbl As BookEventLabel = BookingLabel()
+        ' The 09:00 tick is two hours (96) past the day's start at 10, less the body's 2.
+        Assert.Equal(10 + 2 * 48 - 2, lbl.Left)
+        ' An hour and a half.
+        Assert.Equal(72, lbl.Width)
+        ' A tentative booking rides a sixth of the room's row below the confirmed lane.
+        Assert.Equal(lblRoom.Top - 2 + CInt(lblRoom.Height / 6), lbl.Top)
+        Assert.False(lbl.Disabled)
+        Assert.Equal(1, CInt([Get]("intBookingCount")))
+    End Sub
+
+    <Fact>
+    Public Sub BookingStartingBeforeTheDayIsCutAtTheFirstTickAndLocked()
+        ' 06:00 lies before the book's 07:00 start, so no tick of the day is its own.
+        AddBookings(New Date(2026, 3, 10, 6, 0, 0), New Date(2026, 3, 10, 8, 30, 0), StatusType.Confirmed)
+
+        Invoke("FillBookings", lblRoom)
+
+        Assert.Empty(watcher.Messages)
+        Dim lbl As BookEventLabel = BookingLabel()
+        Assert.Equal(10 - 2, lbl.Left)
+        ' Only the part from 07:00 to 08:30 is drawn.
+        Assert.Equal(72, lbl.Width)
+        Assert.True(lbl.Disabled)
+        Assert.True(lbl.EndTimeExtendable)
+        Assert.Equal(BorderStyle.Fixed3D, lbl.BorderStyle)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        watcher.Dispose()
+        frm.Dispose()
+    End Sub
+
+    Private Sub AddBookings(ByVal dteStart As Date, ByVal dteEnd As Date, ByVal intStatus As StatusType)
+        Dim tbl As New DataTable("Data")
+        For Each strColumn As String In {"DisplayText"}
+            tbl.Columns.Add(strColumn, GetType(String))
+        Next
+        For Each strColumn As String In {"ID", "ReservationID", "RoomID", "AssociatedRoomID", "StatusTypeID", "TimeZoneID", "EventColor", "ReservationColor", "RoomAccess", "RoomViewable"}
+            tbl.Columns.Add(strColumn, GetType(Integer))
+        Next
+        For Each strColumn As String In {"TimeEventStart", "TimeEventEnd", "TimeBookingStart", "TimeBookingEnd", "DisplayTimeEventStart", "DisplayTimeEventEnd", "DisplayTimeBookingStart", "DisplayTimeBookingEnd"}
+            tbl.Columns.Add(strColumn, GetType(Date))
+        Next
+        Dim row As DataRow = tbl.NewRow()
+        row("DisplayText") = "Board Meeting"
+        row("ID") = 77
+        row("ReservationID") = 12
+        row("RoomID") = 5
+        row("AssociatedRoomID") = 5
+        row("StatusTypeID") = intStatus
+        row("TimeZoneID") = 1
+        row("EventColor") = Color.LightBlue.ToArgb()
+        row("ReservationColor") = Color.LightGray.ToArgb()
+        row("RoomAccess") = 1
+        row("RoomViewable") = 1
+        For Each strPrefix As String In {"", "Display"}
+            row(strPrefix & "TimeEventStart") = dteStart
+            row(strPrefix & "TimeEventEnd") = dteEnd
+            row(strPrefix & "TimeBookingStart") = dteStart
+            row(strPrefix & "TimeBookingEnd") = dteEnd
+        Next
+        tbl.Rows.Add(row)
+        [Set]("dvwBookings", New DataView(tbl))
+    End Sub
+
+    Private Function BookingLabel() As BookEventLabel
+        Dim pnl As Panel = CType([Get]("pnlBookingTemp"), Panel)
+        Return pnl.Controls.OfType(Of BookEventLabel)().Single(Function(lbl) lbl.Name = "lblBooking77")
+    End Function
+
+    Private Function [Get](ByVal strName As String) As Object
+        Dim fld As FieldInfo = GetType(Book).GetField(strName, Flags)
+        If fld IsNot Nothing Then Return fld.GetValue(bk)
+        Return GetType(Book).GetProperty(strName, Flags).GetValue(bk)
+    End Function
+
+    Private Sub [Set](ByVal strName As String, ByVal value As Object)
+        GetType(Book).GetField(strName, Flags).SetValue(bk, value)
+    End Sub
+
+    Private Function Invoke(ByVal strName As String, ByVal ParamArray args() As Object) As Object
+        Dim mth As MethodInfo = GetType(Book).GetMethods(Flags).Single(Function(m) m.Name = strName AndAlso m.GetParameters().Length = args.Length)
+        Return mth.Invoke(bk, args)
+    End Function
+
+End Class
