@@ -17,7 +17,7 @@ Partial Public Class User
     ''' carries it.
     ''' </summary>
     Private stcUser As UserSettings
-    Private gintSecurityProcesses As List(Of Constants.SecurityProcess)
+    Private gintSecurityProcesses As New List(Of Constants.SecurityProcess)
     ''' <summary>
     ''' WithEvents lets a Handles clause on this field attach to Tick. Assigning a new Timer to the
     ''' field moves those handlers to the new instance and detaches them from the old one.

@@ -30,11 +30,14 @@ Public Class ScreenTests
             frm.Show()
             Application.DoEvents()
             Assert.True(frm.Visible)
+            Dim lstOpening As List(Of String) = watcher.Messages.ToList()
             frm.Close()
             Application.DoEvents()
-            ' The handler's box shows the start of the connection error.
+            ' While it opens, the handler's boxes show the start of the connection error and no
+            ' other error.
             Dim strError As String = ConnectionError()
-            Assert.Contains(watcher.Messages, Function(m) m.Contains(strError.Substring(0, Math.Min(30, strError.Length))))
+            Assert.NotEmpty(lstOpening)
+            Assert.All(lstOpening, Sub(m) Assert.Contains(strError.Substring(0, Math.Min(30, strError.Length)), m))
         End Using
     End Sub
 

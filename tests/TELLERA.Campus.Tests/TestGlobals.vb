@@ -22,6 +22,11 @@ Friend NotInheritable Class TestGlobals
             .AcademicUnitTitlePlural = "Departments"}
         Globals.Variables.TELLERAUser = New User()
         Globals.Variables.TELLERAUser.SetDateTimeFormats()
+        ' The login loads the user's window settings from the server (base forms read them on load
+        ' and write them on close); here the user keeps no window positions, so an empty one stands
+        ' in (its constructor would ask the server) and the option to remember them is off.
+        Globals.Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
+        Globals.Variables.TELLERAUser.RememberWindowCoordinates = False
         DataAccessComponent.AppFacadeUrl = String.Empty
         DataAccessComponent.UserTimeZoneOffsetMinutes = -1
         ' Nothing listens on port 1 here.

@@ -105,4 +105,11 @@ Public Class FunctionsTests
         Assert.False(GlobalFunctions.DateIsLocked(Nothing))
     End Sub
 
+    <Fact>
+    Public Sub SecurityAccess_OfAUserWhoseProcessesAreNotRead_IsRefused()
+        Common.Globals.Variables.TELLERASettings = New Common.Globals.Settings
+        ' A user who is not Super is granted only the processes read at log-in.
+        Assert.False(New Common.Globals.User().SecurityAccess(Common.Constants.SecurityProcess.AdminStateList))
+    End Sub
+
 End Class
