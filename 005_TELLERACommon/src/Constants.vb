@@ -6621,7 +6621,7 @@ Public Class Constants
         ' Names the other parts use for these values.
         [Name] = [UserName]
         [WebUserName] = [UserName]
-        [Description] = 4
+        [Description] = [UserName]
         [DisplayNameSearch] = 5
         [FirstName] = 6
         [LastName] = 7

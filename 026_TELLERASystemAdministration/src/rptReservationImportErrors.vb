@@ -10,6 +10,12 @@ Public Class rptReservationImportErrors
     Private WithEvents Detail As New DataDynamics.ActiveReports.Detail
     Private WithEvents PageFooter As New DataDynamics.ActiveReports.PageFooter
 
+    Public ReadOnly Property ReportName() As String
+        Get
+            Return "Reservation Import Errors"
+        End Get
+    End Property
+
     ''' <summary>
     ''' Column caption, field and width in inches.
     ''' </summary>
