@@ -405,12 +405,12 @@ Public Class ReportSetupForm
     End Sub
 
     ''' <summary>
-    ''' Hands the dates, times and format to the setup. Without specific times the end date runs
-    ''' to the end of its day.
+    ''' Hands the dates, times and format to the setup; without UseEndDate the end date is the
+    ''' start date. Without specific times the end date runs to the end of its day.
     ''' </summary>
     Protected Overridable Sub SetFilter()
         objReportSetup.StartDate = calDateStart.DateSelected.Date
-        objReportSetup.EndDate = calDateEnd.DateSelected.Date
+        objReportSetup.EndDate = If(blnUseEndDate, calDateEnd, calDateStart).DateSelected.Date
         If chkUseSpecificTimes.Checked Then
             objReportSetup.StartDate = objReportSetup.StartDate.Add(timStartingTime.TimeSelected.TimeOfDay)
             objReportSetup.EndDate = objReportSetup.EndDate.Add(timEndingTime.TimeSelected.TimeOfDay)
@@ -532,7 +532,7 @@ Public Class ReportSetupForm
 #Region " Report Methods "
     ''' <summary>
     ''' Validates the fields, hands the selections to the setup and saves them, then builds the
-    ''' report. With blnSettingsOnly the report is not built. Returns False when a step fails.
+    ''' report unless blnSettingsOnly or SettingsOnly. Returns False when a step fails.
     ''' </summary>
     Protected Function SetReport(Optional ByVal blnSettingsOnly As Boolean = False) As Boolean
         Try
@@ -540,7 +540,7 @@ Public Class ReportSetupForm
             Cursor = Cursors.WaitCursor
             SetFilter()
             objReportSetup.SaveSettings()
-            If blnSettingsOnly Then Return True
+            If blnSettingsOnly OrElse SettingsOnly Then Return True
 
             Me.Report = objReportSetup.GetReport()
             If Me.Report Is Nothing Then Return False

@@ -12,8 +12,8 @@ Public Class Functions
 
         ' The assembly must be named TELLERA.<project> and must hold the type
         ' TELLERA.<project>.<report>. That type must derive from ReportSetup and have a public
-        ' parameterless constructor.
-        Dim rptSetup As ReportSetup = CType(Activator.CreateInstance(System.Reflection.Assembly.Load("TELLERA." & strProjectName).GetType("TELLERA." & strProjectName & "." & strReportName)), ReportSetup)
+        ' constructor that takes no arguments or only Optional ones.
+        Dim rptSetup As ReportSetup = CType(Activator.CreateInstance(System.Reflection.Assembly.Load("TELLERA." & strProjectName).GetType("TELLERA." & strProjectName & "." & strReportName), Reflection.BindingFlags.CreateInstance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.OptionalParamBinding, Nothing, Nothing, Nothing), ReportSetup)
 
         If rptSetup IsNot Nothing Then
             rptSetup.ShowForm(frmBase)

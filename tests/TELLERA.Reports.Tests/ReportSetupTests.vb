@@ -50,6 +50,52 @@ Public Class ReportSetupTests
         frmBase.Close()
     End Sub
 
+    ''' <summary>
+    ''' A one-date setup hides its end-date box: the filter ends on the start date's day, not on
+    ''' whatever the hidden box still holds.
+    ''' </summary>
+    <Fact>
+    Public Sub NoShowReport_FilterOfAOneDateSetup_EndsOnItsStartDate()
+        Dim frmBase As New Form With {.IsMdiContainer = True}
+        Using watcher As New MessageWatcher()
+            Dim objSetup As New NoShowReport()
+            objSetup.ShowForm(frmBase)
+            Dim frmSetup As frmReportSetupNoOptions = CType(objSetup.Form, frmReportSetupNoOptions)
+            frmSetup.calDateStart.DateSelected = #3/2/2026#
+            frmSetup.calDateEnd.DateSelected = #3/9/2026#
+
+            GetType(Common.BaseObjects.ReportSetupForm).GetMethod("SetFilter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmSetup, Nothing)
+            Assert.Equal(#3/2/2026#, objSetup.StartDate)
+            Assert.Equal(#3/2/2026 11:59:00 PM#, objSetup.EndDate)
+            frmSetup.Close()
+        End Using
+        frmBase.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A setup form opened with SettingsOnly saves the settings and builds no report. The setup
+    ''' is a memorized one that is only run, whose settings are not written back, so no server is
+    ''' asked before the report would be built.
+    ''' </summary>
+    <Fact>
+    Public Sub NoShowReport_SetupOpenedWithSettingsOnly_BuildsNoReport()
+        Dim frmBase As New Form With {.IsMdiContainer = True}
+        Using watcher As New MessageWatcher()
+            Dim objSetup As New NoShowReport With {.UseBuildings = False, .UseStatuses = False, .ReportSetupID = 7, .Memorized = True, .IsNew = False}
+            objSetup.ShowForm(frmBase)
+            objSetup.Form.SettingsOnly = True
+            ' The lists that the setup and its form read are reported missing; SetReport asks nothing.
+            watcher.Messages.Clear()
+
+            Dim blnSet As Boolean = CBool(GetType(Common.BaseObjects.ReportSetupForm).GetMethod("SetReport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(objSetup.Form, New Object() {False}))
+            Assert.True(blnSet)
+            Assert.Null(objSetup.Form.Report)
+            Assert.Empty(watcher.Messages)
+            objSetup.Form.Close()
+        End Using
+        frmBase.Close()
+    End Sub
+
     Private Shared Function ReportComment(ByVal rpt As DataDynamics.ActiveReports.ActiveReport) As String
         Return CType(rpt.Sections("PageHeader").Controls("txtReportComment"), DataDynamics.ActiveReports.TextBox).Text
     End Function

@@ -69,13 +69,20 @@ Public Class SecurityProcessMenuTests
 
     ''' <summary>
     ''' With every licence key, each entry that names a project resolves by GetForm's rule
-    ''' (assembly TELLERA.project, type TELLERA.project.form, a Form) or RunReport's rule (a ReportSetup).
+    ''' (assembly TELLERA.project, type TELLERA.project.form, a Form) or RunReport's rule (a ReportSetup),
+    ''' and RunReport creates each report setup and opens its form in the (hidden) base screen.
     ''' </summary>
     <Fact>
     Public Sub EveryEntryResolvesInItsModule()
         Dim keys As LicenseEnums.LicenseKey() = CType([Enum].GetValues(GetType(LicenseEnums.LicenseKey)), LicenseEnums.LicenseKey())
         Dim gintAll As New List(Of Constants.SecurityProcess)(CType([Enum].GetValues(GetType(Constants.SecurityProcess)), Constants.SecurityProcess()))
         Dim dvw As DataView = Menu(Constants.UserType.Administrator, gintAll, keys)
+        ' The setups read the database, whose server does not answer here: each call fails at once.
+        DataAccessComponent.AppFacadeUrl = String.Empty
+        DataAccessComponent.Server = "localhost,1"
+        DataAccessComponent.Database = "TELLERA"
+        Dim frmBase As New Form With {.IsMdiContainer = True}
+        Dim watcher As New MessageWatcher()
         Dim unresolved As New List(Of String)
         Dim intChecked As Integer
         For Each drv As DataRowView In dvw
@@ -94,9 +101,23 @@ Public Class SecurityProcessMenuTests
                 Catch ex As Exception
                 End Try
                 intChecked += 1
-                If typ Is Nothing OrElse Not typBase.IsAssignableFrom(typ) Then unresolved.Add(strProject & "." & strName & " (" & strColumn & ")")
+                If typ Is Nothing OrElse Not typBase.IsAssignableFrom(typ) Then
+                    unresolved.Add(strProject & "." & strName & " (" & strColumn & ")")
+                ElseIf typBase Is GetType(TELLERA.Common.BaseObjects.ReportSetup) Then
+                    Try
+                        TELLERA.Reports.Functions.RunReport(strProject, strName, frmBase)
+                        If frmBase.MdiChildren.Length = 0 Then unresolved.Add(strProject & "." & strName & " (no setup form)")
+                    Catch ex As Exception
+                        unresolved.Add(strProject & "." & strName & " (" & ex.GetType().Name & ")")
+                    End Try
+                    For Each frmSetup As Form In frmBase.MdiChildren
+                        frmSetup.Dispose()
+                    Next
+                End If
             Next
         Next
+        watcher.Dispose()
+        frmBase.Dispose()
         Assert.True(intChecked > 100)
         Assert.True(unresolved.Count = 0, "Unresolved: " & String.Join(", ", unresolved))
     End Sub
