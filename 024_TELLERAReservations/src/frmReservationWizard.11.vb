@@ -494,7 +494,7 @@ Partial Public Class frmReservationWizard
 			SetRequiredField(ReservationRequiredFields.PaymentType)
 			SetRequiredField(ReservationRequiredFields.FirstContact)
 			SetRequiredField(ReservationRequiredFields.SecondContact)
-			SetRequiredField(ReservationRequiredFields.[FirstContact])
+			SetRequiredField(ReservationRequiredFields.FirstContactPhone) : SetRequiredField(ReservationRequiredFields.FirstContactFax)
 			EnableGroupInfoButton()
 		Catch ex As Exception
 			Functions.ErrorHandler(ex)

@@ -97,8 +97,8 @@ Partial Public Class frmReservationWizard
             ' The panel is enabled in both branches, unlike the second-contact panel, which is
             ' disabled when nothing is selected.
             pnlFirstContactInfo.Enabled = True
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.FirstContactPhone, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.FirstContactFax, ReservationRequiredFields))
 
         Catch ex As Exception
             ErrorHandler(ex)
@@ -175,10 +175,10 @@ Partial Public Class frmReservationWizard
             ' Required fields are reapplied whether or not the group check ran, so the markers
             ' match the current contact and group state.
             Me.SetRequiredField(CType(ReservationRequiredFields.Contact1Method, ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.FirstContactPhone, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.FirstContactFax, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.SecondContact, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.SecondContactTemp, ReservationRequiredFields))
 
             Me.SetRequiredField(CType(ReservationRequiredFields.Group, ReservationRequiredFields))
             Me.SetRequiredField(CType(ReservationRequiredFields.ReservationSource, ReservationRequiredFields))
@@ -446,8 +446,8 @@ Partial Public Class frmReservationWizard
 
             End If
 
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Phone], ReservationRequiredFields))
-            Me.SetRequiredField(CType(ReservationRequiredFields.[Fax], ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.SecondContact, ReservationRequiredFields))
+            Me.SetRequiredField(CType(ReservationRequiredFields.SecondContactTemp, ReservationRequiredFields))
 
         Catch ex As Exception
             ErrorHandler(ex)

@@ -614,7 +614,7 @@ Partial Public Class frmReservationWizard
       pnlRoomSpecifications.Enabled = Not rdoSpecificRoom.Checked
       pnlRoom.Enabled = rdoSpecificRoom.Checked
 
-      SetRequiredField(ReservationRequiredFields.[SetupTypeSearch])
+      SetRequiredField(ReservationRequiredFields.SetupCheck)
       SetRequiredField(ReservationRequiredFields.[Floor])
       SetRequiredField(ReservationRequiredFields.[RoomType])
       SetRequiredField(ReservationRequiredFields.Views)

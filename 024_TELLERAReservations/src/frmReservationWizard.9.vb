@@ -258,11 +258,11 @@ Partial Public Class frmReservationWizard
   End Sub
 
   Private Sub txtFirstContactTemp_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFirstContactTemp.TextChanged
-    SetRequiredField(ReservationRequiredFields.[FirstContact])
+    SetRequiredField(ReservationRequiredFields.[FirstContactTemp])
   End Sub
 
   Private Sub txtSecondContactTemp_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSecondContactTemp.TextChanged
-    SetRequiredField(ReservationRequiredFields.[SecondContact])
+    SetRequiredField(ReservationRequiredFields.[SecondContactTemp])
   End Sub
 
   Private Sub txtFirstContactPhone_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFirstContactPhone.TextChanged
