@@ -89,13 +89,13 @@ Public Class BookEventLabel
 
         Select Case StatusTypeID
 
-            Case Constants.StatusType.Tentative
+            Case Constants.StatusType.InfoOnly
                 Top = intTopDiff + (RoomLabel.Height / 6)
 
             Case Constants.StatusType.WaitList
                 Top = intTopDiff + ((RoomLabel.Height / 6) * 2)
 
-            Case Constants.StatusType.Confirmed
+            Case Constants.StatusType.BookedSpace
                 Top = intTopDiff
 
         End Select

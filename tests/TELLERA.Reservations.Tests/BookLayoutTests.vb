@@ -46,7 +46,7 @@ Public Class BookLayoutTests
 
     <Fact>
     Public Sub BookingSitsOnItsStartTickAndSpansItsLength()
-        AddBookings(New Date(2026, 3, 10, 9, 0, 0), New Date(2026, 3, 10, 10, 30, 0), StatusType.Tentative)
+        AddBookings(New Date(2026, 3, 10, 9, 0, 0), New Date(2026, 3, 10, 10, 30, 0), StatusType.InfoOnly)
 
         Invoke("FillBookings", lblRoom)
 
@@ -56,7 +56,7 @@ Public Class BookLayoutTests
         Assert.Equal(10 + 2 * 48 - 2, lbl.Left)
         ' An hour and a half.
         Assert.Equal(72, lbl.Width)
-        ' A tentative booking rides a sixth of the room's row below the confirmed lane.
+        ' An info-only booking rides a sixth of the room's row below the booked-space lane.
         Assert.Equal(lblRoom.Top - 2 + CInt(lblRoom.Height / 6), lbl.Top)
         Assert.False(lbl.Disabled)
         Assert.Equal(1, CInt([Get]("intBookingCount")))
@@ -65,7 +65,7 @@ Public Class BookLayoutTests
     <Fact>
     Public Sub BookingStartingBeforeTheDayIsCutAtTheFirstTickAndLocked()
         ' 06:00 lies before the book's 07:00 start, so no tick of the day is its own.
-        AddBookings(New Date(2026, 3, 10, 6, 0, 0), New Date(2026, 3, 10, 8, 30, 0), StatusType.Confirmed)
+        AddBookings(New Date(2026, 3, 10, 6, 0, 0), New Date(2026, 3, 10, 8, 30, 0), StatusType.BookedSpace)
 
         Invoke("FillBookings", lblRoom)
 
@@ -77,6 +77,22 @@ Public Class BookLayoutTests
         Assert.True(lbl.Disabled)
         Assert.True(lbl.EndTimeExtendable)
         Assert.Equal(BorderStyle.Fixed3D, lbl.BorderStyle)
+    End Sub
+
+    ''' <summary>
+    ''' A room's row has a lane for each status type the book lays out: booked space on top,
+    ''' info-only a sixth lower, the wait list two sixths lower.
+    ''' </summary>
+    <Theory>
+    <InlineData(StatusType.BookedSpace, 0)>
+    <InlineData(StatusType.Wait, 2)>
+    Public Sub BookingLandsInItsStatusTypesLane(ByVal intStatus As StatusType, ByVal intSixths As Integer)
+        AddBookings(New Date(2026, 3, 10, 9, 0, 0), New Date(2026, 3, 10, 10, 0, 0), intStatus)
+
+        Invoke("FillBookings", lblRoom)
+
+        Assert.Empty(watcher.Messages)
+        Assert.Equal(CInt(lblRoom.Top - 2 + (lblRoom.Height / 6) * intSixths), BookingLabel().Top)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
