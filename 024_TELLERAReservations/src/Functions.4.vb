@@ -485,7 +485,7 @@ Partial Public Class Functions
                 TELLERAReport = New EventSchedule(memorizedReportID, cnn)
             Case ReportType.Calendar
                 TELLERAReport = New TELLERA.Reports.Calendar(memorizedReportID, cnn)
-            Case ReportType.[Labels]
+            Case ReportType.RoomCards
                 TELLERAReport = New RoomCards(memorizedReportID, cnn)
             Case ReportType.EventSchedule
                 TELLERAReport = New ActivitySchedule(memorizedReportID, cnn)

@@ -1,3 +1,6 @@
+Imports System.Net
+Imports System.Reflection
+Imports TELLERA.Common.Constants
 Imports TELLERA.Reservations
 
 Public Class ReportTests
@@ -28,6 +31,41 @@ Public Class ReportTests
         Assert.Contains("Test College", strText)
         Assert.Contains("Spring Gala", strText)
         Assert.Contains("Order flowers", strText)
+    End Sub
+
+    ''' <summary>
+    ''' An automated report whose setup is a room-card setup (ReportType.RoomCards) is built by
+    ''' RoomCards, which reads its setup over the connection the automated run gives it.
+    ''' </summary>
+    <Fact>
+    Public Sub AnAutomatedRoomCardReport_IsBuiltByRoomCards_OnTheGivenConnection()
+        Dim tcp As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        tcp.Start()
+        Dim intConnections As Integer
+        Dim worker As New Threading.Thread(
+            Sub()
+                Try
+                    Do
+                        tcp.AcceptTcpClient().Close()
+                        Threading.Interlocked.Increment(intConnections)
+                    Loop
+                Catch ex As Exception
+                End Try
+            End Sub) With {.IsBackground = True}
+        worker.Start()
+        Dim cnn As New SqlClient.SqlConnection("Data Source=127.0.0.1," & CType(tcp.LocalEndpoint, IPEndPoint).Port & ";Initial Catalog=TELLERA;User ID=u;Password=p;Connect Timeout=1")
+        Try
+            Using watcher As New MessageWatcher()
+                Dim rpt As Object = GetType(Functions).GetMethod("GetActiveReport", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, New Object() {cnn, 4, ReportType.RoomCards, #3/9/2026#, #3/9/2026 11:59:59 PM#, 1})
+
+                ' No server answers, so no report comes back, but RoomCards asked for its setup.
+                Assert.Null(rpt)
+                Assert.True(intConnections > 0)
+                Assert.NotEmpty(watcher.Messages)
+            End Using
+        Finally
+            tcp.Stop()
+        End Try
     End Sub
 
 End Class
