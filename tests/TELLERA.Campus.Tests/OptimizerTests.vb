@@ -183,4 +183,26 @@ Public Class OptimizerTests
         Assert.False(optimizer.RoomIsAvailable(101, 0, courseDates(0), all, rooms, assignments, New List(Of OptimizeBooked) From {holdUntilHalfPast}))
     End Sub
 
+    ''' <summary>
+    ''' Room availability goes by rank: a same-room group's sections share one rank and one room
+    ''' at the same hour, while a section of another rank holding a room at that hour keeps the
+    ''' group out of it.
+    ''' </summary>
+    <Fact>
+    Public Sub AssignSameRooms_TheGroupSharesARoomAtOneHour_ButNotARoomAnotherRankHolds()
+        Dim optimizer As New Optimizer
+        Dim rooms As New List(Of OptimizeRoom) From {NewRoom(101, 1, 25), NewRoom(102, 1, 40)}
+        Dim courseDates As New List(Of OptimizeCourseDate) From {NewCourseDate(1, "9:00", "9:50"), NewCourseDate(2, "9:00", "9:50"), NewCourseDate(3, "9:00", "9:50")}
+        courseDates(1).SameRoomGroupingId = 7
+        courseDates(2).SameRoomGroupingId = 7
+        Dim assignments As List(Of OptimizeRoomAssignment) = optimizer.GetSortedRoomAssignments(courseDates)
+        optimizer.AssignRoom(assignments(0), courseDates, assignments, New List(Of OptimizePreference), rooms, CourseTypeRoomTypes(), New List(Of OptimizeBooked), New ScenarioSettings, False, Nothing)
+
+        optimizer.AssignSameRooms(optimizer.GetSameRooms(courseDates(1), courseDates, assignments), courseDates, assignments, New List(Of OptimizePreference), rooms, CourseTypeRoomTypes(), New List(Of OptimizeBooked), New ScenarioSettings, Nothing, False, Nothing)
+
+        ' Section 1 (rank 0) took the smallest room; the group (rank 1) shares the other.
+        Assert.Equal({101, 102, 102}, assignments.Select(Function(ra) ra.RoomId).ToArray())
+        Assert.Equal({False, False, False}, assignments.Select(Function(ra) ra.SameRoomConflict).ToArray())
+    End Sub
+
 End Class
