@@ -28,7 +28,7 @@ Public Class frmAcademicBrowse
     Private Sub frmAcademicBrowse_AdvancedFilterUpdated() Handles Me.AdvancedFilterUpdated
         Try
             ' Check to see if there's a Term ID search criteria.
-            If Not (Me.BrowseFilter.FindField(Constants.BrowseFieldType.[CampusTermID], True) Is Nothing) Then
+            If Not (Me.BrowseFilter.FindField(Constants.BrowseFieldType.[CampusTermDomainTermID], True) Is Nothing) Then
 
             Else
                 ' if not, disable SetPreferences and ClearPreferences buttons until filter is run
@@ -144,7 +144,7 @@ Public Class frmAcademicBrowse
                 m_booRemove = True
 
                 For Each dgrCurrentRow As DataGridViewRow In dgvFilter.SelectedRows
-                    If CType(dgrCurrentRow.Cells(1).Value, Integer) = Constants.BrowseFieldType.[CampusTermID] Then
+                    If CType(dgrCurrentRow.Cells(1).Value, Integer) = Constants.BrowseFieldType.[CampusTermDomainTermID] Then
                         ' Get terms from campus
                         cboTerm.SelectedValue = -1
                         cboTermAdvanced.SelectedValue = -1
@@ -213,11 +213,11 @@ Public Class frmAcademicBrowse
 
             Variables.TELLERAUser.DefaultDomainTermID = intTermID
 
-            Dim objBrowseField As Reservations.BrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.[CampusTermID], True)
+            Dim objBrowseField As Reservations.BrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.[CampusTermDomainTermID], True)
             If intTermID <> -1 Then
                 ' If Campus Term is chosen, add filter field
                 If objBrowseField Is Nothing Then
-                    objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusTermID], False), False)
+                    objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusTermDomainTermID], False), False)
                     objBrowseField.AdvancedFilter = True
                 End If
                 objBrowseField.SetFilter(Nothing, intTermID, Nothing, strTerm)
@@ -803,10 +803,10 @@ Public Class frmAcademicBrowse
             Dim intUnit As Integer
 
 
-            objBrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.[CampusDomainID], True)
+            objBrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.[TermDomainID], True)
             If objBrowseField Is Nothing Then
                 ' If no domain filter exists, add new one
-                objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusDomainID], False), False)
+                objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[TermDomainID], False), False)
                 objBrowseField.AdvancedFilter = True
             End If
             objBrowseField.SetFilter(Nothing, intDomainID, Nothing, strDomain)
@@ -861,11 +861,11 @@ Public Class frmAcademicBrowse
 
             ' Update Campus Term ID filter
 
-            objBrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.[CampusTermID], True)
+            objBrowseField = BrowseFilter.FindField(Constants.BrowseFieldType.[CampusTermDomainTermID], True)
             If intTerm <> -1 Then
                 ' If Campus Term is chosen, add filter field
                 If objBrowseField Is Nothing Then
-                    objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusTermID], False), False)
+                    objBrowseField = BrowseFilter.AddField(New Reservations.BrowseFieldAcademic(BrowseFilter, Constants.BrowseFieldType.[CampusTermDomainTermID], False), False)
                     objBrowseField.AdvancedFilter = True
                 End If
                 objBrowseField.SetFilter(Nothing, intTerm, Nothing, strTerm)

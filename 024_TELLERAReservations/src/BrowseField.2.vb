@@ -208,7 +208,7 @@ Partial Public MustInherit Class BrowseField
                 ' January 2000. A start of 14 March 2005 yields 1 March 2000 and 1 January 2005.
                 Return "DATEADD(mm, MONTH(tblBooking.TimeBookingStart) - 1, '1/1/2000'), DATEADD(yy, YEAR(tblBooking.TimeBookingStart) - 2000, '1/1/2000')"
 
-            Case BrowseFieldType.[CampusCourseSubject]
+            Case BrowseFieldType.[CampusSubject]
                 Return "tblCampusCourse.SubjectID"
 
             Case BrowseFieldType.Course_OverrideCrosslisting
@@ -223,7 +223,7 @@ Partial Public MustInherit Class BrowseField
             Case BrowseFieldType.[ServiceOrderID]
                 Return "tblServiceOrder.ID"
 
-            Case BrowseFieldType.CourseDates_Dates, BrowseFieldType.[CampusCourseDatesDays]
+            Case BrowseFieldType.CourseDates_Dates, BrowseFieldType.[CampusDayNames]
                 ' Grouping by course-date IDs applies only when there is a published filter and
                 ' campus publishing is manual. In every other case the plain table field is used.
                 If Not Filter Is Nothing Then

@@ -580,7 +580,7 @@ Public Class BrowseFilter
         ' list has its filter dropped.
         Select Case objField.Field
             'Aggregate fields are filtered in the HAVING clause
-            Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
+            Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourse], BrowseFieldType.SubjectComboTest
                 If objField.FilterDescription <> String.Empty Then
                     blnHaving = True
                     ' CheckOrFields runs after the insert, so the field being added is already in
@@ -609,7 +609,7 @@ Public Class BrowseFilter
                       BrowseFieldType.ReservationTimeEnd,
                       BrowseFieldType.Duration,
                       BrowseFieldType.Description,
-                      BrowseFieldType.[StatusTypeID],
+                      BrowseFieldType.[ReservationStatus],
                       BrowseFieldType.ConfirmationNumber,
                       BrowseFieldType.ChangeCounter,
                       BrowseFieldType.ModifiedBy,
@@ -1526,7 +1526,7 @@ Public Class BrowseFilter
                 If Not objField.Disabled AndAlso objField.FilterDescription <> String.Empty Then
                     ' Aggregate fields are filtered in the HAVING clause
                     Select Case objField.Field
-                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
+                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourse], BrowseFieldType.SubjectComboTest
                             Continue For
                     End Select
 
@@ -1662,7 +1662,7 @@ Public Class BrowseFilter
                         BrowseFieldType.Subject,
                         BrowseFieldType.Unit,
                         BrowseFieldType.CourseNumberComboTest,
-                        BrowseFieldType.[CampusCourseNumber],
+                        BrowseFieldType.[CampusCourse],
                         BrowseFieldType.SubjectComboTest,
                         BrowseFieldType.LastUpdate,
                         BrowseFieldType.EarliestApply,
@@ -1715,8 +1715,8 @@ Public Class BrowseFilter
             If FindField(BrowseFieldType.[CampusCourseID]) IsNot Nothing OrElse FindField(BrowseFieldType.GLCodeHeader) IsNot Nothing OrElse FindField(BrowseFieldType.Scenario) IsNot Nothing OrElse _
                 FindField(BrowseFieldType.[CampusCourseID], False) IsNot Nothing OrElse FindField(BrowseFieldType.GLCodeHeader, False) IsNot Nothing OrElse FindField(BrowseFieldType.Scenario, False) IsNot Nothing Then
                 objSQL.Append(" , tblCampusCourse.ID ")
-            ElseIf FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber]) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
-               FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber], False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
+            ElseIf FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourse]) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
+               FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourse], False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
                 objSQL.Append(" , tblCampusCourse.ID ")
             End If
         End If
@@ -1724,8 +1724,8 @@ Public Class BrowseFilter
         'Course Dates
         If blnGroupByCourseDatesID Then
             ' Same five-field test decides grouping by course date ID.
-            If FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber]) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
-              FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourseNumber], False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
+            If FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourse]) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
+              FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourse], False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then
                 objSQL.Append(" , tblCampusCourseDates.ID ")
             End If
         End If
@@ -1748,7 +1748,7 @@ Public Class BrowseFilter
                 If Not objField.Disabled AndAlso objField.FilterDescription <> String.Empty Then
                     ' Only add filters for having fields
                     Select Case objField.Field
-                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
+                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourse], BrowseFieldType.SubjectComboTest
                         Case Else
                             Continue For
                     End Select
@@ -2137,7 +2137,7 @@ Public Class BrowseFilter
                 End If
 
                 Select Case objUnboundField.Field
-                    Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
+                    Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourse], BrowseFieldType.SubjectComboTest
                         If objUnboundField.FilterDescription <> String.Empty Then
                             blnHaving = True
                         End If
@@ -2637,7 +2637,7 @@ Public Class BrowseFilter
                 ' fails the check below.
                 If (FilterType = BrowseMode.RecursiveBooking) AndAlso ChartType <> ChartType.None Then
                     Select Case objField.Field
-                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourseNumber], BrowseFieldType.SubjectComboTest
+                        Case BrowseFieldType.ArrivalTotal, BrowseFieldType.ArrivalSubtotal, BrowseFieldType.PaymentTotal, BrowseFieldType.Frozen, BrowseFieldType.BillingBalance, BrowseFieldType.TotalReservationAmount, BrowseFieldType.BillingReferenceReservationAmount, BrowseFieldType.PONumberReservationAmount, BrowseFieldType.BillingReferenceArrivalTotal, BrowseFieldType.BillingReferenceArrivalSubTotal, BrowseFieldType.PONumberArrivalTotal, BrowseFieldType.PONumberArrivalSubTotal, BrowseFieldType.TotalReservationAmountCredit, BrowseFieldType.DiscountWaiverTotal, BrowseFieldType.CombinedCreditDebitDiscountWaiverTotal, BrowseFieldType.BillingReferenceBookingAmount, BrowseFieldType.PONumberBookingAmount, BrowseFieldType.Subject, BrowseFieldType.Unit, BrowseFieldType.CourseNumberComboTest, BrowseFieldType.[CampusCourse], BrowseFieldType.SubjectComboTest
                             intDisplayMarkerCount += 1
                         Case Else
                             intDisplayMarkerCount = 0

@@ -169,7 +169,7 @@ Public Class frmAnalyze
                 ' and actual attendees.
                 Select Case objCurrentAnalysisSettings.IDLevel
                     Case AnalysisIDLevel.MasterSub, AnalysisIDLevel.FirstSub, AnalysisIDLevel.SecondSub
-                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[ServiceOrderDateAdded], "Date"))
+                        objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[SODDateAdded], "Date"))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ItemCode))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.ItemType))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.Quantity))

@@ -217,11 +217,11 @@ Partial Public Class frmBrowse
                 If objField IsNot Nothing Then objField.ResetFilter()
             End If
 
-            objField = objFilter.FindField(Common.Constants.BrowseFieldType.[ContactID], False)
+            objField = objFilter.FindField(Common.Constants.BrowseFieldType.[ReservationFirstContact], False)
             ' Contact and event name match with Contains, so partial text matches. Empty text
             ' resets the field.
             If txtContact.Text <> String.Empty Then
-                If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.[ContactID], False), False)
+                If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.[ReservationFirstContact], False), False)
                 objField.SetFilter(Common.Constants.BrowseOperator.Contains, txtContact.Text)
             Else
                 If objField IsNot Nothing Then objField.ResetFilter()

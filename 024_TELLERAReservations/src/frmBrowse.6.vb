@@ -93,7 +93,7 @@ Partial Public Class frmBrowse
 				Case BrowseType.Reservation
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBooking))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationID))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[RoomSetupHours]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[SetupType]))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationStatus))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationCustomer))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationPurposes))
@@ -102,8 +102,8 @@ Partial Public Class frmBrowse
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBooking))
 
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationID, False), False)
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationGroupUDF], False), False)
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationContactAddress1], False), False)
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[BFGroup], False), False)
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationFirstContact], False), False)
 
 					' The booking end date is added only for calendar views, so they get bookings
 					' with their end date.
@@ -210,8 +210,8 @@ Partial Public Class frmBrowse
 
 				Case BrowseType.Booking
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBookingDateEnd, "Date"))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationGroupUDF]))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationContactAddress1]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[BFGroup]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationFirstContact]))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingStartTime))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingEndTime))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.SetupCount))
@@ -240,17 +240,17 @@ Partial Public Class frmBrowse
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.EventName))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.EventType))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ServiceOrderNumber))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ServiceOrderDateAdded]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[SODDateAdded]))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ServiceOrderBy))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ServiceOrderDescription))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ServiceOrderAmount))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ServiceOrderStationCode))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ResourceCategoryTypeCode]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[Category]))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingNumber))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBooking))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationID, False), False)
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationGroupUDF], False), False)
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationContactAddress1], False), False)
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[BFGroup], False), False)
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationFirstContact], False), False)
 					Select Case TELLERASettings.RoomDisplay
 						Case RoomDisplay.ID
 							objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.RoomCode, False), False)
@@ -265,8 +265,8 @@ Partial Public Class frmBrowse
 
 				Case BrowseType.TransactionItem
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBookingDateEnd, "Date"))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationGroupUDF]))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationContactAddress1]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[BFGroup]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationFirstContact]))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingStartTime))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingEndTime))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.SetupCount))
@@ -277,7 +277,7 @@ Partial Public Class frmBrowse
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingStatus))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ResourceName))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ResourceQuantity))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ResourceCategoryTypeCode]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[Category]))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingNumber))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBooking))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationID, False), False)
@@ -293,7 +293,7 @@ Partial Public Class frmBrowse
 				Case BrowseType.ReservationDetails
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBooking))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationID))
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[RoomSetupHours]))
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[SetupType]))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationStatus))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationCustomer))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationPurposes))
@@ -303,8 +303,8 @@ Partial Public Class frmBrowse
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.CustomerContactEmail))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBooking))
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationID, False), False)
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationGroupUDF], False), False)
-					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationContactAddress1], False), False)
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[BFGroup], False), False)
+					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.[ReservationFirstContact], False), False)
 					objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationLastUpdated, False), False)
 					If blnCalendar Then
 						objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationBookingDateEnd, "Date"))

@@ -315,7 +315,7 @@ Partial Public Class frmBrowse
 
                     If Not blnAdvancedField Then
                         Select Case CType(dr.Cells(1).Value, BrowseFieldType)
-                            Case BrowseFieldType.ContactName
+                            Case BrowseFieldType.[ReservationFirstContact]
                                 txtContact.Text = String.Empty
                             Case BrowseFieldType.EventName
                                 txtEventName.Text = String.Empty

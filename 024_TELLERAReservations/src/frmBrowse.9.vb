@@ -76,7 +76,7 @@ Partial Public Class frmBrowse
                     Case Constants.BrowseFieldType.ReservationDates_StartDate,
                         Constants.BrowseFieldType.[ReservationStatus],
                         Constants.BrowseFieldType.Groups_Name,
-                        Constants.BrowseFieldType.[GroupType] To Constants.BrowseFieldType.Groups_BillingReference,
+                        Constants.BrowseFieldType.[GroupType], Constants.BrowseFieldType.Groups_Name To Constants.BrowseFieldType.Groups_BillingReference,
                         Constants.BrowseFieldType.Contacts_Name,
                         Constants.BrowseFieldType.EventTypes_Name,
                         Constants.BrowseFieldType.BookingDetails_ResourceName,

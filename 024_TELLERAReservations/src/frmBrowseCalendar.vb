@@ -673,12 +673,12 @@ Public Class frmBrowseCalendar
 
             ' One resource filter field is reused. It is created on the first selection and
             ' removed when the resource is cleared.
-            objResourceFilter = Me.BrowseFilter.FindField(BrowseFieldType.[ResourceID], True)
+            objResourceFilter = Me.BrowseFilter.FindField(BrowseFieldType.[ItemResource], True)
 
             If Not CType(Me.cboResourceAdvanced.CheckValueSelected = -9999, Boolean) Then
 
                 If objResourceFilter Is Nothing Then
-                    objResourceFilter = Me.BrowseFilter.AddField(New BrowseFieldReservation(Me.BrowseFilter, BrowseFieldType.[ResourceID], False), False)
+                    objResourceFilter = Me.BrowseFilter.AddField(New BrowseFieldReservation(Me.BrowseFilter, BrowseFieldType.[ItemResource], False), False)
                     objResourceFilter.AdvancedFilter = True
                 End If
 
@@ -760,12 +760,12 @@ Public Class frmBrowseCalendar
 
             Dim objResourceFilter As BrowseField
 
-            objResourceFilter = Me.BrowseFilter.FindField(BrowseFieldType.[ResourceID], True)
+            objResourceFilter = Me.BrowseFilter.FindField(BrowseFieldType.[ItemResource], True)
 
             If Not CType(Me.cboResourceQuick.CheckValueSelected = -9999, Boolean) Then
 
                 If objResourceFilter Is Nothing Then
-                    objResourceFilter = Me.BrowseFilter.AddField(New BrowseFieldReservation(Me.BrowseFilter, BrowseFieldType.[ResourceID], False), False)
+                    objResourceFilter = Me.BrowseFilter.AddField(New BrowseFieldReservation(Me.BrowseFilter, BrowseFieldType.[ItemResource], False), False)
                     objResourceFilter.AdvancedFilter = True
                 End If
 

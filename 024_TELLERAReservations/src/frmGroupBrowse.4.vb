@@ -31,31 +31,31 @@ Partial Public Class frmGroupBrowse
             If cboEventCoordinator.CheckValueSelected() = -9999 Then cboEventCoordinator.SelectedValue = -1
 
             If txtGroupName.Text <> String.Empty Then
-                Dim filGroupName As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupName], False), False)
+                Dim filGroupName As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[BFGroup], False), False)
                 filGroupName.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupName.Text)
             End If
             If txtGroupEmailAddress.Text <> String.Empty Then
-                Dim filGroupEmailAddress As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupEmailAddress], False), False)
+                Dim filGroupEmailAddress As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[EmailAddress], False), False)
                 filGroupEmailAddress.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupEmailAddress.Text)
             End If
             If txtGroupExternalReference.Text <> String.Empty Then
-                Dim filGroupExternalReference As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupExternalReference], False), False)
+                Dim filGroupExternalReference As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[ExternalReference], False), False)
                 filGroupExternalReference.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupExternalReference.Text)
             End If
             If cboGroupType.SelectedValue <> -1 Then
-                Dim filGroupType As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupType], False), False)
+                Dim filGroupType As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[BFGroupType], False), False)
                 filGroupType.SetFilter(BrowseOperator.EQUAL, cboGroupType.SelectedValue)
             End If
             If txtGroupCity.Text <> String.Empty Then
-                Dim filGroupCity As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupCity], False), False)
+                Dim filGroupCity As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[City], False), False)
                 filGroupCity.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupCity.Text)
             End If
             If txtGroupState.Text <> String.Empty Then
-                Dim filGroupState As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupState], False), False)
+                Dim filGroupState As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[State], False), False)
                 filGroupState.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupState.Text)
             End If
             If txtGroupPhone.Text <> String.Empty Then
-                Dim filGroupPhone As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[GroupPhone], False), False)
+                Dim filGroupPhone As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[Phone], False), False)
                 filGroupPhone.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupPhone.Text)
             End If
             If cboSalesperson.SelectedValue <> -1 Then
