@@ -39,4 +39,24 @@ Public Class BrowseFieldTests
         Assert.Contains("CASE WHEN tblContact.ID = 0 THEN tblReservation.TempContact ELSE tblContact.Contact END LIKE N'Ann%'", objField.GetWhereSQL())
     End Sub
 
+    <Fact>
+    Public Sub SubjectGroupsByTheCoursesSubjectID()
+        Dim objFilter As New BrowseFilter(BrowseMode.Academic)
+        Dim objField As BrowseField = objFilter.AddField(New BrowseFieldAcademic(objFilter, BrowseFieldType.CampusSubject, False), False)
+
+        Assert.Equal("tblCampusCourse.SubjectID", objField.GetGroupBySQL())
+    End Sub
+
+    <Fact>
+    Public Sub ShownReservationStatusGroupsByReservation()
+        Dim objFilter As New BrowseFilter(BrowseMode.Reservation)
+        objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationEventName))
+        objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationStatus))
+
+        ' The status is a reservation's, so each reservation keeps its own row.
+        Dim strSQL As String = objFilter.GetSQL()
+        Assert.Contains("GROUP BY tblReservation.EventName , tblStatusReservation.Description , tblReservation.ID ", strSQL)
+        Assert.DoesNotContain("tblCampusCourse", strSQL)
+    End Sub
+
 End Class
