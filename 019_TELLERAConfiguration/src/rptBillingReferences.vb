@@ -2,7 +2,7 @@
 ''' The billing reference list that frmBillingReferenceBrowse prints (the Configuration menu names it) from ReportData.BillingReferences.
 ''' </summary>
 Public Class rptBillingReferences
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Billing References")

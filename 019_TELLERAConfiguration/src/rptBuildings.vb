@@ -2,7 +2,7 @@
 ''' The building list that frmBuildingBrowse prints from ReportData.Buildings.
 ''' </summary>
 Public Class rptBuildings
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Buildings")

@@ -2,7 +2,7 @@
 ''' The floor plan diagram list that frmFloorPlanDiagramBrowse prints (the Configuration menu names it) from ReportData.FloorPlanDiagrams.
 ''' </summary>
 Public Class rptFloorPlanDiagrams
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Floor Plan Diagrams")

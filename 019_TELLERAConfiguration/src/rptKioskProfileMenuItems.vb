@@ -2,7 +2,7 @@
 ''' The menu items of each kiosk profile, printed by frmKioskProfileBrowse from ReportData.KioskProfileMenuItems.
 ''' </summary>
 Public Class rptKioskProfileMenuItems
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Kiosk Profile Menu Items")

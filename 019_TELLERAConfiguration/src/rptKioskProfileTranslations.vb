@@ -2,7 +2,7 @@
 ''' The translations of each kiosk profile, printed by frmKioskProfileBrowse from ReportData.KioskProfileTranslations.
 ''' </summary>
 Public Class rptKioskProfileTranslations
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Kiosk Profile Translations")

@@ -2,7 +2,7 @@
 ''' The kiosk profile list that frmKioskProfileBrowse prints from ReportData.KioskProfiles.
 ''' </summary>
 Public Class rptKioskProfiles
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Kiosk Profiles")

@@ -7,7 +7,7 @@ Imports TELLERA.Common.Globals
 ''' its list whose NotificationRuleID is the rule's. A list left as Nothing or empty is skipped.
 ''' </summary>
 Public Class rptNotificationRules
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Private dvwUsers As DataView
     Private dvwEmailAddresses As DataView

@@ -2,7 +2,7 @@
 ''' The PO number list that frmPONumberBrowse prints (the Configuration menu names it) from ReportData.PONumbers.
 ''' </summary>
 Public Class rptPONumbers
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("PO Numbers")

@@ -2,7 +2,7 @@
 ''' A resource's selections (title: resource and report name), printed by frmResourceGroupBrowse from ReportData.ResourceGroups.
 ''' </summary>
 Public Class rptResourceGroups
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Selections")

@@ -2,7 +2,7 @@
 ''' The process template list that frmWebTemplateBrowse prints from ReportData.WebTemplates.
 ''' </summary>
 Public Class rptWebTemplates
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Process Templates")

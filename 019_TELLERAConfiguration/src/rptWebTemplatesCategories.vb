@@ -2,7 +2,7 @@
 ''' The categories of each process template, printed by frmWebTemplateBrowse from ReportData.WebTemplatesCategories.
 ''' </summary>
 Public Class rptWebTemplatesCategories
-    Inherits ListReport
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Process Template Categories")

@@ -917,7 +917,7 @@ Public Class frmBrowseCalendar
             Dim dvReports As New DataView
             Dim dsReports As DataSet
             Dim dvLookups As New DataView
-            Dim rptReport As rptEventCalendar
+            Dim rptReport As TELLERA.Reports.rptEventCalendar
             Dim strFields As String = String.Empty
             Dim strFieldDef As String = String.Empty
 
@@ -1090,7 +1090,7 @@ Public Class frmBrowseCalendar
             cmd = Nothing
 
             'create report
-            rptReport = New rptEventCalendar
+            rptReport = New TELLERA.Reports.rptEventCalendar
 
             'set report variables
             rptReport.CalendarMonth = Me.calCalendar.CalendarMonth

@@ -3,10 +3,9 @@
 ''' (tellera_RPT_List_UserAcademicTemplates), sorted by description.
 ''' </summary>
 Public Class rptUserAcademicTemplates
-    Inherits TELLERA.Reservations.rptDataList
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
-        MyBase.New()
-        Me.ReportName = "Academic User Templates"
+        MyBase.New("Academic User Templates")
     End Sub
 End Class

@@ -134,4 +134,55 @@ Public Class ReportRunTests
         Assert.EndsWith(vbTab & "175.0", strTotal)
     End Sub
 
+    <Fact>
+    Public Sub EventCalendar_LaysOutTheWeeksOfItsMonth_EachEventUnderItsWeek_AndAnotherMonthPrintsOnlyItsOwn()
+        ' One view of every month's events and holidays, as Calendar's query gives it to each page.
+        Dim dtb As New DataTable("Data")
+        For Each strColumn As String In {"Year", "Month", "RoomID", "Holiday", "StatusTypeID", "FontSize"}
+            dtb.Columns.Add(strColumn, GetType(Integer))
+        Next
+        dtb.Columns.Add("EventDate", GetType(Date))
+        For Each strColumn As String In {"DisplayText", "FontName", "ForeColor"}
+            dtb.Columns.Add(strColumn, GetType(String))
+        Next
+        For Each strColumn As String In {"Bold", "Italic", "Underline", "Strikeout"}
+            dtb.Columns.Add(strColumn, GetType(Boolean))
+        Next
+        For Each objRow As Object() In {New Object() {#3/10/2026#, "9:00 AM Chess Open"}, New Object() {#3/18/2026#, "7:00 PM Spring Gala"}, New Object() {#4/15/2026#, "10:00 AM April Fair"}}
+            Dim dte As Date = CDate(objRow(0))
+            dtb.Rows.Add(dte.Year, dte.Month, 5, 0, 1, 8, dte, objRow(1), "Arial", "Black", False, False, False, False)
+        Next
+        Dim dvw As New DataView(dtb) With {.Sort = "Year, Month, EventDate"}
+
+        Dim lstPages As New List(Of List(Of String))
+        For Each intMonth As Integer In {3, 4}
+            Dim rpt As New rptEventCalendar With {.CalendarMonth = intMonth, .CalendarYear = 2026, .UseEventDate = True, .Description = "Public Events"}
+            rpt.ReportComment = "Main campus"
+            rpt.DataSource = dvw
+            Using watcher As New MessageWatcher()
+                rpt.Run()
+                Assert.Empty(watcher.Messages)
+            End Using
+            Assert.Equal(1, rpt.Document.Pages.Count)
+            lstPages.Add(TestGlobals.Lines(rpt))
+        Next
+
+        Dim lstMarch As List(Of String) = lstPages(0)
+        Assert.Contains("March 2026", lstMarch)
+        Assert.Contains("Public Events" & vbTab & "Main campus", lstMarch)
+        ' March 2026 starts on a Sunday: five weeks, each a row of day numbers over its events.
+        Dim intWeek2 As Integer = lstMarch.IndexOf(String.Join(vbTab, {"8", "9", "10", "11", "12", "13", "14"}))
+        Dim intWeek3 As Integer = lstMarch.IndexOf(String.Join(vbTab, {"15", "16", "17", "18", "19", "20", "21"}))
+        Dim intWeek4 As Integer = lstMarch.IndexOf(String.Join(vbTab, {"22", "23", "24", "25", "26", "27", "28"}))
+        Assert.True(intWeek2 > 0 AndAlso intWeek3 > intWeek2 AndAlso intWeek4 > intWeek3)
+        Assert.InRange(lstMarch.IndexOf("9:00 AM Chess Open"), intWeek2 + 1, intWeek3 - 1)
+        Assert.InRange(lstMarch.IndexOf("7:00 PM Spring Gala"), intWeek3 + 1, intWeek4 - 1)
+        Assert.DoesNotContain("10:00 AM April Fair", lstMarch)
+
+        Dim lstApril As List(Of String) = lstPages(1)
+        Assert.Contains("April 2026", lstApril)
+        Assert.Contains("10:00 AM April Fair", lstApril)
+        Assert.DoesNotContain(lstApril, Function(l) l.Contains("Chess Open") OrElse l.Contains("Spring Gala"))
+    End Sub
+
 End Class

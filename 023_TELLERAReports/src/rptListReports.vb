@@ -1,10 +1,10 @@
 ''' <summary>
 ''' The reports the report setups of this project run whose designer files it does not hold. Each
-''' takes the layout of rptColumnLayout, with the title its setup gives and the settings its setup
-''' passes.
+''' is a column list (017 ColumnListReport), with the title its setup gives and the settings its
+''' setup passes.
 ''' </summary>
 Public Class rptArrivalsDepartures
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Arrivals and Departures")
@@ -14,25 +14,8 @@ Public Class rptArrivalsDepartures
     Public Property DepartureDate As Date
 End Class
 
-Public Class rptEventCalendar
-    Inherits rptColumnLayout
-
-    Public Sub New()
-        MyBase.New("Event Calendar")
-    End Sub
-
-    Public Property CalendarMonth As Integer
-    Public Property CalendarYear As Integer
-    Public Property Weekly As Boolean
-    Public Property ShowAdjacentCalendarDays As Boolean
-    Public Property GreyOutAdjacentDays As Boolean
-    Public Property Description As String
-    Public Property UseEventDate As Boolean
-    Public Property RoomID As Integer
-End Class
-
 Public Class rptEventTypeAnalysisChart
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Event Type Analysis")
@@ -40,7 +23,7 @@ Public Class rptEventTypeAnalysisChart
 End Class
 
 Public Class rptGroupStatistics_Summary
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Group Statistics Summary")
@@ -48,7 +31,7 @@ Public Class rptGroupStatistics_Summary
 End Class
 
 Public Class rptInactiveGroups
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Inactive Groups")
@@ -56,7 +39,7 @@ Public Class rptInactiveGroups
 End Class
 
 Public Class rptInactiveRooms
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Inactive Rooms")
@@ -64,7 +47,7 @@ Public Class rptInactiveRooms
 End Class
 
 Public Class rptInactiveWebTemplates
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Inactive Web Templates")
@@ -72,7 +55,7 @@ Public Class rptInactiveWebTemplates
 End Class
 
 Public Class rptProductionAreaReportSummaryByDate
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Production Area Report Summary by Date")
@@ -80,7 +63,7 @@ Public Class rptProductionAreaReportSummaryByDate
 End Class
 
 Public Class rptProductionAreaReportSummaryByItem
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Production Area Report Summary by Item")
@@ -88,7 +71,7 @@ Public Class rptProductionAreaReportSummaryByItem
 End Class
 
 Public Class rptReservationSourceAnalysis
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Reservation Source Analysis")
@@ -96,7 +79,7 @@ Public Class rptReservationSourceAnalysis
 End Class
 
 Public Class rptReservationSourceAnalysisChart
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Reservation Source Analysis")
@@ -104,7 +87,7 @@ Public Class rptReservationSourceAnalysisChart
 End Class
 
 Public Class rptResourceSchedule
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Resource Schedule", "DateHeading=BookingDate")
@@ -114,7 +97,7 @@ Public Class rptResourceSchedule
 End Class
 
 Public Class rptResourceScheduleByResource
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Resource Schedule", "ghResource=ResourceDescription")
@@ -124,7 +107,7 @@ Public Class rptResourceScheduleByResource
 End Class
 
 Public Class rptResourceStatistics
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Resource Statistics")
@@ -132,7 +115,7 @@ Public Class rptResourceStatistics
 End Class
 
 Public Class rptRoomAvailability
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Room Availability")
@@ -140,7 +123,7 @@ Public Class rptRoomAvailability
 End Class
 
 Public Class rptSetupCountAnalysisByBuilding
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Setup Count Analysis")
@@ -148,7 +131,7 @@ Public Class rptSetupCountAnalysisByBuilding
 End Class
 
 Public Class rptSetupCountAnalysisByBuildingByRoomType
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Setup Count Analysis")
@@ -156,7 +139,7 @@ Public Class rptSetupCountAnalysisByBuildingByRoomType
 End Class
 
 Public Class rptSetupCountAnalysisByRoomType
-    Inherits rptColumnLayout
+    Inherits TELLERA.Common.BaseObjects.ColumnListReport
 
     Public Sub New()
         MyBase.New("Setup Count Analysis")
