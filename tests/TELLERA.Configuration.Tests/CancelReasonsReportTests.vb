@@ -34,4 +34,31 @@ Public Class CancelReasonsReportTests
         Assert.Equal("Cancel Reasons", rpt.ReportName)
     End Sub
 
+    <Fact>
+    Public Sub ColumnList_TitledWithItsCategory_PrintsEachColumnOfItsDataButTheIDs()
+        Dim dtb As New DataTable("Data")
+        dtb.Columns.Add("ID", GetType(Integer))
+        dtb.Columns.Add("Description", GetType(String))
+        dtb.Columns.Add("CategoryID", GetType(Integer))
+        dtb.Columns.Add("Active", GetType(Boolean))
+        dtb.Rows.Add(7, "Kitchen", 3, True)
+
+        ' As the production area browse prints it.
+        Dim rpt As New rptProductionAreas
+        rpt.Category = "Catering"
+        rpt.DataSource = New DataView(dtb)
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+        Assert.Contains("Test College", lines)
+        Assert.Contains("Catering Production Areas", lines)
+        Assert.Contains("Description" & vbTab & "Active", lines)
+        Assert.Contains("Kitchen" & vbTab & "True", lines)
+        Assert.Contains(lines, Function(l) l.Contains("Page 1 of 1"))
+        Assert.Equal("Catering Production Areas", rpt.ReportName)
+    End Sub
+
 End Class
