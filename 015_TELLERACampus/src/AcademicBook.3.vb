@@ -298,6 +298,10 @@ Partial Public Class AcademicBook
                 pnlTimeBase.Refresh()
                 pnlRoomsBodyBase.Refresh()
                 pnlBookingsHeaderBase.Refresh()
+                ' The panels whose Paint comes back here paint now, while the flag is set (on Windows
+                ' Refresh has already painted them; Mono paints them only when asked).
+                pnlBookingsBody.Update()
+                pnlBookingsHeader.Update()
                 blnEventLocked = False
             End If
         Catch ex As Exception

@@ -528,6 +528,12 @@ Partial Public Class Book
                 pnlBookingsBodyBase.Refresh()
                 pnlRoomsBodyBase.Refresh()
                 pnlBookingsHeaderBase.Refresh()
+                ' The panels whose Paint comes back here paint now, while the flag is set (on Windows
+                ' Refresh has already painted them; Mono paints them only when asked).
+                pnlBookingsBody.Update()
+                pnlRoomsBody.Update()
+                pnlBookingsHeader.Update()
+                pnlBookingTemp.Update()
                 blnEventLocked = False
             End If
         Catch ex As Exception
