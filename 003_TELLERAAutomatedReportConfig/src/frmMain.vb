@@ -134,7 +134,7 @@ Public Class frmMain
 			If tblSMTPSettings.Rows.Count > 0 Then
 				rowSMTPSettings = tblSMTPSettings.Rows(0)
 
-				cboSMTPMode.SelectedValue = CType(CInt(rowSMTPSettings("SMTPMode")), SMTPMode)
+				cboSMTPMode.SelectedValue = CInt(rowSMTPSettings("SMTPMode"))
 				txtSMTPServer.Text = CType(rowSMTPSettings("SMTPServer"), String)
 				txtSMTPUserName.Text = CType(rowSMTPSettings("SMTPUserName"), String)
 
@@ -506,7 +506,7 @@ Public Class frmMain
 				' Setup
 				txtSMTPServer.Text = "smtp.gmail.com"
 				txtSMTPServer.Enabled = False
-				cboSMTPMode.SelectedValue = SMTPMode.AuthenticatedSpecific
+				cboSMTPMode.SelectedValue = CInt(SMTPMode.AuthenticatedSpecific)
 				cboSMTPMode.Enabled = False
 				pnlSMTPSpecific.Enabled = True
 				numSMTPPort.Value = 587
@@ -520,7 +520,7 @@ Public Class frmMain
 				' Setup
 				txtSMTPServer.Text = String.Empty
 				txtSMTPServer.Enabled = True
-				cboSMTPMode.SelectedValue = SMTPMode.Unauthenticated
+				cboSMTPMode.SelectedValue = CInt(SMTPMode.Unauthenticated)
 				cboSMTPMode.Enabled = True
 				txtSMTPUserName.Text = String.Empty
 				txtSMTPPassword.Text = String.Empty

@@ -118,7 +118,9 @@ Partial Public Class ComboBox
                     End If
                 End If
 
-                MyBase.SelectedValue = Value
+                ' An enum value goes on as its Integer, the type of the list's ID column (Mono's list
+                ' matches a value with Equals; Windows converts it first).
+                MyBase.SelectedValue = If(TypeOf Value Is [Enum], CInt(Value), Value)
             End If
         End Set
     End Property

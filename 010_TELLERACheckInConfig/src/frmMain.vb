@@ -85,7 +85,7 @@ Public Class frmMain
             If chkUseGmail.Checked Then
                 txtSMTPServer.Text = "smtp.gmail.com"
                 txtSMTPServer.Enabled = False
-                cboSMTPMode.SelectedValue = SMTPMode.AuthenticatedSpecific
+                cboSMTPMode.SelectedValue = CInt(SMTPMode.AuthenticatedSpecific)
                 cboSMTPMode.Enabled = False
                 pnlSMTPSpecific.Enabled = True
                 numSMTPPort.Value = 587
@@ -96,7 +96,7 @@ Public Class frmMain
                 If Not numSMTPPort.Enabled Then
                     txtSMTPServer.Text = String.Empty
                     txtSMTPServer.Enabled = True
-                    cboSMTPMode.SelectedValue = SMTPMode.Unauthenticated
+                    cboSMTPMode.SelectedValue = CInt(SMTPMode.Unauthenticated)
                     cboSMTPMode.Enabled = True
                     txtSMTPUserName.Text = String.Empty
                     txtSMTPPassword.Text = String.Empty
@@ -270,7 +270,7 @@ Public Class frmMain
             tblData = dst.Tables(0)
             If tblData.Rows.Count > 0 Then
                 drwData = tblData.Rows(0)
-                cboSMTPMode.SelectedValue = CType(drwData.Item("SMTPMode"), SMTPMode)
+                cboSMTPMode.SelectedValue = CInt(drwData.Item("SMTPMode"))
                 txtSMTPServer.Text = CType(drwData.Item("SMTPServer"), String)
                 txtSMTPUserName.Text = CType(drwData.Item("SMTPUserName"), String)
                 If drwData.Item("SMTPPassword") <> String.Empty Then

@@ -68,7 +68,7 @@ Public Class frmMain
             If chkUseGmail.Checked Then
                 txtSMTPServer.Text = "smtp.gmail.com"
                 txtSMTPServer.Enabled = False
-                cboSMTPMode.SelectedValue = SMTPMode.AuthenticatedSpecific
+                cboSMTPMode.SelectedValue = CInt(SMTPMode.AuthenticatedSpecific)
                 cboSMTPMode.Enabled = False
                 pnlSMTPSpecific.Enabled = True
                 numSMTPPort.Value = 587
@@ -79,7 +79,7 @@ Public Class frmMain
                 If numSMTPPort.Enabled = False Then
                     txtSMTPServer.Text = String.Empty
                     txtSMTPServer.Enabled = True
-                    cboSMTPMode.SelectedValue = SMTPMode.Unauthenticated
+                    cboSMTPMode.SelectedValue = CInt(SMTPMode.Unauthenticated)
                     cboSMTPMode.Enabled = True
                     txtSMTPUserName.Text = String.Empty
                     txtSMTPPassword.Text = String.Empty
@@ -353,7 +353,7 @@ Public Class frmMain
             dtb = dst.Tables(0)
             If dtb.Rows.Count > 0 Then
                 row = dtb.Rows(0)
-                cboSMTPMode.SelectedValue = CType(CInt(row.Item("SMTPMode")), SMTPMode)
+                cboSMTPMode.SelectedValue = CInt(row.Item("SMTPMode"))
                 txtSMTPServer.Text = CStr(row.Item("SMTPServer"))
                 txtSMTPUserName.Text = CStr(row.Item("SMTPUserName"))
                 If row.Item("SMTPPassword") <> String.Empty Then txtSMTPPassword.Text = Decrypt(CStr(row.Item("SMTPPassword")), KEY_64, IV_64)

@@ -50,4 +50,11 @@ Public Class AutomatedReportConfigTests
         Assert.DoesNotContain("s3cret", IO.File.ReadAllText(file))
     End Sub
 
+    <Fact>
+    Public Sub SavedSmtpModeIsShownOnNextStartAndSavedBackUnchanged()
+        Dim shown = Ui.SmtpModeAfterRestart(Function() New frmMain(), Ui.SettingsFile(GetType(frmMain), "AutomatedReportDelivery.Config"))
+
+        Assert.Equal({"Authenticated (Specific)", "True", "1"}, shown)
+    End Sub
+
 End Class

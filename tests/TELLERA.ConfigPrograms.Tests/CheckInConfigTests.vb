@@ -38,4 +38,11 @@ Public Class CheckInConfigTests
         Assert.Equal(15D, interval)
     End Sub
 
+    <Fact>
+    Public Sub SavedSmtpModeIsShownOnNextStartAndSavedBackUnchanged()
+        Dim shown = Ui.SmtpModeAfterRestart(Function() New frmMain(), Ui.SettingsFile(GetType(frmMain), "NoShowNotification.Config"))
+
+        Assert.Equal({"Authenticated (Specific)", "True", "1"}, shown)
+    End Sub
+
 End Class

@@ -31,4 +31,11 @@ Public Class EmailConfigTests
         Assert.Equal({"server/database", "relay.example.org", "2525", "True", "30"}, shown)
     End Sub
 
+    <Fact>
+    Public Sub SavedSmtpModeIsShownOnNextStartAndSavedBackUnchanged()
+        Dim shown = Ui.SmtpModeAfterRestart(Function() New frmMain(), Ui.SettingsFile(GetType(frmMain), "EmailNotification.Config"))
+
+        Assert.Equal({"Authenticated (Specific)", "True", "1"}, shown)
+    End Sub
+
 End Class

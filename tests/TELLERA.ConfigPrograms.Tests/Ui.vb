@@ -73,6 +73,37 @@ Friend NotInheritable Class Ui
         Return IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(program.Assembly.CodeBase).LocalPath), fileName)
     End Function
 
+    ''' <summary>
+    ''' Saves the SMTP mode Authenticated (Specific) with a server, user and password through the
+    ''' program's form, starts it again and saves again: the mode the new start shows, whether its
+    ''' user name and password can be entered, and the mode that the file holds at the end.
+    ''' </summary>
+    Public Shared Function SmtpModeAfterRestart(ByVal newForm As Func(Of Form), ByVal file As String) As String()
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim shown As New List(Of String)
+        Run(Sub()
+                Dim frm As Form = newForm()
+                frm.Show()
+                Ctl(Of ComboBox)(frm, "cboSMTPMode").SelectedIndex = 0   ' Authenticated (Specific)
+                Ctl(Of TextBox)(frm, "txtSMTPServer").Text = "mail.example.org"
+                Ctl(Of TextBox)(frm, "txtSMTPUserName").Text = "notices"
+                Ctl(Of TextBox)(frm, "txtSMTPPassword").Text = "s3cret"
+                Ctl(Of Button)(frm, "btnOK").PerformClick()
+
+                Dim again As Form = newForm()
+                again.Show()
+                shown.Add(Ctl(Of ComboBox)(again, "cboSMTPMode").Text)
+                shown.Add(Ctl(Of Panel)(again, "pnlSMTPSpecific").Enabled.ToString())
+                Ctl(Of Button)(again, "btnOK").PerformClick()
+                again.Dispose()
+            End Sub)
+        Using dst As New DataSet()
+            dst.ReadXml(file)
+            shown.Add(dst.Tables(0).Rows(0)("SMTPMode").ToString())
+        End Using
+        Return shown.ToArray()
+    End Function
+
     Public Shared Function Rows(ByVal lvw As ListView) As List(Of String)
         Return lvw.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "/" & i.SubItems(1).Text).ToList()
     End Function
