@@ -29,9 +29,7 @@ Public Class BookLayoutTests
         mcbView.DataSource = Invoke("BookIntervals")
         mcbView.DisplayMember = "Description"
         mcbView.ValueMember = "ID"
-        ' Given as the ID column's Integer: Mono's list controls match a value by Equals, and an
-        ' enum value never equals the Integer that the .NET Framework converts it to.
-        mcbView.SelectedValue = CInt(BookView.Daily)
+        mcbView.SelectedValue = BookView.Daily
         [Set]("intView", BookView.Daily)
         Invoke("InitializeBookVariables")
         [Set]("dteStartDate", dteDay)
