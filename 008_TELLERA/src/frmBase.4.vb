@@ -35,9 +35,9 @@ Partial Public Class frmBase
 
       gintProcesses = New List(Of Common.Constants.SecurityProcess)
       TELLERAUser.GetSecurityProcesses(gintProcesses)
-      ' Users who are neither SysAdmin nor hold ManageDomains are held to their own domain for all
+      ' Users who are neither SysAdmin nor hold CampusAllowDomainSelection are held to their own domain for all
       ' later data access.
-      If TELLERAUser.Type <> UserType.SysAdmin AndAlso Not TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ManageDomains) Then
+      If TELLERAUser.Type <> UserType.SysAdmin AndAlso Not TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusAllowDomainSelection]) Then
         DataAccessComponent.CurrentDomainID = TELLERAUser.DomainID
       End If
 
@@ -258,14 +258,14 @@ Partial Public Class frmBase
       ' whether a button is visible and a right decides whether it is enabled.
       tbnBook.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[WebReservations])
 
-      tbnWizard.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.Wizard)
+      tbnWizard.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[OpenReservationWizard])
 
-      ' Either the Groups right or the Wizard right enables Groups.
+      ' Either the Groups right or the OpenReservationWizard right enables Groups.
       tbnGroups.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse
                           gintProcesses.Contains(Common.Constants.SecurityProcess.[DefineEditGroups]) OrElse
-                          gintProcesses.Contains(Common.Constants.SecurityProcess.Wizard)
+                          gintProcesses.Contains(Common.Constants.SecurityProcess.[OpenReservationWizard])
 
-      tbnOpenReservation.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.ReservationSearch)
+      tbnOpenReservation.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[OpenNavigator])
 
       tbnBrowser.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[BrowseReservations])
 
@@ -273,26 +273,26 @@ Partial Public Class frmBase
 
       ' A WebUserLimit of 0 hides this button for every user, SysAdmin included.
       tbnWebReservations.Visible = TELLERASettings.WebUserLimit > 0 AndAlso
-                                   (TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.ManageWebUsers))
+                                   (TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[DefineEditWebUsers]))
 
       tbnAcademicBook.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.AcademicBook)
       tbnAcademicBrowser.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.AcademicBook)
       tbnManageTerms.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.AcademicBook)
 
-      tbnAcademicBook.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.AcademicScheduling)
-      tbnAcademicBrowser.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.AcademicSchedulingBrowse)
-      tbnManageTerms.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.AcademicSchedulingManageTerms)
+      tbnAcademicBook.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[CampusAcademicBook])
+      tbnAcademicBrowser.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[CampusAcademicBrowser])
+      tbnManageTerms.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[CampusEditTerms])
 
       ' Check In Status is always hidden and disabled here, whatever the licence or rights.
       tbnCheckInStatus.Visible = False
       tbnCheckInStatus.Enabled = False
 
       tbnBookingCheckIn.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.BookingCheckIn)
-      tbnBookingCheckIn.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.BookingCheckIn)
+      tbnBookingCheckIn.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[CheckInBooking])
 
       tbnHotelingWizard.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.Hoteling)
-      ' The Hoteling Wizard is gated by the Wizard right, not a right of its own.
-      tbnHotelingWizard.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.Wizard)
+      ' The Hoteling Wizard is gated by the OpenReservationWizard right, not a right of its own.
+      tbnHotelingWizard.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[OpenReservationWizard])
 
       tbnServiceManagement.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.ServiceManagement)
       tbnServiceManagement.Enabled = TELLERAUser.Type = UserType.SysAdmin OrElse gintProcesses.Contains(Common.Constants.SecurityProcess.[ManageServices])
@@ -306,10 +306,10 @@ Partial Public Class frmBase
       ' is enabled if any one of them is True.
       Dim blnNotificationRules As Boolean = TELLERAUser.NotificationRulesExist
       Dim blnTELLERAMessages As Boolean = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ViewTELLERAMessages)
-      Dim blnWebUser As Boolean = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ManageWebUsers)
+      Dim blnWebUser As Boolean = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[DefineEditWebUsers])
       Dim blnQuestionnaires As Boolean =
           (TELLERASettings.LicenseKeys.Contains(LicenseKey.Questionnaires) OrElse TELLERASettings.WebUserLimit > 0) AndAlso
-          TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ManageWebUsers)
+          TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[DefineEditWebUsers])
       Dim blnWaitlist As Boolean = TELLERAUser.WaitListStatusesExist AndAlso
                                    TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ProcessWaitList)
       Dim blnReconfirm As Boolean = TELLERAUser.ReconfirmStatusesExist AndAlso
@@ -317,7 +317,7 @@ Partial Public Class frmBase
       Dim blnUseNextGenAsp As Boolean = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.SetTELLERANextPreference)
       Dim blnShowFlaggedReservations As Boolean =
           TELLERASettings.LicenseKeys.Contains(LicenseKey.AcademicBook) AndAlso
-          TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.Wizard) AndAlso
+          TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[OpenReservationWizard]) AndAlso
           TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.Flagging)
 
       tbnDashboard.Enabled = blnNotificationRules OrElse
@@ -336,7 +336,7 @@ Partial Public Class frmBase
         tbnCustomReports.Visible = False
       End If
 
-      If TELLERASettings.LicenseKeys.Contains(LicenseKey.TelleraGlance) AndAlso TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ManageTelleraGlance) Then
+      If TELLERASettings.LicenseKeys.Contains(LicenseKey.TelleraGlance) AndAlso TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[AllowTELLERARoomSignAdministration]) Then
         tbnTELLERAGlance.Visible = True
       Else
         tbnTELLERAGlance.Visible = False

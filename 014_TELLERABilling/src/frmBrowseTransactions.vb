@@ -95,7 +95,7 @@ Public Class frmBrowseTransactions
             cboDepartment.DataSource = Common.List.Departments(False, True, True, Variables.TELLERAUser.DepartmentID, True)
             ' Administrators and users with billing department access may pick any department,
             ' starting from all.
-            If Variables.TELLERAUser.Type = UserType.Administrator OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.BillingDepartmentAccess) Then
+            If Variables.TELLERAUser.Type = UserType.Administrator OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection]) Then
                 cboDepartment.SelectedValue = -1
             Else
                 ' Other users are locked to their own department, with the combo disabled so it

@@ -262,9 +262,9 @@ Partial Public Class frmPaymentEntryEdit
             End If
             calTransactionDate.DateFormat = Variables.TELLERAUser.FormatDateShort
 
-            ' Only full users, or users with ChangeDepartmentRestricted access, can change the
+            ' Only full users, or users with AllowDepartmentSelection access, can change the
             ' department.
-            cboDepartment.Enabled = Variables.TELLERAUser.Type = Constants.UserType.Full OrElse Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.ChangeDepartmentRestricted)
+            cboDepartment.Enabled = Variables.TELLERAUser.Type = Constants.UserType.Full OrElse Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[AllowDepartmentSelection])
 
             'Transaction Type value needed to determine which tab to use
             cboTransactionType.SelectedValue = CType(TELLERAObject, PaymentEntry).TransactionType

@@ -154,7 +154,7 @@ Public Class frmReportSetupBilling
 
             cboDepartment.SelectedValue = Variables.TELLERAUser.DepartmentID
 
-            cboDepartment.Enabled = Variables.TELLERAUser.Type = UserType.System OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.AllDepartments)
+            cboDepartment.Enabled = Variables.TELLERAUser.Type = UserType.System OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection])
             ' A fixed department that is not in the list is shown as nothing selected instead of
             ' being left on a stray item.
             If Not cboDepartment.Enabled AndAlso cboDepartment.SelectedIndex = -1 Then cboDepartment.SelectNothing()

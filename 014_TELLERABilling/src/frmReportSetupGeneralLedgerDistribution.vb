@@ -138,7 +138,7 @@ Public Class frmReportSetupGeneralLedgerDistribution
             cboCurrency.DataSource = Common.List.Currencies()
 
             cboDepartment.SelectedValue = Variables.TELLERAUser.DepartmentID
-            cboDepartment.Enabled = (Variables.TELLERAUser.Type = Common.Constants.UserType.Admin OrElse Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.SelectAllDepartments))
+            cboDepartment.Enabled = (Variables.TELLERAUser.Type = Common.Constants.UserType.Admin OrElse Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[AllowDepartmentSelection]))
             ' A locked list whose user department is not in the list is cleared, so validation
             ' reports the department as missing.
             If (Not cboDepartment.Enabled) AndAlso (cboDepartment.SelectedIndex = -1) Then cboDepartment.SelectNothing()

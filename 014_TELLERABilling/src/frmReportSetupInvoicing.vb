@@ -101,8 +101,8 @@ Public Class frmReportSetupInvoicing
             cboDepartment.DataSource = List.Departments()
             cboDepartment.SelectedValue = TELLERAUser.DepartmentID
             ' The department can be changed only by the user-security type or with
-            ' ChangeAnyDepartment access.
-            cboDepartment.Enabled = (TELLERAUser.Type = UserType.UserSecurity OrElse TELLERAUser.SecurityAccess(SecurityProcess.ChangeAnyDepartment))
+            ' AllowDepartmentSelection access.
+            cboDepartment.Enabled = (TELLERAUser.Type = UserType.UserSecurity OrElse TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection]))
             If Not cboDepartment.Enabled AndAlso cboDepartment.SelectedIndex = -1 Then
                 cboDepartment.SelectNothing()
             End If
@@ -213,7 +213,7 @@ Public Class frmReportSetupInvoicing
                 calDueDate.Enabled = True
                 calInvoiceDate.Enabled = True
                 ' Memorized setups re-enable the department only for the user-security type, not
-                ' for ChangeAnyDepartment access.
+                ' for AllowDepartmentSelection access.
                 If TELLERAUser.Type = UserType.UserSecurity Then cboDepartment.Enabled = True
 
             End If

@@ -662,7 +662,7 @@ Public Class frmVoidInvoice
                 cboDepartment.SelectedValue = TELLERA.Common.Globals.Variables.TELLERAUser.DepartmentID
 
                 'Check if the User is an Admin user, or if they have access to combos
-                cboDepartment.Enabled = ((TELLERA.Common.Globals.Variables.TELLERAUser.Type = UserType.Administrator) OrElse (TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.AccessProviderCombo)))
+                cboDepartment.Enabled = ((TELLERA.Common.Globals.Variables.TELLERAUser.Type = UserType.Administrator) OrElse (TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection])))
                 lblDepartment.Enabled = cboDepartment.Enabled
 
                 'Check if certain Controls can be utilized
@@ -1494,7 +1494,7 @@ Public Class frmVoidInvoice
             dgvSelected.Columns(0).HeaderText = "Invoice (" & dgvSelected.Rows.Count & ")"
 
             'If the User is an Admin then enable the Department Combo if the Invoice List is empty
-            If Variables.TELLERAUser.Type = UserType.Administrator OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.AccessProviderCombo) Then
+            If Variables.TELLERAUser.Type = UserType.Administrator OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection]) Then
 
                 'Check that the Transaction List is empty
                 If dgvSelected.Rows.Count <> 0 Then

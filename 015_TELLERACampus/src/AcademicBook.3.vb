@@ -185,12 +185,12 @@ Partial Public Class AcademicBook
             mcbDomain.DataSource = List.CampusDomains(False)
 
             ' Type 1 users start on their default domain. Others start on their own domain and
-            ' may change it only with Campus_Domains access.
+            ' may change it only with CampusAllowDomainSelection access.
             If Variables.TELLERAUser.Type = 1 Then
                 mcbDomain.SelectedValue = Variables.TELLERAUser.DefaultDomainID
             Else
                 mcbDomain.SelectedValue = Variables.TELLERAUser.DomainID
-                mcbDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.Campus_Domains)
+                mcbDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection])
             End If
 
             ' SetTerms also loads scenarios and subjects and refreshes the book, so it must

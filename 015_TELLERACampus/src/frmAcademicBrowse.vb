@@ -72,10 +72,10 @@ Public Class frmAcademicBrowse
                 cboDomain.SelectedValue = Variables.TELLERAUser.DomainID
                 cboDomainAdvanced.SelectedValue = Variables.TELLERAUser.DomainID
 
-                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Change_Domain)
-                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Change_Domain)
-                lblDomainAdvanced.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Change_Domain)
-                cboDomainAdvanced.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Change_Domain)
+                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
+                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
+                lblDomainAdvanced.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
+                cboDomainAdvanced.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
             End If
 
             SetDomain()
@@ -245,17 +245,17 @@ Public Class frmAcademicBrowse
                     mnuUnshareSpace.Enabled = False
                     mnuChangeSharesSpaceParent.Enabled = False
                 ElseIf dvTerm("Published") = 0 AndAlso dvTerm("SetPreferences") <> 0 Then
-                    mnuClearPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Author_Set_Preferences)
-                    mnuSetPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Author_Set_Preferences)
+                    mnuClearPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusSetPreferences])
+                    mnuSetPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusSetPreferences])
                     mnuSharesSpace.Enabled = False
                     mnuUnshareSpace.Enabled = False
                     mnuChangeSharesSpaceParent.Enabled = False
                 Else
                     mnuClearPreferences.Enabled = False
                     mnuSetPreferences.Enabled = False
-                    mnuSharesSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
-                    mnuUnshareSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
-                    mnuChangeSharesSpaceParent.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
+                    mnuSharesSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
+                    mnuUnshareSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
+                    mnuChangeSharesSpaceParent.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
                 End If
             Else
                 mnuClearPreferences.Enabled = False
@@ -506,8 +506,8 @@ Public Class frmAcademicBrowse
 
                         Else
                             If dvTerm("Published") = 0 AndAlso dvTerm("SetPreferences") <> 0 Then
-                                mnuClearPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Author_Set_Preferences)
-                                mnuSetPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Author_Set_Preferences)
+                                mnuClearPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusSetPreferences])
+                                mnuSetPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusSetPreferences])
                                 mnuSharesSpace.Enabled = False
                                 mnuUnshareSpace.Enabled = False
                                 mnuChangeSharesSpaceParent.Enabled = False
@@ -515,9 +515,9 @@ Public Class frmAcademicBrowse
                             Else
                                 mnuClearPreferences.Enabled = False
                                 mnuSetPreferences.Enabled = False
-                                mnuSharesSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
-                                mnuUnshareSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
-                                mnuChangeSharesSpaceParent.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
+                                mnuSharesSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
+                                mnuUnshareSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
+                                mnuChangeSharesSpaceParent.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
                             End If
                             mnuSetFinalExamSettings.Enabled = True
                         End If
@@ -556,7 +556,7 @@ Public Class frmAcademicBrowse
                 Else
                     dvCurr = CType(cboTermAdvanced.SelectedItem, DataRowView)
                 End If
-                mnuNewSection.Enabled = CBool(dvCurr("DefineEditCourses") <> 0) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Frame_Course_Browse_Courses_Add_New_Sections) AndAlso Not gvData.IsGroupRow(gvData.GetSelectedRows()(0))
+                mnuNewSection.Enabled = CBool(dvCurr("DefineEditCourses") <> 0) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAddNewSections]) AndAlso Not gvData.IsGroupRow(gvData.GetSelectedRows()(0))
                 mnuGetSISID.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Frame_Course_Browse_Courses_View_SIS_ID) AndAlso Not gvData.IsGroupRow(gvData.GetSelectedRows()(0))
             End If
 
@@ -923,18 +923,18 @@ Public Class frmAcademicBrowse
                     mnuChangeSharesSpaceParent.Enabled = False
                 Else
                     If dvTerm("SetPreferences") <> 0 Then
-                        mnuClearPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Author_Set_Preferences)
-                        mnuSetPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Author_Set_Preferences)
+                        mnuClearPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusSetPreferences])
+                        mnuSetPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusSetPreferences])
                     Else
                         mnuClearPreferences.Enabled = False
                         mnuSetPreferences.Enabled = False
                     End If
 
-                    mnuSharesSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
-                    mnuUnshareSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
-                    mnuChangeSharesSpaceParent.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Shares_Space)
-                    mnuUnpublishCourses.Enabled = (dvTerm("Published") <> 0 AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Unpublish_Courses))
-                    mnuUnsyncCourses.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_Unpublish_Courses)
+                    mnuSharesSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
+                    mnuUnshareSpace.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
+                    mnuChangeSharesSpaceParent.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusShareUnshareSpace])
+                    mnuUnpublishCourses.Enabled = (dvTerm("Published") <> 0 AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusPublish]))
+                    mnuUnsyncCourses.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusPublish])
                 End If
             Else
                 mnuClearPreferences.Enabled = False
@@ -1169,8 +1169,8 @@ Public Class frmAcademicBrowse
 
             If Not dvTerm Is Nothing Then
                 If dvTerm("DefineEditCourses") <> 0 Then
-                    mnuNewCourse.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Browse_New_Course)
-                    mnuNewSection.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Frame_Course_Browse_Courses_Add_New_Sections)
+                    mnuNewCourse.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAddNewCourses])
+                    mnuNewSection.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAddNewSections])
                 Else
                     mnuNewCourse.Enabled = False
                     mnuNewSection.Enabled = False

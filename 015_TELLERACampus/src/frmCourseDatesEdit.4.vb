@@ -349,9 +349,9 @@ Partial Public Class frmCourseDatesEdit
 
             dgvCrossListDates.DataSource = TELLERAObject.CrossListDates
 
-            rdoUseSISRoom.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.eCoursePreferencesSet))
-            rdoStandardPreferences.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.eCoursePreferencesSet))
-            rdoPublishInSISRoom.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.eCoursePreferencesSet))
+            rdoUseSISRoom.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[CampusSetPreferences]))
+            rdoStandardPreferences.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[CampusSetPreferences]))
+            rdoPublishInSISRoom.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[CampusSetPreferences]))
 
             ' Keep these two calls after the radio buttons and chkRequiresDifferentRoom are set.
             ' EnablePreferences reads their current state and can reset every building, room, room
@@ -394,21 +394,21 @@ Partial Public Class frmCourseDatesEdit
             chkCommonExamRoom.Checked = TELLERAObject.CommonExamRoom
 
             ' Allow editing of date/times
-            calStartDate.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDates)
-            calEndDate.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDates)
-            timStartTime.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassTimes)
-            timEndTime.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassTimes)
-            chkSunday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
-            chkMonday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
-            chkTuesday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
-            chkWednesday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
-            chkThursday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
-            chkFriday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
-            chkSaturday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
-            cboCourseType.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassCourseType)
-            numLoadFactor.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassLoadFactor)
+            calStartDate.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDates])
+            calEndDate.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDates])
+            timStartTime.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseTimes])
+            timEndTime.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseTimes])
+            chkSunday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkMonday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkTuesday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkWednesday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkThursday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkFriday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkSaturday.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            cboCourseType.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseCourseType])
+            numLoadFactor.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseSeatFill])
             ' Time blocks set both times and days, so both rights are required.
-            btnTimeBlocks.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassTimes) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.eClassScheduling_ClassDays)
+            btnTimeBlocks.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseTimes]) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseDaysOfTheWeek])
 
             ' Enable timer
             tmrStartup.Enabled = True
@@ -425,7 +425,7 @@ Partial Public Class frmCourseDatesEdit
         Try
             ' A disabled chkRequiresDifferentRoom counts as checked, so sections with no
             ' cross-listings, or parent sections, are not locked out by it.
-            pnlPreferences.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.eCoursePreferencesSet)) AndAlso ((rdoStandardPreferences.Checked OrElse rdoSameRoom.Checked) AndAlso (If(chkRequiresDifferentRoom.Enabled, chkRequiresDifferentRoom.Checked, True)))
+            pnlPreferences.Enabled = (TELLERAObject.SetCoursePreferences AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[CampusSetPreferences])) AndAlso ((rdoStandardPreferences.Checked OrElse rdoSameRoom.Checked) AndAlso (If(chkRequiresDifferentRoom.Enabled, chkRequiresDifferentRoom.Checked, True)))
 
             ' The reset also covers an enabled but unchecked chkRequiresDifferentRoom, where this
             ' section has no preferences of its own.

@@ -50,14 +50,14 @@ Public Class frmCourseEdit
 
             ' Fields are filled before they are enabled, so a user without a permission still sees
             ' the stored value but cannot change it.
-            txtCourseTitle.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventCourseTitle)
-            txtCourse.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventCourseNumber)
-            txtSection.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventCourseSection)
-            cboSubject.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventSubject)
-            cboInstructor.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventInstructor)
-            numEstimatedEnrollment.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventEstimatedEnrollment)
-            numCreditHours.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventCreditHours)
-            txtNotes.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EventNotes)
+            txtCourseTitle.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseTitle])
+            txtCourse.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseNumber])
+            txtSection.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseSection])
+            cboSubject.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseSubject])
+            cboInstructor.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseInstructor])
+            numEstimatedEnrollment.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseEnrollment])
+            numCreditHours.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseCreditHours])
+            txtNotes.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCourseNotes])
 
         Catch ex As Exception
 

@@ -349,9 +349,9 @@ Partial Public Class frmCourseNavigator
                         btnCopyPreferences.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.CopySectionPreferences)
                     End If
                 Else
-                    btnCourseEdit.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EditCourse)
-                    btnCourseRecordState.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EditCourse)
-                    btnCourseDatesRecordState.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.EditCourse)
+                    btnCourseEdit.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCancelCourses])
+                    btnCourseRecordState.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCancelCourses])
+                    btnCourseDatesRecordState.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusEditCancelCourses])
 
                     btnCourseDatesNew.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.AddCourseDate) OrElse TELLERAUser.SecurityAccess(SecurityProcess.AddRequests)
                     ' Users who can define and edit courses never get the copy-preferences action.

@@ -102,8 +102,8 @@ Public Class frmFinalExamSessionBrowse
         ' Only staff have the domain selector gated by security; students keep the designer
         ' defaults.
         If TELLERAUser.Type <> Constants.UserType.Student Then
-            lblDomain.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.Domain)
-            cboDomain.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.Domain)
+            lblDomain.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
+            cboDomain.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
         End If
     End Sub
 

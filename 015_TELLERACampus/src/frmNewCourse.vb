@@ -177,14 +177,14 @@ Public Class frmNewCourse
             TELLERA.Common.Controls.Functions.DisableSort(dgvUDFs)
             ' Enabling by security runs after the copy fills the fields. Copied values stay in
             ' disabled fields and are saved with the course.
-            Me.txtCourseTitle.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseCourseTitle)
-            Me.txtCourse.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseCourseNumber)
-            Me.txtSection.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseSection)
-            Me.cboSubject.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseSubject)
-            Me.cboInstructor.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseInstructor)
-            Me.numEstimatedEnrollment.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseEstimatedEnrollment)
-            Me.numCreditHours.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseCreditHours)
-            Me.txtNotes.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.NewCourseNotes)
+            Me.txtCourseTitle.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseTitle])
+            Me.txtCourse.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseNumber])
+            Me.txtSection.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseSection])
+            Me.cboSubject.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseSubject])
+            Me.cboInstructor.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseInstructor])
+            Me.numEstimatedEnrollment.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseEnrollment])
+            Me.numCreditHours.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseCreditHours])
+            Me.txtNotes.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusEditCourseNotes])
 
             If NewCourseDatesOnStartup Then
                 tmrStartup.Enabled = True

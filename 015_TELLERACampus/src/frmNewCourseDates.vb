@@ -75,18 +75,18 @@ Public Class frmNewCourseDates
             chkSaturday.Text = TELLERASettings.CampusSaturdayLabel
 
             'Set Security
-            calStartDate.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesStartEndDate)
-            calEndDate.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesStartEndDate)
-            timStartTime.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesStartEndTime)
-            timEndTime.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesStartEndTime)
-            chkSunday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesDayOfWeek)
-            chkMonday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesDayOfWeek)
-            chkTuesday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesDayOfWeek)
-            chkWednesday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesDayOfWeek)
-            chkThursday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesDayOfWeek)
-            chkFriday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesDayOfWeek)
-            chkSaturday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesDayOfWeek)
-            cboCourseType.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.EditCourseDatesCourseType)
+            calStartDate.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDates])
+            calEndDate.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDates])
+            timStartTime.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseTimes])
+            timEndTime.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseTimes])
+            chkSunday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkMonday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkTuesday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkWednesday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkThursday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkFriday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            chkSaturday.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseDaysOfTheWeek])
+            cboCourseType.Enabled = TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusEditCourseCourseType])
 
             ' Values are loaded even into controls disabled by security, so OK writes them back
             ' unchanged.

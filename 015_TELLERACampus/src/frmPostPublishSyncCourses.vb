@@ -1222,9 +1222,9 @@ Public Class frmPostPublishSyncCourses
                             btnOpen.Enabled = True
                             btnAssign.Enabled = True
                             ' Share needs a course that shares no space yet, and Unshare needs one
-                            ' that already does. Both also need the CampusChangeSharesSpace right.
-                            btnShare.Enabled = (TELLERA.Common.Globals.Functions.Nz(dr.Cells("Shares Space").Value, String.Empty) = String.Empty AndAlso Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.CampusChangeSharesSpace))
-                            btnUnshare.Enabled = (TELLERA.Common.Globals.Functions.Nz(dr.Cells("Shares Space").Value, String.Empty) <> String.Empty AndAlso Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.CampusChangeSharesSpace))
+                            ' that already does. Both also need the CampusShareUnshareSpace right.
+                            btnShare.Enabled = (TELLERA.Common.Globals.Functions.Nz(dr.Cells("Shares Space").Value, String.Empty) = String.Empty AndAlso Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusShareUnshareSpace]))
+                            btnUnshare.Enabled = (TELLERA.Common.Globals.Functions.Nz(dr.Cells("Shares Space").Value, String.Empty) <> String.Empty AndAlso Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusShareUnshareSpace]))
                             splCourses.Panel2Collapsed = True
                         Case Common.Constants.CampusChangeType.NonCapacityChange
                             btnOpen.Enabled = True
@@ -1249,13 +1249,13 @@ Public Class frmPostPublishSyncCourses
 
                 ' On the crosslist tab, Process marks rows as reviewed and needs the shares-space
                 ' right rather than the processing rights.
-                btnProcess.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.CampusChangeSharesSpace)
+                btnProcess.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusShareUnshareSpace])
 
                 splCourses.Panel2Collapsed = True
 
-                btnShare.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.CampusChangeSharesSpace)
-                btnUnshare.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.CampusChangeSharesSpace)
-                btnChangeParent.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.CampusChangeSharesSpace)
+                btnShare.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusShareUnshareSpace])
+                btnUnshare.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusShareUnshareSpace])
+                btnChangeParent.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CampusShareUnshareSpace])
 
                 If dgvCrosslistValidation.RowSelected Is Nothing Then
                     btnOpen.Enabled = True

@@ -371,9 +371,9 @@ Public Class frmReportSetupCourses
             'Check access rights
             If TELLERAUser.Type <> UserType.Administrator Then
                 ' Without cross-domain access the domain combo stays locked to the user's domain.
-                lblDomain.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.AllowCrossDomain)
-                cboDomain.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.AllowCrossDomain)
-                If Not TELLERAUser.SecurityAccess(SecurityProcess.AllowCrossDomain) Then AddDisabledControl(cboDomain)
+                lblDomain.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection])
+                cboDomain.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection])
+                If Not TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection]) Then AddDisabledControl(cboDomain)
             End If
 
             'Fill data set.

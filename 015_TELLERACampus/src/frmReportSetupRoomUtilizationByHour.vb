@@ -199,10 +199,10 @@ Public Class frmReportSetupRoomUtilizationByHour
             End If
 
             If Variables.TELLERAUser.Type <> TELLERA.Common.Constants.UserType.Administrator Then
-                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.CampusDomain)
-                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.CampusDomain)
-                ' Users without CampusDomain access cannot change the domain.
-                If Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.CampusDomain) = False Then
+                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[CampusAllowDomainSelection])
+                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[CampusAllowDomainSelection])
+                ' Users without CampusAllowDomainSelection access cannot change the domain.
+                If Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[CampusAllowDomainSelection]) = False Then
                     AddDisabledControl(CType(cboDomain, Control))
                 End If
             End If

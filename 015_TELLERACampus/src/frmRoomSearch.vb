@@ -202,13 +202,13 @@ Public Class frmRoomSearch
             cboDomain.DataSource = List.CampusDomains(False)
 
             ' System administrators start in their default domain and can always change it. Other
-            ' users start in their own domain and can change it only with CampusDomainEdit access.
+            ' users start in their own domain and can change it only with CampusAllowDomainSelection access.
             If Variables.TELLERAUser.Type = UserType.SystemAdministrator Then
                 cboDomain.SelectedValue = Variables.TELLERAUser.DefaultDomainID
             Else
                 cboDomain.SelectedValue = Variables.TELLERAUser.DomainID
-                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CampusDomainEdit)
-                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CampusDomainEdit)
+                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection])
+                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection])
             End If
 
             SetDomain()

@@ -158,8 +158,8 @@ Public Class frmScenarioBrowse
         End If
 
         ' The domain can be changed only by administrators or by users holding the
-        ' AllowChangeDomain right.
-        If (Not Variables.TELLERAUser.Type = Constants.UserType.Administrator AndAlso Not Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.AllowChangeDomain)) Then
+        ' CampusAllowDomainSelection right.
+        If (Not Variables.TELLERAUser.Type = Constants.UserType.Administrator AndAlso Not Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])) Then
             Me.lblDomain.Enabled = False
             Me.cboDomain.Enabled = False
         End If

@@ -57,20 +57,20 @@ Public Class frmTermBrowse
                 ' Publish and the Admin menu (Unsync, Reset) are disabled. For an unpublished term
                 ' it is the reverse.
                 If dgvBrowse.RowSelected.Cells("Published").Value <> 0 Then
-                    btnUpdateSIS.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UpdateCampusRequestsPostPublish)
+                    btnUpdateSIS.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusManuallyUpdateSIS])
                     btnPublish.Enabled = False
                     btnAdmin.Enabled = False
-                    btnUnpublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UnPublishSISBookings)
+                    btnUnpublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusPublish])
                 Else
                     btnUpdateSIS.Enabled = False
-                    btnPublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UnPublishSISBookings)
+                    btnPublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusPublish])
                     btnAdmin.Enabled = True
                     btnUnpublish.Enabled = False
                 End If
             Else
-                btnUpdateSIS.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UpdateCampusRequestsPostPublish)
-                btnPublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UnPublishSISBookings)
-                btnUnpublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UnPublishSISBookings)
+                btnUpdateSIS.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusManuallyUpdateSIS])
+                btnPublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusPublish])
+                btnUnpublish.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusPublish])
                 btnAdmin.Enabled = True
             End If
         Catch ex As Exception
@@ -148,9 +148,9 @@ Public Class frmTermBrowse
         Else
             cboDomain.SelectedIndex = 0
         End If
-        ' Unless the user type is 1 or the user holds SelectOtherCampusDomain, the domain stays
+        ' Unless the user type is 1 or the user holds CampusAllowDomainSelection, the domain stays
         ' locked to the value chosen above.
-        If Variables.TELLERAUser.Type <> 1 AndAlso Not Variables.TELLERAUser.SecurityAccess(SecurityProcess.SelectOtherCampusDomain) Then
+        If Variables.TELLERAUser.Type <> 1 AndAlso Not Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection]) Then
             lblDomain.Enabled = False
             cboDomain.Enabled = False
         End If
@@ -161,8 +161,8 @@ Public Class frmTermBrowse
         btnNew.Visible = False
         btnDelete.Visible = False
         btnSync.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusSyncCourses])
-        btnCopyPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyActivitiesPreferences)
-        UnsyncToolStripMenuItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.UnPublishSISBookings)
+        btnCopyPreferences.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusCopyTermPreferences])
+        UnsyncToolStripMenuItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusPublish])
         ResetSharedSpaceSettingsToolStripMenuItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.ResetSharedSpaceSettings)
 
         ' The simulate link is visible from the start only in the OBBEVODomain case. Otherwise

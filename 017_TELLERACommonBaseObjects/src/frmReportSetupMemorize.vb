@@ -73,7 +73,7 @@ Public Class frmReportSetupMemorize
     Private Sub frmReportSetupMemorize_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Only users allowed to set the public bit may share a setup.
-            chkPublicRecord.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.SetPublicRecordBit)
+            chkPublicRecord.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[DefinePublicMemorizedReportSetups])
             txtDescription.Focus()
         Catch ex As Exception
             Functions.ErrorHandler(ex)

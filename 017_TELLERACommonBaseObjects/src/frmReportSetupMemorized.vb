@@ -397,7 +397,7 @@ Public Class frmReportSetupMemorized
                 End If
             End If
         Else
-            If Not TELLERAUser.SecurityAccess(Constants.SecurityProcess.SetPublicRecordBit) = True Then
+            If Not TELLERAUser.SecurityAccess(Constants.SecurityProcess.[DefinePublicMemorizedReportSetups]) = True Then
                 ' This appends with AND, so in per-user mode the view handed in through
                 ' MemorizedReports must already carry a row filter.
                 dvwMemorizedReports.RowFilter &= " AND PublicRecord = 0"

@@ -83,8 +83,8 @@ Public Class frmHolidayBrowse : Inherits TELLERA.Common.BaseObjects.BrowseForm
             ' Edit and Hours work on a single row, so they are disabled when several rows are
             ' selected. Delete still allows multi-select.
             btnEdit.Enabled = (dgvBrowse.SelectedRows.Count <= 1)
-            ' Hours also needs SpecialDateHourEdit access, the same check SetObjects applies.
-            btnBuildingHours.Enabled = (dgvBrowse.SelectedRows.Count <= 1) AndAlso Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.SpecialDateHourEdit)
+            ' Hours also needs DefineEditBuildingHours access, the same check SetObjects applies.
+            btnBuildingHours.Enabled = (dgvBrowse.SelectedRows.Count <= 1) AndAlso Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[DefineEditBuildingHours])
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -132,7 +132,7 @@ Public Class frmHolidayBrowse : Inherits TELLERA.Common.BaseObjects.BrowseForm
         ListType = "Special Dates"
 
         Me.dgvBrowse.DateFormat = Variables.TELLERAUser.FormatDateShortPlusDay
-        Me.btnBuildingHours.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.SpecialDateHourEdit)
+        Me.btnBuildingHours.Enabled = Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[DefineEditBuildingHours])
         Me.chkOld.Checked = Variables.TELLERAUser.HolidayBrowseOld
         ' Building selection changes refill the list only through this handler.
         AddHandler Me.cboBuilding.SelectedValueChanged, AddressOf cboBuilding_SelectedValueChanged

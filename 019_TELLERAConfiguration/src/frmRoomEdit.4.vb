@@ -591,9 +591,9 @@ Partial Public Class frmRoomEdit
             End If
 
             ' Runs after the AddRange above, so the web templates tab stays removed unless the web
-            ' user limit is above 0 and the user has the ConfigurationWebProcessingTemplates
+            ' user limit is above 0 and the user has the DefineEditWebTemplates
             ' permission.
-            If Variables.TELLERASettings.WebUserLimit <= 0 OrElse Not Variables.TELLERAUser.SecurityAccess(SecurityProcess.ConfigurationWebProcessingTemplates) Then
+            If Variables.TELLERASettings.WebUserLimit <= 0 OrElse Not Variables.TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebTemplates]) Then
 
                 If tabItem.TabPages.Contains(tabWebProcessTemplates) Then
                     tabItem.TabPages.Remove(tabWebProcessTemplates)

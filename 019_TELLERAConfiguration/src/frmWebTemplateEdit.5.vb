@@ -88,7 +88,7 @@ Partial Public Class frmWebTemplateEdit
             End If
             ' The LDAP Groups tab is added only when LDAP authentication is on and the user has
             ' the LDAP groups right.
-            If Not tabItem.TabPages.Contains(tabLDAPGroups) AndAlso (Common.Globals.Variables.TELLERASettings.LDAP_Authenticate AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.spLogin_LDAP_Groups)) Then
+            If Not tabItem.TabPages.Contains(tabLDAPGroups) AndAlso (Common.Globals.Variables.TELLERASettings.LDAP_Authenticate AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[ConfigureWebTemplateLDAPGroups])) Then
                 If tabItem.TabPages.Contains(tabEventTypes) Then
                     nIndex = tabItem.TabPages.IndexOf(tabEventTypes) + 1
                 ElseIf tabItem.TabPages.Contains(tabCategories) Then

@@ -515,7 +515,7 @@ Partial Public Class frmWebTemplateEdit
                 strWebTextRowFilter = dvwWebText.RowFilter
             End If
 
-            If Not Common.Globals.Variables.TELLERASettings.LicenseKeys.Contains(LicenseKey.LDAP) OrElse Not Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.LDAPGroups) Then
+            If Not Common.Globals.Variables.TELLERASettings.LicenseKeys.Contains(LicenseKey.LDAP) OrElse Not Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ConfigureWebTemplateLDAPGroups]) Then
 
                 tabItem.TabPages.Remove(tabLDAPGroups)
                 tabItem.SelectedTab = tabDescription

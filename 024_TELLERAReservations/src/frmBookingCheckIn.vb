@@ -357,7 +357,7 @@ Public Class frmBookingCheckIn
                     ' access, the booking is not invoiced, room and status access are non-zero,
                     ' and it is not cross-listed.
                     Dim securityAccess As Boolean = (Not Common.Globals.Functions.DateIsLocked(CDate(.Cells("Date").Value)) _
-                    AndAlso Global.TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.BCheckIn) _
+                    AndAlso Global.TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[CheckInBooking]) _
                     AndAlso .Cells("Invoiced").Value = Convert.ToInt32(False) _
                     AndAlso .Cells("RoomAccess").Value <> 0 _
                     AndAlso .Cells("StatusAccess").Value <> 0 _

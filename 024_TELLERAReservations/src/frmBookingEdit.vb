@@ -228,7 +228,7 @@ Public Class frmBookingEdit
             ' Skipped while FillForm is loading, so values it assigns are not treated as user
             ' edits that shift the reserved times.
             If Not blnInitialLoad Then
-                If TELLERAUser.SecurityAccess(SecurityProcess.AdjustBooking) Then
+                If TELLERAUser.SecurityAccess(SecurityProcess.[ModifyCriticalBookingInformation]) Then
                     ' Moves the reserved window by as many minutes as each event edge moved.
                     ' Example: reserved 9:00-12:00, event 9:30-11:30; moving the event start to
                     ' 10:00 moves the reserved start to 9:30.
@@ -361,8 +361,8 @@ Public Class frmBookingEdit
                 pnlBookingCritical.Enabled = False
                 pnlBookingNonCritical.Enabled = False
             Else
-                pnlBookingCritical.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.AdjustBooking)
-                pnlBookingNonCritical.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.AdjustBookingResources)
+                pnlBookingCritical.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[ModifyCriticalBookingInformation])
+                pnlBookingNonCritical.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[ModifyNonCriticalBookingInformation])
             End If
             chkUpdateReservationStatus.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.PostCancelBooking)
             intRoomID = CType(TELLERAObject, Booking).RoomID

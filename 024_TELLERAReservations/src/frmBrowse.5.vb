@@ -148,8 +148,8 @@ Partial Public Class frmBrowse
                     settings.DateColumns.Add(0)
                     settings.MoneyColumns.Add(4)
                     settings.ColumnsVisible = 7
-                    If TELLERA.Common.Globals.Variables.TELLERAUser.Type <> UserType.Manager AndAlso Not TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.ViewAllDepartments) Then
-                        ' Users who are not managers and lack ViewAllDepartments see only
+                    If TELLERA.Common.Globals.Variables.TELLERAUser.Type <> UserType.Manager AndAlso Not TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection]) Then
+                        ' Users who are not managers and lack AllowDepartmentSelection see only
                         ' transactions assigned to their own department.
                         objField = objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.BillingAssignedTo, False), False)
                         objField.AdvancedFilter = True
@@ -314,7 +314,7 @@ Partial Public Class frmBrowse
                     ' In the generic branch the department restriction applies only in search
                     ' mode.
                     If objFilter.BrowseMode = TELLERA.Common.Constants.BrowseMode.SearchMode Then
-                        If TELLERA.Common.Globals.Variables.TELLERAUser.Type <> UserType.Manager AndAlso Not TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.ViewAllDepartments) Then
+                        If TELLERA.Common.Globals.Variables.TELLERAUser.Type <> UserType.Manager AndAlso Not TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection]) Then
 
                             objField = objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.BillingAssignedTo, False), False)
                             objField.AdvancedFilter = True

@@ -286,7 +286,7 @@ Public Class frmBrowseFilterList
                     If objBrowseField.Field = BrowseFieldType.[Department] Then
 
                         ' Yes -- Security Access Override?
-                        If TELLERAUser.Type <> UserType.SystemSupport AndAlso Not TELLERAUser.SecurityAccess(SecurityProcess.SelectAnyDepartment) Then
+                        If TELLERAUser.Type <> UserType.SystemSupport AndAlso Not TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection]) Then
 
                             ' No -- Do they have a value for their department
                             If dvwAvailable.RowFilter = String.Empty Then

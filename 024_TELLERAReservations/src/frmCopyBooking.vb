@@ -255,8 +255,8 @@ Public Class frmCopyBooking
                 pnlBookingCritical.Enabled = False
                 pnlBookingNonCritical.Enabled = False
             Else
-                pnlBookingCritical.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.RES_Bookings_Edit_Critical)
-                pnlBookingNonCritical.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.RES_Bookings_Edit_Other)
+                pnlBookingCritical.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[ModifyCriticalBookingInformation])
+                pnlBookingNonCritical.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.[ModifyNonCriticalBookingInformation])
             End If
             chkUpdateReservationStatus.Enabled = TELLERAUser.SecurityAccess(Constants.SecurityProcess.RES_Waitlist_Status)
 

@@ -24,19 +24,19 @@ Partial Public Class frmDashboard
 
             ' Notifications need both existing rules and the RoomManager license.
             Dim blnNotificationsSecurity As Boolean = TELLERAUser.NotificationRulesExist AndAlso TELLERASettings.LicenseKeys.Contains(LicenseKey.RoomManager)
-            Dim blnRemindersSecurity As Boolean = TELLERAUser.SecurityAccess(SecurityProcess.EventReminderContacts) AndAlso
+            Dim blnRemindersSecurity As Boolean = TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders]) AndAlso
              TELLERAUser.DashboardShowReminders
             ' A WebUserLimit of zero hides web reservations whatever the user's own settings are.
-            Dim blnWebReservationsSecurity As Boolean = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.AllowEditWebReservations) AndAlso
+            Dim blnWebReservationsSecurity As Boolean = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso
              TELLERAUser.DashboardShowWebReservations
             ' Web requests show with the request forms license or with any web users, as long as
             ' the user may edit web reservations.
-            Dim blnWebRequestsSecurity As Boolean = (TELLERASettings.LicenseKeys.Contains(LicenseKey.WebRequestForms) OrElse TELLERASettings.WebUserLimit > 0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.AllowEditWebReservations) AndAlso
+            Dim blnWebRequestsSecurity As Boolean = (TELLERASettings.LicenseKeys.Contains(LicenseKey.WebRequestForms) OrElse TELLERASettings.WebUserLimit > 0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso
             TELLERAUser.DashboardShowWebRequests
             Dim blnWaitListSecurity As Boolean = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.AllowWaitListReservationEntry) AndAlso
             TELLERAUser.DashboardShowWaitList
             Dim blnReconfirmDateSecurity As Boolean = TELLERAUser.ReconfirmStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.AllowReconfirmReservations) AndAlso TELLERAUser.DashboardShowReconfirmDates
-            Dim blnBuildingHoursExceptionsSecurity As Boolean = TELLERAUser.SecurityAccess(SecurityProcess.ManageBuildingHourExceptions) AndAlso TELLERAUser.DashboardShowBuildingHoursExceptions
+            Dim blnBuildingHoursExceptionsSecurity As Boolean = TELLERAUser.SecurityAccess(SecurityProcess.[BuildingHoursExceptions]) AndAlso TELLERAUser.DashboardShowBuildingHoursExceptions
             Dim blnAnalyticsSecurity As Boolean = TELLERAUser.DashboardShowAnalytics
             Dim blnExecutiveSecurity As Boolean = TELLERAUser.DashboardShowExecutiveOverview
             ' Course updates depend only on the license and on access, not on a dashboard

@@ -159,16 +159,16 @@ Public Class frmDashboardOptions
             ' hidden, its loaded radio is still saved back unchanged.
             gbCourseUpdates.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.WebCourseBrowser) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.ETCourseCatalog)
             gbReminders.Visible = True
-            gbReminders.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.Diary)
+            gbReminders.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders])
             gbWebReservations.Visible = True
             ' A web user limit of zero disables Everyday User Reservations whatever the
             ' security rights.
-            gbWebReservations.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebUserReservations)
+            gbWebReservations.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations])
             ' Guest Requests needs either the WebEvents license or a web user limit above
             ' zero, plus web reservation security. The group's Visible is left as the designer
             ' set it.
             gbWebRequests.Enabled = (TELLERASettings.LicenseKeys.Contains(LicenseKey.WebEvents) OrElse TELLERASettings.WebUserLimit >
-                                     0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebUserReservations)
+                                     0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations])
             gbWaitList.Visible = True
             ' Enabled only if wait-list statuses exist and the user has wait-list security.
             gbWaitList.Enabled = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WaitListReport])
@@ -181,11 +181,11 @@ Public Class frmDashboardOptions
 
             '****** now set the checkboxes based on the security above
             chkShowWebRequests.Enabled = (TELLERASettings.LicenseKeys.Contains(LicenseKey.WebEvents) OrElse TELLERASettings.WebUserLimit >
-                                          0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebUserReservations)
+                                          0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations])
             chkShowReminders.Visible = True
-            chkShowReminders.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.Diary)
+            chkShowReminders.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders])
             chkShowWebReservations.Visible = True
-            chkShowWebReservations.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.WebUserReservations)
+            chkShowWebReservations.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations])
             chkShowWaitList.Visible = True
             chkShowWaitList.Enabled = TELLERAUser.WaitListStatusesExist AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[WaitListReport])
 
@@ -378,8 +378,8 @@ Public Class frmDashboardOptions
 
             If chkShowReminders.Checked Then
 
-                ' Reminders checks Diary security again rather than assuming it.
-                gbReminders.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.Diary)
+                ' Reminders checks AccessReminders security again rather than assuming it.
+                gbReminders.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders])
 
             Else
 

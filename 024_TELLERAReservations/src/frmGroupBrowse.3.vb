@@ -30,9 +30,9 @@ Partial Public Class frmGroupBrowse
 
             ' have to put this here because when modal is set during the InitializeForm function, the cursor is set back to default
             btnGroupSelect.Enabled = Modal
-            ' Tools is only offered when the form is not modal. The user also needs the GroupTools
+            ' Tools is only offered when the form is not modal. The user also needs the DefineEditGroups
             ' right, or the WebAccess right while the web user limit is above zero.
-            btnGroupTools.Enabled = (Not Modal AndAlso (TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools) OrElse ((TELLERA.Common.Globals.Variables.TELLERASettings.WebUserLimit > 0) AndAlso TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.WebAccess))))
+            btnGroupTools.Enabled = (Not Modal AndAlso (TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups]) OrElse ((TELLERA.Common.Globals.Variables.TELLERASettings.WebUserLimit > 0) AndAlso TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.WebAccess))))
             ' The handler is detached while the pages are removed, so
             ' tabGroups_SelectedIndexChanged does not run for each change of selected page during
             ' the clear.
@@ -54,13 +54,13 @@ Partial Public Class frmGroupBrowse
                 FillGroups(True)
             End If
 
-            btnGroupNew.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools)
-            btnGroupDelete.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools)
-            btnGroupItemNew.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools)
-            btnGroupItemEdit.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools)
-            btnGroupItemDelete.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools)
-            btnContactMore.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools)
-            btnGroupImport.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.GroupTools)
+            btnGroupNew.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups])
+            btnGroupDelete.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups])
+            btnGroupItemNew.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups])
+            btnGroupItemEdit.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups])
+            btnGroupItemDelete.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups])
+            btnContactMore.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups])
+            btnGroupImport.Enabled = TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.[DefineEditGroups])
 
 
             If TELLERA.Common.Globals.Variables.TELLERAUser.GroupBrowseSplitterHPosition > 0 Then

@@ -296,7 +296,7 @@ Partial Public Class frmGroupBrowse
             If blnHotelingWizard Then
                 btnGroupNew.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.GroupReservationCreate)
             Else
-                btnGroupNew.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate)
+                btnGroupNew.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups])
             End If
 
             btnViewAttachment.Visible = False
@@ -304,11 +304,11 @@ Partial Public Class frmGroupBrowse
 
             ' Web users need the ESMS_Web licence and a limit above zero. Web administrators
             ' see this menu even without create rights, but Assign To Web Users always needs
-            ' WebUserCreate.
+            ' DefineEditWebUsers.
             mnuWebUser.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.ESMS_Web) AndAlso TELLERASettings.WebUserLimit > 0 AndAlso _
-                (TELLERAUser.SecurityAccess(SecurityProcess.WebUserCreate) OrElse TELLERAUser.Type = UserType.WebAdministrator)
+                (TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers]) OrElse TELLERAUser.Type = UserType.WebAdministrator)
             mnuAssignToWebUsers.Visible = TELLERASettings.LicenseKeys.Contains(LicenseKey.ESMS_Web) AndAlso TELLERASettings.WebUserLimit > 0 AndAlso _
-                                          TELLERAUser.SecurityAccess(SecurityProcess.WebUserCreate)
+                                          TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers])
             ' This must come after mnuWebUser's visibility is set, because it copies that
             ' value.
             mnuContactWebUser.Visible = mnuWebUser.Visible
@@ -327,14 +327,14 @@ Partial Public Class frmGroupBrowse
             If gvData.SelectedRowsCount = 1 AndAlso gvData.IsGroupRow(gvData.GetSelectedRows()(0)) = False Then
                 ' a single group is selected
                 btnGroupOpen.Enabled = True
-                btnGroupDelete.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate)
+                btnGroupDelete.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups])
                 ' A new reservation needs a non-modal browser, a group that is not cancelled,
                 ' an active row and the reservation-create right.
                 mnuNewReservation.Enabled = (Me.Modal = False AndAlso CInt(dr("GroupStatusID")) <> GroupStatus.Cancelled AndAlso Not (dr("Active") = 0) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.GroupReservationCreate))
                 ' Select is only offered when the browser is modal. A cancelled group can be
                 ' selected only when AllowBadGroupSelection is set.
                 btnGroupSelect.Enabled = (Me.Modal AndAlso (CInt(dr("GroupStatusID")) <> GroupStatus.Cancelled OrElse AllowBadGroupSelection))
-                mnuWebUser.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.WebUserCreate) AndAlso Not (CInt(dr("GroupStatusID")) = GroupStatus.Cancelled)
+                mnuWebUser.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers]) AndAlso Not (CInt(dr("GroupStatusID")) = GroupStatus.Cancelled)
                 mnuAssignToWebUsers.Enabled = mnuWebUser.Enabled
                 ' This copies mnuNewContact's state as it stands at this point, so it follows
                 ' whatever that menu was last set to.
@@ -358,7 +358,7 @@ Partial Public Class frmGroupBrowse
                 btnGroupItemEdit.Text = "&Edit"
                 btnGroupItemDelete.Text = "&Delete"
             End If
-            btnGroupItemNew.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate)
+            btnGroupItemNew.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups])
 
             ' disable the contact more button by default
             btnContactMore.Visible = False
@@ -379,19 +379,19 @@ Partial Public Class frmGroupBrowse
                 ' New's slot.
                 btnContactMore.Top = btnGroupItemNew.Top
                 btnContactMore.Visible = Not blnHotelingWizard
-                btnContactMore.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate)
+                btnContactMore.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups])
             ElseIf tabGroups.SelectedTab Is tabContacts Then
                 btnGroupItemNew.Visible = Not blnHotelingWizard
                 btnGroupItemEdit.Visible = Not blnHotelingWizard
                 btnGroupItemDelete.Visible = Not blnHotelingWizard
                 ' On Contacts, both Edit and Delete need exactly one selected contact.
-                btnGroupItemEdit.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate))
-                btnGroupItemDelete.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate))
+                btnGroupItemEdit.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups]))
+                btnGroupItemDelete.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups]))
 
                 btnContactMore.Top = btnGroupItemDelete.Top + btnGroupItemDelete.Height + 1
                 btnContactMore.Visible = Not blnHotelingWizard
                 ' More is only enabled for an active contact.
-                btnContactMore.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate) AndAlso dgvGroupItems.RowSelected.Cells("Active").Value <> 0)
+                btnContactMore.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups]) AndAlso dgvGroupItems.RowSelected.Cells("Active").Value <> 0)
             ElseIf tabGroups.SelectedTab Is tabReservations Then
                 btnGroupItemNew.Visible = (Not Me.Modal AndAlso dr IsNot Nothing AndAlso Not gvData.IsGroupRow(gvData.GetSelectedRows()(0)) AndAlso Not blnHotelingWizard)
                 ' This relies on mnuNewReservation having been set earlier in this method, so
@@ -432,16 +432,16 @@ Partial Public Class frmGroupBrowse
                 btnGroupItemNew.Visible = Not blnHotelingWizard
                 btnGroupItemEdit.Visible = Not blnHotelingWizard
                 btnGroupItemDelete.Visible = Not blnHotelingWizard
-                btnGroupItemEdit.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate))
+                btnGroupItemEdit.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups]))
                 ' On these tabs Delete accepts several rows, but Edit needs exactly one.
-                btnGroupItemDelete.Enabled = (dgvGroupItems.SelectedRows.Count > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate))
+                btnGroupItemDelete.Enabled = (dgvGroupItems.SelectedRows.Count > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups]))
 
                 If tabGroups.SelectedTab Is tabAttachments Then
                     btnContactMore.Top = btnGroupItemDelete.Top + btnGroupItemDelete.Height + 1
                     btnViewAttachment.Visible = True
                     btnContactMore.Visible = Not blnHotelingWizard
                     btnContactMore.Visible = False
-                    btnContactMore.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.GroupBrowseCreate))
+                    btnContactMore.Enabled = (dgvGroupItems.SelectedRows.Count = 1 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditGroups]))
 
                     If blnHotelingWizard Then
                         btnViewAttachment.Top = btnGroupItemNew.Top

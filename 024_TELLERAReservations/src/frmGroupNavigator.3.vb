@@ -30,8 +30,8 @@ Partial Public Class frmGroupNavigator
             mnuCreateContactFromGroup.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.CreateContactFromAnotherGroup)
             ' Unlike the contact menu below, creating a web user from the group is also blocked
             ' when the group is canceled. Both menus require a web user limit above zero.
-            mnuCreateWebUserFromGroup.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateEverydayUserFromContact) AndAlso objGroup.GroupStatusID <> GroupStatusEnum.Canceled
-            mnuCreateWebUserFromContact.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateEverydayUserFromContact)
+            mnuCreateWebUserFromGroup.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers]) AndAlso objGroup.GroupStatusID <> GroupStatusEnum.Canceled
+            mnuCreateWebUserFromContact.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers])
 
             btnGroupEmail.Enabled = TELLERASettings.UseEmail AndAlso
                                     (TELLERAUser.UseOutlook OrElse TELLERAUser.UseLotusNotes OrElse
@@ -208,7 +208,7 @@ Partial Public Class frmGroupNavigator
             btnParentEdit.Visible = True
             btnTools.Visible = True
 
-            mnuCreateWebUserFromGroup.Visible = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateEverydayUserFromContact)
+            mnuCreateWebUserFromGroup.Visible = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers])
 
             If TypeOf treSelectedNode Is Controls.GroupNode Then
                 pnlGroup.Visible = True
@@ -221,7 +221,7 @@ Partial Public Class frmGroupNavigator
                 btnTools.Top = btnParentDelete.Top
                 btnParentDelete.Top = btnParentEdit.Top
                 btnParentEdit.Top = btnParentNew.Top
-                btnTools.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateEverydayUserFromContact)
+                btnTools.Enabled = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers])
                 ' Group details are rebuilt only when flagged. FillForm sets the flag before the
                 ' first selection.
                 If blnGroupUpdated Then UpdateGroupInformation(treSelectedNode)
@@ -232,9 +232,9 @@ Partial Public Class frmGroupNavigator
                     chkShowInactive.Visible = True
                     pnlParentFilter.Visible = True
                     pnlContactControls.Visible = True
-                    mnuCreateWebUserFromContact.Visible = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateEverydayUserFromContact)
+                    mnuCreateWebUserFromContact.Visible = TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers])
                     mnuCreateContactFromGroup.Visible = TELLERAUser.SecurityAccess(SecurityProcess.CreateContactFromAnotherGroup)
-                    btnTools.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.CreateContactFromAnotherGroup) OrElse (TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateEverydayUserFromContact))
+                    btnTools.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.CreateContactFromAnotherGroup) OrElse (TELLERASettings.WebUserLimit > 0 AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[DefineEditWebUsers]))
                 ElseIf TypeOf treSelectedNode Is Controls.GroupAttachmentNode Then
                     pnlAttachmentControls.Visible = True
                     btnTools.Visible = False
@@ -265,7 +265,7 @@ Partial Public Class frmGroupNavigator
                     ' A new booking needs all four conditions: the form is not modal, the group is
                     ' not canceled, the group is active, and the user has booking permission.
                     btnParentNew.Enabled = Not Me.Modal AndAlso objGroup.GroupStatusID <> GroupStatusEnum.Canceled AndAlso objGroup.Active AndAlso TELLERAUser.SecurityAccess(SecurityProcess.CreateBookingForEverydayUsers)
-                    btnOpenReservation.Enabled = Not Me.Modal AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[OpenReservationWizard])
+                    btnOpenReservation.Enabled = Not Me.Modal AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[OpenNavigator])
                     btnParentEdit.Enabled = False
                     btnParentDelete.Enabled = False
                     btnParentEdit.Visible = False

@@ -223,7 +223,7 @@ Public Class frmManageServices
             Me.cboCategory.SelectedValue = Variables.TELLERAUser.ManageServicesCategoryID
             Me.splResults.Panel2Collapsed = True
             ' OpenServiceOrder checks Enabled, so double-click also respects this permission.
-            Me.btnOpen.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.View_Service_Management_Details)
+            Me.btnOpen.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ManageServices])
             Me.tmrLoad.Enabled = True
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
@@ -718,7 +718,7 @@ Public Class frmManageServices
                                ByRef strCategory As String, ByVal blnCheckReviewable As Boolean,
                                ByVal blnCheckCategoryState As Boolean)
         'security check
-        If Variables.TELLERAUser.SecurityAccess(SecurityProcess.Update_Service_Management) = False Then
+        If Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ManageServices]) = False Then
             ' Returns at the first failure. Callers treat an empty strError as success.
             strError = "One or more Service Orders are locked or you do not have access."
             Exit Sub

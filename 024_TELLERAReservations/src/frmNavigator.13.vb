@@ -196,7 +196,7 @@ Partial Public Class frmNavigator
             ' Unlike the other calendar items, this one ignores AllowAddToPersonalCalendar.
             mnuReservationSendInvitation.Visible = (Variables.TELLERASettings.OutlookVersion <> 0)
             mnuEditCounts.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBookingCount) AndAlso _
-                Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBookingDetail)
+                Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails])
             mnuEditCharges.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditSODCharge)
             ' Payment and invoice items need their own right plus one of: supervisor,
             ' AdministerUsers, or a valid department.
@@ -262,15 +262,15 @@ Partial Public Class frmNavigator
             mnuChangeRoomWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBooking)
             ' With CascadeBookingLock on, the booking detail wizards also require EditBooking
             ' rights.
-            mnuAddBookingDetailsWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBookingDetail) AndAlso _
+            mnuAddBookingDetailsWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso _
                 (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBooking))
-            mnuAddItemWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBookingDetail) AndAlso _
+            mnuAddItemWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso _
                 (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBooking))
-            mnuDeleteBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBookingDetail) AndAlso _
+            mnuDeleteBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso _
                 (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBooking))
-            mnuDeleteItemWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBookingDetail) AndAlso _
+            mnuDeleteItemWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso _
                 (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBooking))
-            mnuCopyBookingDetailsWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBookingDetail) AndAlso _
+            mnuCopyBookingDetailsWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso _
                 (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditBooking))
             mnuCopyBookingsWizard.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyReservation)
             ' Creating a drawing needs a default drawing application to be set.

@@ -455,7 +455,7 @@ Partial Public Class frmNavigator
 
 		' Every common item requires ReservationAdd.
 		For Each mnuMenuItem In ctxCommonNew.MenuItems
-			If mnuMenuItem Is mnuNewReminder AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationAdd) = True AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.RemindersAdd) = True Then
+			If mnuMenuItem Is mnuNewReminder AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationAdd) = True AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[AccessReminders]) = True Then
 				mnuReservationNew.MenuItems.Add(mnuMenuItem.CloneMenu)
 			ElseIf Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationAdd) = True Then
 				mnuReservationNew.MenuItems.Add(mnuMenuItem.CloneMenu)
@@ -478,10 +478,10 @@ Partial Public Class frmNavigator
 
 		mnuReservationConfirmation.Enabled = (Common.Globals.Variables.TELLERAUser.Type = Common.Constants.UserType.SystemAdmin OrElse Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationReportsProduce) OrElse Common.Globals.Variables.TELLERAUser.DepartmentIsValid)
 		' The transaction report needs the same report access as confirmation plus
-		' StatementPrintPaymentTransactionRpt.
-		mnuTransactionReport.Enabled = (Common.Globals.Variables.TELLERAUser.Type = Common.Constants.UserType.SystemAdmin OrElse Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationReportsProduce) OrElse Common.Globals.Variables.TELLERAUser.DepartmentIsValid) AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.StatementPrintPaymentTransactionRpt)
+		' TransactionReport.
+		mnuTransactionReport.Enabled = (Common.Globals.Variables.TELLERAUser.Type = Common.Constants.UserType.SystemAdmin OrElse Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationReportsProduce) OrElse Common.Globals.Variables.TELLERAUser.DepartmentIsValid) AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[TransactionReport])
 		mnuSetupWorksheet.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.SetupWorksheet)
-		mnuServiceOrders.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ServicesAndVendorsPrintServiceOrders)
+		mnuServiceOrders.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[ServiceOrderForms])
 		mnuBanquetEventOrder.Enabled = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[Confirmations])
 
 		' The booking and service order print items mirror the reservation-level rights set just

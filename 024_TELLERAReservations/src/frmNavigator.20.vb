@@ -124,7 +124,7 @@ Partial Public Class frmNavigator
                 End If
 
                 ' Pricing is enabled only inside this branch and is off otherwise.
-                btnUpdatePricing.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.UpdatePricing)
+                btnUpdatePricing.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetailItemPricing])
 
             Else
 

@@ -129,9 +129,9 @@ Partial Public Class frmNavigator
 				' Attachments have no deleted-row check, unlike comments and reminders.
 				btnAttachmentEdit.Enabled = mSetNew AndAlso dgvAttachments.SelectedRows.Count <= 1 AndAlso dgvAttachments.Rows.Count > 0
 
-				' Deleting attachments needs the extra EditAttachmentDelete right on top of
+				' Deleting attachments needs the extra DeleteAttachments right on top of
 				' mSetNew.
-				btnAttachmentDelete.Enabled = mSetNew AndAlso dgvAttachments.Rows.Count > 0 AndAlso Variables.TELLERAUser.SecurityAccess(SecurityProcess.EditAttachmentDelete)
+				btnAttachmentDelete.Enabled = mSetNew AndAlso dgvAttachments.Rows.Count > 0 AndAlso Variables.TELLERAUser.SecurityAccess(SecurityProcess.[DeleteAttachments])
 
 				' Viewing ignores mSetNew, so read-only users can still open attachments.
 				btnAttachmentView.Enabled = dgvAttachments.SelectedRows.Count <= 1 AndAlso dgvAttachments.Rows.Count > 0

@@ -75,9 +75,9 @@ Partial Class frmNavigatorTools
                         blnNoBookingDetails = True
                     Case Tool.None, Tool.CopyBookingDetails
                         ' The same rule applies to every booking detail and item tool: the user
-                        ' needs CopyBookingDetails access and, when CascadeBookingLock is on,
+                        ' needs ModifyBookingDetails access and, when CascadeBookingLock is on,
                         ' NavigatorFullAccess as well.
-                        rdoCopyBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyBookingDetails) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
+                        rdoCopyBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
                         lblCopyBookingDetails.Enabled = rdoCopyBookingDetails.Enabled
                     Case Tool.AddBookingDetails
                 End Select
@@ -88,13 +88,13 @@ Partial Class frmNavigatorTools
                 rdoDeleteItem.Enabled = False
                 lblDeleteItem.Enabled = False
             Else
-                rdoAddItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyBookingDetails) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
+                rdoAddItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
                 lblAddItem.Enabled = rdoAddItem.Enabled
-                rdoDeleteBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyBookingDetails) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
+                rdoDeleteBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
                 lblDeleteBookingDetails.Enabled = rdoDeleteBookingDetails.Enabled
-                rdoDeleteItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyBookingDetails) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
+                rdoDeleteItem.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
                 lblDeleteItem.Enabled = rdoDeleteItem.Enabled
-                rdoCopyBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyBookingDetails) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
+                rdoCopyBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
                 lblCopyBookingDetails.Enabled = rdoCopyBookingDetails.Enabled
             End If
 
@@ -114,7 +114,7 @@ Partial Class frmNavigatorTools
             lblChangeBookingMiscellaneous.Enabled = rdoChangeBookingMiscelleous.Enabled
             rdoMoveBookings.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess) AndAlso Not blnPAMID AndAlso Not blnVCKeepTogether
             lblMoveBookings.Enabled = rdoMoveBookings.Enabled
-            rdoAddBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.CopyBookingDetails) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
+            rdoAddBookingDetails.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetails]) AndAlso (Not Variables.TELLERASettings.CascadeBookingLock OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.NavigatorFullAccess))
             lblAddBookingDetails.Enabled = rdoAddBookingDetails.Enabled
 
             ' This runs after the permission-based enabling above, so it overrides it. Moved

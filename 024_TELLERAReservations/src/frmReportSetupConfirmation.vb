@@ -459,7 +459,7 @@ Public Class frmReportSetupConfirmation
 
             ' Only administrators, or users allowed to change filter drop-down lists, may choose
             ' another department.
-            cboDepartment.Enabled = ((Variables.TELLERAUser.Type = UserType.Administrator) OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.CanChangeFilterDropDownLists))
+            cboDepartment.Enabled = ((Variables.TELLERAUser.Type = UserType.Administrator) OrElse Variables.TELLERAUser.SecurityAccess(SecurityProcess.[AllowDepartmentSelection]))
             lblDepartment.Enabled = cboDepartment.Enabled
 
             ' Applies when the combo is locked and the user's department is not in the list

@@ -104,8 +104,8 @@ Public Class frmReservationOpen
                 cboDomain.SelectedValue = Variables.TELLERAUser.DefaultDomainID
             Else
                 cboDomain.SelectedValue = Variables.TELLERAUser.DomainID
-                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservation_OpenCampusSwitch)
-                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.Reservation_OpenCampusSwitch)
+                lblDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
+                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
             End If
             ' If the chosen domain is not in the list, the first domain is used.
             If cboDomain.CheckValueSelected = -9999 Then
@@ -134,7 +134,7 @@ Public Class frmReservationOpen
             SetType()
             ' Browse uses MdiParent and closes this form, so it is disabled when modal and also
             ' needs Open access.
-            btnBrowse.Enabled = (Not Me.Modal) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[OpenReservationWizard])
+            btnBrowse.Enabled = (Not Me.Modal) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[BrowseReservations])
             If CInt(cboType.SelectedValue) = Constants.NavigatorOpenType.Course Then Me.ActiveControl = txtCRN Else Me.ActiveControl = txtID
         Catch ex As Exception
             ErrorHandler(ex)

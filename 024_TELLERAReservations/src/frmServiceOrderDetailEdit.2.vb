@@ -206,8 +206,8 @@ Partial Public Class frmServiceOrderDetailEdit
             End Select
 
             ' Resource prices are editable only when the line is not internal, the resource is
-            ' not -3, and the user has EditSellingPrices; visibility above is unaffected.
-            Dim blnEnable As Boolean = (Not chkInternalResource.Checked AndAlso Not (cboResource.SelectedValue = -3) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.EditSellingPrices))
+            ' not -3, and the user has ModifyBookingDetailItemPricing; visibility above is unaffected.
+            Dim blnEnable As Boolean = (Not chkInternalResource.Checked AndAlso Not (cboResource.SelectedValue = -3) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetailItemPricing]))
 
             lblPricingMethod.Enabled = blnEnable
             cboPricingMethodResource.Enabled = blnEnable
@@ -265,8 +265,8 @@ Partial Public Class frmServiceOrderDetailEdit
 
             End Select
 
-            ' Room prices depend only on the EditSellingPrices permission.
-            Dim blnEnable As Boolean = TELLERAUser.SecurityAccess(SecurityProcess.EditSellingPrices)
+            ' Room prices depend only on the ModifyBookingDetailItemPricing permission.
+            Dim blnEnable As Boolean = TELLERAUser.SecurityAccess(SecurityProcess.[ModifyBookingDetailItemPricing])
 
             lblPricingMethodRoom.Enabled = blnEnable
             cboPricingMethodRoom.Enabled = blnEnable

@@ -348,7 +348,7 @@ Public Class frmRecoveryBrowse
             For Each process In System.Enum.GetValues(GetType(Common.Constants.SecurityProcess))
                 ' Undefined is never sent in @ProcessList. Every other SecurityProcess value is,
                 ' so adding an enum member changes what is reset.
-                If process <> Common.Constants.SecurityProcess.[UndefinedSetups] Then
+                If process <> Common.Constants.SecurityProcess.[NoneFullAccess] Then
                     dr = dt.NewRow
                     dr("ID") = CInt(process)
                     dt.Rows.Add(dr)

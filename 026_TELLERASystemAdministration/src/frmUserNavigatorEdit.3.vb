@@ -141,12 +141,12 @@ Partial Public Class frmUserNavigatorEdit
 
             If Variables.TELLERAUser.Type <> UserType.Administrator Then
                 ' A new record (ID 0) created by a non-administrator starts in the editor's own
-                ' domain; changing it needs DomainEdit.
+                ' domain; changing it needs CampusAllowDomainSelection.
                 If DirectCast(TELLERAObject, User).ID = 0 Then
                     cboDomain.SelectedValue = Variables.TELLERAUser.DomainID
                 End If
-                lblAcademicDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.DomainEdit)
-                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.DomainEdit)
+                lblAcademicDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection])
+                cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection])
             End If
 
             If Not Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.CLAM) Then

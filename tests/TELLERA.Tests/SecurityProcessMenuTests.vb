@@ -101,4 +101,58 @@ Public Class SecurityProcessMenuTests
         Assert.True(unresolved.Count = 0, "Unresolved: " & String.Join(", ", unresolved))
     End Sub
 
+    ''' <summary>
+    ''' The rights the database holds are the first commit's processes (0 and below). Each menu entry's
+    ''' right is one of them with its User Security description, or one of the few the program adds for
+    ''' which no process exists.
+    ''' </summary>
+    <Fact>
+    Public Sub EveryMenuRightIsADescribedProcess()
+        Dim keys As LicenseEnums.LicenseKey() = CType([Enum].GetValues(GetType(LicenseEnums.LicenseKey)), LicenseEnums.LicenseKey())
+        Dim gintAll As New List(Of Constants.SecurityProcess)(CType([Enum].GetValues(GetType(Constants.SecurityProcess)), Constants.SecurityProcess()))
+        Dim dvw As DataView = Menu(Constants.UserType.Administrator, gintAll, keys)
+        Dim added As New List(Of Constants.SecurityProcess) From {
+            Constants.SecurityProcess.DashboardReservations, Constants.SecurityProcess.DashboardUnconfirmedBookings,
+            Constants.SecurityProcess.DashboardExceptions, Constants.SecurityProcess.WaitListStatusBrowse,
+            Constants.SecurityProcess.ReconfirmStatusBrowse, Constants.SecurityProcess.DashboardServices,
+            Constants.SecurityProcess.CheckInBooking, Constants.SecurityProcess.DefineEditRoomTypes}
+        Dim wrong As New List(Of String)
+        For Each drv As DataRowView In dvw
+            If IsDBNull(drv("ID")) Then Continue For
+            Dim intProcess As Constants.SecurityProcess = CType(CInt(drv("ID")), Constants.SecurityProcess)
+            ' The first commit gives the Final Exam Course List report's process no description.
+            If intProcess = Constants.SecurityProcess.NoneFullAccess OrElse intProcess = Constants.SecurityProcess.CampusFinalExamCourseListReport OrElse added.Contains(intProcess) Then Continue For
+            If CInt(intProcess) > 0 OrElse Functions.GetSecurityProcess(intProcess) = String.Empty Then wrong.Add(drv("Description") & " (" & CInt(intProcess) & ")")
+        Next
+        Assert.True(wrong.Count = 0, "Not a described process: " & String.Join(", ", wrong.Distinct()))
+    End Sub
+
+    ''' <summary>
+    ''' A standard user who holds every first-commit process gets every toolbar button that a right
+    ''' enables (SetToolbarButtons reads the rights from gintProcesses, filled at log-in).
+    ''' </summary>
+    <Fact>
+    Public Sub ToolbarButtonsFollowTheFirstCommitRights()
+        Dim keys As LicenseEnums.LicenseKey() = CType([Enum].GetValues(GetType(LicenseEnums.LicenseKey)), LicenseEnums.LicenseKey())
+        Dim gintHeld As New List(Of Constants.SecurityProcess)(CType([Enum].GetValues(GetType(Constants.SecurityProcess)), Constants.SecurityProcess()).Where(Function(p) CInt(p) < 0))
+        Variables.TELLERAException = New Exception("TELLERA Error")
+        Menu(Constants.UserType.Standard, New List(Of Constants.SecurityProcess), keys)
+        Variables.TELLERASettings.WebUserLimit = 10
+        Using watcher As New MessageWatcher()
+            Using frm As New TELLERA.frmBase
+                GetType(TELLERA.frmBase).GetField("gintProcesses", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, gintHeld)
+                GetType(TELLERA.frmBase).GetMethod("SetToolbarButtons", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
+                Dim disabled As New List(Of String)
+                For Each strButton As String In New String() {"tbnBook32", "tbnWizard32", "tbnGroups32", "tbnOpenReservation32", "tbnBrowser32", "tbnCalendar32", "tbnAcademicBook32", "tbnAcademicBrowser32", "tbnManageTerms32", "tbnHotelingWizard32", "tbnServiceManagement32"}
+                    Dim tbn As ToolStripItem = CType(GetType(TELLERA.frmBase).GetProperty(strButton, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm, Nothing), ToolStripItem)
+                    If Not tbn.Enabled Then disabled.Add(strButton)
+                Next
+                Dim tbnWeb As ToolStripItem = CType(GetType(TELLERA.frmBase).GetProperty("tbnWebReservations32", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm, Nothing), ToolStripItem)
+                If Not tbnWeb.Available Then disabled.Add("tbnWebReservations32 (hidden)")
+                Assert.True(disabled.Count = 0, "Disabled: " & String.Join(", ", disabled) & " " & String.Join("; ", watcher.Messages))
+            End Using
+        End Using
+    End Sub
+
+
 End Class
