@@ -36,4 +36,68 @@ Public Class UserSecurityTests
         Assert.DoesNotContain(CInt(TELLERA.Common.Constants.SecurityProcess.TELLERADiagnosticCenter), lstWith)
     End Sub
 
+    ''' <summary>
+    ''' Each process that User Security offers is listed under its own description: the menu's Visitors,
+    ''' Resource Calendar and Language Translations rights by theirs.
+    ''' </summary>
+    <Fact>
+    Public Sub OfferedProcesses_AreListedUnderTheirOwnDescriptions()
+        Dim rows As List(Of DataRowView)
+        Using frm As New frmUserSecurity()
+            Dim dvw As DataView = CType(GetType(frmUserSecurity).GetMethod("SecurityProcesses", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing), DataView)
+            rows = dvw.Cast(Of DataRowView).ToList()
+        End Using
+        Dim Description = Function(intProcess As TELLERA.Common.Constants.SecurityProcess) CStr(rows.Single(Function(r) CInt(r("ID")) = CInt(intProcess))("Description"))
+        Assert.Equal("Visitors", Description(TELLERA.Common.Constants.SecurityProcess.Visitors))
+        Assert.Equal("Resource Calendar Inquiry", Description(TELLERA.Common.Constants.SecurityProcess.ResourceCalendarInquiry))
+        Assert.Equal("Define & Edit Language Translations", Description(TELLERA.Common.Constants.SecurityProcess.DefineEditWebTranslations))
+    End Sub
+
+    ''' <summary>
+    ''' Reset Administrator Security (Recovery) sends every process but "no process" (0), so the
+    ''' Undefined Setups report's right (-3) is reset with the rest; the service's answer is posted here.
+    ''' </summary>
+    <Fact>
+    Public Sub ResetAdministrators_SendsEveryProcessButNone()
+        Dim tcp As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        tcp.Start()
+        Dim intPort As Integer = CType(tcp.LocalEndpoint, System.Net.IPEndPoint).Port
+        tcp.Stop()
+        Dim requests As New List(Of String)
+        Dim listener As New System.Net.HttpListener()
+        listener.Prefixes.Add("http://localhost:" & intPort & "/")
+        listener.Start()
+        Dim worker As New System.Threading.Thread(
+            Sub()
+                Try
+                    Do
+                        Dim ctx As System.Net.HttpListenerContext = listener.GetContext()
+                        Using rdr As New System.IO.StreamReader(ctx.Request.InputStream)
+                            SyncLock requests
+                                requests.Add(rdr.ReadToEnd())
+                            End SyncLock
+                        End Using
+                        ctx.Response.StatusCode = 503
+                        ctx.Response.Close()
+                    Loop
+                Catch ex As Exception
+                End Try
+            End Sub) With {.IsBackground = True}
+        worker.Start()
+        TELLERA.Common.DataAccessComponent.AppFacadeUrl = "http://localhost:" & intPort
+        Try
+            Using watcher As New MessageWatcher()
+                Using frm As New frmRecoveryBrowse()
+                    GetType(frmRecoveryBrowse).GetMethod("ResetAdministrators", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
+                End Using
+            End Using
+            Dim strRequest As String = Assert.Single(requests.Where(Function(r) r.Contains("tellera_SYS_ResetAdministrators")))
+            Assert.Contains("ID=\""-3\""", strRequest)
+            Assert.DoesNotContain("ID=\""0\""", strRequest)
+        Finally
+            TELLERA.Common.DataAccessComponent.AppFacadeUrl = String.Empty
+            listener.Close()
+        End Try
+    End Sub
+
 End Class
