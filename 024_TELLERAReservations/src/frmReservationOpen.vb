@@ -133,7 +133,7 @@ Public Class frmReservationOpen
             End If
             SetType()
             ' Browse uses MdiParent and closes this form, so it is disabled when modal and also
-            ' needs Open access.
+            ' needs BrowseReservations access.
             btnBrowse.Enabled = (Not Me.Modal) AndAlso Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[BrowseReservations])
             If CInt(cboType.SelectedValue) = Constants.NavigatorOpenType.Course Then Me.ActiveControl = txtCRN Else Me.ActiveControl = txtID
         Catch ex As Exception
