@@ -691,9 +691,8 @@ Public Class Registration
 
     Private Function VerifyTimeZoneCount() As Boolean
         ' VerifyBuildingCount records each building's time zone in sBuildingLimit. The distinct
-        ' zones recorded over every database are held against the licence, as it does, and the
-        ' limit is not enforced when OBBEVODomain is set.
-        If TimeZoneLimit = 9999 OrElse TELLERA.Common.DataAccessComponent.OBBEVODomain Then Return True
+        ' zones recorded over every database are held against the licence, as it does.
+        If TimeZoneLimit = 9999 Then Return True
 
         Dim objDB As New DataAccessComponent
         Dim dtrTimeZones As DataTableReader

@@ -5271,7 +5271,6 @@ Public Class Constants
         [ResourceCalendar] = 33
         [DisplayGridAvailability] = 35
         [CalendarFormat] = 37
-        [CTMeetingUtilization] = 38
         [CTFinalExamSettings] = 47
         [ResourceScheduleByDate] = 77
     End Enum

@@ -668,7 +668,7 @@ Public Class Functions
             Case Constants.ReportType.BookingReport : Return "Booking Report"
             Case Constants.ReportType.BuildingHoursExceptions : Return TELLERASettings.BuildingTitleSingular & " Hours Exceptions"
             Case Constants.ReportType.BuildingHoursReport : Return TELLERASettings.BuildingTitleSingular & " Hours Report"
-            Case Constants.ReportType.CTMeetingUtilization : Return "Academic Class Meeting Utilization"
+            Case Constants.ReportType.CampusAcademicTimeBlockUtilization : Return "Academic Class Meeting Utilization"
             Case Constants.ReportType.[CampusFinalExamSchedule] : Return "Final Exam Schedule"
             Case Constants.ReportType.[CampusCourseChanges] : Return "Course Changes"
             Case Constants.ReportType.[CampusCourseList] : Return "Course List"

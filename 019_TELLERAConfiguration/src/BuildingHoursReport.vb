@@ -20,7 +20,7 @@ Public Class BuildingHoursReport
     Public Sub New()
         Try
 
-            MyBase.ReportType = Common.Constants.ReportType.[BuildingHoursExceptions]
+            MyBase.ReportType = Common.Constants.ReportType.[BuildingHoursReport]
             MyBase.Title = Variables.TELLERASettings.BuildingTitleSingular & " Hours"
             MyBase.UseBuildings = True
             ' GetData is called last, so the report type, title and building flag are already

@@ -1112,7 +1112,7 @@ Public Class WebTemplate
           Select Case .Type
             Case Registry.RegistryType.Text
               .Text = drvView("ActualValue") 'Value
-            Case Registry.RegistryType.Number, Registry.RegistryType.YesNo, Registry.RegistryType.Number, Registry.RegistryType.Number, Registry.RegistryType.Number, Registry.RegistryType.Number
+            Case Registry.RegistryType.ComboBox, Registry.RegistryType.YesNo, Registry.RegistryType.Number, Registry.RegistryType.Number, Registry.RegistryType.ComboBox, Registry.RegistryType.ComboBoxFromString
               .Number = drvView("ActualValue")
             Case Registry.RegistryType.DoubleValue
               .DoubleValue = drvView("ActualValue")

@@ -700,7 +700,7 @@ Partial Class frmAutomatedReportEdit
         '
         Me.timExecutionTime.BackColor = System.Drawing.SystemColors.Control
         Me.timExecutionTime.DefaultTime = New Date(CType(0, Long))
-        Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
+        Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timExecutionTime.Location = New System.Drawing.Point(117, 212)
         Me.timExecutionTime.LockTimeSelection = False
         Me.timExecutionTime.Name = "timExecutionTime"

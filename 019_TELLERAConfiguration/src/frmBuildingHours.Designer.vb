@@ -158,7 +158,7 @@ Partial Class frmBuildingHours
     '
     Me.timOpen.BackColor = System.Drawing.SystemColors.Control
     Me.timOpen.DefaultTime = New Date(0)
-    Me.timOpen.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
+    Me.timOpen.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
     Me.timOpen.Location = New System.Drawing.Point(272, 8)
     Me.timOpen.LockTimeSelection = False
     Me.timOpen.Name = "timOpen"
@@ -190,7 +190,7 @@ Partial Class frmBuildingHours
     '
     Me.timClose.BackColor = System.Drawing.SystemColors.Control
     Me.timClose.DefaultTime = New Date(0)
-    Me.timClose.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.EndTime
+    Me.timClose.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
     Me.timClose.Location = New System.Drawing.Point(272, 32)
     Me.timClose.LockTimeSelection = False
     Me.timClose.Name = "timClose"

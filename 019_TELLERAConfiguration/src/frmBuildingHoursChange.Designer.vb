@@ -120,7 +120,7 @@ Partial Class frmBuildingHoursChange
         '
         Me.timClose.BackColor = System.Drawing.SystemColors.Control
         Me.timClose.DefaultTime = New Date(CType(0, Long))
-        Me.timClose.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.EndTime
+        Me.timClose.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timClose.Location = New System.Drawing.Point(92, 24)
         Me.timClose.LockTimeSelection = False
         Me.timClose.Name = "timClose"
@@ -143,7 +143,7 @@ Partial Class frmBuildingHoursChange
         '
         Me.timOpen.BackColor = System.Drawing.SystemColors.Control
         Me.timOpen.DefaultTime = New Date(CType(0, Long))
-        Me.timOpen.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
+        Me.timOpen.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timOpen.Location = New System.Drawing.Point(92, 0)
         Me.timOpen.LockTimeSelection = False
         Me.timOpen.Name = "timOpen"

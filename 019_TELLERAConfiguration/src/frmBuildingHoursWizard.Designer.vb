@@ -443,7 +443,7 @@ Partial Class frmBuildingHoursWizard
         '
         Me.timOpen.BackColor = System.Drawing.SystemColors.Control
         Me.timOpen.DefaultTime = New Date(CType(0, Long))
-        Me.timOpen.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.StartTime
+        Me.timOpen.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timOpen.Location = New System.Drawing.Point(92, 0)
         Me.timOpen.LockTimeSelection = False
         Me.timOpen.Name = "timOpen"
@@ -468,7 +468,7 @@ Partial Class frmBuildingHoursWizard
         '
         Me.timClose.BackColor = System.Drawing.SystemColors.Control
         Me.timClose.DefaultTime = New Date(CType(0, Long))
-        Me.timClose.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.EndTime
+        Me.timClose.DefaultType = Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timClose.Location = New System.Drawing.Point(92, 24)
         Me.timClose.LockTimeSelection = False
         Me.timClose.Name = "timClose"

@@ -714,7 +714,7 @@ Partial Class frmCategoryEdit
         '
         Me.timCutOffTime.BackColor = System.Drawing.SystemColors.Control
         Me.timCutOffTime.DefaultTime = New Date(CType(0, Long))
-        Me.timCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
+        Me.timCutOffTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
         Me.timCutOffTime.Location = New System.Drawing.Point(76, 1)
         Me.timCutOffTime.LockTimeSelection = False
         Me.timCutOffTime.Name = "timCutOffTime"

@@ -652,7 +652,7 @@ Partial Class frmGroupNotificationRuleEdit
     '
     Me.timExecutionTime.BackColor = System.Drawing.SystemColors.Control
     Me.timExecutionTime.DefaultTime = New Date(CType(0, Long))
-    Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.StartTime
+    Me.timExecutionTime.DefaultType = TELLERA.Common.Controls.TimeDropDown.DefaultTimeType.None
     Me.timExecutionTime.Location = New System.Drawing.Point(144, 268)
     Me.timExecutionTime.LockTimeSelection = False
     Me.timExecutionTime.Name = "timExecutionTime"

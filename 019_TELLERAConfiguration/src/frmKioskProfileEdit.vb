@@ -507,11 +507,11 @@ Public Class frmKioskProfileEdit
                         objRegistry.Text = dgrRow.Cells("ActualValue").Value
 
                     Case TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBox,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBox,
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBox,
                          TELLERA.Common.BaseObjects.Registry.RegistryType.YesNo,
-                         TELLERA.Common.BaseObjects.Registry.RegistryType.Number
+                         TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBoxFromString
                         objRegistry.Number = dgrRow.Cells("ActualValue").Value
 
                     Case TELLERA.Common.BaseObjects.Registry.RegistryType.[Date]
@@ -548,11 +548,11 @@ Public Class frmKioskProfileEdit
                             .Item("ActualValue") = objRegistry.Text
 
                         Case TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBox,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBox,
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBox,
                              TELLERA.Common.BaseObjects.Registry.RegistryType.YesNo,
-                             TELLERA.Common.BaseObjects.Registry.RegistryType.Number
+                             TELLERA.Common.BaseObjects.Registry.RegistryType.ComboBoxFromString
                             .Item("ActualValue") = objRegistry.Number
 
                         Case TELLERA.Common.BaseObjects.Registry.RegistryType.DoubleValue
