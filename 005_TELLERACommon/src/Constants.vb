@@ -5264,14 +5264,10 @@ Public Class Constants
         CampusInstructorSummary = -318
         CampusCourseConflictsReport = -319
         ' Names the other parts use for these values.
-        [Calendar] = 9
-        [Invoicing] = 11
-        [ClassroomUtilizationBySeatCapacity] = 19
         [Schedules] = 32
         [ResourceCalendar] = 33
         [DisplayGridAvailability] = 35
         [CalendarFormat] = 37
-        [CTFinalExamSettings] = 47
         [ResourceScheduleByDate] = 77
     End Enum
 

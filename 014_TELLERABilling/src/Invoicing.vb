@@ -119,7 +119,7 @@ Public Class Invoicing
                 Me.ReportType = Common.Constants.ReportType.[BillingWorksheet]
                 Me.Title = "Billing Worksheet"
             Else
-                Me.ReportType = Common.Constants.ReportType.Invoicing
+                Me.ReportType = Common.Constants.ReportType.Invoice
                 Me.Title = "Invoicing"
             End If
 

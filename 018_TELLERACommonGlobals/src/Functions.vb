@@ -677,7 +677,7 @@ Public Class Functions
             Case Constants.ReportType.[CampusTimeBlockRoomUsage] : Return "Time Block " & TELLERASettings.RoomTitleSingular & " Availability/Usage"
             Case Constants.ReportType.[CampusTrendReport] : Return "Trend Report"
             Case Constants.ReportType.[CampusInstructorSummary] : Return "Instructor Summary"
-            Case Constants.ReportType.CTFinalExamSettings : Return "Final Exam Settings"
+            Case Constants.ReportType.CampusFinalExamCourseList : Return "Final Exam Settings"
             Case Constants.ReportType.[CampusClassroomUtilization] : Return "Classroom Utilization"
             Case Constants.ReportType.[CampusClassroomUtilizationByHour] : Return "Hourly Classroom Utilization"
             Case Constants.ReportType.[CampusUnmetPreferences] : Return "Unmet Preferences"
@@ -705,7 +705,7 @@ Public Class Functions
             Case Constants.ReportType.[InactiveWebTemplates] : Return "Inactive Everyday User Process Templates"
             Case Constants.ReportType.[InvalidBillingReferences] : Return "Invalid " & TELLERASettings.BillingReferenceTitlePlural
             Case Constants.ReportType.InvalidServiceOrders : Return "Invalid Service Orders"
-            Case Constants.ReportType.Invoicing : Return "Invoicing"
+            Case Constants.ReportType.Invoice : Return "Invoicing"
             Case Constants.ReportType.Labels : Return "Labels"
             Case Constants.ReportType.NoShowReport : Return "No Show Report"
             Case Constants.ReportType.[ReminderReport] : Return "Reminders"

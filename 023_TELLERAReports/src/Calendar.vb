@@ -32,7 +32,7 @@ Public Class Calendar
         Try
             Me.ReportSetupID = reportSetupID
             Me.TempConnection = connection
-            Me.ReportType = ReportType.Calendar
+            Me.ReportType = ReportType.EventCalendar
             Me.Title = "Event Calendar"
             Me.UseBuildings = True
             Me.UseStatuses = True

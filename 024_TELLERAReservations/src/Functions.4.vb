@@ -483,7 +483,7 @@ Partial Public Class Functions
         Select Case rptType
             Case ReportType.Schedules
                 TELLERAReport = New EventSchedule(memorizedReportID, cnn)
-            Case ReportType.Calendar
+            Case ReportType.EventCalendar
                 TELLERAReport = New TELLERA.Reports.Calendar(memorizedReportID, cnn)
             Case ReportType.[Labels]
                 TELLERAReport = New RoomCards(memorizedReportID, cnn)

@@ -101,4 +101,16 @@ Public Class SecurityProcessMenuTests
         Assert.True(unresolved.Count = 0, "Unresolved: " & String.Join(", ", unresolved))
     End Sub
 
+    ''' <summary>With every licence key, each entry that runs a report (no form) is captioned with its report's name (GetReportType).</summary>
+    <Fact>
+    Public Sub EveryReportEntryHasACaption()
+        Dim keys As LicenseEnums.LicenseKey() = CType([Enum].GetValues(GetType(LicenseEnums.LicenseKey)), LicenseEnums.LicenseKey())
+        Dim dvw As DataView = Menu(Constants.UserType.Administrator, New List(Of Constants.SecurityProcess), keys)
+        Dim blank As New List(Of String)
+        For Each drv As DataRowView In dvw
+            If IsDBNull(drv("Form")) AndAlso Not IsDBNull(drv("Report")) AndAlso (IsDBNull(drv("Description")) OrElse CStr(drv("Description")) = String.Empty) Then blank.Add(CStr(drv("Report")))
+        Next
+        Assert.True(blank.Count = 0, "Without a caption: " & String.Join(", ", blank))
+    End Sub
+
 End Class
