@@ -225,4 +225,26 @@ Public Class LicenseTests
         Assert.True(CBool(mth.Invoke(objRegistration, Nothing)))
     End Sub
 
+    ''' <summary>
+    ''' With OBBEVODomain set, more time zones in use than the licence allows still refuse the
+    ''' registration: the counts come from the data layer (here through the App Facade URL).
+    ''' </summary>
+    <Fact>
+    Public Sub VerifyTimeZoneCount_WithOBBEVODomainAndTooManyTimeZones_DoesNotPass()
+        Dim objRegistration As New Registration With {.TimeZoneLimit = 2}
+        Dim mth As MethodInfo = GetType(Registration).GetMethod("VerifyTimeZoneCount", BindingFlags.Instance Or BindingFlags.NonPublic)
+        DataAccessComponent.OBBEVODomain = True
+        Try
+            Using New AppFacadeHost(Function(strRequest) If(strRequest.Contains("TimeZoneCount"), AppFacadeHost.Table({"TimeZoneCount:System.Int32"}, "{""TimeZoneCount"":3}"), Nothing))
+                Using watcher As New MessageWatcher("frmItemLimitExceeded")
+                    Assert.False(CBool(mth.Invoke(objRegistration, Nothing)))
+
+                    Assert.Contains("frmItemLimitExceeded", watcher.FormsSeen)
+                End Using
+            End Using
+        Finally
+            DataAccessComponent.OBBEVODomain = False
+        End Try
+    End Sub
+
 End Class
