@@ -23,13 +23,6 @@ Namespace DevExpress.Utils
         Far = 3
     End Enum
 
-    Public Enum VertAlignment
-        [Default] = 0
-        Top = 1
-        Center = 2
-        Bottom = 3
-    End Enum
-
     ''' <summary>A point with single precision coordinates (report units).</summary>
     <Serializable()>
     Public Structure PointFloat
@@ -58,14 +51,6 @@ Namespace DevExpress.Utils
                 _y = value
             End Set
         End Property
-
-        Public Function ToPointF() As PointF
-            Return New PointF(_x, _y)
-        End Function
-
-        Public Overrides Function ToString() As String
-            Return String.Format("{0}, {1}", _x, _y)
-        End Function
     End Structure
 
     ''' <summary>How a value is formatted for display.</summary>
@@ -84,23 +69,12 @@ Namespace DevExpress.Utils
 
     Public Class TextOptions
         Public Property HAlignment As HorzAlignment = HorzAlignment.Default
-        Public Property VAlignment As VertAlignment = VertAlignment.Default
-        Public Property WordWrap As WordWrap = WordWrap.Default
     End Class
-
-    Public Enum WordWrap
-        [Default] = 0
-        Wrap = 1
-        NoWrap = 2
-    End Enum
 
     Public Class AppearanceOptions
         Public Property UseFont As Boolean
         Public Property UseForeColor As Boolean
         Public Property UseBackColor As Boolean
-        Public Property UseTextOptions As Boolean
-        Public Property UseBorderColor As Boolean
-        Public Property UseImage As Boolean
     End Class
 
     ''' <summary>Colours, font and text options of a painted element.</summary>
@@ -142,7 +116,6 @@ Namespace DevExpress.Utils
         End Property
 
         Public Property BackColor2 As Color = Color.Empty
-        Public Property BorderColor As Color = Color.Empty
 
         Public ReadOnly Property Options As AppearanceOptions
             Get
@@ -164,7 +137,6 @@ Namespace DevExpress.Utils
             Select Case _textOptions.HAlignment
                 Case HorzAlignment.Near : style.Alignment = DataGridViewContentAlignment.MiddleLeft
                 Case HorzAlignment.Center : style.Alignment = DataGridViewContentAlignment.MiddleCenter
-                Case HorzAlignment.Far : style.Alignment = DataGridViewContentAlignment.MiddleRight
             End Select
         End Sub
     End Class
@@ -175,20 +147,7 @@ Namespace DevExpress.Utils
 
         Private ReadOnly _images As New List(Of Image)
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal container As IContainer)
-            If container IsNot Nothing Then container.Add(Me)
-        End Sub
-
         Public Property ImageSize As Size = New Size(16, 16)
-
-        Public ReadOnly Property Images As List(Of Image)
-            Get
-                Return _images
-            End Get
-        End Property
 
         Public ReadOnly Property Count As Integer
             Get
@@ -205,39 +164,15 @@ Namespace DevExpress.Utils
         Public Sub AddImage(ByVal image As Image)
             _images.Add(image)
         End Sub
-
-        Public Sub AddImage(ByVal image As Image, ByVal name As String)
-            _images.Add(image)
-        End Sub
-
-        Public Sub Clear()
-            _images.Clear()
-        End Sub
     End Class
 
 End Namespace
 
 Namespace DevExpress.LookAndFeel
 
-    Public Enum LookAndFeelStyle
-        Flat = 0
-        UltraFlat = 1
-        Style3D = 2
-        Office2003 = 3
-        Skin = 4
-    End Enum
-
     ''' <summary>Look and feel settings of a control; kept and handed back.</summary>
     Public Class UserLookAndFeel
         Public Property UseDefaultLookAndFeel As Boolean = True
-        Public Property UseWindowsXPTheme As Boolean
-        Public Property Style As LookAndFeelStyle = LookAndFeelStyle.Skin
-        Public Property SkinName As String = String.Empty
-
-        Public Sub SetSkinStyle(ByVal skinName As String)
-            Me.SkinName = skinName
-            Style = LookAndFeelStyle.Skin
-        End Sub
     End Class
 
 End Namespace

@@ -7,40 +7,19 @@ Namespace DevExpress.XtraEditors.Controls
 
     ''' <summary>One entry of an image combo box: the text shown for a value, and an image index.</summary>
     Public Class ImageComboBoxItem
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal description As String, ByVal value As Object, ByVal imageIndex As Integer)
             Me.Description = description
             Me.Value = value
             Me.ImageIndex = imageIndex
         End Sub
 
-        Public Sub New(ByVal description As String, ByVal value As Object)
-            Me.New(description, value, -1)
-        End Sub
-
-        Public Sub New(ByVal value As Object)
-            Me.New(Convert.ToString(value), value, -1)
-        End Sub
-
         Public Property Description As String = String.Empty
         Public Property Value As Object
         Public Property ImageIndex As Integer = -1
-
-        Public Overrides Function ToString() As String
-            Return Description
-        End Function
     End Class
 
     Public Class ImageComboBoxItemCollection
         Inherits System.Collections.ObjectModel.Collection(Of ImageComboBoxItem)
-
-        Public Sub AddRange(ByVal items As ImageComboBoxItem())
-            For Each i As ImageComboBoxItem In items
-                Add(i)
-            Next
-        End Sub
 
         Public Function GetItem(ByVal value As Object) As ImageComboBoxItem
             For Each i As ImageComboBoxItem In Me
@@ -59,16 +38,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItem
         Inherits Component
 
-        Public Property Name As String = String.Empty
-        Public Property [ReadOnly] As Boolean
-        Public Property AutoHeight As Boolean = True
-
-        Public Overridable ReadOnly Property EditorTypeName As String
-            Get
-                Return "BaseEdit"
-            End Get
-        End Property
-
         Public Overridable Function GetDisplayText(ByVal value As Object) As String
             If value Is Nothing OrElse IsDBNull(value) Then Return String.Empty
             Return value.ToString()
@@ -81,12 +50,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Private ReadOnly _items As New DevExpress.XtraEditors.Controls.ImageComboBoxItemCollection
 
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "ImageComboBoxEdit"
-            End Get
-        End Property
-
         Public ReadOnly Property Items As DevExpress.XtraEditors.Controls.ImageComboBoxItemCollection
             Get
                 Return _items
@@ -94,7 +57,6 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
 
         Public Property SmallImages As Object
-        Public Property LargeImages As Object
         Public Property GlyphAlignment As HorzAlignment = HorzAlignment.Default
 
         ''' <summary>The image at an index of SmallImages (an ImageCollection or ImageList).</summary>
@@ -114,37 +76,8 @@ Namespace DevExpress.XtraEditors.Repository
         End Function
     End Class
 
-    Public Class RepositoryItemTextEdit
-        Inherits RepositoryItem
-
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "TextEdit"
-            End Get
-        End Property
-    End Class
-
     Public Class RepositoryItemMemoEdit
         Inherits RepositoryItem
-
-        Public Property WordWrap As Boolean = True
-        Public Property ScrollBars As ScrollBars = ScrollBars.None
-
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "MemoEdit"
-            End Get
-        End Property
-    End Class
-
-    Public Class RepositoryItemCheckEdit
-        Inherits RepositoryItem
-
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "CheckEdit"
-            End Get
-        End Property
     End Class
 
     Public Class RepositoryItemCollection
@@ -155,19 +88,12 @@ Namespace DevExpress.XtraEditors.Repository
             Dim item As RepositoryItem
             Select Case editorName
                 Case "ImageComboBoxEdit" : item = New RepositoryItemImageComboBox
-                Case "CheckEdit" : item = New RepositoryItemCheckEdit
                 Case "MemoEdit" : item = New RepositoryItemMemoEdit
-                Case Else : item = New RepositoryItemTextEdit
+                Case Else : item = New RepositoryItem
             End Select
             Add(item)
             Return item
         End Function
-
-        Public Sub AddRange(ByVal items As RepositoryItem())
-            For Each i As RepositoryItem In items
-                Add(i)
-            Next
-        End Sub
     End Class
 
 End Namespace

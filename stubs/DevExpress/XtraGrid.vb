@@ -16,8 +16,6 @@ Namespace DevExpress.XtraGrid
         Implements ISupportInitialize
 
         Public Const InvalidRowHandle As Integer = Integer.MinValue
-        Public Const NewItemRowHandle As Integer = Integer.MinValue + 1
-        Public Const AutoFilterRowHandle As Integer = Integer.MinValue + 2
 
         Friend ReadOnly InnerGrid As DataGridView
         Friend ReadOnly FooterPanel As Panel
@@ -73,8 +71,6 @@ Namespace DevExpress.XtraGrid
                 If _mainView IsNot Nothing Then _mainView.OnDataSourceChanged()
             End Set
         End Property
-
-        Public Property DataMember As String = String.Empty
 
         Public Property MainView As BaseView
             Get
@@ -133,7 +129,6 @@ Namespace DevExpress.XtraGrid
     ''' <summary>The navigator bar under a grid; only its layout settings are kept.</summary>
     Public Class ControlNavigator
         Public Property Margin As Padding
-        Public Property Visible As Boolean
     End Class
 
     Public Class ViewRepositoryCollection
@@ -149,11 +144,6 @@ Namespace DevExpress.XtraGrid
     Public Enum ColumnGroupInterval
         [Default] = 0
         Value = 1
-        [Date] = 2
-        DateMonth = 3
-        DateYear = 4
-        Alphabetical = 5
-        DisplayText = 6
     End Enum
 
     Public Enum ColumnFilterMode
@@ -162,15 +152,6 @@ Namespace DevExpress.XtraGrid
     End Enum
 
     Public Enum FormatConditionEnum
-        None = 0
-        Equal = 1
-        NotEqual = 2
-        Between = 3
-        NotBetween = 4
-        Less = 5
-        Greater = 6
-        GreaterOrEqual = 7
-        LessOrEqual = 8
         Expression = 9
     End Enum
 
@@ -178,24 +159,8 @@ Namespace DevExpress.XtraGrid
     Public Class StyleFormatCondition
         Private ReadOnly _appearance As New AppearanceObject
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal condition As FormatConditionEnum, ByVal column As GridColumn, ByVal tag As Object, ByVal value1 As Object)
-            Me.Condition = condition
-            Me.Column = column
-            Me.Tag = tag
-            Me.Value1 = value1
-        End Sub
-
         Public Property Condition As FormatConditionEnum
-        Public Property Column As GridColumn
-        Public Property Tag As Object
-        Public Property Value1 As Object
-        Public Property Value2 As Object
         Public Property Expression As String = String.Empty
-        Public Property ApplyToRow As Boolean
-        Public Property Enabled As Boolean = True
 
         Public ReadOnly Property Appearance As AppearanceObject
             Get
@@ -205,44 +170,14 @@ Namespace DevExpress.XtraGrid
 
         ''' <summary>Tells whether the row behind the given item meets this condition.</summary>
         Friend Function Matches(ByVal view As ColumnView, ByVal rowHandle As Integer) As Boolean
-            If Not Enabled Then Return False
-            Select Case Condition
-                Case FormatConditionEnum.Expression
-                    Dim row As DataRow = view.GetDataRow(rowHandle)
-                    If row Is Nothing OrElse String.IsNullOrEmpty(Expression) Then Return False
-                    Dim dv As New DataView(row.Table, Expression, String.Empty, DataViewRowState.CurrentRows)
-                    For Each drv As DataRowView In dv
-                        If drv.Row Is row Then Return True
-                    Next
-                    Return False
-                Case FormatConditionEnum.None
-                    Return False
-                Case Else
-                    If Column Is Nothing Then Return False
-                    Dim v As Object = view.GetRowCellValue(rowHandle, Column)
-                    Dim c As Integer = Compare(v, Value1)
-                    Select Case Condition
-                        Case FormatConditionEnum.Equal : Return c = 0
-                        Case FormatConditionEnum.NotEqual : Return c <> 0
-                        Case FormatConditionEnum.Less : Return c < 0
-                        Case FormatConditionEnum.Greater : Return c > 0
-                        Case FormatConditionEnum.GreaterOrEqual : Return c >= 0
-                        Case FormatConditionEnum.LessOrEqual : Return c <= 0
-                        Case FormatConditionEnum.Between : Return c >= 0 AndAlso Compare(v, Value2) <= 0
-                        Case FormatConditionEnum.NotBetween : Return c < 0 OrElse Compare(v, Value2) > 0
-                    End Select
-            End Select
+            If Condition <> FormatConditionEnum.Expression Then Return False
+            Dim row As DataRow = view.GetDataRow(rowHandle)
+            If row Is Nothing OrElse String.IsNullOrEmpty(Expression) Then Return False
+            Dim dv As New DataView(row.Table, Expression, String.Empty, DataViewRowState.CurrentRows)
+            For Each drv As DataRowView In dv
+                If drv.Row Is row Then Return True
+            Next
             Return False
-        End Function
-
-        Private Shared Function Compare(ByVal a As Object, ByVal b As Object) As Integer
-            If a Is Nothing OrElse IsDBNull(a) Then Return If(b Is Nothing OrElse IsDBNull(b), 0, -1)
-            If b Is Nothing OrElse IsDBNull(b) Then Return 1
-            Try
-                Return System.Collections.Comparer.Default.Compare(a, Convert.ChangeType(b, a.GetType()))
-            Catch
-                Return String.Compare(a.ToString(), b.ToString(), StringComparison.CurrentCulture)
-            End Try
         End Function
     End Class
 
@@ -250,12 +185,6 @@ Namespace DevExpress.XtraGrid
         Inherits System.Collections.ObjectModel.Collection(Of StyleFormatCondition)
 
         Friend Owner As ColumnView
-
-        Public Sub AddRange(ByVal conditions As StyleFormatCondition())
-            For Each c As StyleFormatCondition In conditions
-                Add(c)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As StyleFormatCondition)
             MyBase.InsertItem(index, item)
@@ -293,8 +222,6 @@ Namespace DevExpress.XtraGrid.Columns
                 Return Owner.View
             End Get
         End Property
-
-        Public Property Name As String = String.Empty
 
         Public Property FieldName As String
             Get
@@ -360,7 +287,6 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property MinWidth As Integer = 20
         Public Property MaxWidth As Integer
         Public Property SortOrder As ColumnSortOrder = ColumnSortOrder.None
-        Public Property SortIndex As Integer = -1
         Public Property ShowButtonMode As ShowButtonModeEnum = ShowButtonModeEnum.Default
 
         Private _columnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
@@ -456,35 +382,19 @@ Namespace DevExpress.XtraGrid.Columns
         Private Sub Changed()
             If View IsNot Nothing Then View.OnColumnsChanged()
         End Sub
-
-        Public Overrides Function ToString() As String
-            Return Caption
-        End Function
     End Class
 
     Public Enum FilterPopupMode
         [Default] = 0
         List = 1
-        CheckedList = 2
-        DateSmart = 3
     End Enum
 
     Public Class OptionsColumnFilter
         Public Property FilterPopupMode As FilterPopupMode = FilterPopupMode.Default
-        Public Property AllowFilter As Boolean = True
-        Public Property AllowAutoFilter As Boolean = True
     End Class
 
     Public Class OptionsColumn
-        Public Property AllowEdit As Boolean = True
-        Public Property [ReadOnly] As Boolean
-        Public Property AllowGroup As DefaultBoolean = DefaultBoolean.Default
         Public Property AllowSort As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowMove As Boolean = True
-        Public Property AllowSize As Boolean = True
-        Public Property AllowFocus As Boolean = True
-        Public Property ShowInCustomizationForm As Boolean = True
-        Public Property FixedWidth As Boolean
     End Class
 
     ''' <summary>The footer summary of a column.</summary>
@@ -507,7 +417,6 @@ Namespace DevExpress.XtraGrid.Columns
         End Property
 
         Public Property DisplayFormat As String = String.Empty
-        Public Property FieldName As String = String.Empty
 
         Public Sub SetSummary(ByVal summaryType As SummaryItemType, ByVal displayFormat As String)
             Me.DisplayFormat = displayFormat
@@ -518,7 +427,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property SummaryValue As Object
             Get
                 If _column.View Is Nothing Then Return Nothing
-                Return _column.View.CalcSummary(If(String.IsNullOrEmpty(FieldName), _column.FieldName, FieldName), _summaryType)
+                Return _column.View.CalcSummary(_summaryType)
             End Get
         End Property
 
@@ -561,12 +470,6 @@ Namespace DevExpress.XtraGrid.Columns
             MyBase.Insert(index, c)
             Return c
         End Function
-
-        Public Sub AddRange(ByVal columns As GridColumn())
-            For Each c As GridColumn In columns
-                Add(c)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As GridColumn)
             item.Owner = Me

@@ -11,21 +11,16 @@ Namespace DevExpress.XtraGrid.Views.Base
 
     Public Enum ShowButtonModeEnum
         [Default] = 0
-        ShowAlways = 1
-        ShowForFocusedRow = 2
-        ShowForFocusedCell = 3
         ShowOnlyInEditor = 4
     End Enum
 
     Public Class FocusedRowChangedEventArgs
         Inherits EventArgs
 
-        Public Sub New(ByVal prevFocusedRowHandle As Integer, ByVal focusedRowHandle As Integer)
-            Me.PrevFocusedRowHandle = prevFocusedRowHandle
+        Public Sub New(ByVal focusedRowHandle As Integer)
             Me.FocusedRowHandle = focusedRowHandle
         End Sub
 
-        Public ReadOnly Property PrevFocusedRowHandle As Integer
         Public ReadOnly Property FocusedRowHandle As Integer
     End Class
 
@@ -45,11 +40,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property Value As Object
         Public Property DisplayText As String
         Public ReadOnly Property ListSourceRowIndex As Integer
-        Public ReadOnly Property IsForGroupRow As Boolean
-            Get
-                Return False
-            End Get
-        End Property
     End Class
 
     Public Delegate Sub CustomColumnDisplayTextEventHandler(ByVal sender As Object, ByVal e As CustomColumnDisplayTextEventArgs)
@@ -63,12 +53,10 @@ Namespace DevExpress.XtraGrid.Views.Base
         Protected UpdateLevel As Integer
 
         Public Property Name As String = String.Empty
-        Public Property Tag As Object
 
         Public Event DoubleClick As EventHandler
         Public Event KeyDown As KeyEventHandler
         Public Event KeyUp As KeyEventHandler
-        Public Event MouseUp As MouseEventHandler
         Public Event MouseMove As MouseEventHandler
 
         Public Property GridControl As GridControl
@@ -97,7 +85,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler grid.InnerGrid.DoubleClick, AddressOf Grid_DoubleClick
             AddHandler grid.InnerGrid.KeyDown, AddressOf Grid_KeyDown
             AddHandler grid.InnerGrid.KeyUp, AddressOf Grid_KeyUp
-            AddHandler grid.InnerGrid.MouseUp, AddressOf Grid_MouseUp
             AddHandler grid.InnerGrid.MouseMove, AddressOf Grid_MouseMove
         End Sub
 
@@ -105,7 +92,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             RemoveHandler grid.InnerGrid.DoubleClick, AddressOf Grid_DoubleClick
             RemoveHandler grid.InnerGrid.KeyDown, AddressOf Grid_KeyDown
             RemoveHandler grid.InnerGrid.KeyUp, AddressOf Grid_KeyUp
-            RemoveHandler grid.InnerGrid.MouseUp, AddressOf Grid_MouseUp
             RemoveHandler grid.InnerGrid.MouseMove, AddressOf Grid_MouseMove
         End Sub
 
@@ -119,10 +105,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub Grid_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
             RaiseEvent KeyUp(Me, e)
-        End Sub
-
-        Private Sub Grid_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
-            RaiseEvent MouseUp(Me, e)
         End Sub
 
         Private Sub Grid_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
@@ -181,7 +163,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _list As IList
         Private _boundList As IBindingList
         Private _focusedRowHandle As Integer = GridControl.InvalidRowHandle
-        Private _focusedColumn As GridColumn
         Protected Syncing As Boolean
         Private _pushing As Boolean
 
@@ -219,7 +200,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property SortedColumns As GridColumnSortInfoCollection
             Get
                 Dim l As List(Of GridColumn) = (From c As GridColumn In _columns Where c.GroupIndex >= 0 Order By c.GroupIndex).ToList()
-                l.AddRange(From c As GridColumn In _columns Where c.GroupIndex < 0 AndAlso c.SortOrder <> ColumnSortOrder.None Order By c.SortIndex)
+                l.AddRange(From c As GridColumn In _columns Where c.GroupIndex < 0 AndAlso c.SortOrder <> ColumnSortOrder.None)
                 Return New GridColumnSortInfoCollection(l)
             End Get
         End Property
@@ -276,7 +257,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim i As Integer = 0
                 For Each pd As PropertyDescriptor In props
                     If GetType(IList).IsAssignableFrom(pd.PropertyType) Then Continue For
-                    Dim c As New GridColumn With {.FieldName = pd.Name, .Name = "col" & pd.Name}
+                    Dim c As New GridColumn With {.FieldName = pd.Name}
                     c.Caption = pd.DisplayName
                     _columns.Add(c)
                     c.VisibleIndex = i
@@ -289,7 +270,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Function ItemProperties() As PropertyDescriptorCollection
             If DataSource Is Nothing Then Return Nothing
-            Return DataSourceReader.GetItemProperties(DataSourceReader.GetList(DataSource, GridControl.DataMember))
+            Return DataSourceReader.GetItemProperties(DataSourceReader.GetList(DataSource, Nothing))
         End Function
 
         Protected Friend Overrides Sub OnDataSourceChanged()
@@ -297,7 +278,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             _boundList = Nothing
             _list = Nothing
             If DataSource IsNot Nothing Then
-                Dim l As Object = DataSourceReader.GetList(DataSource, GridControl.DataMember)
+                Dim l As Object = DataSourceReader.GetList(DataSource, Nothing)
                 _list = TryCast(l, IList)
                 _boundList = TryCast(l, IBindingList)
                 If _boundList IsNot Nothing Then AddHandler _boundList.ListChanged, AddressOf List_ListChanged
@@ -338,7 +319,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If newFocus < 0 Then newFocus = If(_rows.Count > 0, 0, GridControl.InvalidRowHandle)
             Dim rowChanged As Boolean = GetRow(newFocus) IsNot prevItem
             SetFocusedRow(newFocus, True, rowChanged)
-            If rowChanged Then RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(CollectionChangeAction.Refresh, newFocus))
+            If rowChanged Then RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs)
         End Sub
 
         Private Class RowComparer
@@ -456,11 +437,10 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim visible As GridColumnReadOnlyCollection = VisibleColumns
                 For Each c As GridColumn In visible
                     Dim dc As New DataGridViewTextBoxColumn With {
-                        .Name = If(String.IsNullOrEmpty(c.Name), c.FieldName, c.Name),
+                        .Name = c.FieldName,
                         .HeaderText = c.Caption,
                         .Tag = c,
-                        .SortMode = DataGridViewColumnSortMode.Programmatic,
-                        .ReadOnly = Not c.OptionsColumn.AllowEdit OrElse c.OptionsColumn.ReadOnly}
+                        .SortMode = DataGridViewColumnSortMode.Programmatic}
                     dc.MinimumWidth = Math.Max(2, Math.Min(c.MinWidth, c.Width))
                     dc.Width = Math.Max(c.Width, 2)
                     dgv.Columns.Add(dc)
@@ -515,15 +495,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             If Syncing Then Return
             Dim dgv As DataGridView = GridControl.InnerGrid
             If dgv.CurrentCell IsNot Nothing Then
-                Dim dc As DataGridViewColumn = dgv.Columns(dgv.CurrentCell.ColumnIndex)
-                _focusedColumn = TryCast(dc.Tag, GridColumn)
                 SetFocusedRow(dgv.CurrentCell.RowIndex, False, False)
             End If
         End Sub
 
         Private Sub Grid_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
             If Syncing Then Return
-            RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(CollectionChangeAction.Refresh, _focusedRowHandle))
+            RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs)
         End Sub
 
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
@@ -534,7 +512,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             e.FormattingApplied = True
             Dim appearance As New AppearanceObject
             For Each fc As StyleFormatCondition In _formatConditions
-                If (fc.Column Is Nothing OrElse fc.Column Is c OrElse fc.ApplyToRow) AndAlso fc.Matches(Me, e.RowIndex) Then
+                If fc.Matches(Me, e.RowIndex) Then
                     If fc.Appearance.Options.UseFont Then appearance.Font = fc.Appearance.Font
                     If fc.Appearance.Options.UseForeColor Then appearance.ForeColor = fc.Appearance.ForeColor
                     If fc.Appearance.Options.UseBackColor Then appearance.BackColor = fc.Appearance.BackColor
@@ -578,7 +556,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If other.GroupIndex < 0 Then other.SortOrder = ColumnSortOrder.None
             Next
             c.SortOrder = order
-            c.SortIndex = 0
             RefreshData()
         End Sub
 
@@ -637,7 +614,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     End Try
                 End If
             End If
-            If prev <> rowHandle OrElse rowChanged Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, rowHandle))
+            If prev <> rowHandle OrElse rowChanged Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(rowHandle))
         End Sub
 
         Public Property FocusedRowHandle As Integer
@@ -647,15 +624,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Set(ByVal value As Integer)
                 If value <> GridControl.InvalidRowHandle AndAlso Not IsValidRowHandle(value) Then Return
                 SetFocusedRow(value, True, False)
-            End Set
-        End Property
-
-        Public Property FocusedColumn As GridColumn
-            Get
-                Return _focusedColumn
-            End Get
-            Set(ByVal value As GridColumn)
-                _focusedColumn = value
             End Set
         End Property
 
@@ -756,27 +724,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         ''' <summary>A summary of one field over the rows of the view.</summary>
-        Friend Function CalcSummary(ByVal fieldName As String, ByVal summaryType As SummaryItemType) As Object
-            Select Case summaryType
-                Case SummaryItemType.None, SummaryItemType.Custom
-                    Return Nothing
-                Case SummaryItemType.Count
-                    Return _rows.Count
-            End Select
-            Dim values As New List(Of Decimal)
-            For Each item As Object In _rows
-                Dim v As Object = ValueOf(item, fieldName)
-                If v Is Nothing OrElse IsDBNull(v) Then Continue For
-                Dim d As Decimal
-                If Decimal.TryParse(Convert.ToString(v, Globalization.CultureInfo.InvariantCulture), Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, d) Then values.Add(d)
-            Next
-            If values.Count = 0 Then Return If(summaryType = SummaryItemType.Sum, CObj(0D), Nothing)
-            Select Case summaryType
-                Case SummaryItemType.Sum : Return values.Sum()
-                Case SummaryItemType.Min : Return values.Min()
-                Case SummaryItemType.Max : Return values.Max()
-                Case SummaryItemType.Average : Return values.Average()
-            End Select
+        Friend Function CalcSummary(ByVal summaryType As SummaryItemType) As Object
+            If summaryType = SummaryItemType.Count Then Return _rows.Count
             Return Nothing
         End Function
 
@@ -850,70 +799,41 @@ End Namespace
 Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Enum DrawFocusRectStyle
-        None = 0
         CellFocus = 1
         RowFocus = 2
-        RowFullFocus = 3
     End Enum
 
     Public Enum GroupFooterShowMode
-        Hidden = 0
         VisibleIfExpanded = 1
         VisibleAlways = 2
-    End Enum
-
-    Public Enum NewItemRowPosition
-        None = 0
-        Top = 1
-        Bottom = 2
     End Enum
 
     Public Class RowCellStyleEventArgs
         Inherits EventArgs
 
-        Public Sub New(ByVal rowHandle As Integer, ByVal column As GridColumn, ByVal appearance As AppearanceObject, ByVal cellValue As Object)
+        Public Sub New(ByVal rowHandle As Integer, ByVal column As GridColumn, ByVal appearance As AppearanceObject)
             Me.RowHandle = rowHandle
             Me.Column = column
             Me.Appearance = appearance
-            Me.CellValue = cellValue
         End Sub
 
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property Appearance As AppearanceObject
-        Public ReadOnly Property CellValue As Object
     End Class
 
     Public Delegate Sub RowCellStyleEventHandler(ByVal sender As Object, ByVal e As RowCellStyleEventArgs)
 
-    ''' <summary>Data of one footer cell being drawn.</summary>
-    Public Class FooterCellInfoArgs
-        Public Property DisplayText As String = String.Empty
-        Public Property Value As Object
-        Public Property Bounds As Rectangle
-    End Class
-
     Public Class FooterCellCustomDrawEventArgs
         Inherits EventArgs
 
-        Public Sub New(ByVal graphics As Graphics, ByVal column As GridColumn, ByVal appearance As AppearanceObject, ByVal info As FooterCellInfoArgs)
-            Me.Graphics = graphics
+        Public Sub New(ByVal column As GridColumn, ByVal appearance As AppearanceObject)
             Me.Column = column
             Me.Appearance = appearance
-            Me.Info = info
         End Sub
 
-        Public ReadOnly Property Graphics As Graphics
         Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property Appearance As AppearanceObject
-        Public ReadOnly Property Info As FooterCellInfoArgs
-        Public Property Handled As Boolean
-
-        Public ReadOnly Property Bounds As Rectangle
-            Get
-                Return Info.Bounds
-            End Get
-        End Property
     End Class
 
     Public Delegate Sub FooterCellCustomDrawEventHandler(ByVal sender As Object, ByVal e As FooterCellCustomDrawEventArgs)
@@ -988,12 +908,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Property
 
         Public Property ShowGroupPanel As Boolean = True
-        Public Property ShowColumnHeaders As Boolean = True
-        Public Property ShowGroupedColumns As Boolean
-        Public Property ShowAutoFilterRow As Boolean
-        Public Property EnableAppearanceEvenRow As Boolean
-        Public Property EnableAppearanceOddRow As Boolean
-        Public Property NewItemRowPosition As NewItemRowPosition = NewItemRowPosition.None
         Public Property BestFitMaxRowCount As Integer = -1
         Public Property GroupFooterShowMode As GroupFooterShowMode = GroupFooterShowMode.VisibleIfExpanded
 
@@ -1016,18 +930,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
-        Public Property [ReadOnly] As Boolean
-        Public Property AllowIncrementalSearch As Boolean
-        Public Property AutoExpandAllGroups As Boolean
         Public Property AutoPopulateColumns As Boolean = True
     End Class
 
     Public Class GridOptionsPrint
         Public Property AutoWidth As Boolean = True
-        Public Property PrintHeader As Boolean = True
-        Public Property PrintFooter As Boolean = True
-        Public Property PrintGroupFooter As Boolean = True
-        Public Property ExpandAllGroups As Boolean = True
     End Class
 
     Public Class GridOptionsSelection
@@ -1045,59 +952,30 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Property
 
         Public Property EnableAppearanceFocusedCell As Boolean = True
-        Public Property EnableAppearanceFocusedRow As Boolean = True
-        Public Property EnableAppearanceHideSelection As Boolean = True
     End Class
 
     Public Class GridOptionsCustomization
         Public Property AllowQuickHideColumns As Boolean = True
-        Public Property AllowColumnMoving As Boolean = True
-        Public Property AllowColumnResizing As Boolean = True
-        Public Property AllowFilter As Boolean = True
-        Public Property AllowGroup As Boolean = True
         Public Property AllowSort As Boolean = True
     End Class
 
     Public Class GridOptionsMenu
-        Public Property EnableColumnMenu As Boolean = True
-        Public Property EnableFooterMenu As Boolean = True
-        Public Property EnableGroupPanelMenu As Boolean = True
         Public Property ShowGroupSummaryEditorItem As Boolean
     End Class
 
     Public Class GridOptionsHint
         Public Property ShowCellHints As Boolean = True
-        Public Property ShowColumnHeaderHints As Boolean = True
-        Public Property ShowFooterHints As Boolean = True
     End Class
 
     Public Class GridOptionsNavigation
         Public Property UseTabKey As Boolean = True
-        Public Property AutoFocusNewRow As Boolean
-        Public Property EnterMoveNextColumn As Boolean
     End Class
 
     Public Class GridGroupSummaryItem
-        Public Property FieldName As String = String.Empty
-        Public Property SummaryType As SummaryItemType = SummaryItemType.None
-        Public Property DisplayFormat As String = String.Empty
-        Public Property ShowInGroupColumnFooter As GridColumn
     End Class
 
     Public Class GridGroupSummaryItemCollection
         Inherits System.Collections.ObjectModel.Collection(Of GridGroupSummaryItem)
-
-        Public Overloads Function Add(ByVal summaryType As SummaryItemType, ByVal fieldName As String, ByVal showInGroupColumnFooter As GridColumn) As GridGroupSummaryItem
-            Dim item As New GridGroupSummaryItem With {.SummaryType = summaryType, .FieldName = fieldName, .ShowInGroupColumnFooter = showInGroupColumnFooter}
-            Add(item)
-            Return item
-        End Function
-
-        Public Overloads Function Add(ByVal summaryType As SummaryItemType, ByVal fieldName As String, ByVal showInGroupColumnFooter As GridColumn, ByVal displayFormat As String) As GridGroupSummaryItem
-            Dim item As GridGroupSummaryItem = Add(summaryType, fieldName, showInGroupColumnFooter)
-            item.DisplayFormat = displayFormat
-            Return item
-        End Function
     End Class
 
     ''' <summary>A view showing rows in a table, with a footer of column summaries.</summary>
@@ -1117,11 +995,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             _optionsView.Owner = Me
             _optionsBehavior.Owner = Me
             _optionsSelection.Owner = Me
-        End Sub
-
-        Public Sub New(ByVal grid As GridControl)
-            Me.New()
-            Me.GridControl = grid
         End Sub
 
         Public ReadOnly Property OptionsView As GridOptionsView
@@ -1227,7 +1100,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Protected Overrides Sub OnRowCellStyle(ByVal rowHandle As Integer, ByVal column As GridColumn, ByVal appearance As AppearanceObject)
-            RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(rowHandle, column, appearance, GetRowCellValue(rowHandle, column)))
+            RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(rowHandle, column, appearance))
         End Sub
 
         ''' <summary>Draws the summary of each column under it, after CustomDrawFooterCell had its say.</summary>
@@ -1240,25 +1113,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If r.Width <= 0 Then Continue For
                 Dim bounds As New Rectangle(r.Left, 0, r.Width, GridControl.FooterPanel.Height)
                 Dim value As Object = c.SummaryItem.SummaryValue
-                Dim info As New FooterCellInfoArgs With {.Value = value, .DisplayText = c.SummaryItem.GetDisplayText(value), .Bounds = bounds}
                 Dim appearance As New AppearanceObject With {.Font = dgv.Font, .ForeColor = dgv.ForeColor}
                 appearance.TextOptions.HAlignment = HorzAlignment.Far
-                Dim args As New FooterCellCustomDrawEventArgs(e.Graphics, c, appearance, info)
-                RaiseEvent CustomDrawFooterCell(Me, args)
-                If args.Handled Then Continue For
+                RaiseEvent CustomDrawFooterCell(Me, New FooterCellCustomDrawEventArgs(c, appearance))
                 Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis
                 Select Case appearance.TextOptions.HAlignment
                     Case HorzAlignment.Near : flags = flags Or TextFormatFlags.Left
                     Case HorzAlignment.Center : flags = flags Or TextFormatFlags.HorizontalCenter
                     Case Else : flags = flags Or TextFormatFlags.Right
                 End Select
-                TextRenderer.DrawText(e.Graphics, info.DisplayText, appearance.Font, bounds, appearance.ForeColor, flags)
+                TextRenderer.DrawText(e.Graphics, c.SummaryItem.GetDisplayText(value), appearance.Font, bounds, appearance.ForeColor, flags)
             Next
         End Sub
 
         ''' <summary>The stand-in shows no group rows, so only negative handles other than the invalid one are group rows.</summary>
         Public Function IsGroupRow(ByVal rowHandle As Integer) As Boolean
-            Return rowHandle < 0 AndAlso rowHandle <> GridControl.InvalidRowHandle AndAlso rowHandle > GridControl.AutoFilterRowHandle
+            Return rowHandle < 0 AndAlso rowHandle <> GridControl.InvalidRowHandle AndAlso rowHandle > Integer.MinValue + 2
         End Function
 
         Public Function IsDataRow(ByVal rowHandle As Integer) As Boolean
@@ -1274,20 +1144,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If GridControl Is Nothing Then Return info
             Dim dgv As DataGridView = GridControl.InnerGrid
             Dim h As DataGridView.HitTestInfo = dgv.HitTest(pt.X, pt.Y)
-            info.HitPoint = pt
             If h.ColumnIndex >= 0 Then info.Column = TryCast(dgv.Columns(h.ColumnIndex).Tag, GridColumn)
-            Select Case h.Type
-                Case DataGridViewHitTestType.Cell
-                    info.RowHandle = h.RowIndex
-                    info.HitTest = DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitTest.RowCell
-                Case DataGridViewHitTestType.RowHeader
-                    info.RowHandle = h.RowIndex
-                    info.HitTest = DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitTest.RowIndicator
-                Case DataGridViewHitTestType.ColumnHeader
-                    info.HitTest = DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitTest.Column
-                Case Else
-                    info.HitTest = DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitTest.EmptyRow
-            End Select
             Return info
         End Function
 
@@ -1301,63 +1158,8 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 
-    Public Enum GridHitTest
-        None = 0
-        EmptyRow = 1
-        RowCell = 2
-        RowIndicator = 3
-        Column = 4
-        Footer = 5
-        GroupPanel = 6
-    End Enum
-
     Public Class GridHitInfo
-        Public Property HitTest As GridHitTest = GridHitTest.None
-        Public Property RowHandle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Public Property Column As GridColumn
-        Public Property HitPoint As Point
-
-        Public ReadOnly Property InRow As Boolean
-            Get
-                Return HitTest = GridHitTest.RowCell OrElse HitTest = GridHitTest.RowIndicator
-            End Get
-        End Property
-
-        Public ReadOnly Property InRowCell As Boolean
-            Get
-                Return HitTest = GridHitTest.RowCell
-            End Get
-        End Property
-
-        Public ReadOnly Property InColumn As Boolean
-            Get
-                Return HitTest = GridHitTest.Column
-            End Get
-        End Property
-
-        Public ReadOnly Property InColumnPanel As Boolean
-            Get
-                Return HitTest = GridHitTest.Column
-            End Get
-        End Property
-
-        Public ReadOnly Property InGroupRow As Boolean
-            Get
-                Return False
-            End Get
-        End Property
-
-        Public ReadOnly Property InFooter As Boolean
-            Get
-                Return HitTest = GridHitTest.Footer
-            End Get
-        End Property
-
-        Public ReadOnly Property IsValid As Boolean
-            Get
-                Return HitTest <> GridHitTest.None
-            End Get
-        End Property
     End Class
 
 End Namespace
