@@ -9,34 +9,18 @@ Namespace DevExpress.XtraPrinting
         TopLeft = 1
         TopCenter = 2
         TopRight = 4
-        MiddleLeft = 16
-        MiddleCenter = 32
         MiddleRight = 64
-        BottomLeft = 256
-        BottomCenter = 512
-        BottomRight = 1024
-        TopJustify = 2048
-        MiddleJustify = 4096
-        BottomJustify = 8192
     End Enum
 
     <Flags()>
     Public Enum BorderSide
         None = 0
-        Left = 1
-        Top = 2
-        Right = 4
         Bottom = 8
-        All = 15
     End Enum
 
     Public Enum ImageSizeMode
         Normal = 0
-        StretchImage = 1
-        AutoSize = 2
-        CenterImage = 3
         ZoomImage = 4
-        Squeeze = 5
     End Enum
 
     Public Enum TextExportMode
@@ -44,85 +28,19 @@ Namespace DevExpress.XtraPrinting
         Text = 1
     End Enum
 
-    Public Enum PageInfo
-        None = 0
-        Number = 1
-        NumberOfTotal = 2
-        RomLowNumber = 3
-        RomHiNumber = 4
-        DateTime = 5
-        UserName = 6
-        Total = 7
-    End Enum
-
-    ''' <summary>Inner spacing of a report element, in its own units (dpi).</summary>
+    ''' <summary>Inner spacing of a report element, in its own units (dpi); the text pages do not use it.</summary>
     <Serializable()>
     Public Structure PaddingInfo
-        Public Sub New(ByVal left As Integer, ByVal right As Integer, ByVal top As Integer, ByVal bottom As Integer)
-            Me.New(left, right, top, bottom, 100.0F)
-        End Sub
-
         Public Sub New(ByVal left As Integer, ByVal right As Integer, ByVal top As Integer, ByVal bottom As Integer, ByVal dpi As Single)
-            Me.Left = left
-            Me.Right = right
-            Me.Top = top
-            Me.Bottom = bottom
-            Me.Dpi = dpi
         End Sub
-
-        Public Property Left As Integer
-        Public Property Right As Integer
-        Public Property Top As Integer
-        Public Property Bottom As Integer
-        Public Property Dpi As Single
-
-        Public Property All As Integer
-            Get
-                If Left = Right AndAlso Right = Top AndAlso Top = Bottom Then Return Left
-                Return -1
-            End Get
-            Set(ByVal value As Integer)
-                Left = value
-                Right = value
-                Top = value
-                Bottom = value
-            End Set
-        End Property
     End Structure
 
-    Public Class ExportOptionsBase
-    End Class
-
     Public Class XlsExportOptions
-        Inherits ExportOptionsBase
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal textExportMode As TextExportMode)
-            Me.TextExportMode = textExportMode
-        End Sub
-
         Public Property TextExportMode As TextExportMode = TextExportMode.Value
-        Public Property SheetName As String = String.Empty
-        Public Property ShowGridLines As Boolean
-        Public Property ExportHyperlinks As Boolean = True
     End Class
 
     Public Class XlsxExportOptions
-        Inherits ExportOptionsBase
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal textExportMode As TextExportMode)
-            Me.TextExportMode = textExportMode
-        End Sub
-
         Public Property TextExportMode As TextExportMode = TextExportMode.Value
-        Public Property SheetName As String = String.Empty
-        Public Property ShowGridLines As Boolean
-        Public Property ExportHyperlinks As Boolean = True
     End Class
 
     ''' <summary>One printed page: its lines of text, top to bottom.</summary>
@@ -141,13 +59,6 @@ Namespace DevExpress.XtraPrinting
                 Return String.Join(Environment.NewLine, _lines)
             End Get
         End Property
-
-        Public Property Index As Integer
-        Public Property PageSize As SizeF
-
-        Public Overrides Function ToString() As String
-            Return Text
-        End Function
     End Class
 
     ''' <summary>The pages of a document.</summary>
@@ -163,58 +74,19 @@ Namespace DevExpress.XtraPrinting
         Public Sub AddRange(ByVal pages As PageList)
             AddRange(DirectCast(pages, IEnumerable(Of Page)))
         End Sub
-
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Page)
-            MyBase.InsertItem(index, item)
-            For i As Integer = 0 To Count - 1
-                Me(i).Index = i
-            Next
-        End Sub
-
-    End Class
-
-    ''' <summary>A document made of pages.</summary>
-    Public Class Document
-        Private ReadOnly _pages As New PageList
-
-        Public ReadOnly Property Pages As PageList
-            Get
-                Return _pages
-            End Get
-        End Property
-
-        Public ReadOnly Property PageCount As Integer
-            Get
-                Return _pages.Count
-            End Get
-        End Property
-
-        Public ReadOnly Property IsEmpty As Boolean
-            Get
-                Return _pages.Count = 0
-            End Get
-        End Property
     End Class
 
     ''' <summary>Holds the document a report made and writes it to files.</summary>
     Public Class PrintingSystem
         Inherits Component
 
-        Private ReadOnly _document As New Document
+        Private ReadOnly _pages As New PageList
 
         Public Property ContinuousPageNumbering As Boolean = True
-        Public Property ShowPrintStatusDialog As Boolean = True
-        Public Property ShowMarginsWarning As Boolean = True
-
-        Public ReadOnly Property Document As Document
-            Get
-                Return _document
-            End Get
-        End Property
 
         Public ReadOnly Property Pages As PageList
             Get
-                Return _document.Pages
+                Return _pages
             End Get
         End Property
 

@@ -541,32 +541,14 @@ Namespace DevExpress.XtraReports.UI
         Inherits XRControl
 
         Public Property Format As String = String.Empty
-        Public Property PageInfo As PageInfo = PageInfo.NumberOfTotal
-        Public Property StartPageNumber As Integer = 1
 
         Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
-            Select Case PageInfo
-                Case PageInfo.DateTime
-                    Return If(String.IsNullOrEmpty(Format), Date.Now.ToString(), String.Format(Format, Date.Now))
-                Case PageInfo.UserName
-                    Return If(String.IsNullOrEmpty(Format), Environment.UserName, String.Format(Format, Environment.UserName))
-                Case PageInfo.None
-                    Return Text
-            End Select
             ' Page numbers are filled in once the pages are known.
             Return ReportRun.PageInfoMarker & Name & ReportRun.PageInfoMarker
         End Function
 
         Friend Function PageText(ByVal pageNumber As Integer, ByVal pageCount As Integer) As String
-            Dim n As Integer = pageNumber + StartPageNumber - 1
-            Select Case PageInfo
-                Case PageInfo.Number
-                    Return If(String.IsNullOrEmpty(Format), n.ToString(), String.Format(Format, n, pageCount))
-                Case PageInfo.Total
-                    Return If(String.IsNullOrEmpty(Format), pageCount.ToString(), String.Format(Format, pageCount))
-                Case Else
-                    Return If(String.IsNullOrEmpty(Format), String.Format("{0} / {1}", n, pageCount), String.Format(Format, n, pageCount))
-            End Select
+            Return If(String.IsNullOrEmpty(Format), String.Format("{0} / {1}", pageNumber, pageCount), String.Format(Format, pageNumber, pageCount))
         End Function
     End Class
 

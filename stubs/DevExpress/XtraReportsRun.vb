@@ -438,7 +438,7 @@ Namespace DevExpress.XtraReports.UI
             Dim pageCount As Integer = bodies.Count
             For p As Integer = 0 To pageCount - 1
                 _current = If(_rows.Count > 0, Math.Min(firstRows(p), _rows.Count - 1), -1)
-                Dim page As New Page With {.PageSize = New SizeF(_report.PageWidth, _report.PageHeight)}
+                Dim page As New Page
                 Dim all As New List(Of PrintedLine)
                 If Not String.IsNullOrEmpty(_report.Watermark.Text) Then all.Add(New PrintedLine(_report.Watermark.Text, 0))
                 AddBand(all, _report.Bands(BandKind.TopMargin))
