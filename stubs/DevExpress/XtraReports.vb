@@ -11,75 +11,25 @@ Namespace DevExpress.XtraReports.UI
 
     Public Enum PageBreak
         None = 0
-        BeforeBand = 1
-        AfterBand = 2
         BeforeBandExceptFirstEntry = 3
-        AfterBandExceptLastEntry = 4
     End Enum
 
     Public Enum SummaryRunning
         None = 0
         Group = 1
-        Page = 2
-        Report = 3
-    End Enum
-
-    Public Enum SummaryFunc
-        Sum = 0
-        Avg = 1
-        Count = 2
-        Min = 3
-        Max = 4
-        RecordNumber = 5
-    End Enum
-
-    Public Enum XRColumnSortOrder
-        None = 0
-        Ascending = 1
-        Descending = 2
-    End Enum
-
-    Public Enum GroupFooterUnion
-        None = 0
-        WithLastDetail = 1
-    End Enum
-
-    Public Enum GroupUnion
-        None = 0
-        WholePage = 1
-        WithFirstDetail = 2
-    End Enum
-
-    Public Enum BandKind
-        TopMargin = 0
-        ReportHeader = 1
-        PageHeader = 2
-        GroupHeader = 3
-        Detail = 4
-        GroupFooter = 5
-        ReportFooter = 6
-        PageFooter = 7
-        BottomMargin = 8
     End Enum
 
     ''' <summary>Which style values a control takes from itself rather than from its parent.</summary>
     Public Class StylePriority
         Public Property UseFont As Boolean = True
         Public Property UseForeColor As Boolean = True
-        Public Property UseBackColor As Boolean = True
         Public Property UseBorders As Boolean = True
         Public Property UseBorderWidth As Boolean = True
-        Public Property UseBorderColor As Boolean = True
         Public Property UseTextAlignment As Boolean = True
-        Public Property UsePadding As Boolean = True
     End Class
 
     ''' <summary>Binds a property of a control to a field of a data source.</summary>
     Public Class XRBinding
-        Public Sub New(ByVal propertyName As String, ByVal dataSource As Object, ByVal dataMember As String)
-            Me.New(propertyName, dataSource, dataMember, String.Empty)
-        End Sub
-
         Public Sub New(ByVal propertyName As String, ByVal dataSource As Object, ByVal dataMember As String, ByVal formatString As String)
             Me.PropertyName = propertyName
             Me.DataSource = dataSource
@@ -134,68 +84,32 @@ Namespace DevExpress.XtraReports.UI
 
     ''' <summary>How a label sums a bound field over a group, page or report.</summary>
     Public Class XRSummary
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal running As SummaryRunning, ByVal func As SummaryFunc, ByVal formatString As String)
-            Me.Running = running
-            Me.Func = func
-            Me.FormatString = formatString
-        End Sub
-
         Public Property Running As SummaryRunning = SummaryRunning.None
-        Public Property Func As SummaryFunc = SummaryFunc.Sum
         Public Property FormatString As String = String.Empty
-        Public Property IgnoreNullValues As Boolean
 
+        ''' <summary>The sum of the values.</summary>
         Friend Function Calculate(ByVal values As IEnumerable(Of Object)) As Object
             Dim list As List(Of Object) = values.Where(Function(v) v IsNot Nothing AndAlso Not IsDBNull(v)).ToList()
-            Select Case Func
-                Case SummaryFunc.Count, SummaryFunc.RecordNumber
-                    Return list.Count
-            End Select
             Dim nums As New List(Of Decimal)
             For Each v As Object In list
                 Dim d As Decimal
                 If Decimal.TryParse(Convert.ToString(v, Globalization.CultureInfo.InvariantCulture), Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, d) Then nums.Add(d)
             Next
-            If nums.Count = 0 Then Return If(Func = SummaryFunc.Sum, CObj(0D), Nothing)
-            Select Case Func
-                Case SummaryFunc.Sum : Return nums.Sum()
-                Case SummaryFunc.Avg : Return nums.Average()
-                Case SummaryFunc.Min : Return nums.Min()
-                Case SummaryFunc.Max : Return nums.Max()
-            End Select
-            Return Nothing
+            Return nums.Sum()
         End Function
     End Class
 
     ''' <summary>A field that a group header groups (and sorts) the report's rows by.</summary>
     Public Class GroupField
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal fieldName As String)
             Me.FieldName = fieldName
         End Sub
 
-        Public Sub New(ByVal fieldName As String, ByVal sortOrder As XRColumnSortOrder)
-            Me.FieldName = fieldName
-            Me.SortOrder = sortOrder
-        End Sub
-
         Public Property FieldName As String = String.Empty
-        Public Property SortOrder As XRColumnSortOrder = XRColumnSortOrder.Ascending
     End Class
 
     Public Class GroupFieldCollection
         Inherits System.Collections.ObjectModel.Collection(Of GroupField)
-
-        Public Sub AddRange(ByVal fields As GroupField())
-            For Each f As GroupField In fields
-                Add(f)
-            Next
-        End Sub
     End Class
 
     Public Class XRControlCollection
@@ -241,30 +155,20 @@ Namespace DevExpress.XtraReports.UI
         Private _font As Font
 
         Public Event BeforePrint As PrintEventHandler
-        Public Event AfterPrint As EventHandler
-        Public Event TextChanged As EventHandler
 
         Public Sub New()
             _controls = New XRControlCollection(Me)
         End Sub
 
         Public Property Name As String = String.Empty
-        Public Property Tag As Object
         Public Property Visible As Boolean = True
         Public Property CanShrink As Boolean
-        Public Property CanGrow As Boolean = True
-        Public Property KeepTogether As Boolean
         Public Property ForeColor As Color = Color.Black
-        Public Property BackColor As Color = Color.Transparent
-        Public Property BorderColor As Color = Color.Black
         Public Property Borders As BorderSide = BorderSide.None
         Public Property BorderWidth As Single = 1.0F
         Public Property Padding As PaddingInfo
         Public Property TextAlignment As TextAlignment = TextAlignment.TopLeft
-        Public Property WordWrap As Boolean = True
         Public Property Multiline As Boolean
-        Public Property NavigateUrl As String = String.Empty
-        Public Property Dpi As Single = 100.0F
         Public Property Parent As XRControl
 
         Private _text As String = String.Empty
@@ -273,10 +177,7 @@ Namespace DevExpress.XtraReports.UI
                 Return _text
             End Get
             Set(ByVal value As String)
-                If value Is Nothing Then value = String.Empty
-                If _text = value Then Return
-                _text = value
-                RaiseEvent TextChanged(Me, EventArgs.Empty)
+                _text = If(value, String.Empty)
             End Set
         End Property
 
@@ -327,51 +228,6 @@ Namespace DevExpress.XtraReports.UI
             End Set
         End Property
 
-        Public Property Location As Point
-            Get
-                Return New Point(CInt(_location.X), CInt(_location.Y))
-            End Get
-            Set(ByVal value As Point)
-                _location = New PointFloat(value.X, value.Y)
-            End Set
-        End Property
-
-        Public Property Size As Size
-            Get
-                Return New Size(CInt(_size.Width), CInt(_size.Height))
-            End Get
-            Set(ByVal value As Size)
-                _size = New SizeF(value.Width, value.Height)
-            End Set
-        End Property
-
-        Public Property LeftF As Single
-            Get
-                Return _location.X
-            End Get
-            Set(ByVal value As Single)
-                _location = New PointFloat(value, _location.Y)
-            End Set
-        End Property
-
-        Public Property TopF As Single
-            Get
-                Return _location.Y
-            End Get
-            Set(ByVal value As Single)
-                _location = New PointFloat(_location.X, value)
-            End Set
-        End Property
-
-        Public Property WidthF As Single
-            Get
-                Return _size.Width
-            End Get
-            Set(ByVal value As Single)
-                _size = New SizeF(value, _size.Height)
-            End Set
-        End Property
-
         Public Overridable Property HeightF As Single
             Get
                 Return _size.Height
@@ -379,53 +235,6 @@ Namespace DevExpress.XtraReports.UI
             Set(ByVal value As Single)
                 _size = New SizeF(_size.Width, value)
             End Set
-        End Property
-
-        Public Property Height As Integer
-            Get
-                Return CInt(HeightF)
-            End Get
-            Set(ByVal value As Integer)
-                HeightF = value
-            End Set
-        End Property
-
-        Public Property Width As Integer
-            Get
-                Return CInt(_size.Width)
-            End Get
-            Set(ByVal value As Integer)
-                WidthF = value
-            End Set
-        End Property
-
-        Public Property Left As Integer
-            Get
-                Return CInt(_location.X)
-            End Get
-            Set(ByVal value As Integer)
-                LeftF = value
-            End Set
-        End Property
-
-        Public Property Top As Integer
-            Get
-                Return CInt(_location.Y)
-            End Get
-            Set(ByVal value As Integer)
-                TopF = value
-            End Set
-        End Property
-
-        ''' <summary>The report this control belongs to.</summary>
-        Public ReadOnly Property RootReport As XtraReport
-            Get
-                Dim c As XRControl = Me
-                While c.Parent IsNot Nothing
-                    c = c.Parent
-                End While
-                Return TryCast(c, XtraReport)
-            End Get
         End Property
 
         Public ReadOnly Property Band As Band
@@ -449,10 +258,6 @@ Namespace DevExpress.XtraReports.UI
             RaiseEvent BeforePrint(Me, e)
         End Sub
 
-        Friend Sub RaiseAfterPrint()
-            RaiseEvent AfterPrint(Me, EventArgs.Empty)
-        End Sub
-
         ''' <summary>Sets the bound properties from the current row of the running report.</summary>
         Friend Overridable Sub ApplyBindings(ByVal run As ReportRun)
             For Each b As XRBinding In _bindings
@@ -464,8 +269,6 @@ Namespace DevExpress.XtraReports.UI
         Protected Friend Overridable Sub ApplyBinding(ByVal binding As XRBinding, ByVal value As Object)
             Select Case binding.PropertyName.ToLowerInvariant()
                 Case "text" : Text = binding.Format(value)
-                Case "tag" : Tag = value
-                Case "navigateurl" : NavigateUrl = binding.Format(value)
                 Case "visible" : If value IsNot Nothing AndAlso Not IsDBNull(value) Then Visible = CBool(value)
             End Select
         End Sub
@@ -486,9 +289,6 @@ Namespace DevExpress.XtraReports.UI
         Inherits XRControl
 
         Public Property Summary As XRSummary = New XRSummary
-        Public Property AutoWidth As Boolean
-        Public Property Angle As Single
-        Public Property NullValueText As String = String.Empty
 
         Public Sub New()
             Padding = New PaddingInfo(2, 2, 0, 0, 100.0F)
@@ -513,30 +313,18 @@ Namespace DevExpress.XtraReports.UI
                 End If
             End If
             MyBase.ApplyBindings(run)
-            If Text.Length = 0 AndAlso NullValueText.Length > 0 Then Text = NullValueText
         End Sub
     End Class
 
     Public Class XRLine
         Inherits XRControl
 
-        Public Property LineWidth As Integer = 1
-        Public Property LineStyle As Drawing2D.DashStyle = Drawing2D.DashStyle.Solid
-        Public Property LineDirection As LineDirection = LineDirection.Horizontal
-
         Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
             Return String.Empty
         End Function
     End Class
 
-    Public Enum LineDirection
-        Horizontal = 0
-        Vertical = 1
-        Slant = 2
-        BackSlant = 3
-    End Enum
-
-    ''' <summary>Prints the page number (and count) or the date.</summary>
+    ''' <summary>Prints the page number and count.</summary>
     Public Class XRPageInfo
         Inherits XRControl
 
@@ -556,7 +344,6 @@ Namespace DevExpress.XtraReports.UI
         Inherits XRControl
 
         Public Property Image As Image
-        Public Property ImageUrl As String = String.Empty
         Public Property Sizing As ImageSizeMode = ImageSizeMode.Normal
 
         Protected Friend Overrides Sub ApplyBinding(ByVal binding As XRBinding, ByVal value As Object)
@@ -601,7 +388,7 @@ Namespace DevExpress.XtraReports.UI
             End Set
         End Property
 
-        Public Property Rtf As String
+        Public Property SerializableRtfString As String
             Get
                 Return _rtf
             End Get
@@ -612,19 +399,9 @@ Namespace DevExpress.XtraReports.UI
             End Set
         End Property
 
-        Public Property SerializableRtfString As String
-            Get
-                Return _rtf
-            End Get
-            Set(ByVal value As String)
-                Rtf = value
-            End Set
-        End Property
-
         Protected Friend Overrides Sub ApplyBinding(ByVal binding As XRBinding, ByVal value As Object)
             Select Case binding.PropertyName.ToLowerInvariant()
                 Case "html" : Html = binding.Format(value)
-                Case "rtf" : Rtf = binding.Format(value)
                 Case Else : MyBase.ApplyBinding(binding, value)
             End Select
         End Sub
@@ -660,7 +437,6 @@ Namespace DevExpress.XtraReports.UI
         Inherits XRControl
 
         Public Property ReportSource As XtraReport
-        Public Property ReportSourceUrl As String = String.Empty
 
         Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
             Return String.Empty
@@ -678,60 +454,27 @@ Namespace DevExpress.XtraReports.UI
 
         Public Property PageBreak As PageBreak = PageBreak.None
         Public Property Level As Integer
-
-        Public Overridable ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.Detail
-            End Get
-        End Property
     End Class
 
     Public Class DetailBand
         Inherits Band
 
-        Public Property ColumnCount As Integer = 1
-        Public Property ColumnSpacing As Single
-        Public Property SortFields As New GroupFieldCollection
     End Class
 
     Public Class TopMarginBand
         Inherits Band
-
-        Public Overrides ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.TopMargin
-            End Get
-        End Property
     End Class
 
     Public Class BottomMarginBand
         Inherits Band
-
-        Public Overrides ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.BottomMargin
-            End Get
-        End Property
     End Class
 
     Public Class PageHeaderBand
         Inherits Band
-
-        Public Overrides ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.PageHeader
-            End Get
-        End Property
     End Class
 
     Public Class PageFooterBand
         Inherits Band
-
-        Public Overrides ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.PageFooter
-            End Get
-        End Property
     End Class
 
     Public Class GroupHeaderBand
@@ -746,26 +489,11 @@ Namespace DevExpress.XtraReports.UI
         End Property
 
         Public Property RepeatEveryPage As Boolean
-        Public Property GroupUnion As GroupUnion = GroupUnion.None
-
-        Public Overrides ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.GroupHeader
-            End Get
-        End Property
     End Class
 
     Public Class GroupFooterBand
         Inherits Band
 
-        Public Property RepeatEveryPage As Boolean
-        Public Property GroupUnion As GroupFooterUnion = GroupFooterUnion.None
-
-        Public Overrides ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.GroupFooter
-            End Get
-        End Property
     End Class
 
     Public Class BandCollection
@@ -788,14 +516,10 @@ Namespace DevExpress.XtraReports.UI
             MyBase.InsertItem(index, item)
         End Sub
 
-        Default Public Overloads ReadOnly Property Item(ByVal kind As BandKind) As Band
-            Get
-                For Each b As Band In Me
-                    If b.BandKind = kind Then Return b
-                Next
-                Return Nothing
-            End Get
-        End Property
+        ''' <summary>The first band of the given kind, or Nothing.</summary>
+        Friend Function OfKind(Of T As Band)() As T
+            Return Me.OfType(Of T)().FirstOrDefault()
+        End Function
 
     End Class
 
@@ -803,9 +527,6 @@ Namespace DevExpress.XtraReports.UI
         Public Property Text As String = String.Empty
         Public Property Font As Font
         Public Property ForeColor As Color = Color.Red
-        Public Property TextTransparency As Integer = 50
-        Public Property ShowBehind As Boolean = True
-        Public Property Image As Image
     End Class
 
     ''' <summary>A report: bands over a data source, made into pages by CreateDocument.</summary>
@@ -822,12 +543,8 @@ Namespace DevExpress.XtraReports.UI
         End Sub
 
         Public Property DataSource As Object
-        Public Property DataMember As String = String.Empty
         Public Property Version As String = String.Empty
         Public Property Margins As Margins = New Margins(100, 100, 100, 100)
-        Public Property PaperKind As PaperKind = PaperKind.Letter
-        Public Property Landscape As Boolean
-        Public Property DisplayName As String = String.Empty
 
         Public ReadOnly Property Bands As BandCollection
             Get
@@ -854,45 +571,8 @@ Namespace DevExpress.XtraReports.UI
             End Get
         End Property
 
-        Public Property PageWidth As Integer
-            Get
-                Dim s As Size = PaperSize()
-                Return If(Landscape, s.Height, s.Width)
-            End Get
-            Set(ByVal value As Integer)
-                _customSize = New Size(value, PageHeight)
-                PaperKind = PaperKind.Custom
-            End Set
-        End Property
-
-        Public Property PageHeight As Integer
-            Get
-                Dim s As Size = PaperSize()
-                Return If(Landscape, s.Width, s.Height)
-            End Get
-            Set(ByVal value As Integer)
-                _customSize = New Size(PageWidth, value)
-                PaperKind = PaperKind.Custom
-            End Set
-        End Property
-
-        Private _customSize As Size = New Size(850, 1100)
-
-        Private Function PaperSize() As Size
-            Select Case PaperKind
-                Case PaperKind.Letter : Return New Size(850, 1100)
-                Case PaperKind.Legal : Return New Size(850, 1400)
-                Case PaperKind.A4 : Return New Size(827, 1169)
-                Case PaperKind.Custom : Return _customSize
-                Case Else : Return New Size(850, 1100)
-            End Select
-        End Function
-
-        Public Overrides ReadOnly Property BandKind As BandKind
-            Get
-                Return BandKind.Detail
-            End Get
-        End Property
+        ''' <summary>The height of the report's (Letter) page, in hundredths of an inch.</summary>
+        Friend Const PageHeight As Integer = 1100
 
         ''' <summary>Runs the report over its data and makes its pages.</summary>
         Public Sub CreateDocument()
@@ -942,7 +622,6 @@ Namespace DevExpress.XtraReports.UI
         Friend Function MakePrintDocument(ByVal report As XtraReport) As PrintDocument
             Dim doc As New PrintDocument
             Dim index As Integer = 0
-            doc.DefaultPageSettings.Landscape = report.Landscape
             doc.DefaultPageSettings.Margins = report.Margins
             AddHandler doc.PrintPage,
                 Sub(s As Object, e As PrintPageEventArgs)

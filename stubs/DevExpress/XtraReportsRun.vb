@@ -24,7 +24,6 @@ Namespace DevExpress.XtraReports.UI
         Public ReadOnly Lines As New List(Of PrintedLine)
         Public Height As Single
         Public BreakBefore As Boolean
-        Public BreakAfter As Boolean
         Public RowIndex As Integer
         Public RepeatHeaders As New List(Of PrintedBlock)
     End Class
@@ -65,7 +64,7 @@ Namespace DevExpress.XtraReports.UI
             _source = _report.DataSource
             If _source Is Nothing Then _source = FirstBindingSource(_report)
             If _source IsNot Nothing Then
-                _list = DataSourceReader.GetList(_source, _report.DataMember)
+                _list = DataSourceReader.GetList(_source, Nothing)
                 For Each item As Object In _list
                     _rows.Add(item)
                 Next
@@ -79,9 +78,7 @@ Namespace DevExpress.XtraReports.UI
             For Each g As GroupHeaderBand In _groups
                 sortFields.AddRange(g.GroupFields)
             Next
-            Dim detail As DetailBand = TryCast(_report.Bands(BandKind.Detail), DetailBand)
-            If detail IsNot Nothing Then sortFields.AddRange(detail.SortFields)
-            sortFields = sortFields.Where(Function(f) f.SortOrder <> XRColumnSortOrder.None AndAlso Not String.IsNullOrEmpty(f.FieldName)).ToList()
+            sortFields = sortFields.Where(Function(f) Not String.IsNullOrEmpty(f.FieldName)).ToList()
             If sortFields.Count > 0 AndAlso _rows.Count > 1 Then
                 Dim sorted As List(Of Object) = _rows.OrderBy(Function(r) r, New RowComparer(Me, sortFields)).ToList()
                 _rows.Clear()
@@ -120,7 +117,6 @@ Namespace DevExpress.XtraReports.UI
             Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer(Of Object).Compare
                 For Each f As GroupField In _fields
                     Dim r As Integer = CompareValues(ValueOf(x, f.FieldName), ValueOf(y, f.FieldName))
-                    If f.SortOrder = XRColumnSortOrder.Descending Then r = -r
                     If r <> 0 Then Return r
                 Next
                 Return 0
@@ -162,7 +158,7 @@ Namespace DevExpress.XtraReports.UI
 
         Private Function IsReportSource(ByVal source As Object) As Boolean
             If source Is Nothing OrElse source Is _source OrElse source Is _report.DataSource Then Return True
-            Return _list IsNot Nothing AndAlso DataSourceReader.GetList(source, _report.DataMember) Is _list
+            Return _list IsNot Nothing AndAlso DataSourceReader.GetList(source, Nothing) Is _list
         End Function
 
         ''' <summary>The value a binding gives for the current row (other data sources give their first row).</summary>
@@ -230,8 +226,7 @@ Namespace DevExpress.XtraReports.UI
             Dim headerCount(_groups.Count - 1) As Integer
             Dim footerCount(_groups.Count - 1) As Integer
             _current = If(_rows.Count > 0, 0, -1)
-            Add(blocks, PrintBand(_report.Bands(BandKind.ReportHeader)), Nothing)
-            Dim detail As Band = _report.Bands(BandKind.Detail)
+            Dim detail As Band = _report.Bands.OfKind(Of DetailBand)()
             For i As Integer = 0 To _rows.Count - 1
                 _current = i
                 Dim startGroup As Integer = If(i = 0, 0, FirstChangedGroup(i - 1, i))
@@ -241,7 +236,7 @@ Namespace DevExpress.XtraReports.UI
                     Dim header As GroupHeaderBand = _groups(g)
                     Dim block As PrintedBlock = PrintBand(header)
                     If block IsNot Nothing Then
-                        ApplyPageBreak(block, header.PageBreak, headerCount(g) = 0, False)
+                        ApplyPageBreak(block, header.PageBreak, headerCount(g) = 0)
                         headerCount(g) += 1
                         Add(blocks, block, ActiveHeaders(active, g))
                         If header.RepeatEveryPage Then active(g) = block
@@ -253,14 +248,13 @@ Namespace DevExpress.XtraReports.UI
                     Dim footer As GroupFooterBand = FooterFor(_groups(g))
                     Dim block As PrintedBlock = PrintBand(footer)
                     If block IsNot Nothing Then
-                        ApplyPageBreak(block, footer.PageBreak, footerCount(g) = 0, i = _rows.Count - 1)
+                        ApplyPageBreak(block, footer.PageBreak, footerCount(g) = 0)
                         footerCount(g) += 1
                         Add(blocks, block, ActiveHeaders(active, g + 1))
                     End If
                     active(g) = Nothing
                 Next
             Next
-            Add(blocks, PrintBand(_report.Bands(BandKind.ReportFooter)), Nothing)
             Return blocks
         End Function
 
@@ -272,12 +266,9 @@ Namespace DevExpress.XtraReports.UI
             Return l
         End Function
 
-        Private Shared Sub ApplyPageBreak(ByVal block As PrintedBlock, ByVal pageBreak As PageBreak, ByVal firstEntry As Boolean, ByVal lastEntry As Boolean)
+        Private Shared Sub ApplyPageBreak(ByVal block As PrintedBlock, ByVal pageBreak As PageBreak, ByVal firstEntry As Boolean)
             Select Case pageBreak
-                Case PageBreak.BeforeBand : block.BreakBefore = True
                 Case PageBreak.BeforeBandExceptFirstEntry : block.BreakBefore = Not firstEntry
-                Case PageBreak.AfterBand : block.BreakAfter = True
-                Case PageBreak.AfterBandExceptLastEntry : block.BreakAfter = Not lastEntry
             End Select
         End Sub
 
@@ -302,7 +293,7 @@ Namespace DevExpress.XtraReports.UI
             Next
             If band.RaiseBeforePrint() OrElse Not band.Visible Then Return Nothing
             Dim items As New List(Of ControlText)
-            For Each c As XRControl In band.Controls.OrderBy(Function(x) x.TopF).ThenBy(Function(x) x.LeftF)
+            For Each c As XRControl In band.Controls.OrderBy(Function(x) x.LocationFloat.Y).ThenBy(Function(x) x.LocationFloat.X)
                 Dim ct As New ControlText With {.Control = c}
                 If c.Visible AndAlso Not c.RaiseBeforePrint() AndAlso c.Visible Then
                     ct.Printed = True
@@ -316,7 +307,6 @@ Namespace DevExpress.XtraReports.UI
                         If pageInfo IsNot Nothing Then _pageInfos(pageInfo.Name) = pageInfo
                         ct.Lines = If(String.IsNullOrEmpty(text), New String() {}, text.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(ControlChars.Lf))
                     End If
-                    c.RaiseAfterPrint()
                 Else
                     ct.Lines = New String() {}
                 End If
@@ -327,9 +317,9 @@ Namespace DevExpress.XtraReports.UI
             Dim i As Integer = 0
             While i < items.Count
                 ' Controls starting at (about) the same height make one printed row.
-                Dim rowTop As Single = items(i).Control.TopF
+                Dim rowTop As Single = items(i).Control.LocationFloat.Y
                 Dim row As New List(Of ControlText)
-                While i < items.Count AndAlso items(i).Control.TopF - rowTop < 5.0F
+                While i < items.Count AndAlso items(i).Control.LocationFloat.Y - rowTop < 5.0F
                     row.Add(items(i))
                     i += 1
                 End While
@@ -337,7 +327,7 @@ Namespace DevExpress.XtraReports.UI
                 Dim lineCount As Integer = row.Max(Function(x) x.Lines.Length)
                 Dim grown As Single = rowHeight
                 For Each ct As ControlText In row
-                    If ct.Lines.Length > 1 AndAlso ct.Control.CanGrow Then grown = Math.Max(grown, ct.Lines.Length * LineHeight(ct.Control.Font))
+                    If ct.Lines.Length > 1 Then grown = Math.Max(grown, ct.Lines.Length * LineHeight(ct.Control.Font))
                 Next
                 Dim empty As Boolean = row.All(Function(x) Not x.Printed OrElse (x.Lines.Length = 0 AndAlso x.Subreport Is Nothing AndAlso x.Control.CanShrink))
                 If empty Then
@@ -359,7 +349,6 @@ Namespace DevExpress.XtraReports.UI
                 Next
             End While
             block.Height = Math.Max(height, 0.0F)
-            band.RaiseAfterPrint()
             Return block
         End Function
 
@@ -383,9 +372,9 @@ Namespace DevExpress.XtraReports.UI
         Public Function MakePages() As List(Of Page)
             Prepare()
             Dim blocks As List(Of PrintedBlock) = BodyBlocks()
-            Dim pageHeader As Band = _report.Bands(BandKind.PageHeader)
-            Dim pageFooter As Band = _report.Bands(BandKind.PageFooter)
-            Dim bodyHeight As Single = _report.PageHeight - _report.Margins.Top - _report.Margins.Bottom
+            Dim pageHeader As Band = _report.Bands.OfKind(Of PageHeaderBand)()
+            Dim pageFooter As Band = _report.Bands.OfKind(Of PageFooterBand)()
+            Dim bodyHeight As Single = XtraReport.PageHeight - _report.Margins.Top - _report.Margins.Bottom
             If pageHeader IsNot Nothing Then bodyHeight -= pageHeader.HeightF
             If pageFooter IsNot Nothing Then bodyHeight -= pageFooter.HeightF
             bodyHeight = Math.Max(bodyHeight, 50.0F)
@@ -427,7 +416,6 @@ Namespace DevExpress.XtraReports.UI
                     Next
                     used += Math.Max(0, block.Height - block.Lines.Sum(Function(x) x.Height))
                 End If
-                If block.BreakAfter Then breakPending = True
             Next
             If bodies.Count = 0 Then
                 bodies.Add(New List(Of PrintedLine))
@@ -441,11 +429,11 @@ Namespace DevExpress.XtraReports.UI
                 Dim page As New Page
                 Dim all As New List(Of PrintedLine)
                 If Not String.IsNullOrEmpty(_report.Watermark.Text) Then all.Add(New PrintedLine(_report.Watermark.Text, 0))
-                AddBand(all, _report.Bands(BandKind.TopMargin))
+                AddBand(all, _report.Bands.OfKind(Of TopMarginBand)())
                 AddBand(all, pageHeader)
                 all.AddRange(bodies(p))
                 AddBand(all, pageFooter)
-                AddBand(all, _report.Bands(BandKind.BottomMargin))
+                AddBand(all, _report.Bands.OfKind(Of BottomMarginBand)())
                 For Each line As PrintedLine In all
                     If line.Text Is Nothing Then Continue For
                     page.Lines.Add(FillPageInfo(line.Text, p + 1, pageCount))
