@@ -72,14 +72,11 @@ Namespace DataDynamics.ActiveReports
         Friend mCancelled As Boolean
 
         Public Event ReportStart As EventHandler
-        Public Event DataInitialize As EventHandler
         Public Event FetchData As FetchEventHandler
         Public Event NoData As EventHandler
         Public Event PageStart As EventHandler
-        Public Event ReportEnd As EventHandler
 
         Public Property DataSource As Object
-        Public Property DataMember As String = String.Empty
         Public Property PrintWidth As Single
         Public Property MasterReport As Boolean = True
         Public Property Watermark As Image
@@ -146,10 +143,6 @@ Namespace DataDynamics.ActiveReports
             RaiseEvent ReportStart(Me, EventArgs.Empty)
         End Sub
 
-        Friend Sub OnDataInitialize()
-            RaiseEvent DataInitialize(Me, EventArgs.Empty)
-        End Sub
-
         Friend Sub OnFetchData(args As FetchEventArgs)
             RaiseEvent FetchData(Me, args)
         End Sub
@@ -160,10 +153,6 @@ Namespace DataDynamics.ActiveReports
 
         Friend Sub OnPageStart()
             RaiseEvent PageStart(Me, EventArgs.Empty)
-        End Sub
-
-        Friend Sub OnReportEnd()
-            RaiseEvent ReportEnd(Me, EventArgs.Empty)
         End Sub
     End Class
 

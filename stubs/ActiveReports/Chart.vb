@@ -8,12 +8,10 @@ Imports System.Drawing.Drawing2D
 Namespace DataDynamics.ActiveReports.Chart.Graphics
 
     Public Enum AntiAliasMode
-        None = 0
         Graphics = 1
     End Enum
 
     Public Enum BackdropStyle
-        Transparent = 0
         ColorOnly = 1
     End Enum
 
@@ -35,74 +33,36 @@ Namespace DataDynamics.ActiveReports.Chart.Graphics
         Orthogonal = 0
     End Enum
 
+    ''' <summary>A fill the designer sets; nothing is drawn, so nothing of it is kept.</summary>
     Public Class Backdrop
-        Public Sub New()
-        End Sub
-
         Public Sub New(style As BackdropStyle, color As Color, color2 As Color, gradient As GradientType, hatch As HatchStyle, picture As String, pictureStyle As PicturePutStyle)
-            Me.Style = style
-            Me.Color = color
-            Me.Color2 = color2
-            Me.Gradient = gradient
-            Me.Hatch = hatch
-            Me.Picture = picture
-            Me.PictureStyle = pictureStyle
         End Sub
 
         Public Sub New(gradient As GradientType, color As Color, color2 As Color)
-            Me.Gradient = gradient
-            Me.Color = color
-            Me.Color2 = color2
         End Sub
-
-        Public Property Style As BackdropStyle
-        Public Property Color As Color
-        Public Property Color2 As Color
-        Public Property Gradient As GradientType
-        Public Property Hatch As HatchStyle
-        Public Property Picture As String
-        Public Property PictureStyle As PicturePutStyle
-        Public Property Alpha As Byte = 255
     End Class
 
+    ''' <summary>A line the designer sets; nothing is drawn, so nothing of it is kept.</summary>
     Public Class Line
         Public Sub New()
-            Me.New(Color.Black, 1, LineStyle.Solid)
         End Sub
 
         Public Sub New(color As Color)
-            Me.New(color, 1, LineStyle.Solid)
         End Sub
 
         Public Sub New(color As Color, style As LineStyle)
-            Me.New(color, 1, style)
         End Sub
 
         Public Sub New(color As Color, weight As Integer)
-            Me.New(color, weight, LineStyle.Solid)
         End Sub
 
         Public Sub New(color As Color, weight As Integer, style As LineStyle)
-            Me.Color = color
-            Me.Weight = weight
-            Me.Style = style
         End Sub
-
-        Public Property Color As Color
-        Public Property Weight As Integer
-        Public Property Style As LineStyle
     End Class
 
     Public Structure Point3d
         Public Sub New(x As Single, y As Single, z As Single)
-            Me.X = x
-            Me.Y = y
-            Me.Z = z
         End Sub
-
-        Public Property X As Single
-        Public Property Y As Single
-        Public Property Z As Single
     End Structure
 
 End Namespace
@@ -118,7 +78,6 @@ Namespace DataDynamics.ActiveReports.Chart
     End Enum
 
     Public Enum AxisType
-        Numerical = 0
         Categorical = 1
     End Enum
 
@@ -129,18 +88,15 @@ Namespace DataDynamics.ActiveReports.Chart
     End Enum
 
     Public Enum ColorPalette
-        [Default] = 0
         Standard = 1
         Modern = 2
     End Enum
 
     Public Enum DockType
-        Top = 0
         Bottom = 1
     End Enum
 
     Public Enum LegendMode
-        Series = 0
         Values = 1
         Categories = 2
     End Enum
@@ -150,7 +106,6 @@ Namespace DataDynamics.ActiveReports.Chart
     End Enum
 
     Public Enum MarkerStyle
-        None = 0
         Arrow = 1
         Box = 2
         Diamond = 3
@@ -173,20 +128,12 @@ Namespace DataDynamics.ActiveReports.Chart
 
         Public Sub New(color As Color, alpha As Byte)
             MyBase.New(Global.DataDynamics.ActiveReports.Chart.Graphics.BackdropStyle.ColorOnly, color, color, Global.DataDynamics.ActiveReports.Chart.Graphics.GradientType.Horizontal, HatchStyle.DottedGrid, Nothing, Global.DataDynamics.ActiveReports.Chart.Graphics.PicturePutStyle.Tiling)
-            Me.Alpha = alpha
         End Sub
     End Class
 
     Public Class Border
         Public Sub New(line As Global.DataDynamics.ActiveReports.Chart.Graphics.Line, shadowWidth As Integer, shadowColor As Color)
-            Me.Line = line
-            Me.ShadowWidth = shadowWidth
-            Me.ShadowColor = shadowColor
         End Sub
-
-        Public Property Line As Global.DataDynamics.ActiveReports.Chart.Graphics.Line
-        Public Property ShadowWidth As Integer
-        Public Property ShadowColor As Color
     End Class
 
     Public Class FontInfo
@@ -195,64 +142,35 @@ Namespace DataDynamics.ActiveReports.Chart
         End Sub
 
         Public Sub New(color As Color, font As Font, angle As Single)
-            Me.Color = color
-            Me.Font = font
             Me.Angle = angle
         End Sub
 
-        Public Property Color As Color
-        Public Property Font As Font
         Public Property Angle As Single
     End Class
 
     Public Class GridLayout
         Public Sub New(rows As Integer, columns As Integer)
-            Me.Rows = rows
-            Me.Columns = columns
         End Sub
-
-        Public Property Rows As Integer
-        Public Property Columns As Integer
     End Class
 
     Public Class Tick
         Public Sub New(line As Global.DataDynamics.ActiveReports.Chart.Graphics.Line, gridLine As Global.DataDynamics.ActiveReports.Chart.Graphics.Line, tickStep As Double, length As Single, gridVisible As Boolean)
-            Me.Line = line
-            Me.GridLine = gridLine
-            Me.Step = tickStep
-            Me.Length = length
-            Me.GridVisible = gridVisible
         End Sub
-
-        Public Property Line As Global.DataDynamics.ActiveReports.Chart.Graphics.Line
-        Public Property GridLine As Global.DataDynamics.ActiveReports.Chart.Graphics.Line
-        Public Property [Step] As Double
-        Public Property Length As Single
-        Public Property GridVisible As Boolean
     End Class
 
     Public Class Light
         Public Sub New(source As Global.DataDynamics.ActiveReports.Chart.Graphics.Point3d, type As LightType, ambient As Single)
-            Me.Source = source
-            Me.Type = type
-            Me.Ambient = ambient
         End Sub
-
-        Public Property Source As Global.DataDynamics.ActiveReports.Chart.Graphics.Point3d
-        Public Property Type As LightType
-        Public Property Ambient As Single
     End Class
 
     Public Class Projection
         Public Sub New(type As Global.DataDynamics.ActiveReports.Chart.Graphics.ProjectionType, projectionDX As Single, projectionDY As Single, horizontalRotation As Single, verticalRotation As Single)
-            Me.Type = type
             Me.ProjectionDX = projectionDX
             Me.ProjectionDY = projectionDY
             Me.HorizontalRotation = horizontalRotation
             Me.VerticalRotation = verticalRotation
         End Sub
 
-        Public Property Type As Global.DataDynamics.ActiveReports.Chart.Graphics.ProjectionType
         Public Property ProjectionDX As Single
         Public Property ProjectionDY As Single
         Public Property HorizontalRotation As Single
@@ -261,21 +179,14 @@ Namespace DataDynamics.ActiveReports.Chart
 
     Public Class PlaneItem
         Public Sub New(backdrop As Global.DataDynamics.ActiveReports.Chart.Graphics.Backdrop)
-            Me.Backdrop = backdrop
         End Sub
 
-        Public Property Backdrop As Global.DataDynamics.ActiveReports.Chart.Graphics.Backdrop
         Public Property Visible As Boolean = True
     End Class
 
     Public Class KeyValuePair
         Public Sub New(key As String, value As Object)
-            Me.Key = key
-            Me.Value = value
         End Sub
-
-        Public Property Key As String
-        Public Property Value As Object
     End Class
 
     Public Class CustomProperties
@@ -294,18 +205,7 @@ Namespace DataDynamics.ActiveReports.Chart
         End Sub
 
         Public Sub New(line As Global.DataDynamics.ActiveReports.Chart.Graphics.Line, backdrop As Global.DataDynamics.ActiveReports.Chart.Graphics.Backdrop, font As FontInfo, format As String, alignment As Alignment)
-            Me.Line = line
-            Me.Backdrop = backdrop
-            Me.Font = font
-            Me.Format = format
-            Me.Alignment = alignment
         End Sub
-
-        Public Property Line As Global.DataDynamics.ActiveReports.Chart.Graphics.Line
-        Public Property Backdrop As Global.DataDynamics.ActiveReports.Chart.Graphics.Backdrop
-        Public Property Font As FontInfo
-        Public Property Format As String
-        Public Property Alignment As Alignment
     End Class
 
     Public Class Marker
@@ -337,16 +237,10 @@ Namespace DataDynamics.ActiveReports.Chart
         Public Sub New(xValue As Object, yValues As DoubleArray, isEmpty As Boolean, showInLegend As Boolean, legendText As String)
             Me.XValue = xValue
             Me.YValues = yValues
-            Me.IsEmpty = isEmpty
-            Me.ShowInLegend = showInLegend
-            Me.LegendText = legendText
         End Sub
 
         Public Property XValue As Object
         Public Property YValues As DoubleArray
-        Public Property IsEmpty As Boolean
-        Public Property ShowInLegend As Boolean
-        Public Property LegendText As String
     End Class
 
     Public Class Title
@@ -375,7 +269,6 @@ Namespace DataDynamics.ActiveReports.Chart
     End Class
 
     Public Class AxisBase
-        Public Property Name As String = String.Empty
         Public Property AxisType As AxisType
         Public Property Title As String = String.Empty
         Public Property TitleFont As FontInfo
@@ -396,8 +289,8 @@ Namespace DataDynamics.ActiveReports.Chart
     End Class
 
     ''' <summary>
-    ''' The axes of an area. An axis without a name answers to the name of its place in the
-    ''' designer's order: AxisX, SecondaryX, AxisY, SecondaryY, AxisZ.
+    ''' The axes of an area. An axis answers to the name of its place in the designer's order:
+    ''' AxisX, SecondaryX, AxisY, SecondaryY, AxisZ.
     ''' </summary>
     Public Class AxisCollection
         Inherits Collection(Of AxisBase)
@@ -414,9 +307,7 @@ Namespace DataDynamics.ActiveReports.Chart
         Default Public Overloads ReadOnly Property Item(name As String) As AxisBase
             Get
                 For i As Integer = 0 To Count - 1
-                    Dim ax As AxisBase = Items(i)
-                    If String.Equals(ax.Name, name, StringComparison.OrdinalIgnoreCase) Then Return ax
-                    If String.IsNullOrEmpty(ax.Name) AndAlso i < PlaceNames.Length AndAlso String.Equals(PlaceNames(i), name, StringComparison.OrdinalIgnoreCase) Then Return ax
+                    If i < PlaceNames.Length AndAlso String.Equals(PlaceNames(i), name, StringComparison.OrdinalIgnoreCase) Then Return Items(i)
                 Next
                 Return Nothing
             End Get

@@ -7,7 +7,6 @@ Imports System.Drawing.Printing
 Namespace DataDynamics.ActiveReports.Document
 
     Public Enum PageOrientation
-        [Default] = 0
         Portrait = 1
         Landscape = 2
     End Enum

@@ -44,7 +44,6 @@ Namespace DataDynamics.ActiveReports
     End Enum
 
     Public Enum GroupKeepTogether
-        None = 0
         FirstDetail = 1
         All = 2
     End Enum
@@ -62,12 +61,10 @@ Namespace DataDynamics.ActiveReports
     End Enum
 
     Public Enum ColumnDirection
-        DownAcross = 0
         AcrossDown = 1
     End Enum
 
     Public Enum SizeModes
-        Clip = 0
         Zoom = 1
     End Enum
 

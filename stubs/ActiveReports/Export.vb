@@ -272,7 +272,6 @@ End Namespace
 Namespace DataDynamics.ActiveReports.Export.Html
 
     Public Enum HtmlOutputType
-        DynamicHtml = 0
         LegacyHtml = 1
     End Enum
 

@@ -58,9 +58,8 @@ Namespace DataDynamics.ActiveReports
             Try
                 mReport.OnReportStart()
                 If mReport.mCancelled Then Return
-                mReport.OnDataInitialize()
                 CollectSections()
-                mRows = ReadRows(mReport.DataSource, mReport.DataMember)
+                mRows = ReadRows(mReport.DataSource)
                 ReDim mGroupStarts(mGroupHeaders.Count - 1)
 
                 If mRows IsNot Nothing AndAlso mRows.Count = 0 Then
@@ -102,7 +101,6 @@ Namespace DataDynamics.ActiveReports
                 WriteSection(mReportFooter)
                 If mReport.mCancelled Then Return
                 FinishPage()
-                mReport.OnReportEnd()
             Finally
                 mReport.mRun = previous
                 If mReport.mCancelled Then mPages.Clear()
@@ -200,13 +198,13 @@ Namespace DataDynamics.ActiveReports
 #Region "Data"
 
         ''' <summary>The rows of a DataView, DataTable, DataSet, data reader or list; Nothing without a data source.</summary>
-        Private Shared Function ReadRows(source As Object, member As String) As List(Of Dictionary(Of String, Object))
+        Private Shared Function ReadRows(source As Object) As List(Of Dictionary(Of String, Object))
             If source Is Nothing Then Return Nothing
             Dim rows As New List(Of Dictionary(Of String, Object))
             If TypeOf source Is DataSet Then
                 Dim dst As DataSet = CType(source, DataSet)
                 If dst.Tables.Count = 0 Then Return rows
-                source = If(Not String.IsNullOrEmpty(member) AndAlso dst.Tables.Contains(member), dst.Tables(member), dst.Tables(0))
+                source = dst.Tables(0)
             End If
             If TypeOf source Is DataTable Then source = CType(source, DataTable).DefaultView
             If TypeOf source Is DataView Then

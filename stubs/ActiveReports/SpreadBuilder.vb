@@ -8,7 +8,6 @@ Imports System.Xml
 Namespace DataDynamics.SpreadBuilder.Style
 
     Public Enum BorderLineStyle
-        None = 0
         Thin = 1
     End Enum
 
@@ -206,14 +205,7 @@ Namespace DDCssLib
     ''' <summary>A named style of a report's style sheet: its CSS text and the style it is based on.</summary>
     Public Class StyleSheetRule
         Public Sub New(cssText As String, name As String, Optional parent As String = "")
-            Me.CssText = cssText
-            Me.Name = name
-            Me.Parent = parent
         End Sub
-
-        Public ReadOnly Property CssText As String
-        Public ReadOnly Property Name As String
-        Public ReadOnly Property Parent As String
     End Class
 
 End Namespace
