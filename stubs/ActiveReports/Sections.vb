@@ -139,12 +139,6 @@ Namespace DataDynamics.ActiveReports
         Public Sub AddBookmark(label As String)
             mBookmarks.Add(label)
         End Sub
-
-        Friend ReadOnly Property Bookmarks As List(Of String)
-            Get
-                Return mBookmarks
-            End Get
-        End Property
     End Class
 
     Public Class GroupFooter

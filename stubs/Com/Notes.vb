@@ -98,8 +98,8 @@ Namespace Notes
 
         ''' <summary>
         ''' Writes the message to a new file in the database's folder (created when missing) instead
-        ''' of sending it: the items as header lines, the attachments' paths, a blank line and the
-        ''' body (the MIME body where there is one, else Body).
+        ''' of sending it: the items as header lines, the attachments' names and paths, a blank line
+        ''' and the body (the MIME body where there is one, else Body).
         ''' </summary>
         Public Sub SEND(ByVal AttachForm As Object)
             Directory.CreateDirectory(objDatabase.FilePath)
@@ -114,8 +114,8 @@ Namespace Notes
             sb.AppendLine("PostedDate: " & Join(PostedDate))
             sb.AppendLine("SaveMessageOnSend: " & Join(SAVEMESSAGEONSEND))
             For Each item As NotesRichTextItem In lstRichText
-                For Each strFile As String In item.Files
-                    sb.AppendLine(item.Name & ": " & strFile)
+                For Each objFile As KeyValuePair(Of String, String) In item.Files
+                    sb.AppendLine(item.Name & ": " & objFile.Key & " (" & objFile.Value & ")")
                 Next
             Next
             Dim objContent As NotesMIMEEntity = If(objMime IsNot Nothing AndAlso objMime.Child IsNot Nothing, objMime.Child, objMime)
@@ -179,7 +179,7 @@ Namespace Notes
 
     Public Class NotesRichTextItem
         Friend ReadOnly Name As String
-        Friend ReadOnly Files As New List(Of String)
+        Friend ReadOnly Files As New List(Of KeyValuePair(Of String, String))
 
         Friend Sub New(ByVal strName As String)
             Name = strName
@@ -189,7 +189,7 @@ Namespace Notes
         ''' Records the file as attached under that name and returns its path.
         ''' </summary>
         Public Function EMBEDOBJECT(ByVal Type As Integer, ByVal ClassName As String, ByVal Source As String, ByVal Name As String) As Object
-            Files.Add(Source)
+            Files.Add(New KeyValuePair(Of String, String)(Name, Source))
             Return Source
         End Function
     End Class

@@ -91,12 +91,6 @@ Namespace Outlook
             If Not File.Exists(Source) Then Throw New FileNotFoundException("Cannot find the attachment.", Source)
             Files.Add(Source)
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Files.Count
-            End Get
-        End Property
     End Class
 
     Public Class AppointmentItem

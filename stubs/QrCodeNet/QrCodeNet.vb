@@ -8,9 +8,6 @@ Namespace Gma.QrCodeNet.Encoding
 
     Public Enum ErrorCorrectionLevel
         L
-        M
-        Q
-        H
     End Enum
 
     Public Class BitMatrix
@@ -50,10 +47,6 @@ Namespace Gma.QrCodeNet.Encoding
 
     Public Class QrEncoder
         Public Property ErrorCorrectionLevel As ErrorCorrectionLevel
-
-        Public Sub New()
-            Me.New(ErrorCorrectionLevel.M)
-        End Sub
 
         Public Sub New(level As ErrorCorrectionLevel)
             ErrorCorrectionLevel = level
