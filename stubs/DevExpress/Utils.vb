@@ -6,7 +6,6 @@ Namespace DevExpress.Utils
     Public Enum DefaultBoolean
         [True] = 0
         [False] = 1
-        [Default] = 2
     End Enum
 
     Public Enum FormatType
@@ -17,7 +16,6 @@ Namespace DevExpress.Utils
     End Enum
 
     Public Enum HorzAlignment
-        [Default] = 0
         Near = 1
         Center = 2
         Far = 3
@@ -68,7 +66,7 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class TextOptions
-        Public Property HAlignment As HorzAlignment = HorzAlignment.Default
+        Public Property HAlignment As HorzAlignment
     End Class
 
     Public Class AppearanceOptions

@@ -57,7 +57,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
 
         Public Property SmallImages As Object
-        Public Property GlyphAlignment As HorzAlignment = HorzAlignment.Default
+        Public Property GlyphAlignment As HorzAlignment
 
         ''' <summary>The image at an index of SmallImages (an ImageCollection or ImageList).</summary>
         Friend Function GetImage(ByVal imageIndex As Integer) As Image

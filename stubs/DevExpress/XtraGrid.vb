@@ -142,12 +142,10 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Enum ColumnGroupInterval
-        [Default] = 0
         Value = 1
     End Enum
 
     Public Enum ColumnFilterMode
-        Value = 0
         DisplayText = 1
     End Enum
 
@@ -287,7 +285,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property MinWidth As Integer = 20
         Public Property MaxWidth As Integer
         Public Property SortOrder As ColumnSortOrder = ColumnSortOrder.None
-        Public Property ShowButtonMode As ShowButtonModeEnum = ShowButtonModeEnum.Default
+        Public Property ShowButtonMode As ShowButtonModeEnum
 
         Private _columnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
         Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
@@ -360,8 +358,8 @@ Namespace DevExpress.XtraGrid.Columns
             End Get
         End Property
 
-        Public Property GroupInterval As ColumnGroupInterval = ColumnGroupInterval.Default
-        Public Property FilterMode As ColumnFilterMode = ColumnFilterMode.Value
+        Public Property GroupInterval As ColumnGroupInterval
+        Public Property FilterMode As ColumnFilterMode
 
         Public ReadOnly Property OptionsColumn As OptionsColumn
             Get
@@ -385,16 +383,15 @@ Namespace DevExpress.XtraGrid.Columns
     End Class
 
     Public Enum FilterPopupMode
-        [Default] = 0
         List = 1
     End Enum
 
     Public Class OptionsColumnFilter
-        Public Property FilterPopupMode As FilterPopupMode = FilterPopupMode.Default
+        Public Property FilterPopupMode As FilterPopupMode
     End Class
 
     Public Class OptionsColumn
-        Public Property AllowSort As DefaultBoolean = DefaultBoolean.Default
+        Public Property AllowSort As DefaultBoolean
     End Class
 
     ''' <summary>The footer summary of a column.</summary>

@@ -10,7 +10,6 @@ Imports DevExpress.XtraGrid.Columns
 Namespace DevExpress.XtraGrid.Views.Base
 
     Public Enum ShowButtonModeEnum
-        [Default] = 0
         ShowOnlyInEditor = 4
     End Enum
 
@@ -418,12 +417,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        Protected Overridable ReadOnly Property AllowSortByUser As Boolean
-            Get
-                Return True
-            End Get
-        End Property
-
         ''' <summary>Shows the rows in the DataGridView (rows in handle order, visible columns in order).</summary>
         Protected Sub ShowRows()
             If GridControl Is Nothing OrElse UpdateLevel > 0 Then Return
@@ -550,7 +543,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Sub Grid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
             If e.Button <> MouseButtons.Left Then Return
             Dim c As GridColumn = TryCast(GridControl.InnerGrid.Columns(e.ColumnIndex).Tag, GridColumn)
-            If c Is Nothing OrElse c.OptionsColumn.AllowSort = DefaultBoolean.False OrElse Not AllowSortByUser Then Return
+            If c Is Nothing OrElse c.OptionsColumn.AllowSort = DefaultBoolean.False Then Return
             Dim order As ColumnSortOrder = If(c.SortOrder = ColumnSortOrder.Ascending, ColumnSortOrder.Descending, ColumnSortOrder.Ascending)
             For Each other As GridColumn In _columns
                 If other.GroupIndex < 0 Then other.SortOrder = ColumnSortOrder.None
@@ -799,7 +792,6 @@ End Namespace
 Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Enum DrawFocusRectStyle
-        CellFocus = 1
         RowFocus = 2
     End Enum
 
@@ -844,8 +836,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private _columnAutoWidth As Boolean = True
         Private _showIndicator As Boolean = True
         Private _rowAutoHeight As Boolean
-        Private _showHorizontalLines As DefaultBoolean = DefaultBoolean.Default
-        Private _showVerticalLines As DefaultBoolean = DefaultBoolean.Default
+        Private _showHorizontalLines As DefaultBoolean
+        Private _showVerticalLines As DefaultBoolean
 
         Public Property ShowFooter As Boolean
             Get
@@ -956,7 +948,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class GridOptionsCustomization
         Public Property AllowQuickHideColumns As Boolean = True
-        Public Property AllowSort As Boolean = True
     End Class
 
     Public Class GridOptionsMenu
@@ -1027,7 +1018,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
-        Public Property FocusRectStyle As DrawFocusRectStyle = DrawFocusRectStyle.CellFocus
+        Public Property FocusRectStyle As DrawFocusRectStyle
         Public Property BestFitMaxRowCount As Integer = -1
 
         Protected Overrides ReadOnly Property AutoPopulateColumns As Boolean
@@ -1039,12 +1030,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Protected Overrides ReadOnly Property ExportFooter As Boolean
             Get
                 Return _optionsView.ShowFooter
-            End Get
-        End Property
-
-        Protected Overrides ReadOnly Property AllowSortByUser As Boolean
-            Get
-                Return OptionsCustomization.AllowSort
             End Get
         End Property
 

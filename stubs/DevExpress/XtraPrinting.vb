@@ -14,12 +14,10 @@ Namespace DevExpress.XtraPrinting
 
     <Flags()>
     Public Enum BorderSide
-        None = 0
         Bottom = 8
     End Enum
 
     Public Enum ImageSizeMode
-        Normal = 0
         ZoomImage = 4
     End Enum
 

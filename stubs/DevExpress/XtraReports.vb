@@ -10,7 +10,6 @@ Imports DevExpress.XtraPrinting
 Namespace DevExpress.XtraReports.UI
 
     Public Enum PageBreak
-        None = 0
         BeforeBandExceptFirstEntry = 3
     End Enum
 
@@ -131,15 +130,6 @@ Namespace DevExpress.XtraReports.UI
             item.Parent = _owner
             MyBase.InsertItem(index, item)
         End Sub
-
-        Default Public Overloads ReadOnly Property Item(ByVal name As String) As XRControl
-            Get
-                For Each c As XRControl In Me
-                    If String.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase) Then Return c
-                Next
-                Return Nothing
-            End Get
-        End Property
     End Class
 
     ''' <summary>The base of every report element: bounds, text, style, bindings and child controls.</summary>
@@ -164,7 +154,7 @@ Namespace DevExpress.XtraReports.UI
         Public Property Visible As Boolean = True
         Public Property CanShrink As Boolean
         Public Property ForeColor As Color = Color.Black
-        Public Property Borders As BorderSide = BorderSide.None
+        Public Property Borders As BorderSide
         Public Property BorderWidth As Single = 1.0F
         Public Property Padding As PaddingInfo
         Public Property TextAlignment As TextAlignment = TextAlignment.TopLeft
@@ -343,27 +333,7 @@ Namespace DevExpress.XtraReports.UI
     Public Class XRPictureBox
         Inherits XRControl
 
-        Public Property Image As Image
-        Public Property Sizing As ImageSizeMode = ImageSizeMode.Normal
-
-        Protected Friend Overrides Sub ApplyBinding(ByVal binding As XRBinding, ByVal value As Object)
-            If String.Equals(binding.PropertyName, "Image", StringComparison.OrdinalIgnoreCase) Then
-                Image = ToImage(value)
-            Else
-                MyBase.ApplyBinding(binding, value)
-            End If
-        End Sub
-
-        Private Shared Function ToImage(ByVal value As Object) As Image
-            If TypeOf value Is Image Then Return CType(value, Image)
-            Dim bytes As Byte() = TryCast(value, Byte())
-            If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
-            Try
-                Return Image.FromStream(New MemoryStream(bytes))
-            Catch ex As ArgumentException
-                Return Nothing
-            End Try
-        End Function
+        Public Property Sizing As ImageSizeMode
 
         Friend Overrides Function PrintedText(ByVal run As ReportRun) As String
             Return String.Empty
@@ -452,7 +422,7 @@ Namespace DevExpress.XtraReports.UI
             Padding = New PaddingInfo(0, 0, 0, 0, 100.0F)
         End Sub
 
-        Public Property PageBreak As PageBreak = PageBreak.None
+        Public Property PageBreak As PageBreak
         Public Property Level As Integer
     End Class
 
