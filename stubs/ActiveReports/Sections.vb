@@ -23,15 +23,6 @@ Namespace DataDynamics.ActiveReports
             Next
         End Sub
 
-        Default Public Overloads ReadOnly Property Item(name As String) As ARControl
-            Get
-                For Each ctl As ARControl In Me
-                    If String.Equals(ctl.Name, name, StringComparison.OrdinalIgnoreCase) Then Return ctl
-                Next
-                Return Nothing
-            End Get
-        End Property
-
         Protected Overrides Sub InsertItem(index As Integer, item As ARControl)
             MyBase.InsertItem(index, item)
             If item IsNot Nothing Then item.mParent = mOwner

@@ -97,7 +97,7 @@ Public Class ReportSetupTests
     End Sub
 
     Private Shared Function ReportComment(ByVal rpt As DataDynamics.ActiveReports.ActiveReport) As String
-        Return CType(rpt.Sections("PageHeader").Controls("txtReportComment"), DataDynamics.ActiveReports.TextBox).Text
+        Return rpt.Sections("PageHeader").Controls.OfType(Of DataDynamics.ActiveReports.TextBox)().First(Function(txt) txt.Name = "txtReportComment").Text
     End Function
 
     <Fact>
