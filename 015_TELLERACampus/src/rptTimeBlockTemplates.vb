@@ -13,7 +13,9 @@ Public Class rptTimeBlockTemplates
     Inherits DataDynamics.ActiveReports.ActiveReport
 
 #Region " Private Variables"
-    Dim strReportName As String = "Time Block Templates"
+    Protected strReportName As String = "Time Block Templates"
+    ' The column of the days view that holds a row's ID; NewDaysReport lists those rows.
+    Protected strDaysKey As String = "TemplateID"
     Private intTemplateID As Integer
     Private dvwDays As DataView
 #End Region
@@ -386,14 +388,18 @@ Public Class rptTimeBlockTemplates
             ' The view's RowFilter is changed in place, so after each template the caller's view
             ' is left showing only that template's days. Days must be set before the report runs;
             ' otherwise this block fails and the error handler gets it.
-            Me.dvwDays.RowFilter = "TemplateID = " & Me.intTemplateID
+            Me.dvwDays.RowFilter = strDaysKey & " = " & Me.intTemplateID
             ' Each template row gets a new subreport instance bound to the filtered view.
-            Me.subDays.Report = New rptTimeBlockTemplateDays
+            Me.subDays.Report = NewDaysReport()
             Me.subDays.Report.DataSource = Me.dvwDays
         Catch Exp As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(Exp)
         End Try
     End Sub
 #End Region
+
+    Protected Overridable Function NewDaysReport() As DataDynamics.ActiveReports.ActiveReport
+        Return New rptTimeBlockTemplateDays
+    End Function
 
 End Class
