@@ -4,8 +4,8 @@ Imports System.Net
 ''' <summary>
 ''' A loopback host in the place of the App Facade web service, which the data layer calls once
 ''' DataAccessComponent.AppFacadeUrl is set (the URL is set here and cleared on Dispose). It records
-''' each request as "Method body" and answers with the table the test gives for it, or with an
-''' empty table.
+''' each request as "path body" and answers with the table the test gives for it, or with an
+''' empty table; with a StatusCode other than 200 it answers that status alone, as a failing service.
 ''' </summary>
 Friend NotInheritable Class AppFacadeHost
     Implements IDisposable
@@ -13,8 +13,9 @@ Friend NotInheritable Class AppFacadeHost
     Public ReadOnly Requests As New List(Of String)
     Private ReadOnly listener As New HttpListener()
     Private ReadOnly fnReply As Func(Of String, String)
+    Public Property StatusCode As Integer = 200
 
-    ''' <summary>reply: from the request ("Method body") to a table made by Table, or Nothing for an empty one.</summary>
+    ''' <summary>reply: from the request ("path body") to a table made by Table, or Nothing for an empty one.</summary>
     Public Sub New(ByVal reply As Func(Of String, String))
         fnReply = reply
         Dim tcp As New Sockets.TcpListener(IPAddress.Loopback, 0)
@@ -41,15 +42,19 @@ Friend NotInheritable Class AppFacadeHost
                 Dim ctx As HttpListenerContext = listener.GetContext()
                 Dim strRequest As String
                 Using rdr As New StreamReader(ctx.Request.InputStream)
-                    strRequest = ctx.Request.Url.Segments.Last() & " " & rdr.ReadToEnd()
+                    strRequest = ctx.Request.Url.AbsolutePath & " " & rdr.ReadToEnd()
                 End Using
                 SyncLock Requests
                     Requests.Add(strRequest)
                 End SyncLock
-                Dim strReply As String = If(fnReply(strRequest), Table({"ID:System.Int32"}))
-                Dim abytReply() As Byte = System.Text.Encoding.UTF8.GetBytes(strReply)
-                ctx.Response.ContentType = "application/json"
-                ctx.Response.OutputStream.Write(abytReply, 0, abytReply.Length)
+                If StatusCode <> 200 Then
+                    ctx.Response.StatusCode = StatusCode
+                Else
+                    Dim strReply As String = If(fnReply(strRequest), Table({"ID:System.Int32"}))
+                    Dim abytReply() As Byte = System.Text.Encoding.UTF8.GetBytes(strReply)
+                    ctx.Response.ContentType = "application/json"
+                    ctx.Response.OutputStream.Write(abytReply, 0, abytReply.Length)
+                End If
                 ctx.Response.Close()
             Loop
         Catch ex As Exception

@@ -55,49 +55,20 @@ Public Class UserSecurityTests
 
     ''' <summary>
     ''' Reset Administrator Security (Recovery) sends every process but "no process" (0), so the
-    ''' Undefined Setups report's right (-3) is reset with the rest; the service's answer is posted here.
+    ''' Undefined Setups report's right (-3) is reset with the rest; the request is caught by a loopback App Facade host.
     ''' </summary>
     <Fact>
     Public Sub ResetAdministrators_SendsEveryProcessButNone()
-        Dim tcp As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
-        tcp.Start()
-        Dim intPort As Integer = CType(tcp.LocalEndpoint, System.Net.IPEndPoint).Port
-        tcp.Stop()
-        Dim requests As New List(Of String)
-        Dim listener As New System.Net.HttpListener()
-        listener.Prefixes.Add("http://localhost:" & intPort & "/")
-        listener.Start()
-        Dim worker As New System.Threading.Thread(
-            Sub()
-                Try
-                    Do
-                        Dim ctx As System.Net.HttpListenerContext = listener.GetContext()
-                        Using rdr As New System.IO.StreamReader(ctx.Request.InputStream)
-                            SyncLock requests
-                                requests.Add(rdr.ReadToEnd())
-                            End SyncLock
-                        End Using
-                        ctx.Response.StatusCode = 503
-                        ctx.Response.Close()
-                    Loop
-                Catch ex As Exception
-                End Try
-            End Sub) With {.IsBackground = True}
-        worker.Start()
-        TELLERA.Common.DataAccessComponent.AppFacadeUrl = "http://localhost:" & intPort
-        Try
+        Using host As New AppFacadeHost(Function(strRequest) Nothing)
             Using watcher As New MessageWatcher()
                 Using frm As New frmRecoveryBrowse()
                     GetType(frmRecoveryBrowse).GetMethod("ResetAdministrators", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
                 End Using
             End Using
-            Dim strRequest As String = Assert.Single(requests.Where(Function(r) r.Contains("tellera_SYS_ResetAdministrators")))
+            Dim strRequest As String = Assert.Single(host.Requests.Where(Function(r) r.Contains("tellera_SYS_ResetAdministrators")))
             Assert.Contains("ID=\""-3\""", strRequest)
             Assert.DoesNotContain("ID=\""0\""", strRequest)
-        Finally
-            TELLERA.Common.DataAccessComponent.AppFacadeUrl = String.Empty
-            listener.Close()
-        End Try
+        End Using
     End Sub
 
 End Class
