@@ -375,6 +375,17 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.ReservationStatus
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ReservationStatus))
+                Case TELLERA.Common.Constants.BrowseFieldType.[ReservationEventName]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
+                Case TELLERA.Common.Constants.BrowseFieldType.[ReservationFirstContact]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ContactParent))
+                ' The group column shows the reservation's group through tblReservationGroup when
+                ' tblGroup.ID is 0.
+                Case TELLERA.Common.Constants.BrowseFieldType.[BFGroup]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Group))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ReservationGroup))
                 ' Contract columns hang off the reservation. ContractType below adds its own
                 ' table under Contract.
                 Case TELLERA.Common.Constants.BrowseFieldType.ContractNumber, TELLERA.Common.Constants.BrowseFieldType.ContractDate, TELLERA.Common.Constants.BrowseFieldType.ContractAmount, _
@@ -415,9 +426,10 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Booking))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceItem))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceCategory))
-                ' Attendees are joined straight from the booking.
+                ' Attendees are service order detail rows, so the service order is joined first.
                 Case TELLERA.Common.Constants.BrowseFieldType.AttendeeName, TELLERA.Common.Constants.BrowseFieldType.AttendeeEmail, TELLERA.Common.Constants.BrowseFieldType.AttendeePhone, _
                     TELLERA.Common.Constants.BrowseFieldType.AttendeeCompany, TELLERA.Common.Constants.BrowseFieldType.AttendeeTitle, TELLERA.Common.Constants.BrowseFieldType.AttendeeStatus
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Attendee))
                 ' Service orders are joined straight from the booking. ServiceOrderCategory
                 ' below adds its lookup under ServiceOrder.
@@ -428,6 +440,28 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderCategory
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderCategory))
+                Case TELLERA.Common.Constants.BrowseFieldType.[SODDateAdded], TELLERA.Common.Constants.BrowseFieldType.[SODAddedBy]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                Case TELLERA.Common.Constants.BrowseFieldType.[Service]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryServeParent))
+                ' The category, its state and the resource are lookups under the service order.
+                Case TELLERA.Common.Constants.BrowseFieldType.[Category]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
+                Case TELLERA.Common.Constants.BrowseFieldType.[BookingDetailState]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryState))
+                ' Item columns are read from the service order detail rows.
+                Case TELLERA.Common.Constants.BrowseFieldType.[Quantity], TELLERA.Common.Constants.BrowseFieldType.[ItemAmountCharged]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                Case TELLERA.Common.Constants.BrowseFieldType.[ItemResource]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Resource))
                 ' Charges are per booking, so BookingCharge is joined straight from the
                 ' booking with no Reservation join.
                 Case TELLERA.Common.Constants.BrowseFieldType.ChargeDescription, TELLERA.Common.Constants.BrowseFieldType.ChargeQuantity, TELLERA.Common.Constants.BrowseFieldType.ChargeRate, _

@@ -1707,8 +1707,9 @@ Public Class BrowseFilter
             objSQL.Append(" , tblServiceOrderDetail.ID ")
         End If
 
-        'Course
-        If blnGroupByCourseID Then
+        'Course. Only academic filters join the course tables. Setup type, room type, building and
+        ' room capacity columns set these flags in every mode.
+        If blnGroupByCourseID AndAlso BrowseMode = BrowseMode.Academic Then
             ' Groups by course ID when CourseID, GLCodeHeader or Scenario is used, as display or
             ' advanced field. It also groups by course ID when none of Unit, Subject,
             ' SubjectComboTest, CourseNumber or CourseNumberComboTest is used.
@@ -1722,7 +1723,7 @@ Public Class BrowseFilter
         End If
 
         'Course Dates
-        If blnGroupByCourseDatesID Then
+        If blnGroupByCourseDatesID AndAlso BrowseMode = BrowseMode.Academic Then
             ' Same five-field test decides grouping by course date ID.
             If FindField(BrowseFieldType.Unit) Is Nothing AndAlso FindField(BrowseFieldType.Subject) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourse]) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest) Is Nothing AndAlso _
               FindField(BrowseFieldType.Unit, False) Is Nothing AndAlso FindField(BrowseFieldType.Subject, False) Is Nothing AndAlso FindField(BrowseFieldType.SubjectComboTest, False) Is Nothing AndAlso FindField(BrowseFieldType.[CampusCourse], False) Is Nothing AndAlso FindField(BrowseFieldType.CourseNumberComboTest, False) Is Nothing Then

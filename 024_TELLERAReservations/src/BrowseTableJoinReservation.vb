@@ -97,9 +97,21 @@ Public Class BrowseTableJoinReservation
                 strReturn = " INNER JOIN tblEventType AS tblEventTypeBooking ON tblBooking.EventTypeID = tblEventTypeBooking.ID "
             Case BrowseTableReservation.GroupParent
                 strReturn = " INNER JOIN tblGroup ON tblReservation.GroupID = tblGroup.ID "
+            Case BrowseTableReservation.ReservationGroup
+                ' The tblReservationGroup alias lets the reservation's group sit beside the plain
+                ' tblGroup join.
+                strReturn = " INNER JOIN tblGroup AS tblReservationGroup ON tblReservation.GroupID = tblReservationGroup.ID "
             Case BrowseTableReservation.GroupTypeParent
                 ' This needs the group join to be present already.
                 strReturn = " INNER JOIN tblGroupType ON tblGroup.GroupTypeID = tblGroupType.ID "
+            Case BrowseTableReservation.GroupSalesperson
+                ' This needs the group join, and its alias is the one the reservation salesperson
+                ' join uses.
+                strReturn = " INNER JOIN tblUser AS tblSalesPerson ON tblGroup.SalesRepID = tblSalesPerson.ID "
+            Case BrowseTableReservation.GroupWebUser
+                ' This needs the group join. A group with several web users repeats once per web
+                ' user, and a group with none is dropped.
+                strReturn = " INNER JOIN tblWebUserGroup ON tblGroup.ID = tblWebUserGroup.GroupID INNER JOIN sWebUser AS GroupWebUser ON tblWebUserGroup.WebUserID = GroupWebUser.WebUserID "
             Case BrowseTableReservation.Reservation
                 strReturn = " INNER JOIN tblReservation ON tblBooking.ReservationID = tblReservation.ID "
             Case BrowseTableReservation.Resource
