@@ -876,8 +876,8 @@ Public Class Constants
         [BookingName] = 5979
         [InvoiceNumber] = 5980
         [PONumber] = 5981
-        [ReservationCustomer] = [BFGroup]
-        [BookingEndTime] = [EndTime]
+        [ReservationCustomer] = 5982
+        [BookingEndTime] = 5983
         [GroupSearch] = 5984
         [AssociationMembershipYear] = 5985
         [UserGroups] = 5986
@@ -886,7 +886,7 @@ Public Class Constants
         [CustomerUDFControl] = 5989
         [RoomWithBuildingAbbreviation] = 5990
         [RoomName] = 5991
-        [ResourceName] = [ItemResource]
+        [ResourceName] = 5992
         [ServiceOrderDetailStatus] = 5993
         [AcademicInstructorName] = 5994
         [ContactName] = 5995
@@ -911,7 +911,7 @@ Public Class Constants
         [DateRangeUsingSetupDate] = 6014
         [SetupCount] = 6015
         [PaymentType] = 6016
-        [BookingStartTime] = [StartTime]
+        [BookingStartTime] = 6017
         [BookingNumber] = [BookingID]
         [SpaceDescription] = 6019
         [SpaceId] = 6020
@@ -1013,7 +1013,7 @@ Public Class Constants
         [AcademicCreateBy] = 6120
         [AcademicPoolNumbers] = 6121
         [AcademicDaysInDateRange] = 6122
-        [AttendanceEstimated] = [EstimatedCount]
+        [AttendanceEstimated] = 6123
         [SUMMARY] = 6124
         [AcademicGroupUDF] = 6125
         [GroupScheduleUDF] = 6126
@@ -1665,9 +1665,9 @@ Public Class Constants
         [BillingType] = 6786
         [BillingProcessFlag] = 6787
         [BillingXRefID] = 6788
-        [ServiceOrderBy] = [SODAddedBy]
-        [ServiceOrderAmount] = [ItemAmountCharged]
-        [ServiceOrderStationCode] = [BookingDetailState]
+        [ServiceOrderBy] = 6789
+        [ServiceOrderAmount] = 6790
+        [ServiceOrderStationCode] = 6791
         [BillingCount] = 6792
         [CustomerContactPhone] = [ReservationPhone]
         [CustomerContactEmail] = [ReservationEmailAddress]
@@ -3041,8 +3041,8 @@ Public Class Constants
         [RoomSetup] = 87
         [tblCalendarItem] = 88
         [BookingContact] = 89
-        [ReservationCheckIn] = 90
-        [ReservationCheckOut] = 91
+        [ReservationCheckIn] = [tblServiceOrderDetail]
+        [ReservationCheckOut] = [tblServiceOrderDetail]
         [EventType] = [tblEventTypeBooking]
         [GroupBilling] = 93
         [GroupStatus] = 94

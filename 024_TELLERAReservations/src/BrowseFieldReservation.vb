@@ -97,13 +97,16 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     TELLERA.Common.Constants.BrowseFieldType.ReservationIsVip, TELLERA.Common.Constants.BrowseFieldType.ReservationHasAttachments, TELLERA.Common.Constants.BrowseFieldType.ReservationCreatedVia, _
                     TELLERA.Common.Constants.BrowseFieldType.ReservationConfirmationSent, TELLERA.Common.Constants.BrowseFieldType.ReservationApproved
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
-                ' Check-in data hangs off the reservation. Reservation is added first, and the
-                ' same pattern is used for check-out below.
+                ' Check-in data is on the service order detail rows of the reservation.
+                ' Reservation and the service order are added first, and the same pattern is used
+                ' for check-out below.
                 Case TELLERA.Common.Constants.BrowseFieldType.CheckInDate, TELLERA.Common.Constants.BrowseFieldType.CheckInBy
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ReservationCheckIn))
                 Case TELLERA.Common.Constants.BrowseFieldType.CheckOutDate, TELLERA.Common.Constants.BrowseFieldType.CheckOutBy
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ReservationCheckOut))
                 Case TELLERA.Common.Constants.BrowseFieldType.EventType
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))

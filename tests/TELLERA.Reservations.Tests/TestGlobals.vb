@@ -17,7 +17,8 @@ Friend NotInheritable Class TestGlobals
             .CompanyName = "Test College",
             .GroupTitleSingular = "Club",
             .FirstContactTitle = "Contact",
-            .SecondContactTitle = "Alt Contact"}
+            .SecondContactTitle = "Alt Contact",
+            .ServiceOrderEndTimeIfNone = "0"}
         Globals.Variables.TELLERAUser = New User()
         Globals.Variables.TELLERAUser.SetDateTimeFormats()
         DataAccessComponent.AppFacadeUrl = String.Empty
