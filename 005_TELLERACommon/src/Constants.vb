@@ -1043,13 +1043,6 @@ Public Class Constants
         [ComboRoomComponents] = 6150
         [BookingEnds] = 6151
         [Domain] = 6152
-        [GROUP_SALESPERSON_ID] = 6153
-        [GROUP_CONTACT_NAME] = 6154
-        [GROUP_CONTACT_EMAIL_ADDRESS] = 6155
-        [GROUP_CONTACT_CITY] = 6156
-        [GROUP_CONTACT_STATE] = 6157
-        [GROUP_CONTACT_PHONE] = 6158
-        [GROUP_GROUPFORM] = 6159
         [CourseDate] = 6160
         [ServiceOrderDetailResourceStatus] = 6161
         [UseComboBedsFlag] = 6162
@@ -1674,16 +1667,8 @@ Public Class Constants
         [ReservationLastUpdated] = 6795
         [GroupEndDate] = 6796
         [GroupStartDate] = 6797
-        [AddressTitle] = 6798
-        [CityName] = 6799
-        [Abbreviation] = 6800
         [ContractID] = 6801
-        [GroupDefaultPhone1] = 6802
         [ExternalReference] = 6803
-        [SalespersonInitials] = 6804
-        [EventCoordinatorInitials] = 6805
-        [LastName] = 6806
-        [FirstName] = 6807
         [CheckIn] = 6808
         [UD1_List] = 6809
         [UD2_List] = 6810
@@ -1694,8 +1679,6 @@ Public Class Constants
         [UD7_List] = 6815
         [UD8_List] = 6816
         [SourceList] = 6817
-        [GroupMAPName] = 6818
-        [GroupMAPID] = 6819
         [BILL_STATUS_BILLING] = 6820
         [BILL_CATEG_BILLING] = 6821
         [BILL_TYPE_BILLING] = 6822
@@ -2296,7 +2279,6 @@ Public Class Constants
         [RoomFeatureCode] = 7420
         [TransactionDateEnd] = 7421
         [TransactionDateStartTime] = 7422
-        [GroupTypeOfGroup] = 7423
         [WebUserAccessProfile_] = 7424
         [RoomFeatureCategory] = 7425
         [DepartmentRoomFeatures] = 7426
@@ -2490,6 +2472,25 @@ Public Class Constants
         [TransactionDescription]
         [TransactionStatus]
         [WebURL]
+        ' Names frmGroupBrowse uses for the group and contact fields above.
+        [GroupTypeOfGroup] = [BFGroupType]
+        [AddressTitle] = [AddressLine1]
+        [CityName] = [City]
+        [Abbreviation] = [State]
+        [GroupDefaultPhone1] = [Phone]
+        [SalespersonInitials] = [GroupSalesperson]
+        [EventCoordinatorInitials] = [GroupEventCoordinator]
+        [LastName] = [GCContact]
+        [FirstName] = [GCContact]
+        [GroupMAPName] = [GroupPricingPlan]
+        [GroupMAPID] = [GroupBrowseRatePlanID]
+        [GROUP_SALESPERSON_ID] = [GroupSalesperson]
+        [GROUP_CONTACT_NAME] = [GCContact]
+        [GROUP_CONTACT_EMAIL_ADDRESS] = [ContactEmailAddress]
+        [GROUP_CONTACT_CITY] = [FirstContactCity]
+        [GROUP_CONTACT_STATE] = [FirstContactState]
+        [GROUP_CONTACT_PHONE] = [ContactPhone1]
+        [GROUP_GROUPFORM] = [GroupID]
     End Enum
 
     ''' <summary>
@@ -2908,7 +2909,6 @@ Public Class Constants
         tblWebUser
         ' Names the other parts use for these values.
         [ADDR_OVER] = 17
-        [DEFAULT_ADDRESS] = 18
         [btblGroup] = [tblGroup]
         [btblContact] = [tblContact]
         [btblGroupType] = [tblGroupType]
@@ -2926,20 +2926,21 @@ Public Class Constants
         [btblGroupReminderResponsibleUser] = [tblReminderResponsibleUser]
         [btblDefaultContact] = [tblDefaultContact]
         [btblWebUserGroup] = [tblWebUser]
-        [BASIC] = 36
-        [ADDRESSES] = 37
+        [BASIC] = [btblGroup]
+        [ADDRESSES] = [btblGroup]
+        [DEFAULT_ADDRESS] = [btblGroup]
         [DESCRIPTIVE] = 38
         [CUR_SEASON] = 39
-        [ACCOUNT_STATUS] = 40
-        [ACCOUNT_TYPE] = 41
+        [ACCOUNT_STATUS] = [btblGroup]
+        [ACCOUNT_TYPE] = [btblGroupType]
         [ACCT_RTG_HDR] = 42
-        [CREDIT_STATUS_HISTORY] = 43
+        [CREDIT_STATUS_HISTORY] = [btblGroup]
         [CREDIT_TURN_DOWN] = 44
-        [ACCOUNT_MANAGER] = 45
-        [UDF] = 46
+        [ACCOUNT_MANAGER] = [btblSalesPerson]
+        [UDF] = [btblUDF]
         [ADDR_OVER_STATE] = 47
-        [PRIMARY_CONTACT] = 48
-        [DEFAULT_COMMUNICATION] = 49
+        [PRIMARY_CONTACT] = [btblContact]
+        [DEFAULT_COMMUNICATION] = [btblGroup]
         [PARENT_GROUP] = 50
         [tblGroupUDF] = 51
     End Enum

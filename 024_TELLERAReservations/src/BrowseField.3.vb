@@ -1087,6 +1087,8 @@ Partial Public MustInherit Class BrowseField
                                                                                      " ELSE NULL END", "tblGroup.GroupStatusID", FieldDataType.Text, BrowseOperator.EqualTo, True)
             Case GroupID
                 SetVariables(strGroup, "ID", "tblGroup.ID", "tblGroup.ID", FieldDataType.Text, BrowseOperator.EqualTo, True)
+            Case GroupName
+                SetVariables(strGroup, Variables.TELLERASettings.GroupTitleSingular, "tblGroup.GroupName", "tblGroup.GroupName", FieldDataType.Text, BrowseOperator.Contains)
             Case GroupStatusID
                 SetVariables(strGroup, "GroupStatusID", "tblGroup.GroupStatusID", "tblGroup.GroupStatusID", FieldDataType.Text, BrowseOperator.EqualTo, True)
             Case GroupBrowseGroupTypeID

@@ -61,7 +61,7 @@ Public Class BrowseFieldGroup
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.CUR_SEASON))
                 Case BrowseFieldType.ACCT_STATUS
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ACCOUNT_STATUS))
-                Case BrowseFieldType.ACCT_TYPE
+                Case BrowseFieldType.ACCT_TYPE, BrowseFieldType.[BFGroupType]
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ACCOUNT_TYPE))
                 Case BrowseFieldType.ACCT_RTG
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ACCT_RTG_HDR))
@@ -69,8 +69,12 @@ Public Class BrowseFieldGroup
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.CREDIT_STATUS_HISTORY))
                 Case BrowseFieldType.ACCT_CREDIT_TURN_DOWN, BrowseFieldType.ACCT_CREDIT_TURN_DOWN_DATE
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.CREDIT_TURN_DOWN))
-                Case BrowseFieldType.ACCT_MANAGER
+                Case BrowseFieldType.ACCT_MANAGER, BrowseFieldType.[GroupSalesperson]
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ACCOUNT_MANAGER))
+                Case BrowseFieldType.GroupEventCoordinator
+                    Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.btblEventCoordinator))
+                Case BrowseFieldType.[GroupPricingPlan]
+                    Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.btblRatePlan))
                 ' This is the only case that sets up the join before adding it. The UDF join takes
                 ' this field's UDFCount and UDFID, so it gets whatever values the field holds when
                 ' SetJoins runs.
@@ -86,7 +90,7 @@ Public Class BrowseFieldGroup
                 Case BrowseFieldType.ADDR_OVER_STATE
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ADDR_OVER))
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.ADDR_OVER_STATE))
-                Case BrowseFieldType.CONTACT_NAME, BrowseFieldType.[ContactTitle], BrowseFieldType.[ContactEmailAddress], BrowseFieldType.[ContactPhone], BrowseFieldType.[ContactFax], BrowseFieldType.CONTACT_USER
+                Case BrowseFieldType.CONTACT_NAME, BrowseFieldType.[ContactTitle], BrowseFieldType.[ContactEmailAddress], BrowseFieldType.[ContactPhone], BrowseFieldType.[ContactFax], BrowseFieldType.CONTACT_USER, BrowseFieldType.ContactID, BrowseFieldType.ContactActive, BrowseFieldType.[GCContact], BrowseFieldType.[ContactPhone1], BrowseFieldType.[FirstContactCity], BrowseFieldType.[FirstContactState]
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.PRIMARY_CONTACT))
                 Case BrowseFieldType.DEFAULT_ADDR_ADDRESS_TYPE_1, BrowseFieldType.DEFAULT_ADDR_ADDRESS_TYPE_2, BrowseFieldType.DEFAULT_ADDR_LINE_1, BrowseFieldType.DEFAULT_ADDR_LINE_2, BrowseFieldType.DEFAULT_ADDR_LINE_3, BrowseFieldType.DEFAULT_ADDR_CITY, BrowseFieldType.DEFAULT_ADDR_COUNTRY, BrowseFieldType.DEFAULT_ADDR_EMAIL
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.DEFAULT_ADDRESS))

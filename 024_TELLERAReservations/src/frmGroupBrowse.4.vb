@@ -31,7 +31,7 @@ Partial Public Class frmGroupBrowse
             If cboEventCoordinator.CheckValueSelected() = -9999 Then cboEventCoordinator.SelectedValue = -1
 
             If txtGroupName.Text <> String.Empty Then
-                Dim filGroupName As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.[BFGroup], False), False)
+                Dim filGroupName As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GroupName, False), False)
                 filGroupName.SetFilter(BrowseOperator.LIKE, strFilterMethod & txtGroupName.Text)
             End If
             If txtGroupEmailAddress.Text <> String.Empty Then

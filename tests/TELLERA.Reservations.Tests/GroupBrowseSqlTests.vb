@@ -1,0 +1,62 @@
+Imports System.Reflection
+Imports TELLERA.Common.Globals
+Imports TELLERA.Common.Constants
+Imports TELLERA.Reservations
+
+''' <summary>
+''' The group browser's search boxes, each filled, turned into a filter by the form's own
+''' SetBrowseFilter and read back as the SQL that GetSQL builds from it.
+''' </summary>
+Public Class GroupBrowseSqlTests
+
+    Public Sub New()
+        TestGlobals.SetUp()
+        Variables.TELLERASettings.ExternalReferenceTitle = "External Reference"
+        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal strName As String) As T
+        Return CType(frm.Controls.Find(strName, True)(0), T)
+    End Function
+
+    ''' <summary>A list as the form's combo boxes hold it: Description and an Integer ID.</summary>
+    Private Shared Sub Fill(ByVal cbo As System.Windows.Forms.ComboBox, ByVal intSelected As Integer)
+        Dim tbl As New DataTable("Data")
+        tbl.Columns.Add("Description", GetType(String))
+        tbl.Columns.Add("ID", GetType(Integer))
+        tbl.Rows.Add("(none)", -1)
+        tbl.Rows.Add("Item " & intSelected, intSelected)
+        cbo.DataSource = New DataView(tbl)
+        cbo.DisplayMember = "Description"
+        cbo.ValueMember = "ID"
+        cbo.SelectedValue = intSelected
+    End Sub
+
+    <Theory>
+    <InlineData(False, True)>
+    <InlineData(True, False)>
+    Public Sub EachBoxGivesSQLWithEveryTableJoinedAndTheNameOnTheNameColumn(ByVal blnContactSearch As Boolean, ByVal blnInitialLoad As Boolean)
+        Using New MessageWatcher()
+            Variables.TELLERASettings.AutoFillGroupFields = False
+            Dim frm As New frmGroupBrowse()
+            frm.BindingContext = New BindingContext()
+            Find(Of RadioButton)(frm, "rdoContacts").Checked = blnContactSearch
+            For Each strName As String In {"txtGroupEmailAddress", "txtGroupExternalReference", "txtGroupCity", "txtGroupState", "txtGroupPhone", "txtContactName", "txtContactEmailAddress", "txtContactCity", "txtContactState", "txtContactPhone"}
+                Find(Of TextBox)(frm, strName).Text = strName.Substring(3)
+            Next
+            Find(Of TextBox)(frm, "txtGroupName").Text = "Acme"
+            Fill(Find(Of System.Windows.Forms.ComboBox)(frm, "cboGroupType"), 3)
+            Fill(Find(Of System.Windows.Forms.ComboBox)(frm, "cboSalesperson"), 4)
+            Fill(Find(Of System.Windows.Forms.ComboBox)(frm, "cboEventCoordinator"), 5)
+            Dim objFilter As New BrowseFilter(BrowseMode.Group)
+
+            GetType(frmGroupBrowse).GetMethod("SetBrowseFilter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {objFilter, blnInitialLoad})
+
+            Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
+            Assert.Contains("tblGroup.GroupName LIKE N'Acme%'", strSQL)
+            Assert.DoesNotContain("tblGroup.ID LIKE", strSQL)
+            Assert.Equal(blnContactSearch, strSQL.Contains("tblContact.Contact LIKE N'ContactName%'"))
+        End Using
+    End Sub
+
+End Class
