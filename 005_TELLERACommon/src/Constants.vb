@@ -825,7 +825,7 @@ Public Class Constants
         [EventName] = 5924
         [GroupBookingUDF] = 5925
         [BookingStartsWithinDateRange] = 5926
-        [ReservationBooking] = 5927
+        [ReservationBooking] = [ReservationEventName]
         [DayAliasSun] = 5928
         [DayAliasMon] = 5929
         [DayAliasTues] = 5930
@@ -1661,10 +1661,10 @@ Public Class Constants
         [AcademicBlackout] = 6782
         [AcademicBlackoutDescription] = 6783
         [AcademicCancellationBy] = 6784
-        [BillingFromTime] = 6785
-        [BillingType] = 6786
-        [BillingProcessFlag] = 6787
-        [BillingXRefID] = 6788
+        [BillingFromTime] = [TransactionDateStartTime]
+        [BillingType] = [TransactionType]
+        [BillingProcessFlag] = [TransactionStatus]
+        [BillingXRefID] = [DepartmentID]
         [ServiceOrderBy] = 6789
         [ServiceOrderAmount] = 6790
         [ServiceOrderStationCode] = 6791
@@ -2294,7 +2294,7 @@ Public Class Constants
         [RoomFeatureNotes] = 7418
         [RoomFeatureIsActive] = 7419
         [RoomFeatureCode] = 7420
-        [TransactionDateEnd] = 7421
+        [TransactionDateEnd] = [TransactionDueDate]
         [TransactionDateStartTime] = 7422
         [GroupTypeOfGroup] = 7423
         [WebUserAccessProfile_] = 7424
@@ -2486,8 +2486,8 @@ Public Class Constants
         [TotalReservationActualAttendance]
         [TotalReservationEstimatedAttendance]
         [TotalReservedHours]
-        [TransactionDepartment]
-        [TransactionDescription]
+        [TransactionDepartment] = [Department]
+        [TransactionDescription] = 7613
         [TransactionStatus]
         [WebURL]
     End Enum
@@ -2871,7 +2871,7 @@ Public Class Constants
         [btblTransactionPaymentType] = [tblTransactionPaymentType]
         [btblReservationBillingReference] = [tblReservationBillingReference]
         [btblReservationPONumber] = [tblReservationPONumber]
-        [BILL_HDR] = 36
+        [BILL_HDR] = [tblTransaction]
         [BILL_DESCRIPTIVE] = 37
         [BILL_LINE_ADJ] = 38
         [BILL_LINE_PMT] = 39

@@ -795,9 +795,11 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strTransaction, Variables.TELLERASettings.CheckNumberTitle, "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT PT.CheckNo FROM dbo.tblTransaction AS PT WHERE PT.ID = tblTransaction.ParentTransactionID) ELSE tblTransaction.CheckNo END", "CASE WHEN tblTransaction.ParentTransactionID <> 0 THEN (SELECT PT.CheckNo FROM dbo.tblTransaction AS PT WHERE PT.ID = tblTransaction.ParentTransactionID) ELSE tblTransaction.CheckNo END", FieldDataType.Text, BrowseOperator.EqualTo, False, False)
             Case TransactionDate
                 SetVariables(strTransaction, "Transaction Date", "tblTransaction.Date", "tblTransaction.Date", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
+            Case TransactionDateStartTime
+                SetVariables(strTransaction, "Transaction Time", "dbo.TimeOnly(tblTransaction.Date)", "tblTransaction.Date", FieldDataType.Time, BrowseOperator.EqualTo, False, True, True)
             Case TransactionDueDate
                 SetVariables(strTransaction, "Invoice Due Date", "tblTransaction.DueDate", "tblTransaction.DueDate", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
-            Case InvoiceNumber
+            Case InvoiceNumber, TransactionInvoiceNo
                 SetVariables(strTransaction, "Invoice Number", "tblTransaction.InvoiceNo", "tblTransaction.InvoiceNo", FieldDataType.Text, BrowseOperator.EqualTo)
             Case TransactionType
                 ' Child transactions show and filter by the parent's type. The display goes
