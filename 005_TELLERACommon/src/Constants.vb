@@ -1661,9 +1661,9 @@ Public Class Constants
         [AcademicBlackout] = 6782
         [AcademicBlackoutDescription] = 6783
         [AcademicCancellationBy] = 6784
-        [BillingFromTime] = [TransactionDateStartTime]
+        [BillingFromTime] = 6785
         [BillingType] = [TransactionType]
-        [BillingProcessFlag] = [TransactionStatus]
+        [BillingProcessFlag] = [TransactionVoid]
         [BillingXRefID] = [DepartmentID]
         [ServiceOrderBy] = 6789
         [ServiceOrderAmount] = 6790
@@ -2295,7 +2295,7 @@ Public Class Constants
         [RoomFeatureIsActive] = 7419
         [RoomFeatureCode] = 7420
         [TransactionDateEnd] = [TransactionDueDate]
-        [TransactionDateStartTime] = 7422
+        [TransactionDateStartTime] = [BillingFromTime]
         [GroupTypeOfGroup] = 7423
         [WebUserAccessProfile_] = 7424
         [RoomFeatureCategory] = 7425
@@ -2488,8 +2488,8 @@ Public Class Constants
         [TotalReservedHours]
         [TransactionDepartment] = [Department]
         [TransactionDescription] = 7613
-        [TransactionStatus]
-        [WebURL]
+        [TransactionStatus] = [TransactionVoid]
+        [WebURL] = 7615
     End Enum
 
     ''' <summary>
