@@ -1655,9 +1655,9 @@ Public Class Constants
         [AcademicBlackoutDescription] = 6783
         [AcademicCancellationBy] = 6784
         [BillingFromTime] = 6785
-        [BillingType] = 6786
-        [BillingProcessFlag] = 6787
-        [BillingXRefID] = 6788
+        [BillingType] = [TransactionType]
+        [BillingProcessFlag] = [TransactionVoid]
+        [BillingXRefID] = [DepartmentID]
         [ServiceOrderBy] = 6789
         [ServiceOrderAmount] = 6790
         [ServiceOrderStationCode] = 6791
@@ -2277,8 +2277,8 @@ Public Class Constants
         [RoomFeatureNotes] = 7418
         [RoomFeatureIsActive] = 7419
         [RoomFeatureCode] = 7420
-        [TransactionDateEnd] = 7421
-        [TransactionDateStartTime] = 7422
+        [TransactionDateEnd] = [TransactionDueDate]
+        [TransactionDateStartTime] = [BillingFromTime]
         [WebUserAccessProfile_] = 7424
         [RoomFeatureCategory] = 7425
         [DepartmentRoomFeatures] = 7426
@@ -2468,10 +2468,10 @@ Public Class Constants
         [TotalReservationActualAttendance]
         [TotalReservationEstimatedAttendance]
         [TotalReservedHours]
-        [TransactionDepartment]
-        [TransactionDescription]
-        [TransactionStatus]
-        [WebURL]
+        [TransactionDepartment] = [Department]
+        [TransactionDescription] = 7613
+        [TransactionStatus] = [TransactionVoid]
+        [WebURL] = 7615
         ' Names frmGroupBrowse uses for the group and contact fields above.
         [GroupTypeOfGroup] = [BFGroupType]
         [AddressTitle] = [AddressLine1]
@@ -2872,7 +2872,7 @@ Public Class Constants
         [btblTransactionPaymentType] = [tblTransactionPaymentType]
         [btblReservationBillingReference] = [tblReservationBillingReference]
         [btblReservationPONumber] = [tblReservationPONumber]
-        [BILL_HDR] = 36
+        [BILL_HDR] = [tblTransaction]
         [BILL_DESCRIPTIVE] = 37
         [BILL_LINE_ADJ] = 38
         [BILL_LINE_PMT] = 39

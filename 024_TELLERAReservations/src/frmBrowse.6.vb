@@ -202,7 +202,7 @@ Partial Public Class frmBrowse
 					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.TransactionDateStartTime))
 					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.ReservationID))
 					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.BillingFromTime))
-					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.ReservationBooking))
+					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.ReservationEventName))
 					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.BillingType))
 					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.BillingProcessFlag, False))
 					objFilter.AddField(New BrowseFieldBilling(objFilter, BrowseFieldType.BillingXRefID, False))
