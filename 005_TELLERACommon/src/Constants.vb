@@ -821,8 +821,7 @@ Public Class Constants
         [Unit] = 5919
         [CourseNumberComboTest] = 5920
         [SubjectComboTest] = 5922
-        [StartingDateNoLimit] = 5923
-        [EventName] = 5924
+        [StartingDateNoLimit] = [BookingDate]
         [GroupBookingUDF] = 5925
         [BookingStartsWithinDateRange] = 5926
         [ReservationBooking] = 5927
@@ -872,8 +871,8 @@ Public Class Constants
         [BookingResourceUDF] = 5975
         [Unit_ID] = 5976
         [Subject_ID] = 5977
-        [SORType] = 5978
-        [BookingName] = 5979
+        [SORType] = [ResourceCategoryTypeCode]
+        [BookingName] = [BookingID]
         [InvoiceNumber] = 5980
         [PONumber] = 5981
         [ReservationCustomer] = 5982
@@ -884,10 +883,9 @@ Public Class Constants
         [TeamUDFControl] = 5987
         [OrganizationUDFCharge] = 5988
         [CustomerUDFControl] = 5989
-        [RoomWithBuildingAbbreviation] = 5990
-        [RoomName] = 5991
-        [ResourceName] = 5992
-        [ServiceOrderDetailStatus] = 5993
+        [RoomWithBuildingAbbreviation] = [Building]
+        [RoomName] = [RoomDescription]
+        [ServiceOrderDetailStatus] = [BookingStatus]
         [AcademicInstructorName] = 5994
         [ContactName] = 5995
         [RoomCapacity] = 5996
@@ -923,7 +921,7 @@ Public Class Constants
         [BookingUDFs_] = 6026
         [BookingDetailUDFs_] = 6027
         [BookingDetailChangedOverrides_] = 6028
-        [EventStartDate] = 6030
+        [EventStartDate] = [BookingDate]
         [UserDefined1] = 6031
         [EventDetails_UDF1_Text] = 6032
         [BookingDetail_UserDefined1] = 6033
@@ -934,10 +932,7 @@ Public Class Constants
         [Published] = 6039
         [Setup_Exists] = 6041
         [Preferences_Exist] = 6042
-        [BillingBookingDate] = 6043
-        [AcademicStartingDate] = 6044
-        [CategoryName] = 6045
-        [BillingAssignedTo] = 6046
+        [BillingBookingDate] = [TransactionDate]
         [BookingBuilding] = 6047
         [mnuOptionsCourse] = 6048
         [btRoomSecurityGroupValuesCoursesTerm] = 6049
@@ -1050,8 +1045,8 @@ Public Class Constants
         [GROUP_CONTACT_STATE] = 6157
         [GROUP_CONTACT_PHONE] = 6158
         [GROUP_GROUPFORM] = 6159
-        [CourseDate] = 6160
-        [ServiceOrderDetailResourceStatus] = 6161
+        [CourseDate] = [CampusCourseDatesID]
+        [ServiceOrderDetailResourceStatus] = [StatusTypeID]
         [UseComboBedsFlag] = 6162
         [ComboName] = 6163
         [ExplodeComboRooms] = 6164
@@ -2188,7 +2183,7 @@ Public Class Constants
         [DepartmentSearch] = 7312
         [ReservationUDFCharge] = 7313
         [ReservationUDFControl] = 7314
-        [BuildingAbbreviation] = 7315
+        [BuildingAbbreviation] = [BuildingCode]
         [BookingStatusColor] = 7316
         [AreaDescription] = 7317
         [AreaManager] = 7318
@@ -2318,8 +2313,8 @@ Public Class Constants
         [BFGroupType]
         [BFRoom]
         [BFStartTime]
-        [BillTo]
-        [BillToContact]
+        [BillTo] = [GroupName]
+        [BillToContact] = 7445
         [BillToGroup]
         [BookingCommitInventory]
         [BookingDetailCurrency]
@@ -2490,6 +2485,12 @@ Public Class Constants
         [TransactionDescription]
         [TransactionStatus]
         [WebURL]
+        ' Names the quick filter and the service-order browse use for fields SetField handles.
+        [EventName] = [BFEventName]
+        [ResourceName] = [ItemResource]
+        [AcademicStartingDate] = [CampusStartDate]
+        [CategoryName] = [Category]
+        [BillingAssignedTo] = [TransactionDepartment]
     End Enum
 
     ''' <summary>

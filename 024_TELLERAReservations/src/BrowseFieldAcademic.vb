@@ -681,6 +681,14 @@ Public Class BrowseFieldAcademic
                     ' Feature category is reached through RoomFeature, which in turn follows
                     ' TelleraRoomStandard.
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.FeatureCategory))
+                ' Course date columns hang off the course, and a booking off its course date.
+                Case BrowseFieldType.[CampusStartDate], BrowseFieldType.[CampusCourseDatesID]
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                Case BrowseFieldType.BookingID
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Booking))
             End Select
         End If
 

@@ -97,6 +97,10 @@ Public Class BrowseFieldBilling
                     Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.REVENUE_CODE))
                 Case BrowseFieldType.CASHIER_NAME
                     Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.CASHIER))
+                Case BrowseFieldType.GroupName
+                    Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.btblGroup))
+                Case BrowseFieldType.[TransactionDepartment]
+                    Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.btblDepartment))
                 ' Adds nothing beyond the header, exactly as an unlisted type would.
                 Case BrowseFieldType.BILLING_COMMENT, BrowseFieldType.BILL_OPER_ANY, BrowseFieldType.BILL_OPER_RES_ONLY, BrowseFieldType.FULL_NAME, BrowseFieldType.BILL_DATE, BrowseFieldType.BILLED_ON, BrowseFieldType.BILLING_UDF, BrowseFieldType.BILL_AMOUNT
                     ' These fields need only the billing header.

@@ -151,6 +151,8 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 ' the booking.
                 Case TELLERA.Common.Constants.BrowseFieldType.BookingStatus, TELLERA.Common.Constants.BrowseFieldType.BookingStatusColor
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Status))
+                Case TELLERA.Common.Constants.BrowseFieldType.StatusTypeID
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.StatusBooking))
                 ' Notes here are per booking and come from BookingNote, not from
                 ' ReservationNotes, which is a reservation column.
                 Case TELLERA.Common.Constants.BrowseFieldType.BookingNotes
@@ -413,8 +415,12 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 ' come first.
                 Case TELLERA.Common.Constants.BrowseFieldType.[ResourceCategoryTypeCode]
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Booking))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderItem))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceItem))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceCategory))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
                 ' Attendees are joined straight from the booking.
                 Case TELLERA.Common.Constants.BrowseFieldType.AttendeeName, TELLERA.Common.Constants.BrowseFieldType.AttendeeEmail, TELLERA.Common.Constants.BrowseFieldType.AttendeePhone, _
                     TELLERA.Common.Constants.BrowseFieldType.AttendeeCompany, TELLERA.Common.Constants.BrowseFieldType.AttendeeTitle, TELLERA.Common.Constants.BrowseFieldType.AttendeeStatus
@@ -428,6 +434,15 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderCategory
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderCategory))
+                Case TELLERA.Common.Constants.BrowseFieldType.[Category]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
+                ' The resource join names tblCategory, so the category comes with it.
+                Case TELLERA.Common.Constants.BrowseFieldType.[ItemResource]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Resource))
                 ' Charges are per booking, so BookingCharge is joined straight from the
                 ' booking with no Reservation join.
                 Case TELLERA.Common.Constants.BrowseFieldType.ChargeDescription, TELLERA.Common.Constants.BrowseFieldType.ChargeQuantity, TELLERA.Common.Constants.BrowseFieldType.ChargeRate, _
