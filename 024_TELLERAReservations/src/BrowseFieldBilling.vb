@@ -97,9 +97,11 @@ Public Class BrowseFieldBilling
                     Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.REVENUE_CODE))
                 Case BrowseFieldType.CASHIER_NAME
                     Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.CASHIER))
-                ' The transaction's reservation and department are joined straight onto the header.
+                ' The transaction's reservation, group and department are joined straight onto the header.
                 Case BrowseFieldType.ReservationID, BrowseFieldType.ReservationEventName
                     Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.btblReservation))
+                Case BrowseFieldType.GroupName
+                    Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.btblGroup))
                 Case BrowseFieldType.TransactionDepartment
                     Filter.AddTable(New BrowseTableJoinBilling(BrowseTableBilling.btblDepartment))
                 ' Adds nothing beyond the header, exactly as an unlisted type would.

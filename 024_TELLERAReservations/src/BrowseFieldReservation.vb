@@ -154,6 +154,8 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 ' the booking.
                 Case TELLERA.Common.Constants.BrowseFieldType.BookingStatus, TELLERA.Common.Constants.BrowseFieldType.BookingStatusColor
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Status))
+                Case TELLERA.Common.Constants.BrowseFieldType.StatusTypeID
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.StatusBooking))
                 ' Notes here are per booking and come from BookingNote, not from
                 ' ReservationNotes, which is a reservation column.
                 Case TELLERA.Common.Constants.BrowseFieldType.BookingNotes
@@ -427,8 +429,12 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 ' come first.
                 Case TELLERA.Common.Constants.BrowseFieldType.[ResourceCategoryTypeCode]
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Booking))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderItem))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceItem))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ResourceCategory))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
                 ' Attendees are service order detail rows, so the service order is joined first.
                 Case TELLERA.Common.Constants.BrowseFieldType.AttendeeName, TELLERA.Common.Constants.BrowseFieldType.AttendeeEmail, TELLERA.Common.Constants.BrowseFieldType.AttendeePhone, _
                     TELLERA.Common.Constants.BrowseFieldType.AttendeeCompany, TELLERA.Common.Constants.BrowseFieldType.AttendeeTitle, TELLERA.Common.Constants.BrowseFieldType.AttendeeStatus
@@ -460,6 +466,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.[Quantity], TELLERA.Common.Constants.BrowseFieldType.[ItemAmountCharged]
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                ' The resource join names tblCategory, so the category comes with it.
                 Case TELLERA.Common.Constants.BrowseFieldType.[ItemResource]
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
