@@ -1408,6 +1408,13 @@ Partial Public MustInherit Class BrowseField
                              "CASE WHEN tblCampusCourse.SISCrossListParentID <> 0 THEN 'Yes' WHEN EXISTS (SELECT TOP 1 Course.ID FROM tblCampusCourse AS Course WHERE Course.SISCrossListParentID = tblCampusCourse.ID) THEN '*Yes' ELSE NULL END", _
                              "CASE WHEN tblCampusCourse.SISCrossListParentID <> 0 THEN 1 WHEN EXISTS (SELECT TOP 1 Course.ID FROM tblCampusCourse AS Course WHERE Course.SISCrossListParentID = tblCampusCourse.ID) THEN 1 ELSE 0 END", _
                              FieldDataType.List, BrowseOperator.EqualTo, True)
+            Case AcademicMultipleDates
+                ' 'Yes' when the course has more than one active course dates row. The filter gives
+                ' 1 or 0 for the same test.
+                SetVariables(strCourse, "Multiple Dates", _
+                             "CASE WHEN (SELECT COUNT(CourseDates.ID) FROM tblCampusCourseDates AS CourseDates WHERE CourseDates.CourseID = tblCampusCourse.ID AND CourseDates.Active <> 0) > 1 THEN 'Yes' ELSE NULL END", _
+                             "CASE WHEN (SELECT COUNT(CourseDates.ID) FROM tblCampusCourseDates AS CourseDates WHERE CourseDates.CourseID = tblCampusCourse.ID AND CourseDates.Active <> 0) > 1 THEN 1 ELSE 0 END", _
+                             FieldDataType.List, BrowseOperator.EqualTo, True)
             Case SharesSpace
                 ' A child course shows its parent's subject code, course number and section. A
                 ' course that others point to shows '*Parent'. Both filter as 1.
@@ -1450,6 +1457,9 @@ Partial Public MustInherit Class BrowseField
                 Else
                     SetVariables(strCourseDates, "End Date", "tblCampusCourseDates.EndDate", "tblCampusCourseDates.EndDate", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
                 End If
+            Case AcademicDaysInDateRange
+                ' Counts both the start and the end date, so a one-day range gives 1.
+                SetVariables(strCourseDates, "Days In Date Range", "DATEDIFF(dd, tblCampusCourseDates.StartDate, tblCampusCourseDates.EndDate) + 1", "DATEDIFF(dd, tblCampusCourseDates.StartDate, tblCampusCourseDates.EndDate) + 1", FieldDataType.Numeric, BrowseOperator.EqualTo, True, False)
             Case CampusStartTime
                 ' Same blanking rule as Start Date, applied to StartTime.
                 If Not Filter Is Nothing AndAlso Filter.SetMultipleCourseDates Then
@@ -1691,6 +1701,14 @@ Partial Public MustInherit Class BrowseField
                                  "dbo.CampusDaysOfWeek(tblCampusCourseDates.Sunday, tblCampusCourseDates.Monday, tblCampusCourseDates.Tuesday, tblCampusCourseDates.Wednesday, " & _
                 "tblCampusCourseDates.Thursday, tblCampusCourseDates.Friday, tblCampusCourseDates.Saturday)", FieldDataType.List, BrowseOperator.EqualTo, True)
                 End If
+
+            Case CourseDayOfWeek
+                ' The weekday list of the advanced filter. The lines it adds are the single day
+                ' fields (CampusMonday_DN and the others), one a chosen day.
+                SetVariables(strCourseDates, "Course Day Of The Week", "dbo.CampusDaysOfWeek(tblCampusCourseDates.Sunday, tblCampusCourseDates.Monday, tblCampusCourseDates.Tuesday, tblCampusCourseDates.Wednesday, " & _
+                                "tblCampusCourseDates.Thursday, tblCampusCourseDates.Friday, tblCampusCourseDates.Saturday)", _
+                             "dbo.CampusDaysOfWeek(tblCampusCourseDates.Sunday, tblCampusCourseDates.Monday, tblCampusCourseDates.Tuesday, tblCampusCourseDates.Wednesday, " & _
+            "tblCampusCourseDates.Thursday, tblCampusCourseDates.Friday, tblCampusCourseDates.Saturday)", FieldDataType.List, BrowseOperator.EqualTo, True)
 
             Case FinalExamNotRequired_DN
                 ' ISNULL(..., 0) makes a NULL FinalExamNotRequired display as not required, just

@@ -190,6 +190,41 @@ Public Class BrowseFieldAcademic
                 Case BrowseFieldType.AcademicPeriod
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.AcademicPeriod))
+                Case BrowseFieldType.CampusStartDate, BrowseFieldType.CampusEndDate, BrowseFieldType.CampusStartTime, BrowseFieldType.CampusEndTime,
+                    BrowseFieldType.CampusDayNames, BrowseFieldType.CampusDays_DN, BrowseFieldType.CampusMonday_DN, BrowseFieldType.CampusTuesday_DN,
+                    BrowseFieldType.CampusWednesday_DN, BrowseFieldType.CampusThursday_DN, BrowseFieldType.CampusFriday_DN, BrowseFieldType.CampusSaturday_DN,
+                    BrowseFieldType.CourseDayOfWeek, BrowseFieldType.AcademicDaysInDateRange, BrowseFieldType.CampusCourseDatesIgnoreExcludedDates, BrowseFieldType.CampusRequirementRoom,
+                    BrowseFieldType.CampusRequirementNotes
+                    ' Course dates columns read tblCampusCourseDates, which hangs off the course.
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                Case BrowseFieldType.CampusCourseDatesPreferencesExist
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDatesPreferencesExist))
+                Case BrowseFieldType.CampusTermDescription
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Term))
+                Case BrowseFieldType.CampusSubject_DN, BrowseFieldType.CampusSubject
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Subject))
+                Case BrowseFieldType.CampusUnit_DN
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Subject))
+                    ' The unit is reached through the subject's unit row.
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseSubject))
+                Case BrowseFieldType.BookingID, BrowseFieldType.CancelReasonText, BrowseFieldType.CancelBy
+                    ' Booking columns: the bookings of the course dates.
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Booking))
+                Case BrowseFieldType.SetupType
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Booking))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.BookingSetupType))
+                Case BrowseFieldType.CancelReason
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Booking))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.BookingCancelReason))
+                Case BrowseFieldType.ReservationEventName
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
+                Case BrowseFieldType.BFGroup
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Reservation))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.ReservationGroup))
                 Case BrowseFieldType.ReservationCreationDate, BrowseFieldType.SecurityStartDate, BrowseFieldType.SecurityEndDate, BrowseFieldType.SecurityStartTime,
                     BrowseFieldType.SecurityEndTime, BrowseFieldType.RoomStartDate, BrowseFieldType.RoomEndDate, BrowseFieldType.RoomStartTime,
                     BrowseFieldType.RoomEndTime, BrowseFieldType.RateStartDate, BrowseFieldType.RateEndDate, BrowseFieldType.CreatedDate,
