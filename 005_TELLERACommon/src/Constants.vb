@@ -826,13 +826,6 @@ Public Class Constants
         [GroupBookingUDF] = 5925
         [BookingStartsWithinDateRange] = 5926
         [ReservationBooking] = 5927
-        [DayAliasSun] = [CampusDays_DN]
-        [DayAliasMon] = [CampusMonday_DN]
-        [DayAliasTues] = [CampusTuesday_DN]
-        [DayAliasWed] = [CampusWednesday_DN]
-        [DayAliasThurs] = [CampusThursday_DN]
-        [DayAliasFri] = [CampusFriday_DN]
-        [DayAliasSat] = [CampusSaturday_DN]
         [evDay_Session_Term_Year] = 5935
         [evDay_Term_Begin] = 5936
         [evDay_Term_End] = 5937
@@ -870,8 +863,6 @@ Public Class Constants
         [FunctionRoomSearch] = 5973
         [BookingDetailUDF] = 5974
         [BookingResourceUDF] = 5975
-        [Unit_ID] = [CampusUnit_DN]
-        [Subject_ID] = [CampusSubject]
         [SORType] = 5978
         [BookingName] = 5979
         [InvoiceNumber] = 5980
@@ -888,7 +879,6 @@ Public Class Constants
         [RoomName] = 5991
         [ResourceName] = 5992
         [ServiceOrderDetailStatus] = 5993
-        [AcademicInstructorName] = [CampusInstructor_DN]
         [ContactName] = 5995
         [RoomCapacity] = 5996
         [InvoiceDate] = 5997
@@ -930,8 +920,6 @@ Public Class Constants
         [SpaceScheduleAssignments_LayoutUDF1] = 6034
         [SpaceScheduleAssignments_LayoutUDF2] = 6035
         [CourseDetailFromDate] = 6036
-        [Instructor_ID] = [CampusInstructor_DN]
-        [Published] = [CampusState]
         [Setup_Exists] = [CampusCoursePreferencesExist]
         [Preferences_Exist] = [CampusCourseDatesPreferencesExist]
         [BillingBookingDate] = 6043
@@ -992,26 +980,16 @@ Public Class Constants
         [CustomerLastname] = 6099
         [CustomerFirstname] = 6100
         [AcademicSessionName] = [CampusTermDescription]
-        [AcademicCourseSecName] = [CampusSubject_DN]
-        [AcademicDayPattern] = [CampusDayNames]
-        [AcademicCourseDateStartTime] = [CampusStartTime]
-        [AcademicCourseDateEndTime] = [CampusEndTime]
         [AcademicRoomDescription] = [RoomDescription]
         [AcademicRoomSetupDescription] = [SetupType]
         [AcademicAttendeeCount] = [CampusCourseActualEnrollment]
-        [AcademicCustomerName] = [BFGroup]
-        [AcademicCourseStartDate] = [CampusStartDate]
-        [AcademicCourseEndDate] = [CampusEndDate]
         [AcademicCoursesCourseName] = [CampusCourseTitle]
         [AcademicPurpose] = [ReservationEventName]
         [AcademicCourseAttendeeStartDate] = [BookingDate]
         [AcademicMultipleDates] = 6115
-        [AcademicCancelReason] = [CancelReason]
         [AcademicChangeDate] = [CampusCourseDateChanged]
         [AcademicChangeBy] = [CampusCourseChangedBy]
-        [AcademicCreationDate] = [DateAdded]
         [AcademicCreateBy] = [CampusCourseAddedBy]
-        [AcademicPoolNumbers] = [CampusRequirementRoom]
         [AcademicDaysInDateRange] = 6122
         [AttendanceEstimated] = 6123
         [SUMMARY] = 6124
@@ -1027,7 +1005,6 @@ Public Class Constants
         [EventUDF_YesNo] = 6134
         [EventUDF_Date] = 6135
         [Category] = 6136
-        [DayAliasDescription] = [CourseDayOfWeek]
         [OccurFilter] = 6138
         [LocaleUDFControl] = 6139
         [TermEndDate] = 6140
@@ -1656,11 +1633,8 @@ Public Class Constants
         [RoomSetupDescription] = 6777
         [RoomSetupIsDefault] = 6778
         [RoomSetupIsActive] = 6779
-        [AcademicCancelReasonComment] = [CancelReasonText]
         [AcademicStatus] = [BookingStatus]
         [AcademicBlackout] = [CampusCourseDatesIgnoreExcludedDates]
-        [AcademicBlackoutDescription] = [CampusRequirementNotes]
-        [AcademicCancellationBy] = [CancelBy]
         [BillingFromTime] = 6785
         [BillingType] = 6786
         [BillingProcessFlag] = 6787
@@ -2490,6 +2464,32 @@ Public Class Constants
         [TransactionDescription]
         [TransactionStatus]
         [WebURL]
+        [DayAliasSun] = [CampusDays_DN]
+        [DayAliasMon] = [CampusMonday_DN]
+        [DayAliasTues] = [CampusTuesday_DN]
+        [DayAliasWed] = [CampusWednesday_DN]
+        [DayAliasThurs] = [CampusThursday_DN]
+        [DayAliasFri] = [CampusFriday_DN]
+        [DayAliasSat] = [CampusSaturday_DN]
+        [Unit_ID] = [CampusUnit_DN]
+        [Subject_ID] = [CampusSubject]
+        [AcademicInstructorName] = [CampusInstructor_DN]
+        [Instructor_ID] = [CampusInstructor_DN]
+        [Published] = [CampusState]
+        [AcademicCourseSecName] = [CampusSubject_DN]
+        [AcademicDayPattern] = [CampusDayNames]
+        [AcademicCourseDateStartTime] = [CampusStartTime]
+        [AcademicCourseDateEndTime] = [CampusEndTime]
+        [AcademicCustomerName] = [BFGroup]
+        [AcademicCourseStartDate] = [CampusStartDate]
+        [AcademicCourseEndDate] = [CampusEndDate]
+        [AcademicCancelReason] = [CancelReason]
+        [AcademicCreationDate] = [DateAdded]
+        [AcademicPoolNumbers] = [CampusRequirementRoom]
+        [DayAliasDescription] = [CourseDayOfWeek]
+        [AcademicCancelReasonComment] = [CancelReasonText]
+        [AcademicBlackoutDescription] = [CampusRequirementNotes]
+        [AcademicCancellationBy] = [CancelBy]
     End Enum
 
     ''' <summary>
@@ -2665,20 +2665,11 @@ Public Class Constants
         tblReservationAttachmentType
         tblBookingAttachmentType
         ' Names the other parts use for these values.
-        [RoomOnlyBookingDetail] = [CourseDates]
-        [Occupancy] = [Booking]
         [Reservation] = [tblReservation]
-        [TelleraRoomStandard] = [BookingRoom]
-        [Group] = [ReservationGroup]
-        [Area] = [AreaView]
         [Building] = [tblBuilding]
-        [EventType] = [BookingEventType]
         [Instructor] = 117
-        [AcademicBooking] = [Booking]
-        [Contact] = [ReservationContact]
         [BookingStatus] = 120
         [Course] = [tblCampusCourse]
-        [TimeZone] = [BuildingAlternateTimeZone]
         [RoomFeature] = [tblRoomFeature]
         [tblCampusDates] = 124
         [tblCampusUnitUDF] = 125
@@ -2687,7 +2678,6 @@ Public Class Constants
         [tblCampusSubjectGroupUDF] = 128
         [tblCampusSubjectCodeUDF] = 129
         [AcademicBuilding] = [Building]
-        [AcademicArea] = [AreaView]
         [Term] = [tblCampusTerm]
         [ReservationStatus] = 133
         [ReservationSource] = [tblReservationSource]
@@ -2701,12 +2691,10 @@ Public Class Constants
         [MeetingPattern] = 142
         [MeetingPatternDetail] = 143
         [AcademicBookingStatus] = [BookingStatus]
-        [AcademicRoom] = [BookingRoom]
         [InstructorDepartment] = 146
         [AcademicPeriod] = 147
         [ApprovalStatus] = 148
         [ReservationSetupPasses] = 149
-        [Coordinator] = [ReservationEventCoordinator]
         [GroupAccount] = 151
         [GroupDepartment] = 152
         [GroupParent] = 153
@@ -2718,12 +2706,10 @@ Public Class Constants
         [EventTypeCategory] = 159
         [AreaDetail] = 160
         [AreaManager] = 161
-        [Floor] = [RoomFloor]
         [BuildingAddress] = 163
         [Region] = 164
         [TimeZoneDetail] = 165
         [DaylightSaving] = 166
-        [SetupType] = [BookingSetupType]
         [OrgStatus] = 168
         [PaidByLookup] = 169
         [Project] = 170
@@ -2733,13 +2719,8 @@ Public Class Constants
         [Account] = 174
         [ReservationFlagType] = 175
         [RoomPaidBy] = 176
-        [GroupType] = [ReservationGroupType]
-        [UserDefinedFields] = [ReservationUserDefinedField]
-        [RoomUserDefinedFields] = [RoomUserDefinedField]
         [EventTypeUserDefinedFields] = 180
-        [GroupUserDefinedFields] = [GroupUserDefinedField]
         [ContactUserDefinedFields] = 182
-        [AcademicUserDefinedFields] = [CourseUserDefinedField]
         [CreatedBy] = 184
         [StatusChangeBy] = 185
         [ReservationType] = 186
@@ -2831,6 +2812,25 @@ Public Class Constants
         [tblCampusCourseDatesFlags] = 272
         [tblCampusCourseDatesReservationLink] = 273
         [tblCampusCourseUDF] = 274
+        [RoomOnlyBookingDetail] = [CourseDates]
+        [Occupancy] = [Booking]
+        [TelleraRoomStandard] = [BookingRoom]
+        [Group] = [ReservationGroup]
+        [Area] = [AreaView]
+        [EventType] = [BookingEventType]
+        [AcademicBooking] = [Booking]
+        [Contact] = [ReservationContact]
+        [TimeZone] = [BuildingAlternateTimeZone]
+        [AcademicArea] = [AreaView]
+        [AcademicRoom] = [BookingRoom]
+        [Coordinator] = [ReservationEventCoordinator]
+        [Floor] = [RoomFloor]
+        [SetupType] = [BookingSetupType]
+        [GroupType] = [ReservationGroupType]
+        [UserDefinedFields] = [ReservationUserDefinedField]
+        [RoomUserDefinedFields] = [RoomUserDefinedField]
+        [GroupUserDefinedFields] = [GroupUserDefinedField]
+        [AcademicUserDefinedFields] = [CourseUserDefinedField]
     End Enum
 
     Public Enum BrowseTableBilling
