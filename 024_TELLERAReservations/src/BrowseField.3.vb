@@ -1704,7 +1704,7 @@ Partial Public MustInherit Class BrowseField
 
             Case CourseDayOfWeek
                 ' The weekday list of the advanced filter. The lines it adds are the single day
-                ' fields (CampusMonday_DN and the others), one a chosen day.
+                ' fields (CampusMonday_DN and the others), one for each chosen day.
                 SetVariables(strCourseDates, "Course Day Of The Week", "dbo.CampusDaysOfWeek(tblCampusCourseDates.Sunday, tblCampusCourseDates.Monday, tblCampusCourseDates.Tuesday, tblCampusCourseDates.Wednesday, " & _
                                 "tblCampusCourseDates.Thursday, tblCampusCourseDates.Friday, tblCampusCourseDates.Saturday)", _
                              "dbo.CampusDaysOfWeek(tblCampusCourseDates.Sunday, tblCampusCourseDates.Monday, tblCampusCourseDates.Tuesday, tblCampusCourseDates.Wednesday, " & _
