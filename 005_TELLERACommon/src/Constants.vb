@@ -1630,7 +1630,7 @@ Public Class Constants
         [ServiceOrderBy] = 6789
         [ServiceOrderAmount] = 6790
         [ServiceOrderStationCode] = 6791
-        [BillingCount] = 6792
+        [BillingCount] = [ServiceOrderGuaranteedCount]
         [CustomerContactPhone] = [ReservationPhone]
         [CustomerContactEmail] = [ReservationEmailAddress]
         [ReservationLastUpdated] = [ReservationDateChanged]

@@ -111,14 +111,14 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.EventType
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.EventType))
-                ' Group columns are added without the Reservation join. Every Group case in
-                ' this Select does the same.
-                Case TELLERA.Common.Constants.BrowseFieldType.GroupName, TELLERA.Common.Constants.BrowseFieldType.GroupPhone, TELLERA.Common.Constants.BrowseFieldType.GroupFax, _
+                ' The group is joined through the reservation's GroupID, so Reservation comes first.
+                Case TELLERA.Common.Constants.BrowseFieldType.GroupPhone, TELLERA.Common.Constants.BrowseFieldType.GroupFax, _
                     TELLERA.Common.Constants.BrowseFieldType.[GroupEmailAddress], TELLERA.Common.Constants.BrowseFieldType.GroupAddress1, TELLERA.Common.Constants.BrowseFieldType.GroupAddress2, _
                     TELLERA.Common.Constants.BrowseFieldType.GroupCity, TELLERA.Common.Constants.BrowseFieldType.GroupState, TELLERA.Common.Constants.BrowseFieldType.GroupZipCode, _
                     TELLERA.Common.Constants.BrowseFieldType.GroupCountry, TELLERA.Common.Constants.BrowseFieldType.GroupWebSite, TELLERA.Common.Constants.BrowseFieldType.GroupExternalReference, _
                     TELLERA.Common.Constants.BrowseFieldType.GroupNotes, TELLERA.Common.Constants.BrowseFieldType.GroupDateAdded, TELLERA.Common.Constants.BrowseFieldType.GroupDateChanged, _
                     TELLERA.Common.Constants.BrowseFieldType.GroupAccountNumber, TELLERA.Common.Constants.BrowseFieldType.GroupTaxExempt, TELLERA.Common.Constants.BrowseFieldType.GroupIsActive
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Group))
                 ' Billing address comes from its own table under Group, so Group must be added
                 ' before it.
@@ -387,7 +387,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ContactParent))
                 ' The group column shows the reservation's group through tblReservationGroup when
                 ' tblGroup.ID is 0.
-                Case TELLERA.Common.Constants.BrowseFieldType.[BFGroup]
+                Case TELLERA.Common.Constants.BrowseFieldType.[BFGroup], TELLERA.Common.Constants.BrowseFieldType.GroupName
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Reservation))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Group))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ReservationGroup))
