@@ -1665,9 +1665,6 @@ Public Class Constants
         [CustomerContactPhone] = 6793
         [CustomerContactEmail] = 6794
         [ReservationLastUpdated] = 6795
-        [GroupEndDate] = 6796
-        [GroupStartDate] = 6797
-        [ContractID] = 6801
         [ExternalReference] = 6803
         [CheckIn] = 6808
         [UD1_List] = 6809
@@ -1678,7 +1675,6 @@ Public Class Constants
         [UD6_List] = 6814
         [UD7_List] = 6815
         [UD8_List] = 6816
-        [SourceList] = 6817
         [BILL_STATUS_BILLING] = 6820
         [BILL_CATEG_BILLING] = 6821
         [BILL_TYPE_BILLING] = 6822
@@ -2491,6 +2487,10 @@ Public Class Constants
         [GROUP_CONTACT_STATE] = [FirstContactState]
         [GROUP_CONTACT_PHONE] = [ContactPhone1]
         [GROUP_GROUPFORM] = [GroupID]
+        [GroupStartDate] = [GroupDateAdded]
+        [GroupEndDate] = [GroupDateChanged]
+        [ContractID] = [GroupBillingReference]
+        [SourceList] = [GroupSalesCategory]
     End Enum
 
     ''' <summary>

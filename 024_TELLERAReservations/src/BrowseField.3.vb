@@ -1105,7 +1105,7 @@ Partial Public MustInherit Class BrowseField
                 SetVariables(strGroup, "PayTypeID", "tblGroup.PayTypeID", "tblGroup.PayTypeID", FieldDataType.Text, BrowseOperator.EqualTo, True)
             Case GroupBrowseVIP
                 SetVariables(strGroup, "VIP", "tblGroup.VIP", "tblGroup.VIP", FieldDataType.Text, BrowseOperator.EqualTo, True)
-            Case Active
+            Case GroupBrowseActive
                 SetVariables(strGroup, "Active", "tblGroup.Active", "tblGroup.Active", FieldDataType.Text, BrowseOperator.EqualTo, True)
             Case ContactActive
                 SetVariables(strGroup, "Active", "tblContact.Active", "tblContact.Active", FieldDataType.Text, BrowseOperator.EqualTo, True)

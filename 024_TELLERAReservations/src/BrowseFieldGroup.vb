@@ -75,6 +75,8 @@ Public Class BrowseFieldGroup
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.btblEventCoordinator))
                 Case BrowseFieldType.[GroupPricingPlan]
                     Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.btblRatePlan))
+                Case BrowseFieldType.GroupSalesCategory
+                    Filter.AddTable(New BrowseTableJoinGroup(BrowseTableGroup.btblSalesCategory))
                 ' This is the only case that sets up the join before adding it. The UDF join takes
                 ' this field's UDFCount and UDFID, so it gets whatever values the field holds when
                 ' SetJoins runs.

@@ -388,24 +388,43 @@ Partial Public Class frmGroupBrowse
         objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.ExternalReference))
         objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.SalespersonInitials))
         objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.EventCoordinatorInitials))
-        ' A contact search brings contact names, and the other searches bring the check-in field.
+        ' A contact search brings contact names. A group holds no check-in field, so the other searches
+        ' add it unshown and no SQL names it.
         If intSearchMethod = TELLERA.Common.Constants.GroupSearchMethod.ContactName Then
             objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.LastName))
             objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.FirstName))
         Else
-            objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.CheckIn))
+            objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.CheckIn), False)
         End If
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD1_List))
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD2_List))
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD3_List))
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD4_List))
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD5_List))
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD6_List))
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD7_List))
-        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD8_List))
+        ' A group holds no user-defined list fields either: these are added unshown.
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD1_List), False)
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD2_List), False)
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD3_List), False)
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD4_List), False)
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD5_List), False)
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD6_List), False)
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD7_List), False)
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.UD8_List), False)
         objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.SourceList))
         objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupMAPName))
         objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupMAPID))
+        ' The form reads these columns by their captions: FillGroups ("Pic"), SetButtons, SetGroupItems
+        ' and SelectGroup.
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupStatusPIC))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupStatusID))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupBrowseActive))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.DefaultContactID))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.DefineContact))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.Fax))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupPhoneLabel))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupFaxLabel))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.EmailAddress))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupPONumber))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupBrowseEventCoordID))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupBrowseSalesCategoryID))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupBrowseSalesRepID))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupBrowsePayTypeID))
+        objBrowseFilter.AddField(New BrowseFieldGroup(objBrowseFilter, TELLERA.Common.Constants.BrowseFieldType.GroupBrowseVIP))
 
         ' add the specific order by
         objBrowseFilter.OrderByFields.Add(objBrowseFilter.FindField(TELLERA.Common.Constants.BrowseFieldType.GroupName, False))

@@ -1,17 +1,24 @@
 Imports System.Reflection
+Imports System.Text.RegularExpressions
 Imports TELLERA.Common.Globals
 Imports TELLERA.Common.Constants
 Imports TELLERA.Reservations
 
 ''' <summary>
 ''' The group browser's search boxes, each filled, turned into a filter by the form's own
-''' SetBrowseFilter and read back as the SQL that GetSQL builds from it.
+''' SetBrowseFilter and read back as the SQL that GetSQL builds from it; then the grid query that the
+''' form's GetGroupData sends to the data layer for the same search.
 ''' </summary>
 Public Class GroupBrowseSqlTests
 
     Public Sub New()
         TestGlobals.SetUp()
         Variables.TELLERASettings.ExternalReferenceTitle = "External Reference"
+        Variables.TELLERASettings.BillingReferenceTitleSingular = "Billing Reference"
+        Variables.TELLERASettings.PONumberTitle = "PO Number"
+        Variables.TELLERASettings.SalesCategoryTitleSingular = "Sales Category"
+        Variables.TELLERASettings.SalespersonTitle = "Salesperson"
+        Variables.TELLERASettings.EventCoordinatorTitle = "Event Coordinator"
         Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
@@ -56,6 +63,19 @@ Public Class GroupBrowseSqlTests
             Assert.Contains("tblGroup.GroupName LIKE N'Acme%'", strSQL)
             Assert.DoesNotContain("tblGroup.ID LIKE", strSQL)
             Assert.Equal(blnContactSearch, strSQL.Contains("tblContact.Contact LIKE N'ContactName%'"))
+
+            ' The grid query goes to the App Facade, JSON-escaped in the request body.
+            Using host As New AppFacadeHost(Function(r) Nothing)
+                GetType(frmGroupBrowse).GetMethod("GetGroupData", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(Boolean)}, Nothing).Invoke(frm, {False})
+                Dim strGridSQL As String = Regex.Unescape(Regex.Match(Assert.Single(host.Requests), "(SET TRANSACTION (?:[^""\\]|\\.)*)").Groups(1).Value)
+                Assert.Empty(BrowseSqlCheck.UnopenedTables(strGridSQL))
+                Assert.DoesNotContain("AS []", strGridSQL)
+                Assert.Contains("tblGroup.GroupName LIKE N'Acme%'", strGridSQL)
+                ' The columns the form's own code reads from a grid row by name.
+                For Each strColumn As String In {"ID", "Club", "Pic", "GroupStatusID", "Active", "DefaultContactID", "ContactRequired", "Phone 1", "Phone 2", "Phone 1 Label", "Phone 2 Label", "Email Address", "RatePlanID", "Billing Reference", "PO Number", "EventCoordID", "SalesCategoryID", "SalesRepID", "PayTypeID", "VIP"}
+                    Assert.Contains(" AS [" & strColumn & "] ", strGridSQL)
+                Next
+            End Using
         End Using
     End Sub
 
