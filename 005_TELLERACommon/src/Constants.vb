@@ -1634,9 +1634,6 @@ Public Class Constants
         [CustomerContactPhone] = [ReservationPhone]
         [CustomerContactEmail] = [ReservationEmailAddress]
         [ReservationLastUpdated] = [ReservationDateChanged]
-        [GroupEndDate] = 6796
-        [GroupStartDate] = 6797
-        [ContractID] = 6801
         [ExternalReference] = 6803
         [CheckIn] = 6808
         [UD1_List] = 6809
@@ -1647,7 +1644,6 @@ Public Class Constants
         [UD6_List] = 6814
         [UD7_List] = 6815
         [UD8_List] = 6816
-        [SourceList] = 6817
         [BILL_STATUS_BILLING] = 6820
         [BILL_CATEG_BILLING] = 6821
         [BILL_TYPE_BILLING] = 6822
@@ -2492,6 +2488,10 @@ Public Class Constants
         [AcademicCancelReasonComment] = [CancelReasonText]
         [AcademicBlackoutDescription] = [CampusRequirementNotes]
         [AcademicCancellationBy] = [CancelBy]
+        [GroupStartDate] = [GroupDateAdded]
+        [GroupEndDate] = [GroupDateChanged]
+        [ContractID] = [GroupBillingReference]
+        [SourceList] = [GroupSalesCategory]
     End Enum
 
     ''' <summary>
