@@ -824,7 +824,7 @@ Public Class Constants
         [StartingDateNoLimit] = 5923
         [EventName] = 5924
         [GroupBookingUDF] = 5925
-        [BookingStartsWithinDateRange] = 5926
+        [BookingStartsWithinDateRange] = [BookingDate]
         [ReservationBooking] = 5927
         [DayAliasSun] = 5928
         [DayAliasMon] = 5929
@@ -833,13 +833,6 @@ Public Class Constants
         [DayAliasThurs] = 5932
         [DayAliasFri] = 5933
         [DayAliasSat] = 5934
-        [evDay_Session_Term_Year] = 5935
-        [evDay_Term_Begin] = 5936
-        [evDay_Term_End] = 5937
-        [evDay_2nd_Term_Begin] = 5938
-        [evDay_2nd_Term_End] = 5939
-        [evDay_3rd_Term_Begin] = 5940
-        [evDay_3rd_Term_End] = 5941
         [EventType] = 5942
         [GroupReservationUDF] = 5943
         [UDF] = 5944
@@ -858,9 +851,7 @@ Public Class Constants
         [BillingReferenceBookingAmount] = 5960
         [PONumberBookingAmount] = 5961
         [DetailOutputTypeUDF] = 5962
-        [ReservationDateCreated] = 5963
-        [HistoryReservationStart] = 5964
-        [AcademicTerm] = 5965
+        [ReservationDateCreated] = [ReservationDateAdded]
         [RoomComponents] = 5967
         [RoomSearch] = 5968
         [SetupType] = 5969
@@ -905,7 +896,6 @@ Public Class Constants
         [BookingTimeStart] = 6008
         [GLCodeHeader] = 6009
         [Scenario] = 6010
-        [ReservationEndDateTime] = 6011
         [DateAndTimeRange] = 6012
         [Booking_EndDate] = 6013
         [DateRangeUsingSetupDate] = 6014
@@ -940,7 +930,6 @@ Public Class Constants
         [BillingAssignedTo] = 6046
         [BookingBuilding] = 6047
         [mnuOptionsCourse] = 6048
-        [btRoomSecurityGroupValuesCoursesTerm] = 6049
         [AcademicPeriod] = 6050
         [ReservationCreationDate] = 6051
         [GroupWebSite] = 6052
@@ -955,7 +944,6 @@ Public Class Constants
         [UsageDate] = 6061
         [ServiceOrderStatus] = 6062
         [Quantity] = 6063
-        [UnitPrice] = 6064
         [PricingMethod] = 6065
         [Symbol] = 6066
         [SectionNumber] = 6067
@@ -970,11 +958,8 @@ Public Class Constants
         [EarliestApply] = 6076
         [ChartfieldDistribution] = 6077
         [StartEndDatesChildID] = 6078
-        [ReservationStartDateTime] = 6079
         [ReservationStartTime] = 6080
         [ReservationEndTime] = 6081
-        [AcademicDomain] = 6082
-        [CreationDateTime] = 6083
         [RoomID] = 6084
         [Date] = 6085
         [BookingOpenTime] = 6087
@@ -1042,7 +1027,6 @@ Public Class Constants
         [ReservationRooms] = 6149
         [ComboRoomComponents] = 6150
         [BookingEnds] = 6151
-        [Domain] = 6152
         [GROUP_SALESPERSON_ID] = 6153
         [GROUP_CONTACT_NAME] = 6154
         [GROUP_CONTACT_EMAIL_ADDRESS] = 6155
@@ -1491,14 +1475,9 @@ Public Class Constants
         [ReservationFinalCost] = 6611
         [CampusBillingRate] = 6612
         [CampusBillingQuantity] = 6613
-        [Number] = 6614
-        [ItemCode] = 6615
-        [ItemType] = 6616
-        [ExtendedPrice] = 6617
+        [ItemType] = [Category]
         [Hours] = 6618
-        [NumAttendees] = 6619
-        [NumExpectedAttendees] = 6620
-        [NumActualAttendees] = 6621
+        [NumAttendees] = [ServiceOrderGuaranteedCount]
         [DefaultBuilding] = 6622
         [DefaultRoom] = 6623
         [CategoryID] = 6624
@@ -2145,7 +2124,7 @@ Public Class Constants
         [CampusSpaceViewRoomType] = 7269
         [CampusFeature] = 7270
         [CourseType] = 7271
-        [BookingStarts] = 7272
+        [BookingStarts] = [BookingDate]
         [RoomLayout_Tiers_Name] = 7273
         [GroupStyles_Name] = 7274
         [ReservationStates_Name] = 7275
@@ -2490,6 +2469,28 @@ Public Class Constants
         [TransactionDescription]
         [TransactionStatus]
         [WebURL]
+        ' Names the query builder, Analyze and the Dashboard use.
+        [evDay_Term_Begin] = [CampusMonday_DN]
+        [evDay_Term_End] = [CampusTuesday_DN]
+        [evDay_2nd_Term_Begin] = [CampusWednesday_DN]
+        [evDay_2nd_Term_End] = [CampusThursday_DN]
+        [evDay_3rd_Term_Begin] = [CampusFriday_DN]
+        [evDay_3rd_Term_End] = [CampusSaturday_DN]
+        [evDay_Session_Term_Year] = [CampusDays_DN]
+        [AcademicTerm] = [CampusTermDomainTermID]
+        [btRoomSecurityGroupValuesCoursesTerm] = [CampusTermDomainTermID]
+        [Domain] = [TermDomainID]
+        [AcademicDomain] = [TermDomainID]
+        [Number] = [ItemID]
+        [ItemCode] = [ItemResource]
+        [UnitPrice] = [ItemUnitPrice]
+        [ExtendedPrice] = [ItemAmountCharged]
+        [NumExpectedAttendees] = [SODEstimatedCount]
+        [NumActualAttendees] = [SODActualCount]
+        [CreationDateTime] = [SODIDateAdded]
+        [ReservationEndDateTime] = [BookingEnds]
+        [ReservationStartDateTime] = [BookingDate]
+        [HistoryReservationStart] = [BookingDate]
     End Enum
 
     ''' <summary>

@@ -240,6 +240,8 @@ Partial Public MustInherit Class BrowseField
                 Else
                     SetVariables(strBooking, "Booking Date", "dbo.DateOnly(tblBooking.TimeBookingStart)", "tblBooking.TimeBookingStart", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
                 End If
+            Case BookingEnds
+                SetVariables(strBooking, "Booking End Date", "dbo.DateOnly(tblBooking.TimeBookingEnd)", "tblBooking.TimeBookingEnd", FieldDataType.Date, BrowseOperator.EqualTo, False, True, True)
 
             Case RoomDescription
                 ' With a booking filter that includes combo room components, this sets
@@ -1669,7 +1671,7 @@ Partial Public MustInherit Class BrowseField
             Case CampusSaturday_DN
                 SetVariables(strCourseDates, "Days", "CASE WHEN tblCampusCourseDates.Saturday = 0 THEN NULL ELSE 'Yes' END", "tblCampusCourseDates.Saturday", FieldDataType.List, BrowseOperator.EqualTo, True)
 
-            Case CampusDayNames
+            Case CampusDayNames, OccurFilter
                 ' Days uses the same blanking rule with one difference: a MultipleCourseDates
                 ' match shows '(multiple)' instead of NULL. Display and filter use the same
                 ' expression, so '(multiple)' can be picked as a list value. dbo.CampusDaysOfWeek

@@ -567,7 +567,7 @@ Partial Public MustInherit Class BrowseField
                 Return List.Categories(False, True, True)
             Case BrowseFieldType.PricingMethod
                 Return LocalList.PricingMethods()
-            Case BrowseFieldType.BookingDayOfWeek, BrowseFieldType.CourseDayOfWeek
+            Case BrowseFieldType.BookingDayOfWeek, BrowseFieldType.CourseDayOfWeek, BrowseFieldType.OccurFilter
                 Return DaysOfTheWeek()
             Case BrowseFieldType.BookingTimeStart
                 ' The IDs in this list run 1 to 12, the same values that MONTH() returns in

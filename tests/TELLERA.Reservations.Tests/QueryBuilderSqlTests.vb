@@ -1,0 +1,196 @@
+Imports System.Reflection
+Imports TELLERA.Common.Globals
+Imports TELLERA.Common.Constants
+Imports TELLERA.Reservations
+
+''' <summary>
+''' The filters that the Query Builder (edit and view), Analyze and the Dashboard build with their
+''' own methods, read back as SQL: each names its columns and joins each table it names.
+''' </summary>
+Public Class QueryBuilderSqlTests
+
+    Public Sub New()
+        TestGlobals.SetUp()
+        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
+    End Sub
+
+    Private Shared Function Member(ByVal obj As Object, ByVal strName As String) As Object
+        Dim typ As Type = obj.GetType()
+        Do
+            Dim prp As PropertyInfo = typ.GetProperty(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If prp IsNot Nothing Then Return prp.GetValue(obj)
+            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If fld IsNot Nothing Then Return fld.GetValue(obj)
+            typ = typ.BaseType
+        Loop
+    End Function
+
+    Private Shared Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
+        Dim typ As Type = obj.GetType()
+        Do
+            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If fld IsNot Nothing Then
+                fld.SetValue(obj, objValue)
+                Return
+            End If
+            typ = typ.BaseType
+        Loop
+    End Sub
+
+    Private Shared Sub Invoke(ByVal obj As Object, ByVal strName As String, ParamArray args() As Object)
+        Dim typ As Type = obj.GetType()
+        Do
+            Dim mth As MethodInfo = typ.GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).FirstOrDefault(Function(m) m.Name = strName AndAlso m.GetParameters().Length = args.Length)
+            If mth IsNot Nothing Then
+                mth.Invoke(obj, args)
+                Return
+            End If
+            typ = typ.BaseType
+        Loop
+    End Sub
+
+    ''' <summary>A domain or term list as the forms' combo boxes hold it.</summary>
+    Private Shared Sub Fill(ByVal cbo As System.Windows.Forms.ComboBox, ByVal intSelected As Integer, ParamArray aintIDs() As Integer)
+        Dim tbl As New DataTable("Data")
+        tbl.Columns.Add("Description", GetType(String))
+        tbl.Columns.Add("ID", GetType(Integer))
+        tbl.Columns.Add("Published", GetType(Integer))
+        For Each intID As Integer In aintIDs
+            tbl.Rows.Add("Item " & intID, intID, 1)
+        Next
+        cbo.DataSource = New DataView(tbl)
+        cbo.DisplayMember = "Description"
+        cbo.ValueMember = "ID"
+        cbo.SelectedValue = intSelected
+    End Sub
+
+    ''' <summary>The term list that the data layer returns for the chosen domain.</summary>
+    Private Shared Function Terms(ByVal strRequest As String) As String
+        Return AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Published:System.Int32", "Active:System.Int32", "AvailableToUnits:System.Int32", "Start Date:System.DateTime"},
+                                   "{""Description"":""Item 7"",""ID"":7,""Published"":1,""Active"":1,""AvailableToUnits"":1,""Start Date"":""2024-01-08T00:00:00""}")
+    End Function
+
+    <Fact>
+    Public Sub EditFormDayFilterNamesTheCourseDateDays()
+        Dim objFilter As New BrowseFilter(BrowseMode.Academic)
+        Using watcher As New MessageWatcher()
+            Dim frm As New frmDataExtractionEdit(objFilter)
+            frm.BindingContext = New BindingContext()
+            ' The user picks Monday and Sunday in the day list and presses OK.
+            Dim tmr As New Timer With {.Interval = 100}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frmList As frmBrowseFilterList In Application.OpenForms.OfType(Of frmBrowseFilterList)().ToList()
+                                         Dim dgv As DataGridView = CType(frmList.Controls.Find("dgvAvailable", True)(0), DataGridView)
+                                         If dgv.Rows.Count = 0 Then Continue For
+                                         dgv.ClearSelection()
+                                         dgv.Rows(0).Selected = True
+                                         dgv.Rows(6).Selected = True
+                                         CType(frmList.Controls.Find("btnAddSelected", True)(0), Button).PerformClick()
+                                         CType(frmList.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Invoke(frm, "SetAdvancedFieldFilter", BrowseFieldType.OccurFilter, False)
+            tmr.Stop()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
+        Assert.Contains("tblCampusCourseDates.Monday = 1", strSQL)
+        Assert.Contains("tblCampusCourseDates.Sunday = 1", strSQL)
+    End Sub
+
+    <Theory>
+    <InlineData(BrowseMode.Academic, False, "tblCampusDomain.ID = 3|tblCampusDomainTerm.ID = 7|tblBooking.TimeBookingStart BETWEEN")>
+    <InlineData(BrowseMode.Reservation, False, "tblBooking.TimeBookingStart BETWEEN")>
+    <InlineData(BrowseMode.Reservation, True, "tblBooking.TimeBookingEnd <=|tblBooking.TimeBookingStart >=")>
+    Public Sub ViewFormDateDomainAndTermFiltersNameTheirColumns(ByVal intMode As BrowseMode, ByVal blnStartsOrEnds As Boolean, ByVal strWhere As String)
+        Dim objFilter As New BrowseFilter(intMode)
+        Using watcher As New MessageWatcher()
+            Using New AppFacadeHost(AddressOf Terms)
+                Dim frm As New frmDataExtractionView(objFilter)
+                frm.BindingContext = New BindingContext()
+                CType(Member(frm, "mnuBookingStartsOrEnds"), MenuItem).Checked = blnStartsOrEnds
+                CType(frm.Controls.Find("calDateStart", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/1/2024#
+                CType(frm.Controls.Find("calDateEnd", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/31/2024#
+                CType(frm.Controls.Find("calAcademicStartDate", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #1/8/2024#
+                CType(frm.Controls.Find("calAcademicEndDate", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #5/3/2024#
+
+                If intMode = BrowseMode.Academic Then
+                    Fill(CType(frm.Controls.Find("cboDomain", True)(0), System.Windows.Forms.ComboBox), 3, 3)
+                    Invoke(frm, "SetDomain")
+                Else
+                    Invoke(frm, "SetFilterSimple")
+                End If
+            End Using
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
+        For Each strColumn As String In strWhere.Split("|"c)
+            Assert.Contains(strColumn, strSQL)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AnalyzeDetailsQueryNamesEachColumnAndJoinsItsTables()
+        Dim tbl As New DataTable("Data")
+        tbl.Columns.Add("Count", GetType(Integer))
+        tbl.Rows.Add(3)
+        Dim objSettings As New TELLERA.Common.BaseObjects.DXGridSettings With {.IDLevel = AnalysisIDLevel.SecondSub, .StoredProcedure = "AnalysisIDs"}
+        Dim host As New AppFacadeHost(Function(strRequest) Nothing)
+        Using watcher As New MessageWatcher()
+            Using host
+                Dim frm As New frmAnalyze(New DataView(tbl), objSettings)
+                frm.Show()
+                Application.DoEvents()
+
+                ' The user asks for the details of the summary row.
+                Invoke(frm, "GetDetails")
+                For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    frmOpen.Close()
+                Next
+            End Using
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        ' The details query is the one request that reads the service order details.
+        Dim strSQL As String = host.Requests.Single(Function(s) s.Contains("SELECT")).Replace("\n", " ").Replace("\r", " ")
+        Assert.Contains("tblServiceOrderDetail", strSQL)
+        Assert.Empty(BrowseSqlCheck.UnopenedTables(strSQL))
+    End Sub
+
+    <Theory>
+    <InlineData(BrowseMode.Reservation, False, "tblReservation.DateAdded BETWEEN")>
+    <InlineData(BrowseMode.Reservation, True, "tblBooking.TimeBookingEnd <=|tblBooking.TimeBookingStart >")>
+    <InlineData(BrowseMode.Academic, False, "tblCampusDomain.ID = 3|tblCampusDomainTerm.ID = 7")>
+    Public Sub DashboardQueryFiltersNameTheirColumns(ByVal intMode As BrowseMode, ByVal blnStartsOrEnds As Boolean, ByVal strWhere As String)
+        Dim objFilter As New BrowseFilter(intMode)
+        Using watcher As New MessageWatcher()
+            Using New AppFacadeHost(AddressOf Terms)
+                Dim frm As New frmDashboard()
+                frm.BindingContext = New BindingContext()
+                SetMember(frm, "objCurrentFilter", objFilter)
+                CType(Member(frm, "mnuBookingStartsOrEnds"), MenuItem).Checked = blnStartsOrEnds
+                CType(frm.Controls.Find("calDateStart", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/1/2024#
+                CType(frm.Controls.Find("calDateEnd", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/31/2024#
+
+                If intMode = BrowseMode.Academic Then
+                    Fill(CType(frm.Controls.Find("cboDomain", True)(0), System.Windows.Forms.ComboBox), 3, 3)
+                    Invoke(frm, "SetDomain")
+                    ' The term box, chosen again, sets the term through its own handler.
+                    Invoke(frm, "cboTerm_SelectionChangeCommitted", Nothing, EventArgs.Empty)
+                Else
+                    Invoke(frm, "SetFilterSimple")
+                End If
+            End Using
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
+        For Each strColumn As String In strWhere.Split("|"c)
+            Assert.Contains(strColumn, strSQL)
+        Next
+    End Sub
+
+End Class
