@@ -681,6 +681,18 @@ Public Class BrowseFieldAcademic
                     ' Feature category is reached through RoomFeature, which in turn follows
                     ' TelleraRoomStandard.
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.FeatureCategory))
+                Case BrowseFieldType.[CampusDays_DN], BrowseFieldType.[CampusMonday_DN], BrowseFieldType.[CampusTuesday_DN], BrowseFieldType.[CampusWednesday_DN],
+                    BrowseFieldType.[CampusThursday_DN], BrowseFieldType.[CampusFriday_DN], BrowseFieldType.[CampusSaturday_DN]
+                    ' The day flags are columns of the course dates, which hang off the course.
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
+                Case BrowseFieldType.[TermDomainID], BrowseFieldType.[CampusTermDomainTermID]
+                    ' The domain is reached through the course's subject, and the domain term
+                    ' through the domain and the course's term.
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Subject))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.SubjectDomain))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Domain))
             End Select
         End If
 

@@ -64,10 +64,10 @@ Public Class QueryBuilderSqlTests
         cbo.SelectedValue = intSelected
     End Sub
 
-    ''' <summary>The term list that the data layer returns for the chosen domain.</summary>
+    ''' <summary>The term list that the data layer returns for the chosen domain: domain term 7, published.</summary>
     Private Shared Function Terms(ByVal strRequest As String) As String
-        Return AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Published:System.Int32", "Active:System.Int32", "AvailableToUnits:System.Int32", "Start Date:System.DateTime"},
-                                   "{""Description"":""Item 7"",""ID"":7,""Published"":1,""Active"":1,""AvailableToUnits"":1,""Start Date"":""2024-01-08T00:00:00""}")
+        Return AppFacadeHost.Table({"Description:System.String", "DomainTermID:System.Int32", "ID:System.Int32", "Published:System.Int32", "Active:System.Int32", "AvailableToUnits:System.Int32", "Start Date:System.DateTime"},
+                                   "{""Description"":""Item 7"",""DomainTermID"":7,""ID"":2,""Published"":1,""Active"":1,""AvailableToUnits"":1,""Start Date"":""2024-01-08T00:00:00""}")
     End Function
 
     <Fact>
@@ -92,7 +92,7 @@ Public Class QueryBuilderSqlTests
             tmr.Start()
             Invoke(frm, "SetAdvancedFieldFilter", BrowseFieldType.OccurFilter, False)
             tmr.Stop()
-            Assert.Empty(watcher.Messages)
+            Assert.True(watcher.Messages.Count = 0, String.Join(vbNewLine, watcher.Messages))
         End Using
 
         Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
@@ -123,7 +123,7 @@ Public Class QueryBuilderSqlTests
                     Invoke(frm, "SetFilterSimple")
                 End If
             End Using
-            Assert.Empty(watcher.Messages)
+            Assert.True(watcher.Messages.Count = 0, String.Join(vbNewLine, watcher.Messages))
         End Using
 
         Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
@@ -151,7 +151,7 @@ Public Class QueryBuilderSqlTests
                     frmOpen.Close()
                 Next
             End Using
-            Assert.Empty(watcher.Messages)
+            Assert.True(watcher.Messages.Count = 0, String.Join(vbNewLine, watcher.Messages))
         End Using
 
         ' The details query is the one request that reads the service order details.
@@ -184,7 +184,7 @@ Public Class QueryBuilderSqlTests
                     Invoke(frm, "SetFilterSimple")
                 End If
             End Using
-            Assert.Empty(watcher.Messages)
+            Assert.True(watcher.Messages.Count = 0, String.Join(vbNewLine, watcher.Messages))
         End Using
 
         Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
