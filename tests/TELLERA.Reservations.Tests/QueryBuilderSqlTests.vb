@@ -106,10 +106,14 @@ Public Class QueryBuilderSqlTests
     <InlineData(BrowseMode.Reservation, True, "tblBooking.TimeBookingEnd <=|tblBooking.TimeBookingStart >=")>
     Public Sub ViewFormDateDomainAndTermFiltersNameTheirColumns(ByVal intMode As BrowseMode, ByVal blnStartsOrEnds As Boolean, ByVal strWhere As String)
         Dim objFilter As New BrowseFilter(intMode)
+        Variables.TELLERAUser.DefaultDomainTermID = 7
         Using watcher As New MessageWatcher()
             Using New AppFacadeHost(AddressOf Terms)
                 Dim frm As New frmDataExtractionView(objFilter)
-                frm.BindingContext = New BindingContext()
+                ' Shown, so that the academic date boxes it shows for a published term count as
+                ' visible.
+                frm.Show()
+                Application.DoEvents()
                 CType(Member(frm, "mnuBookingStartsOrEnds"), MenuItem).Checked = blnStartsOrEnds
                 CType(frm.Controls.Find("calDateStart", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/1/2024#
                 CType(frm.Controls.Find("calDateEnd", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/31/2024#
