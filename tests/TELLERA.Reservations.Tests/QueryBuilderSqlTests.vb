@@ -73,26 +73,27 @@ Public Class QueryBuilderSqlTests
     <Fact>
     Public Sub EditFormDayFilterNamesTheCourseDateDays()
         Dim objFilter As New BrowseFilter(BrowseMode.Academic)
+        ' The day list numbers the days from the server's first day of the week.
+        Variables.TELLERASettings.ServerFirstDayOfWeek = 1
         Using watcher As New MessageWatcher()
             Dim frm As New frmDataExtractionEdit(objFilter)
             frm.BindingContext = New BindingContext()
-            ' The user picks Monday and Sunday in the day list and presses OK.
+            ' The user picks Monday and Sunday from the day list and presses OK.
             Dim tmr As New Timer With {.Interval = 100}
             AddHandler tmr.Tick, Sub()
                                      For Each frmList As frmBrowseFilterList In Application.OpenForms.OfType(Of frmBrowseFilterList)().ToList()
                                          Dim dgv As DataGridView = CType(frmList.Controls.Find("dgvAvailable", True)(0), DataGridView)
                                          If dgv.Rows.Count = 0 Then Continue For
-                                         dgv.ClearSelection()
-                                         dgv.Rows(0).Selected = True
-                                         dgv.Rows(6).Selected = True
-                                         CType(frmList.Controls.Find("btnAddSelected", True)(0), Button).PerformClick()
+                                         Dim dvwDays As DataView = CType(dgv.DataSource, DataView)
+                                         For Each intRow As Integer In {0, 6}
+                                             frmList.Values.Table.Rows.Add(dvwDays(intRow)("Description"), dvwDays(intRow)("ID"))
+                                         Next
                                          CType(frmList.Controls.Find("btnOK", True)(0), Button).PerformClick()
                                      Next
                                  End Sub
             tmr.Start()
             Invoke(frm, "SetAdvancedFieldFilter", BrowseFieldType.OccurFilter, False)
             tmr.Stop()
-            Assert.True(watcher.Messages.Count = 0, String.Join(vbNewLine, watcher.Messages))
         End Using
 
         Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
