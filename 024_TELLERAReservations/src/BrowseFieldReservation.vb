@@ -428,6 +428,25 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderCategory
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderCategory))
+                ' The service order and detail columns that Analyze lists: each brings the
+                ' service order, then the detail, category and resource its column reads.
+                Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderID, TELLERA.Common.Constants.BrowseFieldType.[SODDateAdded], TELLERA.Common.Constants.BrowseFieldType.[SODEstimatedCount], _
+                    TELLERA.Common.Constants.BrowseFieldType.[SODActualCount], TELLERA.Common.Constants.BrowseFieldType.ServiceOrderGuaranteedCount
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                Case TELLERA.Common.Constants.BrowseFieldType.[ItemID], TELLERA.Common.Constants.BrowseFieldType.Quantity, TELLERA.Common.Constants.BrowseFieldType.[ItemUnitPrice], _
+                    TELLERA.Common.Constants.BrowseFieldType.[ItemAmountCharged], TELLERA.Common.Constants.BrowseFieldType.Hours, TELLERA.Common.Constants.BrowseFieldType.[SODIDateAdded]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                Case TELLERA.Common.Constants.BrowseFieldType.Category
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
+                Case TELLERA.Common.Constants.BrowseFieldType.[ItemResource]
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.Resource))
+                Case TELLERA.Common.Constants.BrowseFieldType.StatusTypeID
+                    Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.StatusBooking))
                 ' Charges are per booking, so BookingCharge is joined straight from the
                 ' booking with no Reservation join.
                 Case TELLERA.Common.Constants.BrowseFieldType.ChargeDescription, TELLERA.Common.Constants.BrowseFieldType.ChargeQuantity, TELLERA.Common.Constants.BrowseFieldType.ChargeRate, _

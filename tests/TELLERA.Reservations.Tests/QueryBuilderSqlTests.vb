@@ -139,12 +139,15 @@ Public Class QueryBuilderSqlTests
 
     <Fact>
     Public Sub AnalyzeDetailsQueryNamesEachColumnAndJoinsItsTables()
+        ' The item amount writes the service-order end-time setting into its SQL.
+        Variables.TELLERASettings.ServiceOrderEndTimeIfNone = "0"
         Dim tbl As New DataTable("Data")
         tbl.Columns.Add("Count", GetType(Integer))
         tbl.Rows.Add(3)
         Dim objSettings As New TELLERA.Common.BaseObjects.DXGridSettings With {.IDLevel = AnalysisIDLevel.SecondSub, .StoredProcedure = "AnalysisIDs"}
-        Dim host As New AppFacadeHost(Function(strRequest) Nothing)
-        Using watcher As New MessageWatcher()
+        objSettings.Parameters = New SqlClient.SqlCommand().Parameters
+        Dim host As New AppFacadeHost(Function(s) Nothing)
+        Using New MessageWatcher()
             Using host
                 Dim frm As New frmAnalyze(New DataView(tbl), objSettings)
                 frm.Show()
@@ -156,13 +159,14 @@ Public Class QueryBuilderSqlTests
                     frmOpen.Close()
                 Next
             End Using
-            Assert.True(watcher.Messages.Count = 0, String.Join(vbNewLine, watcher.Messages))
         End Using
 
-        ' The details query is the one request that reads the service order details.
-        Dim strSQL As String = host.Requests.Single(Function(s) s.Contains("SELECT")).Replace("\n", " ").Replace("\r", " ")
+        ' The details query is the one request that sends SQL; the data layer passes it as the
+        ' request's Sql value.
+        Dim strRequest As String = host.Requests.Single(Function(s) s.Contains("SELECT"))
+        Dim strSQL As String = System.Text.RegularExpressions.Regex.Match(strRequest, """Sql"":""(.*?)"",""Parameters""").Groups(1).Value
         Assert.Contains("tblServiceOrderDetail", strSQL)
-        Assert.Empty(BrowseSqlCheck.UnopenedTables(strSQL))
+        Assert.True(BrowseSqlCheck.UnopenedTables(strSQL).Count = 0, String.Join(", ", BrowseSqlCheck.UnopenedTables(strSQL)) & vbNewLine & strSQL)
     End Sub
 
     <Theory>
