@@ -90,6 +90,10 @@ Public Class QueryBuilderSqlTests
                                          Next
                                          CType(frmList.Controls.Find("btnOK", True)(0), Button).PerformClick()
                                      Next
+                                     ' A field that is no list opens the single-value dialog instead; it is cancelled.
+                                     For Each frmValue As frmBrowseFilter In Application.OpenForms.OfType(Of frmBrowseFilter)().ToList()
+                                         frmValue.Close()
+                                     Next
                                  End Sub
             tmr.Start()
             Invoke(frm, "SetAdvancedFieldFilter", BrowseFieldType.OccurFilter, False)
