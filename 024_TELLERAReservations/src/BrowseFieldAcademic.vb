@@ -724,6 +724,13 @@ Public Class BrowseFieldAcademic
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Booking))
+                Case BrowseFieldType.[TermDomainID], BrowseFieldType.[CampusTermDomainTermID]
+                    ' The domain is reached through the course's subject, and the domain term
+                    ' through the domain and the course's term.
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Subject))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.SubjectDomain))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Domain))
             End Select
         End If
 

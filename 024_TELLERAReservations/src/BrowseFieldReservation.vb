@@ -449,7 +449,8 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderCategory
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderCategory))
-                Case TELLERA.Common.Constants.BrowseFieldType.[SODDateAdded], TELLERA.Common.Constants.BrowseFieldType.[SODAddedBy]
+                Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderID, TELLERA.Common.Constants.BrowseFieldType.[SODDateAdded], TELLERA.Common.Constants.BrowseFieldType.[SODAddedBy], _
+                    TELLERA.Common.Constants.BrowseFieldType.[SODEstimatedCount], TELLERA.Common.Constants.BrowseFieldType.[SODActualCount], TELLERA.Common.Constants.BrowseFieldType.ServiceOrderGuaranteedCount
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                 Case TELLERA.Common.Constants.BrowseFieldType.[Service]
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
@@ -463,7 +464,8 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryParent))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.CategoryState))
                 ' Item columns are read from the service order detail rows.
-                Case TELLERA.Common.Constants.BrowseFieldType.[Quantity], TELLERA.Common.Constants.BrowseFieldType.[ItemAmountCharged]
+                Case TELLERA.Common.Constants.BrowseFieldType.[ItemID], TELLERA.Common.Constants.BrowseFieldType.[Quantity], TELLERA.Common.Constants.BrowseFieldType.[ItemUnitPrice], _
+                    TELLERA.Common.Constants.BrowseFieldType.[ItemAmountCharged], TELLERA.Common.Constants.BrowseFieldType.Hours, TELLERA.Common.Constants.BrowseFieldType.[SODIDateAdded]
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderDetail))
                 ' The resource join names tblCategory, so the category comes with it.
