@@ -716,14 +716,10 @@ Public Class BrowseFieldAcademic
                     ' Feature category is reached through RoomFeature, which in turn follows
                     ' TelleraRoomStandard.
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.FeatureCategory))
-                ' Course date columns hang off the course, and a booking off its course date.
-                Case BrowseFieldType.[CampusStartDate], BrowseFieldType.[CampusCourseDatesID]
+                ' Course date columns hang off the course.
+                Case BrowseFieldType.[CampusCourseDatesID]
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
-                Case BrowseFieldType.BookingID
-                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Course))
-                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
-                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Booking))
                 Case BrowseFieldType.[TermDomainID], BrowseFieldType.[CampusTermDomainTermID]
                     ' The domain is reached through the course's subject, and the domain term
                     ' through the domain and the course's term.

@@ -449,7 +449,7 @@ Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As TE
                 Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderCategory
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrderCategory))
-                Case TELLERA.Common.Constants.BrowseFieldType.ServiceOrderID, TELLERA.Common.Constants.BrowseFieldType.[SODDateAdded], TELLERA.Common.Constants.BrowseFieldType.[SODAddedBy], _
+                Case TELLERA.Common.Constants.BrowseFieldType.[SODDateAdded], TELLERA.Common.Constants.BrowseFieldType.[SODAddedBy], _
                     TELLERA.Common.Constants.BrowseFieldType.[SODEstimatedCount], TELLERA.Common.Constants.BrowseFieldType.[SODActualCount], TELLERA.Common.Constants.BrowseFieldType.ServiceOrderGuaranteedCount
                     Filter.AddTable(New BrowseTableJoinReservation(BrowseTableReservation.ServiceOrder))
                 Case TELLERA.Common.Constants.BrowseFieldType.[Service]
