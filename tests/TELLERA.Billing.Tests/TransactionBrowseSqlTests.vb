@@ -16,27 +16,6 @@ Public Class TransactionBrowseSqlTests
         Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
-    Private Shared Function Member(ByVal obj As Object, ByVal strName As String) As FieldInfo
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
-            If fld IsNot Nothing Then Return fld
-            typ = typ.BaseType
-        Loop
-    End Function
-
-    Private Shared Sub Invoke(ByVal obj As Object, ByVal strName As String, ParamArray args() As Object)
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim mth As MethodInfo = typ.GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).FirstOrDefault(Function(m) m.Name = strName AndAlso m.GetParameters().Length = args.Length)
-            If mth IsNot Nothing Then
-                mth.Invoke(obj, args)
-                Return
-            End If
-            typ = typ.BaseType
-        Loop
-    End Sub
-
     ''' <summary>A list as the form's combo boxes hold it, with one item selected.</summary>
     Private Shared Sub Choose(ByVal frm As Form, ByVal strCombo As String, ByVal intID As Integer, ByVal strDescription As String)
         Dim tbl As New DataTable("Data")

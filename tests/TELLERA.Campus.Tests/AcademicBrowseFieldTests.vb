@@ -13,15 +13,6 @@ Public Class AcademicBrowseFieldTests
         TestGlobals.SetUp()
     End Sub
 
-    Private Shared Function Member(ByVal obj As Object, ByVal strName As String) As FieldInfo
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Instance)
-            If fld IsNot Nothing Then Return fld
-            typ = typ.BaseType
-        Loop
-    End Function
-
     <Theory>
     <InlineData("cboTerm", 7, "tblCampusDomainTerm.ID = 7")>
     <InlineData("cboDomain", 2, "tblCampusDomain.ID = 2")>

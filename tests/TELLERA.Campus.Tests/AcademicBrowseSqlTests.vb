@@ -22,15 +22,6 @@ Public Class AcademicBrowseSqlTests
         TELLERA.Common.Controls.Variables.TELLERAGridSettings = objGrids
     End Sub
 
-    Private Shared Function Member(ByVal obj As Object, ByVal strName As String) As FieldInfo
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Instance)
-            If fld IsNot Nothing Then Return fld
-            typ = typ.BaseType
-        Loop
-    End Function
-
     ''' <summary>
     ''' Adds every day in the list window that the advanced filter opens and presses OK; any other
     ''' window the filter opens is closed.

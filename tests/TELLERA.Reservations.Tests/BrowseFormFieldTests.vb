@@ -16,31 +16,6 @@ Public Class BrowseFormFieldTests
         Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
-    Private Shared Function Member(ByVal obj As Object, ByVal strName As String) As FieldInfo
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
-            If fld IsNot Nothing Then Return fld
-            typ = typ.BaseType
-        Loop
-    End Function
-
-    Private Shared Sub Invoke(ByVal obj As Object, ByVal strName As String, ParamArray args() As Object)
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim mth As MethodInfo = typ.GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).FirstOrDefault(Function(m) m.Name = strName AndAlso m.GetParameters().Length = args.Length)
-            If mth IsNot Nothing Then
-                mth.Invoke(obj, args)
-                Return
-            End If
-            typ = typ.BaseType
-        Loop
-    End Sub
-
-    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal strName As String) As T
-        Return CType(frm.Controls.Find(strName, True)(0), T)
-    End Function
-
     ''' <summary>A list as the forms' combo boxes hold it: Description and an Integer ID.</summary>
     Private Shared Sub Fill(ByVal cbo As System.Windows.Forms.ComboBox, ByVal intSelected As Integer, ParamArray aintIDs() As Integer)
         Dim tbl As New DataTable("Data")

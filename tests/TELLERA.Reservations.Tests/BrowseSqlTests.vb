@@ -15,15 +15,6 @@ Public Class BrowseSqlTests
         Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
-    Private Shared Function Member(ByVal obj As Object, ByVal strName As String) As FieldInfo
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
-            If fld IsNot Nothing Then Return fld
-            typ = typ.BaseType
-        Loop
-    End Function
-
     <Theory>
     <InlineData(BrowseType.Reservation)>
     <InlineData(BrowseType.Booking)>

@@ -22,10 +22,6 @@ Public Class GroupBrowseSqlTests
         Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal strName As String) As T
-        Return CType(frm.Controls.Find(strName, True)(0), T)
-    End Function
-
     ''' <summary>A list as the form's combo boxes hold it: Description and an Integer ID.</summary>
     Private Shared Sub Fill(ByVal cbo As System.Windows.Forms.ComboBox, ByVal intSelected As Integer)
         Dim tbl As New DataTable("Data")

@@ -37,18 +37,6 @@ Public Class QueryBuilderSqlTests
         Loop
     End Sub
 
-    Private Shared Sub Invoke(ByVal obj As Object, ByVal strName As String, ParamArray args() As Object)
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim mth As MethodInfo = typ.GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).FirstOrDefault(Function(m) m.Name = strName AndAlso m.GetParameters().Length = args.Length)
-            If mth IsNot Nothing Then
-                mth.Invoke(obj, args)
-                Return
-            End If
-            typ = typ.BaseType
-        Loop
-    End Sub
-
     ''' <summary>A domain or term list as the forms' combo boxes hold it.</summary>
     Private Shared Sub Fill(ByVal cbo As System.Windows.Forms.ComboBox, ByVal intSelected As Integer, ParamArray aintIDs() As Integer)
         Dim tbl As New DataTable("Data")

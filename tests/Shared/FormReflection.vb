@@ -1,0 +1,33 @@
+Imports System.Reflection
+
+''' <summary>
+''' Reaches a form's private fields, methods and controls for the tests that drive its own methods
+''' without showing it. Fields and methods are looked for in the object's class and then in each base
+''' class.
+''' </summary>
+Friend Module FormReflection
+
+    Public Function Member(ByVal obj As Object, ByVal strName As String) As FieldInfo
+        Dim typ As Type = obj.GetType()
+        Do
+            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+            If fld IsNot Nothing Then Return fld
+            typ = typ.BaseType
+        Loop
+    End Function
+
+    ''' <summary>Calls the method of that name that takes as many arguments as given.</summary>
+    Public Function Invoke(ByVal obj As Object, ByVal strName As String, ParamArray args() As Object) As Object
+        Dim typ As Type = obj.GetType()
+        Do
+            Dim mth As MethodInfo = typ.GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.DeclaredOnly).FirstOrDefault(Function(m) m.Name = strName AndAlso m.GetParameters().Length = args.Length)
+            If mth IsNot Nothing Then Return mth.Invoke(obj, args)
+            typ = typ.BaseType
+        Loop
+    End Function
+
+    Public Function Find(Of T As Control)(ByVal frm As Form, ByVal strName As String) As T
+        Return CType(frm.Controls.Find(strName, True)(0), T)
+    End Function
+
+End Module
