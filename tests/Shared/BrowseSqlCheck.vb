@@ -28,6 +28,11 @@ Friend Module BrowseSqlCheck
             Distinct(StringComparer.OrdinalIgnoreCase).ToList()
     End Function
 
+    ''' <summary>The SQL of a request that the data layer sent to the App Facade (its Sql value, unescaped).</summary>
+    Public Function SentSQL(ByVal strRequest As String) As String
+        Return Regex.Unescape(Regex.Match(strRequest, """Sql"":""((?:[^""\\]|\\.)*)""").Groups(1).Value)
+    End Function
+
     ''' <summary>Runs the filter's GetSQL, checks it as above and returns it.</summary>
     Public Function CheckedSQL(ByVal objFilter As BrowseFilter) As String
         Dim strSQL As String = objFilter.GetSQL()

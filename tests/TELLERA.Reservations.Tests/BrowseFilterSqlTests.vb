@@ -115,8 +115,7 @@ Public Class BrowseFilterSqlTests
 
             Invoke(frm, "GetData")
 
-            Dim strSent As String = host.Requests.Single(Function(r) r.Contains("SELECT"))
-            strSent = System.Text.RegularExpressions.Regex.Unescape(strSent.Substring(strSent.IndexOf("SET TRANSACTION")))
+            Dim strSent As String = BrowseSqlCheck.SentSQL(host.Requests.Single(Function(r) r.Contains("SELECT")))
             Assert.Empty(BrowseSqlCheck.UnopenedTables(strSent))
             For Each strCondition As String In strConditions.Split("|"c)
                 Assert.Contains(strCondition, strSent)

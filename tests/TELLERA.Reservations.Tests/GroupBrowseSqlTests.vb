@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Text.RegularExpressions
 Imports TELLERA.Common.Globals
 Imports TELLERA.Common.Constants
 Imports TELLERA.Reservations
@@ -63,7 +62,7 @@ Public Class GroupBrowseSqlTests
             ' The grid query goes to the App Facade, JSON-escaped in the request body.
             Using host As New AppFacadeHost(Function(r) Nothing)
                 GetType(frmGroupBrowse).GetMethod("GetGroupData", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(Boolean)}, Nothing).Invoke(frm, {False})
-                Dim strGridSQL As String = Regex.Unescape(Regex.Match(Assert.Single(host.Requests), "(SET TRANSACTION (?:[^""\\]|\\.)*)").Groups(1).Value)
+                Dim strGridSQL As String = BrowseSqlCheck.SentSQL(Assert.Single(host.Requests))
                 Assert.Empty(BrowseSqlCheck.UnopenedTables(strGridSQL))
                 Assert.DoesNotContain("AS []", strGridSQL)
                 Assert.Contains("tblGroup.GroupName LIKE N'Acme%'", strGridSQL)

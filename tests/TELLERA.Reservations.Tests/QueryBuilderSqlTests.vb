@@ -156,7 +156,7 @@ Public Class QueryBuilderSqlTests
         ' The details query is the one request that sends SQL; the data layer passes it as the
         ' request's Sql value.
         Dim strRequest As String = host.Requests.Single(Function(s) s.Contains("SELECT"))
-        Dim strSQL As String = System.Text.RegularExpressions.Regex.Match(strRequest, """Sql"":""(.*?)"",""Parameters""").Groups(1).Value
+        Dim strSQL As String = BrowseSqlCheck.SentSQL(strRequest)
         Assert.Contains("tblServiceOrderDetail", strSQL)
         Assert.True(BrowseSqlCheck.UnopenedTables(strSQL).Count = 0, String.Join(", ", BrowseSqlCheck.UnopenedTables(strSQL)) & vbNewLine & strSQL)
     End Sub
