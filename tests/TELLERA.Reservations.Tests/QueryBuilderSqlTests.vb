@@ -14,29 +14,6 @@ Public Class QueryBuilderSqlTests
         Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
-    Private Shared Function Member(ByVal obj As Object, ByVal strName As String) As Object
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim prp As PropertyInfo = typ.GetProperty(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
-            If prp IsNot Nothing Then Return prp.GetValue(obj)
-            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
-            If fld IsNot Nothing Then Return fld.GetValue(obj)
-            typ = typ.BaseType
-        Loop
-    End Function
-
-    Private Shared Sub SetMember(ByVal obj As Object, ByVal strName As String, ByVal objValue As Object)
-        Dim typ As Type = obj.GetType()
-        Do
-            Dim fld As FieldInfo = typ.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
-            If fld IsNot Nothing Then
-                fld.SetValue(obj, objValue)
-                Return
-            End If
-            typ = typ.BaseType
-        Loop
-    End Sub
-
     ''' <summary>A domain or term list as the forms' combo boxes hold it.</summary>
     Private Shared Sub Fill(ByVal cbo As System.Windows.Forms.ComboBox, ByVal intSelected As Integer, ParamArray aintIDs() As Integer)
         Dim tbl As New DataTable("Data")
@@ -107,7 +84,7 @@ Public Class QueryBuilderSqlTests
                 ' visible.
                 frm.Show()
                 Application.DoEvents()
-                CType(Member(frm, "mnuBookingStartsOrEnds"), MenuItem).Checked = blnStartsOrEnds
+                CType(Member(frm, "_mnuBookingStartsOrEnds").GetValue(frm), MenuItem).Checked = blnStartsOrEnds
                 CType(frm.Controls.Find("calDateStart", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/1/2024#
                 CType(frm.Controls.Find("calDateEnd", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/31/2024#
                 CType(frm.Controls.Find("calAcademicStartDate", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #1/8/2024#
@@ -171,8 +148,8 @@ Public Class QueryBuilderSqlTests
             Using New AppFacadeHost(AddressOf Terms)
                 Dim frm As New frmDashboard()
                 frm.BindingContext = New BindingContext()
-                SetMember(frm, "objCurrentFilter", objFilter)
-                CType(Member(frm, "mnuBookingStartsOrEnds"), MenuItem).Checked = blnStartsOrEnds
+                Member(frm, "objCurrentFilter").SetValue(frm, objFilter)
+                CType(Member(frm, "_mnuBookingStartsOrEnds").GetValue(frm), MenuItem).Checked = blnStartsOrEnds
                 CType(frm.Controls.Find("calDateStart", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/1/2024#
                 CType(frm.Controls.Find("calDateEnd", True)(0), TELLERA.Common.Controls.CalendarDropDown).DateSelected = #3/31/2024#
 
