@@ -4805,7 +4805,7 @@ Public Class Constants
         [Vehicle] = 6
         [Location] = 7
         [Organization] = 8
-        [Contracts] = 9
+        [Contracts] = [Group]
         [Default] = 10
         [tblBuilding] = [Building]
         [Employee] = 12

@@ -70,6 +70,15 @@ Public Class GroupBrowseSqlTests
                 For Each strColumn As String In {"ID", "Club", "Pic", "GroupStatusID", "Active", "DefaultContactID", "ContactRequired", "Phone 1", "Phone 2", "Phone 1 Label", "Phone 2 Label", "Email Address", "RatePlanID", "Billing Reference", "PO Number", "EventCoordID", "SalesCategoryID", "SalesRepID", "PayTypeID", "VIP"}
                     Assert.Contains(" AS [" & strColumn & "] ", strGridSQL)
                 Next
+
+                ' A group's comments tab asks for the comments under the group's parent type, as
+                ' the group navigator does.
+                Variables.TELLERAUser.GroupBrowseShowDetailTabs = True
+                Member(frm, "intGroupID").SetValue(frm, 7)
+                Find(Of TabControl)(frm, "tabGroups").SelectedTab = Find(Of TabPage)(frm, "tabComments")
+                Invoke(frm, "FillList")
+                Dim strComments As String = host.Requests.Single(Function(r) r.Contains("tellera_RES_Comments"))
+                Assert.Contains("{""ParameterName"":""@Type"",""Value"":" & CInt(ParentType.Group) & ",", strComments)
             End Using
         End Using
     End Sub
