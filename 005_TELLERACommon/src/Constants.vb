@@ -4358,18 +4358,18 @@ Public Class Constants
         ByInvoicePaid
         ByInvoiceUnpaid
         ' Names the other parts use for these values.
-        [InvoiceFormat] = 6
-        [Standard] = 7
+        [InvoiceFormat] = [ByInvoice]
+        [Standard] = [ByReservation]
         [ByPaidReservation] = [ByReservationPaid]
         [ByUnpaidReservation] = [ByReservationUnPaid]
         [ByPaidInvoice] = [ByInvoicePaid]
         [ByUnpaidInvoice] = [ByInvoiceUnpaid]
-        [BookingInvoiceNumberEvent] = 12
-        [PaidBookingInvoiceNumberEvent] = 13
-        [UnpaidBookingInvoiceNumberEvent] = 14
-        [UnpaidBookingInvoiceNumber] = 15
-        [UnpaidAndPaidBookingInvoiceNumber] = 16
-        [PaidAndUnpaidBookingInvoiceNumber] = 17
+        [BookingInvoiceNumberEvent] = [ByReservation]
+        [PaidBookingInvoiceNumberEvent] = [ByReservationPaid]
+        [UnpaidBookingInvoiceNumberEvent] = [ByReservationUnPaid]
+        [UnpaidBookingInvoiceNumber] = [ByInvoice]
+        [UnpaidAndPaidBookingInvoiceNumber] = [ByInvoicePaid]
+        [PaidAndUnpaidBookingInvoiceNumber] = [ByInvoiceUnpaid]
         [PDF] = 18
     End Enum
 
