@@ -38,15 +38,14 @@ Public Class TransactionBrowseSqlTests
             ' The filter that FillForm makes in billing mode (FillForm also reads its lists from
             ' the server).
             Member(frm, "objFilter").SetValue(frm, New BrowseFilter(BrowseMode.Billing))
-            ' The browse-type combo holds the one type that billing mode offers.
-            Dim tbl As New DataTable("Data")
-            tbl.Columns.Add("Description", GetType(String))
-            tbl.Columns.Add("ID", GetType(Integer))
-            tbl.Rows.Add("Transactions", CInt(BrowseType.Billing))
+            ' The browse-type combo holds the form's own rows (the server, here the loopback host,
+            ' adds no saved query); billing mode offers one.
             Dim mcb As TELLERA.Common.Controls.MenuComboBox = CType(Member(frm, "_mcbBrowse").GetValue(frm), TELLERA.Common.Controls.MenuComboBox)
-            mcb.DataSource = New DataView(tbl)
+            Using New AppFacadeHost(Function(r) AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Active:System.Int32", "DisplayInBrowser:System.Int32", "FilterType:System.Int32"}))
+                mcb.DataSource = frm.BrowseTypes()
+            End Using
             mcb.ValueMember = "ID"
-            mcb.SelectedValue = CInt(BrowseType.Billing)
+            mcb.SelectedIndex = 0
             Invoke(frm, "InitializeFilter")
 
             Choose(frm, "_cboDepartment", 2, "Conference Services")

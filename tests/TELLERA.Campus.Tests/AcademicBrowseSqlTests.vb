@@ -39,21 +39,21 @@ Public Class AcademicBrowseSqlTests
     End Sub
 
     <Theory>
-    <InlineData(BrowseType.AcademicGeneral)>
-    <InlineData(BrowseType.AcademicSchedule)>
-    Public Sub DefaultColumnsAndDayFilterNameOnlyJoinedTables(ByVal intType As BrowseType)
+    <InlineData("Courses")>
+    <InlineData("Course Dates")>
+    Public Sub DefaultColumnsAndDayFilterNameOnlyJoinedTables(ByVal strRow As String)
         Using New MessageWatcher()
             Dim frm As New frmAcademicBrowse()
             frm.BindingContext = New BindingContext()
             Member(frm, "objFilter").SetValue(frm, New BrowseFilter(BrowseMode.Academic))
-            Dim tbl As New DataTable("Data")
-            tbl.Columns.Add("Description", GetType(String))
-            tbl.Columns.Add("ID", GetType(Integer))
-            tbl.Rows.Add(intType.ToString(), CInt(intType))
+            ' The browse-type combo holds the form's own rows (the server, here the loopback host,
+            ' adds no saved query), with the chosen one selected.
             Dim mcb As TELLERA.Common.Controls.MenuComboBox = CType(Member(frm, "_mcbBrowse").GetValue(frm), TELLERA.Common.Controls.MenuComboBox)
-            mcb.DataSource = New DataView(tbl)
+            Using New AppFacadeHost(Function(r) AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Active:System.Int32", "DisplayInBrowser:System.Int32", "FilterType:System.Int32"}))
+                mcb.DataSource = frm.BrowseTypes()
+            End Using
             mcb.ValueMember = "ID"
-            mcb.SelectedValue = CInt(intType)
+            mcb.SelectedValue = CType(mcb.DataSource, DataView).Cast(Of DataRowView)().First(Function(r) CStr(r("Description")) = strRow)("ID")
             GetType(frmBrowse).GetMethod("InitializeFilter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
 
             Using tmr As New Timer With {.Interval = 50}

@@ -16,24 +16,24 @@ Public Class BrowseSqlTests
     End Sub
 
     <Theory>
-    <InlineData(BrowseType.Reservation)>
-    <InlineData(BrowseType.Booking)>
-    <InlineData(BrowseType.SOR)>
-    <InlineData(BrowseType.TransactionItem)>
-    <InlineData(BrowseType.ReservationDetails)>
-    Public Sub EachReservationBrowseTypeBuildsSQLThatJoinsEveryTableItNames(ByVal intType As BrowseType)
+    <InlineData("Reservations")>
+    <InlineData("Bookings")>
+    <InlineData("Service Orders")>
+    <InlineData("Resources")>
+    <InlineData("Everyday User Reservations")>
+    Public Sub EachReservationBrowseTypeBuildsSQLThatJoinsEveryTableItNames(ByVal strRow As String)
+        Variables.TELLERASettings.WebUserLimit = 5
+        GetType(User).GetField("gintSecurityProcesses", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Variables.TELLERAUser, New List(Of SecurityProcess) From {SecurityProcess.TELLERAWebUser_Requests})
         Using New MessageWatcher()
-            Dim frm As New frmBrowse(New BrowseFilter(BrowseMode.Reservation), intType)
-            ' The browse-type combo holds the chosen type (the form adds the saved queries from
-            ' the server).
-            Dim tbl As New DataTable("Data")
-            tbl.Columns.Add("Description", GetType(String))
-            tbl.Columns.Add("ID", GetType(Integer))
-            tbl.Rows.Add(intType.ToString(), CInt(intType))
+            Dim frm As New frmBrowse(New BrowseFilter(BrowseMode.Reservation), BrowseType.NotSet)
+            ' The browse-type combo holds the form's own rows (the server, here the loopback host,
+            ' adds no saved query), with the chosen one selected.
             Dim mcb As TELLERA.Common.Controls.MenuComboBox = CType(Member(frm, "_mcbBrowse").GetValue(frm), TELLERA.Common.Controls.MenuComboBox)
-            mcb.DataSource = New DataView(tbl)
+            Using New AppFacadeHost(Function(r) AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Active:System.Int32", "DisplayInBrowser:System.Int32", "FilterType:System.Int32"}))
+                mcb.DataSource = frm.BrowseTypes()
+            End Using
             mcb.ValueMember = "ID"
-            mcb.SelectedValue = CInt(intType)
+            mcb.SelectedValue = CType(mcb.DataSource, DataView).Cast(Of DataRowView)().First(Function(r) CStr(r("Description")) = strRow)("ID")
 
             frm.GetType().GetMethod("InitializeFilter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
 
