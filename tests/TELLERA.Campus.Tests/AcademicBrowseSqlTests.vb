@@ -63,6 +63,8 @@ Public Class AcademicBrowseSqlTests
             End Using
 
             Dim objFilter As BrowseFilter = CType(Member(frm, "objFilter").GetValue(frm), BrowseFilter)
+            ' The row's default columns, and the seven days as advanced filters.
+            Assert.NotEmpty(objFilter.Fields.Cast(Of BrowseField)().Where(Function(f) f.Show))
             Assert.Equal(7, objFilter.Fields.Cast(Of BrowseField)().Count(Function(f) f.AdvancedFilter))
             Dim strSQL As String = BrowseSqlCheck.CheckedSQL(objFilter)
             Assert.Contains("tblCampusCourseDates.Monday = 1", strSQL)
