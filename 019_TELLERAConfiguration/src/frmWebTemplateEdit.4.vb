@@ -216,7 +216,7 @@ Partial Public Class frmWebTemplateEdit
     End Sub
 
     Private Sub btnAddSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvAvailable.DoubleClick, btnAddSelected.Click
-        MoveLDAPGroups(ListAction.Add)
+        MoveLDAPGroups(ListAction.AddSelected)
     End Sub
 
     Private Sub btnRemoveAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveAll.Click
@@ -224,7 +224,7 @@ Partial Public Class frmWebTemplateEdit
     End Sub
 
     Private Sub btnRemoveSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvSelected.DoubleClick, btnRemoveSelected.Click
-        MoveLDAPGroups(ListAction.Remove)
+        MoveLDAPGroups(ListAction.RemoveSelected)
     End Sub
 
     Private Sub dgvAvailable_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvAvailable.SelectionChanged, dgvSelected.SelectionChanged

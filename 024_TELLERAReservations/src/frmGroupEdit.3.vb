@@ -264,7 +264,7 @@ Partial Public Class frmGroupEdit
     ''' </summary>
     Private Sub btnWebUsersRemoveSelected_Click(sender As Object, e As EventArgs) Handles btnWebUsersRemoveSelected.Click, dgvWebUsersSelected.DoubleClick
         Try
-            MoveWebUsers(ListAction.Remove)
+            MoveWebUsers(ListAction.RemoveSelected)
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -275,7 +275,7 @@ Partial Public Class frmGroupEdit
     ''' </summary>
     Private Sub btnAddWebUsersSelected_Click(sender As Object, e As EventArgs) Handles btnWebUsersAddSelected.Click, dgvWebUsersAvailable.DoubleClick
         Try
-            MoveWebUsers(ListAction.Add)
+            MoveWebUsers(ListAction.AddSelected)
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
