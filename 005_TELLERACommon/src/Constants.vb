@@ -4019,7 +4019,7 @@ Public Class Constants
         [None] = 8
         [ExchangeOAuth] = 9
         [Standard] = [OutlookOnly]
-        [StandardSecure] = 11
+        [StandardSecure] = [OutlookAndSMTP]
         [Notes] = [LotusNotes]
         [GmailSMTP] = [Gmail]
         [GmailOAuthSettings] = [Gmail]
@@ -4750,8 +4750,8 @@ Public Class Constants
         Legal
         ' Names the other parts use for these values.
         [Metric] = 3
-        [Portrait] = 4
-        [Landscape] = 5
+        [Portrait] = [Letter]
+        [Landscape] = [A4]
     End Enum
 
     ''' <summary>The parent types offered in pick lists, with the numbers of ParentType.</summary>
@@ -6364,8 +6364,8 @@ Public Class Constants
         Query
         AcademicProcess
         ' Names the other parts use for these values.
-        [ConferenceCenterHost] = 7
-        [ConferenceCenterHostViewOnly] = 8
+        [ConferenceCenterHost] = [Room]
+        [ConferenceCenterHostViewOnly] = [RoomViewOnly]
     End Enum
 
     Public Enum UserParentType
