@@ -46,4 +46,29 @@ Public Class EmailSettingsTests
         frmBase.Close()
     End Sub
 
+    ''' <summary>
+    ''' Outlook and SMTP, saved with OK, is the mode that the start-up (Main) gives both Outlook and the SMTP
+    ''' settings under (Case StandardSecure). Saving it to the server fails here, after the mode is set.
+    ''' </summary>
+    <Fact>
+    Public Sub OutlookAndSMTP_IsSavedAsTheModeStartUpReadsForOutlookPlusSMTP()
+        Globals.Variables.TELLERASettings.EmailMode = TELLERA.Common.Constants.EmailMode.SMTP
+        Globals.Variables.TELLERASettings.SMTPMode = TELLERA.Common.Constants.SMTPMode.Unauthenticated
+        Globals.Variables.TELLERASettings.SMTPServer = "mail.test.edu"
+        Dim frmBase As New TELLERA.Common.BaseObjects.BaseForm With {.IsMdiContainer = True}
+        Using watcher As New MessageWatcher()
+            frmBase.Show()
+            Dim frm As New frmEmailSettings With {.MdiParent = frmBase}
+            frm.Show()
+            Application.DoEvents()
+
+            Item(Of RadioButton)(frm, "rdoOutlookAndSMTP").Checked = True
+            Item(Of Button)(frm, "btnOK").PerformClick()
+
+            Assert.Equal(CInt(TELLERA.Common.Constants.EmailMode.StandardSecure), Globals.Variables.TELLERASettings.EmailMode)
+            frm.Close()
+        End Using
+        frmBase.Close()
+    End Sub
+
 End Class

@@ -71,4 +71,27 @@ Public Class UserSecurityTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The type list's room row opens the building list and takes rooms as its values: the handler
+    ''' reaches the room host branch. The buildings come from the server, here an empty list.
+    ''' </summary>
+    <Fact>
+    Public Sub RoomType_EnablesTheBuildingList()
+        Using host As New AppFacadeHost(Function(r) AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Active:System.Boolean"}))
+            Using watcher As New MessageWatcher()
+                Using frm As New frmUserSecurity()
+                    frm.Show()
+                    Application.DoEvents()
+                    Dim cboType As ComboBox = CType(frm.Controls.Find("cboType", True)(0), ComboBox)
+                    cboType.SelectedValue = CType(cboType.DataSource, DataView).Cast(Of DataRowView).Single(Function(r) CStr(r("Description")) = "Space")("ID")
+                    GetType(frmUserSecurity).GetMethod("cboType_SelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {cboType, EventArgs.Empty})
+
+                    Assert.True(frm.Controls.Find("cboBuilding", True)(0).Enabled)
+                    Assert.Equal("Space:", frm.Controls.Find("lblValue", True)(0).Text)
+                    Assert.Empty(watcher.Messages)
+                End Using
+            End Using
+        End Using
+    End Sub
+
 End Class
