@@ -1,0 +1,45 @@
+Imports TELLERA.Configuration
+
+''' <summary>
+''' The Web Template's LDAP Groups tab: Add Selected and Remove Selected move the highlighted
+''' group in and out of the selected list. The groups come from the directory, which is off here,
+''' so two are put in the list that FillLDAPGroups loads (each move reloads it, empty). Without the
+''' user's saved grid layouts (read at log-in) the grids report an error, so an empty set stands in.
+''' </summary>
+Public Class WebTemplateEditTests
+
+    Public Sub New()
+        TestGlobals.SetUp()
+        Dim objGrids As TELLERA.Common.Controls.GridSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(TELLERA.Common.Controls.GridSettings)), TELLERA.Common.Controls.GridSettings)
+        Dim dstGrids As New DataSet()
+        dstGrids.Tables.Add("Grids").Columns.AddRange({New DataColumn("ID", GetType(Integer)), New DataColumn("UserID", GetType(Integer)), New DataColumn("Form", GetType(String)), New DataColumn("DataGridView", GetType(String)), New DataColumn("ListType", GetType(Integer)), New DataColumn("CategoryType", GetType(Integer))})
+        dstGrids.Tables.Add("Columns").Columns.AddRange({New DataColumn("UserGridID", GetType(Integer)), New DataColumn("ColumnIndex", GetType(Integer)), New DataColumn("ReorderIndex", GetType(Integer))})
+        GetType(TELLERA.Common.Controls.GridSettings).GetField("dstGrids", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(objGrids, dstGrids)
+        TELLERA.Common.Controls.Variables.TELLERAGridSettings = objGrids
+    End Sub
+
+    <Fact>
+    Public Sub LDAPGroups_AddAndRemoveSelected_MoveTheHighlightedGroup()
+        Using host As New AppFacadeHost(Function(r) Nothing), watcher As New MessageWatcher()
+            Using frm As New frmWebTemplateEdit(New WebTemplate())
+                frm.BindingContext = New BindingContext
+                Invoke(frm, "FillLDAPGroups", True)
+                Dim dvwAvailable As DataView = CType(Member(frm, "dvwAttendeesAvailable").GetValue(frm), DataView)
+                dvwAvailable.Table.Rows.Add("Faculty", "F-2", 0)
+                dvwAvailable.Table.Rows.Add("Staff", "S-1", 0)
+                Dim dgvAvailable As DataGridView = CType(Member(frm, "_dgvAvailable").GetValue(frm), DataGridView)
+                Dim dgvSelected As DataGridView = CType(Member(frm, "_dgvSelected").GetValue(frm), DataGridView)
+
+                dgvAvailable.Rows(1).Selected = True
+                Invoke(frm, "btnAddSelected_Click", Member(frm, "_btnAddSelected").GetValue(frm), EventArgs.Empty)
+                Assert.Equal("S-1", CStr(Assert.Single(dgvSelected.Rows.Cast(Of DataGridViewRow)).Cells(1).Value))
+
+                dgvSelected.Rows(0).Selected = True
+                Invoke(frm, "btnRemoveSelected_Click", Member(frm, "_btnRemoveSelected").GetValue(frm), EventArgs.Empty)
+                Assert.Equal(0, dgvSelected.Rows.Count)
+                Assert.Empty(watcher.Messages)
+            End Using
+        End Using
+    End Sub
+
+End Class
