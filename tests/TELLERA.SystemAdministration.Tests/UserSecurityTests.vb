@@ -3,8 +3,8 @@ Imports TELLERA.Common
 Imports TELLERA.SystemAdministration
 
 ''' <summary>
-''' The security processes that User Security offers: never the retired ones, and the conference
-''' center ones only under their licence.
+''' User Security: the processes it offers (never the retired ones, the conference center ones only
+''' under their licence), and its room type.
 ''' </summary>
 Public Class UserSecurityTests
 
