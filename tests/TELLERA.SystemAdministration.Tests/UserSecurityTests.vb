@@ -3,8 +3,8 @@ Imports TELLERA.Common
 Imports TELLERA.SystemAdministration
 
 ''' <summary>
-''' The security processes that User Security offers: never the retired ones, and the conference
-''' center ones only under their licence.
+''' User Security: the processes it offers (never the retired ones, the conference center ones only
+''' under their licence), and its room type.
 ''' </summary>
 Public Class UserSecurityTests
 
@@ -68,6 +68,29 @@ Public Class UserSecurityTests
             Dim strRequest As String = Assert.Single(host.Requests.Where(Function(r) r.Contains("tellera_SYS_ResetAdministrators")))
             Assert.Contains("ID=\""-3\""", strRequest)
             Assert.DoesNotContain("ID=\""0\""", strRequest)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The type list's room row opens the building list and takes rooms as its values: the handler
+    ''' reaches the room host branch. The buildings come from the server, here an empty list.
+    ''' </summary>
+    <Fact>
+    Public Sub RoomType_EnablesTheBuildingList()
+        Using host As New AppFacadeHost(Function(r) AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Active:System.Boolean"}))
+            Using watcher As New MessageWatcher()
+                Using frm As New frmUserSecurity()
+                    frm.Show()
+                    Application.DoEvents()
+                    Dim cboType As ComboBox = CType(frm.Controls.Find("cboType", True)(0), ComboBox)
+                    cboType.SelectedValue = CType(cboType.DataSource, DataView).Cast(Of DataRowView).Single(Function(r) CStr(r("Description")) = "Space")("ID")
+                    GetType(frmUserSecurity).GetMethod("cboType_SelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {cboType, EventArgs.Empty})
+
+                    Assert.True(frm.Controls.Find("cboBuilding", True)(0).Enabled)
+                    Assert.Equal("Space:", frm.Controls.Find("lblValue", True)(0).Text)
+                    Assert.Empty(watcher.Messages)
+                End Using
+            End Using
         End Using
     End Sub
 
