@@ -4749,7 +4749,7 @@ Public Class Constants
         A4
         Legal
         ' Names the other parts use for these values.
-        [Metric] = 3
+        [Metric] = [A4]
         [Portrait] = [Letter]
         [Landscape] = [A4]
     End Enum
