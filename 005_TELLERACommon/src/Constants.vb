@@ -3531,21 +3531,21 @@ Public Class Constants
         Create
         Unsync
         ' Names the other parts use for these values.
-        [NotSynchronized] = 7
+        [NotSynchronized] = [AllUnsychronized]
         [None] = 8
         [BuildNew] = 9
         [Ignored] = 10
         [DoNotSynchronize] = 11
         [Imported] = 12
-        [Favorite] = 13
-        [Nearby] = 14
-        [Cancelled] = 15
-        [Pending] = 16
-        [InProgress] = 17
-        [InProgressNeedMoreInfo] = 18
-        [Completed] = 19
-        [CompletedPPA] = 20
-        [Closed] = 21
+        [Favorite] = [All]
+        [Nearby] = [AllUnsychronized]
+        [Cancelled] = [Create]
+        [Pending] = [DoNotImport]
+        [InProgress] = [Matched]
+        [InProgressNeedMoreInfo] = [New]
+        [Completed] = [NewAutoMatched]
+        [CompletedPPA] = [Synchronized]
+        [Closed] = [Unsync]
         [Added] = 22
         [Synced] = [Synchronized]
         [SyncedInTELLERA] = 24
@@ -3567,7 +3567,7 @@ Public Class Constants
         [New0] = [New]
         [New1] = [NewAutoMatched]
         [Modified] = 42
-        [Unsynchronized] = [Unsync]
+        [Unsynchronized] = [AllUnsychronized]
         [DoNotim] = [DoNotImport]
         [CreateNewSIS] = [Create]
         [Unsynced] = [Unsync]
