@@ -3800,8 +3800,8 @@ Public Class Constants
         ' Names the other parts use for these values.
         [NoDisplay] = [Never]
         [None] = [Never]
-        [DisplayOnlyOnReminder] = 5
-        [HideCheck] = 6
+        [DisplayOnlyOnReminder] = [Automatic]
+        [HideCheck] = [Automatic]
         [Manual] = 7
         [StartupOnly] = [Startup]
         [Automatically] = [Automatic]
