@@ -4173,8 +4173,8 @@ Public Class Constants
         PONumbers
         WebUsers
         ' Names the other parts use for these values.
-        [None] = 11
-        [HistoryComment] = 12
+        [None] = [Group]
+        [HistoryComment] = [Comments]
         [Contact] = [Contacts]
         [Reminder] = [Reminders]
         [Attachment] = [Attachments]
