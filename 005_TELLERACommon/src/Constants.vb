@@ -3228,7 +3228,7 @@ Public Class Constants
         Views
         Areas
         ' Names the other parts use for these values.
-        [All] = 3
+        [All] = [Buildings]
         [ViewList] = [Views]
         [DefaultBuilding] = 5
         [None] = 6
@@ -3253,15 +3253,15 @@ Public Class Constants
         [IndividualBuildings] = 25
         [Multiple] = 26
         [SystemView] = 27
-        [Booking] = 28
+        [Booking] = [Buildings]
         [HybridView] = 29
-        [Regular] = 30
-        [Room] = 31
+        [Regular] = [Buildings]
+        [Room] = [Buildings]
         [AllLevels] = 32
         [ViewView] = [Views]
         [AreaList] = [Areas]
         [DisplayingAll] = 35
-        [ActiveAll] = 36
+        [ActiveAll] = [Buildings]
         [Building] = [Buildings]
         [Area] = [Areas]
         [View] = [Views]
@@ -4455,8 +4455,8 @@ Public Class Constants
         [ActionUnSelect] = [RemoveSelected]
         [ActionUnSelectAll] = [RemoveAll]
         [RemoveFromSelected] = [RemoveSelected]
-        [Right] = 14
-        [Left] = 15
+        [Right] = [Add]
+        [Left] = [Remove]
         [Remove] = 16
         [RemoveAllOverride] = [RemoveAll]
     End Enum
@@ -4478,8 +4478,8 @@ Public Class Constants
         [None] = [Available]
         [ListTypeAvailable] = [Available]
         [ListTypeSelected] = [Selected]
-        [Double] = 8
-        [Regular] = 9
+        [Double] = [Selected]
+        [Regular] = [Available]
         [Selected2] = [Selected]
     End Enum
 
@@ -5323,18 +5323,18 @@ Public Class Constants
         [Views] = 22
         [Buildings] = 23
         [ReservationCategoryID] = 24
-        [NoRequired] = 26
+        [NoRequired] = [All]
         [MasterAccount] = 30
         [MeetingManager] = 31
         [CateringCoordinator] = 32
         [ExhibitHallCoordinator] = 33
         [SetupCoordinator] = 34
         [Days] = 36
-        [SetupCheck] = 37
+        [SetupCheck] = [SetupTypeSearch]
         [VCLocation] = 38
         [Contact1Method] = 39
         [Resources] = 43
-        [None] = 44
+        [None] = [All]
         [UserDefinedField1] = 45
         [UserDefinedField2] = 46
         [UserDefinedField3] = 47
@@ -5452,8 +5452,8 @@ Public Class Constants
         [Description] = [RoomDescription]
         [Code] = [RoomCode]
         [ID] = [RoomCode]
-        [Name] = 5
-        [RoomNumber] = 6
+        [Name] = [RoomDescription]
+        [RoomNumber] = [RoomCode]
         [ComboComponents] = 7
         [Room] = [RoomCode]
     End Enum

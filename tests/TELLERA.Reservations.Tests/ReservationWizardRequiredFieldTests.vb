@@ -79,6 +79,31 @@ Public Class ReservationWizardRequiredFieldTests
         Assert.Empty(watcher.Messages)
     End Sub
 
+    <Fact>
+    Public Sub PickingASearchSetupType_SetsTheSetupTypeSearchMarker()
+        ' Room specifications are searched and no setup type is picked.
+        Ctl("pnlRoomSpecifications").Enabled = True
+        Ctl("picSetupTypeSearch").Visible = False
+
+        FormReflection.Invoke(frm, "cboSetupType_SelectionChangeCommitted", Ctl("cboSetupType"), EventArgs.Empty)
+
+        Assert.True(Shown("picSetupTypeSearch"))
+        Assert.Empty(watcher.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub LoadingTheDetailsPanel_SetsEveryMarker()
+        ' No start time is picked; loading the details panel sets this panel 1 marker only through
+        ' the all-fields pass.
+        Ctl("picStartTime").Visible = False
+
+        Using New AppFacadeHost(Function(strRequest) AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Int32"}))
+            FormReflection.Invoke(frm, "SetPanel3MainData")
+        End Using
+
+        Assert.True(Shown("picStartTime"))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         watcher.Dispose()
         frm.Dispose()

@@ -42,4 +42,51 @@ Public Class ReservationWizardSearchTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Standard search: Next lists the server's rooms on panel 2; Add Selected moves the highlighted
+    ''' room to the chosen grid and Remove Selected moves it back, leaving the other room where it was.
+    ''' </summary>
+    <Fact>
+    Public Sub StandardSearch_AddSelectedAndRemoveSelected_MoveTheHighlightedRoom()
+        Dim strRooms As String = "{""Error"":false,""Tables"":[" &
+            AppFacadeHost.Table({"Room:System.String", "Description:System.String", "BuildingDescription:System.String", "ID:System.Int32", "Available:System.Int32", "AvailableAllDay:System.Int32", "Selected:System.Int32", "AssociatedRoomID:System.Int32", "Alert:System.String"},
+                                "{""Room"":""N-101"",""Description"":""Seminar Room"",""BuildingDescription"":""North Hall"",""ID"":11,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
+                                "{""Room"":""N-102"",""Description"":""Studio"",""BuildingDescription"":""North Hall"",""ID"":12,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}") & "," &
+            AppFacadeHost.Table({"Room:System.String"}) & "]}"
+        Dim dteDate As New Date(2027, 3, 15)
+        Using host As New AppFacadeHost(Function(strRequest)
+                                            If strRequest.Contains("tellera_RES_Availability_ListRooms") Then Return strRooms
+                                            ' The building is open on the date.
+                                            If strRequest.Contains("tellera_RES_SetHolidayBuildingClosures") Then Return AppFacadeHost.Table({"Date:System.DateTime"}, "{""Date"":""2027-03-15T00:00:00""}")
+                                            Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Int32", "PublicRecord:System.Int32", "SeqNo:System.Int32"})
+                                        End Function)
+            Using watcher As New MessageWatcher With {.AnswerYes = True}
+                Using frm As New frmReservationWizard()
+                    frm.Show()
+                    Find(Of RadioButton)(frm, "rdoStandard").Checked = True
+                    Find(Of TELLERA.Common.BaseObjects.Calendar)(frm, "calCalendar").AddDate(dteDate)
+                    FormReflection.Invoke(frm, "MoveNext")
+                    Dim dgvAvailable As DataGridView = Find(Of DataGridView)(frm, "dgvAvailable")
+                    Dim dgvSelected As DataGridView = Find(Of DataGridView)(frm, "dgvSelected")
+                    Assert.Equal({11, 12}, RoomIDs(dgvAvailable))
+
+                    dgvAvailable.ClearSelection()
+                    dgvAvailable.Rows(1).Selected = True
+                    Find(Of Button)(frm, "btnAddSelected").PerformClick()
+                    Assert.Equal({12}, RoomIDs(dgvSelected))
+                    Assert.Equal({11}, RoomIDs(dgvAvailable))
+
+                    dgvSelected.Rows(0).Selected = True
+                    Find(Of Button)(frm, "btnRemoveSelected").PerformClick()
+                    Assert.Empty(RoomIDs(dgvSelected))
+                    Assert.Equal({11, 12}, RoomIDs(dgvAvailable))
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function RoomIDs(ByVal dgv As DataGridView) As Integer()
+        Return dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells("ID").Value)).ToArray()
+    End Function
+
 End Class
