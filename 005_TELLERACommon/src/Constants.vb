@@ -5433,7 +5433,7 @@ Public Class Constants
         [Event] = 7
         [Classroom] = 8
         [NonLocation] = 9
-        [None] = 10
+        [None] = [All]
         [TemporaryRoom] = [TempRoom]
         [Temporary] = [TempRoom]
         [BoardRoom] = 13

@@ -26,12 +26,12 @@ Public Class RoomPickerTests
                                        "{""ID"":3,""Description"":""North Hall"",""TimeZoneID"":1}", "{""ID"":7,""Description"":""South Hall"",""TimeZoneID"":1}")
         ElseIf strRequest.Contains("tellera_COM_List_Rooms") AndAlso strRequest.Contains("""@BuildingID"",""Value"":7") Then
             ' Cells the picker reads by position: 4 room, 6 room type, 8 building, 14 and 15
-            ' building code and name, 19 view. RoomType is the classification the picker asks for.
+            ' building code and name, 19 view. RoomType is a standard room.
             Return AppFacadeHost.Table({"Room:System.String", "Description:System.String", "Building:System.String", "Capacity:System.Int32", "ID:System.Int32", "MinCapacity:System.Int32",
                                         "RoomTypeID:System.Int32", "RoomType:System.Int32", "BuildingID:System.Int32", "Active:System.Int32", "RoomAccess:System.Int32", "ViewRoom:System.Int32",
                                         "GroupingID:System.Int32", "SeqNo:System.Int32", "BuildingCode:System.String", "BuildingDescription:System.String", "HasSyncMailboxes:System.Int32",
                                         "RequiresCheckIn:System.Int32", "Available:System.String", "ViewID:System.Int32", "TimeZoneID:System.Int32", "Alert:System.String"},
-                                       "{""Room"":""S-101"",""Description"":""Lecture Theatre"",""Building"":""South Hall"",""Capacity"":80,""ID"":41,""MinCapacity"":0,""RoomTypeID"":2,""RoomType"":" & CInt(RoomClassification.None) & ",""BuildingID"":7,""Active"":1,""RoomAccess"":1,""ViewRoom"":1,""GroupingID"":0,""SeqNo"":1,""BuildingCode"":""SH"",""BuildingDescription"":""South Hall"",""HasSyncMailboxes"":0,""RequiresCheckIn"":0,""Available"":"""",""ViewID"":0,""TimeZoneID"":1,""Alert"":""""}")
+                                       "{""Room"":""S-101"",""Description"":""Lecture Theatre"",""Building"":""South Hall"",""Capacity"":80,""ID"":41,""MinCapacity"":0,""RoomTypeID"":2,""RoomType"":" & CInt(RoomClassification.Standard) & ",""BuildingID"":7,""Active"":1,""RoomAccess"":1,""ViewRoom"":1,""GroupingID"":0,""SeqNo"":1,""BuildingCode"":""SH"",""BuildingDescription"":""South Hall"",""HasSyncMailboxes"":0,""RequiresCheckIn"":0,""Available"":"""",""ViewID"":0,""TimeZoneID"":1,""Alert"":""""}")
         End If
         Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "PublicRecord:System.Int32"})
     End Function
