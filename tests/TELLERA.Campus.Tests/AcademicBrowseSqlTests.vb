@@ -13,7 +13,7 @@ Public Class AcademicBrowseSqlTests
         TestGlobals.SetUp()
         TELLERA.Common.Globals.Variables.TELLERASettings.ServerFirstDayOfWeek = 1
         TELLERA.Common.Globals.Variables.TELLERASettings.GroupTitleSingular = "Group"
-        TestGlobals.NoSavedGrids()
+        NoSavedGrids()
     End Sub
 
     ''' <summary>

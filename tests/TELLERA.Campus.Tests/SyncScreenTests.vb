@@ -11,7 +11,7 @@ Public Class SyncScreenTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        TestGlobals.NoSavedGrids()
+        NoSavedGrids()
     End Sub
 
     <Theory>

@@ -10,12 +10,7 @@ Public Class WebTemplateEditTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        Dim objGrids As TELLERA.Common.Controls.GridSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(TELLERA.Common.Controls.GridSettings)), TELLERA.Common.Controls.GridSettings)
-        Dim dstGrids As New DataSet()
-        dstGrids.Tables.Add("Grids").Columns.AddRange({New DataColumn("ID", GetType(Integer)), New DataColumn("UserID", GetType(Integer)), New DataColumn("Form", GetType(String)), New DataColumn("DataGridView", GetType(String)), New DataColumn("ListType", GetType(Integer)), New DataColumn("CategoryType", GetType(Integer))})
-        dstGrids.Tables.Add("Columns").Columns.AddRange({New DataColumn("UserGridID", GetType(Integer)), New DataColumn("ColumnIndex", GetType(Integer)), New DataColumn("ReorderIndex", GetType(Integer))})
-        GetType(TELLERA.Common.Controls.GridSettings).GetField("dstGrids", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(objGrids, dstGrids)
-        TELLERA.Common.Controls.Variables.TELLERAGridSettings = objGrids
+        NoSavedGrids()
     End Sub
 
     <Fact>

@@ -17,12 +17,7 @@ Public Class BrowseTypeCaseTests
         Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
         ' The user's saved grid layouts, rights and browse type are read from the server at log-in;
         ' here the user has no layouts, the rights the browse screens ask for, and Bookings saved.
-        Dim objGrids As TELLERA.Common.Controls.GridSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(TELLERA.Common.Controls.GridSettings)), TELLERA.Common.Controls.GridSettings)
-        Dim dstGrids As New DataSet()
-        dstGrids.Tables.Add("Grids").Columns.AddRange({New DataColumn("ID", GetType(Integer)), New DataColumn("UserID", GetType(Integer)), New DataColumn("Form", GetType(String)), New DataColumn("DataGridView", GetType(String)), New DataColumn("ListType", GetType(Integer)), New DataColumn("CategoryType", GetType(Integer))})
-        dstGrids.Tables.Add("Columns").Columns.AddRange({New DataColumn("UserGridID", GetType(Integer)), New DataColumn("ColumnIndex", GetType(Integer)), New DataColumn("ReorderIndex", GetType(Integer))})
-        GetType(TELLERA.Common.Controls.GridSettings).GetField("dstGrids", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(objGrids, dstGrids)
-        TELLERA.Common.Controls.Variables.TELLERAGridSettings = objGrids
+        NoSavedGrids()
         GetType(User).GetField("gintSecurityProcesses", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Variables.TELLERAUser, New List(Of SecurityProcess) From {SecurityProcess.TELLERAWebUser_Requests, SecurityProcess.CampusOpenNavigator})
         Variables.TELLERAUser.BrowseMode = BrowseType.Bookings
         Variables.TELLERASettings.WebUserLimit = 5
