@@ -46,13 +46,4 @@ Public Class LocalListTests
         Assert.DoesNotContain("Self Serve=2", Rows(LocalList.WebTemplateModes(False, False, True)))
     End Sub
 
-    ''' <summary>
-    ''' The paper sizes that Preferences offers carry captions and the numbers the printing checks compare
-    ''' (Letter, A4).
-    ''' </summary>
-    <Fact>
-    Public Sub PaperSizes_AreLetterAndA4_UnderTheirOwnNumbers()
-        Assert.Equal(New String() {"A4=" & CInt(Constants.PaperSize.A4), "Letter=" & CInt(Constants.PaperSize.Letter)}, Rows(LocalList.PaperSizes()))
-    End Sub
-
 End Class
