@@ -5,9 +5,6 @@ Public Class AnalyzeFormTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        ' The form's base class places the window from the user's stored settings, which are not
-        ' loaded here; a user who keeps no window coordinates reads none of them.
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
     <Fact>

@@ -13,7 +13,6 @@ Public Class BrowseFormFieldTests
     Public Sub New()
         TestGlobals.SetUp()
         Variables.TELLERASettings.ExternalReferenceTitle = "External Reference"
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
     ''' <summary>A list as the forms' combo boxes hold it: Description and an Integer ID.</summary>

@@ -12,7 +12,6 @@ Public Class BrowseSqlTests
     Public Sub New()
         TestGlobals.SetUp()
         Variables.TELLERASettings.ExternalReferenceTitle = "External Reference"
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
     <Theory>

@@ -14,7 +14,6 @@ Public Class BrowseTypeCaseTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
         ' The user's saved grid layouts, rights and browse type are read from the server at log-in;
         ' here the user has no layouts, the rights the browse screens ask for, and Bookings saved.
         NoSavedGrids()

@@ -18,7 +18,6 @@ Public Class GroupBrowseSqlTests
         Variables.TELLERASettings.SalesCategoryTitleSingular = "Sales Category"
         Variables.TELLERASettings.SalespersonTitle = "Salesperson"
         Variables.TELLERASettings.EventCoordinatorTitle = "Event Coordinator"
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
     ''' <summary>A list as the form's combo boxes hold it: Description and an Integer ID.</summary>

@@ -9,7 +9,6 @@ Public Class NavigatorExplodeComboRoomTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        TELLERA.Common.Globals.Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(TELLERA.Common.Globals.WindowSettings)), TELLERA.Common.Globals.WindowSettings)
     End Sub
 
     <Fact>

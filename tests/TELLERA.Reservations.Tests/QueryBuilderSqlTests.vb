@@ -11,7 +11,6 @@ Public Class QueryBuilderSqlTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
     ''' <summary>A domain or term list as the forms' combo boxes hold it.</summary>

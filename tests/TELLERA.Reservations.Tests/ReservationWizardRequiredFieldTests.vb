@@ -17,7 +17,6 @@ Public Class ReservationWizardRequiredFieldTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
         ' The first contact's phone and fax are on the required list.
         Dim tbl As New DataTable()
         tbl.Columns.Add("ID", GetType(Integer))

@@ -8,7 +8,6 @@ Public Class ReservationWizardSearchTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
     End Sub
 
     ''' <summary>

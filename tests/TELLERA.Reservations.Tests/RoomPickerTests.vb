@@ -16,7 +16,6 @@ Public Class RoomPickerTests
 
     Public Sub New()
         TestGlobals.SetUp()
-        Variables.TELLERAWindowSettings = CType(System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WindowSettings)), WindowSettings)
         host = New AppFacadeHost(AddressOf Reply)
     End Sub
 
