@@ -27,7 +27,7 @@ Public Class Settings
     Public Property AutoFillGroupFields As Boolean
     Public Property BillingReferenceTitlePlural As String = String.Empty
     Public Property BillingReferenceTitleSingular As String = String.Empty
-    Public Property BillingReferenceValidation As Boolean
+    Public Property BillingReferenceValidation As Integer
     Public Property BillingReferencesDefined As Boolean
     Public Property BookBuildingClosedColor As Color
     Public Property BookHolidayColor As Color
@@ -76,7 +76,7 @@ Public Class Settings
     Public Property ConfirmationSubTotalTitle As String = String.Empty
     Public Property ConfirmationSummaryRoomDescriptionFormat As Integer
     Public Property CurrencySymbol As String = String.Empty
-    Public Property CurrencyTrailingSymbol As String = String.Empty
+    Public Property CurrencyTrailingSymbol As Boolean
     Public Property DPISettings As Integer
     Public Property DashboardTimerInterval As Integer
     Public Property DefaultCountry As String = String.Empty
@@ -158,7 +158,7 @@ Public Class Settings
     Public Property PAMWebServiceURL As String = String.Empty
     Public Property PONumberTitle As String = String.Empty
     Public Property PONumberTitlePlural As String = String.Empty
-    Public Property PONumberValidation As Boolean
+    Public Property PONumberValidation As Integer
     Public Property PONumbersDefined As Boolean
     Public Property PaymentTypeTitlePlural As String = String.Empty
     Public Property PaymentTypeTitleSingular As String = String.Empty
@@ -193,7 +193,7 @@ Public Class Settings
     Public Property SecondContactTitle As String = String.Empty
     Public Property ServerFirstDayOfWeek As Integer
     Public Property ServerTimeZoneOffsetMinutes As Integer
-    Public Property ServiceOrderEndTimeIfNone As String = String.Empty
+    Public Property ServiceOrderEndTimeIfNone As Integer
     Public Property ServiceOrderFormsIncludeActivities As Boolean
     Public Property ServiceOrderNotesCategoryID As Integer
     Public Property ShowGroupAccount As Boolean
@@ -237,13 +237,22 @@ Public Class Settings
     ''' <summary>The values the registration sets; the database's tblRegistry never overrides them.</summary>
     Private Shared ReadOnly astrRegistrationValues() As String = {"CompanyName", "Edition", "LogoCode", "UserLimit", "BuildingLimit", "TimeZoneLimit", "CategoryByCategoryTypeLimit", "WebProcessTemplateLimit", "WebUserLimit", "KioskProfileLimit", "ExchangeRoomSyncLimit", "LicenseKeys"}
 
+    ''' <summary>The keys that the parameter editors save under another name than the setting the code reads.</summary>
+    Private Shared ReadOnly dicKeySettings As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+        {"AllowExRefChg", "AllowExternalReferenceChange"}, {"UpdateBillingInfoOnGroupChg", "UpdateBillingInfoOnGroupChange"},
+        {"BillingReferenceTitle", "BillingReferenceTitleSingular"}, {"BookingLock", "BookingLockDays"},
+        {"DefaultSOTimeandCount", "DefaultServiceOrderTimesAndCount"}, {"SOFormsNoteCategoryID", "ServiceOrderNotesCategoryID"},
+        {"BillBySOCtl", "ServiceOrderEndTimeIfNone"}}
+
     Private Const RegistrySQL As String = "SELECT KeyValue, Number, Text, Memo FROM dbo.tblRegistry"
 
     ''' <summary>Sets each property named by a row's KeyValue from the column that suits its type.</summary>
     Private Sub Load(ByVal rdr As DataTableReader)
         Try
             While rdr.Read()
-                Dim prp As PropertyInfo = GetType(Settings).GetProperty(CStr(rdr("KeyValue")), BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+                Dim strKey As String = CStr(rdr("KeyValue"))
+                If dicKeySettings.ContainsKey(strKey) Then strKey = dicKeySettings(strKey)
+                Dim prp As PropertyInfo = GetType(Settings).GetProperty(strKey, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
                 If prp Is Nothing OrElse Not prp.CanWrite OrElse astrRegistrationValues.Contains(prp.Name) Then Continue While
                 Dim objValue As Object = RegistryValue(prp.PropertyType, rdr("Number"), rdr("Text"), rdr("Memo"))
                 If objValue IsNot Nothing Then prp.SetValue(Me, objValue, Nothing)

@@ -18,7 +18,7 @@ Friend NotInheritable Class TestGlobals
             .GroupTitleSingular = "Club",
             .FirstContactTitle = "Contact",
             .SecondContactTitle = "Alt Contact",
-            .ServiceOrderEndTimeIfNone = "0"}
+            .ServiceOrderEndTimeIfNone = 0}
         Globals.Variables.TELLERAUser = New User()
         Globals.Variables.TELLERAUser.SetDateTimeFormats()
         ' Base forms place their window from the user's stored settings, loaded at log-in; here the
