@@ -107,8 +107,6 @@ Public Class QueryBuilderSqlTests
 
     <Fact>
     Public Sub AnalyzeDetailsQueryNamesEachColumnAndJoinsItsTables()
-        ' The item amount writes the service-order end-time setting into its SQL.
-        Variables.TELLERASettings.ServiceOrderEndTimeIfNone = 0
         Dim tbl As New DataTable("Data")
         tbl.Columns.Add("Count", GetType(Integer))
         tbl.Rows.Add(3)

@@ -17,8 +17,7 @@ Friend NotInheritable Class TestGlobals
             .CompanyName = "Test College",
             .GroupTitleSingular = "Club",
             .FirstContactTitle = "Contact",
-            .SecondContactTitle = "Alt Contact",
-            .ServiceOrderEndTimeIfNone = 0}
+            .SecondContactTitle = "Alt Contact"}
         Globals.Variables.TELLERAUser = New User()
         Globals.Variables.TELLERAUser.SetDateTimeFormats()
         ' Base forms place their window from the user's stored settings, loaded at log-in; here the
