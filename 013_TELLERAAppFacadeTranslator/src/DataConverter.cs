@@ -450,7 +450,10 @@ namespace TELLERA.AppFacadeTranslator
                     {
                         if (!string.IsNullOrEmpty(r[columnName].ToString()))
                         {
-                            r[tempColumnName] = Convert.ChangeType(r[columnName], type, CultureInfo.InvariantCulture);
+                            var value = r[columnName];
+                            r[tempColumnName] = value is string && !typeof(IConvertible).IsAssignableFrom(type)
+                                ? TypeDescriptor.GetConverter(type).ConvertFromInvariantString((string)value)
+                                : Convert.ChangeType(value, type, CultureInfo.InvariantCulture);
                         }
                     }
                     catch (Exception)

@@ -11,19 +11,21 @@ Public Class DataConverterTests
     <Fact>
     Public Sub GetSqlTable_GivesTheRowsWithTheSchemaTypesInTheSchemaOrder()
         Dim dto As New SqlTableDto With {
-            .Columns = {Column("ID", "System.Int32"), Column("Amount", "System.Decimal"), Column("Name", "System.String")},
-            .Data = "[{""ID"":5,""Amount"":1.25,""Name"":""Hall""},{""ID"":6,""Amount"":2,""Name"":""Room""}]"}
+            .Columns = {Column("ID", "System.Int32"), Column("Amount", "System.Decimal"), Column("Name", "System.String"), Column("RowGuid", "System.Guid")},
+            .Data = "[{""ID"":5,""Amount"":1.25,""Name"":""Hall"",""RowGuid"":""0f8fad5b-d9cb-469f-a165-70867728950e""},{""ID"":6,""Amount"":2,""Name"":""Room"",""RowGuid"":null}]"}
 
         Dim dtb = DataConverter.GetSqlTable(dto, "Data1")
 
         Assert.Equal("Data1", dtb.TableName)
-        Assert.Equal({"ID", "Amount", "Name"}, dtb.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray())
+        Assert.Equal({"ID", "Amount", "Name", "RowGuid"}, dtb.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray())
         Assert.Equal(GetType(Integer), dtb.Columns("ID").DataType)
         Assert.Equal(GetType(Decimal), dtb.Columns("Amount").DataType)
         Assert.Equal(2, dtb.Rows.Count)
         Assert.Equal(6, dtb.Rows(1)("ID"))
         Assert.Equal(1.25D, dtb.Rows(0)("Amount"))
         Assert.Equal("Room", dtb.Rows(1)("Name"))
+        Assert.Equal(New Guid("0f8fad5b-d9cb-469f-a165-70867728950e"), dtb.Rows(0)("RowGuid"))
+        Assert.Equal(DBNull.Value, dtb.Rows(1)("RowGuid"))
     End Sub
 
     <Fact>
