@@ -1,3 +1,4 @@
+Imports System.Net
 Imports TELLERA.AppFacadeTranslator.PlatformServices
 Imports TELLERA.AppFacadeTranslator.PlatformServices.Contracts
 
@@ -26,6 +27,21 @@ Public Class PlatformServicesTests
 
         Assert.Equal(0, received)
         Assert.False(errored)
+    End Sub
+
+    <Fact>
+    Public Sub EditCalendaringEvent_AFailedFetchOfTheEventComesBackAsTheError()
+        ' PAMUpdate edits the calendar entry through this call; here no service answers on the port.
+        Dim tcp As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        tcp.Start()
+        Dim strUrl As String = "http://localhost:" & CType(tcp.LocalEndpoint, IPEndPoint).Port
+        tcp.Stop()
+
+        Dim response = New RestClient(strUrl, "key").EditCalendaringEvent(5, "user@example.com", "ev1", Date.UtcNow, Date.UtcNow.AddHours(1), Date.UtcNow, False)
+
+        Assert.Null(response.Result)
+        Assert.False(response.Success)
+        Assert.Contains("calendaring/events/ev1", response.ErrorResponse.RequestUrl)
     End Sub
 
     <Fact>

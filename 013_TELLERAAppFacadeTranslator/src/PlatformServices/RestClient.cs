@@ -170,12 +170,12 @@ namespace TELLERA.AppFacadeTranslator.PlatformServices
                         var response = AuthenticateTokenOnlyInternal(parentCredential.Email, delegateCredential == null ? 0 : delegateCredential.UserId, true);
                         // On failure the caller gets a credential holding only the error, not the
                         // stale token.
-                        if (!string.IsNullOrEmpty(response.ErrorResponse.msgId))
+                        if (response == null || !string.IsNullOrEmpty(response.ErrorResponse.msgId))
                         {
                             // something is wrong ...
                             credential = new RestCredential
                             {
-                                Error = response.ErrorResponse
+                                Error = response?.ErrorResponse ?? new ErrorResponse()
                             };
                         }
                         else
@@ -272,7 +272,7 @@ namespace TELLERA.AppFacadeTranslator.PlatformServices
                         else if (currentCredentials != null && !string.IsNullOrEmpty(currentCredentials.AuthToken))
                         {
                             var delegateResult = AuthenticateDelegate(currentCredentials.UserId, delegateUserId);
-                            if (string.IsNullOrEmpty(delegateResult.ErrorResponse.message))
+                            if (delegateResult != null && string.IsNullOrEmpty(delegateResult.ErrorResponse.message))
                             {
                                 AuthenticationToken authToken = new AuthenticationToken() { webToken = delegateResult.Result.token };
 
@@ -281,7 +281,7 @@ namespace TELLERA.AppFacadeTranslator.PlatformServices
                             }
                             else
                             {
-                                result = new RestResponse<AuthenticationToken>(null, delegateResult.ErrorResponse as ErrorResponse);
+                                result = new RestResponse<AuthenticationToken>(null, delegateResult?.ErrorResponse as ErrorResponse ?? new ErrorResponse());
                             }
                             return result;
                         }
@@ -312,7 +312,7 @@ namespace TELLERA.AppFacadeTranslator.PlatformServices
                     if (delegateUserId > 0)
                     {
                         var delegateResult = AuthenticateDelegate(result.Result.UserID, delegateUserId);
-                        if (string.IsNullOrEmpty(delegateResult.ErrorResponse.message))
+                        if (delegateResult != null && string.IsNullOrEmpty(delegateResult.ErrorResponse.message))
                         {
                             AuthenticationToken authToken = new AuthenticationToken() { webToken = delegateResult.Result.token };
 
@@ -321,7 +321,7 @@ namespace TELLERA.AppFacadeTranslator.PlatformServices
                         }
                         else
                         {
-                            result = new RestResponse<AuthenticationToken>(null, delegateResult.ErrorResponse as ErrorResponse);
+                            result = new RestResponse<AuthenticationToken>(null, delegateResult?.ErrorResponse as ErrorResponse ?? new ErrorResponse());
                         }
                     }
                 }
@@ -645,7 +645,9 @@ namespace TELLERA.AppFacadeTranslator.PlatformServices
 
             // Fetches the event, shifts its times by the difference from the new ones, then writes
             // it back with PUT.
-            var calendarEvent = Request<CalendarEvent>(actionUrl, HttpVerb.GET, credential).Result;
+            var getResponse = Request<CalendarEvent>(actionUrl, HttpVerb.GET, credential);
+            var calendarEvent = getResponse.Result;
+            if (calendarEvent == null) return getResponse;
             //calculate minutes between user supplied dates and excisting event... add/sub
             var startDiff = (start - calendarEvent.start.UtcDateTime).TotalMinutes;
             var endDiff = (end - calendarEvent.end.UtcDateTime).TotalMinutes;
