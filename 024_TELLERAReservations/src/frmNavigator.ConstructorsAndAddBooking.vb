@@ -22,8 +22,8 @@ Partial Public Class frmNavigator
     Inherits GenericForm
 
 #Region " Class Declarations "
-    Private bx As Boolean
-    Private bz As Boolean
+    Private blnClampingItemsSplitter As Boolean
+    Private blnClampingNavigatorSplitter As Boolean
 
 #End Region
 
@@ -131,10 +131,10 @@ Partial Public Class frmNavigator
 
     Private Sub splItems_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles splItems.SplitterMoved
         Try
-            ' Setting SplitterDistance below raises SplitterMoved again. The bx flag stops that
+            ' Setting SplitterDistance below raises SplitterMoved again. The blnClampingItemsSplitter flag stops that
             ' re-entry from clamping recursively.
-            If bx = False Then
-                bx = True
+            If blnClampingItemsSplitter = False Then
+                blnClampingItemsSplitter = True
                 ' Limits are larger at 120 DPI (about 1.2 times the 96 DPI values). At 96 DPI with
                 ' Height 600, the distance is held between 155 and 392.
                 If TELLERASettings.DPISettings = 120 Then
@@ -150,7 +150,7 @@ Partial Public Class frmNavigator
                         splItems.SplitterDistance = splItems.Height - 208
                     End If
                 End If
-                bx = False
+                blnClampingItemsSplitter = False
             End If
         Catch ex As Exception
             ErrorHandler(ex)
@@ -159,16 +159,16 @@ Partial Public Class frmNavigator
 
     Private Sub splNavigator_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles splNavigator.SplitterMoved
         Try
-            ' The bz flag guards against the SplitterMoved event raised by the assignment below.
-            If bz = False Then
-                bz = True
+            ' The blnClampingNavigatorSplitter flag guards against the SplitterMoved event raised by the assignment below.
+            If blnClampingNavigatorSplitter = False Then
+                blnClampingNavigatorSplitter = True
                 ' Keeps the right panel at least 460 pixels wide. For example, with Width 1200 the
                 ' distance is capped at 740.
                 If (splNavigator.SplitterDistance > splNavigator.Width - 460) Then
                     'hides details so it is readable
                     splNavigator.SplitterDistance = splNavigator.Width - 460
                 End If
-                bz = False
+                blnClampingNavigatorSplitter = False
             End If
         Catch ex As Exception
             ErrorHandler(ex)

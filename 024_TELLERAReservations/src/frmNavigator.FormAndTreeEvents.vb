@@ -11,11 +11,11 @@ Imports MenuItem = System.Windows.Forms.MenuItem
 
 
 Partial Public Class frmNavigator : Inherits GenericForm
-    Private bv As Boolean
+    Private blnEditing As Boolean
 
 #Region "Member Variables"
 
-    Private bu As NavigatorNode
+    Private treLastTabNode As NavigatorNode
     Private WithEvents ctxMenu As ContextMenu
 
 #End Region
@@ -618,11 +618,11 @@ Partial Public Class frmNavigator : Inherits GenericForm
 
             If Not CType(sender, TabControl).SelectedTab Is Nothing Then
 
-                ' Preinitialize BU
-                If bu Is Nothing Then bu = treSelectedNode
+                ' Preinitialize treLastTabNode
+                If treLastTabNode Is Nothing Then treLastTabNode = treSelectedNode
 
                 ' Is this a new tab?
-                If CType(sender, TabControl).SelectedTab.TabIndex <> intTabIndex OrElse bu.GetType.ToString <> treSelectedNode.GetType.ToString Then
+                If CType(sender, TabControl).SelectedTab.TabIndex <> intTabIndex OrElse treLastTabNode.GetType.ToString <> treSelectedNode.GetType.ToString Then
                     ' This is a new tab selection
                     TabChanged()
                 End If
@@ -631,7 +631,7 @@ Partial Public Class frmNavigator : Inherits GenericForm
                 intTabIndex = CType(sender, TabControl).SelectedTab.TabIndex
 
                 ' Preserve the previous navigator object type
-                bu = treSelectedNode
+                treLastTabNode = treSelectedNode
 
             End If
 
@@ -668,9 +668,9 @@ Partial Public Class frmNavigator : Inherits GenericForm
 
             ' Flag is used to prevent the secondary click on the edit button from occuring when the 
             ' edit form opens with mouse key depressed in a button
-            If Not bv Then
+            If Not blnEditing Then
                 ' Set flag to block duplicate messages
-                bv = True
+                blnEditing = True
 
                 ' Edit the item
                 If EditItem() AndAlso CType(treNavigator.SelectedNode, NavigatorNode).Refresh Then
@@ -679,7 +679,7 @@ Partial Public Class frmNavigator : Inherits GenericForm
                 End If
 
                 ' Reset Flag
-                bv = False
+                blnEditing = False
             End If
 
         Catch ex As Exception

@@ -286,16 +286,16 @@ Partial Public Class frmNavigator
 
 					Dim booAlreadyAdded As Boolean = False
 
-					For Each voiceInvoice As ReprintInvoice In lstReprintingInvoices
-						If voiceInvoice.DepartmentID = dgvrRow.Cells("DepartmentID").Value Then
+					For Each objReprintInvoice As ReprintInvoice In lstReprintingInvoices
+						If objReprintInvoice.DepartmentID = dgvrRow.Cells("DepartmentID").Value Then
 							' A null Void cell counts as not voided. Only the exact text "Yes"
 							' marks a voided invoice.
 							If Functions.Nz(dgvrRow.Cells("Void").Value, String.Empty) = "Yes" Then
-								If voiceInvoice.Void Then
+								If objReprintInvoice.Void Then
 									booAlreadyAdded = True
 								End If
 							Else
-								If Not voiceInvoice.Void Then
+								If Not objReprintInvoice.Void Then
 									booAlreadyAdded = True
 								End If
 							End If
@@ -310,12 +310,12 @@ Partial Public Class frmNavigator
 						' not printed.
 						If Variables.TELLERAUser.Type = Common.Constants.UserType.Supervisor OrElse Variables.TELLERAUser.DepartmentID = dgvrRow.Cells("DepartmentID").Value OrElse Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[PaymentsDepositsAdjustments]) Then
 
-							Dim voiceInvoice As New ReprintInvoice()
-							voiceInvoice.DepartmentID = CType(dgvrRow.Cells("DepartmentID").Value, Integer)
+							Dim objReprintInvoice As New ReprintInvoice()
+							objReprintInvoice.DepartmentID = CType(dgvrRow.Cells("DepartmentID").Value, Integer)
 							If Functions.Nz(dgvrRow.Cells("Void").Value, String.Empty) = "Yes" Then
-								voiceInvoice.Void = True
+								objReprintInvoice.Void = True
 							End If
-							lstReprintingInvoices.Add(voiceInvoice)
+							lstReprintingInvoices.Add(objReprintInvoice)
 
 						End If
 

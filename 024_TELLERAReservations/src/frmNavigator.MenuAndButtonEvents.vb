@@ -18,7 +18,7 @@ Imports TELLERA.Common.LocalData
 Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmNavigator : Inherits GenericForm
-    Private bw As Boolean
+    Private blnFirstActivationDone As Boolean
 
 #Region " Form Events "
 
@@ -636,10 +636,10 @@ Partial Public Class frmNavigator : Inherits GenericForm
     Private Sub frmNavigator_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Try
 
-            ' bw guards the setup below so it runs only on the first activation, not on every
+            ' blnFirstActivationDone guards the setup below so it runs only on the first activation, not on every
             ' return to this window.
-            If bw = False Then
-                bw = True
+            If blnFirstActivationDone = False Then
+                blnFirstActivationDone = True
 
                 ' The alert timer starts here only, and only when alerts are not disabled.
                 tmrGroupAlert.Enabled = Not blnDisableAlert

@@ -338,7 +338,7 @@ Partial Public Class frmNavigator
   ''' </summary>
   Private Sub SetCommentsIcon()
 
-    Dim boolIHS As Boolean
+    Dim blnHasAlerts As Boolean
     Dim treChildNode As NavigatorNode
 
     Try
@@ -347,14 +347,14 @@ Partial Public Class frmNavigator
       tabComments.ImageIndex = 11
 
       If TypeOf treSelectedNode Is ReservationNode Then
-        boolIHS = CType(treSelectedNode, ReservationNode).Alerts
+        blnHasAlerts = CType(treSelectedNode, ReservationNode).Alerts
       ElseIf TypeOf treSelectedNode Is BookingNode Then
-        boolIHS = CType(treSelectedNode, BookingNode).Alerts
+        blnHasAlerts = CType(treSelectedNode, BookingNode).Alerts
       ElseIf TypeOf treSelectedNode Is ServiceOrderNode Then
-        boolIHS = CType(treSelectedNode, ServiceOrderNode).Alerts
+        blnHasAlerts = CType(treSelectedNode, ServiceOrderNode).Alerts
       End If
 
-      If boolIHS = True Then
+      If blnHasAlerts = True Then
 
         tabComments.ImageIndex = 35
 
