@@ -19,7 +19,7 @@ Partial Public Class frmNavigatorTools
         Dim dac As New Common.DataAccessComponent
         Dim prm As SqlClient.SqlParameterCollection = dac.ParameterCollection
         Dim rdr As DataTableReader
-        Dim bln As Boolean
+        Dim blnExclusionsExist As Boolean
 
         If serviceOrders = False Then
             prm.Add("@BookingList", SqlDbType.NVarChar).Value = Me.GetItems(ItemType.Bookings)
@@ -35,16 +35,16 @@ Partial Public Class frmNavigatorTools
         End If
 
         rdr = dac.ExecuteReader("tellera_RES_CheckResourceExclusions", prm)
-        ' If the procedure returns no row, bln stays False and no prompt is shown.
+        ' If the procedure returns no row, blnExclusionsExist stays False and no prompt is shown.
         If rdr.Read Then
-            bln = CBool(rdr("ExclusionsExist"))
+            blnExclusionsExist = CBool(rdr("ExclusionsExist"))
         End If
         rdr.Close()
         dac.Dispose()
         prm = Nothing
 
         ' A clash is only a warning here. Answering Yes lets the caller add the resources anyway.
-        If bln Then
+        If blnExclusionsExist Then
             Dim strMessage As String
             strMessage = "Resources to be added are not compatible with one or more " &
                 Globals.Variables.TELLERASettings.RoomTitlePlural & " on the selected Bookings. Is it OK to continue?"

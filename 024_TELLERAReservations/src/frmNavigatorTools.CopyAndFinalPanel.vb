@@ -13,7 +13,7 @@ Partial Public Class frmNavigatorTools
 
 #Region "Member Variables"
 
-    Private ch As Boolean
+    Private blnOldStatusRowsSelected As Boolean
 
 #End Region
 
@@ -410,11 +410,11 @@ Partial Public Class frmNavigatorTools
                         If Me.intToolMode = Tool.ChangeBookingStatus Then
                             If Not Me.intOldStatusID = 0 Then
                                 Me.pnlItems.Visible = True
-                                ' ch is never reset in the code shown. The match on the old status
+                                ' blnOldStatusRowsSelected is never reset in the code shown. The match on the old status
                                 ' therefore runs once per form instance, even if the final step is
                                 ' prepared again.
-                                If ch = False Then
-                                    ch = True
+                                If blnOldStatusRowsSelected = False Then
+                                    blnOldStatusRowsSelected = True
                                     For Each dgrRow As DataGridViewRow In Me.dgvItems.Rows
                                         ' Cell 14 of the booking rows is compared with the status
                                         ' the bookings had before the change.

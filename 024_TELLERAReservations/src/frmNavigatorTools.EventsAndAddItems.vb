@@ -22,8 +22,8 @@ Imports TELLERA.Common.ReservationManager
 
 Partial Public Class frmNavigatorTools
     Inherits GenericForm
-    Private ce As Boolean
-    Private cf As Boolean
+    Private blnSettingRoomOption As Boolean
+    Private blnSettingCopyTarget As Boolean
 
     Private ersSODIDs As New List(Of Integer)
 
@@ -143,11 +143,11 @@ Partial Public Class frmNavigatorTools
 
     Private Sub rdoRoomSearch_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdoRoomSearch.CheckedChanged, rdoSpecificRoom.CheckedChanged
         Try
-            ' ce stops re-entry. Setting Checked below raises CheckedChanged again on both
+            ' blnSettingRoomOption stops re-entry. Setting Checked below raises CheckedChanged again on both
             ' buttons, and the nested calls must do nothing. Whichever button raised the event
             ' ends up checked, and the room panel is enabled only for a specific room.
-            If ce = False Then
-                ce = True
+            If blnSettingRoomOption = False Then
+                blnSettingRoomOption = True
                 If sender Is rdoRoomSearch Then
                     rdoRoomSearch.Checked = True
                     rdoSpecificRoom.Checked = False
@@ -158,7 +158,7 @@ Partial Public Class frmNavigatorTools
                     pnlRoom.Enabled = True
                 End If
                 EnableNext()
-                ce = False
+                blnSettingRoomOption = False
             End If
         Catch ex As Exception
             ErrorHandler(ex)
@@ -175,10 +175,10 @@ Partial Public Class frmNavigatorTools
 
     Private Sub rdoCopyToNewReservation_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdoCopyToNewReservation.CheckedChanged, rdoCopyToReservationID.CheckedChanged
         Try
-            ' cf guards against the same re-entry for the copy-target pair. The sender is
+            ' blnSettingCopyTarget guards against the same re-entry for the copy-target pair. The sender is
             ' forced to checked, and its partner is cleared.
-            If cf = False Then
-                cf = True
+            If blnSettingCopyTarget = False Then
+                blnSettingCopyTarget = True
                 CType(sender, Common.Controls.RadioButton).Checked = True
                 Select Case True
 
@@ -189,7 +189,7 @@ Partial Public Class frmNavigatorTools
                         rdoCopyToNewReservation.Checked = False
 
                 End Select
-                cf = False
+                blnSettingCopyTarget = False
             End If
 
         Catch ex As Exception

@@ -10,7 +10,7 @@ Partial Public Class frmNavigatorTools
 
     Inherits TELLERA.Common.BaseObjects.GenericForm
     Private blnFirstTimeThrough As Boolean
-    Private blnFlag As Boolean
+    Private blnSettingMoveTarget As Boolean
 
 #Region " Public Properties "
 
@@ -387,16 +387,16 @@ Partial Public Class frmNavigatorTools
     ''' <summary>
     ''' Whichever of the two move-target radio buttons raised the event becomes the checked one,
     ''' and the other is cleared here by hand. Those assignments raise CheckedChanged again, so
-    ''' blnFlag stops the handler from re-entering itself until both buttons are settled.
+    ''' blnSettingMoveTarget stops the handler from re-entering itself until both buttons are settled.
     ''' </summary>
     Private Sub rdoMoveBookingsExistingReservation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoMoveBookingsExistingReservation.CheckedChanged, rdoMoveBookingsNewReservation.CheckedChanged
 
         Try
 
 
-            If Not blnFlag Then
+            If Not blnSettingMoveTarget Then
 
-                blnFlag = True
+                blnSettingMoveTarget = True
 
                 CType(sender, TELLERA.Common.Controls.RadioButton).Checked = True
 
@@ -417,7 +417,7 @@ Partial Public Class frmNavigatorTools
 
                 End If
 
-                blnFlag = False
+                blnSettingMoveTarget = False
 
             End If
 
