@@ -4,7 +4,7 @@ Imports TELLERA.Configuration
 
 Partial Public Class frmGroupEdit
     Inherits Common.BaseObjects.EditForm
-    Private bt As Boolean
+    Private blnFirstActivationDone As Boolean
 
 #Region "Properties"
 
@@ -544,8 +544,8 @@ Partial Public Class frmGroupEdit
         Try
             ' Runs only on the first activation. Later activations leave the focus where the user
             ' put it.
-            If bt = False Then
-                bt = True
+            If blnFirstActivationDone = False Then
+                blnFirstActivationDone = True
                 If tabItem.SelectedIndex = 0 Then txtGroupName.Focus()
             End If
         Catch ex As Exception
