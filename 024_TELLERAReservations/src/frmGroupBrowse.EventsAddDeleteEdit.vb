@@ -29,8 +29,7 @@ Partial Public Class frmGroupBrowse
         End Try
     End Sub
 
-    '12/18/08 - User Story 31437
-    '6/6/09 - User Story 34530 - rewritten following change to AppFacadeTranslator.WebUser
+    'rewritten following change to AppFacadeTranslator.WebUser
     Private Sub mnuAssignToWebUsers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAssignToWebUsers.Click
         AssignToWebUsers()
     End Sub
@@ -84,7 +83,7 @@ Partial Public Class frmGroupBrowse
     End Sub
 
     '-----------------------------------------------------------------------------------------------
-    '12/4/08 - User Story 29340 - track user changes to the GridView layout
+    'track user changes to the GridView layout
     '-----------------------------------------------------------------------------------------------
     Private Sub gvData_ColumnPositionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Only marks the layout as changed; nothing is saved here.
@@ -118,9 +117,6 @@ Partial Public Class frmGroupBrowse
         End Try
     End Sub
 
-    '-----------------------------------------------------------------------------------------------
-    '04/27/2010 | User Story 37759
-    '-----------------------------------------------------------------------------------------------
     Private Sub txtSearch_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSearch.Leave
         ' Leaving the search box refreshes the item list and buttons for whichever group row the
         ' filter left focused.
@@ -180,15 +176,12 @@ Partial Public Class frmGroupBrowse
         End Try
     End Sub
 
-    '-------------------------------------------------------------------------------------------------
-    'User Story  37759 | 04/26/2010
-    '-------------------------------------------------------------------------------------------------
     Private Sub btnCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCount.Click
         GetGroupData(False, True)
     End Sub
 
     '----------------------------------------------------------------------------------------------------------------------------------
-    '4/25/2014 - User Story #67285 - Overloaded constructor
+    'Overloaded constructor
     '----------------------------------------------------------------------------------------------------------------------------------
     Public Sub New(ByVal intGroup As Integer)
         MyBase.New()
@@ -204,7 +197,7 @@ Partial Public Class frmGroupBrowse
     End Sub
 
     '----------------------------------------------------------------------------------------------------------------------------------
-    '2/20/2016 - User Story #94979 - Overloaded constructor / hotelingwizardmode
+    'Overloaded constructor / hotelingwizardmode
     '----------------------------------------------------------------------------------------------------------------------------------
     Public Sub New(ByVal blnHotelingWizardMode As Boolean)
         MyBase.New()
@@ -254,7 +247,7 @@ Partial Public Class frmGroupBrowse
             ' Cancel on the alert dialog aborts the new contact. For other statuses the alerts are
             ' shown and the result is ignored.
             If AlertsExist(Me.intGroupID) Then
-                '5/7/10 - User Story #30315 - alert if group is tentative or host option
+                'alert if group is tentative or host option
                 If objGroup.GroupStatusID = Constants.GroupStatus.HostOption OrElse objGroup.GroupStatusID = Constants.GroupStatus.Tentative Then
                     If DisplayAlerts(Me.intGroupID, 0, 0, 0, 0, True) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Else
@@ -293,15 +286,15 @@ Partial Public Class frmGroupBrowse
                 ' Order matters here: FillGroups must run first so the new row exists to be
                 ' selected, and intGroupID must hold the new ID before OpenGroup, which opens the
                 ' navigator for intGroupID.
-                blnNewGroupsChanged = True                              '12/8/08 User Story #31031
+                blnNewGroupsChanged = True
                 FillGroups()
                 ' objGroup.ID is read after the edit dialog returns OK, so it relies on
                 ' frmGroupEdit having saved into this same object.
-                SelectGridViewRow(gvData, objGroup.ID)                  '6/19/15 User Story #75777
-                SetGroupItems()                                         '6/19/15 User Story #75777
+                SelectGridViewRow(gvData, objGroup.ID)
+                SetGroupItems()
                 ' Taken from the saved object, not the grid, so it holds the new group's ID.
                 intGroupID = objGroup.ID
-                OpenGroup()                                             '12/11/15 User Story #90331 - return to Group Navigator
+                OpenGroup()                                             'return to Group Navigator
             End If
             frmTemp.Dispose()
         Catch ex As Exception
@@ -390,7 +383,7 @@ Partial Public Class frmGroupBrowse
         Try
             ' The group list is only refilled when Delete reports success.
             If New Group().Delete(Me.intGroupID) Then
-                blnNewGroupsChanged = True                  '12/8/08 User Story #31031
+                blnNewGroupsChanged = True
                 FillGroups()
             End If
         Catch ex As Exception
@@ -514,13 +507,10 @@ Partial Public Class frmGroupBrowse
         End Try
     End Sub
 
-    '----------------------------------------------------------------------------------------------------------------------------------
-    '8/11/2011 - User Story # 46193
-    '----------------------------------------------------------------------------------------------------------------------------------
     Private Sub OpenGroup()
         'show the details of the selected Group (click is sufficient in this case)
         Try
-            Dim frmTemp As New frmGroupNavigator(intGroupID)        '6/1/2012 - User Story #49306
+            Dim frmTemp As New frmGroupNavigator(intGroupID)
             ' While this form is itself shown as a modal dialog, its MDI parent is disabled, so
             ' the navigator is shown as a dialog too rather than as an MDI child inside a parent
             ' the user cannot reach.
@@ -531,11 +521,11 @@ Partial Public Class frmGroupBrowse
                 frmTemp.Show()
                 ' Pending messages are pumped so the new child finishes showing before Activate
                 ' brings it to the front.
-                Application.DoEvents()                          'User Story 42462
+                Application.DoEvents()
                 frmTemp.Activate()
             End If
             ' Cleared on both the modal and the MDI path once the navigator has been opened.
-            blnDoubleClicked = False            '8/25/2010 - User Story # 42462
+            blnDoubleClicked = False
         Catch ex As Exception
             ErrorHandler(ex)
         End Try

@@ -30,7 +30,6 @@ Partial Class frmNavigator
             ' form load.
             Cursor.Current = Cursors.WaitCursor
 
-            'AP-1407
             ' Stop form painting during DB refreshes
             If Not blnInitialFormLoad Then
                 ' Message 11 is WM_SETREDRAW with wParam 0, which turns drawing off. It must
@@ -146,7 +145,6 @@ Partial Class frmNavigator
                 End If
 
                 lblReservationCrossListed.Visible = DirectCast(treNode, ReservationNode).CrossListed
-                'AP-1407
                 lblReservationVideoConference.Visible = DirectCast(treNode, ReservationNode).VideoConference
                 ' Show header info
                 pnlReservationInformation.Visible = True
@@ -249,7 +247,6 @@ Partial Class frmNavigator
                 tabSummary.ImageIndex = treNode.ImageIndex
 
                 'Catch the error where if the Service Order somehow does not have a parent reservation
-                'AP-5240 Multiple exceptions in TELLERA V44 in last 30 days (Use parent or Try/Cath)
                 Dim tnParent = DirectCast(treNode.Parent, BookingNode)
 
                 ' Update Header info
@@ -297,7 +294,7 @@ Partial Class frmNavigator
                         ' Hide Reviewed field if this is a Decorations Service Order
                         pnlSOReviewed.Visible = Not DirectCast(treNode, ServiceOrderNode).CategoryType = CategoryType.Decorations
                         ' The state panel appears only when the service order uses states.
-                        pnlSOState.Visible = DirectCast(treNode, ServiceOrderNode).UseStates ' AP-1
+                        pnlSOState.Visible = DirectCast(treNode, ServiceOrderNode).UseStates
                         lblServiceOrderReviewed.Text = DirectCast(treNode, ServiceOrderNode).Reviewed
                         lblServiceOrderState.Text = DirectCast(treNode, ServiceOrderNode).State
                         lblServiceOrderInvoiced.Visible = DirectCast(treNode, ServiceOrderNode).Invoiced OrElse
@@ -369,7 +366,6 @@ Partial Class frmNavigator
             ' restores drawing.
             ErrorHandler(ex)
         Finally
-            'AP-1407
             'Set flag for re-paint:
             If Not blnInitialFormLoad Then
                 ' wParam 1 turns drawing back on. Changes made while drawing was off were not

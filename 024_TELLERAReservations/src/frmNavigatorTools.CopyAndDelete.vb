@@ -250,7 +250,7 @@ Partial Public Class frmNavigatorTools
             Dim Cmd As DataAccessComponent = New DataAccessComponent
             Dim Parameters As SqlClient.SqlParameterCollection = Cmd.ParameterCollection
             Parameters.Add("@ServiceOrderList", SqlDbType.NVarChar).Value = GetCopyBookingDetailsServiceOrders()
-            '3/18/2013 - Task #56459 - Check all destination resources not excluded
+            'Check all destination resources not excluded
             Dim ResourceIDs As New List(Of Integer)
             Dim Reader As DataTableReader = Cmd.ExecuteReader("tellera_RES_ServiceOrderResources", Parameters)
             While Reader.Read()
@@ -264,7 +264,6 @@ Partial Public Class frmNavigatorTools
                     Return False
                 End If
             End If
-            'END 3/18/2013 - Task #56459
             Parameters.Clear()
             Parameters.Add("@BookingList", SqlDbType.NVarChar).Value = GetItems(ItemType.Bookings)
             ' This rebuilds the same XML as the first call, because the selection has not changed
@@ -274,7 +273,7 @@ Partial Public Class frmNavigatorTools
             Parameters.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
             Cmd.Execute("tellera_RES_NavigatorTools_CopyBookingDetails", Parameters)
             ItemsAddedUpdateERS()
-            '3/18/2013 - Task #56459 - Added copy to all bookings code above
+            'Added copy to all bookings code above
             Return True
         Catch Ex As Exception
             ErrorHandler(Ex)
@@ -299,7 +298,6 @@ Partial Public Class frmNavigatorTools
         Return Data.GetXml
 
     End Function
-    '3/18/2013 - Task #56459
     Private Function GetCopyBookingDetailsResources(ByVal gintResources As List(Of Integer)) As String
         Dim Data As New DataSet("Resources")
         Dim Row As DataRow
@@ -318,7 +316,6 @@ Partial Public Class frmNavigatorTools
         Return Data.GetXml
 
     End Function
-    'End 3/18/2013
     Private Sub CopyReservation()
         Try
             Dim Cmd As DataAccessComponent = New DataAccessComponent
