@@ -432,7 +432,7 @@ Partial Public Class frmNavigator
             Cursor = Cursors.WaitCursor
             ' The node comes from treChildGridNode, not treSelectedNode, and must be a
             ' ReservationNode.
-            objSelected = CType(CType(treChildGridNode, ReservationNode), ReservationNode)
+            objSelected = CType(treChildGridNode, ReservationNode)
 
             ' Stays Nothing for reservations that are not video conferences. The wizard receives
             ' Nothing in that case.
@@ -530,13 +530,13 @@ Partial Public Class frmNavigator
         Dim blnStop As Boolean
         Try
             Cursor = Cursors.WaitCursor
-            objSelected = CType(CType(treSelectedNode, ServiceOrderNode), ServiceOrderNode)
+            objSelected = CType(treSelectedNode, ServiceOrderNode)
             ' With the resource selector on, resource categories are added through
             ' frmResourcePicker instead. The method returns after the picker, without the detail
             ' loop.
             If TELLERASettings.UseResourceSelector Then
                 If objSelected.CategoryType = CategoryType.EquipmentResource OrElse objSelected.CategoryType = CategoryType.OtherResource OrElse objSelected.CategoryType = CategoryType.RoomResource Then
-                    Dim frmPicker As New frmResourcePicker(Me, objSelected, CType(objSelected.Parent.Parent, ReservationNode).RatePlanID, CType(CType(treSelectedNode.Parent, BookingNode), BookingNode).CommitsInventory, CType(objSelected.Parent, BookingNode).RoomID)
+                    Dim frmPicker As New frmResourcePicker(Me, objSelected, CType(objSelected.Parent.Parent, ReservationNode).RatePlanID, CType(treSelectedNode.Parent, BookingNode).CommitsInventory, CType(objSelected.Parent, BookingNode).RoomID)
                     Dim intSequence As Integer = objSelected.NextSequenceNumber
                     frmPicker.ShowDialog(MdiParent)
                     treNavigator.Focus()

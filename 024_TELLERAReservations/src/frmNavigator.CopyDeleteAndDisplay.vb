@@ -146,7 +146,7 @@ Partial Public Class frmNavigator
                 If TypeOf treNode Is ServiceOrderDetailNode Then
                     ' The remaining details are renumbered while the parent is still reachable,
                     ' before the selection moves away.
-                    CType(CType(treNode, NavigatorNode).Parent, ServiceOrderNode).UpdateSequenceNumber()
+                    CType(treNode.Parent, ServiceOrderNode).UpdateSequenceNumber()
                 End If
                 Me.treNavigator.SelectedNode = treNode.Parent
                 treNode = DirectCast(Me.treNavigator.SelectedNode, NavigatorNode)
