@@ -54,10 +54,10 @@ Partial Public Class Optimizer
     Public Sub RemoveSameRoomPreferences(sameRooms As List(Of OptimizeRoomAssignment), preferences As List(Of OptimizePreference), scenarioSettings As ScenarioSettings)
         ' Required preferences are never candidates for removal. Sorting by InitialRank descending
         ' puts the highest rank number first.
-        Dim sparc = (From p In preferences Join sr In sameRooms On p.CourseDatesID Equals sr.CourseDatesId Where Not p.Required Order By sr.InitialRank Descending Select p).ToList
+        Dim removablePreferences = (From p In preferences Join sr In sameRooms On p.CourseDatesID Equals sr.CourseDatesId Where Not p.Required Order By sr.InitialRank Descending Select p).ToList
 
 
-        RemovePreferences(GetLowestPreferenceCourseDate(sparc, scenarioSettings), sparc, preferences, scenarioSettings)
+        RemovePreferences(GetLowestPreferenceCourseDate(removablePreferences, scenarioSettings), removablePreferences, preferences, scenarioSettings)
 
     End Sub
 

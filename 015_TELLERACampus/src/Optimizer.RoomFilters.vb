@@ -81,12 +81,12 @@ Partial Public Class Optimizer
       Return roomsWithFeaturesList
    End Function
    Public Function GetCourseTypeRoomTypes() As List(Of OptimizeCourseTypeRoomType)
-      Dim courseTypeRoomTyypes As New List(Of OptimizeCourseTypeRoomType)
+      Dim courseTypeRoomTypes As New List(Of OptimizeCourseTypeRoomType)
       Dim da As New DataAccessComponent()
       Dim dr As DataTableReader = da.ExecuteReader("tellera_CAM_Optimize_GetCourseTypeRoomTypes")
 
       While dr.Read()
-         courseTypeRoomTyypes.Add(New OptimizeCourseTypeRoomType With {.CourseTypeId = dr("CourseTypeID"), .RoomTypeId = dr("RoomTypeID")})
+         courseTypeRoomTypes.Add(New OptimizeCourseTypeRoomType With {.CourseTypeId = dr("CourseTypeID"), .RoomTypeId = dr("RoomTypeID")})
       End While
 
       dr.Close()
@@ -94,7 +94,7 @@ Partial Public Class Optimizer
       da = Nothing
       dr = Nothing
 
-      Return courseTypeRoomTyypes
+      Return courseTypeRoomTypes
    End Function
    Public Function GetUnitRooms(unitIds As List(Of Integer)) As List(Of OptimizeUnitRoom)
       Dim da As New DataAccessComponent
