@@ -109,7 +109,7 @@ Partial Public Class rptRoomUtilizationByHour
 	''' count and shows either the chart or the tables. The write-only properties must be set before
 	''' this runs.
 	''' </summary>
-	Private Sub rptCustomReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+	Private Sub rptRoomUtilizationByHour_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 		Dim i As Integer
 		Try
 

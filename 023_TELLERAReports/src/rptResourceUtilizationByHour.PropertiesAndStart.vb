@@ -63,7 +63,7 @@ Partial Public Class rptResourceUtilizationByHour
         End Try
     End Sub
 
-    Private Sub rptCustomReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptResourceUtilizationByHour_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Dim intCount As Integer
         Try
             lblReportTitle.Text = strReportName

@@ -113,7 +113,7 @@ Partial Public Class rptRoomUtilizationByHour
         End Try
     End Sub
 
-    Private Sub rptCustomReport_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomUtilizationByHour_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
         Try
             Dim i As Integer
 
