@@ -79,12 +79,12 @@ Partial Public Class AcademicBook
 
     Private Sub splBook_SplitterMoving(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles splBook.SplitterMoving
         Try
-            If Not DirectCast(grdRoomsTemp, DataGrid).DataSource Is Nothing Then
+            If Not grdRoomsTemp.DataSource Is Nothing Then
                 ' The room grid column is kept 2 pixels wider than the room panel (panel 200 makes
                 ' the column 202). It is compared first so an equal width is not set again while
                 ' dragging.
-                If Not DirectCast(grdRoomsTemp, DataGrid).TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2 Then
-                    DirectCast(grdRoomsTemp, DataGrid).TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2
+                If Not grdRoomsTemp.TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2 Then
+                    grdRoomsTemp.TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2
                 End If
             End If
         Catch ex As Exception
@@ -101,9 +101,9 @@ Partial Public Class AcademicBook
                 TELLERAUser.AcademicBookSplitterHPosition = splBook.SplitPosition
             End If
             blnSplitterHAutoSize = False
-            If Not DirectCast(grdRoomsTemp, DataGrid).DataSource Is Nothing Then
-                If Not DirectCast(grdRoomsTemp, DataGrid).TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2 Then
-                    DirectCast(grdRoomsTemp, DataGrid).TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2
+            If Not grdRoomsTemp.DataSource Is Nothing Then
+                If Not grdRoomsTemp.TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2 Then
+                    grdRoomsTemp.TableStyles(0).GridColumnStyles(0).Width = pnlRoomsBody.Width + 2
                 End If
             End If
         Catch ex As Exception

@@ -280,10 +280,10 @@ Partial Public Class frmCourseDatesEdit
             Dim dvData As New DataView
             ' Commits pending changes on the grid's features table before it is copied, so the
             ' copy starts with every row in an unchanged state.
-            DirectCast(DirectCast(dgvFeatures.DataSource, DataView).Table, DataTable).AcceptChanges()
+            DirectCast(dgvFeatures.DataSource, DataView).Table.AcceptChanges()
             ' Filters a copy rather than the grid's own view, so the grid's rows and filter are
             ' left alone.
-            dvData.Table = DirectCast(DirectCast(dgvFeatures.DataSource, DataView).Table, DataTable).Copy
+            dvData.Table = DirectCast(dgvFeatures.DataSource, DataView).Table.Copy
             ' With ID mapped as an attribute, GetXml gives one element per selected feature, e.g.
             ' features 4 and 9 become <Features><Data ID="4" /><Data ID="9" /></Features>.
             dcID.ColumnMapping = MappingType.Attribute
