@@ -186,7 +186,7 @@ Partial Public Class AcademicBook
 
             ' Type 1 users start on their default domain. Others start on their own domain and
             ' may change it only with CampusAllowDomainSelection access.
-            If Variables.TELLERAUser.Type = 1 Then
+            If Variables.TELLERAUser.Type = UserType.Administrator Then
                 mcbDomain.SelectedValue = Variables.TELLERAUser.DefaultDomainID
             Else
                 mcbDomain.SelectedValue = Variables.TELLERAUser.DomainID

@@ -52,7 +52,7 @@ Partial Public Class frmCourseDatesEdit
     ''' see is not saved.
     ''' </summary>
     Private Sub DisableBuildingPreference(ByVal cboBuilding As Common.Controls.BuildingComboBox, ByVal lblBuilding As Common.Controls.Label)
-        cboBuilding.BuildingViewType = 0
+        cboBuilding.BuildingViewType = BuildingViewType.Buildings
         cboBuilding.SelectedValue = 0
         cboBuilding.Enabled = False
         SetBuildingLabel(cboBuilding, lblBuilding)
