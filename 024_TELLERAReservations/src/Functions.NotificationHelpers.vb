@@ -20,7 +20,7 @@ Partial Public Class Functions
 
         aobjJoins.Sort(New BrowseTableComparer)
         For Each objsBrowseTableJoin As BrowseTableJoin In aobjJoins
-            'Prevent duplication of joins.  Duplicate joining tables can cause the ESR Parameter Page to be slow.  [CQ #21105]
+            'Prevent duplication of joins.  Duplicate joining tables can cause the ESR Parameter Page to be slow.
             strTmp = objsBrowseTableJoin.GetSql(userID)
             If InStr(strSql.ToString, strTmp) = 0 Then
                 strSql.Append(strTmp)
@@ -101,7 +101,6 @@ Partial Public Class Functions
     ''' <param name="drv">Reservation information as known at the time of processing the notification rule</param>
     ''' <param name="strDescription">String describing the notification rule</param>
     ''' <returns>Formatted string</returns>
-    ''' <remarks>Developed as part of CQ 20945</remarks>
     Public Shared Function FormatEmailSubjectLine(ByVal drv As Data.DataRowView, ByVal strDescription As String) As String
 
         Return FormatEmailSubjectLine(drv, strDescription, False)
@@ -115,7 +114,6 @@ Partial Public Class Functions
     ''' <param name="strDescription">String describing the notification rule</param>
     ''' <param name="blnGroupNotificationRule">Flag indicating that this is a group notification rule</param>
     ''' <returns>Formatted string</returns>
-    ''' <remarks>Developed as part of CQ20945.</remarks>
     Public Shared Function FormatEmailSubjectLine(ByVal drv As Data.DataRowView, ByVal strDescription As String, ByVal blnGroupNotificationRule As Boolean) As String
 
         Return FormatEmailSubjectLine(drv, TELLERA.Common.Globals.Variables.TELLERAUser, strDescription, blnGroupNotificationRule)
@@ -129,11 +127,9 @@ Partial Public Class Functions
     ''' <param name="strDescription">String describing the notification rule</param>
     ''' <param name="blnGroupNotificationRule">Flag indicating that this is a group notification rule</param>
     ''' <returns>Formatted string</returns>
-    ''' <remarks>Developed as part of CQ20945.</remarks>
     Public Shared Function FormatEmailSubjectLine(ByVal drv As Data.DataRowView, ByVal TELLERAUser As TELLERA.Common.Globals.User, ByVal strDescription As String, ByVal blnGroupNotificationRule As Boolean) As String
 
         Dim strSubject As String = Nz(drv("EmailSubjectLine"), String.Empty)
-        'SDP/739/- Reservation notification module changes by internal contact in TELLERA
         Dim strDateYMD As String = "yyyy-MM-dd"
         Dim strDateMMM_yyyy As String = "dd MMM yyyy"
         Dim strFormatDateShort As String = TELLERAUser.FormatDateShortPlusDay
@@ -175,7 +171,6 @@ Partial Public Class Functions
     ''' Log an exception that occured during processing of Email Notifications
     ''' </summary>
     ''' <param name="ex">The exception that was raised and caught</param>
-    ''' <remarks>Developed as part of CQ22114</remarks>
     Public Shared Sub LogEmailNotificationError(ByVal ex As Exception)
         LogEmailNotificationError(ex, String.Empty)
     End Sub
@@ -185,7 +180,6 @@ Partial Public Class Functions
     ''' </summary>
     ''' <param name="ex">The exception that was raised and caught</param>
     ''' <param name="strInvalidEmailAddress">The email address that is causing an exception to be thrown</param>
-    ''' <remarks>Developed as part of CQ22114</remarks>
     Public Shared Sub LogEmailNotificationError(ByVal ex As Exception, ByVal strInvalidEmailAddress As String)
 
         Dim el As New Diagnostics.EventLog("Application", Environment.MachineName, "TELLERA Email Notification (Version 44)")
@@ -254,7 +248,6 @@ Partial Public Class Functions
     ''' </summary>
     ''' <param name="intReservationID">Reservation to which the link should be pointing</param>
     ''' <returns>Hyperlink</returns>
-    ''' <remarks>Developed as part of CQ22635</remarks>
     Public Shared Function GetNotificationLink(ByVal intReservationID As Integer) As String
 
         Return GetNotificationLink(Variables.TELLERASettings.VirtualURL, DataAccessComponent.Server, DataAccessComponent.Database, intReservationID)

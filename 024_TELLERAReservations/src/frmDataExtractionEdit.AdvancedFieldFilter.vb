@@ -195,11 +195,10 @@ NoValueList:
                     Dim intFieldType As BrowseFieldType = clsField.Field
                     Dim bSkipAddField As Boolean
 
-                    'DE2540 - If we are editing a value list filter and
+                    'If we are editing a value list filter and
                     'the user removed some or all values we need to  remove 
                     'the ones deleted, by deleting all from the grid 
                     'and then re-adding all the values from this filter
-                    'DE2757
                     If blnEditingFilter Then
                         For Each dgvFilterRow As DataGridViewRow In dgvFilter.Rows
                             fldExisting = Me.TELLERAObject.FindField(CInt(dgvFilterRow.Cells(1).Value), _
