@@ -213,15 +213,15 @@ PreOutlook:
       ' intEmailFormat 1 hands the body to the helper methods. 0 builds a summary table or
       ' columns, 3 builds one block per booking, and 2 sends only the header and footer
       ' messages. A user EmailFormat of 1 means plain text and 0 means HTML.
-      If intEmailFormat = 1 AndAlso Variables.TELLERAUser.EmailFormat = 1 Then
+      If intEmailFormat = ConfirmationEmailFormat.Detail AndAlso Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
         'Email Format is plain text and send as message body has been selected, so use plain text.
         GetDetailPlainTextBody(txtBody2, objDataRowView, intEmailHeaderMessage, intEmailFooterMessage, blnSuppressPricing)
-      ElseIf intEmailFormat = 1 AndAlso Variables.TELLERAUser.EmailFormat = 0 Then
+      ElseIf intEmailFormat = ConfirmationEmailFormat.Detail AndAlso Variables.TELLERAUser.EmailFormat = EmailFormat.HTML Then
         'Email Format is HTML and send as message body has been selected, so use HTML.
         GetDetailHTMLBody(txtBody2, objDataRowView, intEmailHeaderMessage, intEmailFooterMessage, blnSuppressPricing, strTitle, blnShowDisplayMessagesAsHTML)
-      ElseIf intEmailFormat = 0 OrElse intEmailFormat = 3 Then
+      ElseIf intEmailFormat = ConfirmationEmailFormat.Summary OrElse intEmailFormat = ConfirmationEmailFormat.MobileFriendly Then
 
-        If Variables.TELLERAUser.EmailFormat = 1 Then
+        If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
           If intEmailHeaderMessage <> 0 Then
             objMessage.Load(intEmailHeaderMessage)
             strExtraEmailMessage = objMessage.Message & vbNewLine & vbNewLine
@@ -231,7 +231,7 @@ PreOutlook:
           strExtraEmailMessage = strExtraEmailMessage & "Reservation No: " & objDataRowView("ReservationID") & vbNewLine & Variables.TELLERASettings.GroupTitleSingular & ": " & objDataRowView("GroupName") & vbNewLine & vbNewLine
           txtBody2.Append(strExtraEmailMessage)
           strLine1 = "Summary of Bookings" & vbNewLine & vbNewLine
-          If intEmailFormat = 0 Then
+          If intEmailFormat = ConfirmationEmailFormat.Summary Then
             If blnSuppressLocation Then
               If objDataRowView("MultipleTimeZones") Then
                 ' The plain-text columns line up only if header and rows agree. Date takes 20
@@ -279,7 +279,7 @@ PreOutlook:
           txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & Variables.TELLERASettings.GroupTitleSingular & ": " & objDataRowView("GroupName") & "</DIV><BR/>")
           strLine1 = "<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Summary of Bookings</DIV><BR/>"
           txtBody2.Append(strLine1)
-          If intEmailFormat = 0 Then
+          If intEmailFormat = ConfirmationEmailFormat.Summary Then
             txtBody2.Append("<TABLE style=""width: 100%"">" & vbLf)
             txtBody2.Append("<TBODY>" & vbLf)
             txtBody2.Append("<TR>" & vbLf)
@@ -293,7 +293,7 @@ PreOutlook:
               txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 4%;BORDER-BOTTOM: black thin solid;"">TZ</TD>" & vbLf)
             End If
             If Not blnSuppressLocation Then
-              If intEmailFormat = 0 Then
+              If intEmailFormat = ConfirmationEmailFormat.Summary Then
                 txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">" & Variables.TELLERASettings.BuildingTitleSingular & "</TD>" & vbLf)
               End If
               txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">" & Variables.TELLERASettings.RoomTitleSingular & "</TD>" & vbLf)
@@ -310,8 +310,8 @@ PreOutlook:
         objDataView.RowFilter = "RecordType = 210"
         For Each objDataRowView In objDataView
 
-          If intEmailFormat = 0 Then
-            If Variables.TELLERAUser.EmailFormat = 1 Then
+          If intEmailFormat = ConfirmationEmailFormat.Summary Then
+            If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
               If blnSuppressLocation Then
                 If objDataRowView("MultipleTimeZones") Then
                   ' Every formatted value must fit its width: a date of at most 15 characters,
@@ -367,8 +367,8 @@ PreOutlook:
               txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 30%;"">" & objDataRowView("Status") & "</TD>" & vbLf)
               txtBody2.Append("</TR>" & vbLf)
             End If
-          ElseIf intEmailFormat = 3 Then
-            If Variables.TELLERAUser.EmailFormat = 1 Then
+          ElseIf intEmailFormat = ConfirmationEmailFormat.MobileFriendly Then
+            If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
               txtBody2.Append("Date: " & Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & vbNewLine)
               txtBody2.Append("Start: " & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & vbNewLine)
               txtBody2.Append("End: " & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & vbNewLine)
@@ -408,8 +408,8 @@ PreOutlook:
 
         ' This closes the table opened for the HTML format-0 summary; plain text has nothing to
         ' close.
-        If intEmailFormat = 0 Then
-          If Variables.TELLERAUser.EmailFormat = 1 Then
+        If intEmailFormat = ConfirmationEmailFormat.Summary Then
+          If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
             'Do Nothing
           Else
             txtBody2.Append("</TBODY>" & vbLf)
@@ -419,7 +419,7 @@ PreOutlook:
 
         If intEmailFooterMessage <> 0 Then
           objMessage.Load(intEmailFooterMessage)
-          If Variables.TELLERAUser.EmailFormat = 1 Then
+          If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
             txtBody2.Append(vbNewLine & objMessage.Message)
           Else
             If blnShowDisplayMessagesAsHTML AndAlso objMessage.HTMLMessage <> String.Empty Then
@@ -429,9 +429,9 @@ PreOutlook:
             End If
           End If
         End If
-      ElseIf intEmailFormat = 2 Then
+      ElseIf intEmailFormat = ConfirmationEmailFormat.None Then
 
-        If Variables.TELLERAUser.EmailFormat = 1 Then
+        If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
 
           If intEmailHeaderMessage <> 0 Then
             objMessage.Load(intEmailHeaderMessage)
@@ -627,7 +627,7 @@ PreOutlook:
         objOutlookMessage.Body = txtBody2.ToString
         ' HTML is turned off only for non-zero EmailFormat; otherwise the message's own setting
         ' is left as it is.
-        If Variables.TELLERAUser.EmailFormat <> 0 Then objOutlookMessage.HTML = False
+        If Variables.TELLERAUser.EmailFormat <> EmailFormat.HTML Then objOutlookMessage.HTML = False
         If blnAttachConfirmation Then
           If blnShowDisplayMessagesAsHTML Then
             If Me.Form IsNot Nothing Then

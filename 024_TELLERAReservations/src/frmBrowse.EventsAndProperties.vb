@@ -43,7 +43,7 @@ Partial Public Class frmBrowse : Inherits GenericForm
             blnClosing = True
             ' The grid layout is saved only when a browse type was previously loaded and a column
             ' has been moved, which sets blnSaveGridView.
-            If intPreviousBrowseType <> 0 Then
+            If intPreviousBrowseType <> BrowseType.NotSet Then
                 If blnSaveGridView Then TELLERAGridSettings.Save(Me, Me.gvData, String.Empty, intPreviousBrowseType, 0)
             End If
         Catch ex As Exception
@@ -259,7 +259,7 @@ Partial Public Class frmBrowse : Inherits GenericForm
             ' Filter mode and browse type are remembered only for a normal browse. They are not
             ' saved in calendar mode, or when the caller fixed the browse type through
             ' BrowseMethod.
-            If Not blnCalendar AndAlso intBrowseType = 0 Then
+            If Not blnCalendar AndAlso intBrowseType = BrowseType.NotSet Then
                 TELLERAUser.BrowseFilterMode = intCurrentFilterMode
                 TELLERAUser.BrowseMode = mcbBrowse.SelectedValue
             End If

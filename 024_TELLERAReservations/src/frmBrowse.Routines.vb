@@ -636,7 +636,7 @@ Partial Public Class frmBrowse
 
             ' A filter with BrowseMode 0 is initialized; billing and academic filters get the
             ' filter list instead.
-            If objFilter.BrowseMode = 0 Then
+            If objFilter.BrowseMode = BrowseMode.Reservation Then
                 InitializeFilter()
             Else
                 SetFilterList()
