@@ -16,12 +16,12 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, TELLERASettings.DomainTitleSingular, 1)
+		AddLocalRow(dtbTable, TELLERASettings.DomainTitleSingular, Constants.AcademicType.Registrar)
 
-		AddLocalRow(dtbTable, TELLERASettings.AcademicUnitTitleSingular, 0)
+		AddLocalRow(dtbTable, TELLERASettings.AcademicUnitTitleSingular, Constants.AcademicType.Standard)
 
 		If blnIncludeTemplate Then
-			AddLocalRow(dtbTable, "Template", 2)
+			AddLocalRow(dtbTable, "Template", Constants.AcademicType.Template)
 		End If
 
 		dvwData.Table = dtbTable
@@ -39,11 +39,11 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Positional, Sunday First", 0)
+		AddLocalRow(dtbTable, "Positional, Sunday First", Constants.AIUDayRepresention.PositionalSundayFirst)
 
-		AddLocalRow(dtbTable, "Positional, Monday First", 1)
+		AddLocalRow(dtbTable, "Positional, Monday First", Constants.AIUDayRepresention.PositionalMondayFirst)
 
-		AddLocalRow(dtbTable, "Specific Text", 2)
+		AddLocalRow(dtbTable, "Specific Text", Constants.AIUDayRepresention.SpecificText)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -60,13 +60,13 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Never", 0)
+		AddLocalRow(dtbTable, "Never", Constants.BookRefreshTime.Never)
 
-		AddLocalRow(dtbTable, "Every 2 Minutes", 2)
+		AddLocalRow(dtbTable, "Every 2 Minutes", Constants.BookRefreshTime.TwoMinutes)
 
-		AddLocalRow(dtbTable, "Every 5 Minutes", 5)
+		AddLocalRow(dtbTable, "Every 5 Minutes", Constants.BookRefreshTime.FiveMinutes)
 
-		AddLocalRow(dtbTable, "Every 10 Minutes", 10)
+		AddLocalRow(dtbTable, "Every 10 Minutes", Constants.BookRefreshTime.TenMinutes)
 
 		' A user setting outside the four standard values gets its own row, so a bound list can
 		' still show the current choice. A setting of 15, for example, adds "Every 15 Minute(s)"
@@ -134,27 +134,27 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "(none)", 0)
+		AddLocalRow(dtbTable, "(none)", Constants.ChartType.None)
 
-		AddLocalRow(dtbTable, "Area 2D", 10)
+		AddLocalRow(dtbTable, "Area 2D", Constants.ChartType.Area2D)
 
-		AddLocalRow(dtbTable, "Area 3D", 11)
+		AddLocalRow(dtbTable, "Area 3D", Constants.ChartType.Area3D)
 
-		AddLocalRow(dtbTable, "Bar 2D", 6)
+		AddLocalRow(dtbTable, "Bar 2D", Constants.ChartType.Bar2D)
 
-		AddLocalRow(dtbTable, "Bar 3D", 7)
+		AddLocalRow(dtbTable, "Bar 3D", Constants.ChartType.Bar3D)
 
-		AddLocalRow(dtbTable, "Donut 2D", 4)
+		AddLocalRow(dtbTable, "Donut 2D", Constants.ChartType.Donut2D)
 
-		AddLocalRow(dtbTable, "Donut 3D", 5)
+		AddLocalRow(dtbTable, "Donut 3D", Constants.ChartType.Donut3D)
 
-		AddLocalRow(dtbTable, "Line 2D", 8)
+		AddLocalRow(dtbTable, "Line 2D", Constants.ChartType.Line2D)
 
-		AddLocalRow(dtbTable, "Line 3D", 9)
+		AddLocalRow(dtbTable, "Line 3D", Constants.ChartType.Line3D)
 
-		AddLocalRow(dtbTable, "Pie 2D", 1)
+		AddLocalRow(dtbTable, "Pie 2D", Constants.ChartType.Pie2D)
 
-		AddLocalRow(dtbTable, "Pie 3D", 2)
+		AddLocalRow(dtbTable, "Pie 3D", Constants.ChartType.Pie3D)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -171,13 +171,13 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Right", 0)
+		AddLocalRow(dtbTable, "Right", Constants.ChartLegendAlignment.Right)
 
-		AddLocalRow(dtbTable, "Left", 1)
+		AddLocalRow(dtbTable, "Left", Constants.ChartLegendAlignment.Left)
 
-		AddLocalRow(dtbTable, "Top", 3)
+		AddLocalRow(dtbTable, "Top", Constants.ChartLegendAlignment.Top)
 
-		AddLocalRow(dtbTable, "Bottom", 4)
+		AddLocalRow(dtbTable, "Bottom", Constants.ChartLegendAlignment.Bottom)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -194,17 +194,17 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "(none)", 0)
+		AddLocalRow(dtbTable, "(none)", Constants.ChartMarkerStyle.None)
 
-		AddLocalRow(dtbTable, "Circle", 1)
+		AddLocalRow(dtbTable, "Circle", Constants.ChartMarkerStyle.Circle)
 
-		AddLocalRow(dtbTable, "Diamond", 2)
+		AddLocalRow(dtbTable, "Diamond", Constants.ChartMarkerStyle.Diamond)
 
-		AddLocalRow(dtbTable, "Point", 3)
+		AddLocalRow(dtbTable, "Point", Constants.ChartMarkerStyle.Point)
 
-		AddLocalRow(dtbTable, "Square", 4)
+		AddLocalRow(dtbTable, "Square", Constants.ChartMarkerStyle.Square)
 
-		AddLocalRow(dtbTable, "Triangle", 5)
+		AddLocalRow(dtbTable, "Triangle", Constants.ChartMarkerStyle.Triangle)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -221,11 +221,11 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Small", 0)
+		AddLocalRow(dtbTable, "Small", Constants.ChartMarkerSize.Small)
 
-		AddLocalRow(dtbTable, "Medium", 1)
+		AddLocalRow(dtbTable, "Medium", Constants.ChartMarkerSize.Medium)
 
-		AddLocalRow(dtbTable, "Large", 2)
+		AddLocalRow(dtbTable, "Large", Constants.ChartMarkerSize.Large)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -339,16 +339,16 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
 		If blnNone Then
-			AddLocalRow(dtbTable, "(none)", 0)
+			AddLocalRow(dtbTable, "(none)", Constants.DefaultQuantityType.None)
 		End If
 
 		' The description "1" is a literal quantity choice with ID 1.
-		AddLocalRow(dtbTable, "1", 1)
+		AddLocalRow(dtbTable, "1", Constants.DefaultQuantityType.One)
 
-		AddLocalRow(dtbTable, "Setup Count", 2)
+		AddLocalRow(dtbTable, "Setup Count", Constants.DefaultQuantityType.SetupCount)
 
 		If blnEstimatedCount Then
-			AddLocalRow(dtbTable, "Estimated Count", 3)
+			AddLocalRow(dtbTable, "Estimated Count", Constants.DefaultQuantityType.EstimatedCount)
 		End If
 
 		dvwData.Table = dtbTable
@@ -366,13 +366,13 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "No Validation", 0)
+		AddLocalRow(dtbTable, "No Validation", Constants.Validation.NoValidation)
 
-		AddLocalRow(dtbTable, "Valid Only", 2)
+		AddLocalRow(dtbTable, "Valid Only", Constants.Validation.ValidOnly)
 
-		AddLocalRow(dtbTable, "Warning For Invalid (Blanks Are Invalid)", 1)
+		AddLocalRow(dtbTable, "Warning For Invalid (Blanks Are Invalid)", Constants.Validation.WarningForInvalid)
 
-		AddLocalRow(dtbTable, "Warning For Invalid (Blanks Are Valid)", 3)
+		AddLocalRow(dtbTable, "Warning For Invalid (Blanks Are Valid)", Constants.Validation.WarningForInvalidBlanksOK)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -389,9 +389,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "On Reserved Time", 0)
+		AddLocalRow(dtbTable, "On Reserved Time", Constants.BuildingHoursValidation.OnReservedTime)
 
-		AddLocalRow(dtbTable, "On Event Time", 1)
+		AddLocalRow(dtbTable, "On Event Time", Constants.BuildingHoursValidation.OnEventTime)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -408,9 +408,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Building Code", 0)
+		AddLocalRow(dtbTable, "Building Code", Constants.BuildingDisplay.BuildingCode)
 
-		AddLocalRow(dtbTable, "Building Description", 1)
+		AddLocalRow(dtbTable, "Building Description", Constants.BuildingDisplay.BuildingDescription)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -430,21 +430,21 @@ Partial Public Class LocalList
 		' Rows depend on the current user's security access. Resource is always present, so the
 		' list is never empty.
 		If TELLERAUser.SecurityAccess(Constants.SecurityProcess.GeneralCategories) Then
-			AddLocalRow(dtbTable, "Category", 5)
+			AddLocalRow(dtbTable, "Category", Constants.CalculationParentType.Category)
 		End If
 
 		If TELLERAUser.SecurityAccess(Constants.SecurityProcess.GroupUseRates) Then
-			AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular, 0)
+			AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular, Constants.CalculationParentType.Group)
 		End If
 
 		If TELLERAUser.SecurityAccess(Constants.SecurityProcess.[DefineEditGroupTypes]) Then
-			AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular & " Type", 4)
+			AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular & " Type", Constants.CalculationParentType.GroupType)
 		End If
 
-		AddLocalRow(dtbTable, "Resource", 2)
+		AddLocalRow(dtbTable, "Resource", Constants.CalculationParentType.Resource)
 
 		If TELLERAUser.SecurityAccess(Constants.SecurityProcess.RoomTypes) Then
-			AddLocalRow(dtbTable, TELLERASettings.RoomTitleSingular, 1)
+			AddLocalRow(dtbTable, TELLERASettings.RoomTitleSingular, Constants.CalculationParentType.Room)
 		End If
 
 		dvwData.Table = dtbTable
@@ -462,23 +462,23 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Custom", 0)
+		AddLocalRow(dtbTable, "Custom", Constants.DatesType.Custom)
 
-		AddLocalRow(dtbTable, "This Month", 1)
+		AddLocalRow(dtbTable, "This Month", Constants.DatesType.ThisMonth)
 
-		AddLocalRow(dtbTable, "This Quarter", 2)
+		AddLocalRow(dtbTable, "This Quarter", Constants.DatesType.ThisQuarter)
 
-		AddLocalRow(dtbTable, "This Year", 3)
+		AddLocalRow(dtbTable, "This Year", Constants.DatesType.ThisYear)
 
-		AddLocalRow(dtbTable, "This Quarter To Date", 4)
+		AddLocalRow(dtbTable, "This Quarter To Date", Constants.DatesType.ThisQuarterToDate)
 
-		AddLocalRow(dtbTable, "This Year To Date", 5)
+		AddLocalRow(dtbTable, "This Year To Date", Constants.DatesType.ThisYearToDate)
 
-		AddLocalRow(dtbTable, "Last Month", 6)
+		AddLocalRow(dtbTable, "Last Month", Constants.DatesType.LastMonth)
 
-		AddLocalRow(dtbTable, "Last Quarter", 7)
+		AddLocalRow(dtbTable, "Last Quarter", Constants.DatesType.LastQuarter)
 
-		AddLocalRow(dtbTable, "Last Year", 8)
+		AddLocalRow(dtbTable, "Last Year", Constants.DatesType.LastYear)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -495,11 +495,11 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "(none)", 0)
+		AddLocalRow(dtbTable, "(none)", Constants.DefaultSOTimeAndCount.None)
 
-		AddLocalRow(dtbTable, "Event Time", 1)
+		AddLocalRow(dtbTable, "Event Time", Constants.DefaultSOTimeAndCount.EventTime)
 
-		AddLocalRow(dtbTable, "Reserved Time", 2)
+		AddLocalRow(dtbTable, "Reserved Time", Constants.DefaultSOTimeAndCount.ReservedTime)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -516,11 +516,11 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Do Not Display", 0)
+		AddLocalRow(dtbTable, "Do Not Display", Constants.WebLinkDisplayType.DoNotDisplay)
 
-		AddLocalRow(dtbTable, "Display As Header", 1)
+		AddLocalRow(dtbTable, "Display As Header", Constants.WebLinkDisplayType.DisplayOnTop)
 
-		AddLocalRow(dtbTable, "Display As Footer", 2)
+		AddLocalRow(dtbTable, "Display As Footer", Constants.WebLinkDisplayType.DisplayOnBottom)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -537,9 +537,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "HTML", 0)
+		AddLocalRow(dtbTable, "HTML", Constants.EmailFormat.HTML)
 
-		AddLocalRow(dtbTable, "Plain Text", 1)
+		AddLocalRow(dtbTable, "Plain Text", Constants.EmailFormat.PlainText)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -557,17 +557,17 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
 		' "(all)" uses -1, because 0 is not among the source IDs.
-		AddLocalRow(dtbTable, "(all)", -1)
+		AddLocalRow(dtbTable, "(all)", Constants.EmailSource.All)
 
-		AddLocalRow(dtbTable, "Generic", 1)
+		AddLocalRow(dtbTable, "Generic", Constants.EmailSource.Generic)
 
-		AddLocalRow(dtbTable, "Report", 2)
+		AddLocalRow(dtbTable, "Report", Constants.EmailSource.Report)
 
-		AddLocalRow(dtbTable, "Confirmation", 3)
+		AddLocalRow(dtbTable, "Confirmation", Constants.EmailSource.Confirmation)
 
 		' No Show is offered only with the CheckIn license.
 		If TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.CheckIn) Then
-			AddLocalRow(dtbTable, "No Show", 4)
+			AddLocalRow(dtbTable, "No Show", Constants.EmailSource.NoShow)
 		End If
 
 		dvwData.Table = dtbTable
@@ -585,17 +585,17 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Adobe (.pdf)", 0)
+		AddLocalRow(dtbTable, "Adobe (.pdf)", Constants.ExportType.PDF)
 
-		AddLocalRow(dtbTable, "Microsoft Word (.rtf)", 1)
+		AddLocalRow(dtbTable, "Microsoft Word (.rtf)", Constants.ExportType.RTF)
 
-		AddLocalRow(dtbTable, "Microsoft Excel (.xls)", 2)
+		AddLocalRow(dtbTable, "Microsoft Excel (.xls)", Constants.ExportType.XLS)
 
-		AddLocalRow(dtbTable, "HTML (.html)", 3)
+		AddLocalRow(dtbTable, "HTML (.html)", Constants.ExportType.HTML)
 
-		AddLocalRow(dtbTable, "Text File (.txt)", 4)
+		AddLocalRow(dtbTable, "Text File (.txt)", Constants.ExportType.TEXT)
 
-		AddLocalRow(dtbTable, "Picture (.tiff)", 5)
+		AddLocalRow(dtbTable, "Picture (.tiff)", Constants.ExportType.TIFF)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -858,11 +858,11 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "(none)", 0)
+		AddLocalRow(dtbTable, "(none)", Constants.RatePlanCalculationType.None)
 
-		AddLocalRow(dtbTable, "Override " & TELLERASettings.GroupTitleSingular, 1)
+		AddLocalRow(dtbTable, "Override " & TELLERASettings.GroupTitleSingular, Constants.RatePlanCalculationType.OverrideGroup)
 
-		AddLocalRow(dtbTable, "In Addition to " & TELLERASettings.GroupTitleSingular, 2)
+		AddLocalRow(dtbTable, "In Addition to " & TELLERASettings.GroupTitleSingular, Constants.RatePlanCalculationType.InAdditionToGroup)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -977,7 +977,7 @@ Partial Public Class LocalList
 			End If
 		Next
 
-		AddLocalRow(dtbTable, "(all)", 0)
+		AddLocalRow(dtbTable, "(all)", Constants.ReportSection.All)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -994,13 +994,13 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Room Code", 1)
+		AddLocalRow(dtbTable, "Room Code", Constants.ReportRoomDescription.RoomCode)
 
-		AddLocalRow(dtbTable, "Room Description", 2)
+		AddLocalRow(dtbTable, "Room Description", Constants.ReportRoomDescription.RoomDescription)
 
-		AddLocalRow(dtbTable, "Building Code Room Code", 3)
+		AddLocalRow(dtbTable, "Building Code Room Code", Constants.ReportRoomDescription.BuildingCodeRoomCode)
 
-		AddLocalRow(dtbTable, "Building Code Room Description", 4)
+		AddLocalRow(dtbTable, "Building Code Room Description", Constants.ReportRoomDescription.BuildingCodeRoomDescription)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1017,13 +1017,13 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "(all)", 0)
+		AddLocalRow(dtbTable, "(all)", Constants.ReportSection.All)
 
-		AddLocalRow(dtbTable, "Daily", 1)
+		AddLocalRow(dtbTable, "Daily", Constants.ReportSection.Daily)
 
-		AddLocalRow(dtbTable, "Sales", 2)
+		AddLocalRow(dtbTable, "Sales", Constants.ReportSection.Sales)
 
-		AddLocalRow(dtbTable, "Statistics", 3)
+		AddLocalRow(dtbTable, "Statistics", Constants.ReportSection.Statistics)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1075,14 +1075,14 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
 		If blnShowAll Then
-			AddLocalRow(dtbTable, "(all)", 0)
+			AddLocalRow(dtbTable, "(all)", Constants.RoomClassification.All)
 		End If
 
-		AddLocalRow(dtbTable, "Standard", 1)
+		AddLocalRow(dtbTable, "Standard", Constants.RoomClassification.Standard)
 
-		AddLocalRow(dtbTable, "Combo", 2)
+		AddLocalRow(dtbTable, "Combo", Constants.RoomClassification.Combo)
 
-		AddLocalRow(dtbTable, "Override Description", 3)
+		AddLocalRow(dtbTable, "Override Description", Constants.RoomClassification.OverrideDescription)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1099,9 +1099,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Room Code", 0)
+		AddLocalRow(dtbTable, "Room Code", Constants.RoomDisplay.RoomCode)
 
-		AddLocalRow(dtbTable, "Room Description", 1)
+		AddLocalRow(dtbTable, "Room Description", Constants.RoomDisplay.RoomDescription)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1118,9 +1118,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Reserved Time", 1)
+		AddLocalRow(dtbTable, "Reserved Time", Constants.ServiceOrderEndTime.ReservedTime)
 
-		AddLocalRow(dtbTable, "Event Time", 2)
+		AddLocalRow(dtbTable, "Event Time", Constants.ServiceOrderEndTime.EventTime)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1137,11 +1137,11 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Unauthenticated", 0)
+		AddLocalRow(dtbTable, "Unauthenticated", Constants.SMTPMode.Unauthenticated)
 
-		AddLocalRow(dtbTable, "Authenticated (Specific)", 1)
+		AddLocalRow(dtbTable, "Authenticated (Specific)", Constants.SMTPMode.AuthenticatedSpecific)
 
-		AddLocalRow(dtbTable, "Authenticated (Windows)", 2)
+		AddLocalRow(dtbTable, "Authenticated (Windows)", Constants.SMTPMode.AuthenticatedWindows)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1159,10 +1159,10 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
 		' These IDs are fixed negative values and must match what stored statuses use.
-		AddLocalRow(dtbTable, "Book Space", -14)
-		AddLocalRow(dtbTable, "Wait", -13)
-		AddLocalRow(dtbTable, "Cancel", -12)
-		AddLocalRow(dtbTable, "Info Only", -11)
+		AddLocalRow(dtbTable, "Book Space", Constants.StatusType.BookedSpace)
+		AddLocalRow(dtbTable, "Wait", Constants.StatusType.Wait)
+		AddLocalRow(dtbTable, "Cancel", Constants.StatusType.Cancel)
+		AddLocalRow(dtbTable, "Info Only", Constants.StatusType.InfoOnly)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1179,8 +1179,8 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "User Name", 0)
-		AddLocalRow(dtbTable, "Email Address", 1)
+		AddLocalRow(dtbTable, "User Name", Constants.WebSearchMethod.UserName)
+		AddLocalRow(dtbTable, "Email Address", Constants.WebSearchMethod.EmailAddress)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1197,13 +1197,13 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Text", 1)
+		AddLocalRow(dtbTable, "Text", Constants.UDFFieldType.Text)
 
-		AddLocalRow(dtbTable, "Date", 2)
+		AddLocalRow(dtbTable, "Date", Constants.UDFFieldType.Date)
 
-		AddLocalRow(dtbTable, "Numeric", 3)
+		AddLocalRow(dtbTable, "Numeric", Constants.UDFFieldType.Numeric)
 
-		AddLocalRow(dtbTable, "List", 4)
+		AddLocalRow(dtbTable, "List", Constants.UDFFieldType.List)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1318,12 +1318,12 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Administrator", 1)
+		AddLocalRow(dtbTable, "Administrator", Constants.UserType.Administrator)
 
-		AddLocalRow(dtbTable, "Standard", 0)
+		AddLocalRow(dtbTable, "Standard", Constants.UserType.Standard)
 
 		If blnIncludeTemplate Then
-			AddLocalRow(dtbTable, "Template", 2)
+			AddLocalRow(dtbTable, "Template", Constants.UserType.Template)
 		End If
 
 		dvwData.Table = dtbTable
@@ -1364,13 +1364,13 @@ Partial Public Class LocalList
 			AddLocalRow(dtbTable, "(all)", -1)
 		End If
 
-		AddLocalRow(dtbTable, "Pending", 0)
+		AddLocalRow(dtbTable, "Pending", Constants.WebRequestStatus.Pending)
 
-		AddLocalRow(dtbTable, "Approved", 1)
+		AddLocalRow(dtbTable, "Approved", Constants.WebRequestStatus.Approved)
 
-		AddLocalRow(dtbTable, "Declined", 2)
+		AddLocalRow(dtbTable, "Declined", Constants.WebRequestStatus.Declined)
 
-		AddLocalRow(dtbTable, "In Progress", 3)
+		AddLocalRow(dtbTable, "In Progress", Constants.WebRequestStatus.InProgress)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1393,19 +1393,19 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
 		If blnShowAll Then
-			AddLocalRow(dtbTable, "(all)", -1)
+			AddLocalRow(dtbTable, "(all)", Constants.WebUserStatus.All)
 		End If
 
 		If blnShowActive Then
-			AddLocalRow(dtbTable, "Active", 0)
+			AddLocalRow(dtbTable, "Active", Constants.WebUserStatus.Active)
 		End If
 
-		AddLocalRow(dtbTable, "Inactive", 2)
+		AddLocalRow(dtbTable, "Inactive", Constants.WebUserStatus.Inactive)
 
-		AddLocalRow(dtbTable, "Pending", 1)
+		AddLocalRow(dtbTable, "Pending", Constants.WebUserStatus.Pending)
 
 		If blnShowActivateOnLogin Then
-			AddLocalRow(dtbTable, "Activate On Login", 3)
+			AddLocalRow(dtbTable, "Activate On Login", Constants.WebUserStatus.ActivateOnLogin)
 		End If
 
 		dvwData.Table = dtbTable
@@ -1433,21 +1433,21 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
 		If blnShowNone Then
-			AddLocalRow(dtbTable, "(none)", 0)
+			AddLocalRow(dtbTable, "(none)", Constants.WebTemplateMode.None)
 		End If
 
 		If blnShowAll Then
-			AddLocalRow(dtbTable, "(all)", -1)
+			AddLocalRow(dtbTable, "(all)", Constants.WebTemplateMode.All)
 		End If
 
 		If blnRequest Then
-			AddLocalRow(dtbTable, "Request", 1)
+			AddLocalRow(dtbTable, "Request", Constants.WebTemplateMode.Request)
 		End If
 
 		' Self Serve and Service Only Request are offered only when the Event license is absent.
 		If Not TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.[Event]) Then
-			AddLocalRow(dtbTable, "Self Serve", 2)
-			AddLocalRow(dtbTable, "Service Only Request", 3)
+			AddLocalRow(dtbTable, "Self Serve", Constants.WebTemplateMode.Reserve)
+			AddLocalRow(dtbTable, "Service Only Request", Constants.WebTemplateMode.SORequest)
 		End If
 
 		dvwData.Table = dtbTable
@@ -1674,29 +1674,29 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Today", 0)
+		AddLocalRow(dtbTable, "Today", Constants.AutomatedReportPeriod.Today)
 
-		AddLocalRow(dtbTable, "Tomorrow", 1)
+		AddLocalRow(dtbTable, "Tomorrow", Constants.AutomatedReportPeriod.Tomorrow)
 
-		AddLocalRow(dtbTable, "Yesterday", 2)
+		AddLocalRow(dtbTable, "Yesterday", Constants.AutomatedReportPeriod.Yesterday)
 
-		AddLocalRow(dtbTable, "Last Week", 3)
+		AddLocalRow(dtbTable, "Last Week", Constants.AutomatedReportPeriod.LastWeek)
 
-		AddLocalRow(dtbTable, "Next Week", 4)
+		AddLocalRow(dtbTable, "Next Week", Constants.AutomatedReportPeriod.NextWeek)
 
-		AddLocalRow(dtbTable, "This Month", 5)
+		AddLocalRow(dtbTable, "This Month", Constants.AutomatedReportPeriod.ThisMonth)
 
-		AddLocalRow(dtbTable, "Last Month", 6)
+		AddLocalRow(dtbTable, "Last Month", Constants.AutomatedReportPeriod.LastMonth)
 
-		AddLocalRow(dtbTable, "Next Month", 7)
+		AddLocalRow(dtbTable, "Next Month", Constants.AutomatedReportPeriod.NextMonth)
 
-		AddLocalRow(dtbTable, "Year To Date", 8)
+		AddLocalRow(dtbTable, "Year To Date", Constants.AutomatedReportPeriod.YearToDate)
 
-		AddLocalRow(dtbTable, "This Year", 9)
+		AddLocalRow(dtbTable, "This Year", Constants.AutomatedReportPeriod.ThisYear)
 
-		AddLocalRow(dtbTable, "Number Of Days Prior To Today", 10)
+		AddLocalRow(dtbTable, "Number Of Days Prior To Today", Constants.AutomatedReportPeriod.NumberOfDaysPriorToToday)
 
-		AddLocalRow(dtbTable, "Number Of Days After Today", 11)
+		AddLocalRow(dtbTable, "Number Of Days After Today", Constants.AutomatedReportPeriod.NumberOfDaysAfterToday)
 
 		dvwData.Table = dtbTable
 		' Sorted by ID to keep the listed order. An alphabetical sort would scatter related
@@ -1715,9 +1715,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Days", 0)
+		AddLocalRow(dtbTable, "Days", Constants.NotificationRuleSensitivityType.Days)
 
-		AddLocalRow(dtbTable, "Hours", 1)
+		AddLocalRow(dtbTable, "Hours", Constants.NotificationRuleSensitivityType.Hours)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1734,9 +1734,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Event Start Time", 0)
+		AddLocalRow(dtbTable, "Event Start Time", Constants.NotificationRuleBookingTime.EventStartTime)
 
-		AddLocalRow(dtbTable, "Reserved Start Time", 1)
+		AddLocalRow(dtbTable, "Reserved Start Time", Constants.NotificationRuleBookingTime.ReservedStartTime)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
@@ -1917,76 +1917,76 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, TELLERASettings.RoomTitlePlural, 0)
+		AddLocalRow(dtbTable, TELLERASettings.RoomTitlePlural, Constants.TranslationParentType.Room)
 
-		AddLocalRow(dtbTable, TELLERASettings.BuildingTitlePlural, 1)
+		AddLocalRow(dtbTable, TELLERASettings.BuildingTitlePlural, Constants.TranslationParentType.Building)
 
-		AddLocalRow(dtbTable, TELLERASettings.AreaTitlePlural, 2)
+		AddLocalRow(dtbTable, TELLERASettings.AreaTitlePlural, Constants.TranslationParentType.Area)
 
-		AddLocalRow(dtbTable, TELLERASettings.RoomTitleSingular & " Types", 3)
+		AddLocalRow(dtbTable, TELLERASettings.RoomTitleSingular & " Types", Constants.TranslationParentType.RoomType)
 
-		AddLocalRow(dtbTable, "Setup Types", 4)
+		AddLocalRow(dtbTable, "Setup Types", Constants.TranslationParentType.SetupType)
 
-		AddLocalRow(dtbTable, "Features", 5)
+		AddLocalRow(dtbTable, "Features", Constants.TranslationParentType.Feature)
 
-		AddLocalRow(dtbTable, "Floors", 6)
+		AddLocalRow(dtbTable, "Floors", Constants.TranslationParentType.Floor)
 
-		AddLocalRow(dtbTable, "Floor Plan Diagrams", 7)
+		AddLocalRow(dtbTable, "Floor Plan Diagrams", Constants.TranslationParentType.FloorPlanDiagram)
 
-		AddLocalRow(dtbTable, "Public Views", 8)
+		AddLocalRow(dtbTable, "Public Views", Constants.TranslationParentType.View)
 
-		AddLocalRow(dtbTable, "Resources", 9)
+		AddLocalRow(dtbTable, "Resources", Constants.TranslationParentType.Resource)
 
-		AddLocalRow(dtbTable, "Rate Schedule", 10)
+		AddLocalRow(dtbTable, "Rate Schedule", Constants.TranslationParentType.RateSchedule)
 
-		AddLocalRow(dtbTable, "Pricing Plan", 11)
+		AddLocalRow(dtbTable, "Pricing Plan", Constants.TranslationParentType.PricingPlan)
 
-		AddLocalRow(dtbTable, "Calculations", 12)
+		AddLocalRow(dtbTable, "Calculations", Constants.TranslationParentType.Calculation)
 
-		AddLocalRow(dtbTable, "Accounts", 13)
+		AddLocalRow(dtbTable, "Accounts", Constants.TranslationParentType.Account)
 
-		AddLocalRow(dtbTable, "Payment Types", 14)
+		AddLocalRow(dtbTable, "Payment Types", Constants.TranslationParentType.PaymentType)
 
-		AddLocalRow(dtbTable, TELLERASettings.SalesCategoryTitlePlural, 15)
+		AddLocalRow(dtbTable, TELLERASettings.SalesCategoryTitlePlural, Constants.TranslationParentType.SalesCategory)
 
-		AddLocalRow(dtbTable, "Categories", 16)
+		AddLocalRow(dtbTable, "Categories", Constants.TranslationParentType.Category)
 
-		AddLocalRow(dtbTable, "Status", 17)
+		AddLocalRow(dtbTable, "Status", Constants.TranslationParentType.Status)
 
-		AddLocalRow(dtbTable, "Event Types", 18)
+		AddLocalRow(dtbTable, "Event Types", Constants.TranslationParentType.EventType)
 
-		AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular & " Types", 19)
+		AddLocalRow(dtbTable, TELLERASettings.GroupTitleSingular & " Types", Constants.TranslationParentType.GroupType)
 
-		AddLocalRow(dtbTable, "Reminder Types", 20)
+		AddLocalRow(dtbTable, "Reminder Types", Constants.TranslationParentType.ReminderType)
 
-		AddLocalRow(dtbTable, "Comment Types", 21)
+		AddLocalRow(dtbTable, "Comment Types", Constants.TranslationParentType.CommentType)
 
-		AddLocalRow(dtbTable, "Messages", 22)
+		AddLocalRow(dtbTable, "Messages", Constants.TranslationParentType.Message)
 
-		AddLocalRow(dtbTable, "Holidays", 23)
+		AddLocalRow(dtbTable, "Holidays", Constants.TranslationParentType.Holiday)
 
-		AddLocalRow(dtbTable, "User Defined Fields", 24)
+		AddLocalRow(dtbTable, "User Defined Fields", Constants.TranslationParentType.UDF)
 
-		AddLocalRow(dtbTable, "User Defined Field List Values", 25)
+		AddLocalRow(dtbTable, "User Defined Field List Values", Constants.TranslationParentType.UDFListValue)
 
-		AddLocalRow(dtbTable, "Reservation Source", 26)
+		AddLocalRow(dtbTable, "Reservation Source", Constants.TranslationParentType.ReservationSource)
 
-		AddLocalRow(dtbTable, "Cancel Reasons", 27)
+		AddLocalRow(dtbTable, "Cancel Reasons", Constants.TranslationParentType.CancelReason)
 
 		' IDs are fixed, so leaving out the web and kiosk entries when unlicensed leaves gaps in
 		' the ID range instead of shifting later IDs.
 		If TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.WebSuite) Then
-			AddLocalRow(dtbTable, "Web Process Templates", 28)
+			AddLocalRow(dtbTable, "Web Process Templates", Constants.TranslationParentType.WebProcessTemplate)
 
-			AddLocalRow(dtbTable, "Web Menus", 29)
+			AddLocalRow(dtbTable, "Web Menus", Constants.TranslationParentType.WebMenu)
 
-			AddLocalRow(dtbTable, "Web Text", 30)
+			AddLocalRow(dtbTable, "Web Text", Constants.TranslationParentType.WebText)
 		End If
 
 		If TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.Kiosk) Then
-			AddLocalRow(dtbTable, "Kiosk Profiles", 31)
+			AddLocalRow(dtbTable, "Kiosk Profiles", Constants.TranslationParentType.KioskProfile)
 
-			AddLocalRow(dtbTable, "Kiosk Menus", 32)
+			AddLocalRow(dtbTable, "Kiosk Menus", Constants.TranslationParentType.KioskMenu)
 		End If
 
 		dvwData.Table = dtbTable
@@ -2966,9 +2966,9 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "Bumped Bookings Only", 0)
+		AddLocalRow(dtbTable, "Bumped Bookings Only", Constants.CampusNotificationMode.BumpedOnly)
 
-		AddLocalRow(dtbTable, "New Bookings And Bumped Bookings", 1)
+		AddLocalRow(dtbTable, "New Bookings And Bumped Bookings", Constants.CampusNotificationMode.All)
 
 		dvwData.Table = dtbTable
 		dvwData.Sort = "Description"
