@@ -368,7 +368,7 @@ Public Class Functions
     dteTemp = DateAdd(DateInterval.Day, DateDiff(DateInterval.Day, _
             dteTemp, dteDateTime), dteTemp)
 
-    Return CDate(dteTemp)
+    Return dteTemp
 
   End Function
 
