@@ -240,7 +240,7 @@ Partial Public Class LocalList
 		Dim dvwData As New DataView
 		Dim dtrRow As DataRow
 		Dim dteCurrent As Date
-		Dim dblDays As Integer
+		Dim intDays As Integer
 		Dim dteFirst As Date
 
 		' Takes the first of the current month (offset today) only to have a real date whose
@@ -250,20 +250,20 @@ Partial Public Class LocalList
 		' Weekday numbers depend on the system's first day of the week. 1 January 1900 was a
 		' Monday, so this test is true when the system week starts on Monday. Adding 1 then turns
 		' Monday-first numbers into Sunday-first numbers, with Monday 2 through Sunday 8.
-		dblDays = Weekday(dteCurrent, FirstDayOfWeek.System)
+		intDays = Weekday(dteCurrent, FirstDayOfWeek.System)
 		If Weekday(#1/1/1900#, FirstDayOfWeek.System) = FirstDayOfWeek.Sunday Then
-			dblDays = dblDays + 1
+			intDays = intDays + 1
 		End If
 
 		' In Sunday-first numbering Sunday comes out as 1. Mapping it to 8 matches the
 		' Monday-first branch, so both numberings step back to the same Sunday.
-		If dblDays = 1 Then
-			dblDays = 8
+		If intDays = 1 Then
+			intDays = 8
 		End If
 
 		' dteFirst is always a Sunday. For example, a month starting on Wednesday gives 4, so the
 		' code steps back 3 days. The rows below add 1 (Monday) through 7 (Sunday) to it.
-		dteFirst = DateAdd(DateInterval.Day, ((dblDays - 1) * -1), dteCurrent)
+		dteFirst = DateAdd(DateInterval.Day, ((intDays - 1) * -1), dteCurrent)
 
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))

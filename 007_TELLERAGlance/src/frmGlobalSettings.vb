@@ -81,10 +81,10 @@ Public Class frmGlobalSettings
             Dim frmSetting As New frmSettingEdit(CType(Me.TELLERAObject, Setting))
             If frmSetting.ShowDialog(MdiParent) = System.Windows.Forms.DialogResult.OK Then
                 ' Before you reload the list in case the object is a new one, remember it's RowId
-                Dim lngRowID As String = CType(Me.TELLERAObject, GlobalSetting).Instance
+                Dim strRowID As String = CType(Me.TELLERAObject, GlobalSetting).Instance
                 FillList()
                 ' Position the cursor on the row you have just edited.
-                dgvBrowse.SelectItem(lngRowID)
+                dgvBrowse.SelectItem(strRowID)
             End If
             frmSetting.Dispose()
         Catch ex As Exception

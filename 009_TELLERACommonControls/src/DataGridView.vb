@@ -1231,11 +1231,11 @@ Public Class DataGridView
                     If Not MyBase.DataSource Is Nothing Then
                         ' The "Checked" column is added to the DataView's underlying DataTable, so
                         ' every view over that table also gets it.
-                        Dim drvBrowse As DataView = CType(MyBase.DataSource, DataView)
+                        Dim dvwBrowse As DataView = CType(MyBase.DataSource, DataView)
                         'see if data source already has a checked column
-                        If Not drvBrowse.Table.Columns.Contains("Checked") Then
+                        If Not dvwBrowse.Table.Columns.Contains("Checked") Then
                             'add column 
-                            drvBrowse.Table.Columns.Add("Checked", System.Type.GetType("System.Boolean"))
+                            dvwBrowse.Table.Columns.Add("Checked", System.Type.GetType("System.Boolean"))
                         End If
                         colCheckbox.DataPropertyName = "Checked"
                     End If

@@ -33,7 +33,7 @@ Friend Class ListViewSorter
         End Get
     End Property
     Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
-        Dim blnSort As Integer = 0
+        Dim intResult As Integer = 0
         Dim item1 As ListViewItem = CType(x, ListViewItem)
         Dim item2 As ListViewItem = CType(y, ListViewItem)
         Dim str1 As String
@@ -50,28 +50,28 @@ Friend Class ListViewSorter
             If IsNumeric(str1) AndAlso IsNumeric(str2) Then
                 If Not blnSortDescending Then
                     If CDbl(str1) < CDbl(str2) Then
-                        blnSort = -1
+                        intResult = -1
                     ElseIf CDbl(str1) = CDbl(str2) Then
-                        blnSort = 0
+                        intResult = 0
                     ElseIf CDbl(str1) > CDbl(str2) Then
-                        blnSort = 1
+                        intResult = 1
                     End If
                 Else
                     If CDbl(str1) < CDbl(str2) Then
-                        blnSort = 1
+                        intResult = 1
                     ElseIf CDbl(str1) = CDbl(str2) Then
-                        blnSort = 0
+                        intResult = 0
                     ElseIf CDbl(str1) > CDbl(str2) Then
-                        blnSort = -1
+                        intResult = -1
                     End If
                 End If
             Else
                 ' Descending order comes from swapping the arguments rather than negating the
                 ' result.
                 If Not blnSortDescending Then
-                    blnSort = String.Compare(str1, str2)
+                    intResult = String.Compare(str1, str2)
                 Else
-                    blnSort = String.Compare(str2, str1)
+                    intResult = String.Compare(str2, str1)
                 End If
             End If
         Else
@@ -115,13 +115,13 @@ Friend Class ListViewSorter
             End If
 
             If Not blnSortDescending Then
-                blnSort = DateTime.Compare(dte1, dte2)
+                intResult = DateTime.Compare(dte1, dte2)
             Else
-                blnSort = DateTime.Compare(dte2, dte1)
+                intResult = DateTime.Compare(dte2, dte1)
             End If
         End If
 
-        Return blnSort
+        Return intResult
     End Function
     ''' <summary>
     ''' Sorting the same column again flips the direction. A different column, or
