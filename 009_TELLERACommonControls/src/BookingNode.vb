@@ -661,7 +661,7 @@ Public Class BookingNode
                 netServiceOrderNode.Invoiced = CBool(drvCurrentRow("Invoiced"))
                 netServiceOrderNode.Alerts = CBool(drvCurrentRow("AlertsExist"))
 
-                'SOP-1393 - Allow hiding of parent nodes when no items are on the filters and the user is hiding for a filter
+                'Allow hiding of parent nodes when no items are on the filters and the user is hiding for a filter
                 'We are ensuring all these values have been set above
                 If netServiceOrderNode.ServiceOrderDetailCount = 0 Then
                     ' A service order with no details keeps its children only when a shown

@@ -503,7 +503,7 @@ Public Class ReservationNode
     ''' </summary>
     ''' <returns>VCKeepTogether</returns>
     ''' <remarks>
-    ''' Introduced with TR16947-Allow administrators to configure a reservation setting such that all VCs and VC bookings for a reservation should stay together on the same day.
+    ''' Allows administrators to configure a reservation setting such that all VCs and VC bookings for a reservation should stay together on the same day.
     ''' </remarks>
     Public Property KeepVCTogether() As Boolean
         Get

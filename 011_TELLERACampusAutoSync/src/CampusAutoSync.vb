@@ -107,7 +107,7 @@ Public Class CampusAutoSync
     Private strUserName As String
     Private strPassword As String
     Private strNetworkID As String
-    Private intConnectionMode As DatabaseConnectionMode 'EMSTT 10907-10908
+    Private intConnectionMode As DatabaseConnectionMode
     Private blnUserIsAdmin As Boolean
     Private blnServiceEventLogging As Boolean
     Private blnSyncNoStartEndTimes As Boolean
@@ -190,7 +190,7 @@ Public Class CampusAutoSync
         ' Keeps everything up to and including the last backslash of the executable path, so
         ' "C:\Svc\CampusAutoSync.exe" gives "C:\Svc\" and the config is read from next to the
         ' executable, whatever the current directory is.
-        Dim strPath As String = Mid$(args(0), 1, InStrRev(args(0), "\")) 'EMSTT 10827
+        Dim strPath As String = Mid$(args(0), 1, InStrRev(args(0), "\"))
 
         'read the configuration file
         dsData.ReadXml(strPath & "CampusAutoSync.config")
@@ -234,7 +234,6 @@ Public Class CampusAutoSync
                 strServer = drwDetail("Server")
                 strDatabase = drwDetail("Database")
 
-                'EMSTT 10907-10908
                 intConnectionMode = drwDetail("ConnectionMode")
                 ' This flag also controls the LogMessage calls made while this database is synced.
                 ' Errors are written whatever its value.
@@ -455,7 +454,6 @@ Public Class CampusAutoSync
         Dim blnAutoProcessSecurityIsValid As Boolean
 
         Try
-            'EMSTT 10907-10908
             If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
                 cnn = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
             Else
@@ -473,7 +471,6 @@ Public Class CampusAutoSync
             LogComputerName(cnn)
 
             'set misc parameters
-            'EMSTT 10757
             SetParameters(cnn)
 
             'get the user name 
@@ -484,14 +481,13 @@ Public Class CampusAutoSync
 
             blnAutoProcessSecurityIsValid = ValidateAutoProcessUserSecurity(cnn)
 
-            'EMSTT 10758-10761
             dvwData = dac.Retrieve(cnn, "tellera_CAM_List_AutoSyncDomainTerms")
             ' A term is picked when it has no execution time (it then runs on every tick), or it
             ' has never run and today's scheduled time has passed, or its last run is at least 24
             ' hours old and the scheduled time has passed. With a 06:00 schedule and a last run
             ' stored as yesterday 06:00, a tick at 06:05 today sees yesterday 06:00 <= yesterday
             ' 06:05 and runs the term again.
-            dvwData.RowFilter = "AutoSyncExecutionTime Is Null OR (AutoSyncLastExecuted Is Null AND AutoSyncExecutionTime <= '" & TimeOnly(GetNowOffSet()) & "') OR (AutoSyncLastExecuted <= '" & GetNowOffSet.AddHours(-24) & "' AND AutoSyncExecutionTime <= '" & TimeOnly(GetNowOffSet()) & "')" 'EMSTT 11349
+            dvwData.RowFilter = "AutoSyncExecutionTime Is Null OR (AutoSyncLastExecuted Is Null AND AutoSyncExecutionTime <= '" & TimeOnly(GetNowOffSet()) & "') OR (AutoSyncLastExecuted <= '" & GetNowOffSet.AddHours(-24) & "' AND AutoSyncExecutionTime <= '" & TimeOnly(GetNowOffSet()) & "')"
             For Each drv As Data.DataRowView In dvwData
                 Try
                     'clear the parameters
@@ -715,7 +711,7 @@ Public Class CampusAutoSync
         ' republished.
         If dsCoursesUnpublish.Tables.Count > 1 Then
 
-            TELLERASettings = New Globals.Settings 'EMSTT 7431
+            TELLERASettings = New Globals.Settings
             ' Loaded here, before UnpublishCourse is called.
             TELLERASettings.Load(cnn)
 
@@ -797,7 +793,7 @@ Public Class CampusAutoSync
         ' tomorrow's 06:05 tick would not pick it up until 06:40.
         If dteAutoSyncExecutionTime <> Nothing Then
             'set AutoSyncLastExecuted with AutoSyncExecutionTime value on current date
-            'Convert the date time object to a US Datetime format object:: EMSTT: 11100
+            'Convert the date time object to a US Datetime format object
             cmm.Add("@AutoSyncLastExecuted", SqlDbType.DateTime).Value = GetUSDateTimeSQL(CombineDateTime(GetTodayOffSet(), dteAutoSyncExecutionTime))
 
         Else
@@ -928,7 +924,7 @@ Public Class CampusAutoSync
                             drd = dac.ExecuteReader(cnn, "tellera_CAM_PostPublishProcess", cmm)
                             'this sp cannot return "XYZ successfully processed. Please follow instruction below:" error message because the sp call is from campusautosync applicaiton
                             'in this case, there is no need of displaying error message.
-                            If drd.Read Then 'EMSTT 10993 (when update is unsuccessful error is displayed, skip this record, continue with other records)
+                            If drd.Read Then 'when update is unsuccessful error is displayed, skip this record, continue with other records
                                 ' If the procedure returns no row, DateSuccess stays False and the
                                 ' row is not queued for the campus room update.
                                 DateSuccess = drd("Success")
