@@ -2098,10 +2098,10 @@ Partial Public Class LocalList
 			Case Constants.ParentType.UDF
 				dvwData = dac.Retrieve("tellera_RES_UserDefinedFieldHistory", "Date DESC", prm)
 
-			Case -60
+			Case Constants.ParentType.CampusCourse
 				dvwData = dac.Retrieve("tellera_CAM_CourseHistory", "Date DESC", prm)
 
-			Case -61
+			Case Constants.ParentType.CampusCourseDates
 				dvwData = dac.Retrieve("tellera_CAM_CourseDatesHistory", "Date DESC, Type", prm)
 
 		End Select

@@ -50,7 +50,7 @@ Imports TELLERA.Common.Globals.Functions
         'This call is required by the Windows Form Designer.
         Call Me.InitializeComponent()
         ' Assigned before Load, where any nonzero interval is swapped for the user's.
-        Me.intTimeInterval = 30
+        Me.intTimeInterval = Constants.IntervalMinutes.ThirtyMinutes
     End Sub
 
     ''' <summary>
