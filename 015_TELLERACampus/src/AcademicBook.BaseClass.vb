@@ -1,4 +1,0 @@
-Partial Class AcademicBook
-    Inherits System.Windows.Forms.UserControl
-
-End Class
