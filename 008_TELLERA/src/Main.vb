@@ -89,7 +89,7 @@ Public Class Main
         Next
         'this subroutine gets the server location from the registry.  to avoid uninstall problems:
         If strServer = String.Empty Then
-          objRegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\TELLERA Software\Version 44.1", True) 'EMSDESK-3919
+          objRegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\TELLERA Software\Version 44.1", True)
           ' No registry key or no server means exit without a backup.
           If objRegKey Is Nothing Then Application.Exit() : Exit Sub
           strServer = CType(objRegKey.GetValue("Server"), String)
@@ -195,7 +195,7 @@ Public Class Main
   ''' return False, and an exception goes to ErrorHandler and also yields False.
   ''' </summary>
   Friend Shared Function InitializeTELLERA() As Boolean
-    'EMSDESK-3177 Added Encryption for SMTP Password to prevent exposing Sensitive data.
+    'Added Encryption for SMTP Password to prevent exposing Sensitive data.
 
     Try
 
@@ -212,7 +212,7 @@ Public Class Main
       Common.DataAccessComponent.TaskID = TELLERAUser.TaskID
       regKEY.SetValue("TaskID", TELLERAUser.TaskID)
       regKEY.Close()
-      'TFS 221-221 Prevent user from logging in if licensed get exceeded for active users.
+      'Prevent user from logging in if licensed get exceeded for active users.
       If Not (License.Functions.VerifyUserCount) Then
         TELLERAUser.Logout()
         Return False
@@ -270,11 +270,10 @@ Public Class Main
       If TELLERAReportSetupDefaults Is Nothing Then TELLERAReportSetupDefaults = New Common.Globals.ReportSetupDefaults
       If Common.Controls.Variables.TELLERAGridSettings Is Nothing Then Common.Controls.Variables.TELLERAGridSettings = New Common.Controls.GridSettings
 
-      'TFS 127-129
       InactiveFont = New Font("Microsoft Sans Serif", 8, (System.Drawing.FontStyle.Italic))
       ExceedsBuildingHoursFont = New Font("Microsoft Sans Serif", 8, (System.Drawing.FontStyle.Italic))
 
-      'TFS 242-1569: checks if the users spell checker files are present at the location listed in TELLERA (TELLERAUser.TELLERADictionaryPath). If not the files are created at the location specified in TELLERA
+      'Checks if the users spell checker files are present at the location listed in TELLERA (TELLERAUser.TELLERADictionaryPath). If not the files are created at the location specified in TELLERA
       If TELLERAUser.TELLERADictionaryPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "TELLERA" OrElse TELLERAUser.TempFilePath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "TELLERA" Then
         'If the folder TELLERA is not present in the My Documents folder (TELLERAUser.TELLERADictionaryPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "TELLERA") 
         'then a folder named TELLERA is created in the My Documents folder
@@ -289,7 +288,6 @@ Public Class Main
       If Not My.Computer.FileSystem.FileExists(TELLERAUser.TELLERADictionaryPath & "\" & "en-US.dic") Then
         'If the file en-US.dic is not present in the TELLERA folder (with in the My Documents folder) then the content of the en-US.dic is 
         'embedded under the resources folder with the TELLERA project is retrieved and written to the file en-US.dic. 
-        'TFS 355-496
         Dim currentAssemBly As Assembly = Assembly.Load("TELLERA")
         Dim manifestStreamReader As Stream = Nothing
         Dim manifestStreamWriter As StreamReader = Nothing
@@ -313,7 +311,6 @@ Public Class Main
       If Not My.Computer.FileSystem.FileExists(TELLERAUser.TELLERADictionaryPath & "\" & "userDictionary.dic") Then
         'If the file userDictionary.dic is not present in the TELLERA folder (with in the My Documents folder) then the content of the userDictionary.dic is 
         'embedded under the resources folder with the TELLERA project is retrieved and written to the file userDictionary.dic. 
-        'TFS 355-496
         Dim currentAssemBly As Assembly = Assembly.Load("TELLERA")
         Dim manifestStreamReader As Stream = Nothing
         Dim manifestStreamWriter As StreamReader = Nothing
@@ -330,7 +327,7 @@ Public Class Main
         manifestStreamWriter.Dispose()
         currentAssemBly = Nothing
       End If
-      'EMSDESK-3195 Don't apply system email settings if default email settings are not used
+      'Don't apply system email settings if default email settings are not used
       If TELLERAUser.UseGlobalEmailSettings Then
         Select Case TELLERASettings.EmailMode
           Case EmailMode.Standard  'outlook on same machine as tellera client (MAPI)

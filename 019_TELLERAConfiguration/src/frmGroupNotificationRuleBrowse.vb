@@ -527,7 +527,7 @@ Public Class frmGroupNotificationRuleBrowse
     'Modification history:
     '
     ' Date      Reason
-    ' 12/21/08	Created(TFS 749)
+    ' 12/21/08	Created
     '**************************************************
 	Protected Overrides Sub AlignControls()
 		MyBase.AlignControls()

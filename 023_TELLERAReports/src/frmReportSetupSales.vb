@@ -78,7 +78,7 @@ Public Class frmReportSetupSales
                 End If
             End If
 
-            Me.chkIncludeInactiveRooms.Text = "Include Inactive " & Variables.TELLERASettings.RoomTitlePlural & " In Report Data"    'SOARS-2344
+            Me.chkIncludeInactiveRooms.Text = "Include Inactive " & Variables.TELLERASettings.RoomTitlePlural & " In Report Data"
             Me.tabReportSetup.SelectedTab = Me.tabDateRange
             Me.calDateStart.Focus()
         Catch eError As Exception
@@ -219,7 +219,7 @@ Public Class frmReportSetupSales
             ' whether SetReport fails or the analysis finishes.
             Me.ReportSetup.IncludeMixedCurrencies = True
             If Not Me.SetReport Then
-                Me.ReportSetup.IncludeMixedCurrencies = False 'SOARS-848
+                Me.ReportSetup.IncludeMixedCurrencies = False
                 Exit Sub
             End If
             CType(Me.MdiParent, BaseObjects.BaseForm).AnalyzeData(Me.ReportData, Me.ReportSetup)

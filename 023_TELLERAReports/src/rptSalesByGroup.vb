@@ -69,11 +69,11 @@ Partial Public Class rptSalesByGroup
             lblReportTitle.Text = "Sales by " & Globals.Variables.TELLERASettings.GroupTitleSingular
 
 
-            ' DE1036 - Grand total row was showing when 'One Currency' setting was selected, so the following check was added - 04-13-2009
+            ' Grand total row was showing when 'One Currency' setting was selected, so the following check was added - 04-13-2009
 
             ghCurrency.Visible = Not Globals.Variables.TELLERASettings.SingleCurrency
 
-            ' DE1036 - End of code which needed to be inserted - 04-13-2009
+            ' End of code which needed to be inserted - 04-13-2009
 
             If (Globals.Variables.TELLERASettings.SingleCurrency) Then
 
