@@ -124,7 +124,7 @@ Partial Public Class frmBase
 
             ' The closing loop runs between these two SendMessage calls. Invalidate(True) follows
             ' the second call.
-            SendMessage(Handle, 11, 0, 0)
+            SendMessage(Handle, WM_SETREDRAW, 0, 0)
             For Each frmForm In frms
                 frmForm.Activate()
                 Application.DoEvents()
@@ -139,7 +139,7 @@ Partial Public Class frmBase
                 End If
 
             Next
-            SendMessage(Handle, 11, 1, 0)
+            SendMessage(Handle, WM_SETREDRAW, 1, 0)
             Invalidate(True)
 
             If Not Variables.TELLERAUser Is Nothing Then
