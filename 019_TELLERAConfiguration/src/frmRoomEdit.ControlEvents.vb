@@ -477,7 +477,7 @@ Partial Public Class frmRoomEdit
   Private Sub txtDescription_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRoomCode.TextChanged, txtDescription.TextChanged
 
     Try
-      CType(Me, System.Windows.Forms.Form).Text = txtRoomCode.Text & " - " & txtDescription.Text
+      Me.Text = txtRoomCode.Text & " - " & txtDescription.Text
     Catch ex As Exception
       ErrorHandler(ex)
     End Try
