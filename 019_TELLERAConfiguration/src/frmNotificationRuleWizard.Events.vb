@@ -204,19 +204,19 @@ Partial Public Class frmNotificationRuleWizard : Inherits GenericForm
 
     Private Sub rdoBookingInformation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoBookingInformation.CheckedChanged, rdoReservationInformation.CheckedChanged
         Try
-            ' Setting Checked below raises this handler again; ab blocks that re-entry. Whichever
+            ' Setting Checked below raises this handler again; blnSettingInformationRadios blocks that re-entry. Whichever
             ' radio raised the event ends up checked and the other cleared.
-            If ab = False Then
-                ab = True
+            If blnSettingInformationRadios = False Then
+                blnSettingInformationRadios = True
                 CType(sender, TELLERA.Common.Controls.RadioButton).Checked = True
                 If sender Is rdoBookingInformation Then
                     rdoReservationInformation.Checked = False
                 ElseIf sender Is rdoReservationInformation Then
                     rdoBookingInformation.Checked = False
                 End If
-                ' ab is reset only on success; an exception above leaves it True and this handler
+                ' blnSettingInformationRadios is reset only on success; an exception above leaves it True and this handler
                 ' then does nothing.
-                ab = False
+                blnSettingInformationRadios = False
             End If
         Catch ex As Exception
             ErrorHandler(ex)

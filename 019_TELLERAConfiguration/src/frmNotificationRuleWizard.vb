@@ -68,7 +68,7 @@ Partial Public Class frmNotificationRuleWizard
     Dim blnLoaded As Boolean
 
     ' Blocks re-entry into rdoBookingInformation_CheckedChanged while it sets the radio buttons.
-    Dim ab As Boolean
+    Dim blnSettingInformationRadios As Boolean
 
     Public Sub New(objNotificationRule As NotificationRule)
         InitializeComponent()

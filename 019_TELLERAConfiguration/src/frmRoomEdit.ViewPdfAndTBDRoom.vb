@@ -76,9 +76,9 @@ Partial Public Class frmRoomEdit
             ' Comparing an Integer with Nothing compares it with 0, so the picker gets no category
             ' until a resource has been chosen.
             If intFeatureResourceID <> Nothing Then
-                Dim rss As New Resource
-                Call rss.Load(intFeatureResourceID)
-                intExisting = rss.CategoryID
+                Dim objResource As New Resource
+                Call objResource.Load(intFeatureResourceID)
+                intExisting = objResource.CategoryID
             End If
 
             If Me.cboBuilding.CheckValueSelected = -9999 Then
@@ -87,17 +87,17 @@ Partial Public Class frmRoomEdit
                 intSelectedBuilding = Me.cboBuilding.SelectedValue
             End If
 
-            Dim samp As New frmFeatureResourcePicker(strFeature, intSelectedBuilding, intExisting)
-            If samp.ShowDialog(Me) = DialogResult.OK Then
-                Me.intFeatureResourceID = samp.ResourceID
+            Dim frmPicker As New frmFeatureResourcePicker(strFeature, intSelectedBuilding, intExisting)
+            If frmPicker.ShowDialog(Me) = DialogResult.OK Then
+                Me.intFeatureResourceID = frmPicker.ResourceID
                 ' The chosen ID is kept, so the next call opens the picker on its category; Cancel
                 ' returns 0 but keeps the previous ID, and an error also returns 0.
                 GetResourceID = intFeatureResourceID
             Else
                 GetResourceID = 0
             End If
-            samp.Dispose()
-            samp = Nothing
+            frmPicker.Dispose()
+            frmPicker = Nothing
 
         Catch ex As Exception
             ErrorHandler(ex)

@@ -155,7 +155,7 @@ Partial Public Class frmWebTemplateEdit
         '**************************************************************************************
         Dim i As DataGridViewRow
         Dim objWebText As Configuration.WebText = Nothing
-        Dim blnIsLocaland As Boolean
+        Dim blnAddToCollection As Boolean
 
         Try
             'If there is no row selected then return
@@ -177,14 +177,14 @@ Partial Public Class frmWebTemplateEdit
                     objWebText = New Configuration.WebText(CType(TELLERAObject, Configuration.WebTemplate).TemplateID, TELLERA.Common.Constants.ParentType.WebTemplate)
                     objWebText.Load(i.Cells("Lookup Key").Value)
                     objWebText.BypassSave = True
-                    blnIsLocaland = True
+                    blnAddToCollection = True
                 End If
 
                 Dim f As New frmWebTextEdit(objWebText)
                 'Edit the local WebText
                 If f.ShowDialog(DataAccessComponent.BaseForm) = Windows.Forms.DialogResult.OK Then
                     'IF not in collection add it
-                    If blnIsLocaland Then
+                    If blnAddToCollection Then
                         ' Added only after OK, so a cancelled edit never puts an entry in the
                         ' collection.
                         CType(TELLERAObject, Configuration.WebTemplate).WebTextValues.Add(objWebText)

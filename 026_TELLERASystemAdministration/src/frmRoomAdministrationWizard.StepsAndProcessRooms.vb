@@ -199,8 +199,8 @@ Partial Public Class frmRoomAdministrationWizard
             ' The default button is No so that pressing Enter does not overwrite room data.
             ' Processing runs only on Yes.
             If Not MessageBox.Show("You are about to process the selected " & Variables.TELLERASettings.RoomTitlePlural & " and possibly overwrite data. Is it OK to continue?", "Process", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
-                Dim cam As New DataAccessComponent
-                Dim prm As SqlParameterCollection = cam.ParameterCollection()
+                Dim dac As New DataAccessComponent
+                Dim prm As SqlParameterCollection = dac.ParameterCollection()
                 Dim lintView, lintValues As List(Of Integer)
                 Dim lxml As String
 
@@ -357,7 +357,7 @@ Partial Public Class frmRoomAdministrationWizard
                 prm.Add("@AcademicUnitList", SqlDbType.Xml).Value = lxml
 
                 'Execute the stored procedure.
-                cam.Execute("tellera_ADM_RoomAdministration_Process", prm)
+                dac.Execute("tellera_ADM_RoomAdministration_Process", prm)
 
                 If MessageBox.Show(Variables.TELLERASettings.RoomTitlePlural & " processed successfully. Do you wish to select more " & Variables.TELLERASettings.RoomTitlePlural & "?", "Process", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     btnNext.Text = "&Next >"
@@ -390,8 +390,8 @@ Partial Public Class frmRoomAdministrationWizard
     Private Sub SetItems()
         'The Views list will contain 0 or more Views.
         Try
-            Dim cam As New DataAccessComponent(True)
-            Dim prm As SqlParameterCollection = cam.ParameterCollection()
+            Dim dac As New DataAccessComponent(True)
+            Dim prm As SqlParameterCollection = dac.ParameterCollection()
 
             If rdoRemove.Checked Then
                 Dim lintValues As New List(Of Integer)
@@ -423,34 +423,34 @@ Partial Public Class frmRoomAdministrationWizard
                 ' With Calendar, the selected side is headed "View And Book" and pre-selected
                 ' items become selectable. ProcessRooms then splits rows by the Selected column
                 ' into view-and-book and view-only.
-                SetPicker(Me.pikUserTemplates, Me.rdoUserTemplatesKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_UserTemplates", "Description", prm), "View And Book")
+                SetPicker(Me.pikUserTemplates, Me.rdoUserTemplatesKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_UserTemplates", "Description", prm), "View And Book")
             Else
                 'If they do not have the calendar license then uncheck the preselected option
                 Me.pikUserTemplates.PreSelectedItemsSelectable = False
-                SetPicker(Me.pikUserTemplates, Me.rdoUserTemplatesKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_UserTemplates", "Description", prm))
+                SetPicker(Me.pikUserTemplates, Me.rdoUserTemplatesKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_UserTemplates", "Description", prm))
             End If
-            SetPicker(Me.pikGroupNotificationRules, Me.rdoGroupNotificationRulesKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_GroupNotificationRules", "Description", prm))
-            SetPicker(Me.pikKioskProfiles, Me.rdoKioskProfilesKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_KioskProfiles", "Description", prm))
-            SetPicker(Me.pikNotificationRules, Me.rdoNotificationRulesKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_NotificationRules", "Description", prm))
+            SetPicker(Me.pikGroupNotificationRules, Me.rdoGroupNotificationRulesKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_GroupNotificationRules", "Description", prm))
+            SetPicker(Me.pikKioskProfiles, Me.rdoKioskProfilesKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_KioskProfiles", "Description", prm))
+            SetPicker(Me.pikNotificationRules, Me.rdoNotificationRulesKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_NotificationRules", "Description", prm))
             If Variables.TELLERASettings.LicenseKeys.Contains(LicenseEnums.LicenseKey.Calendar) Then
-                SetPicker(Me.pikUsers, Me.rdoUsersKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_Users", "Description", prm), "View And Book")
+                SetPicker(Me.pikUsers, Me.rdoUsersKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_Users", "Description", prm), "View And Book")
             Else
                 'If they do not have the calendar license then uncheck the preselected option
                 Me.pikUsers.PreSelectedItemsSelectable = False
-                SetPicker(Me.pikUsers, Me.rdoUsersKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_Users", "Description", prm))
+                SetPicker(Me.pikUsers, Me.rdoUsersKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_Users", "Description", prm))
             End If
-            SetPicker(Me.pikWebTemplates, Me.rdoWebTemplateKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_WebProcessTemplates", "Description", prm), "Reserve")
-            SetPicker(Me.pikViews, Me.rdoViewsKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_Views", "Description", prm))
-            SetPicker(Me.pikNoShowNotificationRules, Me.rdoNoShowNotificationRulesKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_NoShowNotificationRules", "Description", prm))
-            SetPicker(Me.pikNoShowNotificationRulesBookings, Me.rdoNoShowNotificationRulesBookingsKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_NoShowNotificationRulesBookings", prm))
-            SetPicker(Me.pikDomains, Me.rdoDomainsKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_Domains", "Description", prm))
+            SetPicker(Me.pikWebTemplates, Me.rdoWebTemplateKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_WebProcessTemplates", "Description", prm), "Reserve")
+            SetPicker(Me.pikViews, Me.rdoViewsKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_Views", "Description", prm))
+            SetPicker(Me.pikNoShowNotificationRules, Me.rdoNoShowNotificationRulesKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_NoShowNotificationRules", "Description", prm))
+            SetPicker(Me.pikNoShowNotificationRulesBookings, Me.rdoNoShowNotificationRulesBookingsKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_NoShowNotificationRulesBookings", prm))
+            SetPicker(Me.pikDomains, Me.rdoDomainsKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_Domains", "Description", prm))
             ' Academic units are sorted by domain, then code. The NoShow bookings list uses the
             ' Retrieve overload without a sort argument.
-            SetPicker(Me.pikAcademicUnits, Me.rdoAcademicUnitsKeepExisting, cam.Retrieve("tellera_ADM_RoomAdministration_AcademicUnits", "Domain, Code", prm))
+            SetPicker(Me.pikAcademicUnits, Me.rdoAcademicUnitsKeepExisting, dac.Retrieve("tellera_ADM_RoomAdministration_AcademicUnits", "Domain, Code", prm))
 
 
             ' PersistConnection is set through the type, so it is shared rather than a setting of
-            ' cam. It is cleared only after the last Retrieve.
+            ' dac. It is cleared only after the last Retrieve.
             DataAccessComponent.PersistConnection = False
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
