@@ -2228,7 +2228,7 @@ Public Class Constants
         [DepartmentRoomFeatures] = 7426
         [DepartmentAttributes] = 7427
         [BuildingActive] = 7428
-        ' Further names BrowseField.3.vb uses.
+        ' Further names BrowseField.FieldDefinitions.vb uses.
         [AccountNo] = 7429
         [ActivityTimeEnd]
         [ActivityTimeStart]
