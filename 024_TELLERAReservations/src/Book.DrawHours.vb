@@ -93,7 +93,7 @@ Partial Public Class Book
             ' covers 06:00 to 06:00 next day, and DateAdd rolls hours past 23 into the next date.
             intActualDayHour = intHour + intDayStartHour
 
-            If intView = Constants.BookView.Month And intActualDayHour = 12 Then    'TFS66679
+            If intView = Constants.BookView.Month And intActualDayHour = 12 Then
                 'create booking interval tick invisibly at 12 hours so we has an accurate reference to ticks for monthview in case the day starts at some other numerical hour value
                 lblHour = NewBookIntervalTick(True)
             Else
@@ -120,7 +120,6 @@ Partial Public Class Book
             lblSubHeaderLabel.Name = "lblSubHeader" & intDay & intHour
             lblSubHeaderLabel.DateTime = lblHour.DateTime
 
-            'TFS66679
             If intView = Constants.BookView.Month Then
                 ' In month view only the noon label is interactive and linked both ways to a
                 ' weekday letter label, so either one can find its partner.

@@ -56,7 +56,7 @@ Partial Public Class frmDashboard
             Dim objField As BrowseField
             Dim lngColCount As Integer, strTitle As String = String.Empty
 
-            lblNumberOfRecords.Visible = False    '#51211
+            lblNumberOfRecords.Visible = False
             ' The user's row limit applies only when the filter sets no TopRecords of its own and
             ' is not a custom query. An explicit TopRecords always wins.
             If TELLERAUser.QueryBuilderNumberOfRecords <> 0 AndAlso objCurrentFilter.TopRecords = 0 _

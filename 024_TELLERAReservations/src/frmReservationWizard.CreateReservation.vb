@@ -271,7 +271,7 @@ Partial Public Class frmReservationWizard
             ' recognised by the name of their first column.
             dsTemp = dacMain.RetrieveDataset("tellera_RES_ReservationWizard_CreateReservation", prmMain)
 
-            '<--SUPPORT-3760 review failing date warnings
+            '<-- Review failing date warnings
             drTemp = dsTemp.Tables(0).CreateDataReader
             lstExistingSqlStrings = New List(Of String)
 
@@ -304,7 +304,7 @@ Partial Public Class frmReservationWizard
             Next
             ' This closes only the reader assigned last.
             drTemp.Close()
-            '-->SUPPORT-3760 review failing date warnings
+            '--> Review failing date warnings
             If rdoCalendarExchange.Checked Then
 
                 ' The Exchange appointment is made only with the Exchange licence and when the
@@ -450,14 +450,14 @@ Partial Public Class frmReservationWizard
                         Exit Sub
 
                     End If
-                    '<-- SUPPORT-3760 Review failing conflicts warnings
+                    '<-- Review failing conflicts warnings
                     For Each ExistingSqlStr As String In lstExistingSqlStrings
                         ' These statements returned by the create procedure run only after the
                         ' calendar appointment was created. Outside this branch they are collected
                         ' but never executed.
                         dacMain.Execute(ExistingSqlStr)
                     Next
-                    '-->SUPPORT-3760 Review failing conflicts warnings
+                    '--> Review failing conflicts warnings
                 End If
 
             End If

@@ -46,7 +46,7 @@ Partial Public Class frmReservationWizard
 
         ' For an imported booking the combo is bound to buildings whatever the current view type.
         If lblBooking IsNot Nothing OrElse objWebRequest IsNot Nothing Then
-          ' Per EM-4942 default to Building as the viewType
+          ' Default to Building as the viewType
           cboBuilding.DataSource = TELLERA.Common.List.Buildings(Not rdoSpecificRoom.Checked, False, False, Variables.TELLERAUser.ID, True)
           lblBuilding.Text = Variables.TELLERASettings.BuildingTitleSingular + ":"
         Else
@@ -112,7 +112,7 @@ Partial Public Class frmReservationWizard
     Try
       Dim blnDisplayRelativeToUTC As Boolean
 
-      ' Per EM-1984 reset the calendar monthView datesSelected when the building changes.
+      ' Reset the calendar monthView datesSelected when the building changes.
       calCalendar.SetBuildingDates(CInt(cboBuilding.SelectedValue))
 
       ' UTC-relative labels are used only when the patch number is at least 201712081 and there
@@ -232,11 +232,11 @@ Partial Public Class frmReservationWizard
 
         intSpecificRoomID = frmRoomPicker.RoomID
 
-        ' Per EM-9716 set the Specific intSpecificRoomType so we can determine  
+        ' Set the Specific intSpecificRoomType so we can determine  
         ' whether to enable the txtTempRoomDescription routine below.
         intSpecificRoomType = frmRoomPicker.RoomTypeID
 
-        'EM-15074.  Set the strBuildingCode.  This will enable the RoomDescription property to be set properly.
+        'Set the strBuildingCode.  This will enable the RoomDescription property to be set properly.
         strBuildingCode = frmRoomPicker.BuildingCode
 
         ' SetTemporaryRoom treats an empty room description as no specific room chosen.
@@ -248,14 +248,14 @@ Partial Public Class frmReservationWizard
 
         SetDatesTimeZones()
         'These two values might not be set until after setdatestimezones as setdatestimezones resets the combos.
-        'here we explicitly set the combo to the correct selection. EM-13145 & EM-13146
+        'here we explicitly set the combo to the correct selection.
         cboTimeZone.SelectedValue = frmRoomPicker.TimeZoneID
         intTimeZoneID = frmRoomPicker.TimeZoneID
 
         'Because the selected dates were not reset from SetDatesTimeZones we need to reset the starttime & Endtime to match the room TimeZoneID
         If vcAddBookingSettings IsNot Nothing Then SetVCTimes()
 
-        ' Per EM-9716 set the Specific Room Temp room description disabled
+        ' Set the Specific Room Temp room description disabled
         ' unless this is a temporary room,type = 3
         If intSpecificRoomType = 3 Then
           txtTempRoomDescription.Enabled = True
@@ -334,7 +334,7 @@ Partial Public Class frmReservationWizard
 
       cboSetupTeardown.Text = Variables.TELLERAUser.ReservationWizardSetupTeardown
 
-      ' Per EM-9085 we limit the values for the SetupHours and txtTeardowHours txtBox
+      ' We limit the values for the SetupHours and txtTeardowHours txtBox
       ' based on the SetupTeardown choices, minutes and hours
       Select Case cboSetupTeardown.Text
         ' Both limits equal one day: 1440 whole minutes or 24 hours with two decimals. Any other
@@ -401,7 +401,7 @@ Partial Public Class frmReservationWizard
 
     If lblBooking IsNot Nothing OrElse objWebRequest IsNot Nothing Then
 
-      'EM-10123 we may not always want to default to the users default building view  
+      'We may not always want to default to the users default building view  
       ' this code was brought in line with the EMWeb method of setImportedWizard method
       cboBuilding.BuildingViewType = Variables.TELLERAUser.DefaultBuildingType
       ' Set the view type before the lists are rebuilt, and set blnInitialized only afterwards so
@@ -484,7 +484,7 @@ Partial Public Class frmReservationWizard
 
       If Not rdoSpecificRoom.Checked Then
 
-        ' Per EM-4469 if we change buildings on a specific room
+        ' If we change buildings on a specific room
         ' reload the Buildings, Views or Areas and keep the current selection.
         If blnResetBuildings Then
 
@@ -636,7 +636,7 @@ Partial Public Class frmReservationWizard
   Private Sub SetTemporaryRoom()
 
     ' Enable or disable the Temporary Room control based on a Specific Room being selected.
-    ' for EM-7516 make the Temporary Room control enabled and disabled.
+    ' Make the Temporary Room control enabled and disabled.
     ' We can only create a temporary room via a specific room, so we enable
     ' this control once that has been done and the room is a temporary room (type 3).
 
