@@ -9,7 +9,7 @@ Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class Book
     Inherits System.Windows.Forms.UserControl
-    Private aa As Boolean
+    Private blnUpdatingDate As Boolean
 
 #Region " Code from Form Designer "
 
@@ -236,18 +236,18 @@ Ending:
         SetAutoScrollPosition()
     End Sub
     Private Sub mdtDate_Updated() Handles mdtDate.Updated
-        ' aa guards against re-entry. An Updated event raised while this handler runs returns at
-        ' once, so FillBook and the scroll restore run only once per change. aa must be cleared on
+        ' blnUpdatingDate guards against re-entry. An Updated event raised while this handler runs returns at
+        ' once, so FillBook and the scroll restore run only once per change. blnUpdatingDate must be cleared on
         ' every exit, or later date changes are ignored.
-        If aa Then Exit Sub
-        aa = True
+        If blnUpdatingDate Then Exit Sub
+        blnUpdatingDate = True
         GetAutoScrollPosition()
         pnlBookingTemp.Focus()
         If dteStartDate <> mdtDate.DateSelected Then
             FillBook()
         End If
         SetAutoScrollPosition()
-        aa = False
+        blnUpdatingDate = False
     End Sub
     Private Sub mcbView_Updated() Handles mcbView.Updated
         Try

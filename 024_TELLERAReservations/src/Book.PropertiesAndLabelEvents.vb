@@ -13,7 +13,7 @@ Inherits UserControl
 
     Private WithEvents lblBooking As BookLabel
     Private WithEvents pnlBookingTemp As Panel
-    Private z As Boolean
+    Private blnViewingRoom As Boolean
 
     Public Property StartDate() As Date
         Get
@@ -141,13 +141,13 @@ Inherits UserControl
     Private Sub lblRoom_MouseDown(sender As Object, e As MouseEventArgs)
         ' Re-entry guard: a MouseDown that arrives while ViewRoom from an earlier press is still
         ' running is ignored. Clicks during FillBook are ignored as well.
-        If z Then Exit Sub
-        z = True
+        If blnViewingRoom Then Exit Sub
+        blnViewingRoom = True
         If Not blnFillingBook Then
             Dim lbl As BookRoomLabel = sender
             ViewRoom(lbl.RoomID, e.Button = MouseButtons.Right)
         End If
-        z = False
+        blnViewingRoom = False
     End Sub
 
 #End Region
