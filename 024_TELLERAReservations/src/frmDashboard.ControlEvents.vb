@@ -20,7 +20,7 @@ Imports System.Collections.Generic
 
 Partial Public Class frmDashboard
     Inherits GenericForm
-    Private an As Boolean
+    Private blnLoadStarted As Boolean
     Private msgBoxCaption As String = "Reminders"
 
 #Region " Dashboard Types "
@@ -129,12 +129,12 @@ Partial Public Class frmDashboard
 
     Private Sub splDashboard_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            ' Once an is set this handler does nothing, so tmrLoad is started at most once. That
+            ' Once blnLoadStarted is set this handler does nothing, so tmrLoad is started at most once. That
             ' happens the first time splDashboard is visible.
-            If an Then Exit Sub
+            If blnLoadStarted Then Exit Sub
             If Not splDashboard.Visible Then Exit Sub
 
-            an = True
+            blnLoadStarted = True
 
             tmrLoad.Enabled = True
         Catch ex As Exception

@@ -218,7 +218,7 @@ Partial Public Class frmDashboard
             End If
 
             Dim row As DataGridViewRow = dgvNotificationRule.RowSelected
-            Dim visitor As ServiceOrderNode
+            Dim nodServiceOrder As ServiceOrderNode
             Dim booking As ReservationNode
             Dim blnShowDeleted As Boolean
 
@@ -286,30 +286,30 @@ Partial Public Class frmDashboard
                         tabNotification.TabPages.Add(tabNotified)
                     End If
                     tabItems.Text = "Items"
-                    visitor = New ServiceOrderNode
+                    nodServiceOrder = New ServiceOrderNode
                     ' The service order load also switches ReservationNode.ShowDeleted and
                     ' restores it afterwards, in the same way as the Changes branch.
                     blnShowDeleted = ReservationNode.ShowDeleted
                     ReservationNode.ShowDeleted = True
-                    visitor.ID = dgvNotifications.RowSelected.Cells("ServiceOrderID").Value
-                    visitor.Refresh = True
+                    nodServiceOrder.ID = dgvNotifications.RowSelected.Cells("ServiceOrderID").Value
+                    nodServiceOrder.Refresh = True
                     dgvItems.Clear(True)
-                    dgvItems.NavigatorNode = visitor
+                    dgvItems.NavigatorNode = nodServiceOrder
                     dgvItems.ListType = NavigatorListType.ServiceOrders
                     ' Any category other than ATT or NOT is treated as DIS with 6 visible columns.
                     Select Case dgvNotifications.RowSelected.Cells("CategoryType").Value.ToString()
                         Case "ATT"
                             dgvItems.ColumnsVisible = 8
-                            visitor.CategoryType = CategoryType.ATT
+                            nodServiceOrder.CategoryType = CategoryType.ATT
                         Case "NOT"
                             dgvItems.ColumnsVisible = 5
-                            visitor.CategoryType = CategoryType.[NOT]
+                            nodServiceOrder.CategoryType = CategoryType.[NOT]
                         Case Else
                             dgvItems.ColumnsVisible = 6
-                            visitor.CategoryType = CategoryType.DIS
+                            nodServiceOrder.CategoryType = CategoryType.DIS
                     End Select
                     dgvItems.HiddenColumns.Add(1)
-                    dgvItems.DataSource = visitor.GetServiceOrderDetails()
+                    dgvItems.DataSource = nodServiceOrder.GetServiceOrderDetails()
                     ReservationNode.ShowDeleted = blnShowDeleted
                     ' The items are still loaded, but visitor check-in rules hide the Items tab.
                     If blnVisitorCheckin AndAlso tabNotification.TabPages.Contains(tabItems) Then _
