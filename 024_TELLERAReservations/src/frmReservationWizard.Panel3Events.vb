@@ -377,11 +377,11 @@ Partial Public Class frmReservationWizard
         objContact = New Contact(intGroupID)
       End If
 
-      Dim h As New frmContactEdit(objContact)
+      Dim frmContact As New frmContactEdit(objContact)
 
       ' The contact list is reloaded before the new ID is assigned, so that value exists in the
       ' combo when it is selected.
-      If h.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.OK Then
+      If frmContact.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.OK Then
         GetContactData(objContact.ID)
 
         cboFirstContact.SelectedValue = objContact.ID
@@ -391,7 +391,7 @@ Partial Public Class frmReservationWizard
       objContact = Nothing
 
       ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here.
-      h.Dispose()
+      frmContact.Dispose()
     Catch ex As Exception
       ErrorHandler(ex)
     End Try

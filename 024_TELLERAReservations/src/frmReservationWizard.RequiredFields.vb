@@ -31,7 +31,7 @@ Partial Public Class frmReservationWizard
     Private Const NoDefault As Integer = Constants.EMSIDNone
     Private Const CurrentDefault As Integer = Constants.EMSIDOther
     Private Const NoContact As Integer = -1
-    Private Const Nothingness As Integer = 0
+    Private Const IDNotSet As Integer = 0
 
 #Region "Validation"
     ''' <summary>
@@ -41,7 +41,7 @@ Partial Public Class frmReservationWizard
     Private Function ValidateFieldsAddBookings() As Boolean
         Dim ELTemp As New ErrorList
         Dim DAComponent As New DataAccessComponent
-        Dim npv As SqlClient.SqlParameterCollection
+        Dim pcParameters As SqlClient.SqlParameterCollection
         Dim retVal As Boolean
         Dim row As DataRow
 
@@ -52,14 +52,14 @@ Partial Public Class frmReservationWizard
         ' set error list to nothing
         ELTemp.ErrorType = ErrorList.Type.Warning
 
-        npv = DAComponent.ParameterCollection
+        pcParameters = DAComponent.ParameterCollection
         ' get required fields
-        npv.Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Add
-        npv.Add("@ID", SqlDbType.Int).Value = -9999
+        pcParameters.Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Add
+        pcParameters.Add("@ID", SqlDbType.Int).Value = -9999
 
         ' Only the column names of the returned schema are read. Each column listed decides which
         ' add-bookings field is checked.
-        Dim Criteria As DataTable = DAComponent.GetSchemaTable("tellera_RES_Booking_Edit", npv)
+        Dim Criteria As DataTable = DAComponent.GetSchemaTable("tellera_RES_Booking_Edit", pcParameters)
 
         For Each row In Criteria.Rows
             Select Case row("ColumnName").ToString
@@ -192,7 +192,7 @@ Partial Public Class frmReservationWizard
             Dim dv As DataView
             Select Case intField
                 Case ReservationRequiredFields.SpecificRoom
-                    picSpecificRoom.Visible = rdoSpecificRoom.Checked AndAlso intSpecificRoomID = Nothingness
+                    picSpecificRoom.Visible = rdoSpecificRoom.Checked AndAlso intSpecificRoomID = IDNotSet
 
                 Case ReservationRequiredFields.Dates
                     picDates.Visible = dgvSelectedDates.Rows.Count = 0
@@ -253,11 +253,11 @@ Partial Public Class frmReservationWizard
 
                 Case ReservationRequiredFields.Group
                     ' AndAlso binds tighter than OrElse, so AutoFillGroupFields gates only the
-                    ' GlobalDefault test. A NoDefault selection or a group ID equal to Nothingness
+                    ' GlobalDefault test. A NoDefault selection or a group ID equal to IDNotSet
                     ' shows the marker whatever that setting is.
                     picGroup.Visible = (Variables.TELLERASettings.AutoFillGroupFields AndAlso
                                         cboGroup.CheckValueSelected = GlobalDefault OrElse cboGroup.SelectedValue = NoDefault) OrElse
-                                       intGroupID = Nothingness
+                                       intGroupID = IDNotSet
 
                 Case ReservationRequiredFields.FirstContact
                     picFirstContact.Visible = cboFirstContact.Visible AndAlso
@@ -351,7 +351,7 @@ Partial Public Class frmReservationWizard
                                      FieldIsRequired(ReservationRequiredFields.URL)
 
                 Case ReservationRequiredFields.WebUser
-                    picWebUser.Visible = (intWebUserID = Nothingness AndAlso FieldIsRequired(ReservationRequiredFields.WebUser)) Or
+                    picWebUser.Visible = (intWebUserID = IDNotSet AndAlso FieldIsRequired(ReservationRequiredFields.WebUser)) Or
                                          rdoCalendarExchange.Checked
 
                 Case ReservationRequiredFields.WebTemplate

@@ -347,14 +347,14 @@ Partial Public Class frmReservationWizard
     Private Sub dgvAvailable_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles dgvAvailable.MouseUp
         ' The static flag is shared across calls and blocks a nested MouseUp from opening room
         ' info again while one is still running.
-        Static cm As Boolean
+        Static blnShowingRoomInfo As Boolean
         Try
-            If Not cm Then
-                cm = True
+            If Not blnShowingRoomInfo Then
+                blnShowingRoomInfo = True
                 If sender Is dgvAvailable AndAlso e.Button = MouseButtons.Right Then
                     GetRoomInfo()
                 End If
-                cm = False
+                blnShowingRoomInfo = False
             End If
         Catch ex As Exception
             ErrorHandler(ex)

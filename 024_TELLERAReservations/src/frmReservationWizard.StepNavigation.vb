@@ -16,7 +16,7 @@ Imports System.Data.SqlClient
 
 Partial Public Class frmReservationWizard
 	Inherits TELLERA.Common.BaseObjects.GenericForm
-    Private co As Boolean
+    Private blnSplitterHandlerAdded As Boolean
 
 	Private Sub GetRoomDateList(ByVal intSearchMethod As SearchMethod)
 		Dim dtrRow As DataRow
@@ -308,8 +308,8 @@ Partial Public Class frmReservationWizard
 					pnlWizard1.Visible = False
 					' The splitter handler is attached only once, however many times panel 2 is
 					' shown.
-					If co = False Then
-						co = True
+					If blnSplitterHandlerAdded = False Then
+						blnSplitterHandlerAdded = True
 						AddHandler splPanel2.SplitterMoved, AddressOf splPanel2_SplitterMoved
 					End If
 
