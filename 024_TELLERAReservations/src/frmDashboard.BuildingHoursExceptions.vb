@@ -25,7 +25,7 @@ Partial Public Class frmDashboard
 
             ' A CheckValueSelected result of -9999 is treated as no view chosen and stops the
             ' refresh before any query.
-            If cboBuildingHoursExceptionsView.CheckValueSelected = -9999 Then
+            If cboBuildingHoursExceptionsView.CheckValueSelected = Constants.EMSIDNothing Then
                 cboBuildingHoursExceptionsView.Focus()
                 Throw New Exception("View is required.", TELLERAException)
             End If
@@ -206,7 +206,7 @@ Partial Public Class frmDashboard
             ' Raised for the whole update and cleared in Finally, so an error cannot leave it set.
             blnSettingDates = True
 
-            If cboDates.CheckValueSelected = -9999 Then
+            If cboDates.CheckValueSelected = Constants.EMSIDNothing Then
                 ' With no choice made, the range defaults to Monthly.
                 cboDates.SelectedValue = DatesType.Monthly
             End If

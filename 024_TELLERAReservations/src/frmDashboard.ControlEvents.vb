@@ -800,7 +800,7 @@ Partial Public Class frmDashboard
     Private Sub cboRoom_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboRoom.SelectionChangeCommitted, cboRoom.SelectedValueValidated
         Try
             ' A selection of -9999 is replaced by -1 before the requests are reloaded.
-            If cboRoom.CheckValueSelected = -9999 Then
+            If cboRoom.CheckValueSelected = Constants.EMSIDNothing Then
                 cboRoom.SelectedValue = -1
             End If
 

@@ -346,7 +346,7 @@ Partial Public Class frmDashboard
     Private Sub cboTerm_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles cboTerm.SelectionChangeCommitted, cboTerm.SelectedValueValidated
         Try
             ' When CheckValueSelected returns -9999, the first entry is selected instead.
-            If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
             Dim intTerm As Integer = CInt(cboTerm.SelectedValue)
             Dim strTerm As String = cboTerm.Text
             Dim objField As BrowseField = objCurrentFilter.FindField(BrowseFieldType.btRoomSecurityGroupValuesCoursesTerm, True)

@@ -150,7 +150,7 @@ Partial Public Class frmDashboard
 
 			' -9999 is treated as no selection. Focus moves to the combo before the error is
 			' raised.
-			If cboOverviewType.CheckValueSelected() = -9999 Then
+			If cboOverviewType.CheckValueSelected() = Constants.EMSIDNothing Then
 				cboOverviewType.Focus()
 				Throw New Exception("Overview Type is required.")
 			End If

@@ -141,7 +141,7 @@ Partial Class frmDashboard
             Cursor = Cursors.WaitCursor
 
             'check required
-            If cboView.CheckValueSelected = -9999 Then
+            If cboView.CheckValueSelected = Constants.EMSIDNothing Then
                 If blnIgnoreExceptions Then
                     Return
                 Else
@@ -149,7 +149,7 @@ Partial Class frmDashboard
                     Throw New Exception("View is required.", TELLERAException)
                 End If
             End If
-            If cboReminderType.CheckValueSelected = -9999 Then
+            If cboReminderType.CheckValueSelected = Constants.EMSIDNothing Then
                 If blnIgnoreExceptions Then
                     Return
                 Else
@@ -157,7 +157,7 @@ Partial Class frmDashboard
                     Throw New Exception("Reminder Type is required.", TELLERAException)
                 End If
             End If
-            If cboAttachedTo.CheckValueSelected = -9999 Then
+            If cboAttachedTo.CheckValueSelected = Constants.EMSIDNothing Then
                 If blnIgnoreExceptions Then
                     Return
                 Else

@@ -351,7 +351,7 @@ Partial Public Class frmDashboard
         Dim fldFilter As BrowseField
         Try
             ' A value of -9999 from CheckValueSelected forces the first domain in the list.
-            If (Me.cboDomain.CheckValueSelected = -9999) Then
+            If (Me.cboDomain.CheckValueSelected = Constants.EMSIDNothing) Then
                 Me.cboDomain.SelectedIndex = 0
             End If
             Dim intDomainId As Integer = CInt(Me.cboDomain.SelectedValue)
@@ -377,7 +377,7 @@ Partial Public Class frmDashboard
                 Me.cboTerm.SelectedValue = TELLERAUser.DefaultDomainTermID
             End If
 
-            If Me.cboTerm.CheckValueSelected = -9999 Then
+            If Me.cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
                 Me.cboTerm.SelectedValue = -1
             End If
 

@@ -30,7 +30,7 @@ Partial Public Class frmDashboard
             Cursor = Cursors.WaitCursor
             ' A CheckValueSelected result of -9999 is treated as no view chosen, and the fill
             ' stops with a message.
-            If cboWaitListView.CheckValueSelected = -9999 Then
+            If cboWaitListView.CheckValueSelected = Constants.EMSIDNothing Then
                 cboWaitListView.Focus()
                 Throw New Exception("View is required.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If
@@ -225,7 +225,7 @@ Partial Public Class frmDashboard
                 Exit Sub
             End If
             Cursor = Cursors.WaitCursor
-            If cboReconfirmDatesView.CheckValueSelected = -9999 Then
+            If cboReconfirmDatesView.CheckValueSelected = Constants.EMSIDNothing Then
                 cboReconfirmDatesView.Focus()
                 Throw New Exception("View is required.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If

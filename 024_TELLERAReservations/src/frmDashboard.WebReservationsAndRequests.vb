@@ -189,7 +189,7 @@ Partial Public Class frmDashboard
             Me.Cursor = Cursors.WaitCursor
 
             ' A result of -9999 means no valid view is selected.
-            If cboWebReservationsView.CheckValueSelected = -9999 Then
+            If cboWebReservationsView.CheckValueSelected = Constants.EMSIDNothing Then
                 cboWebReservationsView.Focus()
                 Throw New Exception("View is required.", TELLERAException)
             End If
@@ -581,7 +581,7 @@ Partial Public Class frmDashboard
              False, TELLERAUser.ID, True)
             ' -1 is selected first; if that leaves no valid value, the text shows "(all)".
             cboRoom.SelectedValue = -1
-            If cboRoom.CheckValueSelected = -9999 Then
+            If cboRoom.CheckValueSelected = Constants.EMSIDNothing Then
                 cboRoom.Text = "(all)"
             End If
             cboRoom.Enabled = True
