@@ -474,7 +474,7 @@ Partial Public Class frmReservationWizard
     Private Sub cboSetupTeardown_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSetupTeardown.Leave
         Try
             'If user chooses none then default to minutes, max 1440 is set
-            If cboSetupTeardown.CheckValueSelected = -9999 Then
+            If cboSetupTeardown.CheckValueSelected = Constants.EMSIDNothing Then
                 cboSetupTeardown.Text = "Minutes"
                 txtSetupHours.MaximumValue = 1440
                 txtTeardownHours.MaximumValue = 1440

@@ -298,7 +298,7 @@ Partial Public Class frmReservationWizard
                     Case ReservationRequiredFields.SetupType
                         ' -9999 goes through the combo check. 0 and -10 both count as no setup
                         ' type chosen.
-                        If Me.cboRoomSetupType.CheckValueSelected <> -9999 Then
+                        If Me.cboRoomSetupType.CheckValueSelected <> Constants.EMSIDNothing Then
                             If Me.cboRoomSetupType.CheckValueSelected = 0 OrElse _
                                Me.cboRoomSetupType.CheckValueSelected = -10 Then
                                 ErrorList.Add("Setup Type is required.")

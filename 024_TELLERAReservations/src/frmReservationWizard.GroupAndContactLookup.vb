@@ -134,7 +134,7 @@ Partial Public Class frmReservationWizard
 						If frmTemp.GroupsChanged Then ' Refresh Group Combo If Groups Have Changes
 							' A selection other than -9999 is kept as intGroupID so the rebuilt
 							' list can reselect it.
-							If Not cboGroup.CheckValueSelected = -9999 Then
+							If Not cboGroup.CheckValueSelected = Constants.EMSIDNothing Then
 								intGroupID = cboGroup.SelectedValue
 							End If
 							cboGroup.DataSource = CreateDataView(intGroupID, strGroupName)
@@ -174,7 +174,7 @@ Partial Public Class frmReservationWizard
 
 				End If
 
-				If cboGroup.CheckValueSelected = -9999 Then ' New Group
+				If cboGroup.CheckValueSelected = Constants.EMSIDNothing Then ' New Group
 					intGroupID = 0
 					strGroupPhone = String.Empty
 					strGroupFax = String.Empty
@@ -246,18 +246,18 @@ Partial Public Class frmReservationWizard
 						End If
 
 						'If rate plan is non active, exclude from combos, no longer allow rate plan reselection
-						If cboRatePlan.CheckValueSelected = -9999 Then
+						If cboRatePlan.CheckValueSelected = Constants.EMSIDNothing Then
 							cboRatePlan.SelectedIndex = 0
 						End If
 						' The same fallback to the first item applies to coordinator, category and
 						' payment type; the sales person is not reset.
-						If cboEventCoordinator.CheckValueSelected = -9999 Then
+						If cboEventCoordinator.CheckValueSelected = Constants.EMSIDNothing Then
 							cboEventCoordinator.SelectedIndex = 0
 						End If
-						If cboSalesCategory.CheckValueSelected = -9999 Then
+						If cboSalesCategory.CheckValueSelected = Constants.EMSIDNothing Then
 							cboSalesCategory.SelectedIndex = 0
 						End If
-						If cboPaymentType.CheckValueSelected = -9999 Then
+						If cboPaymentType.CheckValueSelected = Constants.EMSIDNothing Then
 							cboPaymentType.SelectedIndex = 0
                             End If
 
@@ -336,16 +336,16 @@ Partial Public Class frmReservationWizard
 					End If
 
 					'If rate plan is non active, exclude from combos, no longer allow rate plan reselection
-					If cboRatePlan.CheckValueSelected = -9999 Then
+					If cboRatePlan.CheckValueSelected = Constants.EMSIDNothing Then
 						cboRatePlan.SelectedIndex = 0
 					End If
-					If cboEventCoordinator.CheckValueSelected = -9999 Then
+					If cboEventCoordinator.CheckValueSelected = Constants.EMSIDNothing Then
 						cboEventCoordinator.SelectedIndex = 0
 					End If
-					If cboSalesCategory.CheckValueSelected = -9999 Then
+					If cboSalesCategory.CheckValueSelected = Constants.EMSIDNothing Then
 						cboSalesCategory.SelectedIndex = 0
 					End If
-					If cboPaymentType.CheckValueSelected = -9999 Then
+					If cboPaymentType.CheckValueSelected = Constants.EMSIDNothing Then
 						cboPaymentType.SelectedIndex = 0
 					End If
 				End If
@@ -353,7 +353,7 @@ Partial Public Class frmReservationWizard
 
 			' A -9999 group in auto-fill mode gets contact lists for group 0, cleared and
 			' disabled.
-			If TELLERASettings.AutoFillGroupFields AndAlso cboGroup.CheckValueSelected = -9999 Then
+			If TELLERASettings.AutoFillGroupFields AndAlso cboGroup.CheckValueSelected = Constants.EMSIDNothing Then
 
 				cboFirstContact.DataSource = List.Contacts(0, True, True)
 				cboFirstContact.DisplayMember = "Description"
@@ -385,7 +385,7 @@ Partial Public Class frmReservationWizard
 
 				' A contact missing from the list falls back to 0 when contacts are required, else
 				' -1.
-				If cboFirstContact.CheckValueSelected = -9999 Then ' new contact
+				If cboFirstContact.CheckValueSelected = Constants.EMSIDNothing Then ' new contact
 					If blnContactRequired Then
 						cboFirstContact.SelectedValue = 0
 					Else

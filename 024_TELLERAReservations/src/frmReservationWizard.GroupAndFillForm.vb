@@ -86,7 +86,7 @@ Partial Public Class frmReservationWizard
 		' -9999, the first contact is left empty (-1) and not kept at the ID given.
 		GetContactData(intContactID)
 		cboFirstContact.SelectedValue = intContactID
-		If cboFirstContact.CheckValueSelected() = -9999 Then
+		If cboFirstContact.CheckValueSelected() = Constants.EMSIDNothing Then
 			intContactID = -1
 			cboFirstContact.SelectedValue = -1
 		End If

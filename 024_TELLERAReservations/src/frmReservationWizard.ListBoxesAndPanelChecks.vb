@@ -375,10 +375,10 @@ Partial Public Class frmReservationWizard
                 If timEndTime.TimeSelected = Nothing OrElse timEndTime.TimeSelected = #1/2/1900# Then Return False
 
                 ' No time zone
-                If cboTimeZone.CheckValueSelected() = -9999 Then Return False
+                If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then Return False
 
                 ' No setup teardown selected (only necessary if not running Location screen with build to specifications checked)
-                If (Not chkDefaultSetupTeardown.Checked) AndAlso cboSetupTeardown.CheckValueSelected() = -9999 Then Return False
+                If (Not chkDefaultSetupTeardown.Checked) AndAlso cboSetupTeardown.CheckValueSelected() = Constants.EMSIDNothing Then Return False
 
                 If rdoSpecificRoom.Checked AndAlso intSpecificRoomID = 0 Then Return False
 
@@ -390,18 +390,18 @@ Partial Public Class frmReservationWizard
                 If pnlRoomSpecifications.Enabled Then
 
                     ' No room type selected
-                    If cboRoomType.CheckValueSelected() = -9999 Then Return False
+                    If cboRoomType.CheckValueSelected() = Constants.EMSIDNothing Then Return False
 
                     ' No floor selected
-                    If cboFloor.CheckValueSelected() = -9999 Then Return False
+                    If cboFloor.CheckValueSelected() = Constants.EMSIDNothing Then Return False
 
                     ' No setup type selected
-                    If cboSetupType.CheckValueSelected() = -9999 Then Return False
+                    If cboSetupType.CheckValueSelected() = Constants.EMSIDNothing Then Return False
 
                 End If
 
                 ' No status selected
-                If cboStatus.CheckValueSelected() = -9999 Then Return False
+                If cboStatus.CheckValueSelected() = Constants.EMSIDNothing Then Return False
 
                 ' No reconfirm date
                 If calReconfirmDate.Enabled AndAlso calReconfirmDate.DateSelected = Nothing Then Return False

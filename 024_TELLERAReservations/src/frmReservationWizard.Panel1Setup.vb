@@ -129,11 +129,11 @@ Partial Public Class frmReservationWizard
       ' A stored zone of -9999 clears the selection even when zones are loaded.
       If cboTimeZone.Items.Count = 0 OrElse intTimeZoneID = -9999 Then
         cboTimeZone.SelectNothing()
-      ElseIf cboTimeZone.Items.Count = 1 OrElse cboTimeZone.CheckValueSelected() = -9999 Then
+      ElseIf cboTimeZone.Items.Count = 1 OrElse cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
         cboTimeZone.SelectNothingFlag = False
         If cboTimeZone.Items.Count <> 1 Then
           cboTimeZone.SelectedValue = Variables.TELLERAUser.TimeZoneID
-          If cboTimeZone.CheckValueSelected() = -9999 Then
+          If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
             Call SelectFirstTimeZone()
           End If
         Else
@@ -145,13 +145,13 @@ Partial Public Class frmReservationWizard
         ' Looks like the building changed and the current timezone is either none or not available in the new building
         If cboBuilding.SelectedValue = -1 AndAlso Variables.TELLERAUser.TimeZoneID <> -1 Then
           cboTimeZone.SelectedValue = Variables.TELLERAUser.TimeZoneID
-          If cboTimeZone.CheckValueSelected() = -9999 Then
+          If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
             Call SelectFirstTimeZone()
           End If
           intTimeZoneID = CInt(cboTimeZone.SelectedValue)
         Else
           cboTimeZone.SelectedValue = Variables.TELLERAUser.TimeZoneID
-          If cboTimeZone.CheckValueSelected() = -9999 Then
+          If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
             Call SelectFirstTimeZone()
           End If
           intTimeZoneID = CInt(cboTimeZone.SelectedValue)
@@ -301,7 +301,7 @@ Partial Public Class frmReservationWizard
 
       If cboTimeZone.DataSource IsNot Nothing AndAlso CType(cboTimeZone.DataSource, DataView).Count <> 0 Then
         cboTimeZone.SelectedValue = Variables.TELLERAUser.TimeZoneID
-        If cboTimeZone.CheckValueSelected() = -9999 Then
+        If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
           Call SelectFirstTimeZone()
         End If
         intTimeZoneID = CInt(cboTimeZone.SelectedValue)
@@ -425,7 +425,7 @@ Partial Public Class frmReservationWizard
       calReconfirmDate.DateSelected = Nothing
 
       ' With no status, still refresh the required fields before leaving.
-      If cboStatus.CheckValueSelected = -9999 Then
+      If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
 
         lblReconfirmDate.Enabled = False
         calReconfirmDate.Enabled = False
@@ -556,7 +556,7 @@ Partial Public Class frmReservationWizard
 
       ' CheckValueSelected returns -9999 when the old floor is not in the new list.
       cboFloor.SelectedValue = intTmp
-      If cboFloor.CheckValueSelected = -9999 Then cboFloor.SelectedValue = -1
+      If cboFloor.CheckValueSelected = Constants.EMSIDNothing Then cboFloor.SelectedValue = -1
 
     Catch ex As Exception
       Functions.ErrorHandler(ex)

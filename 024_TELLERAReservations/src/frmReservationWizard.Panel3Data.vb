@@ -36,7 +36,7 @@ Partial Public Class frmReservationWizard
 
             ' Contact details are filled only when a contact is selected and a group is set.
             ' Otherwise the default labels and empty fields are used.
-            If Not cboFirstContact.CheckValueSelected = -9999 AndAlso intGroupID <> 0 Then
+            If Not cboFirstContact.CheckValueSelected = Constants.EMSIDNothing AndAlso intGroupID <> 0 Then
 
                 Dim dr As DataRowView = cboFirstContact.SelectedItem
 
@@ -118,7 +118,7 @@ Partial Public Class frmReservationWizard
 
                 Me.GetGroup(True, False)
 
-                If Not cboGroup.CheckValueSelected = -9999 Then
+                If Not cboGroup.CheckValueSelected = Constants.EMSIDNothing Then
                     Dim drSelected As DataRowView = cboGroup.SelectedItem
 
                     If AlertsExist(Me.intGroupID) Then
@@ -307,7 +307,7 @@ Partial Public Class frmReservationWizard
                     cboRoomSetupType.SelectedValue = 0
                 End If
             Else
-                If cboSetupType.CheckValueSelected <> -9999 Then
+                If cboSetupType.CheckValueSelected <> Constants.EMSIDNothing Then
                     cboRoomSetupType.SelectedValue = cboSetupType.SelectedValue
                 End If
             End If
@@ -393,7 +393,7 @@ Partial Public Class frmReservationWizard
 
             ' Unlike the first contact, this does not check intGroupID. It also treats a value of
             ' -1 as no selection.
-            If Not cboSecondContact.CheckValueSelected = -9999 AndAlso Not cboSecondContact.CheckValueSelected = -1 Then
+            If Not cboSecondContact.CheckValueSelected = Constants.EMSIDNothing AndAlso Not cboSecondContact.CheckValueSelected = -1 Then
 
                 Dim dr As DataRowView = cboSecondContact.SelectedItem
 

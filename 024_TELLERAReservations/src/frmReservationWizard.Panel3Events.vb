@@ -366,7 +366,7 @@ Partial Public Class frmReservationWizard
 
       If Variables.TELLERASettings.AutoFillGroupFields = True Then
         ' -9999 is the value checked here to detect that no group is selected.
-        If cboGroup.CheckValueSelected() = -9999 Then
+        If cboGroup.CheckValueSelected() = Constants.EMSIDNothing Then
           Throw New Exception(Variables.TELLERASettings.GroupTitleSingular & " is required.", Variables.TELLERAException)
         End If
 

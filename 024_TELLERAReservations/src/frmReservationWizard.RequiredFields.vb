@@ -102,7 +102,7 @@ Partial Public Class frmReservationWizard
                 Case ReservationRequiredFields.SetupType
                     ' -9999 goes through the standard combo check. 0 and -10 are both reported as
                     ' a missing Setup Type.
-                    If cboAddBookingsSetupType.CheckValueSelected = -9999 Then
+                    If cboAddBookingsSetupType.CheckValueSelected = Constants.EMSIDNothing Then
                         ValidateFieldComboBox(CInt(cboAddBookingsSetupType.CheckValueSelected), "Setup Type", ELTemp)
                     ElseIf cboAddBookingsSetupType.CheckValueSelected = 0 OrElse cboAddBookingsSetupType.CheckValueSelected = -10 Then
                         ELTemp.Add("Setup Type is required.")

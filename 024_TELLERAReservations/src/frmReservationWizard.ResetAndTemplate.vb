@@ -248,7 +248,7 @@ Partial Public Class frmReservationWizard
                             ' set by ResetWizard. Capacity is filled and enabled only when
                             ' CheckValueSelected is not -9999, while both setup counts are set
                             ' either way.
-                            If cboSetupType.CheckValueSelected <> -9999 Then
+                            If cboSetupType.CheckValueSelected <> Constants.EMSIDNothing Then
                                 txtCapacity.Value = CDbl(drv("Value"))
                                 txtCapacity.Enabled = True
                             End If
