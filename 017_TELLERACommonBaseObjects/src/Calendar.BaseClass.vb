@@ -1,3 +1,0 @@
-Partial Public Class Calendar
-    Inherits System.Windows.Forms.UserControl
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmGroupBrowse
-    Inherits TELLERA.Common.BaseObjects.GenericForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class frmNavigatorTools
-	Inherits TELLERA.Common.BaseObjects.GenericForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmServiceOrderDetailEdit
-    Inherits TELLERA.Common.BaseObjects.EditForm
-
-End Class
