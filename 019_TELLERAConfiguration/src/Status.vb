@@ -23,9 +23,9 @@ Public Class Status
         Dim ReservationColor As Integer
         Dim AllowWebEdit As Boolean
         Dim BookingsExist As Boolean
-        Dim CommitInventory As Boolean '#2263 Jun.2.08
-        Dim AllowServiceEdit As Boolean                  ''#2241  7/23/08
-        Dim AllowBookingCancel As Boolean                ''#3250  4/27/10
+        Dim CommitInventory As Boolean
+        Dim AllowServiceEdit As Boolean
+        Dim AllowBookingCancel As Boolean
         Dim Users As DataView                            ''2567   6/23/06  Added as property
     End Structure
 
@@ -110,7 +110,6 @@ Public Class Status
             stcCurrentStatus.CommitInventory = Value
         End Set
     End Property
-    '''#2241  7/23/08     Added new Property 
     Public Property AllowServiceEdit() As Boolean
         Get
             Return stcCurrentStatus.AllowServiceEdit
@@ -120,7 +119,6 @@ Public Class Status
         End Set
     End Property
 
-    '''#3250  4/27/10     Added new Property 
     Public Property AllowBookingCancel() As Boolean
         Get
             Return stcCurrentStatus.AllowBookingCancel
@@ -158,14 +156,14 @@ Public Class Status
         stcCurrentStatus.EventColor = System.Drawing.Color.Black.ToArgb()                 ''2567   6/23/06
         ' This is the starting value until a type is chosen. Validated checks StatusTypeID through
         ' ValidateFieldComboBox before any save.
-        stcCurrentStatus.StatusTypeID = -14                ''#2332  7/9/08
+        stcCurrentStatus.StatusTypeID = -14
         ' New statuses start active, shown on the web, and open to web edits, service edits and
         ' booking cancellation.
         Me.Active = True
         stcCurrentStatus.DisplayOnWeb = True
         stcCurrentStatus.AllowWebEdit = True
-        stcCurrentStatus.AllowServiceEdit = True       ''#2241 7/23/08
-        stcCurrentStatus.AllowBookingCancel = True     ''#3250  4/27/10
+        stcCurrentStatus.AllowServiceEdit = True
+        stcCurrentStatus.AllowBookingCancel = True
     End Sub
 
     Public Overrides Sub Load(ByVal intStatusID As Integer)
@@ -204,9 +202,9 @@ Public Class Status
             ' BookingsExist is filled only here and is read-only. Save never sends it, so it
             ' reflects the state at load time.
             stcCurrentStatus.BookingsExist = CBool(drReader("BookingsExist"))
-            stcCurrentStatus.CommitInventory = CBool(drReader("CommitInventory"))  '#2263 Jun.2.2008
-            stcCurrentStatus.AllowServiceEdit = CBool(drReader("AllowServiceEdit"))    ''#2241   7/23/08
-            stcCurrentStatus.AllowBookingCancel = CBool(drReader("AllowBookingCancel"))    ''#3250   4/27/10
+            stcCurrentStatus.CommitInventory = CBool(drReader("CommitInventory"))
+            stcCurrentStatus.AllowServiceEdit = CBool(drReader("AllowServiceEdit"))
+            stcCurrentStatus.AllowBookingCancel = CBool(drReader("AllowBookingCancel"))
             Me.ChangeCounter = CInt(drReader("ChangeCounter"))
         End If
 
@@ -255,9 +253,9 @@ Public Class Status
                 .Add("@EventColor", SqlDbType.Int).Value = stcCurrentStatus.EventColor                      ''2567   6/23/06
                 .Add("@ReservationColor", SqlDbType.Int).Value = stcCurrentStatus.ReservationColor
                 .Add("@AllowWebEdit", SqlDbType.Bit).Value = stcCurrentStatus.AllowWebEdit
-                .Add("@CommitInventory", SqlDbType.Bit).Value = stcCurrentStatus.CommitInventory     '#2263 Jun.2.08
-                .Add("@AllowServiceEdit", SqlDbType.Bit).Value = stcCurrentStatus.AllowServiceEdit  ''#2241 7/23/08
-                .Add("@AllowBookingCancel", SqlDbType.Bit).Value = stcCurrentStatus.AllowBookingCancel  ''#3250 4/27/10
+                .Add("@CommitInventory", SqlDbType.Bit).Value = stcCurrentStatus.CommitInventory
+                .Add("@AllowServiceEdit", SqlDbType.Bit).Value = stcCurrentStatus.AllowServiceEdit
+                .Add("@AllowBookingCancel", SqlDbType.Bit).Value = stcCurrentStatus.AllowBookingCancel
                 ' This is the counter as read by Load, sent back with the edit.
                 .Add("@ChangeCounter", SqlDbType.Int).Value = Me.ChangeCounter
 
@@ -350,7 +348,7 @@ Public Class Status
                     ' capped at the column size. The duplicate check skips this record's own ID.
                     ValidateFieldString(stcCurrentStatus.Description, "Description", Not row("AllowDBNull"), CInt(row("ColumnSize")), Me.ErrorList)
                     CheckForDuplicates("tblStatus", "Description", stcCurrentStatus.Description, "ID", CStr(Me.ID), Me.ErrorList)
-                Case "StatusTypeID"     '#2043
+                Case "StatusTypeID"
                     ' The status type is validated only when the schema includes a StatusTypeID
                     ' column.
                     ValidateFieldComboBox(stcCurrentStatus.StatusTypeID, "Status Type", Me.ErrorList)

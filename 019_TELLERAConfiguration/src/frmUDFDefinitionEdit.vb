@@ -643,7 +643,7 @@ Public Class frmUDFDefinitionEdit
 
                 ' These two parent types force the display flag on and lock it.
                 If CInt(cboParentType.SelectedValue) = ParentType.EventManagerWebform OrElse CInt(cboParentType.SelectedValue) = ParentType.OrganizationType Then
-                    'Live Everyday User defined fields ALWAYS Display to Everyday Users (PR #82465) 
+                    'Live Everyday User defined fields ALWAYS Display to Everyday Users 
                     chkDisplayOnWeb.Checked = True
                     chkDisplayOnWeb.Enabled = False
                 Else
@@ -651,7 +651,7 @@ Public Class frmUDFDefinitionEdit
                 End If
 
                 If CInt(cboParentType.SelectedValue) = ParentType.Equipment Then
-                    'We don't want to "show" Equipment in Everyday User Applications (PR #107005) 
+                    'We don't want to "show" Equipment in Everyday User Applications 
                     chkDisplayOnWeb.Checked = False
                     txtPromptText.Text = String.Empty
                     gbVirtual.Enabled = False
