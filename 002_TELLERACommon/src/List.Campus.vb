@@ -313,7 +313,7 @@ Partial Public Class List
                 strFilter &= " AND ID <> " & CStr(-1)
             End If
         End If
-        If intIncludeID <> -9999 Then
+        If intIncludeID <> -9999 AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & CStr(intIncludeID)
         End If
 
@@ -468,7 +468,7 @@ Partial Public Class List
                 strFilter &= " AND ID <> " & CStr(-1)
             End If
         End If
-        If intIncludeID <> -9999 Then
+        If intIncludeID <> -9999 AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & CStr(intIncludeID)
         End If
 
@@ -539,6 +539,8 @@ Partial Public Class List
         colParameters.Add("@ScenarioID", SqlDbType.Int).Value = intScenarioID
 
         dv = dacData.Retrieve("tellera_CAM_List_ScenarioUnits", "Description", colParameters)
+
+        dacData.Dispose()
 
         Return dv
 

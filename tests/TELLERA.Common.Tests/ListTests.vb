@@ -1,0 +1,27 @@
+Imports TELLERA.Common
+
+''' <summary>
+''' The pick lists of List and ReportData as their row filters leave them, with the rows the
+''' procedure returns given by a loopback App Facade host.
+''' </summary>
+Public Class ListTests
+
+    Private Shared Function Row(ByVal ParamArray astrPairs() As String) As String
+        Return "{" & String.Join(",", astrPairs) & "}"
+    End Function
+
+    Private Shared Function IDs(ByVal dvw As DataView) As Integer()
+        Return dvw.Cast(Of DataRowView).Select(Function(r) CInt(r("ID"))).OrderBy(Function(i) i).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub CampusInstructors_ShowingEveryRowWithAKeptID_ListsEveryRow()
+        Dim strRows As String = AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "SISID:System.String", "Active:System.Int32"},
+                                                    Row("""ID"":-1", """Description"":""(all)""", """SISID"":""-1""", """Active"":1"),
+                                                    Row("""ID"":4", """Description"":""Ada Lovelace""", """SISID"":""A4""", """Active"":0"))
+        Using New AppFacadeHost(Function(r) strRows)
+            Assert.Equal({-1, 4}, IDs(TELLERA.Common.List.CampusInstructors(1, True, True, True, True, 4)))
+        End Using
+    End Sub
+
+End Class
