@@ -91,7 +91,7 @@ Partial Public Class List
         End If
 
         ' -9999 is the sentinel the two-argument overload passes for "no extra ID".
-        If intIncludeID <> -9999 Then
+        If intIncludeID <> -9999 AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & intIncludeID
         End If
 
@@ -372,14 +372,14 @@ Partial Public Class List
                                     ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                     ByVal blnShowNOT As Boolean, ByVal intIncludeID As Integer) As DataView
         Return Categories(-9999, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False, _
-                        False, -9999, False)
+                        False, intIncludeID, False)
     End Function
 
     Public Shared Function Categories(ByVal intUserID As Integer, ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
                                 ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                 ByVal blnShowNOT As Boolean, ByVal intIncludeID As Integer) As DataView
         Return Categories(intUserID, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False, _
-                        False, -9999, False)
+                        False, intIncludeID, False)
     End Function
 
     Public Shared Function Categories(ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
@@ -408,7 +408,7 @@ Partial Public Class List
                                    ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                    ByVal blnShowNOT As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowNone As Boolean, _
                                    ByVal intIncludeID As Integer) As DataView
-        Return Categories(-9999, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll, _
+        Return Categories(intUserID, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll, _
                        blnShowNone, intIncludeID, False)
     End Function
 
@@ -416,7 +416,7 @@ Partial Public Class List
                                    ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                    ByVal blnShowNOT As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowNone As Boolean, _
                                    ByVal intIncludeID As Integer, ByVal blnUseCategoryProcess As Boolean) As DataView
-        Return Categories(-9999, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll,
+        Return Categories(intUserID, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll,
                        blnShowNone, intIncludeID, blnUseCategoryProcess, False)
     End Function
     ''' <summary>
@@ -884,6 +884,8 @@ Partial Public Class List
         ' Sets the sort order again after the rows are added, matching the order requested at
         ' retrieval.
         dvwStates.Sort = "OrderID, Description"
+
+        dac.Dispose()
 
         Return dvwStates
     End Function

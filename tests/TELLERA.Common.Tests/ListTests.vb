@@ -24,4 +24,17 @@ Public Class ListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Categories_ForAUser_SendTheUserAndKeepTheIncludedCategory()
+        Dim strRows As String = AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "ResourceCategoryTypeCode:System.String", "Active:System.Int32"},
+                                                    Row("""ID"":3", """Description"":""Catering""", """ResourceCategoryTypeCode"":""CAT""", """Active"":1"),
+                                                    Row("""ID"":7", """Description"":""Old catering""", """ResourceCategoryTypeCode"":""CAT""", """Active"":0"))
+        Using host As New AppFacadeHost(Function(r) strRows)
+            Assert.Equal({3, 7}, IDs(TELLERA.Common.List.Categories(12, True, True, True, True, True, True, True, 7)))
+            host.Requests.Clear()
+            TELLERA.Common.List.Categories(12, True, True, True, True, True, True, True, False, False, 7)
+            Assert.Contains("@UserID", Assert.Single(host.Requests))
+        End Using
+    End Sub
+
 End Class
