@@ -973,7 +973,9 @@ Partial Public Class List
 
 		'Return result
 		'**********************************************
-		Return objData.Retrieve("tellera_COM_List_Features", "Description", strFilter)
+		Dim dtvFeatures As DataView = objData.Retrieve("tellera_COM_List_Features", "Description", strFilter)
+		objData.Dispose()
+		Return dtvFeatures
 
 	End Function
 
@@ -1031,7 +1033,9 @@ Partial Public Class List
 			End If
 		End If
 
-		Return objData.Retrieve("tellera_COM_List_FloorPlanIndicators", "Description", strFilter)
+		Dim dtvFloorPlanIndicators As DataView = objData.Retrieve("tellera_COM_List_FloorPlanIndicators", "Description", strFilter)
+		objData.Dispose()
+		Return dtvFloorPlanIndicators
 
 	End Function
 
@@ -1048,7 +1052,9 @@ Partial Public Class List
 		prmParamCollection.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Retrieve
 		prmParamCollection.Add("@ImageID", SqlDbType.Int).Value = intImageID
 
-		Return objData.Retrieve("tellera_CFG_FloorDiagram_Edit_Indicators", "Description", prmParamCollection)
+		Dim dtvFloorPlanIndicators As DataView = objData.Retrieve("tellera_CFG_FloorDiagram_Edit_Indicators", "Description", prmParamCollection)
+		objData.Dispose()
+		Return dtvFloorPlanIndicators
 
 	End Function
 
@@ -1087,6 +1093,7 @@ Partial Public Class List
 
 		End If
 
+		objData.Dispose()
 		Return dtvFloorPlanDiagrams
 
 	End Function
