@@ -101,6 +101,8 @@ Partial Public Class List
         ' passed.
         WebUserGroups = dacCommon.Retrieve("tellera_CFG_WebUser_Edit_Groups", "GroupName", prmParameters)
 
+        dacCommon.Dispose()
+
     End Function
 
     ''' <summary>
@@ -295,6 +297,8 @@ Partial Public Class List
 
         ReservationWizardTemplates = dacCommon.Retrieve("tellera_COM_List_ReservationWizardTemplates", "Description", strBaseFilter)
 
+        dacCommon.Dispose()
+
     End Function
 
     Public Shared Function Holidays(ByVal intBuildingID As Integer) As DataView
@@ -355,7 +359,7 @@ Partial Public Class List
 
     Public Shared Function Images(ByVal intParentID As Integer, ByVal intType As ParentType) As DataView
 
-        Return Attachments(intParentID, intType, False, Nothing)
+        Return Images(intParentID, intType, False, Nothing)
 
     End Function
     ''' <summary>
