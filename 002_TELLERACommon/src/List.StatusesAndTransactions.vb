@@ -406,6 +406,8 @@ Partial Public Class List
 
         dtvList = objDAC.Retrieve(strMySP, "Description", strFilter)
 
+        objDAC.Dispose()
+
         Return dtvList
 
     End Function
@@ -449,6 +451,8 @@ Partial Public Class List
             dtvList.Table.Rows.Add(dtrNew)
         End If
         dtvList.Sort = "Sequence, Description"
+
+        objDAC.Dispose()
 
         Return dtvList
 
@@ -632,6 +636,8 @@ Partial Public Class List
         End If
 
         dtvList.Sort = "Description"
+
+        objDAC.Dispose()
 
         Return dtvList
 
