@@ -100,7 +100,7 @@ Partial Public Class List
         If strFilter = String.Empty Then
           strFilter = "UserID = " & intUserID & " OR PublicRecord <> 0"
         Else
-          strFilter = strFilter & " AND UserID = " & intUserID & " OR PublicRecord <> 0"
+          strFilter = strFilter & " AND (UserID = " & intUserID & " OR PublicRecord <> 0)"
         End If
       End If
     End If

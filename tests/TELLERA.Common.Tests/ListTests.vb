@@ -37,4 +37,16 @@ Public Class ListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Views_OfAUserWithoutAll_HideTheAllRowAndOtherUsersPrivateViews()
+        Dim strRows As String = AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "UserID:System.Int32", "PublicRecord:System.Int32"},
+                                                    Row("""ID"":-1", """Description"":""(all)""", """UserID"":0", """PublicRecord"":1"),
+                                                    Row("""ID"":5", """Description"":""Mine""", """UserID"":12", """PublicRecord"":0"),
+                                                    Row("""ID"":6", """Description"":""Shared""", """UserID"":3", """PublicRecord"":1"),
+                                                    Row("""ID"":8", """Description"":""Theirs""", """UserID"":3", """PublicRecord"":0"))
+        Using New AppFacadeHost(Function(r) strRows)
+            Assert.Equal({5, 6}, IDs(TELLERA.Common.List.Views(False, 12, False, False, False)))
+        End Using
+    End Sub
+
 End Class
