@@ -134,6 +134,8 @@ Partial Public Class List
         dvw = dac.Retrieve("tellera_CFG_ResourceGroup_Edit_Items", "Description", "LEN(Description) > 0", prms, blnEditing, False)
         ' New rows added through this view get 0 in the second column instead of DBNull.
         dvw.Table.Columns(1).DefaultValue = 0
+        dac.Dispose()
+        prms = Nothing
 
         Return dvw
     End Function
