@@ -762,7 +762,7 @@ Partial Public Class List
 
     Public Shared Function BuildingCategories(ByVal intBuildingID As Integer, ByVal blnResourceCategoriesOnly As Boolean) As DataView
 
-        Return BuildingCategories(intBuildingID, True, True)
+        Return BuildingCategories(intBuildingID, blnResourceCategoriesOnly, True)
 
     End Function
 
@@ -1046,6 +1046,7 @@ Partial Public Class List
             dtbCalendarFormats.Rows.Add(drowCalendarFormat)
         End If
 
+        objData.Dispose()
         Return dvwCalendarFormats
 
     End Function
