@@ -1500,19 +1500,19 @@ Public Class ReportData
         ' "Kiosk" gives LookupKey LIKE 'Kiosk%'.
         Select Case strParentType
             Case "All"
-                ' Assigning RowFilter replaces whatever filter the view already holds rather than
-                ' adding to it. Keys starting with VEMSCategory are left out whenever only
-                ' overridable text is wanted.
-                If blnOverridableOnly Then ldvText.RowFilter = "Overridable <> 0 AND LookupKey NOT LIKE 'VEMSCategory%'"
+                ' The overridable test is either the whole filter or appended with AND to the
+                ' filter the view already holds. Keys starting with VEMSCategory are left out
+                ' whenever only overridable text is wanted.
+                If blnOverridableOnly Then If ldvText.RowFilter = String.Empty Then ldvText.RowFilter = "Overridable <> 0 AND LookupKey NOT LIKE 'VEMSCategory%'" Else ldvText.RowFilter &= " AND Overridable <> 0 AND LookupKey NOT LIKE 'VEMSCategory%'"
                 ' In this single-line If the Else belongs to the inner test. For site settings,
                 ' the Kiosk exclusion is either the whole filter or appended with AND. Other
                 ' parent types are left unchanged.
                 If intParentTypeID = Constants.ParentType.SiteSettings Then If ldvText.RowFilter = String.Empty Then ldvText.RowFilter = "LookupKey NOT LIKE 'Kiosk%'" Else ldvText.RowFilter &= " AND LookupKey NOT LIKE 'Kiosk%'"
 
             Case Else
-                ' Assigning here also replaces the filter the view came back with. The prefix is
-                ' placed between quotes exactly as given.
-                ldvText.RowFilter = "LookupKey LIKE '" & strParentType & "%'"
+                ' The prefix test is either the whole filter or appended with AND to the filter
+                ' the view came back with. The prefix is placed between quotes exactly as given.
+                If ldvText.RowFilter = String.Empty Then ldvText.RowFilter = "LookupKey LIKE '" & strParentType & "%'" Else ldvText.RowFilter &= " AND LookupKey LIKE '" & strParentType & "%'"
                 ' Appended with AND so the prefix test still applies.
                 If blnOverridableOnly Then ldvText.RowFilter &= " AND Overridable <> 0 AND LookupKey NOT LIKE 'VEMSCategory%'"
 

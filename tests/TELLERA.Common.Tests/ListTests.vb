@@ -49,4 +49,15 @@ Public Class ListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WebText_OfOneParentType_HidesObsoleteText()
+        Dim strRows As String = AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "LookupKey:System.String", "Obsolete:System.Int32", "Overridable:System.Int32"},
+                                                    Row("""ID"":1", """Description"":""Welcome""", """LookupKey"":""KioskWelcome""", """Obsolete"":0", """Overridable"":1"),
+                                                    Row("""ID"":2", """Description"":""Old welcome""", """LookupKey"":""KioskOldWelcome""", """Obsolete"":1", """Overridable"":1"),
+                                                    Row("""ID"":3", """Description"":""Title""", """LookupKey"":""WebTitle""", """Obsolete"":0", """Overridable"":1"))
+        Using New AppFacadeHost(Function(r) strRows)
+            Assert.Equal({1}, IDs(ReportData.WebText("Kiosk", False)))
+        End Using
+    End Sub
+
 End Class
