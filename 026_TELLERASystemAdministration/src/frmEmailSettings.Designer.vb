@@ -265,7 +265,7 @@
         Me.numSMTPServerPort.DecimalPlaces = 0
         Me.numSMTPServerPort.DefaultValue = 0
         Me.numSMTPServerPort.Location = New System.Drawing.Point(256, 55)
-        Me.numSMTPServerPort.MaximumValue = 999999
+        Me.numSMTPServerPort.MaximumValue = 65535
         Me.numSMTPServerPort.MinimumValue = 0
         Me.numSMTPServerPort.Name = "numSMTPServerPort"
         Me.numSMTPServerPort.Nullable = False
