@@ -111,6 +111,7 @@ Public Class frmActiveUsers
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
+            DataAccessComponent.PersistConnection = False
             dacData.Dispose()
             dacData = Nothing
         End Try
