@@ -4389,9 +4389,9 @@ Public Class Constants
         [FirstContact]
         [SecondContact]
         [PONumber]
-        [AreaSingular] 'deliberately placing here to avoid sources having to migrate for a not backwards compatible enum
+        [AreaSingular] = 25 'deliberately placing here to avoid sources having to migrate for a not backwards compatible enum
         [AreaPlural]
-        [AcademicUnitSingular]
+        [AcademicUnitSingular] = 15
         [AcademicUnitPlural]
         [SubjectSingular] = 18
         [SubjectPlural]

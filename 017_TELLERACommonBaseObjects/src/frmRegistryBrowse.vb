@@ -244,7 +244,7 @@ Public Class frmRegistryBrowse
                         Case "AreaTitleSingular" : intLabelTextType = Constants.LabelTextType.AreaTitleSingular
                         Case "AcademicUnitTitleSingular" : intLabelTextType = Constants.LabelTextType.AcademicUnitTitleSingular
                         Case "AcademicUnitTitlePlural" : intLabelTextType = Constants.LabelTextType.AcademicUnitTitlePlural
-                        Case "SubjectTitleSingular" : intLabelTextType = Constants.LabelTextType.AcademicUnitTitlePlural
+                        Case "SubjectTitleSingular" : intLabelTextType = Constants.LabelTextType.Subject
                         Case "SubjectTitlePlural" : intLabelTextType = Constants.LabelTextType.SubjectTitlePlural
                         Case "DomainTitleSingular" : intLabelTextType = Constants.LabelTextType.DomainTitleSingular
                         Case "DomainTitlePlural" : intLabelTextType = Constants.LabelTextType.DomainTitlePlural
