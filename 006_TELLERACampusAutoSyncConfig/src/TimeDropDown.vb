@@ -170,7 +170,7 @@ Public Class TimeDropDown
             strTimeFormat = CurrentInfo.ShortTimePattern
             cboTime.DropDownWidth = Width
 
-            If TimeInterval <> IntervalMinutes.Undefined Then TimeInterval = IntervalMinutes.ThirtyMinutes
+            If TimeInterval = IntervalMinutes.Undefined Then TimeInterval = IntervalMinutes.ThirtyMinutes
 
             Dim dteTime As Date
             For intCounter As Integer = 0 To 23
