@@ -197,10 +197,10 @@ Partial Public Class frmMain
         Dim objNew As ListViewItem
         Try
             lvwDatabases.Items.Clear()
-            Call CleanDatabaseList()
             ' Edit and Delete narrow the filter to one row, so it is cleared here. Without
             ' this the list would show only the last row selected.
             dvwDatabases.RowFilter = String.Empty
+            Call CleanDatabaseList()
             For Each drvItem As DataRowView In dvwDatabases
                 objNew = New ListViewItem(drvItem.Item("Server").ToString)
                 objNew.SubItems.Add(drvItem.Item("Database").ToString)
@@ -227,6 +227,7 @@ Partial Public Class frmMain
         Try
             If Not blnCancel Then
                 'Clean database list before save
+                dvwDatabases.RowFilter = String.Empty
                 CleanDatabaseList()
 
                 'Test start and end time
