@@ -99,6 +99,8 @@ Public Class GlobalSetting
 
       Return True
     End If
+    dac.Dispose()
+    dac = Nothing
   End Function
 
   Public Overrides Function Delete(id As Integer) As Boolean
