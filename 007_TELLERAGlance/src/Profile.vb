@@ -94,10 +94,12 @@ Public Class Profile
       End If
 
       ' These run after ID has been set from NextCounter, so rows for a newly added profile use
-      ' its new ID. They run before the updatedRows check below.
-      saveRooms()
-      saveEventTypes()
-      saveSettings()
+      ' its new ID. They run only when updatedRows is not zero.
+      If updatedRows <> 0 Then
+        saveRooms()
+        saveEventTypes()
+        saveSettings()
+      End If
 
       dac.Dispose()
       dac = Nothing
@@ -111,6 +113,9 @@ Public Class Profile
       End If
 
       Return True
+    Else
+      dac.Dispose()
+      dac = Nothing
     End If
   End Function
 
@@ -202,12 +207,17 @@ Public Class Profile
       prms.Add("@EditType", SqlDbType.Int).Value = EditType.Delete
       prms.Add("@ID", SqlDbType.Int).Value = id
       If dac.Execute(StoredProcedure, prms) = 0 Then
+        dac.Dispose()
+        dac = Nothing
         Throw New Exception("Delete operation failed.", TELLERAException)
       End If
       dac.Dispose()
       dac = Nothing
       prms = Nothing
       Return True
+    Else
+      dac.Dispose()
+      dac = Nothing
     End If
   End Function
 
