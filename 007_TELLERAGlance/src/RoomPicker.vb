@@ -361,7 +361,7 @@ Public Class RoomPicker
             If cboBuilding.SelectedValue = CheckValue.SelectAll OrElse cboBuilding.BuildingViewType <> BuildingViewType.Building Then
                 If cboRoomType.SelectedValue = CheckValue.SelectAll Then
                     If chkShowInactive.Checked Then
-                        dvwRoomsAvailable.RowFilter = strFilterAvailable
+                        dvwRoomsAvailable.RowFilter = strFilterAvailable & " AND BuildingMatch = 1"
                     Else
                         dvwRoomsAvailable.RowFilter = strFilterAvailable & " AND BuildingMatch = 1 AND Active <> 0"
                     End If
@@ -679,6 +679,7 @@ Public Class RoomPicker
                     ' Drops the trailing comma: IDs 4 and 9 give "4,9," and then "ID In (4,9)". At
                     ' least one grid row must be selected; ButtonControl enables the single add
                     ' and remove buttons only then.
+                    If strFilter.Length = 0 Then Exit Sub
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
                     strFilter = "ID In (" & strFilter & ")"
                     dvwRoomsAvailable.RowFilter = strFilter
@@ -756,6 +757,7 @@ Public Class RoomPicker
                             strFilter += drvwRow.Cells("ID").Value & ","
                         Next
                     End If
+                    If strFilter.Length = 0 Then Exit Sub
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
                     strFilter = "ID In (" & strFilter & ")"
                     dvwRoomsSelected.RowFilter = strFilter
