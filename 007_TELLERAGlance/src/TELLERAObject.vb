@@ -198,24 +198,27 @@ Public MustInherit Class TELLERAObject
 
         Dim da As Common.DataAccessComponent
         Dim pc As SqlClient.SqlParameterCollection
-        Dim dr As DataTableReader
+        Dim dr As DataTableReader = Nothing
 
         ' The schema is read once per instance. Any Columns value, including one set from
         ' outside, skips the database call. Setting Columns to Nothing forces a new read.
         If Columns Is Nothing Then
             da = New Common.DataAccessComponent
-            pc = da.ParameterCollection()
-            pc.Add("@EditType", SqlDbType.Int).Value = EditType.Load
-            ' The Load call is used only for the shape of its result, and any rows it returns
-            ' are never read.
-            pc.Add("@ID", SqlDbType.Int).Value = -9999
-            dr = da.ExecuteReader(strEditStoredProcedure, pc)
+            Try
+                pc = da.ParameterCollection()
+                pc.Add("@EditType", SqlDbType.Int).Value = EditType.Load
+                ' The Load call is used only for the shape of its result, and any rows it returns
+                ' are never read.
+                pc.Add("@ID", SqlDbType.Int).Value = -9999
+                dr = da.ExecuteReader(strEditStoredProcedure, pc)
 
-            ' GetSchemaTable gives one row per result column with its name, type and size, not
-            ' the data itself.
-            dtbColumns = dr.GetSchemaTable
-            dr.Close()
-            da.Dispose()
+                ' GetSchemaTable gives one row per result column with its name, type and size, not
+                ' the data itself.
+                dtbColumns = dr.GetSchemaTable
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                da.Dispose()
+            End Try
             pc = Nothing
             dr = Nothing
         End If
