@@ -127,8 +127,11 @@ Public Class frmCustomMain
 
             ' There is no WHERE clause, so every row is flagged, with no confirmation first.
             ' The message shows only if the update did not throw.
-            da.Execute("UPDATE DRS_ProfileRoom SET ReloadSettings = 1")
-            da.Dispose()
+            Try
+                da.Execute("UPDATE DRS_ProfileRoom SET ReloadSettings = 1")
+            Finally
+                da.Dispose()
+            End Try
 
             MessageBox.Show("All Units have been flagged to Refresh.", "Refresh All Units", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
