@@ -90,7 +90,7 @@ Public Class frmDeregisterDevice
     Private Sub FillList()
 
         ' Holds the connection and transaction for the procedure.
-        Dim db As DataAccessComponent
+        Dim db As DataAccessComponent = Nothing
         Dim param As SqlClient.SqlParameterCollection
 
         Try
@@ -124,6 +124,8 @@ Public Class frmDeregisterDevice
 
         Catch ex As Exception
             ErrorHandler(ex)
+        Finally
+            If db IsNot Nothing Then db.Dispose()
         End Try
 
     End Sub
@@ -132,7 +134,7 @@ Public Class frmDeregisterDevice
     Private Sub Deregister()
 
         ' Holds the connection and transaction for the procedure.
-        Dim db As DataAccessComponent
+        Dim db As DataAccessComponent = Nothing
         Dim param As SqlClient.SqlParameterCollection
 
         ' A missing selection is thrown so ErrorHandler shows the message, and answering No leaves
@@ -157,6 +159,7 @@ Public Class frmDeregisterDevice
 
             ' Dispose database object
             db.Dispose()
+            db = Nothing
             param = Nothing
 
             MessageBox.Show("Device successfully deregistered.", "Deregister Device", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -166,6 +169,8 @@ Public Class frmDeregisterDevice
 
         Catch ex As Exception
             ErrorHandler(ex)
+        Finally
+            If db IsNot Nothing Then db.Dispose()
         End Try
 
     End Sub
