@@ -289,12 +289,11 @@ Public Class BrowseForm
                 FillList()
                 dgvBrowse.SelectItem(intID)
             End If
-            frm.Dispose()
-            frm = Nothing
 
         Catch objException As Exception
             Functions.ErrorHandler(objException)
         Finally
+            frm.Dispose()
             Cursor = Cursors.Default
         End Try
     End Sub

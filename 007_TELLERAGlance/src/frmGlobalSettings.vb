@@ -78,7 +78,7 @@ Public Class frmGlobalSettings
     Private Sub OpenSetting()
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim frmSetting As New frmSettingEdit(CType(Me.TELLERAObject, Setting))
+            Using frmSetting As New frmSettingEdit(CType(Me.TELLERAObject, Setting))
             If frmSetting.ShowDialog(MdiParent) = System.Windows.Forms.DialogResult.OK Then
                 ' Before you reload the list in case the object is a new one, remember it's RowId
                 Dim strRowID As String = CType(Me.TELLERAObject, GlobalSetting).Instance
@@ -86,7 +86,7 @@ Public Class frmGlobalSettings
                 ' Position the cursor on the row you have just edited.
                 dgvBrowse.SelectItem(strRowID)
             End If
-            frmSetting.Dispose()
+            End Using
         Catch ex As Exception
             ErrorHandler(ex)
         Finally

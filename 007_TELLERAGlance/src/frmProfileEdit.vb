@@ -127,7 +127,7 @@ Public Class frmProfileEdit
             Else
                 lSetting.Value = CType(row.Cells.Item("ActualValue").Value, String)
             End If
-            Dim lSettingEdit As New frmSettingEdit(lSetting)
+            Using lSettingEdit As New frmSettingEdit(lSetting)
             If lSettingEdit.ShowDialog(Me) = DialogResult.OK Then
                 ' Edited = 2 and an empty Source mark the row as a profile override. ResetSetting
                 ' writes the opposite pair (0, "Global"), and EnableReset reads Source.
@@ -157,8 +157,7 @@ Public Class frmProfileEdit
                 tmrSetDisplayValues.Enabled = True
                 DataChanged = True
             End If
-            lSettingEdit.Dispose()
-            lSettingEdit = Nothing
+            End Using
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
