@@ -23,6 +23,7 @@ Public Class Functions
           regKEY.SetValue("Server", frmConfig.Server)
           regKEY.SetValue("Database", frmConfig.Database)
         End If
+        regKEY.Close()
         ' Restart has to be set before Close, because Main reads it as soon as the form's dialog
         ' returns.
         Main.Restart = True
@@ -50,6 +51,8 @@ Public Class Functions
         ' TestDatabaseConnection returns an empty string on success and error text otherwise; the
         ' text is thrown so nothing is saved or restarted.
         If connectionString <> String.Empty Then
+          regKEY.Close()
+          frmDatabases.Dispose()
           Throw New Exception(connectionString, Common.Globals.Variables.TELLERAException)
         Else
           Common.DataAccessComponent.UserServer = frmDatabases.Server
