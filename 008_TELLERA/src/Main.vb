@@ -133,6 +133,7 @@ Public Class Main
         'Set Restart to false so that the Splash screen will load new server data. 
         Common.DataAccessComponent.DestroyConnection()
         frmSplash.Dispose()
+        RemoveHandler Application.ThreadException, AddressOf handler.OnThreadException
         ' Each restart nests another Main call; this frame resumes only when the nested call
         ' returns, and then exits.
         Main()
@@ -205,7 +206,7 @@ Public Class Main
       clientBuild = CInt(patchNumber(2))
 
       ' set the unique Task ID from the Registry or generate a new one.
-      Dim regKEY As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\TELLERA Software\Version 44.1", True)
+      Dim regKEY As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\TELLERA Software\Version 44.1")
 
       ' The task ID is written back to the registry so the next start reuses it.
       TELLERAUser.TaskID = License.Functions.GetTaskID(Common.DataAccessComponent.TaskID)
@@ -297,6 +298,7 @@ Public Class Main
           manifestStreamWriter = New StreamReader(manifestStreamReader)
           My.Computer.FileSystem.WriteAllText(TELLERAUser.TELLERADictionaryPath + "\" + "en-US.dic", manifestStreamWriter.ReadToEnd, False)
         Catch ex As Exception
+          ErrorHandler(ex)
           If Not manifestStreamWriter Is Nothing Then
             manifestStreamWriter.Close()
           End If
@@ -319,6 +321,7 @@ Public Class Main
           manifestStreamWriter = New StreamReader(manifestStreamReader)
           My.Computer.FileSystem.WriteAllText(TELLERAUser.TELLERADictionaryPath + "\" + "userDictionary.dic", manifestStreamWriter.ReadToEnd, False)
         Catch ex As Exception
+          ErrorHandler(ex)
           If Not manifestStreamWriter Is Nothing Then
             manifestStreamWriter.Close()
           End If
@@ -367,7 +370,7 @@ Public Class Main
         End If
         Dim frmGMTConversion As New frmGMTConversion
         Dim result As DialogResult = frmGMTConversion.ShowDialog()
-        If result = DialogResult.Cancel Then Return False
+        If result = DialogResult.Cancel Then frmGMTConversion.Dispose() : Return False
         frmGMTConversion.Dispose()
         frmGMTConversion = Nothing
       End If
@@ -391,9 +394,9 @@ Public Class Main
 
 
   ''' <summary>
-  ''' Compares the client version recorded in tblServerVersion row 1 with this client's version,
-  ''' field by field over the first four fields. If any stored field is lower, the row is
-  ''' overwritten with this client's version; otherwise if any is higher, the user is told to
+  ''' Compares the client version recorded in tblServerVersion row 1 with this client's version
+  ''' as version numbers (major, then minor, build and revision). If the stored version is lower,
+  ''' the row is overwritten with this client's version; if it is higher, the user is told to
   ''' update.
   ''' </summary>
   Private Shared Sub CompareClientVersion(ByVal intClientBuild As Integer)
@@ -414,8 +417,6 @@ Public Class Main
           End If
         End If
       End If
-      Dim clientNumber() As Integer = Application.ProductVersion.Split(CType(".", Char)).Select(Function(s) CInt(s)).ToArray()
-      Dim gridNumber() As String = gridClientVersion.Split(CType(".", Char))
       object_reader.Close()
       Dim blnInstances As Boolean
       Dim RequiresPatch As Boolean
@@ -426,15 +427,11 @@ Public Class Main
       End If
       If blnInstances = False Then
         ' Both version strings must have four dot-separated fields here; they compare as numbers.
-        If gridNumber(0) < clientNumber(0) OrElse
-           gridNumber(1) < clientNumber(1) OrElse
-           gridNumber(2) < clientNumber(2) OrElse
-           gridNumber(3) < clientNumber(3) Then 'The 4th Field is revision, thus will only increment on hot-patching
+        Dim gridVersion As New System.Version(gridClientVersion)
+        Dim clientVersion As New System.Version(Application.ProductVersion)
+        If gridVersion < clientVersion Then 'The 4th Field is revision, thus will only increment on hot-patching
           blnInstances = True
-        ElseIf gridNumber(0) > clientNumber(0) OrElse
-               gridNumber(1) > clientNumber(1) OrElse
-               gridNumber(2) > clientNumber(2) OrElse
-               gridNumber(3) > clientNumber(3) Then
+        ElseIf gridVersion > clientVersion Then
           RequiresPatch = True
         End If
       End If
