@@ -272,6 +272,8 @@ Partial Public Class frmBase
             End If
         Catch ex As Exception
             ErrorHandler(ex)
+        Finally
+            Cursor = Cursors.Default
         End Try
     End Sub
 
@@ -391,6 +393,8 @@ Partial Public Class frmBase
                         frmRecoveryPassword = Nothing
                         Throw New Exception("Invalid password.", Variables.TELLERAException)
                     Else
+                        frmRecoveryPassword.Dispose()
+                        frmRecoveryPassword = Nothing
                         RecoveryAllowed = True
                     End If
                 End If
