@@ -22,10 +22,10 @@ Partial Public Class frmBase
         Dim rptDXInvoicesRAM As Reservations.rptDXConfirmation
 
         Dim i As Integer = 0
-        Dim dcmAccess As Common.DataAccessComponent
+        Dim dcmAccess As Common.DataAccessComponent = Nothing
         Dim colParams As SqlClient.SqlParameterCollection
         Dim dstInvoice As DataSet
-        Dim drdIVMessage As DataTableReader
+        Dim drdIVMessage As DataTableReader = Nothing
         Dim blnInvoiceMessage As Boolean
         Dim arlHeaderFields As ArrayList
         Dim dtrHeaderFields As DataRow
@@ -254,6 +254,9 @@ Partial Public Class frmBase
             ' The cursor is restored even when the reprint fails.
             Me.Cursor = Cursors.Default
 
+            If drdIVMessage IsNot Nothing Then drdIVMessage.Close()
+            If dcmAccess IsNot Nothing Then dcmAccess.Dispose()
+
         End Try
 
     End Sub
@@ -354,6 +357,8 @@ Partial Public Class frmBase
                 objPayment.Bookings.Table.AcceptChanges()
 
             End If
+
+            dcmAccess.Dispose()
 
             objPayment.Void = True
             objPayment.VoidComment = strVoidReason
