@@ -74,6 +74,7 @@ Partial Public Class frmBase
                     If strEmailAddress <> String.Empty Then
                         MessageBox.Show("Contact already exists.", "Contact", _
                                         MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        frmChooseGroup.Dispose()
                         Exit Sub
                     End If
                 End If
@@ -139,6 +140,7 @@ Partial Public Class frmBase
 
         Dim frmAutomatedReportEdit As New TELLERA.Configuration.frmAutomatedReportEdit(New TELLERA.Configuration.AutomatedReport(reportSetupID))
         frmAutomatedReportEdit.ShowDialog(Me.MdiParent)
+        frmAutomatedReportEdit.Dispose()
 
     End Sub
 
