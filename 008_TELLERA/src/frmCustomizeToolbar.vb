@@ -164,6 +164,7 @@ Public Class frmCustomizeToolbar
             Else
                 rdoLarge.Checked = True
             End If
+            blnToolbarsChanged = False
 
             SetButtons()
 
