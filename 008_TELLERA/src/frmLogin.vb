@@ -208,7 +208,7 @@ Public Class frmLogin
     End Sub
 
     Private Function getLdapProtocolLoginDistinguisedName(ByVal strUserName As String) As String
-        Dim ldapConnection As LdapConnection = GetLdapConnection()
+        Using ldapConnection As LdapConnection = GetLdapConnection()
         Dim loginName As String = strUserName.Remove(0, strUserName.LastIndexOf("\") + 1)
         ' The name is escaped before it goes into the filter, so characters such as * or ( cannot
         ' change the search.
@@ -223,10 +223,11 @@ Public Class frmLogin
         End If
 
         Return String.Empty
+        End Using
     End Function
 
     Private Function ldapProtocolLoginIsAuthenticated(ByVal strDistinguisedName As String, ByVal strPassword As String) As Boolean
-        Dim ldapConnection As LdapConnection = GetLdapConnection(strDistinguisedName, strPassword)
+        Using ldapConnection As LdapConnection = GetLdapConnection(strDistinguisedName, strPassword)
         Try
             ' Any bind error counts as a failed password.
             ldapConnection.Bind() 'Authenticates the current credentials against the server based on authentication type.
@@ -234,6 +235,7 @@ Public Class frmLogin
             Return False
         End Try
         Return True
+        End Using
     End Function
 
     Private Sub PickLicenseFeatures()
