@@ -239,9 +239,9 @@ Public Class frmMain
                                     ' filled yet. The branch is loaded after the loop and the list
                                     ' is then rebuilt.
                                     If CType(objMenuItem, ToolStripItem).Text = "&Loading..." Then
-                                        If strMenu = "Queries" OrElse objTSItem.Text = "&Reports" Then
+                                        If Replace(objTSItem2.Text, MNUSTR, "") = "Queries" OrElse objTSItem.Text = "&Reports" Then
                                             blnTagLoadingReports = True
-                                        ElseIf strMenu = "Resources" Then
+                                        ElseIf Replace(objTSItem2.Text, MNUSTR, "") = "Resources" Then
                                             blnTagLoadingResources = True
                                         End If
 
@@ -336,7 +336,7 @@ Public Class frmMain
 
             ' Only the first selected row is used, because MultiSelect is off.
             For Each lvi In lvwMain.SelectedItems
-                If lvi.ForeColor.ToString = SystemColors.Control.ToString Then Exit Sub
+                If lvi.ImageIndex = Images.FormDisabled OrElse lvi.ImageIndex = Images.ReportDisabled Then Exit Sub
                 If lvwMain.Columns(0).Text = "Grouping" Then
                     ' In grouping mode, column 0 holds the submenu name and column 1 holds the
                     ' entry.
