@@ -140,7 +140,7 @@ Public Class frmPreferences
                 Case BuildingViewType.View
                     cboDefaultBuilding.DataSource = TELLERA.Common.List.Views(False, TELLERAUser.ID, False, True)
             End Select
-            cboDefaultBuilding.Buildings = TELLERA.Common.List.Buildings(True, False, True)
+            cboDefaultBuilding.Buildings = TELLERA.Common.List.Buildings(True, False, TELLERAUser.ID)
             cboDefaultBuilding.Areas = TELLERA.Common.List.Areas(TELLERA.Common.Globals.Variables.TELLERAUser.ID, True)
             cboDefaultBuilding.Views = TELLERA.Common.List.Views(False, TELLERA.Common.Globals.Variables.TELLERAUser.ID, False, True)
             ' The view type is set before SelectedValue so the ID is matched against the right
@@ -513,6 +513,7 @@ Public Class frmPreferences
             TELLERAUser.DefaultDrawingApplication = txtDrawingApplication.Text
             TELLERAUser.DefaultCurrencyID = CInt(cboCurrency.SelectedValue)
             TELLERAUser.CloseReportSetupForm = chkCloseReportSetupForm.Checked
+            TELLERAUser.UseDefaultTimeZoneForAuditTimes = chkDisplayAuditTimesDefaultTimeZone.Checked
             TELLERAUser.SetDateTimeFormats()
             TELLERAUser.SavePreferences()
 
@@ -539,7 +540,6 @@ Public Class frmPreferences
             TELLERAUser.DefaultStartTime = timDefaultStartTime.TimeSelected
             TELLERAUser.DefaultEndTime = timDefaultEndTime.TimeSelected
             TELLERAUser.TimeZoneID = cboTimeZone.SelectedValue
-            TELLERAUser.UseDefaultTimeZoneForAuditTimes = chkDisplayAuditTimesDefaultTimeZone.Checked
             TELLERAUser.DefaultReservationSourceID = cboDefaultReservationSourceID.SelectedValue
             ' The form closes only after everything above succeeds. On any exception it stays open
             ' with the user's entries intact.
