@@ -17,6 +17,7 @@ Public Class frmSplash
 
     Private Sub Connect()
         CheckForDotNetFrameworkPrerequisite()
+        If tmrConnect.Enabled = False Then Exit Sub
         Dim cnConnection As New DataAccessComponent
         Dim args As String()
 
@@ -111,7 +112,7 @@ Public Class frmSplash
                     If Variables.TELLERASettings.NetworkIDLoginIgnoreDesktopDomain Then
                         'Check for Network ID Match using only the username and ignore domains.
                         'Code Added To Version 24.0
-                        rdrUserCheck = cnConnection.ExecuteReaderVerified(Nothing, "endpoint_command20", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserName.Replace("'", "''"))})
+                        rdrUserCheck = cnConnection.ExecuteReaderVerified(Nothing, "endpoint_command20", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserName)})
                         'End Version 24.0 Code
                         If rdrUserCheck.Read = False Then
                             rdrUserCheck.Close()
@@ -122,19 +123,19 @@ Public Class frmSplash
                     Else
                         'Check for Network ID Match using the Domain and Username.
                         'Code Added To Version 24.0
-                        rdrUserCheck = cnConnection.ExecuteReaderVerified(Nothing, "endpoint_command20", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserDomainName + "\" + UserName.Replace("'", "''"))})
+                        rdrUserCheck = cnConnection.ExecuteReaderVerified(Nothing, "endpoint_command20", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserDomainName + "\" + UserName)})
                         'End Version 24.0 Code
                         If rdrUserCheck.Read = False Then
                             rdrUserCheck.Close()
                             'Code Added To Version 24.0
-                            rdrUserCheck = cnConnection.ExecuteReaderVerified(Nothing, "endpoint_command20", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserName.Replace("'", "''"))})
+                            rdrUserCheck = cnConnection.ExecuteReaderVerified(Nothing, "endpoint_command20", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserName)})
                             'End Version 24.0 Code
                             If rdrUserCheck.Read = True Then
                                 rdrUserCheck.Close()
                                 blnAutoLogin = True
                                 'If its found add the domain and name
                                 'Code Added To Version 24.0
-                                cnConnection.ExecuteVerified("endpoint_command21", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserDomainName + "\" + UserName.Replace("'", "''")), New SqlParameter("@UserName", UserName.Replace("'", "''"))})
+                                cnConnection.ExecuteVerified("endpoint_command21", New List(Of SqlParameter) From {New SqlParameter("@NetworkID", UserDomainName + "\" + UserName), New SqlParameter("@UserName", UserName)})
                                 'End Version 24.0 Code
                             Else
                                 rdrUserCheck.Close()
@@ -223,7 +224,7 @@ Public Class frmSplash
             If keyKey Is Nothing Then
 
                 DataAccessComponent.Server = String.Empty
-                Registry.CurrentUser.CreateSubKey("Software\TELLERA Software\Version 44.1", True)
+                Registry.CurrentUser.CreateSubKey("Software\TELLERA Software\Version 44.1", True).Close()
                 keyKey = Registry.CurrentUser.OpenSubKey("Software\TELLERA Software\Version 44.1", True)
                 keyKey.SetValue("Server", String.Empty)
                 keyKey.SetValue("Database", String.Empty)
@@ -262,9 +263,10 @@ Public Class frmSplash
                                     IO.Directory.CreateDirectory(applicationFolderPath)
                                 End If
 
-                                Dim myWebClient As New System.Net.WebClient
                                 Dim newTELLERAApplicationFullPath As String = applicationFolderPath & "\TELLERAApplication_temp.exe"
-                                myWebClient.DownloadFile(strAppFacadeUrl & "/Installer/TELLERAApplication.exe", newTELLERAApplicationFullPath)
+                                Using myWebClient As New System.Net.WebClient
+                                    myWebClient.DownloadFile(strAppFacadeUrl & "/Installer/TELLERAApplication.exe", newTELLERAApplicationFullPath)
+                                End Using
                                 If IO.File.Exists(applicationFolderPath + "\TELLERAApplication.exe") Then
                                     IO.File.Delete(applicationFolderPath + "\TELLERAApplication.exe")
                                 End If
@@ -274,6 +276,7 @@ Public Class frmSplash
                             End Try
 
                         End If
+                        dtGetServer.Close()
                     End If
                 End If
             End If
