@@ -199,6 +199,7 @@ Public Class BookEventLabel
         Dim blnDateTimeChange As Boolean
         Dim dateSetupTeardownStartDateTime As Date
         Dim dateSetupTeardownEndDateTime As Date
+        Dim dataAccess As DataAccessComponent = Nothing
 
         Try
 
@@ -619,7 +620,7 @@ Public Class BookEventLabel
 
             End If
 
-            Dim dataAccess As New DataAccessComponent
+            dataAccess = New DataAccessComponent
             Dim sqlParameters As SqlParameterCollection = dataAccess.ParameterCollection
             Dim dsAdjustableServiceOrders As DataSet
             Dim dvChangeBooking As DataView
@@ -746,6 +747,8 @@ Public Class BookEventLabel
                 dataAccessResourceExclusions = Nothing
                 sqlParametersResourceExclusions = Nothing
                 drBookingResourceExclusions = Nothing
+                dataAccess.Dispose()
+                dataAccess = Nothing
                 Return False
 
             End If
@@ -869,6 +872,10 @@ Public Class BookEventLabel
 
         Catch ex As Exception
             ErrorHandler(ex)
+            If dataAccess IsNot Nothing Then
+                dataAccess.Dispose()
+                dataAccess = Nothing
+            End If
         End Try
 
     End Function

@@ -249,6 +249,7 @@ Public Class BookSetupTeardownLabel
         Dim blnError As Boolean = False
         Dim blnRoomChanged As Boolean = False
         Dim blnTimeChanged As Boolean = False
+        Dim objData As DataAccessComponent = Nothing
 
         Try
             FireBeforeChangeEvent()
@@ -377,7 +378,7 @@ Public Class BookSetupTeardownLabel
                 FireAfterChangeEvent()
                 Return False
             Else
-                Dim objData As DataAccessComponent = New DataAccessComponent
+                objData = New DataAccessComponent
                 Dim objParams As SqlParameterCollection = objData.ParameterCollection
 
                 'Set Actual times for Setup/Teardown
@@ -456,6 +457,8 @@ Public Class BookSetupTeardownLabel
                         objData2 = Nothing
                         objParams2 = Nothing
                         dtrReader = Nothing
+                        objData.Dispose()
+                        objData = Nothing
                         Return False
                     End If
                 End If
@@ -531,6 +534,10 @@ Public Class BookSetupTeardownLabel
             End If
         Catch ex As Exception
             ErrorHandler(ex)
+            If objData IsNot Nothing Then
+                objData.Dispose()
+                objData = Nothing
+            End If
         End Try
     End Function
 
