@@ -954,7 +954,7 @@ Public Class BookingNode
     ''' </summary>
     Public Sub UpdateUserDefinedFields()
         Dim netUserDefinedFields As New UserDefinedFieldNode
-        netUserDefinedFields.ReservationID = Me.ID
+        netUserDefinedFields.ReservationID = Me.ReservationID
         netUserDefinedFields.BookingID = Me.ID
         intUserDefinedFields = netUserDefinedFields.GetUserDefinedFields.Count
         netUserDefinedFields = Nothing
