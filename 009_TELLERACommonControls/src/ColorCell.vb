@@ -67,6 +67,8 @@ Public Class ColorCell
         lblColor.DrawToBitmap(bm, New Rectangle(0, 0, cellBounds.Width + 5, cellBounds.Height))
         ' The bitmap is stretched over the whole cell, covering what the base Paint drew.
         graphics.DrawImage(bm, cellBounds)
+        bm.Dispose()
+        lblColor.Dispose()
 
     End Sub
 
