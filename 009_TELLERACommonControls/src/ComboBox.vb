@@ -151,8 +151,10 @@ Partial Public Class ComboBox
 
             blnKeyPressed = False
 
+            ' An item whose text already matches stays selected, so of two items with the same
+            ' text the one picked is kept.
             Dim i As Integer = Me.FindStringExact(Me.Text)
-            If i >= Me.SelectedIndex Then
+            If i <> Me.SelectedIndex AndAlso String.Compare(Me.Text, Me.GetItemText(Me.SelectedItem), True) <> 0 Then
                 Me.SelectedIndex = i
             End If
 
@@ -210,7 +212,7 @@ Partial Public Class ComboBox
                             ' This drops the highlighted auto-completed tail so only the typed
                             ' prefix is matched again. For example, with text "Appleton" and
                             ' "ton" selected, "Apple" is matched.
-                            strTypedText = Mid(strTypedText, 1, InStr(strTypedText, Me.SelectedText) - 1)
+                            strTypedText = Mid(strTypedText, 1, Me.SelectionStart)
                         End If
                     End If
                     Me.SelectText(strTypedText, (e.KeyCode = wf.Keys.Enter))
@@ -341,7 +343,7 @@ Partial Public Class ComboBox
 
             If objDataView IsNot Nothing Then
                 For Each dr As DataRowView In objDataView
-                    comboBoxItem = CStr(dr.Item(Me.DisplayMember))
+                    comboBoxItem = Convert.ToString(dr.Item(Me.DisplayMember))
 
                     size = gr.MeasureString(comboBoxItem, Me.Font).Width
 
