@@ -56,7 +56,8 @@ Public Class ContextMenuNonModal
 
     ''' <summary>
     ''' Returns True as soon as a shown row's text or visibility differs from its MenuItem. If every
-    ''' row matches, or there are no rows, the function falls through to False.
+    ''' row matches, the function returns whether the number of visible source items differs from
+    ''' the number of rows.
     ''' </summary>
     Private Function MenuChanged() As Boolean
         Dim ctxMenuItem As ContextMenuItemNonModal
@@ -66,6 +67,13 @@ Public Class ContextMenuNonModal
                 Return True
             End If
         Next
+        If ctxItems Is Nothing Then Return False
+        Dim mnuItem As System.Windows.Forms.MenuItem
+        Dim intVisible As Integer
+        For Each mnuItem In ctxItems
+            If mnuItem.Visible Then intVisible += 1
+        Next
+        Return intVisible <> pnlMenu.Controls.Count
     End Function
 
     ''' <summary>
@@ -84,8 +92,8 @@ Public Class ContextMenuNonModal
 
     ''' <summary>
     ''' Rows are docked Top and each new one is brought to front, which keeps them in collection
-    ''' order. Width is the widest row and height is the sum of row heights. With no visible items
-    ''' the menu is 0 by 0.
+    ''' order. Width is the widest row and height is the sum of row heights, each plus the inset of
+    ''' the inner panel. With no visible items the menu is only the inset in size.
     ''' </summary>
     Private Sub SetContextMenu()
         Try
@@ -93,6 +101,9 @@ Public Class ContextMenuNonModal
             Dim intCurrentWidth As Integer
             Dim intWidth As Integer
             Dim mnuItem As System.Windows.Forms.MenuItem
+            Do While pnlMenu.Controls.Count > 0
+                pnlMenu.Controls(0).Dispose()
+            Loop
             pnlMenu.Controls.Clear()
             For Each mnuItem In ctxItems
                 If mnuItem.Visible Then
@@ -105,8 +116,10 @@ Public Class ContextMenuNonModal
                     intCurrentWidth += itmItem.Height
                 End If
             Next
-            Me.Width = intWidth
-            Me.Height = intCurrentWidth
+            Dim intInsetWidth As Integer = Me.Width - pnlMenu.Width
+            Dim intInsetHeight As Integer = Me.Height - pnlMenu.Height
+            Me.Width = intWidth + intInsetWidth
+            Me.Height = intCurrentWidth + intInsetHeight
         Catch exError As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(exError)
         End Try
