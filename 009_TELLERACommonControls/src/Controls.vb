@@ -43,7 +43,9 @@ Imports System.IO
 
         Try
             Me.Text = String.Empty
+            Dim imgOld As Image = Me.Image
             Me.Image = My.Resources.Browser
+            If imgOld IsNot Nothing Then imgOld.Dispose()
             Me.Height = 22
             Me.Width = 24
 
@@ -645,16 +647,17 @@ Public Class ServiceOrderDetailNode
 
         drrReader = dacService.ExecuteReader("tellera_RES_ServiceOrderDetail_Edit_Picture", prmParameter)
 
-        ' With no row, bteFile stays Nothing and the MemoryStream constructor throws
-        ' ArgumentNullException.
+        ' With no row, bteFile stays Nothing and no image is returned.
         If drrReader.Read Then
             ' Get image from the database.
-            bteFile = CType(GetStoredFile("Picture"), Byte())
+            bteFile = CType(GetStoredFile(drrReader("Picture")), Byte())
         End If
 
         drrReader.Close()
         dacService.Dispose()
         prmParameter = Nothing
+
+        If bteFile Is Nothing Then Return Nothing
 
         ' The stream is not disposed here because Image.FromStream needs its stream open for
         ' as long as the image is used.
