@@ -645,6 +645,7 @@ Imports TELLERA.Common.Globals
                         Exit For
                     End If
                 Next
+                objGraphic.Dispose()
                 ' The old style is replaced only after the whole new style is built, so a
                 ' failure part-way keeps the previous layout.
                 Me.TableStyles.Clear()
@@ -676,7 +677,7 @@ Imports TELLERA.Common.Globals
             Dim blnForward As Boolean = True
             Dim blnSide As Boolean = True
             Dim i As Integer
-            Dim intFirstColumn As Integer
+            Dim intFirstColumn As Integer = -1
             Dim intStart As Integer
             Dim blnMouse As Boolean
 
@@ -776,7 +777,7 @@ Imports TELLERA.Common.Globals
                     ' a forward move wraps to the next row.
                     For Each objStyle As DataGridColumnStyle In TableStyles(0).GridColumnStyles
                         If Not objStyle.ReadOnly Then
-                            If intFirstColumn = 0 Then
+                            If intFirstColumn = -1 Then
                                 intFirstColumn = i
                             End If
                             blnReadOnly = False
