@@ -133,9 +133,9 @@ Public Class DataGridCalendarDropDown
     ' handle gridobject request to start edit
     Protected Overrides Sub Edit(ByVal Source As CurrencyManager, ByVal Rownum As Integer, ByVal Bounds As Rectangle, ByVal [ReadOnly] As Boolean, ByVal InstantText As String, ByVal CellIsVisible As Boolean)
         Try
-            ' Checks the column's own ReadOnly, not the parameter. A read-only column never
-            ' shows the calendar or sets blnEditing, so Commit does nothing for it.
-            If Me.ReadOnly = True Then Exit Sub
+            ' A read-only column, or a cell the grid marks read-only, never shows the calendar
+            ' or sets blnEditing, so Commit does nothing for it.
+            If Me.ReadOnly = True OrElse [ReadOnly] Then Exit Sub
 
             ' Define the bounding rectangle that the grid 
             ' specifies for the edit control.
@@ -173,11 +173,13 @@ Public Class DataGridCalendarDropDown
 
             'get the old value for the rollback 
             Dim objValue As Object = Me.GetColumnValueAtRow(Source, Rownum)
-            ' For DBNull the drop-down keeps whatever DateSelected it already had. Other
+            ' For DBNull the drop-down is reset to the no-selection marker. Other
             ' values go through their text, so text that does not convert to a Date throws
             ' into ErrorHandler before blnEditing is set.
             If objValue IsNot DBNull.Value Then
                 Me.calDropDown.DateSelected = CType(objValue.ToString(), Date)
+            Else
+                Me.calDropDown.DateSelected = Date.MinValue
             End If
 
             If InstantText Is Nothing = False Then ' if edit started with a char welded set MonthCalendar instant text
@@ -242,7 +244,7 @@ Public Class DataGridCalendarDropDown
                 ' Counts lines. For "a" & vbCrLf & "b", the search from 1 finds index 1 (count
                 ' 1), the search from 2 finds -1 (count 2), so the height is FontHeight * 2 +
                 ' 1.
-                nIndex = strText.IndexOf(vbCrLf, nIndex + 1)
+                nIndex = strText.IndexOf(vbCrLf, Math.Min(nIndex + 1, strText.Length))
                 nNumChars += 1
             Loop
 
@@ -427,6 +429,8 @@ Public Class DataGridCalendarDropDown
 
         'Call the Paint method that does the painting. 
         Me.PaintText(g, Bounds, Text, backBrush, foreBrush, AlignToRight)
+        backBrush.Dispose()
+        foreBrush.Dispose()
     End Sub
 
     ' Prints the passed text.
@@ -467,6 +471,7 @@ Public Class DataGridCalendarDropDown
         'Draw the text. 
         rect.Offset(0, Me.yMargin)   ' add a little buffer at the top of the cell text
         rect.Height -= Me.yMargin
+        rectF = rect
 
         g.DrawString(Text, Me.DataGridTableStyle.DataGrid.Font, ForeBrush, rectF, StringFormatFlags)
         StringFormatFlags.Dispose()
