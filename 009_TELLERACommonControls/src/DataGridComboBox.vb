@@ -118,9 +118,9 @@ Public Class DataGridComboBox
        ByVal InstantText As String,
        ByVal CellIsVisible As Boolean)
         Try
-            ' The column-level ReadOnly property is checked, not the ReadOnly parameter, so a
-            ' read-only column never shows the combo and blnEditing stays False.
-            If Me.ReadOnly Then
+            ' A read-only column, or a cell the grid marks read-only, never shows the combo and
+            ' blnEditing stays False.
+            If Me.ReadOnly OrElse [ReadOnly] Then
                 Return
             End If
             ' Clears text left over from the previous cell before this cell's value is loaded.
@@ -204,7 +204,7 @@ Public Class DataGridComboBox
             ' Counts one line per CrLf found from index 1 onward, plus one. For example, "A" &
             ' vbCrLf & "B" gives 2, so the height is FontHeight * 2 + 1.
             Do While lngPos <> -1
-                lngPos = strPaint.IndexOf(vbCrLf, lngPos + 1)
+                lngPos = strPaint.IndexOf(vbCrLf, Math.Min(lngPos + 1, strPaint.Length))
                 lngCount = lngCount + 1
             Loop
             Return FontHeight * lngCount + yMargin
@@ -412,6 +412,8 @@ Public Class DataGridComboBox
         End If
 
         PaintText(g, Bounds, Text, BackBrush, ForeBrush, AlignToRight)
+        BackBrush.Dispose()
+        ForeBrush.Dispose()
 
     End Sub
 
@@ -445,6 +447,7 @@ Public Class DataGridComboBox
         g.FillRectangle(BackBrush, r)
         r.Offset(0, yMargin)
         r.Height = r.Height - yMargin
+        stringRect = r
         g.DrawString(Text, Me.DataGridTableStyle.DataGrid.Font, ForeBrush, stringRect, format)
         format.Dispose()
 
