@@ -148,7 +148,7 @@ Public Class DataGridNumericTextBox
    Protected Overrides Sub Edit(ByVal Source As System.Windows.Forms.CurrencyManager, ByVal Rownum As Integer, ByVal Bounds As System.Drawing.Rectangle, ByVal [ReadOnly] As Boolean, ByVal InstantText As String, ByVal CellIsVisible As Boolean)
 
       Try
-         If Me.ReadOnly Then Exit Sub
+         If Me.ReadOnly OrElse [ReadOnly] Then Exit Sub
          ' Reset first so a DBNull cell starts editing at 0.
          txtNumber.Value = 0
 
@@ -220,7 +220,7 @@ Public Class DataGridNumericTextBox
          End If
 
          While (lineBreakIndex <> -1)
-            lineBreakIndex = strText.IndexOf(vbCrLf, lineBreakIndex + 1)
+            lineBreakIndex = strText.IndexOf(vbCrLf, System.Math.Min(lineBreakIndex + 1, strText.Length))
             rowCount += 1
 
          End While
@@ -331,7 +331,12 @@ Public Class DataGridNumericTextBox
    End Sub
 
    Protected Overrides Sub UpdateUI(ByVal Source As System.Windows.Forms.CurrencyManager, ByVal RowNum As Integer, ByVal InstantText As String)
-      txtNumber.Value = CDbl(GetText(GetColumnValueAtRow(Source, RowNum)))
+      Dim objValue As Object = GetColumnValueAtRow(Source, RowNum)
+      If Nz(objValue, Nothing) Is Nothing OrElse objValue.ToString.Length = 0 Then
+         txtNumber.Value = 0
+      Else
+         txtNumber.Value = CDbl(GetText(objValue))
+      End If
 
    End Sub
 
@@ -403,7 +408,12 @@ Public Class DataGridNumericTextBox
          foreBrush = New System.Drawing.SolidBrush(DataGridTableStyle.ForeColor)
       End If
 
-      PaintText(g, Bounds, Text, backBrush, foreBrush, AlignToRight)
+      Try
+         PaintText(g, Bounds, Text, backBrush, foreBrush, AlignToRight)
+      Finally
+         backBrush.Dispose()
+         foreBrush.Dispose()
+      End Try
 
    End Sub
 
@@ -431,6 +441,7 @@ Public Class DataGridNumericTextBox
 
       rect.Offset(0, yMargin)
       rect.Height -= yMargin
+      rectF = rect
 
       g.DrawString(Text, DataGridTableStyle.DataGrid.Font, ForeBrush, rectF, format)
 
