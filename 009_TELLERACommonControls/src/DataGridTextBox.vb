@@ -144,8 +144,9 @@ Public Class DataGridTextBox
          ' Counts one row per CRLF plus one: "a" & vbCrLf & "b" gives 2 rows and a height of
          ' FontHeight * 2 + 1.
          While (lineBreakIndex <> -1)
-            lineBreakIndex = strText.IndexOf(vbCrLf, lineBreakIndex + 1)
+            lineBreakIndex = strText.IndexOf(vbCrLf, lineBreakIndex)
             rowCount += 1
+            If lineBreakIndex <> -1 Then lineBreakIndex += vbCrLf.Length
 
          End While
 
