@@ -147,7 +147,7 @@ Public Class DataGridTimeDropDown
     Protected Overrides Sub Edit(ByVal Source As CurrencyManager, ByVal Rownum As Integer, ByVal Bounds As Rectangle, _
             ByVal [ReadOnly] As Boolean, ByVal InstantText As String, ByVal CellIsVisible As Boolean)
         Try
-            If Me.ReadOnly Then
+            If Me.ReadOnly OrElse [ReadOnly] Then
                 Exit Sub
             End If
 
@@ -254,7 +254,7 @@ Public Class DataGridTimeDropDown
             ' The loop counts its last pass, so text without a match counts as one line, giving
             ' FontHeight + yMargin. Nothing text skips the loop and returns yMargin alone.
             Do While intPosition <> -1
-                intPosition = strValue.IndexOf("r\n", intPosition + 1)
+                intPosition = strValue.IndexOf(vbCrLf, Math.Min(intPosition + 1, strValue.Length))
 
                 intLines += 1
             Loop
@@ -437,6 +437,9 @@ Public Class DataGridTimeDropDown
         End If
 
         Me.PaintText(g, Bounds, Text, backBrush, foreBrush, AlignToRight)
+
+        backBrush.Dispose()
+        foreBrush.Dispose()
     End Sub
 
     Private Sub PaintText(ByVal g As Graphics, ByVal TextBounds As Rectangle, ByVal Text As String, ByVal BackBrush As Brush, ByVal ForeBrush As Brush, ByVal AlignToRight As Boolean)
@@ -464,6 +467,7 @@ Public Class DataGridTimeDropDown
 
         CellRect.Offset(0, Me.yMargin)
         CellRect.Height = CellRect.Height - Me.yMargin
+        r = CType(CellRect, RectangleF)
 
         g.DrawString(Text, Me.DataGridTableStyle.DataGrid.Font, ForeBrush, r, sf)
 
