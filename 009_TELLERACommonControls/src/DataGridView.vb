@@ -840,7 +840,7 @@ Public Class DataGridView
                 End If
 
                 If Me.gintPercentColumns.Contains(e.ColumnIndex) Then
-                    e.Value = TELLERA.Common.Globals.Functions.TrimPercent(CStr(TELLERA.Common.Globals.Functions.Nz(e.Value, 0)))
+                    e.Value = TELLERA.Common.Globals.Functions.TrimPercent(Format(TELLERA.Common.Globals.Functions.Nz(e.Value, 0), "p4"))
                 End If
 
                 ' These columns are matched by name and formatted into strings here. They take the
@@ -1246,6 +1246,7 @@ Public Class DataGridView
                         colCheckbox.Width = 20
                         colCheckbox.Resizable = DataGridViewTriState.False
                         colCheckbox.ReadOnly = False
+                        Columns.Insert(0, colCheckbox)
                     End If
                 End If
             End If
