@@ -70,6 +70,8 @@ Public Class GridSettings
         prmParams.Add("@UserID", SqlDbType.Int).Value = TELLERA.Common.Globals.Variables.TELLERAUser.ID
 
         dacData.Execute("tellera_SYS_ResetUserGrids", prmParams)
+        dacData.Dispose()
+        dacData = Nothing
 
         ReloadGrids()
 
@@ -261,18 +263,20 @@ Public Class GridSettings
         Else
 
             For Each drvGrid In dvwGridColumns
-                With gvGridView.Columns(drvGrid.Item("ColumnIndex"))
-                    ' Zero-width columns keep their stored values.
-                    If .Width <> 0 Then
-                        If .Width <> .GetBestWidth Then
-                            drvGrid.Item("Width") = .Width
-                        Else
-                            drvGrid.Item("Width") = -1
-                        End If
+                If drvGrid.Item("ColumnIndex") < gvGridView.Columns.Count Then
+                    With gvGridView.Columns(drvGrid.Item("ColumnIndex"))
+                        ' Zero-width columns keep their stored values.
+                        If .Width <> 0 Then
+                            If .Width <> .GetBestWidth Then
+                                drvGrid.Item("Width") = .Width
+                            Else
+                                drvGrid.Item("Width") = -1
+                            End If
 
-                        drvGrid.Item("ReorderIndex") = .VisibleIndex
-                    End If
-                End With
+                            drvGrid.Item("ReorderIndex") = .VisibleIndex
+                        End If
+                    End With
+                End If
             Next
         End If
 
