@@ -38,7 +38,7 @@ Public Class Label
             Me.TextAlign = Drawing.ContentAlignment.MiddleLeft
             Me.ResumeLayout(False)
     End Sub
-    Private Sub Label_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
         Try
             If MyBase.Height > 30 AndAlso TextAlign = ContentAlignment.MiddleLeft Then
                 TextAlign = ContentAlignment.TopLeft
@@ -57,9 +57,9 @@ Public Class Label
             If blnHighlightBorder Then
                 Dim intShapeWidth As Integer = 2
                 Dim objColor As Color = HighlighColor
-                ' The border follows e.ClipRectangle, which covers the whole label only on a full
-                ' repaint. All four sides are 2 pixels wide and solid.
-                ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, HighlighColor, intShapeWidth, ButtonBorderStyle.Solid, objColor, intShapeWidth, ButtonBorderStyle.Solid, objColor, intShapeWidth, ButtonBorderStyle.Solid, objColor, intShapeWidth, ButtonBorderStyle.Solid)
+                ' The border follows ClientRectangle, which always covers the whole label, even on a
+                ' partial repaint. All four sides are 2 pixels wide and solid.
+                ControlPaint.DrawBorder(e.Graphics, Me.ClientRectangle, HighlighColor, intShapeWidth, ButtonBorderStyle.Solid, objColor, intShapeWidth, ButtonBorderStyle.Solid, objColor, intShapeWidth, ButtonBorderStyle.Solid, objColor, intShapeWidth, ButtonBorderStyle.Solid)
             End If
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
