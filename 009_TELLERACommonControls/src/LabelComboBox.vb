@@ -135,9 +135,9 @@ Public Class LabelComboBox
             Dim grfLabel As Graphics
             Dim strDisplayText As String
 
-            ' The index is only passed on at run time with a non-empty view; otherwise the
+            ' The index is only passed on at run time with a non-empty list; otherwise the
             ' selection is forced to -1.
-            If Me.DesignMode = False AndAlso CType(Me.cboMenu.DataSource, DataView) IsNot Nothing AndAlso CType(Me.cboMenu.DataSource, DataView).Count <> 0 Then
+            If Me.DesignMode = False AndAlso Me.cboMenu.Items.Count <> 0 Then
                 Me.cboMenu.SelectedIndex = value
             Else
                 Me.cboMenu.SelectedIndex = -1
@@ -320,7 +320,7 @@ Public Class LabelComboBox
             ElseIf Me.cboMenu.ValueMember <> Nothing Then
                 strText = Me.cboMenu.Text
             Else
-                strText = Me.cboMenu.SelectedItem
+                strText = Me.cboMenu.GetItemText(Me.cboMenu.SelectedItem)
             End If
 
             grfLabel = Me.CreateGraphics
