@@ -863,6 +863,8 @@ Partial Public Class ListView
                 End If
             End If
 
+            blnCancelBackground = False
+
 
         Catch ex As Exception
             ErrorHandler(ex)
@@ -1027,8 +1029,6 @@ Partial Public Class ListView
 
         Me.tmrAutoSizeColumns.Enabled = True
 
-        Me.blnCancelBackground = False
-
     End Sub
 
     Private Sub BindData()
@@ -1044,7 +1044,7 @@ Partial Public Class ListView
 
         Dim intColumnCount As Integer
         Dim intRowCount As Integer
-        Dim intPriceColumnIndex As Integer
+        Static intPriceColumnIndex As Integer
 
         Dim strText As String
         Dim strColumns As String
@@ -1061,6 +1061,7 @@ Partial Public Class ListView
         Dim blnExclude As Boolean
         Dim blnHiddenColumn As Boolean
         Dim blnColorItem As Boolean
+        Dim blnUpdating As Boolean
 
         Dim blnFlatAmount As Boolean
         Dim blnDiscount As Boolean
@@ -1072,7 +1073,6 @@ Partial Public Class ListView
         Me.Cursor = Cursors.WaitCursor
 
         blnExceedsBuildingHours = False
-        blnPriceColumnExists = False
 
         'Clear ColumnControls ArrayList
         astcColumns.Clear()
@@ -1099,6 +1099,7 @@ Partial Public Class ListView
 
             ' Painting is suspended until EndUpdate below while rows are built.
             Me.BeginUpdate()
+            blnUpdating = True
 
             If blnSetColumns Then
 
@@ -1132,7 +1133,7 @@ Partial Public Class ListView
                     If InStr(clmColumn.ColumnName, "Day Of The Week") <> 0 Then
                         If Not astrColorColumns Is Nothing Then
                             If Not astrColorColumns.Contains(intColumnCount - 1) Then
-                                astrWeekdayColumns.Add(intColumnCount - 1)
+                                ColumnsWeekdays.Add(intColumnCount - 1)
                             End If
                         End If
                     End If
@@ -1198,6 +1199,8 @@ Partial Public Class ListView
                 If intColumnCount Then
                     Me.Columns.AddRange(aobjColumns)
                 End If
+
+                blnPriceColumnExists = False
 
                 ' The cast expects NavigatorNode to be a ServiceOrderNode whenever the list
                 ' type is ServiceOrder.
@@ -1768,6 +1771,7 @@ Partial Public Class ListView
             lviItem = Nothing
 
             Me.EndUpdate()
+            blnUpdating = False
 
             ' This scrolls back to the row that was selected before the rebind. Index 0 and
             ' indices past the new item count are skipped.
@@ -1778,6 +1782,7 @@ Partial Public Class ListView
             End If
 
         Catch ex As Exception
+            If blnUpdating Then Me.EndUpdate()
             ErrorHandler(ex)
 
         End Try
@@ -1964,12 +1969,14 @@ Partial Public Class ListView
             For Each lviItem In Items
                 If lviItem.Focused And Not lviItem.Selected Then
                     lviItem.UseItemStyleForSubItems = False
-                    If Not lviItem.SubItems(CInt(strColumn)).Text = String.Empty AndAlso _
-                        IsNumeric(lviItem.SubItems(CInt(strColumn)).Text) Then
-                        lviItem.Focused = False
-                        lviItem.SubItems(CInt(strColumn)).BackColor = Color.FromArgb(CInt(lviItem.SubItems(CInt(strColumn)).Text))
-                        lviItem.SubItems(CInt(strColumn)).ForeColor = lviItem.SubItems(CInt(strColumn)).BackColor
-                    End If
+                    For Each strColumn In astrColorColumns
+                        If Not lviItem.SubItems(CInt(strColumn)).Text = String.Empty AndAlso _
+                            IsNumeric(lviItem.SubItems(CInt(strColumn)).Text) Then
+                            lviItem.Focused = False
+                            lviItem.SubItems(CInt(strColumn)).BackColor = Color.FromArgb(CInt(lviItem.SubItems(CInt(strColumn)).Text))
+                            lviItem.SubItems(CInt(strColumn)).ForeColor = lviItem.SubItems(CInt(strColumn)).BackColor
+                        End If
+                    Next strColumn
                     Exit Sub
                 End If
             Next lviItem
