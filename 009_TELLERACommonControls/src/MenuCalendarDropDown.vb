@@ -157,7 +157,7 @@ Public Class MenuCalendarDropDown
                         e.Handled = True
                     End If
                 Case "-"c
-                    If blnIsDate Then
+                    If blnIsDate AndAlso dteDateSelected > DateTime.MinValue Then
                         dteDateSelected = DateAdd(DateInterval.Day, -1, dteDateSelected)
                         txtDate.Text = Format(dteDateSelected, TELLERAUser.FormatDateShort)
                         txtDate.SelectAll()
