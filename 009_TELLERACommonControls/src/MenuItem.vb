@@ -184,8 +184,8 @@ Public Class MenuItem
                 End If
 
                 If blnShowMenuOnMouseMove Then
-                    ' objContextMenuNonModal exists only if LoadMenu created it at load time.
-                    objContextMenuNonModal.Hide(True)
+                    ' objContextMenuNonModal exists only once LoadMenu has created it.
+                    If objContextMenuNonModal IsNot Nothing Then objContextMenuNonModal.Hide(True)
                     blnShowMenu = True
                 End If
                 ShowContextMenu()
@@ -286,8 +286,8 @@ Public Class MenuItem
                         ' Choosing any item closes the non-modal popup.
                         AddHandler mnuItem.Click, New EventHandler(AddressOf mnuItem_Click)
                     Next
-                    ' This runs once on Load, so ShowMenuOnMouseMove and ContextMenu must be set
-                    ' before the control loads; later changes are not picked up.
+                    ' This runs on Load, or on first show if the popup was not created then;
+                    ' later ContextMenu changes are not picked up.
                     objContextMenuNonModal = New ContextMenuNonModal(Me, Me.ContextMenu.MenuItems)
                     objContextMenuNonModal.Visible = False
                 End If
@@ -314,6 +314,7 @@ Public Class MenuItem
             If Me.ContextMenu IsNot Nothing Then
 
                 If blnShowMenuOnMouseMove Then
+                    If objContextMenuNonModal Is Nothing Then LoadMenu()
                     ' Check if already visible
                     If Not objContextMenuNonModal.Visible Then
                         If intMenuAlignment = MenuAlign.Left Then
@@ -371,6 +372,7 @@ Public Class MenuItem
     Public Sub TurnHighlightOff()
         Try
             ResetLabel()
+            RemoveHandler lblMenuItem.MouseLeave, AddressOf lblMenuItem_MouseLeave
             AddHandler lblMenuItem.MouseLeave, AddressOf lblMenuItem_MouseLeave
         Catch ex As Exception
             ErrorHandler(ex)
