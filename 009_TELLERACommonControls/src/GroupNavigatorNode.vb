@@ -16,10 +16,10 @@ Public Class GroupNavigatorNode
         Set(ByVal Value As Boolean)
             blnParentNode = Value
             ' A parent with no children gets a BlankNode so it can be expanded. Clearing the flag
-            ' removes the first child, whichever node it is.
+            ' removes only that placeholder, never a real child.
             If blnParentNode AndAlso Not TypeOf Me Is GroupBlankNode AndAlso Me.FirstNode Is Nothing Then
                 Me.Nodes.Add(New BlankNode)
-            ElseIf Not blnParentNode AndAlso Not Me.FirstNode Is Nothing Then
+            ElseIf Not blnParentNode AndAlso Not Me.FirstNode Is Nothing AndAlso TypeOf Me.FirstNode Is BlankNode Then
                 Me.FirstNode.Remove()
             End If
         End Set

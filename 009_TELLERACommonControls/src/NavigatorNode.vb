@@ -104,7 +104,7 @@ Public Class NavigatorNode
             ' because FirstNode is then set.
             If blnParentNode = True AndAlso Not TypeOf (Me) Is BlankNode AndAlso Me.FirstNode Is Nothing Then
                 Me.Nodes.Add(New BlankNode)
-            ElseIf blnParentNode = False AndAlso Not (Me.FirstNode Is Nothing) Then
+            ElseIf blnParentNode = False AndAlso Not (Me.FirstNode Is Nothing) AndAlso TypeOf Me.FirstNode Is BlankNode Then
                 Me.FirstNode.Remove()
             End If
         End Set
