@@ -341,7 +341,7 @@ Public Class NumericTextBox
                     ' default equal to MinimumValue or MaximumValue falls through to 0 or
                     ' MinimumValue.
                     If dblDefaultValue > dblMinValue AndAlso dblDefaultValue < dblMaxValue Then
-                        dblValue = dblDefaultValue
+                        If intNumericType = NumericType.Percent Then dblValue = dblDefaultValue / 100 Else dblValue = dblDefaultValue
                     Else
                         If dblMinValue < 0 Then
                             dblValue = 0
