@@ -110,7 +110,7 @@ Partial Class Picker
         Me.lblBottom = New TELLERA.Common.Controls.Label()
         Me.lblSequenceTextBox = New TELLERA.Common.Controls.Label()
         Me.txtSequenceTextBox = New System.Windows.Forms.TextBox()
-        Me.tmrSequence = New System.Windows.Forms.Timer()
+        Me.tmrSequence = New System.Windows.Forms.Timer(Me.components)
         CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
