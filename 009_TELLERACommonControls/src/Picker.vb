@@ -761,8 +761,8 @@ Public Class Picker
                             End If
                         End If
                     Next
-                    ' Drops the trailing comma. This expects at least one selected row, and the >
-                    ' button is only enabled then.
+                    ' Drops the trailing comma. With no selected row there is nothing to move.
+                    If strItems = String.Empty Then Exit Sub
                     strItems = Mid(strItems, 1, strItems.Length - 1)
 
 
@@ -812,6 +812,7 @@ Public Class Picker
                             End If
                         End If
                     Next
+                    If strItems = String.Empty Then Exit Sub
                     strItems = Mid(strItems, 1, strItems.Length - 1)
 
                     ' TELLERA1-45
@@ -866,6 +867,7 @@ Public Class Picker
             dvwItems.RowFilter = strItems
 
             For Each dvrv As DataRowView In dvwItems
+                Dim blnWasSelected As Boolean = CInt(dvrv("Selected")) = CInt(Constants.ListType.Selected)
                 ' With blnSelectCancelStatus False, rows whose StatusTypeID is Cancelled keep
                 ' their list. The one-argument overload passes True and moves every matched row.
                 If Not blnSelectCancelStatus Then
@@ -896,7 +898,7 @@ Public Class Picker
                     If blnForce Then
                         ' Rows leaving the selected list get sequence 0.
                         dvrv(Me.SequenceColumnName) = 0
-                    Else
+                    ElseIf Not blnWasSelected Then
                         ' Rows entering get consecutive sequences in view order.
                         dvrv(Me.SequenceColumnName) = intSequence
                         intSequence += 1
@@ -982,8 +984,9 @@ Public Class Picker
                 Case Constants.ListAction.Remove
                     intListAction = Constants.ListType.Available
                     For Each dgvrRow As DataGridViewRow In dgvPreSelected.SelectedRows
-                        strItems += dgvrRow.Cells(dgvSelected.ColumnsVisible).Value & ","
+                        strItems += dgvrRow.Cells(dgvPreSelected.ColumnsVisible).Value & ","
                     Next
+                    If strItems = String.Empty Then Exit Sub
                     strItems = Mid(strItems, 1, strItems.Length - 1)
                     strItems = "ID In (" & strItems & ")"
 
@@ -1044,7 +1047,9 @@ Public Class Picker
                 lstSelectedIDs.Add(CInt(dgvrRow.Cells("ID").Value))
             Next
 
+            Dim strOldSort As String = dvwItems.Sort
             dvwItems.RowFilter = strFilterSelected
+            If Not dvwItems.Sort.StartsWith(SequenceColumnName & ",") Then dvwItems.Sort = SequenceColumnName & "," & dvwItems.Sort
 
             For Each drvCurrent In dvwItems
                 If lstSelectedIDs.Contains(CInt(drvCurrent.Item("ID"))) Then   'Current item is selected
@@ -1083,6 +1088,7 @@ Public Class Picker
                 End If
                 intCurrentRowIndex += 1
             Next
+            dvwItems.Sort = strOldSort
 
 
             ' TELLERA1-45
