@@ -396,7 +396,7 @@ Public Class RoomPicker
                 '   Working with Edu over-segments and rollups, building is ignored
                 If cboRoomType.SelectedValue = Constants.RoomType.All Then
                     If chkShowInactive.Checked Then
-                        dvwRoomsAvailable.RowFilter = strFilterAvailable
+                        dvwRoomsAvailable.RowFilter = strFilterAvailable & " AND BuildingMatch = 1"
                     Else
                         dvwRoomsAvailable.RowFilter = strFilterAvailable & " AND BuildingMatch = 1" & " AND Active <> 0"
                     End If
@@ -785,8 +785,9 @@ Public Class RoomPicker
                         strFilter &= dgrAvailable.Cells("ID").Value & ","
                     Next
 
-                    ' This drops the trailing comma, so IDs 12 and 40 give "ID In (12,40)". At
-                    ' least one grid row must be selected, or the length passed to Mid is -1.
+                    ' This drops the trailing comma, so IDs 12 and 40 give "ID In (12,40)". With
+                    ' no grid row selected, nothing is moved.
+                    If strFilter.Length = 0 Then Exit Sub
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
                     strFilter = "ID In (" & strFilter & ")"
 
@@ -901,8 +902,9 @@ Public Class RoomPicker
                         Next
                     End If
 
-                    ' Same trimming as for adds; at least one row of the chosen selected list must
-                    ' be selected.
+                    ' Same trimming as for adds; with no row of the chosen selected list selected,
+                    ' nothing is moved.
+                    If strFilter.Length = 0 Then Exit Sub
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
                     strFilter = "ID In (" & strFilter & ")"
                     dvwRoomsSelected.RowFilter = strFilter
