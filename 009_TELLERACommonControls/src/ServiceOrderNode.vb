@@ -615,9 +615,11 @@ Public Class ServiceOrderNode : Inherits NavigatorNode
 		Dim strOldRowFilter As String = dvwServiceOrderDetails.RowFilter
 
 		' The filter is applied only when deleted rows are hidden. When ShowDeleted is on, the
-		' existing filter is left unchanged.
+		' deleted-row filter is removed.
 		If Not ShowDeleted Then
 			dvwServiceOrderDetails.RowFilter = "Deleted = 0"
+		ElseIf dvwServiceOrderDetails.RowFilter = "Deleted = 0" Then
+			dvwServiceOrderDetails.RowFilter = String.Empty
 		End If
 
 		' A rebuild is requested only if the row filter actually changed. For example, an empty
