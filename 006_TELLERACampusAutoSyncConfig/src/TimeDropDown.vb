@@ -236,12 +236,12 @@ Public Class TimeDropDown
                 Select Case e.KeyChar
                     Case "-"c
                         '-- Subtract the hour.
-                        If VerifyTime() Then SubtractHourFromTime()
+                        If VerifyTime() Then dteTimeSelected = TimeStringToDate(txtTime.Text) : SubtractHourFromTime()
 
                     Case "+"c, "="c
                         '-- Add the hour.
                         '-- Verify time first, value must be present.
-                        If VerifyTime() Then AddHourToTime()
+                        If VerifyTime() Then dteTimeSelected = TimeStringToDate(txtTime.Text) : AddHourToTime()
                 End Select
                 ' Keeps the key character out of the text box. "=" is handled the same as "+".
                 e.Handled = True
@@ -296,6 +296,7 @@ Public Class TimeDropDown
             If iKeyCode = Keys.Up OrElse iKeyCode = Keys.Down Then
                 '-- Verify time.
                 If VerifyTime() Then
+                    dteTimeSelected = TimeStringToDate(txtTime.Text)
                     '-- Increase the time.
                     If iKeyCode = Keys.Up Then
                         AddHourToTime()

@@ -384,20 +384,22 @@ Imports TELLERA.Common.Globals.Functions
                 ' for invalid text, both shown as midnight.
                 Select Case e.KeyChar
                     Case "+"c
-                        ' VerifyTime only checks the text and does not copy it into
-                        ' dteTimeSelected, so the hour step applies to the last stored value, not
-                        ' necessarily to what is shown.
+                        ' VerifyTime only checks the text, so the shown time is copied into
+                        ' dteTimeSelected before the hour step is applied.
                         If VerifyTime() = True Then
+                            Me.dteTimeSelected = TimeStringToDate(Me.txtTime.Text)
                             Me.AddHourToTime()
                         End If
 
                     Case "-"c
                         If VerifyTime() = True Then
+                            Me.dteTimeSelected = TimeStringToDate(Me.txtTime.Text)
                             Me.SubtractHourFromTime()
                         End If
 
                     Case "="c
                         If VerifyTime() = True Then
+                            Me.dteTimeSelected = TimeStringToDate(Me.txtTime.Text)
                             Me.AddHourToTime()
                         End If
 
@@ -484,16 +486,16 @@ Imports TELLERA.Common.Globals.Functions
     ''' <returns>true indicates the message has been processed, false indicates otherwise and the message is sent to the control.</returns>
     ''' <remarks></remarks>
     Protected Overrides Function ProcessKeyPreview(ByRef m As System.Windows.Forms.Message) As Boolean
-        ' The counter alternates on every call, whatever the message type. Odd calls are examined
-        ' and passed to the base. Even calls reset it and fall through, returning False without
+        ' Only key-down messages are examined and passed to the base. Other messages, such as
+        ' char and key-up, reset the counter and fall through, returning False without
         ' calling the base. Static locals in an instance method are kept per control instance.
         Static intEntry As Integer  'Establishes a static variable that will allow us to track how many times the code 
         'has entered the procedure.
-        'This is needed because this function gets called twice each time the user presses a keyboard
+        'This function gets called for several messages each time the user presses a keyboard
         'button.
 
-        ' If this is the first time the code has been processed then we need to evaluate the event on the form.
-        If intEntry = 0 Then
+        ' If this is a key-down message then we need to evaluate the event on the form.
+        If m.Msg = &H100 Then 'WM_KEYDOWN
             'If the code is entering this process then it calls the function twice.  Therfore, we need to 
             'look to see if this variable is equal to 0.  If so, then we know that this is our first time
             'processing the key event.  
@@ -519,8 +521,9 @@ Imports TELLERA.Common.Globals.Functions
             Else
                 'The only keystrokes processed by the control is the Up or Down buttons.
                 If keyCode = Keys.Up OrElse keyCode = Keys.Down Then
-                    ' As with + and -, the step uses the stored value rather than the text.
+                    ' As with + and -, the step applies to the shown text.
                     If Me.VerifyTime() = True Then
+                        Me.dteTimeSelected = TimeStringToDate(Me.txtTime.Text)
                         If keyCode = Keys.Up Then
                             'Add an hour to the current time
                             AddHourToTime()
@@ -843,7 +846,7 @@ Imports TELLERA.Common.Globals.Functions
                     ' before focus is pulled back here.
                     If Me.ParentForm IsNot Nothing Then Me.ParentForm.ActiveControl = Me
 
-                ElseIf Me.blnLockTimeSelection = True AndAlso Me.cboTime.Items.Contains(Format(TimeStringToDate(Me.txtTime.Text), TELLERAUser.FormatTime)) = False Then
+                ElseIf Me.blnLockTimeSelection = True AndAlso Me.cboTime.Items.Contains(Format(TimeStringToDate(Me.txtTime.Text), Me.TimeFormat)) = False Then
                     MessageBox.Show("Invalid Time Selection.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.dteTimeSelected = New Date(1900, 1, 1)
                     Me.txtTime.Text = String.Empty
