@@ -75,7 +75,7 @@ Public Class TrackBarCell
         ' position.
         Dim TrackBar1 As New TrackBar
         TrackBar1.Maximum = 1000
-        TrackBar1.Value = CType(Me.Value, Integer)
+        TrackBar1.Value = CType(value, Integer)
 
         ' The bitmap is 5 pixels wider than the cell and DrawImage scales it into cellBounds:
         ' a 100-pixel cell gets a 105-pixel slider squeezed to 100.
@@ -84,6 +84,8 @@ Public Class TrackBarCell
 
 
         graphics.DrawImage(bgImage, cellBounds)
+        bgImage.Dispose()
+        TrackBar1.Dispose()
 
     End Sub
 
