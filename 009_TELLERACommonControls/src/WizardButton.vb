@@ -75,7 +75,6 @@ Imports TELLERA.Common.Globals.Functions
                 gfx = CreateGraphics()
                 gfx.DrawImage(bmpImage, 0, 0)
                 gfx.Dispose()
-                Application.DoEvents()
             End If
         Catch exp As Exception
             ErrorHandler(exp)
