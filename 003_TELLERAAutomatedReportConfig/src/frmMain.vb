@@ -441,11 +441,11 @@ Public Class frmMain
 
 		Try
 
-			If blnError = False AndAlso Not svcAutomatedReport Is Nothing Then
+			If Not svcAutomatedReport Is Nothing Then
 				If svcAutomatedReport.Status = ServiceControllerStatus.Stopped Then
 					svcAutomatedReport.Start()
 					svcAutomatedReport.WaitForStatus(ServiceControllerStatus.Running)
-				Else
+				ElseIf blnError = False Then
 					Throw New Exception("Attempting to Start Service. Service did not stop successfully.")
 				End If
 			End If

@@ -37,14 +37,12 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
-            If Not blnError Then
-                If svcAutoSync IsNot Nothing Then
-                    If svcAutoSync.Status = ServiceControllerStatus.Stopped Then
-                        svcAutoSync.Start()
-                        svcAutoSync.WaitForStatus(ServiceControllerStatus.Running)
-                    Else
-                        Throw New Exception("Attempting to Start Service. Service did not stop successfully.")
-                    End If
+            If svcAutoSync IsNot Nothing Then
+                If svcAutoSync.Status = ServiceControllerStatus.Stopped Then
+                    svcAutoSync.Start()
+                    svcAutoSync.WaitForStatus(ServiceControllerStatus.Running)
+                ElseIf Not blnError Then
+                    Throw New Exception("Attempting to Start Service. Service did not stop successfully.")
                 End If
             End If
         Catch ex As Exception
@@ -170,7 +168,7 @@ Partial Public Class frmMain
             Else
                 MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
-            ' The flag stops Closing from restarting a service this form never managed.
+            ' The flag stops Closing from reporting a service that was never stopped.
             blnError = True
             Me.Close()
         End Try

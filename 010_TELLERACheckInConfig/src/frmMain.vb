@@ -39,12 +39,12 @@ Public Class frmMain
 
     Private Sub frmMain_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
-            If Not blnError AndAlso Not svcNotification Is Nothing Then
+            If Not svcNotification Is Nothing Then
                 'Start Service
                 If svcNotification.Status = ServiceControllerStatus.Stopped Then
                     svcNotification.Start()
                     svcNotification.WaitForStatus(ServiceControllerStatus.Running)
-                Else
+                ElseIf Not blnError Then
                     Throw New Exception("Attempting to Start Service. Service did not stop successfully.")
                 End If
             End If

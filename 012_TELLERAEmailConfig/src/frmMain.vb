@@ -23,11 +23,11 @@ Public Class frmMain
 
     Private Sub frmMain_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
-            If Not blnError AndAlso Not svcNotification Is Nothing Then
+            If Not svcNotification Is Nothing Then
                 If svcNotification.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
                     svcNotification.Start()
                     svcNotification.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
-                Else
+                ElseIf Not blnError Then
                     Throw New Exception("Attempting to Start Service. Service did not stop successfully.")
                 End If
             End If
