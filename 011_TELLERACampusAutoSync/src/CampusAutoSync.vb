@@ -117,6 +117,7 @@ Public Class CampusAutoSync
     Private blnManualPublish As Boolean
     Private intUserID As Integer
     Private intTermCount As Integer
+    Private ReadOnly objSyncLock As New Object
 
 #End Region
 
@@ -154,7 +155,7 @@ Public Class CampusAutoSync
                 sb.Append(strMessage)
 
                 'write to the event log
-                el.WriteEntry(sb.ToString, EventLogEntryType.Information)
+                el.WriteEntry(sb.ToString, If(blnError, EventLogEntryType.Error, EventLogEntryType.Information))
 
                 'close the event Log
                 el.Dispose()
@@ -170,7 +171,14 @@ Public Class CampusAutoSync
     Private Sub tmrEmail_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles tmrEmail.Elapsed
 
         ' Each run re-reads the config, so edits take effect on the next tick without a restart.
-        AutoSyncCourses()
+        If Not System.Threading.Monitor.TryEnter(objSyncLock) Then
+            Exit Sub
+        End If
+        Try
+            AutoSyncCourses()
+        Finally
+            System.Threading.Monitor.Exit(objSyncLock)
+        End Try
 
     End Sub
 
@@ -294,6 +302,15 @@ Public Class CampusAutoSync
         Dim dtr As Data.DataTableReader = Nothing
 
         Try
+            strCampusWebServiceURL = String.Empty
+            intUserID = 0
+            strSISTitle = String.Empty
+            blnSyncNoStartEndTimes = False
+            blnProcessRoomCapacityViolations = False
+            blnProcessCoursesUnassigned = False
+            blnManualPublish = False
+            blnProcessCancellations = False
+
             'read the sync settings from the registry table
             dtr = dac.ExecuteReader(cnn, "SELECT KeyValue, Number, Text, Memo FROM dbo.tblRegistry WHERE KeyValue IN ('CampusWebServiceURL', 'CampusSyncNoStartEndTimes', 'CampusAutoSyncUserID', 'CampusAutoSyncProcessRoomCapacityViolations', 'SISTitle', 'CampusAutoSyncProcessNewCoursesUnassigned', 'CampusManualPublish', 'CampusAutoSyncProcessCancellations')")
             While dtr.Read
@@ -946,7 +963,7 @@ Public Class CampusAutoSync
             'if auto sync room then perform campus room update
             If Not blnManualPublish Then
                 Dim strToken As String = String.Empty
-                Dim wsCampus As New TelleraCampusService
+                Using wsCampus As New TelleraCampusService
                 wsCampus.Url = strCampusWebServiceURL
 
                 For Each TELLERARoom As RoomAssignment In lstToken
@@ -977,6 +994,7 @@ Public Class CampusAutoSync
                         Throw ex
                     End Try
                 Next
+                End Using
             End If
 
         Catch ex As Exception
