@@ -314,7 +314,7 @@ Partial Class frmMain
         'numSMTPPort
         '
         Me.numSMTPPort.Location = New System.Drawing.Point(111, 98)
-        Me.numSMTPPort.Maximum = New Decimal(New Integer() {99999, 0, 0, 0})
+        Me.numSMTPPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.numSMTPPort.Name = "numSMTPPort"
         Me.numSMTPPort.Size = New System.Drawing.Size(60, 20)
         Me.numSMTPPort.TabIndex = 3
