@@ -248,7 +248,7 @@ Public Class GeneralLedgerDistribution
             prmReports = Nothing
 
         Catch ex As Exception
-            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+            Throw
         End Try
     End Sub
 

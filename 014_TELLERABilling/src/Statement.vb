@@ -335,7 +335,7 @@ Public Class Statement
             dstStatement = Nothing
 
         Catch ex As Exception
-            ErrorHandler(ex)
+            Throw
         End Try
     End Sub
 

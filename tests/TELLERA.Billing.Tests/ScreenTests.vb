@@ -123,4 +123,23 @@ Public Class ScreenTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub GeneralLedger_WhenItsDataCannotBeLoaded_GivesNoReport()
+        Using watcher As New MessageWatcher()
+            Dim frmBase As New TELLERA.Common.BaseObjects.BaseForm With {.IsMdiContainer = True}
+            frmBase.Show()
+            Dim objLedger As New GeneralLedgerDistribution()
+            objLedger.ShowForm(frmBase)
+            Application.DoEvents()
+            Choose(objLedger.Form, "cboCurrency", {"ID", "Description", "Symbol", "TrailingSymbol"}, 1, "US Dollar", "$", False)
+            objLedger.FormatID = GeneralLedgerDistribution.ReportFormats.ByAccount
+            watcher.Messages.Clear()
+
+            ' The database does not answer, so no report is built over the views' earlier rows.
+            Assert.Null(objLedger.GetReport())
+            Assert.Contains(ConnectionError(), watcher.Messages.Single())
+            frmBase.Close()
+        End Using
+    End Sub
+
 End Class
