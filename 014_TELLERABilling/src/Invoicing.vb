@@ -347,9 +347,10 @@ Public Class Invoicing
     ''' </summary>
     Public Sub LoadReportData(ByVal intFormatID As ReportFormats)
 
+        Dim Database As Common.DataAccessComponent = Nothing
         Try
             Dim dtsReport As DataSet
-            Dim Database As New Common.DataAccessComponent(True)
+            Database = New Common.DataAccessComponent(True)
             ' The parameter collection belongs to this Database object and is cleared first, so
             ' values from a previous call on it are not reused.
             Dim ParameterList As SqlClient.SqlParameterCollection = Database.ParameterCollection
@@ -440,9 +441,10 @@ Public Class Invoicing
             Me.dvwDepartment.Table = dtsReport.Tables(2)
             Me.dvwDeposits.Table = dtsReport.Tables(3)
 
+            aintHeaderFields.Clear()
             For Each drwData In dtsReport.Tables(4).Rows
-                ' Header field IDs are appended to aintHeaderFields. Nothing in this method clears
-                ' the list before adding.
+                ' Header field IDs are appended to aintHeaderFields. The list is cleared before
+                ' adding.
                 aintHeaderFields.Add(CType(CInt(drwData("FieldID")), Common.Constants.DepartmentHeaderField))
             Next
 
@@ -489,7 +491,9 @@ Public Class Invoicing
             End If
 
         Catch ex As Exception
-            Common.Globals.Functions.ErrorHandler(ex)
+            Throw
+        Finally
+            If Database IsNot Nothing Then Database.Dispose()
         End Try
     End Sub
 
