@@ -342,6 +342,9 @@ Public Class PaymentEntry
             ' conflict. Invalid is set before the throw.
             If intSuccess = 0 Then
                 Me.Invalid = True
+                dtrPaymentEntry.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
@@ -367,9 +370,9 @@ Public Class PaymentEntry
     ''' ErrorHandler and not rethrown, so Save still returns True when a row fails.
     ''' </summary>
     Private Sub SaveBookings(ByVal blnNew As Boolean)
+        Dim dacBooking As TELLERA.Common.DataAccessComponent = Nothing
         Try
 
-            Dim dacBooking As TELLERA.Common.DataAccessComponent
             Dim dpcBooking As SqlClient.SqlParameterCollection
             Dim drvBooking As DataRowView
             dacBooking = New TELLERA.Common.DataAccessComponent
@@ -413,6 +416,10 @@ Public Class PaymentEntry
 
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+        Finally
+            If Not dacBooking Is Nothing Then
+                dacBooking.Dispose()
+            End If
         End Try
     End Sub
 
@@ -435,7 +442,7 @@ Public Class PaymentEntry
                         End Select
                     End If
                 Case "Date"
-                    TELLERA.Common.Globals.Functions.ValidateFieldDate(stcCurrentPaymentEntry.TransactionDate, "Transaction Date", True)
+                    TELLERA.Common.Globals.Functions.ValidateFieldDate(stcCurrentPaymentEntry.TransactionDate, "Transaction Date", True, MyBase.ErrorList)
                 Case "DepartmentID"
                     TELLERA.Common.Globals.Functions.ValidateFieldComboBox(stcCurrentPaymentEntry.DepartmentID, "Department", MyBase.ErrorList)
                 Case "InvoiceNo"
