@@ -322,7 +322,7 @@ Public Class Statement
                 Case ReportFormats.byGroupContactDetail
                     ' This format sorts by contact inside each account name, unlike
                     ' ByContactDetail, which sorts by contact first.
-                    Me.dvwDetail.Sort = "GroupName, Contact, GroupID, InvoiceNo, Date"
+                    Me.dvwDetail.Sort = "GroupName, GroupID, Contact, InvoiceNo, Date"
             End Select
             Me.dvwDepartment.Table = dstStatement.Tables(1)
 
