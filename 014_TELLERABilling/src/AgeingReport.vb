@@ -143,8 +143,9 @@ Public Class AgeingReport
     ''' or by account.
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As ReportFormats) As DataView
+        Dim dacAgeing As DataAccessComponent = Nothing
         Try
-            Dim dacAgeing As DataAccessComponent = New DataAccessComponent
+            dacAgeing = New DataAccessComponent
             Dim prmCollection As SqlParameterCollection = dacAgeing.ParameterCollection
             Dim dvwAgeing As DataView
             Dim strSort As String = "AgePeriod, GroupName, GroupID, Date, InvoiceNo"
@@ -171,6 +172,7 @@ Public Class AgeingReport
             Return dvwAgeing
 
         Catch ex As Exception
+            If dacAgeing IsNot Nothing Then dacAgeing.Dispose()
             ErrorHandler(ex)
             Return Nothing
         End Try

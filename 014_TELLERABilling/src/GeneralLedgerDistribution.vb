@@ -185,8 +185,9 @@ Public Class GeneralLedgerDistribution
     ''' </summary>
     Private Sub LoadReportData(ByVal intFormatID As Integer)
 
+        Dim dacReports As TELLERA.Common.DataAccessComponent = Nothing
         Try
-            Dim dacReports As TELLERA.Common.DataAccessComponent = New TELLERA.Common.DataAccessComponent
+            dacReports = New TELLERA.Common.DataAccessComponent
             Dim prmReports As SqlClient.SqlParameterCollection = dacReports.ParameterCollection
 
             prmReports.Add("@ReportStartDate", SqlDbType.DateTime).Value = MyBase.StartDate
@@ -248,6 +249,7 @@ Public Class GeneralLedgerDistribution
             prmReports = Nothing
 
         Catch ex As Exception
+            If dacReports IsNot Nothing Then dacReports.Dispose()
             Throw
         End Try
     End Sub

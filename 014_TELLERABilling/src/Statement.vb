@@ -262,8 +262,9 @@ Public Class Statement
     ''' <param name="intFormatID"><see cref="ReportFormats">ReportFormat</see></param>
     ''' -----------------------------------------------------------------------------
     Public Sub LoadReportData(ByVal intFormatID As ReportFormats)
+        Dim dacDetail As DataAccessComponent = Nothing
         Try
-            Dim dacDetail As DataAccessComponent = New DataAccessComponent(True)
+            dacDetail = New DataAccessComponent(True)
             Dim prmCollection As SqlParameterCollection = dacDetail.ParameterCollection
             Dim dstStatement As DataSet
 
@@ -335,6 +336,7 @@ Public Class Statement
             dstStatement = Nothing
 
         Catch ex As Exception
+            If dacDetail IsNot Nothing Then dacDetail.Dispose()
             Throw
         End Try
     End Sub

@@ -233,9 +233,10 @@ Public Class TransactionReport
     ''' when no branch matches the flag and format pair, or when the load fails.
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim dacTransaction As DataAccessComponent = Nothing
 
         Try
-            Dim dacTransaction As DataAccessComponent = New DataAccessComponent
+            dacTransaction = New DataAccessComponent
             Dim prmCollection As SqlParameterCollection = dacTransaction.ParameterCollection
             Dim dvwTransaction As DataView = Nothing
 
@@ -332,6 +333,7 @@ Public Class TransactionReport
             Return dvwTransaction
 
         Catch ex As Exception
+            If dacTransaction IsNot Nothing Then dacTransaction.Dispose()
             ErrorHandler(ex)
             Return Nothing
 
