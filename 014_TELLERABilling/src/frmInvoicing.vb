@@ -268,16 +268,20 @@ Public Class frmInvoicing
             objReportSetup.HeaderData.Table.AcceptChanges()
 
             ' At this point the invoices are already posted. If there is no report definition, the
-            ' form stays open and nothing prints.
-            If SetReport() = False Then Exit Sub
+            ' forms close and nothing prints.
+            If SetReport() = False Then
+                frmReportSetupInvoicing.Close()
+                Close()
+                Exit Sub
+            End If
 
             If frmReportSetupInvoicing.chkDisplayMessagesAsHTML.Checked Then
-                ' Passes False here, where the preview passes True.
-                objReportSetup.PrintDevExpressReport(False)
                 ' Drops the trailing comma, so "101,102," becomes "101,102" for the In list.
                 ReservationList = Mid(ReservationList, 1, ReservationList.Length - 1)
                 objReportSetup.HeaderData.RowFilter = "ReservationID In (" & ReservationList & ")"
                 objReportSetup.DetailData.RowFilter = "ReservationID In (" & ReservationList & ")"
+                ' Passes False here, where the preview passes True.
+                objReportSetup.PrintDevExpressReport(False)
             Else
                 ' Report is cast to rptConfirmation, so this path needs that report type.
                 CType(Report, Reservations.rptConfirmation).ReportTitle = "Invoice"
@@ -290,6 +294,7 @@ Public Class frmInvoicing
             End If
 
             ' Closes after posting so the same rows cannot be posted a second time from this list.
+            frmReportSetupInvoicing.Close()
             Close()
         Catch ex As Exception
             ErrorHandler(ex)

@@ -124,6 +124,42 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub Invoicing_PostedInvoicesWithNoReport_CloseTheListSoTheyAreNotPostedAgain()
+        Using watcher As New MessageWatcher()
+            Dim frmBase As New TELLERA.Common.BaseObjects.BaseForm With {.IsMdiContainer = True}
+            frmBase.Show()
+            Dim objInvoicing As New Invoicing()
+            objInvoicing.ShowForm(frmBase)
+            Dim frmList As New frmInvoicing(Application.OpenForms.OfType(Of frmReportSetupInvoicing)().Single()) With {.MdiParent = frmBase}
+            frmList.Show()
+            Application.DoEvents()
+            Dim dtbHeader As New DataTable("Header")
+            For Each strColumn As String In {"ReservationID", "GroupName", "EventName", "FirstBooking", "SubTotal", "InvoiceNo"}
+                dtbHeader.Columns.Add(strColumn)
+            Next
+            dtbHeader.Rows.Add("501", "Drama Club", "Spring Gala", "3/2/2026", "125.00")
+            objInvoicing.HeaderData.Table = dtbHeader
+            objInvoicing.DetailData.Table = dtbHeader.Clone()
+            objInvoicing.Deposits.Table = New DataTable("Deposits")
+            objInvoicing.Deposits.Table.Columns.Add("ReservationID")
+            Dim chkHide As CheckBox = Find(Of CheckBox)(frmList, "chkHideZeroBalances")
+            chkHide.Checked = Not chkHide.Checked
+            Find(Of Button)(frmList, "btnSelectAll").PerformClick()
+            watcher.AnswerYes = True
+
+            ' The post succeeds; no currency is chosen on the setup form, so no report is made.
+            Using host As New AppFacadeHost(Function(r) If(r.Contains("tellera_BIL_CreateInvoices"), AppFacadeHost.Table({"ReservationID:System.Int32", "InvoiceNo:System.String"}, "{""ReservationID"":501,""InvoiceNo"":""A1001""}"), Nothing))
+                Find(Of Button)(frmList, "btnFinal").PerformClick()
+            End Using
+
+            Assert.Equal("A1001", objInvoicing.HeaderData(0)("InvoiceNo"))
+            Assert.Contains(watcher.Messages, Function(m) m.Contains("Report does not exist."))
+            Assert.True(frmList.IsDisposed)
+            frmBase.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub GeneralLedger_WhenItsDataCannotBeLoaded_GivesNoReport()
         Using watcher As New MessageWatcher()
             Dim frmBase As New TELLERA.Common.BaseObjects.BaseForm With {.IsMdiContainer = True}
