@@ -162,14 +162,14 @@ Partial Public Class frmPaymentEntryBrowse
     End Sub
 
     Private Function PaymentEntries() As DataView
+        Dim dac As TELLERA.Common.DataAccessComponent = Nothing
         Try
-            Dim dac As New TELLERA.Common.DataAccessComponent
+            dac = New TELLERA.Common.DataAccessComponent
             Dim pcParameters As SqlClient.SqlParameterCollection
             pcParameters = dac.ParameterCollection
             pcParameters.Add("@TransactionDate", SqlDbType.DateTime).Value = Me.calTransactionDate.DateSelected
             pcParameters.Add("@DepartmentID", SqlDbType.Int).Value = Me.cboDepartment.CheckValueSelected
             Dim dvData As DataView = dac.Retrieve("tellera_BIL_PaymentEntries", pcParameters)
-            dac.Dispose()
             pcParameters = Nothing
 
             Return dvData
@@ -179,6 +179,7 @@ Partial Public Class frmPaymentEntryBrowse
             ' The error is already reported here, so the caller gets Nothing.
             Return Nothing
         Finally
+            If dac IsNot Nothing Then dac.Dispose()
 
         End Try
     End Function
