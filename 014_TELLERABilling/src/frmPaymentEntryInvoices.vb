@@ -166,8 +166,9 @@ Public Class frmPaymentEntryInvoices
 
     Private Sub FillList()
 
+        Dim objData As Common.DataAccessComponent = Nothing
         Try
-            Dim objData As New Common.DataAccessComponent
+            objData = New Common.DataAccessComponent
             Dim prmParams As SqlClient.SqlParameterCollection
             prmParams = objData.ParameterCollection()
             prmParams.Add("@DepartmentID", SqlDbType.Int).Value = intDepartmentID
@@ -180,6 +181,7 @@ Public Class frmPaymentEntryInvoices
             ' btnSelect_Click reads cells by name, so the result must keep those column names.
             Dim dvwTemp As DataView = objData.Retrieve("tellera_BIL_PaymentEntry_Invoices", "[Invoice Number]", "Void = 0", prmParams)
             objData.Dispose()
+            objData = Nothing
             prmParams = Nothing
             dgvInvoices.DataSource = dvwTemp
             ' This relies on the group being the third column of the result.
@@ -189,6 +191,7 @@ Public Class frmPaymentEntryInvoices
             If Not dgvInvoices.ColumnsSaved Then dgvInvoices.AutoResizeColumn(2, DataGridViewAutoSizeColumnMode.DisplayedCells)
 
         Catch ex As System.Exception
+            If objData IsNot Nothing Then objData.Dispose()
             ErrorHandler(ex)
         End Try
 
