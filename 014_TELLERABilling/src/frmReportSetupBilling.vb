@@ -251,7 +251,7 @@ Public Class frmReportSetupBilling
         Try
             ' numGroupID is Nothing if this runs before InitializeComponent.
             If numGroupID IsNot Nothing Then
-                intGroupID = CInt(numGroupID.Value)
+                If numGroupID.Value <> 0 Then intGroupID = CInt(numGroupID.Value)
 
                 If Variables.TELLERASettings.AutoFillGroupFields Then
                     cboGroup.SelectedValue = intGroupID

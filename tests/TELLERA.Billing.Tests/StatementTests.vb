@@ -20,4 +20,18 @@ Public Class StatementTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Setup_WithNoSavedAccount_StartsOnAllAccounts()
+        Using watcher As New MessageWatcher()
+            Dim frmBase As New TELLERA.Common.BaseObjects.BaseForm With {.IsMdiContainer = True}
+            frmBase.Show()
+            Dim objStatement As New Statement()
+            objStatement.ShowForm(frmBase)
+            Application.DoEvents()
+
+            Assert.Equal(-1, CType(objStatement.Form, frmReportSetupBilling).GroupID)
+            frmBase.Close()
+        End Using
+    End Sub
+
 End Class
