@@ -147,8 +147,8 @@ Public Class frmReportSetupGeneralLedgerDistribution
                 ' The Tag is blank in the designer and set only here, when the department can be
                 ' changed.
                 cboDepartment.Tag = "DepartmentID"
-                Common.BaseObjects.Functions.SetFields(Me, ReportSetup.Settings)
             End If
+            Common.BaseObjects.Functions.SetFields(Me, ReportSetup.Settings)
             lblDepartment.Enabled = cboDepartment.Enabled
 
             If Variables.TELLERASettings.AutoFillGroupFields Then
