@@ -585,6 +585,7 @@ Public Class frmVoidInvoice
 
                 'Show the Form
                 If frmVoidInvoiceReason.ShowDialog(Me.MdiParent) <> System.Windows.Forms.DialogResult.OK Then
+                    frmVoidInvoiceReason.Dispose()
                     Exit Sub
                 End If
 
@@ -784,6 +785,7 @@ Public Class frmVoidInvoice
 
             'Retrieve Transactions
             dvwInvoicesAvailable = cmpCore.Retrieve("tellera_BIL_Invoices", "InvoiceNo", strFilter, prmParameter)
+            cmpCore.Dispose()
 
             Return dvwInvoicesAvailable
 
@@ -932,6 +934,7 @@ Public Class frmVoidInvoice
                         If frmVoidInvoiceReason.ShowDialog(Me.MdiParent) <> System.Windows.Forms.DialogResult.OK Then
 
                             'Show available Invoices
+                            frmVoidInvoiceReason.Dispose()
                             Exit Sub
 
                         End If
@@ -1171,6 +1174,7 @@ Public Class frmVoidInvoice
 
             'Run procedure to retrieve Reservations
             dstResult = cmpCore.RetrieveDataset("tellera_BIL_InvoiceDetail", prmParameter)
+            cmpCore.Dispose()
 
             'Set Data Source for Data
             dtvData.Table = dstResult.Tables(0)
