@@ -485,7 +485,7 @@ Partial Public Class rptAgeingReportByGroup
         Me.txtTotalBalance.Size = New System.Drawing.SizeF(0.8125!, 0.1875!)
         Me.txtTotalBalance.SummaryGroup = "ghGroupID"
         Me.txtTotalBalance.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
-        Me.txtTotalBalance.SummaryType = DataDynamics.ActiveReports.SummaryType.PageTotal
+        Me.txtTotalBalance.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.txtTotalBalance.Text = "Balance"
         '
         'linAgedTotal
@@ -510,7 +510,7 @@ Partial Public Class rptAgeingReportByGroup
         Me.txtTotalCurrentPeriod.Size = New System.Drawing.SizeF(0.8125!, 0.1875!)
         Me.txtTotalCurrentPeriod.SummaryGroup = "ghGroupID"
         Me.txtTotalCurrentPeriod.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
-        Me.txtTotalCurrentPeriod.SummaryType = DataDynamics.ActiveReports.SummaryType.PageTotal
+        Me.txtTotalCurrentPeriod.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.txtTotalCurrentPeriod.Text = "CurrentPeriod"
         '
         'txtTotal31To60
@@ -526,7 +526,7 @@ Partial Public Class rptAgeingReportByGroup
         Me.txtTotal31To60.Size = New System.Drawing.SizeF(0.8125!, 0.1875!)
         Me.txtTotal31To60.SummaryGroup = "ghGroupID"
         Me.txtTotal31To60.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
-        Me.txtTotal31To60.SummaryType = DataDynamics.ActiveReports.SummaryType.PageTotal
+        Me.txtTotal31To60.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.txtTotal31To60.Text = "31To60"
         '
         'txtTotal61To90
@@ -542,7 +542,7 @@ Partial Public Class rptAgeingReportByGroup
         Me.txtTotal61To90.Size = New System.Drawing.SizeF(0.8125!, 0.1875!)
         Me.txtTotal61To90.SummaryGroup = "ghGroupID"
         Me.txtTotal61To90.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
-        Me.txtTotal61To90.SummaryType = DataDynamics.ActiveReports.SummaryType.PageTotal
+        Me.txtTotal61To90.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.txtTotal61To90.Text = "61To90"
         '
         'txtTotal91To120
@@ -558,7 +558,7 @@ Partial Public Class rptAgeingReportByGroup
         Me.txtTotal91To120.Size = New System.Drawing.SizeF(0.8125!, 0.1875!)
         Me.txtTotal91To120.SummaryGroup = "ghGroupID"
         Me.txtTotal91To120.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
-        Me.txtTotal91To120.SummaryType = DataDynamics.ActiveReports.SummaryType.PageTotal
+        Me.txtTotal91To120.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.txtTotal91To120.Text = "91To120"
         '
         'txtTotalOver120
@@ -574,7 +574,7 @@ Partial Public Class rptAgeingReportByGroup
         Me.txtTotalOver120.Size = New System.Drawing.SizeF(0.8125!, 0.1875!)
         Me.txtTotalOver120.SummaryGroup = "ghGroupID"
         Me.txtTotalOver120.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
-        Me.txtTotalOver120.SummaryType = DataDynamics.ActiveReports.SummaryType.PageTotal
+        Me.txtTotalOver120.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.txtTotalOver120.Text = "Over120"
         '
         'Label6

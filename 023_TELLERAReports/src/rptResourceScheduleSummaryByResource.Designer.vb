@@ -329,7 +329,7 @@ Partial Class rptResourceScheduleSummaryByResource
         Me.TextBox2.Size = New System.Drawing.SizeF(1.3125!, 0.166!)
         Me.TextBox2.SummaryGroup = "ghResource"
         Me.TextBox2.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
-        Me.TextBox2.SummaryType = DataDynamics.ActiveReports.SummaryType.PageTotal
+        Me.TextBox2.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.TextBox2.Text = "Qty"
         '
         'txtTotal
