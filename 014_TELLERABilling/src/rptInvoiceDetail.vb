@@ -203,9 +203,9 @@ Public Class rptInvoiceDetail
     ''' <remarks></remarks>
     Private Sub rptConfirmation_FetchData(ByVal sender As Object, ByVal eArgs As ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
-            ' EventName and GroupName skip Nz. A null here goes to ErrorHandler, and the fields
-            ' after it are not read for that record.
-            strEventName = Fields("EventName").Value
+            ' Each field goes through Nz, so a null reads as an empty string and the
+            ' fields after it are still read for that record.
+            strEventName = Nz(Fields("EventName").Value, String.Empty)
             strPhone = Nz(Fields("Phone").Value, String.Empty)
             strFax = Nz(Fields("Fax").Value, String.Empty)
             strBillingReference = Nz(Fields("BillingReference").Value, String.Empty)
@@ -213,7 +213,7 @@ Public Class rptInvoiceDetail
             strAltContact = Nz(Fields("AltContact").Value, String.Empty)
             strAltPhone = Nz(Fields("AltPhone").Value, String.Empty)
             strContact = Nz(Fields("Contact").Value, String.Empty)
-            strGroupName = Fields("GroupName").Value
+            strGroupName = Nz(Fields("GroupName").Value, String.Empty)
             strAddress1 = Nz(Fields("Address1").Value, String.Empty)
             strAddress2 = Nz(Fields("Address2").Value, String.Empty)
             strAddress3 = Nz(Fields("Address3").Value, String.Empty)
