@@ -565,11 +565,14 @@ Partial Public Class AcademicBook
                 End Select
 
             End If
-            ' Reached only when no exception occurs.
             frmOptions.Dispose()
             frmOptions = Nothing
         Catch ex As Exception
             ErrorHandler(ex)
+        Finally
+            If frmOptions IsNot Nothing Then
+                frmOptions.Dispose()
+            End If
         End Try
     End Sub
 
