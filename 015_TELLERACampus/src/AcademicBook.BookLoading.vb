@@ -42,7 +42,7 @@ Partial Public Class AcademicBook
                 End If
 
                 If intDayOfWeek < intFirstDayOfWeek Then
-                    intDayOfWeek = intFirstDayOfWeek
+                    intDayOfWeek = intDayOfWeek + 7 - intFirstDayOfWeek
                 Else
                     intDayOfWeek -= intFirstDayOfWeek
                 End If
@@ -217,7 +217,7 @@ Partial Public Class AcademicBook
                     End If
 
                     If intDayOfWeek2 < intFirstDayOfWeek Then
-                        intDayOfWeek2 = intFirstDayOfWeek
+                        intDayOfWeek2 = intDayOfWeek2 + 7 - intFirstDayOfWeek
                     Else
                         intDayOfWeek2 -= intFirstDayOfWeek
                     End If
