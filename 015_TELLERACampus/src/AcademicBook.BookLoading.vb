@@ -377,9 +377,10 @@ Partial Public Class AcademicBook
         End If
 
         Dim dteStartDateTemp As Date = mdtDate.DateSelected
-        Dim dteEndDateTemp As Date = DateAdd(DateInterval.Day, 7, mdtDate.DateSelected)
-        ' The range runs seven days plus 1439 minutes. A start at Monday 00:00 gives an end of
-        ' the following Monday at 23:59. BuildingHours covers only six days.
+        Dim dteEndDateTemp As Date = DateAdd(DateInterval.Day, If(Variables.TELLERAUser.AcademicBookExcludeWeekends, 9, 7), mdtDate.DateSelected)
+        ' The range runs seven days (nine when weekends are excluded) plus 1439 minutes. A start
+        ' at Monday 00:00 gives an end of the following Monday at 23:59. BuildingHours covers
+        ' only six days.
         dteEndDateTemp = dteEndDateTemp.AddMinutes(1439)
 
         sqlParameters.Add("@StartDate", SqlDbType.DateTime).Value = dteStartDateTemp

@@ -162,6 +162,7 @@ Partial Public Class AcademicBook
         Dim dt As DataTable
         Dim newrow As DataRow
         Dim textSize As SizeF
+        Dim g As Graphics = Nothing
 
         Try
             SuspendLayout()
@@ -184,7 +185,7 @@ Partial Public Class AcademicBook
             blnRedrawRoomsTemp = (blnRedrawRooms OrElse Not (intBuildingID = mcbBuilding.SelectedValue) OrElse rdoInstructor.Checked)
             blnResizeBookTemp = (blnResetBook OrElse blnRedrawRooms)
 
-            Dim g As Graphics = CreateGraphics()
+            g = CreateGraphics()
 
             'update the building and room positions
             For Each lblCurrentBuilding In alblBuildings
@@ -365,7 +366,7 @@ Partial Public Class AcademicBook
                             lblRoomSetup.RoomType = dr("RoomType")
                             lblRoomSetup.RoomAccess = CBool(dr("RoomAccess"))
                             lblRoomSetup.ComboRoomComponent = CBool(dr("ComboRoomComponent"))
-                            lblRoomSetup.Visible = Variables.TELLERAUser.BookShowCapacity
+                            lblRoomSetup.Visible = Variables.TELLERAUser.AcademicBookShowCapacity
                             lblRoomSetup.TimeZoneID = lblRoom.TimeZoneID
                             AddHandler lblRoomSetup.Paint, AddressOf pnlBookingsBody_Paint
                             AddHandler lblRoomSetup.MouseMove, AddressOf lblRoom_MouseMove
@@ -427,15 +428,16 @@ Partial Public Class AcademicBook
 
                     End If
 
-                    ' The cutoff is six days plus intDayStartHour + 24 hours after the start. With
+                    ' The cutoff is six days (eight when weekends are excluded) plus
+                    ' intDayStartHour + 24 hours after the start. With
                     ' a Monday 00:00 start and intDayStartHour 7 it is the following Monday 07:00.
                     ' In instructor mode the label's RoomID is compared with InstructorID.
                     If rdoRoom.Checked Then
                         'filter data for just this room
-                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteStartDate.AddDays(6).AddHours(intDayStartHour + 24) & "' AND (RoomAccess <> 0 OR RoomViewable <> 0) AND AssociatedRoomID = " & lblRoom.RoomID
+                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteStartDate.AddDays(If(Variables.TELLERAUser.AcademicBookExcludeWeekends, 8, 6)).AddHours(intDayStartHour + 24) & "' AND (RoomAccess <> 0 OR RoomViewable <> 0) AND AssociatedRoomID = " & lblRoom.RoomID
                     Else
                         'filter data for just this teacher
-                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteStartDate.AddDays(6).AddHours(intDayStartHour + 24) & "' AND InstructorID = " & lblRoom.RoomID
+                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteStartDate.AddDays(If(Variables.TELLERAUser.AcademicBookExcludeWeekends, 8, 6)).AddHours(intDayStartHour + 24) & "' AND InstructorID = " & lblRoom.RoomID
                     End If
 
                     If dvwBookings.Count = 0 AndAlso Variables.TELLERAUser.AcademicBookHighlightEmptyRooms Then
@@ -565,6 +567,7 @@ Partial Public Class AcademicBook
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
+            If g IsNot Nothing Then g.Dispose()
             pnlHeader.Enabled = True
             blnFillingBook = False
 
