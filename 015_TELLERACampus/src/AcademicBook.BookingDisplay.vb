@@ -62,7 +62,7 @@ Partial Public Class AcademicBook
         End If
       End If
 
-      ' Cleared once before the loop. The next-day test further down reads lblSetupTeardown.
+      ' Cleared before the loop and at the start of each row. The next-day test further down reads lblSetupTeardown.
       lblSetupTeardown = Nothing
       lblSetupTeardownCombo = Nothing
       drwTerm = CType(mcbTerm.SelectedItem, DataRowView)
@@ -75,6 +75,7 @@ Partial Public Class AcademicBook
 
         blnRoomComponent = False
         blnExtendToNextDay = False
+        lblSetupTeardown = Nothing
         lblBooking = New BookEventLabel
         If blnEventTypeColor Then
           ' Windows Forms labels treat a single & as a mnemonic prefix. Doubling it shows the
@@ -143,7 +144,7 @@ Partial Public Class AcademicBook
         ' SetRoom runs before the combination-room check below, which reads RoomLabel.
         lblBooking.SetRoom(lbl)
         lblBooking.Building = CStr(drwBooking("Building"))
-        lblBooking.Room = CStr(drwBooking("Room"))
+        lblBooking.Room = Nz(drwBooking("Room"), String.Empty).ToString
         If Not blnEventTypeColor Then
           lblBooking.Room = Nz(drwBooking("Room"), String.Empty).ToString
         End If
@@ -169,7 +170,7 @@ Partial Public Class AcademicBook
                 intLeft = lblDay2.Left
               End If
             Else
-              If lblBooking.ActualStartDateTime.Hour < intDayStartHour Then
+              If lblBooking.StartDateTime.Hour < intDayStartHour Then
                 intLeft = lblDay1.Left
               Else
                 intLeft = lblDay2.Left
@@ -183,7 +184,7 @@ Partial Public Class AcademicBook
                 intLeft = lblDay3.Left
               End If
             Else
-              If lblBooking.ActualStartDateTime.Hour < intDayStartHour Then
+              If lblBooking.StartDateTime.Hour < intDayStartHour Then
                 intLeft = lblDay2.Left
               Else
                 intLeft = lblDay3.Left
@@ -197,7 +198,7 @@ Partial Public Class AcademicBook
                 intLeft = lblDay4.Left
               End If
             Else
-              If lblBooking.ActualStartDateTime.Hour < intDayStartHour Then
+              If lblBooking.StartDateTime.Hour < intDayStartHour Then
                 intLeft = lblDay3.Left
               Else
                 intLeft = lblDay4.Left
@@ -211,7 +212,7 @@ Partial Public Class AcademicBook
                 intLeft = lblDay5.Left
               End If
             Else
-              If lblBooking.ActualStartDateTime.Hour < intDayStartHour Then
+              If lblBooking.StartDateTime.Hour < intDayStartHour Then
                 intLeft = lblDay4.Left
               Else
                 intLeft = lblDay5.Left
@@ -225,7 +226,7 @@ Partial Public Class AcademicBook
                 intLeft = lblDay6.Left
               End If
             Else
-              If lblBooking.ActualStartDateTime.Hour < intDayStartHour Then
+              If lblBooking.StartDateTime.Hour < intDayStartHour Then
                 intLeft = lblDay5.Left
               Else
                 intLeft = lblDay6.Left
@@ -239,7 +240,7 @@ Partial Public Class AcademicBook
                 intLeft = lblDay7.Left
               End If
             Else
-              If lblBooking.ActualStartDateTime.Hour < intDayStartHour Then
+              If lblBooking.StartDateTime.Hour < intDayStartHour Then
                 intLeft = lblDay6.Left
               Else
                 intLeft = lblDay7.Left
@@ -579,11 +580,11 @@ Partial Public Class AcademicBook
             If DateDiff(DateInterval.Day, dteStartDate, dteTwoTimeDay) < 0 Then
               intTotalMinutes = CInt(DateDiff(DateInterval.Minute, dteStartDate.AddHours(intDayStartHour), lblSetupTeardown.EndDateTime))
             Else
-              If lblSetupTeardown.ActualStartDateTime.Hour < intDayStartHour AndAlso _
+              If lblSetupTeardown.StartDateTime.Hour < intDayStartHour AndAlso _
                   dteTwoTimeDay = dteStartDate Then
                 intTotalMinutes = CInt(DateDiff(DateInterval.Minute, DateOnly(lblSetupTeardown.StartDateTime).AddHours(intDayStartHour), lblSetupTeardown.EndDateTime))
               Else
-                If lblSetupTeardown.StartDateTime.Hour < intDayStartHour AndAlso lblSetupTeardown.ActualEndDateTime.Hour > intDayStartHour OrElse _
+                If lblSetupTeardown.StartDateTime.Hour < intDayStartHour AndAlso lblSetupTeardown.EndDateTime.Hour > intDayStartHour OrElse _
                     DateDiff(DateInterval.Day, lblSetupTeardown.StartDateTime.Date, lblSetupTeardown.EndDateTime.Date) > 0 Then
                   'lblBooking started early and carries over a day to
                   'ends on next day at 8:08 am
@@ -690,7 +691,7 @@ CreateNewLabel:
 
         lblBookingComboComponent = New BookEventLabel
         If blnEventTypeColor Then
-          lblBookingComboComponent.Text = CStr(drwBooking("DisplayText"))
+          lblBookingComboComponent.Text = drwBooking("DisplayText").ToString.Replace("&", "&&")
           lblBookingComboComponent.BackColor = Drawing.Color.FromArgb(CInt(drwBooking("EventColor")))
         Else
           lblBookingComboComponent.PropertiesSet = True   'don't want the label to set its own properties

@@ -37,4 +37,45 @@ Public Class AcademicBookPartsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A published term's booking whose room is null (sorted first) is drawn, and so is the
+    ''' booking after it.
+    ''' </summary>
+    <Fact>
+    Public Sub ABookingWithNoRoom_IsDrawnWithTheRestOfTheWeek()
+        Dim astrColumns() As String = {"ID:System.Int32", "ReservationID:System.Int32", "StatusTypeID:System.Int32", "RoomID:System.Int32", "AssociatedRoomID:System.Int32",
+            "RoomAccess:System.Int32", "RoomViewable:System.Int32", "TimeZoneID:System.Int32", "EventColor:System.Int32", "DisplayText:System.String", "Building:System.String",
+            "Room:System.String", "TimeEventStart:System.DateTime", "TimeEventEnd:System.DateTime", "TimeBookingStart:System.DateTime", "TimeBookingEnd:System.DateTime",
+            "DisplayTimeEventStart:System.DateTime", "DisplayTimeEventEnd:System.DateTime", "DisplayTimeBookingStart:System.DateTime"}
+        Dim fnRow As Func(Of Integer, String, String, String) = Function(id, room, day) "{""ID"":" & id & ",""ReservationID"":" & id & ",""StatusTypeID"":" & id & ",""RoomID"":41,""AssociatedRoomID"":41,""RoomAccess"":1,""RoomViewable"":1,""TimeZoneID"":1,""EventColor"":-1,""DisplayText"":""Biology"",""Building"":""North Hall"",""Room"":" & room &
+            ",""TimeEventStart"":""" & day & "T09:00:00"",""TimeEventEnd"":""" & day & "T09:50:00"",""TimeBookingStart"":""" & day & "T09:00:00"",""TimeBookingEnd"":""" & day & "T09:50:00"",""DisplayTimeEventStart"":""" & day & "T09:00:00"",""DisplayTimeEventEnd"":""" & day & "T09:50:00"",""DisplayTimeBookingStart"":""" & day & "T09:00:00""}"
+        Dim strBookings As String = AppFacadeHost.Table(astrColumns, fnRow(1, """N-1""", "2026-01-12"), fnRow(2, "null", "2026-01-13"))
+        Using watcher As New MessageWatcher(), host As New AppFacadeHost(Function(r) If(r.Contains("Book_Bookings"), strBookings, AppFacadeHost.Table({"Date:System.DateTime", "Description:System.String"})))
+            Using book As New AcademicBook
+                Dim tblTerm As New DataTable("Data")
+                tblTerm.Columns.Add("DomainTermID", GetType(Integer))
+                tblTerm.Columns.Add("Description", GetType(String))
+                tblTerm.Columns.Add("Published", GetType(Integer))
+                tblTerm.Rows.Add(1, "Spring", 1)
+                Dim tblTimeZone As New DataTable("Data")
+                tblTimeZone.Columns.Add("ID", GetType(Integer))
+                tblTimeZone.Columns.Add("Description", GetType(String))
+                tblTimeZone.Rows.Add(1, "Eastern")
+                Bind(book, "_mcbTerm", tblTerm)
+                Bind(book, "_mcbTimeZone", tblTimeZone)
+                Dim tblHours As New DataTable("Data")
+                tblHours.Columns.Add("BuildingID", GetType(Integer))
+                FormReflection.Member(book, "dvwBuildingHours").SetValue(book, New DataView(tblHours))
+                FormReflection.Member(book, "intDayStartHour").SetValue(book, 7)
+                FormReflection.Member(book, "dteStartDate").SetValue(book, #1/12/2026#)
+
+                FormReflection.Invoke(book, "FillBookings", New TELLERA.Common.Controls.BookRoomLabel With {.RoomID = 41, .BuildingID = 3})
+
+                Dim pnl As Panel = CType(FormReflection.Member(book, "_pnlBookingsBody").GetValue(book), Panel)
+                Assert.Empty(watcher.Messages)
+                Assert.Equal(2, pnl.Controls.OfType(Of TELLERA.Common.Controls.BookEventLabel)().Count())
+            End Using
+        End Using
+    End Sub
+
 End Class
