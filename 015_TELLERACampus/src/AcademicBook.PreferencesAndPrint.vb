@@ -227,7 +227,7 @@ Partial Public Class AcademicBook
 
                 ' If GetForm returns an open room info window, it is closed before a new one is
                 ' shown with the fresh bookings.
-                Dim frmInfo As frmRoomInfo = CType(CType(Me.ParentForm.MdiParent, BaseForm).GetForm(New frmRoomInfo(intRoomID, dvwMatchingReservations, True)), frmRoomInfo)
+                Dim frmInfo As frmRoomInfo = If(Me.ParentForm.MdiParent Is Nothing, Nothing, CType(CType(Me.ParentForm.MdiParent, BaseForm).GetForm(New frmRoomInfo(intRoomID, dvwMatchingReservations, True)), frmRoomInfo))
                 If frmInfo IsNot Nothing Then frmInfo.Close()
                 frmInfo = New frmRoomInfo(intRoomID, dvwMatchingReservations, True)
                 frmInfo.MdiParent = Me.ParentForm.MdiParent

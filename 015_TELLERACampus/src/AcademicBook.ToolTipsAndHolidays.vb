@@ -156,26 +156,27 @@ Partial Public Class AcademicBook
         ' Y is taken relative to the body by removing the header height; X is relative to the MDI
         ' parent's left edge.
         Dim pntLocation As New Point(MousePosition.X, MousePosition.Y - pnlBookingsHeader.Height)
-        Dim intPositionX As Integer = pntLocation.X - ParentForm.MdiParent.Left + 8
+        Dim frmHost As Form = If(ParentForm.MdiParent, ParentForm)
+        Dim intPositionX As Integer = pntLocation.X - frmHost.Left + 8
         ' Keeps a 48-pixel margin inside the MDI parent; otherwise the tooltip is flipped left of
         ' or above the cursor. Example: parent width 1000, X 700, tooltip width 300 gives 1000 >
         ' 952, so LeftOffset = 700 - 300 - 16 = 384.
-        If (intPositionX + objToolTip.Width <= ParentForm.MdiParent.Width - 48) AndAlso (pntLocation.Y + Cursor.Size.Height + objToolTip.Height <= ParentForm.MdiParent.Height - 48) Then
+        If (intPositionX + objToolTip.Width <= frmHost.Width - 48) AndAlso (pntLocation.Y + Cursor.Size.Height + objToolTip.Height <= frmHost.Height - 48) Then
             objToolTip.LeftOffset = intPositionX + 16
             objToolTip.TopOffset = pntLocation.Y + Cursor.Size.Height + 16
         Else
-            If intPositionX + objToolTip.Width > ParentForm.MdiParent.Width - 48 Then
+            If intPositionX + objToolTip.Width > frmHost.Width - 48 Then
                 objToolTip.LeftOffset = intPositionX - objToolTip.Width - 16
             Else
                 objToolTip.LeftOffset = intPositionX + 16
             End If
-            If pntLocation.Y + Cursor.Size.Height + objToolTip.Height > ParentForm.MdiParent.Height - 48 Then
+            If pntLocation.Y + Cursor.Size.Height + objToolTip.Height > frmHost.Height - 48 Then
                 objToolTip.TopOffset = pntLocation.Y - objToolTip.Height
             Else
                 objToolTip.TopOffset = pntLocation.Y + Cursor.Size.Height + 16
             End If
         End If
-        objToolTip.ShowToolTip(ParentForm.MdiParent)
+        objToolTip.ShowToolTip(frmHost)
     End Sub
 
     Private Sub OpenBooking()
@@ -217,6 +218,7 @@ Partial Public Class AcademicBook
         Finally
             ' Resets the cursor on every path, including when the editor fails to open.
             Cursor = Cursors.Default
+            blnOpeningBooking = False
         End Try
     End Sub
 
@@ -395,10 +397,10 @@ Partial Public Class AcademicBook
                         intPositionY = 0
                     Else
                         Dim intHour As Integer = Decimal.ToInt32((intMinute / 60))
-                        ' Offsets under one hour take this branch and give a position of 0, so the
-                        ' label starts at the top of the day.
+                        ' Offsets under one hour take this branch and are counted in quarter hours
+                        ' only.
                         If intHour = 0 Then
-                            intMinute = 0
+                            intMinute = intMinute / 15
                         Else
                             ' Quarter hours for the fractional part of the hour: 90 minutes gives
                             ' intHour 1 and Remainder(1.5, 1) = 0.5, so 0.5 / 25 * 100 = 2
@@ -418,12 +420,12 @@ Partial Public Class AcademicBook
                     ' open period gets height.
                     Dim intMinute As Integer = DateDiff(DateInterval.Minute, Common.Functions.DateOnly(lblSite.StartDateTime).AddHours(intDayStartHour), lblSite.EndDateTime)
                     Dim intHour As Integer = Decimal.ToInt32((intMinute / 60))
-                    intMinute = (Decimal.Remainder(intMinute / 60, intHour)) / 25 * 100
+                    intMinute = (Decimal.Remainder(intMinute / 60, 1)) / 25 * 100
                     intHeight = (intHour * 48) + (intMinute * BookFifteenMinuteTicks)
                 Else
                     Dim intMinute As Integer = DateDiff(DateInterval.Minute, lblSite.StartDateTime, lblSite.EndDateTime)
                     Dim intHour As Integer = Decimal.ToInt32((intMinute / 60))
-                    intMinute = (Decimal.Remainder(intMinute / 60, intHour)) / 25 * 100
+                    intMinute = (Decimal.Remainder(intMinute / 60, 1)) / 25 * 100
                     intHeight = (intHour * 48) + (intMinute * BookFifteenMinuteTicks)
                 End If
                 lblSite.Top = intPositionY
@@ -446,8 +448,8 @@ Partial Public Class AcademicBook
                     AddHandler lblSite.MouseUp, AddressOf pnlBookingsBody_MouseUp
                 End If
                 Me.alblBuildingHours.Add(lblSite)
+                intCount += 1
             Next
-            intCount += 1
         Catch ex As Exception
             Call ErrorHandler(ex)
         End Try

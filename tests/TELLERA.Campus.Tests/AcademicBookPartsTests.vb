@@ -38,6 +38,36 @@ Public Class AcademicBookPartsTests
     End Sub
 
     ''' <summary>
+    ''' A building open from 7:30 to 8:00 with a 7:00 day start is drawn half an hour (two
+    ''' quarter ticks) down and half an hour tall, and each day's label has its own name.
+    ''' </summary>
+    <Fact>
+    Public Sub BuildingHoursShorterThanAnHour_AreDrawnAtTheirOffset()
+        Dim tbl As New DataTable("Data")
+        tbl.Columns.Add("BuildingID", GetType(Integer))
+        tbl.Columns.Add("ClosedAllDay", GetType(Boolean))
+        tbl.Columns.Add("BuildingHoursOpen", GetType(Date))
+        tbl.Columns.Add("BuildingHoursClose", GetType(Date))
+        tbl.Rows.Add(3, False, #1/12/2026 7:30:00 AM#, #1/12/2026 8:00:00 AM#)
+        tbl.Rows.Add(3, False, #1/13/2026 7:00:00 AM#, #1/13/2026 6:00:00 PM#)
+        Using watcher As New MessageWatcher()
+            Using book As New AcademicBook
+                FormReflection.Member(book, "intDayStartHour").SetValue(book, 7)
+                FormReflection.Member(book, "dteStartDate").SetValue(book, #1/12/2026#)
+                FormReflection.Member(book, "dvwBuildingHours").SetValue(book, New DataView(tbl))
+                FormReflection.Invoke(book, "SetBuildingHours", New TELLERA.Common.Controls.BookRoomLabel With {.BuildingID = 3})
+
+                Dim labels As List(Of TELLERA.Common.Controls.BookLabel) = CType(FormReflection.Member(book, "alblBuildingHours").GetValue(book), List(Of TELLERA.Common.Controls.BookLabel))
+                Dim intTop As Integer = CType(FormReflection.Member(book, "_lblTick0").GetValue(book), Control).Top - 2
+                Assert.Empty(watcher.Messages)
+                Assert.Equal(2, labels.Count)
+                Assert.Equal({intTop + 24, 24}, {labels(0).Top, labels(0).Height})
+                Assert.NotEqual(labels(0).Name, labels(1).Name)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A published term's booking whose room is null (sorted first) is drawn, and so is the
     ''' booking after it.
     ''' </summary>
