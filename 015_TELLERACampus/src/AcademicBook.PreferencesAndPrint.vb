@@ -99,6 +99,7 @@ Partial Public Class AcademicBook
     ''' and passed to the preview form as a merge report.
     ''' </summary>
     Private Sub PrintBook()
+        Dim frmPicker As frmAcademicBookPrintPicker = Nothing
         Try
             ' With no rooms loaded there is nothing to print. The exception is passed to
             ' ErrorHandler below.
@@ -106,7 +107,7 @@ Partial Public Class AcademicBook
 
             Dim dvwTerm As DataRowView = mcbTerm.SelectedItem
 
-            Dim frmPicker As New frmAcademicBookPrintPicker
+            frmPicker = New frmAcademicBookPrintPicker
             If lblHighlightedRoom IsNot Nothing Then frmPicker.SelectedID = lblHighlightedRoom.RoomID
             frmPicker.Items = dvwRooms
             frmPicker.Instructors = rdoInstructor.Checked
@@ -202,6 +203,7 @@ Partial Public Class AcademicBook
             ' This runs on success and on error, so the wait cursor set in the loop is always
             ' cleared.
             Cursor.Current = Cursors.Default
+            If frmPicker IsNot Nothing Then frmPicker.Dispose()
         End Try
     End Sub
 
@@ -233,10 +235,11 @@ Partial Public Class AcademicBook
                 frmInfo.MdiParent = Me.ParentForm.MdiParent
                 frmInfo.Show()
             End With
-            Me.Cursor = Cursors.Default
 
         Catch ex As System.Exception
             Functions.ErrorHandler(ex)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
