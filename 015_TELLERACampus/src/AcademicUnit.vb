@@ -261,6 +261,8 @@ Public Class AcademicUnit
 			' a change by another user. Invalid is set before the exception is thrown.
 			If intSuccess = 0 Then
 				Me.Invalid = True
+				dac.Dispose()
+				dac = Nothing
 				Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
 			Else
 				' SaveRooms and SaveSubjects run only after the main record is saved, so a new
@@ -276,6 +278,8 @@ Public Class AcademicUnit
 				Return True
 			End If
 		End If
+		dac.Dispose()
+		dac = Nothing
 	End Function
 
 	Private Sub SaveRooms()
@@ -379,6 +383,8 @@ Public Class AcademicUnit
 				colParameters.Add("@ID", SqlDbType.Int).Value = intCampusAcademicUnitID
 				' A result of 0 is raised as an error instead of being returned as False.
 				If dac.Execute(Me.StoredProcedure, colParameters) = 0 Then
+					dac.Dispose()
+					dac = Nothing
 					Throw New Exception("Delete operation failed.", TELLERAException)
 				End If
 
@@ -389,6 +395,8 @@ Public Class AcademicUnit
 				Return True
 			End If
 		End If
+		dac.Dispose()
+		dac = Nothing
 	End Function
 
 	Public Overrides Function Validated() As Boolean
