@@ -136,9 +136,11 @@ Public Class FinalExamCourseList
                 Case ReportFormats.Standard : strSortFields = "Course"
             End Select
 
-            dvwList = dacService.Retrieve("tellera_CAM_FinalExamCourseListReport", strSortFields, prmParameters)
-
-            dacService.Dispose()
+            Try
+                dvwList = dacService.Retrieve("tellera_CAM_FinalExamCourseListReport", strSortFields, prmParameters)
+            Finally
+                dacService.Dispose()
+            End Try
             dacService = Nothing
             prmParameters = Nothing
 
@@ -301,13 +303,16 @@ Public Class CoursePreferences
                 Case ReportFormats.ByUnitByInstructor : strSortFields = "UnitDescription, Instructor"
             End Select
 
-            dtsData = dacService.RetrieveDataset("tellera_CAM_CoursePreferencesReport", prmParameters)
+            Try
+                dtsData = dacService.RetrieveDataset("tellera_CAM_CoursePreferencesReport", prmParameters)
+            Finally
+                dacService.Dispose()
+            End Try
             dvwMainData = New DataView(dtsData.Tables(0))
             dvwMainData.Sort = strSortFields
             ' dvwPreferences is replaced on every load, so it matches the last rows returned.
             dvwPreferences = New DataView(dtsData.Tables(1))
 
-            dacService.Dispose()
             dacService = Nothing
             prmParameters = Nothing
 
@@ -456,6 +461,9 @@ Public Class CourseType
             ' concurrency message.
             If intSuccess = 0 Then
                 MyBase.Invalid = True
+                drdTemp.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. " & _
                     "Another user has made changes to this record.", Variables.TELLERAException)
             End If
@@ -466,6 +474,8 @@ Public Class CourseType
 
             Return True
         Else
+            dac.Dispose()
+            dac = Nothing
             Return False
         End If
     End Function
