@@ -213,9 +213,11 @@ Public Class ClassroomUtilization
 					strOrderBy = "RoomSizeSequence"
 			End Select
 
-			LoadReportData = dac.Retrieve("tellera_CAM_ClassroomUtilizationReport", strOrderBy, prms)
-
-			dac.Dispose()
+			Try
+				LoadReportData = dac.Retrieve("tellera_CAM_ClassroomUtilizationReport", strOrderBy, prms)
+			Finally
+				dac.Dispose()
+			End Try
 			dac = Nothing
 			prms = Nothing
 
@@ -405,9 +407,11 @@ Public Class AcademicUnitStatistics
 					strOrderBy = "Sequence, Days, StartTime, EndTime, UnitDescription"
 			End Select
 
-			LoadReportData = dac.Retrieve("tellera_CAM_AcademicUnitStatisticsReport", strOrderBy, prms)
-
-			dac.Dispose()
+			Try
+				LoadReportData = dac.Retrieve("tellera_CAM_AcademicUnitStatisticsReport", strOrderBy, prms)
+			Finally
+				dac.Dispose()
+			End Try
 			dac = Nothing
 			prms = Nothing
 
