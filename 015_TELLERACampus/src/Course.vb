@@ -487,6 +487,9 @@ Public Class Course
             ' way as a concurrency conflict.
             If intSuccess = 0 Then
                 Invalid = True
+                dtrReader.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
 
@@ -535,6 +538,8 @@ Public Class Course
 
                 ' A result of 0 is treated as a failed delete.
                 If dac.Execute(Me.StoredProcedure, dacParms) = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
                 End If
 
@@ -545,6 +550,9 @@ Public Class Course
             End If
 
         End If
+
+        dac.Dispose()
+        dac = Nothing
 
     End Function
 
