@@ -126,8 +126,10 @@ Public Class CourseChanges : Inherits ReportSetupCampus
 
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
 
+        Dim conn As DataAccessComponent = Nothing
+        Dim dtrHistory As DataTableReader = Nothing
         Try
-            Dim conn As DataAccessComponent = New DataAccessComponent
+            conn = New DataAccessComponent
             Dim parameters As SqlParameterCollection = conn.ParameterCollection
             Dim dvReport As New DataView
             Dim strSort As String = String.Empty
@@ -141,7 +143,7 @@ Public Class CourseChanges : Inherits ReportSetupCampus
             If Not bolShowAllChanges Then
                 ' Only queried when not showing all changes; if no term row is found,
                 ' historyDateSince stays Date.MinValue.
-                Dim dtrHistory As DataTableReader = conn.ExecuteReader("SELECT DateLastSynchronized FROM dbo.tblCampusDomainTerm WHERE ID = " & intDomainTermID)
+                dtrHistory = conn.ExecuteReader("SELECT DateLastSynchronized FROM dbo.tblCampusDomainTerm WHERE ID = " & intDomainTermID)
                 If dtrHistory.Read Then
                     historyDateSince = CDate(Nz(dtrHistory("DateLastSynchronized"), Nothing))
                 End If
@@ -214,6 +216,9 @@ Public Class CourseChanges : Inherits ReportSetupCampus
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
+        Finally
+            If dtrHistory IsNot Nothing Then dtrHistory.Close()
+            If conn IsNot Nothing Then conn.Dispose()
         End Try
 
     End Function
