@@ -53,8 +53,8 @@ Public Class CourseDates
         Dim PreferredRoomTypeID As Integer
         Dim RoomTypeRequired As Boolean
         ''' <summary>
-        ''' Starts as an empty list in the constructor. Load appends to it rather than replacing
-        ''' it, so a second Load on the same instance adds the features again.
+        ''' Starts as an empty list in the constructor. Load replaces it with a new list before
+        ''' adding the loaded features, so a second Load does not add them again.
         ''' </summary>
         Dim Features As List(Of CourseFeature)
         Dim TermStartDate As Date
@@ -909,6 +909,7 @@ Public Class CourseDates
             stcCurrentCourseDates.Preferences = dvwPreferences
 
             ' Assign preference items.
+            stcCurrentCourseDates.Features = New List(Of CourseFeature)
             For Each objRow As DataRowView In dvwPreferences
                 ' Rows of a preference type not listed here are skipped. A later row of the
                 ' same type overwrites an earlier one, except for features, which accumulate.
@@ -1126,6 +1127,8 @@ Public Class CourseDates
                 If intReturn = 0 Then
                     ' The object is marked invalid before the exception is thrown.
                     Me.Invalid = True
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Globals.Variables.TELLERAException)
                 End If
 
@@ -1135,6 +1138,9 @@ Public Class CourseDates
                 ' collection it started with, so it is that collection that gets cleared.
                 .Clear() 'Release parameter objects
                 Save = True
+            Else
+                dac.Dispose()
+                dac = Nothing
             End If
         End With
     End Function
@@ -1357,6 +1363,7 @@ Public Class CourseDates
                 dtr = Nothing
             End With
         End With
+        objDAC.Dispose()
     End Function
 
     ''' <summary>
