@@ -294,13 +294,13 @@ Public Class CoursePreferences
             prmParameters.Add("@ShowUnassignedRooms", SqlDbType.Bit).Value = True
             prmParameters.Add("@FormatID", SqlDbType.Int).Value = intFormatID
 
-            ' These are DataView sort expressions. "UnitDescription, Instructor" orders by
-            ' unit, then by instructor within each unit. Each column must exist in table 0 or
-            ' setting Sort throws.
+            ' These are DataView sort expressions. "UnitDescription, Instructor, Course" orders by
+            ' unit, then by instructor within each unit, then by course. Each column must exist
+            ' in table 0 or setting Sort throws.
             Select Case CType(intFormatID, ReportFormats)
                 Case ReportFormats.ByCourse : strSortFields = "Course"
                 Case ReportFormats.ByUnitByCourse : strSortFields = "UnitDescription, Course"
-                Case ReportFormats.ByUnitByInstructor : strSortFields = "UnitDescription, Instructor"
+                Case ReportFormats.ByUnitByInstructor : strSortFields = "UnitDescription, Instructor, Course"
             End Select
 
             Try

@@ -248,12 +248,15 @@ Public Class CourseList
                 Case ReportFormats.ByUnitByInstructor
                     ' Within each unit, this grouping orders rows by instructor rather than by
                     ' course.
-                    strSort = "UnitDescription, Instructor"
+                    strSort = "UnitDescription, Instructor, Course"
             End Select
 
-            Dim dv As DataView = daTmp.Retrieve("tellera_CAM_CourseListReport", strSort, pcMain)
-
-            daTmp.Dispose()
+            Dim dv As DataView
+            Try
+                dv = daTmp.Retrieve("tellera_CAM_CourseListReport", strSort, pcMain)
+            Finally
+                daTmp.Dispose()
+            End Try
             daTmp = Nothing
             pcMain = Nothing
 

@@ -334,7 +334,7 @@ Public Class TimeBlockViolationReport : Inherits ReportSetupCampus
                     strSort = "UnitDescription, Course"
 
                 Case ReportFormats.ByUnitByInstructor
-                    strSort = "UnitDescription, Instructor"
+                    strSort = "UnitDescription, Instructor, Course"
 
                 Case ReportFormats.Summary
                     strSort = "UnitDescription"

@@ -183,7 +183,7 @@ Public Class UnmetPreferences
 
                 Case ReportFormats.ByUnitByInstructor
 
-                    strSortBy = "UnitDescription, Instructor"
+                    strSortBy = "UnitDescription, Instructor, Course"
 
             End Select
 
