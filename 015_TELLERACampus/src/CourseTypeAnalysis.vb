@@ -235,8 +235,11 @@ Public Class CourseTypeAnalysis
 					strSortColumns = "Description"
 			End Select
 
-			dvReportData = dc.Retrieve("tellera_CAM_CourseTypeAnalysisReport", strSortColumns, prmCollection)
-			dc.Dispose()
+			Try
+				dvReportData = dc.Retrieve("tellera_CAM_CourseTypeAnalysisReport", strSortColumns, prmCollection)
+			Finally
+				dc.Dispose()
+			End Try
 			dc = Nothing
 			prmCollection = Nothing
 			Return dvReportData
