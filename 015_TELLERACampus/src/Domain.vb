@@ -207,6 +207,8 @@ Public Class Domain
 			' concurrency conflict.
 			If intResult = 0 Then
 				Invalid = True
+				dac.Dispose()
+				dac = Nothing
 				Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
 			End If
 
@@ -222,6 +224,9 @@ Public Class Domain
 			' When validation fails, the function falls through and returns False.
 			Return True
 
+		Else
+			dac.Dispose()
+			dac = Nothing
 		End If
 
 	End Function
@@ -355,6 +360,8 @@ Public Class Domain
 
 				' Zero affected rows is treated as a failed delete.
 				If dac.Execute(StoredProcedure, sqlpParamCol) = 0 Then
+					dac.Dispose()
+					dac = Nothing
 					Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
 				Else
 					dac.Dispose()
@@ -365,6 +372,9 @@ Public Class Domain
 
 			End If
 		End If
+
+		dac.Dispose()
+		dac = Nothing
 
 	End Function
 
