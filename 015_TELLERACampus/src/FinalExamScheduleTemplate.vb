@@ -143,6 +143,7 @@ Public Class FinalExamScheduleTemplate
                 ' The object is flagged invalid before the exception, so callers can tell its
                 ' state no longer matches the database.
                 Me.Invalid = True
+                dac.Dispose() : dac = Nothing
                 Throw New Exception("Changes could not be saved. " & _
                                     "Another user has made changes " & _
                                     "to this record.", _
@@ -157,6 +158,8 @@ Public Class FinalExamScheduleTemplate
             Parameters = Nothing
 
             Return True
+        Else
+            dac.Dispose() : dac = Nothing
         End If
     End Function
 
@@ -169,7 +172,7 @@ Public Class FinalExamScheduleTemplate
         ' Sort Days DataView by "Deleted".
         stcCurrentTemplate.Days.Sort = "Deleted DESC"
         ' This filter replaces the "Deleted = 0" filter set in GetDays, which exposes deleted rows
-        ' for this pass. The view keeps this sort and filter after the save.
+        ' for this pass. The sort and filter from GetDays are put back after the loop.
         stcCurrentTemplate.Days.RowFilter = "Changed <> 0"
         For Each oRow As DataRowView In stcCurrentTemplate.Days
             ' The collection is reused for every row. Without clearing, the previous row's
@@ -218,6 +221,8 @@ Public Class FinalExamScheduleTemplate
 
             dac.Execute("tellera_CAM_FinalExamScheduleTemplate_Days", Parameters)
         Next
+        stcCurrentTemplate.Days.Sort = "Days, [Start Time], [End Time]"
+        stcCurrentTemplate.Days.RowFilter = "Deleted = 0"
 
         ' Dispose of temporary object(s)
         dac.Dispose() : dac = Nothing
@@ -226,7 +231,7 @@ Public Class FinalExamScheduleTemplate
 
     Private Sub GetDays()
         Try
-            dac = New Common.DataAccessComponent
+            Dim dac As New Common.DataAccessComponent
             Dim Parameters As SqlClient.SqlParameterCollection = dac.ParameterCollection
 
             Parameters.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.View
@@ -234,6 +239,7 @@ Public Class FinalExamScheduleTemplate
 
             ' The view is sorted by days and times and hides rows marked deleted.
             stcCurrentTemplate.Days = dac.Retrieve("tellera_CAM_FinalExamScheduleTemplate_Days", "Days, [Start Time], [End Time]", "Deleted = 0", Parameters)
+            dac.Dispose() : dac = Nothing
         Catch ex As Exception
             ' Errors are handled here and not rethrown, so Days keeps its earlier value.
             Common.Globals.Functions.ErrorHandler(ex)
@@ -261,6 +267,7 @@ Public Class FinalExamScheduleTemplate
             ' Zero affected rows means nothing was deleted, for example when the ID no longer
             ' exists. When the user declines, the function returns False.
             If dac.Execute(StoredProcedure, Parameters) = 0 Then
+                dac.Dispose() : dac = Nothing
                 Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             End If
 
@@ -269,6 +276,8 @@ Public Class FinalExamScheduleTemplate
             Parameters = Nothing
 
             Return True
+        Else
+            dac.Dispose() : dac = Nothing
         End If
     End Function
 
