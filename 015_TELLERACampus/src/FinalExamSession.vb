@@ -167,6 +167,9 @@ Public Class FinalExamSession
             ' same concurrency error as a failed edit.
             If intResult = 0 Then
                 Invalid = True
+                drReader.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
 
@@ -179,6 +182,9 @@ Public Class FinalExamSession
             cmdParameters = Nothing
 
             Save = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -240,6 +246,8 @@ Public Class FinalExamSession
             ' Zero affected rows means nothing was deleted, for example because the record was
             ' already gone.
             If intRows = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", TELLERAException)
             End If
 
@@ -248,6 +256,9 @@ Public Class FinalExamSession
             cmdParameters = Nothing
 
             Delete = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
