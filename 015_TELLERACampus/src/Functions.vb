@@ -33,6 +33,7 @@ Public Class Functions
         Dim viwInactiveCourseTimes As DataView
         Dim dtrInactiveCourse As DataRowView
 
+        Try
         datSet.Url = Variables.TELLERASettings.CampusWebServiceURL
 
         If Variables.TELLERAUser.IALoggedIn Then
@@ -94,11 +95,13 @@ Public Class Functions
 
         End If
 
+        Finally
         datSet.Dispose()
 
-        dacCourses.Dispose()
+        If dacCourses IsNot Nothing Then dacCourses.Dispose()
         dacCourses = Nothing
         prmCollection = Nothing
+        End Try
 
         If blnListHasEmptyTimes Then
             Return False
@@ -134,13 +137,12 @@ Public Class Functions
         Next
 
         dacInstructors = New Common.DataAccessComponent
+        Try
         prmInstructors = dacInstructors.ParameterCollection
 
         prmInstructors.Add("@InstructorList", SqlDbType.NVarChar).Value = dstInstructors.GetXml
 
         viwResults = dacInstructors.Retrieve("tellera_CAM_ImportSISInstructors", prmInstructors)
-
-        datSet.Dispose()
 
         For Each dtrResult In viwResults
 
@@ -178,20 +180,25 @@ Public Class Functions
             prmInstructors.Add("@InstructorList", SqlDbType.Xml).Value = dstUpdate.GetXml
             prmInstructors.Add("@User", SqlDbType.NVarChar).Value = Variables.TELLERAUser.Name
 
-            dacInstructors.Execute("tellera_CAM_UpdateInstructors", prmInstructors)
-
+            Try
+                dacInstructors.Execute("tellera_CAM_UpdateInstructors", prmInstructors)
+            Finally
             dtbUpdate.Dispose()
             dtbUpdate = Nothing
             dstUpdate.Dispose()
             dstUpdate = Nothing
+            End Try
 
         End If
 
+        Finally
+        datSet.Dispose()
         dacInstructors.Dispose()
         dacInstructors = Nothing
         prmInstructors = Nothing
         dstInstructors.Dispose()
         dstInstructors = Nothing
+        End Try
 
     End Sub
 
