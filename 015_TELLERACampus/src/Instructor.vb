@@ -117,6 +117,9 @@ Public Class Instructor
                 ' The object is flagged invalid before the exception so callers still see that
                 ' state after catching it.
                 Invalid = True
+                drReader.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
 
