@@ -111,8 +111,9 @@ Public Class InstructorBackToBackReport
  End Sub
 
  Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+  Dim da As DataAccessComponent = Nothing
   Try
-   Dim da As New DataAccessComponent
+   da = New DataAccessComponent
    Dim params As SqlClient.SqlParameterCollection = da.ParameterCollection()
    Dim sortstring As String = String.Empty
 
@@ -152,6 +153,7 @@ Public Class InstructorBackToBackReport
 
   Catch ex As Exception
    Functions.ErrorHandler(ex)
+   If da IsNot Nothing Then da.Dispose()
    Return Nothing
   End Try
  End Function
