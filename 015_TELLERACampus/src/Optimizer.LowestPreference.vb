@@ -7,15 +7,15 @@ Partial Public Class Optimizer
         If Not (lowestPreference Is Nothing) Then
             Select Case lowestPreference.WeightType
                 Case CampusWeightType.Building
-                    ' First throws if no preference of this type exists for the course date. Only
+                    ' First throws if no preference of these types exists for the course date. Only
                     ' one matching preference is removed.
-                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso p.PreferenceType = CampusPreferenceType.Building Select p).First())
+                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso (p.PreferenceType = CampusPreferenceType.Module_Set OrElse p.PreferenceType = CampusPreferenceType.Module OrElse p.PreferenceType = CampusPreferenceType.Building) Select p).First())
                 Case CampusWeightType.Room
-                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso p.PreferenceType = CampusPreferenceType.Room Select p).First())
+                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso (p.PreferenceType = CampusPreferenceType.Room_Set OrElse p.PreferenceType = CampusPreferenceType.Room_Pool OrElse p.PreferenceType = CampusPreferenceType.Room) Select p).First())
                 Case CampusWeightType.RoomType
-                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso p.PreferenceType = CampusPreferenceType.Room_Type Select p).First())
+                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso p.PreferenceType = CampusPreferenceType.Room_Type AndAlso p.PreferenceValue = lowestPreference.EntityId Select p).First())
                 Case CampusWeightType.Feature
-                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso p.PreferenceType = CampusPreferenceType.Feature Select p).First())
+                    preferences.Remove((From p In preferences Where p.CourseDatesID = lowestPreference.CourseDatesId AndAlso p.PreferenceType = CampusPreferenceType.Feature AndAlso p.PreferenceValue = lowestPreference.EntityId Select p).First())
             End Select
         End If
     End Sub
@@ -78,9 +78,8 @@ Partial Public Class Optimizer
                 Case CampusPreferenceType.Feature
 
                     Dim weight As Integer = (From f In scenarioSettings.FeatureWeights Where f.FeatureID = preference.PreferenceValue Select fWeight = f.Weight).FirstOrDefault()
-                    ' A feature also replaces the current pick whenever the lowest weight so far
-                    ' is zero, even if its own weight is higher.
-                    If (Not foundOne OrElse weight < lowestWeight OrElse lowestWeight = 0) Then
+                    ' A feature replaces the current pick only if its weight is strictly lower.
+                    If (Not foundOne OrElse weight < lowestWeight) Then
                         lowestPreference.WeightType = CampusWeightType.Feature
                         lowestPreference.EntityId = preference.PreferenceValue
                         lowestPreference.CourseDatesId = preference.CourseDatesID
