@@ -64,17 +64,17 @@ Partial Public Class Optimizer
             Dim roomTypeWeight = (From b In (From p In roomCriteria Join rtp In scenarioSettings.RoomTypeWeights On p.PreferenceValue Equals rtp.RoomTypeID Where seatFillFilter(p.PreferenceType, courseDate.SeatFill)) Select b.rtp.Weight).Sum()
             boostRoomTypeRequirementWeight(roomTypeWeight, hasRoomCriteriaLocationMatch, hasSingleRoomType)
 
-            ' NoRequirements is False only when every condition below holds. Any single missing or
-            ' ignored requirement sets it to True.
+            ' NoRequirements is False when any pair below holds. It is True only when every
+            ' requirement is missing or ignored.
             courseDate.NoRequirements = IIf(
-                    hasSpecificRoom AndAlso
-                    Not scenarioSettings.RoomIgnoreRequirements AndAlso
-                    hasSpecificBuilding <> False AndAlso
-                    Not scenarioSettings.BuildingIgnoreRequirements AndAlso
-                    hasRoomCriteriaLocationMatch <> False AndAlso
-                    Not hasSingleRoomType AndAlso
-                    hasFeatureRequired <> False AndAlso
-                    Not featureWeightMatch,
+                    (hasSpecificRoom AndAlso
+                    Not scenarioSettings.RoomIgnoreRequirements) OrElse
+                    (hasSpecificBuilding <> False AndAlso
+                    Not scenarioSettings.BuildingIgnoreRequirements) OrElse
+                    (hasRoomCriteriaLocationMatch <> False AndAlso
+                    Not hasSingleRoomType) OrElse
+                    (hasFeatureRequired <> False AndAlso
+                    Not featureWeightMatch),
                     False, True)
 
             courseDate.NoPreferences = Not hasPreference
