@@ -17,17 +17,17 @@ Partial Public Class Optimizer
 
         Dim compositeCourseDates = (From cd In courseDates Select CType(cd, Optimized)).ToList
 
-        ' The enrollment range across the whole grouping is passed, so each common room is judged
-        ' against the smallest and largest session.
-        Dim minEnrollment = (From bb In backToBack Join cd In courseDates On bb.CourseDatesId Equals cd.CourseDatesId Select cd.Enrollment).Min
-        Dim maxEnrollment = (From bb In backToBack Join cd In courseDates On bb.CourseDatesId Equals cd.CourseDatesId Select cd.Enrollment).Max
-
         Dim backToBackFailed As Boolean
         Dim firstPass As Boolean
         Dim commonRooms As List(Of OptimizeRoom)
         ' The loop ends either by Exit Do, when one room suits every session, or by
         ' backToBackFailed being set after the grouping is abandoned.
         Do While backToBackFailed = False
+
+            ' The enrollment range across the whole grouping is passed, so each common room is judged
+            ' against the smallest and largest session.
+            Dim minEnrollment = (From bb In backToBack Join cd In courseDates On bb.CourseDatesId Equals cd.CourseDatesId Select cd.Enrollment).Min
+            Dim maxEnrollment = (From bb In backToBack Join cd In courseDates On bb.CourseDatesId Equals cd.CourseDatesId Select cd.Enrollment).Max
 
             'Get the common rooms for this back to back grouping
             Dim existingRoomIds = (From ra In roomAssignments Where ra.RoomId > 0 Select ra.RoomId).Distinct.ToList
@@ -74,15 +74,18 @@ Partial Public Class Optimizer
                 ' The session with the fewest standard rooms is the most constrained, so its
                 ' grouping is the one displaced.
                 Dim commonCandidate = (From bb In backToBack Order By bb.BackToBackRoomCount Select bb).First
-                Dim displaceCompletedRoom = (From ra In roomAssignments Where ra.BackToBack = True And ra.BackToBackGroupingID = commonCandidate.BackToBackGroupingID Select ra).First
+                Dim displaceCompletedRoom = (From ra In roomAssignments Where ra.BackToBack = True And ra.BackToBackGroupingID = commonCandidate.BackToBackGroupingID Select ra).FirstOrDefault
                 ' These flags are set before GetBackToBack below rebuilds the grouping from
                 ' roomAssignments.
-                displaceCompletedRoom.ExcludeFromBackToBack = True
-                displaceCompletedRoom.BackToBackExclusion = True
+                If displaceCompletedRoom IsNot Nothing Then
+                    displaceCompletedRoom.ExcludeFromBackToBack = True
+                    displaceCompletedRoom.BackToBackExclusion = True
+                End If
 
-                ' If the most constrained session is the one at the current rank, the grouping is
+                ' If the most constrained session is the one at the current rank, or no completed
+                ' grouping is displaced (so a rebuild would give the same grouping), the grouping is
                 ' dropped and the function returns False.
-                If commonCandidate.InitialRank = rank Then
+                If commonCandidate.InitialRank = rank OrElse displaceCompletedRoom Is Nothing Then
                     backToBack.Clear()
                     backToBackFailed = True
                 Else
