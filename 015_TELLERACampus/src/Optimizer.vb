@@ -62,6 +62,7 @@ Partial Public Class Optimizer
 		rooms = GetAllRooms(scenarioId, domainTermSettings.DomainID, campusParameters.SetupTypeID)
 		courses = GetScenarioCourses(scenarioId, unitIds, domainTermSettings.UseActualCount)
 		If Not courses.Any Then
+			data.Dispose()
 			Return "No Courses to Optimize."
 		End If
 		specialEnrollments = GetSpecialEnrollment(campusParameters.AccumulateSharedSpaceEnrollment, courses, siblings, domainTermSettings.UseActualCount)
@@ -73,6 +74,7 @@ Partial Public Class Optimizer
 		' allCourseDates stays unfiltered and is still passed to GetFinalRoomAssignments.
 		Dim courseDates = (From cd As OptimizeCourseDate In allCourseDates Join c As ScenarioCourse In courses On cd.CourseId Equals c.CourseID Select cd).ToList
 		If Not courseDates.Any Then
+			data.Dispose()
 			Return "No Courses to Optimize."
 		End If
 		sortedCourseDates = getSortedCourseDates(courseDates, courses, preferences, scenarioSettings, domainTermSettings, campusParameters, specialEnrollments, backToBackCourseDates)
@@ -352,6 +354,7 @@ Partial Public Class Optimizer
 			scenariosettings.RoomTypeWeights.Add(rw)
 		Next
 
+		data.Dispose()
 		Return scenariosettings
 
 	End Function
