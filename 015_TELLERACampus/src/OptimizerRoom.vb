@@ -84,6 +84,7 @@ Partial Public Class Optimizer
                     requiredRoomTypes = (From p In preferences Where p.PreferenceType = CampusPreferenceType.RequiredRoomType Select p).ToList
 
                     dataAccess = New DataAccessComponent
+                    Try
                     sqlParameterCollection = dataAccess.ParameterCollection
                     sqlParameterCollection.Add("@RoomID", SqlDbType.Int).Value = room.RoomId
 
@@ -95,14 +96,19 @@ Partial Public Class Optimizer
                     sqlParameterCollection.Add("@RequiredFeatureList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(featureIds, "Features")
 
                     With dataAccess.ExecuteReader("tellera_CAM_Optimize_RoomMeetsRequirements", sqlParameterCollection)
+                        Try
                         Do While .Read
                             ' If the procedure returns no rows, the flag stays False and the room
                             ' is not added. If it returns several rows, the last one decides.
                             meetsRequirements = CBool(.Item("MeetsRequirements"))
                         Loop
+                        Finally
                         .Close()
+                        End Try
                     End With
+                    Finally
                     dataAccess.Dispose()
+                    End Try
                     dataAccess = Nothing
                     sqlParameterCollection = Nothing
 
