@@ -77,16 +77,19 @@ Public Class OverUnderUtilization
 
                         ' Next Look for records that are underbooked (group utilization < 75%)
 
-                        Dim objReportUnder As New rptOverUnderUtilization
-                        ' The Under section is added whenever over-utilized rows exist, with no
-                        ' row count check of its own.
-                        objReportUnder.Mode = rptOverUnderUtilization.ReportMode.Under
-                        objReportUnder.Term = CType(Form, frmReportSetupCourses).cboTerm.Text
-                        objReportUnder.ReportComment = Form.ReportComment
-                        ' Each section gets this same DataView instance, so the RowFilter changes
-                        ' below apply to the one view they all share.
-                        objReportUnder.DataSource = dvwData
-                        MyBase.MergeReports.Add(objReportUnder)
+                        dvwData.RowFilter = "Under <> 0 AND WithinCapacity = 0"
+
+                        If dvwData.Count > 0 Then
+                            Dim objReportUnder As New rptOverUnderUtilization
+                            ' The Under section is added only when under-utilized rows exist.
+                            objReportUnder.Mode = rptOverUnderUtilization.ReportMode.Under
+                            objReportUnder.Term = CType(Form, frmReportSetupCourses).cboTerm.Text
+                            objReportUnder.ReportComment = Form.ReportComment
+                            ' Each section gets this same DataView instance, so the RowFilter changes
+                            ' below apply to the one view they all share.
+                            objReportUnder.DataSource = dvwData
+                            MyBase.MergeReports.Add(objReportUnder)
+                        End If
 
                         ' Next Look for records that are within capacity (group utilization > 75% and < 100%)
                         dvwData.RowFilter = "WithinCapacity <> 0"
@@ -220,12 +223,15 @@ Public Class OverUnderUtilization
                     'Do nothing
             End Select
 
-            Dim dvwData As DataView = objData.Retrieve("tellera_CAM_OverUnderUtilizationReport", strSort, prmParameterCollection)
-
-            'Cleanup
-            objData.Dispose()
-            objData = Nothing
-            prmParameterCollection = Nothing
+            Dim dvwData As DataView = Nothing
+            Try
+                dvwData = objData.Retrieve("tellera_CAM_OverUnderUtilizationReport", strSort, prmParameterCollection)
+            Finally
+                'Cleanup
+                objData.Dispose()
+                objData = Nothing
+                prmParameterCollection = Nothing
+            End Try
 
             Return dvwData
         Catch ex As Exception
