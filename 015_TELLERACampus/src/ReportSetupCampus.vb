@@ -110,6 +110,8 @@ Public Class ReportSetupCampus
             Me.dvwRoomTypes = dac.Retrieve("tellera_RPT_Constraints", " Description", prm)
 
         End With
+        dac.Dispose()
+        prm = Nothing
 
     End Sub
 
