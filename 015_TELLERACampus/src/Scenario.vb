@@ -280,7 +280,7 @@ Public Class Scenario : Inherits TELLERA.Common.BaseObjects.TELLERAObject
 
         ' When validation fails nothing is written and the function ends without a Return, so
         ' it yields False.
-        If MyBase.Validated() Then
+        If Me.Validated() Then
 
             'Set the parameters for the stored procedure.
             Dim intEditType As Integer
@@ -335,10 +335,14 @@ Public Class Scenario : Inherits TELLERA.Common.BaseObjects.TELLERAObject
 
             End If
 
+            dtr.Close()
+
             ' Zero means the procedure rejected the save, or returned no row at all. The
             ' record is marked invalid before the exception so callers can see the state.
             If intSuccess = 0 Then
                 Me.Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
             Else
 
@@ -355,6 +359,9 @@ Public Class Scenario : Inherits TELLERA.Common.BaseObjects.TELLERAObject
 
             End If
         End If
+
+        dac.Dispose()
+        dac = Nothing
 
     End Function
 
@@ -499,6 +506,8 @@ Public Class Scenario : Inherits TELLERA.Common.BaseObjects.TELLERAObject
                 ' A result of 0 from the delete call is treated as a failure and raises an
                 ' exception.
                 If dac.Execute(Me.StoredProcedure, cmd) = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", Variables.TELLERAException)
                 Else
                     dac.Dispose()
@@ -511,6 +520,9 @@ Public Class Scenario : Inherits TELLERA.Common.BaseObjects.TELLERAObject
 
             End If
         End If
+
+        dac.Dispose()
+        dac = Nothing
 
         ' This gives False when errors exist or the user declines the delete.
         Return Nothing
