@@ -154,6 +154,9 @@ Public Class Subject
 			' intSuccess starts at 0, so an empty result is treated the same as a concurrency
 			' conflict and throws.
 			If intSuccess = 0 Then
+				jReader.Close()
+				dac.Dispose()
+				dac = Nothing
 				Invalid = True
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
@@ -163,6 +166,9 @@ Public Class Subject
 			jParameters = Nothing
 			Return True
 
+		Else
+			dac.Dispose()
+			dac = Nothing
 		End If
 
 	End Function
