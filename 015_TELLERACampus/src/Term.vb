@@ -138,6 +138,7 @@ Public Class Term
         sprocParameters.Add("@ID", SqlDbType.Int).Value = intCampusDomainTermID
 
         ' Reader
+        Try
         TELLERA.Common.DataAccessComponent.PersistConnection = True
         seReader = dac.ExecuteReader(MyBase.StoredProcedure, sprocParameters)
 
@@ -225,6 +226,11 @@ Public Class Term
         dac.Dispose()
         dac = Nothing
         sprocParameters = Nothing
+        Finally
+            If seReader IsNot Nothing Then seReader.Close()
+            If dac IsNot Nothing Then dac.Dispose()
+            dac = Nothing
+        End Try
     End Sub
 
     ''' <summary>
@@ -302,12 +308,15 @@ Public Class Term
                     seReader.Close()
                 End If
             End If
+            seReader.Close()
 
             ' Zero also results when the procedure returns no row, because intReturnValue
             ' starts at 0. The ChangeCounter sent above lets the procedure refuse an edit made
             ' from a stale copy, and that refusal is reported as another user's change.
             If intReturnValue = 0 Then
                 MyBase.Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
@@ -446,9 +455,10 @@ Public Class Term
 
         dtrReader = dac.ExecuteReader("tellera_CAM_Term_Edit_ExcludedDates", sprocParameters)
 
+        ExcludedDates.Clear()
         While dtrReader.Read
-            ' Adds to the list without clearing it, so loading the same object twice holds
-            ' each date twice.
+            ' Adds to the list, which is cleared first, so loading the same object twice holds
+            ' each date once.
             ExcludedDates.Add(dtrReader("Date"))
         End While
 
