@@ -108,6 +108,8 @@ Public Class TimeBlockTemplate
 			' A failed header save throws before SaveDays, so no day rows are written for it.
 			If intSuccess = 0 Then
 				Invalid = True
+				dac.Dispose()
+				dac = Nothing
 				Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
 			End If
 			' Runs after the header save so that a newly added template already has its ID to use
@@ -118,6 +120,8 @@ Public Class TimeBlockTemplate
 			jParameters = Nothing
 			Return True
 		End If
+		dac.Dispose()
+		dac = Nothing
 
 	End Function
 
@@ -187,18 +191,21 @@ Public Class TimeBlockTemplate
 	''' hidden, and the column names containing spaces need brackets in the sort.
 	''' </summary>
 	Private Sub GetDays()
+		Dim jDAC As Common.DataAccessComponent = Nothing
 		Try
-			dac = New Common.DataAccessComponent
-			Dim jParameters As SqlClient.SqlParameterCollection = dac.ParameterCollection
+			jDAC = New Common.DataAccessComponent
+			Dim jParameters As SqlClient.SqlParameterCollection = jDAC.ParameterCollection
 
 			jParameters.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Normal
 
 			jParameters.Add("@TemplateID", SqlDbType.Int).Value = ID
 
-			Days = dac.Retrieve("tellera_CAM_TimeBlockTemplate_Days", "Days, [Start Time], [End Time]", "Deleted = 0", jParameters)
+			Days = jDAC.Retrieve("tellera_CAM_TimeBlockTemplate_Days", "Days, [Start Time], [End Time]", "Deleted = 0", jParameters)
 
 		Catch ex As System.Exception
 			Common.Globals.Functions.ErrorHandler(ex)
+		Finally
+			If jDAC IsNot Nothing Then jDAC.Dispose()
 		End Try
 	End Sub
 
@@ -221,11 +228,15 @@ Public Class TimeBlockTemplate
                                                  Nothing)
         If ErrorList.ErrorsExist Then
             ErrorList.Show()
+            dac.Dispose()
+            dac = Nothing
         Else
             If Common.Globals.Messages.VerifyDelete(Name) Then
                 jParameters.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
                 jParameters.Add("@ID", SqlDbType.Int).Value = intTimeBlockTemplateID
                 If dac.Execute(StoredProcedure, jParameters) = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
                 Else
                     dac.Dispose()
@@ -234,6 +245,8 @@ Public Class TimeBlockTemplate
                     Return True
                 End If
             End If
+            dac.Dispose()
+            dac = Nothing
             Return False
         End If
 	End Function
