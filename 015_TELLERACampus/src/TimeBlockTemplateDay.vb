@@ -254,6 +254,9 @@ Public Class TimeBlockTemplateDay
                 ' Add a error message to the list.
                 objErrorList.Add("Day Pattern is required.")
 
+                ' Set the control tag value.
+                SetControlTag(objErrorList, "Days")
+
             End If
 
             ' Start Time is required.
