@@ -210,7 +210,7 @@ Public Class TrendReport
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
 
-        Dim cmm As DataAccessComponent
+        Dim cmm As DataAccessComponent = Nothing
         Dim prm As SqlClient.SqlParameterCollection
         Dim dvwData As DataView = Nothing
         Dim strSortBy As String = String.Empty
@@ -265,6 +265,7 @@ Public Class TrendReport
         Catch ex As Exception
 
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+            If cmm IsNot Nothing Then cmm.Dispose()
             Return Nothing
 
         End Try
