@@ -153,7 +153,7 @@ Public Class UnmetPreferences
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
 
-        Dim cmm As DataAccessComponent
+        Dim cmm As DataAccessComponent = Nothing
         Dim prm As SqlClient.SqlParameterCollection
         Dim strSortBy As String = String.Empty
         Dim dstData As DataSet
@@ -204,6 +204,12 @@ Public Class UnmetPreferences
 
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+
+        Finally
+
+            If cmm IsNot Nothing Then
+                cmm.Dispose()
+            End If
 
         End Try
 
