@@ -39,6 +39,7 @@ Public Class frmAcademicBook
 		Try
 			If blnRefreshBook Then
 				blnRefreshBook = False
+				bkBook.RefreshBook()
 			End If
 
 			' Runs on every activation, so focus returns to the book whenever the window is
