@@ -123,6 +123,7 @@ Public Class frmClearCoursePreferences
                 ' Cancelling the cross-list prompt ends here, before the confirmation, with
                 ' nothing cleared.
                 If frmPrompt.ShowDialog(Me.MdiParent) = DialogResult.Cancel Then
+                    frmPrompt.Dispose()
                     Exit Sub
                 End If
 
