@@ -94,6 +94,9 @@ Partial Public Class frmCourseDatesEdit
     ''' </summary>
     Private Sub rdoUseSISRoom_CheckChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoUseSISRoom.CheckedChanged
         Try
+            If Not rdoUseSISRoom.Checked Then
+                Exit Sub
+            End If
             ' The building goes back to the object's original building and is applied before the
             ' room is chosen. This way the room is selected after SetBuilding has run.
             cboBuilding1.BuildingViewType = BuildingViewType.Campus
