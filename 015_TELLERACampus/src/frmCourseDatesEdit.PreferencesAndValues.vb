@@ -252,9 +252,9 @@ Partial Public Class frmCourseDatesEdit
                 pnlRoomType.Enabled = False
                 pnlFeatures.Enabled = False
             Else
-                pnlRoom.Enabled = True
-                pnlRoom2.Enabled = True
-                pnlRoom3.Enabled = True
+                pnlRoom.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.campusRooms)
+                pnlRoom2.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.campusRooms)
+                pnlRoom3.Enabled = TELLERAUser.SecurityAccess(SecurityProcess.campusRooms)
                 ' Room type and features can be set only while no specific room is chosen.
                 If cboRoom.SelectedValue = 0 Then
                     pnlRoomType.Enabled = True
