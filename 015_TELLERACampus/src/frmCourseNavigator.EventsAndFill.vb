@@ -364,6 +364,8 @@ Partial Public Class frmCourseNavigator
             ' These handlers are attached only after the grids are bound and the requested date is
             ' selected, so none of the selection changes made while filling the form run the
             ' handler.
+            RemoveHandler dgvCourseDates.SelectionChanged, AddressOf dgvCourseDates_SelectedIndexChanged
+            RemoveHandler dgvInactiveCourseDates.SelectionChanged, AddressOf dgvCourseDates_SelectedIndexChanged
             AddHandler dgvCourseDates.SelectionChanged, AddressOf dgvCourseDates_SelectedIndexChanged
             AddHandler dgvInactiveCourseDates.SelectionChanged, AddressOf dgvCourseDates_SelectedIndexChanged
 
@@ -411,8 +413,9 @@ Partial Public Class frmCourseNavigator
             dgvCourseDates.DataSource = List.CampusCourseDates(objCourse.ID, intScenario)
             dgvInactiveCourseDates.DataSource = List.InactiveCampusCourseDates(objCourse.ID)
 
-            ' When the requested date is found, selecting it fires the grid's own update. The
-            ' explicit refresh below runs only when nothing ended up selected.
+            ' When the requested date is found, the selection handler is run for it directly,
+            ' since it may not be attached yet. The explicit refresh below runs only when nothing
+            ' ended up selected.
             If intCourseDatesID <> 0 Then
                 dgvCourseDates.SelectItem(intCourseDatesID)
                 ActiveControl = dgvCourseDates
@@ -424,6 +427,8 @@ Partial Public Class frmCourseNavigator
 
                     SetHistory()
 
+                Else
+                    dgvCourseDates_SelectedIndexChanged(dgvCourseDates, EventArgs.Empty)
                 End If
             Else
                 SetCourseDatesItems()
