@@ -172,6 +172,7 @@ Public Class frmFinalExamPatternCourses
             ' reads "Final Exam Courses (MWF 8:00 AM - 9:50 AM)".
             Text = Text & " (" & Pattern & " " & Format(StartTime, Common.Globals.Variables.TELLERAUser.FormatTime) & " - " & Format(EndTime, Common.Globals.Variables.TELLERAUser.FormatTime) & ")"
             Dim lData As New DataAccessComponent
+            Try
             Dim lParameterCollection As SqlClient.SqlParameterCollection = lData.ParameterCollection
             lParameterCollection.Add("@SessionID", SqlDbType.Int).Value = SessionID
             lParameterCollection.Add("@Sunday", SqlDbType.Bit).Value = Sunday
@@ -192,8 +193,10 @@ Public Class frmFinalExamPatternCourses
             If Not dgvCourses.ColumnsSaved Then
                 dgvCourses.AutoResizeColumn(8, DataGridViewAutoSizeColumnMode.DisplayedCells)
             End If
-            lData.Dispose()
             lParameterCollection = Nothing
+            Finally
+                lData.Dispose()
+            End Try
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
