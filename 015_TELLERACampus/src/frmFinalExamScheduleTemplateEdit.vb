@@ -248,6 +248,7 @@ Public Class frmFinalExamScheduleTemplateEdit
 
             Dim blnSecondWeek As Boolean
             Dim blnDifferentWeek As Boolean
+            Dim blnWeekCaptured As Boolean
 
             For Each objDay As DataGridViewRow In dgvDays.SelectedRows
 
@@ -259,7 +260,10 @@ Public Class frmFinalExamScheduleTemplateEdit
                     finalExamDayOfWeek = CType(CInt(Nz(objDay.Cells("FinalExamDayOfWeek").Value, CampusDayOfWeek.Sunday)), CampusDayOfWeek)
                 End If
                 If finalExamEnd = #12:00:00 AM# Then finalExamEnd = CDate(Nz(objDay.Cells("Final Exam End").Value, Nothing))
-                If Not blnDifferentWeek Then blnSecondWeek = CBool(objDay.Cells("SecondWeek").Value)
+                If Not blnWeekCaptured Then
+                    blnSecondWeek = CBool(objDay.Cells("SecondWeek").Value)
+                    blnWeekCaptured = True
+                End If
 
                 ' Any row that differs from the captured value marks that field as mixed. Only
                 ' values shared by every selected row are prefilled in the dialog below.
@@ -415,6 +419,9 @@ Public Class frmFinalExamScheduleTemplateEdit
 
                 ' Restore filter
                 objDataView.RowFilter = "Deleted = 0"
+
+                ' Indicate that items have been changed
+                Me.DataChanged = True
 
             End If
 
