@@ -173,7 +173,7 @@ Public Class frmInstructorBrowse
 
     Private Sub SetInactive()
 
-        Dim oDataAccess As DataAccessComponent
+        Dim oDataAccess As DataAccessComponent = Nothing
 
         Try
 
@@ -213,6 +213,13 @@ Public Class frmInstructorBrowse
         Catch oException As System.Exception
 
             Functions.ErrorHandler(oException)
+
+        Finally
+
+            If oDataAccess IsNot Nothing Then
+                oDataAccess.Dispose()
+                oDataAccess = Nothing
+            End If
 
         End Try
 
