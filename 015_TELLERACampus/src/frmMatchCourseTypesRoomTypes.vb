@@ -159,6 +159,8 @@ Partial Public Class frmMatchCourseTypesRoomTypes
     ''' </summary>
     Private Sub SaveMatches()
 
+        Dim DB As DataAccessComponent = Nothing
+
         ' Does nothing while intMatchID is -9999, the value this form treats as no item picked.
         Try
 
@@ -191,7 +193,7 @@ Partial Public Class frmMatchCourseTypesRoomTypes
             Next
 
             ' Open an instance of dataaccesscomponent 
-            Dim DB As New DataAccessComponent
+            DB = New DataAccessComponent
 
             ' Create a parameter collection
             Dim colParameters As SqlParameterCollection = DB.ParameterCollection
@@ -235,6 +237,8 @@ Partial Public Class frmMatchCourseTypesRoomTypes
 
         Catch ex As Exception
             ErrorHandler(ex)
+        Finally
+            If DB IsNot Nothing Then DB.Dispose()
         End Try
 
     End Sub
@@ -262,6 +266,7 @@ Partial Public Class frmMatchCourseTypesRoomTypes
                 Case Constants.ListAction.Add
 
                     intSelected = 1
+                    If dgvAvailable.SelectedRows.Count = 0 Then Exit Sub
                     ' Iterate through the selected rows and add the item to the string
                     For Each dgr As DataGridViewRow In dgvAvailable.SelectedRows
                         ' The cell at index ColumnsVisible (1 in the designer) is read as the row
@@ -277,6 +282,7 @@ Partial Public Class frmMatchCourseTypesRoomTypes
 
                 Case Constants.ListAction.Remove
 
+                    If dgvSelected.SelectedRows.Count = 0 Then Exit Sub
                     ' Iterate through the selected rows and add the item to the string
                     For Each dgr As DataGridViewRow In dgvSelected.SelectedRows
                         ' Uses the ColumnsVisible value of the available grid, which works only
@@ -393,10 +399,12 @@ Partial Public Class frmMatchCourseTypesRoomTypes
         End With
 
         ' Fill the dataview
-        dvwItems = DB.Retrieve("tellera_CAM_CourseTypes_RoomTypes", "Description", colParameters)
-
-        ' Dispose of the object
-        DB.Dispose()
+        Try
+            dvwItems = DB.Retrieve("tellera_CAM_CourseTypes_RoomTypes", "Description", colParameters)
+        Finally
+            ' Dispose of the object
+            DB.Dispose()
+        End Try
         DB = Nothing
         colParameters = Nothing
 

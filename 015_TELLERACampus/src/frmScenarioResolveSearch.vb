@@ -753,10 +753,9 @@ Public Class frmScenarioResolveSearch
                     For Each row In Me.dgvFeaturesAvailable.SelectedRows
                         strSelectable += row.Cells(1).Value & ","
                     Next
-                    ' The add and remove buttons are enabled only when rows are selected. A
-                    ' double-click with no selection leaves the string empty, so Mid gets length
-                    ' -1 and throws, and the Catch below reports it. With IDs 4 and 7, "4,7,"
+                    ' A double-click with no selection moves nothing. With IDs 4 and 7, "4,7,"
                     ' becomes "ID In (4,7)".
+                    If strSelectable.Length = 0 Then Exit Sub
                     strSelectable = Mid(strSelectable, 1, strSelectable.Length - 1)
                     strSelectable = "ID In (" & strSelectable & ")"
 
@@ -766,6 +765,7 @@ Public Class frmScenarioResolveSearch
                     For Each row In Me.dgvFeaturesSelected.SelectedRows
                         strSelectable += row.Cells(1).Value & ","
                     Next
+                    If strSelectable.Length = 0 Then Exit Sub
                     strSelectable = Mid(strSelectable, 1, strSelectable.Length - 1)
                     strSelectable = "ID In (" & strSelectable & ")"
             End Select
