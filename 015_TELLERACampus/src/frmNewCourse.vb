@@ -533,16 +533,21 @@ Public Class frmNewCourse
             If dteEndDate <> Nothing Then objCourseDates.EndDate = dteEndDate
             ' The dialog edits objCourseDates in place, and its values are read back after OK.
             Dim frmNewCourseDates As New frmNewCourseDates(objCourseDates)
-            If frmNewCourseDates.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.OK Then
+            Dim dlrNewCourseDates As DialogResult = frmNewCourseDates.ShowDialog(Me.MdiParent)
+            If dlrNewCourseDates = Windows.Forms.DialogResult.OK Then
                 AddCourseDatesRecord(objCourseDates.StartDate, objCourseDates.EndDate, objCourseDates.StartEndTimeAreNull, objCourseDates.StartTime, objCourseDates.EndTime, objCourseDates.Sunday, objCourseDates.Monday, objCourseDates.Tuesday, objCourseDates.Wednesday, objCourseDates.Thursday, objCourseDates.Friday, objCourseDates.Saturday, objCourseDates.CourseTypeID, objCourseDates.RoomNotRequired)
                 FillCourseDates()
             End If
             ' A form shown with ShowDialog is not disposed on close, so it is disposed here.
             frmNewCourseDates.Dispose()
-            ' With NewCourseDatesOnStartup set, this form closes as soon as the dates dialog is
-            ' dismissed, whether OK or Cancel. This also applies to later New clicks.
+            ' With NewCourseDatesOnStartup set, OK in the dates dialog saves as this form's OK
+            ' does, and Cancel closes this form. This also applies to later New clicks.
             If NewCourseDatesOnStartup Then
-                Me.Close()
+                If dlrNewCourseDates = Windows.Forms.DialogResult.OK Then
+                    CreateCourse()
+                Else
+                    Me.Close()
+                End If
             End If
         Catch ex As Exception
             Functions.ErrorHandler(ex)
@@ -576,8 +581,13 @@ Public Class frmNewCourse
                 objCourseType.Load(objCourseDates.CourseTypeID)
                 drwCourseDates.Cells("Start Date").Value = objCourseDates.StartDate
                 drwCourseDates.Cells("End Date").Value = objCourseDates.EndDate
-                drwCourseDates.Cells("Start Time").Value = objCourseDates.StartTime
-                drwCourseDates.Cells("End Time").Value = objCourseDates.EndTime
+                If objCourseDates.StartEndTimeAreNull Then
+                    drwCourseDates.Cells("Start Time").Value = DBNull.Value
+                    drwCourseDates.Cells("End Time").Value = DBNull.Value
+                Else
+                    drwCourseDates.Cells("Start Time").Value = objCourseDates.StartTime
+                    drwCourseDates.Cells("End Time").Value = objCourseDates.EndTime
+                End If
                 drwCourseDates.Cells("Days").Value = GetCampusDaysOfWeek(objCourseDates.Sunday, objCourseDates.Monday, objCourseDates.Tuesday, objCourseDates.Wednesday, objCourseDates.Thursday, objCourseDates.Friday, objCourseDates.Saturday)
                 drwCourseDates.Cells("Course Type").Value = objCourseType.Description
                 drwCourseDates.Cells(String.Format("{0} Not Required", TELLERASettings.RoomTitleSingular)).Value = IIf(objCourseDates.RoomNotRequired = True, "Yes", String.Empty)
