@@ -210,6 +210,7 @@ Public Class frmOptimizeProgress
 
         InitializeComponent()
         intScenarioID = intScenario
+        intMode = ProgressMode.Optimize
 
     End Sub
 
@@ -296,6 +297,7 @@ Public Class frmOptimizeProgress
     End Function
 
     Private Function Publish() As Boolean
+        Dim components As TELLERA.Common.DataAccessComponent = Nothing
         Try
             If Not DoNotSync Then
                 If Not SyncCourses() Then
@@ -303,7 +305,7 @@ Public Class frmOptimizeProgress
                 End If
             End If
 
-            Dim components As New TELLERA.Common.DataAccessComponent
+            components = New TELLERA.Common.DataAccessComponent
             Dim parameters As SqlClient.SqlParameterCollection = components.ParameterCollection
             ' This is set through the type, so it applies to every DataAccessComponent and not
             ' just this instance.
@@ -317,8 +319,10 @@ Public Class frmOptimizeProgress
             components.Execute("tellera_CAM_Publish", parameters)
 
             If Not TELLERASettings.CampusManualPublish Then
+                Dim service As TELLERA.Common.TELLERACampusWebService.TelleraCampusService = Nothing
+                Dim transaction As DataAccessComponent = Nothing
                 Try
-                    Dim service As TELLERA.Common.TELLERACampusWebService.TelleraCampusService = New TELLERA.Common.TELLERACampusWebService.TelleraCampusService
+                    service = New TELLERA.Common.TELLERACampusWebService.TelleraCampusService
                     service.Url = TELLERASettings.CampusWebServiceURL
 
                     Dim strToken As String
@@ -335,7 +339,7 @@ Public Class frmOptimizeProgress
                     parameters.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
                     Dim dvwDates As DataView = components.Retrieve("tellera_CAM_PublishedCourseDates", parameters)
 
-                    Dim transaction As New DataAccessComponent
+                    transaction = New DataAccessComponent
                     Dim parametersT As SqlClient.SqlParameterCollection = transaction.ParameterCollection
 
                     Dim firstException As Exception = Nothing
@@ -358,6 +362,7 @@ Public Class frmOptimizeProgress
                     Next
 
                     service.Dispose()
+                    service = Nothing
                     transaction.Dispose()
                     transaction = Nothing
                     parametersT = Nothing
@@ -373,6 +378,9 @@ Public Class frmOptimizeProgress
                                     "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     blnSISError = True
                     Me.DialogResult = DialogResult.OK
+                Finally
+                    If service IsNot Nothing Then service.Dispose()
+                    If transaction IsNot Nothing Then transaction.Dispose()
                 End Try
             Else
                 ' With manual publishing, nothing is sent to the web service. The entry is logged
@@ -388,6 +396,8 @@ Public Class frmOptimizeProgress
         Catch ex As Exception
             blnError = True
             ErrorHandler(ex)
+        Finally
+            If components IsNot Nothing Then components.Dispose()
         End Try
     End Function
 
@@ -442,15 +452,19 @@ Public Class frmOptimizeProgress
     Private Function DomainTermStatesExist(ByVal intDomainTermID As Integer) As Integer
         Dim components As New TELLERA.Common.DataAccessComponent
         Dim parameters As SqlClient.SqlParameterCollection = components.ParameterCollection
-        parameters.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
         Dim intCount As Integer
-        Dim reader As DataTableReader = components.ExecuteReader("tellera_CAM_NumberOfCoursesWithRecordState", parameters)
-        ' If the procedure returns no row, the count stays 0 and no warning is shown.
-        If reader.Read Then
-            intCount = CInt(reader.Item("CourseCount"))
-        End If
-        reader.Close()
-        components.Dispose()
+        Dim reader As DataTableReader = Nothing
+        Try
+            parameters.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
+            reader = components.ExecuteReader("tellera_CAM_NumberOfCoursesWithRecordState", parameters)
+            ' If the procedure returns no row, the count stays 0 and no warning is shown.
+            If reader.Read Then
+                intCount = CInt(reader.Item("CourseCount"))
+            End If
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            components.Dispose()
+        End Try
         parameters = Nothing
         Return intCount
     End Function
