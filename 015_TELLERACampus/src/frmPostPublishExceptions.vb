@@ -116,6 +116,9 @@ Public Class frmPostPublishExceptions
     Private Sub UpdateSIS(ByVal blnUpdateAll As Boolean)
 
         Dim blnError As Boolean
+        Dim wsCampus As TELLERACampusWebService.TelleraCampusService = Nothing
+        Dim dacData As DataAccessComponent = Nothing
+        Dim intRowCount As Integer
 
         Try
             If blnUpdateAll Then
@@ -133,7 +136,7 @@ Public Class frmPostPublishExceptions
             ' The Finally block restores the cursor even when validation or authentication throws.
             Cursor = Cursors.WaitCursor
 
-            Dim wsCampus As New TELLERACampusWebService.TelleraCampusService
+            wsCampus = New TELLERACampusWebService.TelleraCampusService
             wsCampus.Url = TELLERASettings.CampusWebServiceURL
 
             'Authenticate User
@@ -146,8 +149,9 @@ Public Class frmPostPublishExceptions
             End If
 
             ' PersistConnection is reset after both loops, before the grid is refreshed.
-            Dim dacData As New DataAccessComponent(True)
+            dacData = New DataAccessComponent(True)
             Dim sprmParameters As SqlClient.SqlParameterCollection = dacData.ParameterCollection
+            intRowCount = If(blnUpdateAll, dgvCourseDates.Rows.Count, dgvCourseDates.SelectedRows.Count)
 
             If blnUpdateAll Then
                 For Each row As DataGridViewRow In dgvCourseDates.Rows
@@ -204,15 +208,18 @@ Public Class frmPostPublishExceptions
             End If
 
             DataAccessComponent.PersistConnection = False
+            dacData.Dispose()
+            dacData = Nothing
             wsCampus.Dispose()
+            wsCampus = Nothing
 
             'Refresh grid views
             FillCourseDates()
 
             If blnError Then
-                ' This runs after FillCourseDates, so the count is of rows selected in the
-                ' refreshed list.
-                If dgvCourseDates.SelectedRows.Count = 1 Then
+                ' The count is taken before FillCourseDates, so it is of the rows that were
+                ' updated.
+                If intRowCount = 1 Then
                     MessageBox.Show("Update was not successful.", "Update " & TELLERASettings.SISTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("Some or All Updates were not successful.", "Update " & TELLERASettings.SISTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -226,6 +233,12 @@ Public Class frmPostPublishExceptions
             ErrorHandler(ex)
 
         Finally
+
+            If dacData IsNot Nothing Then
+                DataAccessComponent.PersistConnection = False
+                dacData.Dispose()
+            End If
+            If wsCampus IsNot Nothing Then wsCampus.Dispose()
 
             Cursor = Cursors.Default
 
