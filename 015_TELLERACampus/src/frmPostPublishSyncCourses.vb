@@ -358,7 +358,7 @@ Public Class frmPostPublishSyncCourses
         Try
 
             dgvCrosslistValidation.DataSource = dvwCrosslistings
-            dgvCrosslistValidation.IDColumn = dgvCourses.ColumnsVisible + 1
+            dgvCrosslistValidation.IDColumn = dgvCrosslistValidation.ColumnsVisible + 1
 
             dgvCrosslistValidation.Columns(11).HeaderText = Common.Globals.Variables.TELLERASettings.RoomTitleSingular
             ' Columns are auto-sized only when the user has no saved column layout, so saved
@@ -420,9 +420,11 @@ Public Class frmPostPublishSyncCourses
     ''' </summary>
     Private Function ProcessCourses() As Boolean
 
+        Dim DAC As TELLERA.Common.DataAccessComponent = Nothing
+
         Try
 
-            Dim DAC As New TELLERA.Common.DataAccessComponent
+            DAC = New TELLERA.Common.DataAccessComponent
             Dim Params As SqlClient.SqlParameterCollection = DAC.ParameterCollection
             Dim dtr As DataTableReader
             Dim blnResult As Boolean
@@ -696,6 +698,8 @@ Public Class frmPostPublishSyncCourses
 
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+        Finally
+            If DAC IsNot Nothing Then DAC.Dispose()
         End Try
 
     End Function
@@ -1109,6 +1113,7 @@ Public Class frmPostPublishSyncCourses
             ' processed.
             Params.Add("@RoomID", SqlDbType.Int).Value = dgvCourses.RowSelected.Cells("TELLERARoomID").Value
             Dim dvwData As DataView = DAC.Retrieve("tellera_CAM_PostPublish_Conflicts", "Date, TimeBookingStart, Room", Params)
+            DAC.Dispose()
 
             Dim frmViewBookings As New TELLERA.Reservations.frmViewBookings(dvwData)
             frmViewBookings.Text = "View Conflicts"
@@ -1414,6 +1419,10 @@ Public Class frmPostPublishSyncCourses
 
         Try
 
+            If dgvCourses.SelectedRows.Count < 2 Then
+                Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
+            End If
+
             If MessageBox.Show("Are you sure you want to Process and Swap the " & TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitlePlural & " on the selected Course Dates?", _
                                "Swap " & TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitlePlural, _
                                MessageBoxButtons.YesNo, _
@@ -1445,6 +1454,7 @@ Public Class frmPostPublishSyncCourses
             ' This runs before ProcessCourses, and it is not undone if the user declines a
             ' ProcessCourses warning, because that decline happens afterwards.
             DAC.Execute("tellera_CAM_PostPublishSwap_UnassignRooms", Params)
+            DAC.Dispose()
 
             ' ProcessCourses shows its own warnings. If the user answers No to one, it returns
             ' False and the grid is not refreshed.
