@@ -275,6 +275,8 @@ Public Class frmReportSetupCourses
             FillCampusBuildings()
             FillCampusRoomTypes()
 
+            SetScenario()
+
         Catch ex As Exception
 
             ErrorHandler(ex)
@@ -306,6 +308,8 @@ Public Class frmReportSetupCourses
                     cboScenario.SelectedValue = Nz(drvRow("ScenarioID"), 0)
                 End If
             End If
+
+            SetScenario()
 
         Catch ex As Exception
 

@@ -108,6 +108,7 @@ Public Class frmReportSetupRoomUtilizationByHour
             FillUnits()
             FillCampusBuildings()
             FillCampusRoomTypes()
+            SetScenario()
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -138,6 +139,7 @@ Public Class frmReportSetupRoomUtilizationByHour
                     cboScenario.Enabled = False
                 End If
             End If
+            SetScenario()
         Catch ex As Exception
             ErrorHandler(ex)
         End Try

@@ -147,6 +147,7 @@ Public Class frmReportSetupStatistics
             FillUnits()
             FillCampusBuildings()
             FillCampusRoomTypes()
+            SetScenario()
 
         Catch ex As Exception
             ErrorHandler(ex)
@@ -176,6 +177,7 @@ Public Class frmReportSetupStatistics
 
                 If dr.Item("Published") <> 0 Then cboScenario.Enabled = False
             End If
+            SetScenario()
 
         Catch ex As Exception
             ErrorHandler(ex)
