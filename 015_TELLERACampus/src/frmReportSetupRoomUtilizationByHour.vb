@@ -101,6 +101,8 @@ Public Class frmReportSetupRoomUtilizationByHour
                 Else
                     cboScenario.SelectedValue = Nz(drvSelected("ScenarioID"), 0)
                 End If
+                calDateStart.DateSelected = CDate(drvSelected("Start Date"))
+                calDateEnd.DateSelected = CDate(drvSelected("EndDate"))
                 If drvSelected("Published") <> 0 Then
                     cboScenario.Enabled = False
                 End If

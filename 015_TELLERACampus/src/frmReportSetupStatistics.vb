@@ -140,6 +140,8 @@ Public Class frmReportSetupStatistics
                 Else
                     cboScenario.SelectedValue = Nz(dr.Item("ScenarioID"), 0)
                 End If
+                calDateStart.DateSelected = dr.Item("Start Date")
+                calDateEnd.DateSelected = dr.Item("EndDate")
                 If dr.Item("Published") <> 0 Then cboScenario.Enabled = False
             End If
 
