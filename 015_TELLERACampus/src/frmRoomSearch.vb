@@ -147,6 +147,7 @@ Public Class frmRoomSearch
         Try
             ' With no room type chosen, the search falls back to room type 0.
             If cboRoomType.CheckValueSelected = -9999 Then cboRoomType.SelectedValue = 0
+            SetRoomType()
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -665,6 +666,8 @@ Public Class frmRoomSearch
 
     Private Sub FillRooms()
 
+        Dim daComponent As DataAccessComponent = Nothing
+
         Try
 
             ' Both conflict tabs are removed before each search and added back only when they have
@@ -678,7 +681,7 @@ Public Class frmRoomSearch
                 tabResults.TabPages.Remove(tabEventConflicts)
             End If
 
-            Dim daComponent As New DataAccessComponent
+            daComponent = New DataAccessComponent
             Dim spcCollection As SqlParameterCollection = daComponent.ParameterCollection
             Dim dsData As DataSet
 
@@ -764,10 +767,14 @@ Public Class frmRoomSearch
             tabResults.SelectedTab = tabAvailable
 
             daComponent.Dispose()
+            daComponent = Nothing
             spcCollection = Nothing
 
         Catch ex As Exception
             ErrorHandler(ex)
+
+        Finally
+            If Not daComponent Is Nothing Then daComponent.Dispose()
 
         End Try
 
