@@ -343,6 +343,8 @@ Public Class frmScenarioBrowse
                 End If
             End If
 
+            dac.Dispose()
+
             Dim rptOptimized As New rptOptimized
 
             rptOptimized.ExceptionsOnly = True
@@ -365,6 +367,7 @@ Public Class frmScenarioBrowse
             prm.Add("@ScenarioID", SqlDbType.Int).Value = Me.dgvBrowse.RowSelected.Cells(Me.dgvBrowse.ColumnsVisible).Value
             prm.Add("@ExceptionsOnly", SqlDbType.Bit).Value = False
             Dim dv As DataView = dac.Retrieve("tellera_CAM_OptimizeReport", "Rank", prm)
+            dac.Dispose()
 
             If dv.Count = 0 Then Throw New Exception("No data to print.", Variables.TELLERAException)
 
@@ -388,6 +391,7 @@ Public Class frmScenarioBrowse
             Dim drv As DataRowView = Me.cboTerm.SelectedItem
             prm.Add("@DomainTermID", SqlDbType.Int).Value = drv("DomainTermID")
             Dim dv As DataView = dac.Retrieve("tellera_RPT_List_CampusScenarios", "Description", prm)
+            dac.Dispose()
 
             If dv.Count = 0 Then Throw New Exception("No data to print.", Variables.TELLERAException)
 
@@ -411,6 +415,7 @@ Public Class frmScenarioBrowse
             ' This is the same procedure as the Unmet Preferences report, with @Summary set. That
             ' returns a single result sorted by Preference.
             Dim dv As DataView = dac.Retrieve("tellera_CAM_UnaddressedPreferences", "Preference", prm)
+            dac.Dispose()
 
             If dv.Count = 0 Then Throw New Exception("No data to print.", Variables.TELLERAException)
 
@@ -437,6 +442,7 @@ Public Class frmScenarioBrowse
             ' The procedure returns two tables. Table 0 holds the details and feeds the report.
             ' Table 1 holds the preferences list. Only the details table is checked for emptiness.
             Dim ds As DataSet = dac.RetrieveDataset("tellera_CAM_UnaddressedPreferences", prm)
+            dac.Dispose()
 
             Dim dvDetails As New DataView
             Dim dvPref As New DataView
