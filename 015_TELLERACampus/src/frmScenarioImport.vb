@@ -149,8 +149,12 @@ Public Class frmScenarioImport
     ' Only rows with a positive ID are listed.
     Dim _where As String = "ID > 0"
 
-    Dim dv As DataView = _da.Retrieve(procName, "Description", _where, _params)
-    _da.Dispose()
+    Dim dv As DataView = Nothing
+    Try
+      dv = _da.Retrieve(procName, "Description", _where, _params)
+    Finally
+      _da.Dispose()
+    End Try
     _params = Nothing
     Return dv
 
