@@ -342,6 +342,9 @@ Public Class frmScenarioResolve
 				gvData.ExpandAllGroups()
 			End If
 
+			AddHandler gvData.ColumnPositionChanged, AddressOf gvData_ColumnPositionChanged
+			AddHandler gvData.ColumnWidthChanged, AddressOf gvData_ColumnPositionChanged
+
 			gvData.Invalidate()
 			' Row handles from before the refresh no longer point at the same rows, so the
 			' selection is dropped.
@@ -369,12 +372,12 @@ Public Class frmScenarioResolve
 				intDatesID = gvData.GetSelectedRows()(0)
 
 				If Not gvData.Columns.ColumnByFieldName("AccumulatedEnrollment") Is Nothing Then
-					If Not gvData.GetRowCellDisplayText(intDatesID, "AccumulatedCapacity") Is DBNull.Value Then
+					If Not String.IsNullOrEmpty(gvData.GetRowCellDisplayText(intDatesID, "AccumulatedCapacity")) Then
 						frmPicker.EstimatedEnrollment = CType(gvData.GetRowCellDisplayText(intDatesID, "AccumulatedCapacity"), Integer)
+						frmPicker.AccumulatedEnrollment = CType(gvData.GetRowCellDisplayText(intDatesID, "AccumulatedCapacity"), Integer)
 					Else
 						frmPicker.EstimatedEnrollment = CType(gvData.GetRowCellDisplayText(intDatesID, "EstimatedEnrollment"), Integer)
 					End If
-					frmPicker.AccumulatedEnrollment = CType(gvData.GetRowCellDisplayText(intDatesID, "AccumulatedCapacity"), Integer)
 				Else
 					frmPicker.EstimatedEnrollment = CType(gvData.GetRowCellDisplayText(intDatesID, "EstimatedEnrollment"), Integer)
 				End If
@@ -413,6 +416,8 @@ Public Class frmScenarioResolve
 					' and the conflict is reported once at the end.
 					If Not blnSuccess Then blnConflict = True
 				Next
+
+				dacDates.Dispose()
 
 				' The refresh runs before the error is raised, so the grid shows which rows did
 				' get a room.
@@ -518,6 +523,7 @@ Public Class frmScenarioResolve
 				Dim rdr As System.Data.DataTableReader = dacDates.ExecuteReader("tellera_CAM_ResolveRoom", pcParameters)
 				If rdr.Read Then blnSuccess = CBool(rdr("Success"))
 				rdr.Close()
+				dacDates.Dispose()
 
 				' On failure the grid is not refreshed, and the search form is disposed before the
 				' Throw skips the disposal below.
@@ -722,6 +728,9 @@ Public Class frmScenarioResolve
 			With New frmScenarioImport
 				If .ShowDialog(MdiParent) = Windows.Forms.DialogResult.OK Then
 					intFromScenarioID = .ScenarioID
+				Else
+					.Dispose()
+					Exit Sub
 				End If
 				.Dispose()
 			End With
@@ -765,6 +774,8 @@ Public Class frmScenarioResolve
 					If Not blnSuccess Then blnConflict = True
 				Next
 			Next
+
+			dacDates.Dispose()
 
 			FillCourseDates()
 
