@@ -497,6 +497,7 @@ Public Class frmScenarioResolveSearch
                 ' conflicts and 2 is event conflicts. All three are sorted on Building and
                 ' Description, so each must return those columns.
                 dstData = objData.RetrieveDataset("tellera_CAM_ResolveRoomSearch", colParameterCollection)
+                objData.Dispose()
 
                 dvwRooms = New DataView(dstData.Tables(0))
                 dvwConflicts = New DataView(dstData.Tables(1))
