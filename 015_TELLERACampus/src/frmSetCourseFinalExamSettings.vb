@@ -201,7 +201,10 @@ Public Class frmSetCourseFinalExamSettings
                 'launch form to select the cross-course dates that also should be setup
                 Dim frm As New frmCrossListDates(dv)
                 'make sure we have true results from user
-                If frm.ShowDialog(Me.MdiParent) = DialogResult.Cancel Then Return
+                If frm.ShowDialog(Me.MdiParent) = DialogResult.Cancel Then
+                    frm.Dispose()
+                    Return
+                End If
                 'select ones that are OK to change
                 oParams.Clear()
                 ' This parameter is only added when cross-listed dates were found. Otherwise the
