@@ -131,6 +131,8 @@ Partial Public Class frmCourseDatesEdit
                 cboRoom.SelectedValue = 0
                 cboRoom2.SelectedValue = 0
                 cboRoom3.SelectedValue = 0
+                ' At initialization FillForm reselects the saved room from intRoomID afterwards.
+                If Not blnInitialize Then intRoomID = 0
                 chkRoomRequired.Checked = False
                 chkRoomRequired.Enabled = False
                 If intBuildingID = 0 Then
@@ -398,6 +400,8 @@ Partial Public Class frmCourseDatesEdit
         DirectCast(TELLERAObject, CourseDates).CommonExamRoom = chkCommonExamRoom.Checked
         DirectCast(TELLERAObject, CourseDates).IgnoreExcludedDates = chkIgnoreExcludedDates.Checked
         DirectCast(TELLERAObject, CourseDates).SameRoom = rdoSameRoom.Checked
+        ' Room 1 may have changed after Required was ticked, or Same Room chosen after it.
+        If rdoSameRoom.Checked AndAlso chkRoomRequired.Checked Then intSameRoomID = CInt(cboRoom.SelectedValue)
         DirectCast(TELLERAObject, CourseDates).SameRoomID = intSameRoomID
         DirectCast(TELLERAObject, CourseDates).PublishInSISRoom = rdoPublishInSISRoom.Checked
         ' Only records in NoChange or SetupMode move to NeedsUpdate; any other state is kept.

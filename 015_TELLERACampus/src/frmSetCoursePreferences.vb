@@ -511,6 +511,7 @@ Public Class frmSetCoursePreferences
                 cboRoom.SelectedValue = 0
                 cboRoom2.SelectedValue = 0
                 cboRoom3.SelectedValue = 0
+                intRoomID = 0
                 chkRoomRequired.Checked = False
                 chkRoomRequired.Enabled = False
 
@@ -829,6 +830,7 @@ Public Class frmSetCoursePreferences
             drwData("Required") = CInt(drv("Selection") = Constants.CampusFeatureSelectedMode.Required)
             dtbData.Rows.Add(drwData)
         Next
+        dvwCourseFeatures.RowFilter = String.Empty
 
         'return the xml
         Return dstPreferences.GetXml()
@@ -868,7 +870,10 @@ Public Class frmSetCoursePreferences
                 frmCrossListDates = New frmCrossListDates(dvwCrossListDates)
                 ' Cancelling the cross-list confirmation leaves the whole save undone, because
                 ' nothing has been written yet.
-                If frmCrossListDates.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.Cancel Then Exit Sub
+                If frmCrossListDates.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.Cancel Then
+                    frmCrossListDates.Dispose()
+                    Exit Sub
+                End If
                 ' The collection is reused for the save. Clearing it drops the @CourseDatesList
                 ' used for the cross-list query, which is added again below. Without the clear,
                 ' Add would throw on a duplicate name.
@@ -905,8 +910,9 @@ Public Class frmSetCoursePreferences
             paramcoll.Add("@SetIgnoreExcludedDates", Data.SqlDbType.Bit).Value = chkIgnoreExcludedDates.Checked
             paramcoll.Add("@IgnoreExcludedDates", Data.SqlDbType.Bit).Value = rdoIgnoreTermExcludedDatesYes.Checked
             paramcoll.Add("@SameRoom", Data.SqlDbType.Bit).Value = rdoSameRoom.Checked
-            ' intSameRoomID is set only by SetRoomRequired. It is room 1's ID when Same Room and
-            ' Required are both chosen, and -1 after Required is unticked.
+            ' intSameRoomID is set by SetRoomRequired and refreshed here. It is room 1's ID when
+            ' Same Room and Required are both chosen, and -1 after Required is unticked.
+            If rdoSameRoom.Checked AndAlso chkRoomRequired.Checked Then intSameRoomID = CInt(cboRoom.SelectedValue)
             paramcoll.Add("@SameRoomID", Data.SqlDbType.Int).Value = intSameRoomID
             paramcoll.Add("@PublishInSISRoom", Data.SqlDbType.Bit).Value = rdoPublishInSISRoom.Checked
             paramcoll.Add("@IgnoreCrossListingMatch", Data.SqlDbType.Bit).Value = chkRequiresDifferentRoom.Checked
