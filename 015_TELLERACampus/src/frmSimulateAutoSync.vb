@@ -423,9 +423,11 @@ Public Class frmSimulateAutoSync
         Dim dstCourses As DataSet
         Dim dstCourseTimes As DataSet
         Dim cmdCommand As SqlClient.SqlParameterCollection
+        Dim dac As DataAccessComponent = Nothing
 
         'Call to Web Service
         Dim ws As New TELLERACampusWebService.TelleraCampusService
+        Try
         ws.Url = TELLERASettings.CampusWebServiceURL
         Dim strPublicToken As String
         If strAutoSyncNetworkID <> String.Empty Then
@@ -449,7 +451,7 @@ Public Class frmSimulateAutoSync
         Next
 
         'Create Datacomponent and Parameter Collection
-        Dim dac As New DataAccessComponent
+        dac = New DataAccessComponent
         ' NoTimeOut, set below, is shared on DataAccessComponent and nothing in this form turns it
         ' back off. Every later call in the process also runs without a timeout.
         cmdCommand = dac.ParameterCollection
@@ -480,11 +482,13 @@ Public Class frmSimulateAutoSync
 
         End If
 
-        'Clean Up
-        ws.Dispose()
-        dac.Dispose()
-        dac = Nothing
-        cmdCommand = Nothing
+        Finally
+            'Clean Up
+            ws.Dispose()
+            If dac IsNot Nothing Then dac.Dispose()
+            dac = Nothing
+            cmdCommand = Nothing
+        End Try
 
     End Sub
 
@@ -754,6 +758,7 @@ Public Class frmSimulateAutoSync
                 ' the web service.
                 Dim strPublicToken As String = String.Empty
                 Dim ws As New TELLERACampusWebService.TelleraCampusService
+                Try
                 ws.Url = TELLERASettings.CampusWebServiceURL
 
                 ' Each assignment authenticates again. Any exception here or in the post below is
@@ -786,6 +791,10 @@ Public Class frmSimulateAutoSync
                     End Try
 
                 Next
+
+                Finally
+                    ws.Dispose()
+                End Try
 
             End If
 
