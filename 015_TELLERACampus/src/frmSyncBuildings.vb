@@ -92,7 +92,7 @@ Public Class frmSyncBuildings
 
     Protected Overrides Sub AssignItems()
 
-        Dim frmPicker As frmBuildingPicker
+        Dim frmPicker As frmBuildingPicker = Nothing
         Dim bldPicker As Configuration.Building
 
         Try
@@ -133,11 +133,13 @@ Public Class frmSyncBuildings
                 SetItems()
             End If
 
-            frmPicker.Dispose()
-            frmPicker = Nothing
-
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+        Finally
+            If frmPicker IsNot Nothing Then
+                frmPicker.Dispose()
+                frmPicker = Nothing
+            End If
         End Try
 
     End Sub
@@ -170,7 +172,7 @@ Public Class frmSyncBuildings
 
     Protected Overrides Sub BuildNewItems()
 
-        Dim frmPicker As frmTimeZonePicker
+        Dim frmPicker As frmTimeZonePicker = Nothing
 
         Try
 
@@ -201,11 +203,13 @@ Public Class frmSyncBuildings
                 SetItems()
             End If
 
-            frmPicker.Dispose()
-            frmPicker = Nothing
-
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+        Finally
+            If frmPicker IsNot Nothing Then
+                frmPicker.Dispose()
+                frmPicker = Nothing
+            End If
         End Try
 
     End Sub
@@ -214,7 +218,7 @@ Public Class frmSyncBuildings
 
         Dim dsBuildings As DataSet
         Dim tblBuildings As DataTable
-        Dim dac As DataAccessComponent
+        Dim dac As DataAccessComponent = Nothing
         Dim prmCollection As SqlParameterCollection
 
         Try
@@ -268,6 +272,11 @@ Public Class frmSyncBuildings
 
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+        Finally
+            If dac IsNot Nothing Then
+                dac.Dispose()
+                dac = Nothing
+            End If
         End Try
 
     End Sub
@@ -368,8 +377,10 @@ Public Class frmSyncBuildings
 
         Dim svc As New TELLERA.Common.TELLERACampusWebService.TelleraCampusService
         Dim dsResult As DataSet
-        Dim dac As DataAccessComponent
+        Dim dac As DataAccessComponent = Nothing
         Dim prmCollection As SqlParameterCollection
+
+        Try
 
         svc.Url = Variables.TELLERASettings.CampusWebServiceURL
         Dim PublicToken As String
@@ -400,7 +411,12 @@ Public Class frmSyncBuildings
         ' The procedure's result, not the raw service data, becomes the view the screen edits.
         Buildings = dac.Retrieve("tellera_CAM_ImportSISBuildings", prmCollection)
 
-        svc.Dispose()
+        Finally
+            svc.Dispose()
+            If dac IsNot Nothing Then
+                dac.Dispose()
+            End If
+        End Try
 
     End Function
 

@@ -113,13 +113,15 @@ Partial Class frmSyncRoomTypes
 
     Protected Overrides Sub AssignItems()
 
+        Dim frm As frmRoomTypePicker = Nothing
+
         Try
 
             If dgvItems.RowSelected Is Nothing Then
                 Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
             End If
 
-            Dim frm As New frmRoomTypePicker
+            frm = New frmRoomTypePicker
             If frm.ShowDialog(Me.MdiParent) = DialogResult.OK Then
                 Dim room As New Configuration.RoomType
                 room.Load(frm.RoomTypeID)
@@ -140,11 +142,14 @@ Partial Class frmSyncRoomTypes
                 dvwItems.Table.AcceptChanges()
                 SetItems()
             End If
-            frm.Dispose()
-            frm = Nothing
 
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+        Finally
+            If frm IsNot Nothing Then
+                frm.Dispose()
+                frm = Nothing
+            End If
         End Try
 
     End Sub

@@ -121,6 +121,8 @@ Public Class frmSyncRooms
     ''' <remarks></remarks>
     Protected Overrides Sub AssignItems()
 
+        Dim rpRoomPicker As Reservations.frmRoomPicker = Nothing
+
         Try
 
             If dgvItems.RowSelected Is Nothing Then
@@ -129,7 +131,7 @@ Public Class frmSyncRooms
 
             ' Opens the picker on the row's TELLERA building, and LockBuilding keeps the choice
             ' within it.
-            Dim rpRoomPicker As New Reservations.frmRoomPicker(BuildingViewType.All, CInt(dgvItems.RowSelected.Cells("TELLERABuildingID").Value))
+            rpRoomPicker = New Reservations.frmRoomPicker(BuildingViewType.All, CInt(dgvItems.RowSelected.Cells("TELLERABuildingID").Value))
             rpRoomPicker.LockBuilding = True
 
             ' Cancel leaves the row unchanged.
@@ -166,11 +168,14 @@ Public Class frmSyncRooms
 
             End If
 
-            rpRoomPicker.Dispose()
-            rpRoomPicker = Nothing
-
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+
+        Finally
+            If rpRoomPicker IsNot Nothing Then
+                rpRoomPicker.Dispose()
+                rpRoomPicker = Nothing
+            End If
 
         End Try
 

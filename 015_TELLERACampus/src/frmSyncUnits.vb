@@ -116,9 +116,10 @@ Public Class frmSyncUnits
     End Sub
 
     Protected Overrides Sub BuildNewItems()
+        Dim dlg As frmDomainPicker = Nothing
         Try
             If dgvItems.RowSelected Is Nothing Then Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
-            Dim dlg As New frmDomainPicker
+            dlg = New frmDomainPicker
             ' Rows change only when a domain is picked. Cancelling leaves them as they were.
             If dlg.ShowDialog(MdiParent) = Windows.Forms.DialogResult.OK Then
                 For Each row As DataGridViewRow In dgvItems.SelectedRows
@@ -133,10 +134,13 @@ Public Class frmSyncUnits
                 dvwItems.Table.AcceptChanges()
                 SetItems()
             End If
-            dlg.Dispose()
-            dlg = Nothing
         Catch exp As Exception
             Functions.ErrorHandler(exp)
+        Finally
+            If dlg IsNot Nothing Then
+                dlg.Dispose()
+                dlg = Nothing
+            End If
         End Try
     End Sub
 
