@@ -104,7 +104,6 @@ Public Class ContextMenuNonModal
             Do While pnlMenu.Controls.Count > 0
                 pnlMenu.Controls(0).Dispose()
             Loop
-            pnlMenu.Controls.Clear()
             For Each mnuItem In ctxItems
                 If mnuItem.Visible Then
                     itmItem = New ContextMenuItemNonModal(mnuItem)

@@ -490,8 +490,6 @@ Public Class Invoicing
                 TELLERA.Reservations.Functions.PrepareConfirmationDetail(Me.dvwDetail, False)
             End If
 
-        Catch ex As Exception
-            Throw
         Finally
             If Database IsNot Nothing Then Database.Dispose()
         End Try

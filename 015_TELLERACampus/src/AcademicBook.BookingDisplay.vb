@@ -145,9 +145,6 @@ Partial Public Class AcademicBook
         lblBooking.SetRoom(lbl)
         lblBooking.Building = CStr(drwBooking("Building"))
         lblBooking.Room = Nz(drwBooking("Room"), String.Empty).ToString
-        If Not blnEventTypeColor Then
-          lblBooking.Room = Nz(drwBooking("Room"), String.Empty).ToString
-        End If
 
         If mcbTimeZone.SelectedValue = -1 Then
           dteTwoTimeDay = DateOnly(lblBooking.ActualStartDateTime)

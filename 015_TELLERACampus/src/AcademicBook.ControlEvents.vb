@@ -565,8 +565,6 @@ Partial Public Class AcademicBook
                 End Select
 
             End If
-            frmOptions.Dispose()
-            frmOptions = Nothing
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
