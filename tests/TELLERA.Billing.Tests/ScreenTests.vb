@@ -12,14 +12,17 @@ Public Class ScreenTests
         TestGlobals.SetUp()
     End Sub
 
-    ''' <summary>The message of the data layer's connection error on this machine.</summary>
+    ''' <summary>
+    ''' The first line of the data layer's connection error on this machine: the first attempt of
+    ''' a run gives fewer repeated lines than the later ones.
+    ''' </summary>
     Private Shared Function ConnectionError() As String
         Try
             Using cnn As New System.Data.SqlClient.SqlConnection(DataAccessComponent.ConnectionString)
                 cnn.Open()
             End Using
         Catch ex As Exception
-            Return ex.Message
+            Return ex.Message.Split(CChar(vbLf))(0)
         End Try
         Return "(the database answered)"
     End Function
