@@ -432,12 +432,13 @@ Partial Public Class AcademicBook
                     ' intDayStartHour + 24 hours after the start. With
                     ' a Monday 00:00 start and intDayStartHour 7 it is the following Monday 07:00.
                     ' In instructor mode the label's RoomID is compared with InstructorID.
+                    Dim dteCutoff As Date = dteStartDate.AddDays(If(Variables.TELLERAUser.AcademicBookExcludeWeekends, 8, 6)).AddHours(intDayStartHour + 24)
                     If rdoRoom.Checked Then
                         'filter data for just this room
-                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteStartDate.AddDays(If(Variables.TELLERAUser.AcademicBookExcludeWeekends, 8, 6)).AddHours(intDayStartHour + 24) & "' AND (RoomAccess <> 0 OR RoomViewable <> 0) AND AssociatedRoomID = " & lblRoom.RoomID
+                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteCutoff & "' AND (RoomAccess <> 0 OR RoomViewable <> 0) AND AssociatedRoomID = " & lblRoom.RoomID
                     Else
                         'filter data for just this teacher
-                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteStartDate.AddDays(If(Variables.TELLERAUser.AcademicBookExcludeWeekends, 8, 6)).AddHours(intDayStartHour + 24) & "' AND InstructorID = " & lblRoom.RoomID
+                        dvwBookings.RowFilter = "DisplayTimeBookingStart < '" & dteCutoff & "' AND InstructorID = " & lblRoom.RoomID
                     End If
 
                     If dvwBookings.Count = 0 AndAlso Variables.TELLERAUser.AcademicBookHighlightEmptyRooms Then
