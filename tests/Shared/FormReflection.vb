@@ -26,6 +26,22 @@ Friend Module FormReflection
         Loop
     End Function
 
+    ''' <summary>Calls the form's method of that name; each time a dialog of the given type shows, onShown reads it and it is closed.</summary>
+    Public Sub RunClosingDialog(ByVal frm As Form, ByVal strAction As String, ByVal typDialog As Type, ByVal onShown As Action(Of Form))
+        Using tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each dlg As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                         If dlg.GetType() Is typDialog AndAlso dlg.Visible Then
+                                             onShown(dlg)
+                                             dlg.Close()
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Invoke(frm, strAction)
+        End Using
+    End Sub
+
     Public Function Find(Of T As Control)(ByVal frm As Form, ByVal strName As String) As T
         Return CType(frm.Controls.Find(strName, True)(0), T)
     End Function

@@ -34,18 +34,7 @@ Public Class FinalExamTemplateEditTests
             CType(dgv.SelectedRows(dgv.SelectedRows.Count - 1).DataBoundItem, DataRowView)("SecondWeek") = True
 
             Dim blnSecondWeek As Boolean = True
-            Using tmr As New Timer With {.Interval = 50}
-                AddHandler tmr.Tick, Sub()
-                                         For Each dlg As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                             If TypeOf dlg Is frmFinalExamScheduleTemplateDay AndAlso dlg.Visible Then
-                                                 blnSecondWeek = FormReflection.Find(Of RadioButton)(dlg, "rdoSecond").Checked
-                                                 dlg.Close()
-                                             End If
-                                         Next
-                                     End Sub
-                tmr.Start()
-                FormReflection.Invoke(frm, "EditDays")
-            End Using
+            FormReflection.RunClosingDialog(frm, "EditDays", GetType(frmFinalExamScheduleTemplateDay), Sub(dlg) blnSecondWeek = FormReflection.Find(Of RadioButton)(dlg, "rdoSecond").Checked)
 
             Assert.False(blnSecondWeek)
             Assert.Empty(watcher.Messages)

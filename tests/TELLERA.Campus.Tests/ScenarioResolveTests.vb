@@ -23,22 +23,6 @@ Public Class ScenarioResolveTests
         Return frm
     End Function
 
-    ''' <summary>Runs the action; each time a dialog of the given type shows, onShown reads it and it is closed.</summary>
-    Private Shared Sub RunClosingDialog(ByVal frm As Form, ByVal strAction As String, ByVal typDialog As Type, ByVal onShown As Action(Of Form))
-        Using tmr As New Timer With {.Interval = 50}
-            AddHandler tmr.Tick, Sub()
-                                     For Each dlg As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                         If dlg.GetType() Is typDialog AndAlso dlg.Visible Then
-                                             onShown(dlg)
-                                             dlg.Close()
-                                         End If
-                                     Next
-                                 End Sub
-            tmr.Start()
-            FormReflection.Invoke(frm, strAction)
-        End Using
-    End Sub
-
     <Fact>
     Public Sub AssignRoom_ForARowWithNoAccumulatedCapacity_OpensThePickerWithTheEstimatedEnrollment()
         Using watcher As New MessageWatcher(), frm As frmScenarioResolve = NewResolveForm(DBNull.Value)
