@@ -28,31 +28,38 @@ Public Class frmSyncInstructors
 
     Private Function Instructors() As DataView
         Dim serviceCampus As New TELLERA.Common.TELLERACampusWebService.TelleraCampusService
-        serviceCampus.Url = TELLERASettings.CampusWebServiceURL
-        Dim token As String
+        Try
+            serviceCampus.Url = TELLERASettings.CampusWebServiceURL
+            Dim token As String
 
-        If TELLERAUser.IALoggedIn Then
-            token = GetPublicToken(serviceCampus.AuthenticateNetworkUser(TELLERAUser.NetworkID))
-        Else
-            token = GetPublicToken(serviceCampus.AuthenticateUser(TELLERAUser.UserName, TELLERA.Common.Functions.Decrypt(TELLERAUser.Password)))
-        End If
+            If TELLERAUser.IALoggedIn Then
+                token = GetPublicToken(serviceCampus.AuthenticateNetworkUser(TELLERAUser.NetworkID))
+            Else
+                token = GetPublicToken(serviceCampus.AuthenticateUser(TELLERAUser.UserName, TELLERA.Common.Functions.Decrypt(TELLERAUser.Password)))
+            End If
 
-        Dim ds As DataSet = serviceCampus.GetInstructors(token)
+            Dim ds As DataSet = serviceCampus.GetInstructors(token)
 
-        For Each col As DataColumn In ds.Tables(0).Columns
-            ' Attribute mapping makes GetXml write each column as an attribute of its row element;
-            ' the stored procedure reads that shape.
-            col.ColumnMapping = MappingType.Attribute
-        Next
+            For Each col As DataColumn In ds.Tables(0).Columns
+                ' Attribute mapping makes GetXml write each column as an attribute of its row element;
+                ' the stored procedure reads that shape.
+                col.ColumnMapping = MappingType.Attribute
+            Next
 
-        Dim dac As New TELLERA.Common.DataAccessComponent
-        Dim prms As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            Dim dac As New TELLERA.Common.DataAccessComponent
+            Try
+                Dim prms As SqlClient.SqlParameterCollection = dac.ParameterCollection
 
-        prms.Add("@InstructorList", SqlDbType.Xml).Value = ds.GetXml
-        ' The grid shows what the procedure returns for the service's list, not the raw service
-        ' data.
-        Instructors = dac.Retrieve("tellera_CAM_ImportSISInstructors", prms)
-        serviceCampus.Dispose()
+                prms.Add("@InstructorList", SqlDbType.Xml).Value = ds.GetXml
+                ' The grid shows what the procedure returns for the service's list, not the raw service
+                ' data.
+                Instructors = dac.Retrieve("tellera_CAM_ImportSISInstructors", prms)
+            Finally
+                dac.Dispose()
+            End Try
+        Finally
+            serviceCampus.Dispose()
+        End Try
     End Function
 
     Protected Overrides Sub SetItems()
@@ -161,8 +168,11 @@ Public Class frmSyncInstructors
             prms.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
             ' Every row is sent, not only the changed ones; the ExcludeFromImport, Unsync and
             ' Status values carry the edits.
-            dac.Execute("tellera_CAM_UpdateInstructors", prms)
-            dac.Dispose()
+            Try
+                dac.Execute("tellera_CAM_UpdateInstructors", prms)
+            Finally
+                dac.Dispose()
+            End Try
             dac = Nothing
             prms = Nothing
 
@@ -208,16 +218,20 @@ Public Class frmSyncInstructors
 
             prms.Add("@InstructorList", SqlDbType.Xml).Value = ds.GetXml
 
-            Dim rdr As DataTableReader = dac.ExecuteReader("tellera_CAM_UnsyncInstructorsCheck", prms)
+            Dim rdr As DataTableReader = Nothing
             Dim canUnsync As Boolean
-            ' If no row comes back, canUnsync stays False and the unsync is refused.
-            If rdr.Read Then 'only one row returned
-                canUnsync = CType(rdr.Item("Unsync"), Boolean)
-            End If
-            rdr.Close()
+            Try
+                rdr = dac.ExecuteReader("tellera_CAM_UnsyncInstructorsCheck", prms)
+                ' If no row comes back, canUnsync stays False and the unsync is refused.
+                If rdr.Read Then 'only one row returned
+                    canUnsync = CType(rdr.Item("Unsync"), Boolean)
+                End If
+            Finally
+                If rdr IsNot Nothing Then rdr.Close()
+                dac.Dispose()
+            End Try
             rdr = Nothing
 
-            dac.Dispose()
             dac = Nothing
             prms = Nothing
 
