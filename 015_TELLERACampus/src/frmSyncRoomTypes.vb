@@ -48,6 +48,7 @@ Partial Class frmSyncRoomTypes
         Dim paramcol As SqlClient.SqlParameterCollection = da.ParameterCollection
         paramcol.Add("@RoomTypeList", SqlDbType.Xml).Value = ds.GetXml
         Dim dv As DataView = da.Retrieve("tellera_CAM_ImportSISRoomTypes", paramcol)
+        da.Dispose()
 
         service.Dispose()
 
@@ -233,9 +234,12 @@ Partial Class frmSyncRoomTypes
             paramcol.Add("@RoomTypeList", SqlDbType.Xml).Value = ds.GetXml
             paramcol.Add("@User", SqlDbType.NVarChar).Value = Variables.TELLERAUser.Name
 
-            da.Execute("tellera_CAM_UpdateRoomTypes", paramcol)
+            Try
+                da.Execute("tellera_CAM_UpdateRoomTypes", paramcol)
+            Finally
+                da.Dispose()
+            End Try
 
-            da.Dispose()
             da = Nothing
             paramcol = Nothing
             dt.Dispose()
@@ -289,13 +293,16 @@ Partial Class frmSyncRoomTypes
 
             Dim drd As DataTableReader = da.ExecuteReader("tellera_CAM_UnsyncRoomTypesCheck", paramcol)
             Dim unsync As Boolean
-            If drd.Read Then
-                ' If the check returns no row, unsync stays False and the request is refused.
-                unsync = CBool(drd("Unsync"))
-            End If
-            drd.Close()
+            Try
+                If drd.Read Then
+                    ' If the check returns no row, unsync stays False and the request is refused.
+                    unsync = CBool(drd("Unsync"))
+                End If
+            Finally
+                drd.Close()
+                da.Dispose()
+            End Try
             drd = Nothing
-            da.Dispose()
             da = Nothing
             paramcol = Nothing
             dt.Dispose()
