@@ -273,8 +273,11 @@ Public Class frmSyncRooms
             ' Sends every loaded row, whatever the status and building filters show.
             parameters.Add("@RoomList", SqlDbType.Xml).Value = ds.GetXml()
             parameters.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
-            dac.Execute("tellera_CAM_UpdateRooms", parameters)
-            dac.Dispose()
+            Try
+                dac.Execute("tellera_CAM_UpdateRooms", parameters)
+            Finally
+                dac.Dispose()
+            End Try
             dac = Nothing
             parameters = Nothing
             dt.Dispose()
@@ -408,6 +411,7 @@ Public Class frmSyncRooms
         ' The grid rows come from this database result built from the SIS rooms, not straight from
         ' the web service.
         Dim dv As DataView = dac.Retrieve("tellera_CAM_ImportSISRooms", parameters)
+        dac.Dispose()
         ws.Dispose()
 
         Return dv
