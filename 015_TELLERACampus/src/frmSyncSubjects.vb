@@ -24,6 +24,7 @@ Public Class frmSyncSubjects
 
     Private Function Subjects() As DataView
         Dim axTELLERACampus As New TelleraCampusService
+        Try
         axTELLERACampus.Url = Common.Globals.Variables.TELLERASettings.CampusWebServiceURL
         Dim wsToken As String
         If Common.Globals.Variables.TELLERAUser.IALoggedIn Then
@@ -39,12 +40,18 @@ Public Class frmSyncSubjects
         Next
 
         Dim dac As New Common.DataAccessComponent
+        Try
         Dim cms As SqlClient.SqlParameterCollection = dac.ParameterCollection
         ' The whole subject list goes to the procedure as a single XML parameter.
         cms.Add("@SubjectList", SqlDbType.Xml).Value = ds.GetXml()
         Dim dv As DataView = dac.Retrieve("tellera_CAM_ImportSISSubjects", cms)
-        axTELLERACampus.Dispose()
         Return dv
+        Finally
+            dac.Dispose()
+        End Try
+        Finally
+            axTELLERACampus.Dispose()
+        End Try
     End Function
 
     Protected Overrides Sub SetItems()
@@ -162,6 +169,7 @@ Public Class frmSyncSubjects
             Dim dt As DataTable = dvwItems.Table.Copy
             Dim dac As New Common.DataAccessComponent
             Dim cms As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            Try
             For Each dc As DataColumn In dt.Columns
                 dc.ColumnMapping = MappingType.Attribute
             Next
@@ -169,7 +177,9 @@ Public Class frmSyncSubjects
             cms.Add("@SubjectList", SqlDbType.Xml).Value = ds.GetXml()
             cms.Add("@User", SqlDbType.NVarChar).Value = Common.Globals.Variables.TELLERAUser.Name
             dac.Execute("tellera_CAM_UpdateSubjects", cms)
-            dac.Dispose()
+            Finally
+                dac.Dispose()
+            End Try
             dac = Nothing
             cms = Nothing
             dt.Dispose()
@@ -205,14 +215,18 @@ Public Class frmSyncSubjects
             Next
             cms.Add("@SubjectList", SqlDbType.Xml).Value = ds.GetXml
             Dim unsync As Boolean
-            Dim dtr As DataTableReader = dac.ExecuteReader("tellera_CAM_UnsyncSubjectsCheck", cms)
+            Dim dtr As DataTableReader = Nothing
+            Try
+            dtr = dac.ExecuteReader("tellera_CAM_UnsyncSubjectsCheck", cms)
             ' If no row comes back, unsync stays False and the unsync is refused.
             If dtr.Read Then
                 unsync = dtr.Item("Unsync")
             End If
-            dtr.Close()
+            Finally
+                If dtr IsNot Nothing Then dtr.Close()
+                dac.Dispose()
+            End Try
             dtr = Nothing
-            dac.Dispose()
             dac = Nothing
             cms = Nothing
             dt.Dispose()
