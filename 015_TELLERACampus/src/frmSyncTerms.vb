@@ -15,8 +15,9 @@ Public Class frmSyncTerms
         Dim token As String
         Dim dsTerms As DataSet
         Dim oldParameters As System.Data.SqlClient.SqlParameterCollection
-        Dim dmod As DataAccessComponent
+        Dim dmod As DataAccessComponent = Nothing
 
+        Try
         campusWebService.Url = Variables.TELLERASettings.CampusWebServiceURL
 
         If Variables.TELLERAUser.IALoggedIn Then
@@ -41,7 +42,10 @@ Public Class frmSyncTerms
         ' The procedure gets the web service terms as XML and returns the list that SetItems
         ' shows.
         Terms = dmod.Retrieve("tellera_CAM_ImportSISTerms", oldParameters)
-        campusWebService.Dispose()
+        Finally
+            campusWebService.Dispose()
+            If dmod IsNot Nothing Then dmod.Dispose()
+        End Try
 
     End Function
 
@@ -174,7 +178,7 @@ Public Class frmSyncTerms
         Dim dsTerms As DataSet
         Dim dtbTerms As DataTable
         Dim oldParameters As System.Data.SqlClient.SqlParameterCollection
-        Dim dmod As DataAccessComponent
+        Dim dmod As DataAccessComponent = Nothing
 
         Try
 
@@ -213,6 +217,8 @@ Public Class frmSyncTerms
 
         Catch exc As Exception
             Globals.Functions.ErrorHandler(exc)
+        Finally
+            If dmod IsNot Nothing Then dmod.Dispose()
         End Try
 
     End Sub
