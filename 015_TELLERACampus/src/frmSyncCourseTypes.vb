@@ -50,6 +50,7 @@ Public Class frmSyncCourseTypes
 
         objWS = New TELLERA.Common.TELLERACampusWebService.TelleraCampusService
 
+        Try
         objWS.Url = TELLERASettings.CampusWebServiceURL
 
         ' Network logins authenticate by NetworkID; others send the stored password, decrypted
@@ -73,8 +74,11 @@ Public Class frmSyncCourseTypes
         prmRetrieve.Add("@CourseTypeList", SqlDbType.Xml).Value = dsCourseTypes.GetXml
 
         dvwRetrieve = dacSolus.Retrieve("tellera_CAM_ImportSISCourseTypes", prmRetrieve)
+        dacSolus.Dispose()
 
-        objWS.Dispose()
+        Finally
+            objWS.Dispose()
+        End Try
 
         Return dvwRetrieve
 
@@ -185,7 +189,7 @@ Public Class frmSyncCourseTypes
         Dim dtbCourseTypes As DataTable
         Dim prmUpdate As SqlClient.SqlParameterCollection
         Dim oCol As DataColumn
-        Dim dacTELLERA As DataAccessComponent
+        Dim dacTELLERA As DataAccessComponent = Nothing
 
         Try
 
@@ -222,6 +226,8 @@ Public Class frmSyncCourseTypes
 
         Catch objException As Exception
             ErrorHandler(objException)
+        Finally
+            If dacTELLERA IsNot Nothing Then dacTELLERA.Dispose()
         End Try
 
     End Sub
@@ -231,7 +237,7 @@ Public Class frmSyncCourseTypes
         Dim dsCourseTypes As DataSet
         Dim dtbCourseTypes As DataTable
         Dim drwCourseType As DataRow
-        Dim dacTELLERA As DataAccessComponent
+        Dim dacTELLERA As DataAccessComponent = Nothing
         Dim prmCheck As SqlClient.SqlParameterCollection
         Dim blnUnsync As Boolean
         Dim rdr As DataTableReader
@@ -301,6 +307,8 @@ Public Class frmSyncCourseTypes
 
         Catch objException As Exception
             ErrorHandler(objException)
+        Finally
+            If dacTELLERA IsNot Nothing Then dacTELLERA.Dispose()
         End Try
 
     End Sub

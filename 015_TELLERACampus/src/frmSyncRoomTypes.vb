@@ -25,6 +25,7 @@ Partial Class frmSyncRoomTypes
     Private Function RoomTypes() As DataView
 
         Dim service As New TELLERACampusWebService.TelleraCampusService
+        Try
         service.Url = Variables.TELLERASettings.CampusWebServiceURL
         Dim funcToken As String
 
@@ -50,9 +51,10 @@ Partial Class frmSyncRoomTypes
         Dim dv As DataView = da.Retrieve("tellera_CAM_ImportSISRoomTypes", paramcol)
         da.Dispose()
 
-        service.Dispose()
-
         Return dv
+        Finally
+            service.Dispose()
+        End Try
 
     End Function
 

@@ -331,7 +331,11 @@ Public Class frmSyncRooms
             Next
 
             parameters.Add("@RoomList", SqlDbType.Xml).Value = ds.GetXml()
-            dtrRead = dac.ExecuteReader("tellera_CAM_UnsyncRoomsCheck", parameters)
+            Try
+                dtrRead = dac.ExecuteReader("tellera_CAM_UnsyncRoomsCheck", parameters)
+            Finally
+                dac.Dispose()
+            End Try
 
             ' With no row returned, blnUnsync stays False and the unsync is refused.
             If dtrRead.Read Then
@@ -341,7 +345,6 @@ Public Class frmSyncRooms
             dtrRead.Close()
             dtrRead = Nothing
 
-            dac.Dispose()
             dac = Nothing
             parameters = Nothing
             dt.Dispose()
@@ -386,6 +389,7 @@ Public Class frmSyncRooms
     Private Function Rooms() As DataView
 
         Dim ws As New TELLERACampusWebService.TelleraCampusService
+        Try
         ws.Url = TELLERASettings.CampusWebServiceURL
         Dim strToken As String
         ' Network-login users authenticate by network ID, others by user name and the decrypted
@@ -412,9 +416,11 @@ Public Class frmSyncRooms
         ' the web service.
         Dim dv As DataView = dac.Retrieve("tellera_CAM_ImportSISRooms", parameters)
         dac.Dispose()
-        ws.Dispose()
 
         Return dv
+        Finally
+            ws.Dispose()
+        End Try
 
     End Function
 

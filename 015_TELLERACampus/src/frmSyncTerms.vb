@@ -229,7 +229,7 @@ Public Class frmSyncTerms
         Dim dtbTerms As DataTable
         Dim drwItems As DataRow
         Dim oldParameters As System.Data.SqlClient.SqlParameterCollection
-        Dim dmod As DataAccessComponent
+        Dim dmod As DataAccessComponent = Nothing
         Dim blnUnsync As Boolean
         Dim rdr As DataTableReader
         Dim row As DataGridViewRow
@@ -303,6 +303,8 @@ Public Class frmSyncTerms
 
         Catch exc As Exception
             Globals.Functions.ErrorHandler(exc)
+        Finally
+            If dmod IsNot Nothing Then dmod.Dispose()
         End Try
 
     End Sub

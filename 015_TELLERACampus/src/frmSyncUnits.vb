@@ -26,6 +26,7 @@ Public Class frmSyncUnits
     Private Function Units() As DataView
         Dim instance As New Common.TELLERACampusWebService.TelleraCampusService()
         Dim token As String
+        Try
         instance.Url = Variables.TELLERASettings.CampusWebServiceURL
         ' Users signed in by network ID authenticate by that ID. All others send the stored user
         ' name and the decrypted password.
@@ -47,7 +48,10 @@ Public Class frmSyncUnits
         prms = da.ParameterCollection
         prms.Add("@UnitList", SqlDbType.Xml).Value = dsItems.GetXml
         Units = da.Retrieve("tellera_CAM_ImportSISUnits", prms)
-        instance.Dispose()
+        da.Dispose()
+        Finally
+            instance.Dispose()
+        End Try
     End Function
 
     Protected Overrides Sub SetItems()
@@ -162,8 +166,11 @@ Public Class frmSyncUnits
             dsData.Tables.Add(table)
             prms.Add("@UnitList", SqlDbType.Xml).Value = dsData.GetXml
             prms.Add("@User", SqlDbType.NVarChar).Value = Variables.TELLERAUser.Name
-            da.Execute("tellera_CAM_UpdateUnits", prms)
-            da.Dispose()
+            Try
+                da.Execute("tellera_CAM_UpdateUnits", prms)
+            Finally
+                da.Dispose()
+            End Try
             da = Nothing
             prms = Nothing
             table.Dispose()
@@ -184,7 +191,7 @@ Public Class frmSyncUnits
         Dim dsData As DataSet
         Dim tbl As DataTable
         Dim row As DataRow
-        Dim da As Common.DataAccessComponent
+        Dim da As Common.DataAccessComponent = Nothing
         Dim prms As SqlClient.SqlParameterCollection
         Dim drdData As DataTableReader
         Dim blnUnsync As Boolean
@@ -240,6 +247,8 @@ Public Class frmSyncUnits
             SetItems()
         Catch exp As Exception
             Functions.ErrorHandler(exp)
+        Finally
+            If da IsNot Nothing Then da.Dispose()
         End Try
     End Sub
 
