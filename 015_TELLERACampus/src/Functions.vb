@@ -32,6 +32,7 @@ Public Class Functions
         Dim viwInactiveCourses As DataView
         Dim viwInactiveCourseTimes As DataView
         Dim dtrInactiveCourse As DataRowView
+        Dim blnNoTimeOut As Boolean = Common.DataAccessComponent.NoTimeOut
 
         Try
         datSet.Url = Variables.TELLERASettings.CampusWebServiceURL
@@ -64,7 +65,7 @@ Public Class Functions
         dacCourses = New Common.DataAccessComponent
         prmCollection = dacCourses.ParameterCollection
 
-        ' This is set on the type, not on this instance.
+        ' This is set on the type, not on this instance, so its earlier value is put back at the end.
         Common.DataAccessComponent.NoTimeOut = True
 
         prmCollection.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
@@ -96,6 +97,7 @@ Public Class Functions
         End If
 
         Finally
+        Common.DataAccessComponent.NoTimeOut = blnNoTimeOut
         datSet.Dispose()
 
         If dacCourses IsNot Nothing Then dacCourses.Dispose()

@@ -298,6 +298,7 @@ Public Class frmOptimizeProgress
 
     Private Function Publish() As Boolean
         Dim components As TELLERA.Common.DataAccessComponent = Nothing
+        Dim blnNoTimeOut As Boolean = TELLERA.Common.DataAccessComponent.NoTimeOut
         Try
             If Not DoNotSync Then
                 If Not SyncCourses() Then
@@ -308,7 +309,7 @@ Public Class frmOptimizeProgress
             components = New TELLERA.Common.DataAccessComponent
             Dim parameters As SqlClient.SqlParameterCollection = components.ParameterCollection
             ' This is set through the type, so it applies to every DataAccessComponent and not
-            ' just this instance.
+            ' just this instance; its earlier value is put back at the end.
             TELLERA.Common.DataAccessComponent.NoTimeOut = True
             parameters.Add("@ScenarioID", SqlDbType.Int).Value = intScenarioID
             parameters.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
@@ -397,6 +398,7 @@ Public Class frmOptimizeProgress
             blnError = True
             ErrorHandler(ex)
         Finally
+            TELLERA.Common.DataAccessComponent.NoTimeOut = blnNoTimeOut
             If components IsNot Nothing Then components.Dispose()
         End Try
     End Function

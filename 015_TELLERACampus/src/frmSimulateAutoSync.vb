@@ -424,6 +424,7 @@ Public Class frmSimulateAutoSync
         Dim dstCourseTimes As DataSet
         Dim cmdCommand As SqlClient.SqlParameterCollection
         Dim dac As DataAccessComponent = Nothing
+        Dim blnNoTimeOut As Boolean = DataAccessComponent.NoTimeOut
 
         'Call to Web Service
         Dim ws As New TELLERACampusWebService.TelleraCampusService
@@ -452,8 +453,7 @@ Public Class frmSimulateAutoSync
 
         'Create Datacomponent and Parameter Collection
         dac = New DataAccessComponent
-        ' NoTimeOut, set below, is shared on DataAccessComponent and nothing in this form turns it
-        ' back off. Every later call in the process also runs without a timeout.
+        ' NoTimeOut, set below, is shared on DataAccessComponent; its earlier value is put back at the end.
         cmdCommand = dac.ParameterCollection
 
         'Set Infinite Time Out, Sync can take a while
@@ -484,6 +484,7 @@ Public Class frmSimulateAutoSync
 
         Finally
             'Clean Up
+            DataAccessComponent.NoTimeOut = blnNoTimeOut
             ws.Dispose()
             If dac IsNot Nothing Then dac.Dispose()
             dac = Nothing

@@ -280,13 +280,17 @@ Public Class frmTermBrowse
             Dim intDomainTermID As Integer = CInt(dgvBrowse.RowSelected.Cells(dgvBrowse.ColumnsVisible).Value)
 
             Dim dac As New Common.DataAccessComponent
+            Try
             Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim dtr As DataTableReader = dac.ExecuteReader("SELECT PreviousDateSynchronized FROM dbo.tblCampusDomainTerm WHERE ID = " & intDomainTermID)
-            If dtr.Read Then
-                ' A null column passes Nothing to CDate, which yields the default Date value.
-                historyDateSince = CDate(Nz(dtr.Item("PreviousDateSynchronized"), Nothing))
-            End If
-            dtr.Close()
+            Try
+                If dtr.Read Then
+                    ' A null column passes Nothing to CDate, which yields the default Date value.
+                    historyDateSince = CDate(Nz(dtr.Item("PreviousDateSynchronized"), Nothing))
+                End If
+            Finally
+                dtr.Close()
+            End Try
             dtr = Nothing
 
             params.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
@@ -307,6 +311,9 @@ Public Class frmTermBrowse
                 ' The no-data message is shown only when the report is run from the menu.
                 If blnNoDataMessage Then Throw New Exception("No data to print.", Variables.TELLERAException)
             End If
+            Finally
+                dac.Dispose()
+            End Try
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -416,6 +423,7 @@ Public Class frmTermBrowse
                 strEmailTo = CStr(Nz(dtr.Item("EmailAddresses"), String.Empty))
             End If
             dtr.Close()
+            dac.Dispose()
             ' An empty address list stops here, before any mail form is opened.
             If strEmailTo = String.Empty Then Throw New Exception("Email Addresses are missing or Users are not assigned to any " & Variables.TELLERASettings.AcademicUnitTitlePlural & " in this Domain.", Variables.TELLERAException)
 
@@ -485,10 +493,14 @@ Public Class frmTermBrowse
             If Not ItemSelected() Then Exit Sub
             If MessageBox.Show("Are you sure you want to Reset Shared Space Settings and re-sync Courses?", "Reset Shared Space Settings", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then Exit Sub
             Dim dac As New Common.DataAccessComponent
-            Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection
-            Dim intDomainTermID As Integer = CInt(dgvBrowse.RowSelected.Cells(dgvBrowse.ColumnsVisible).Value)
-            params.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
-            dac.Execute("tellera_CAM_ResetSharedSpace", params)
+            Try
+                Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection
+                Dim intDomainTermID As Integer = CInt(dgvBrowse.RowSelected.Cells(dgvBrowse.ColumnsVisible).Value)
+                params.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
+                dac.Execute("tellera_CAM_ResetSharedSpace", params)
+            Finally
+                dac.Dispose()
+            End Try
             ' The shared space reset is committed before the sync starts. SyncCourses checks the
             ' selection again itself.
             SyncCourses()
@@ -518,6 +530,7 @@ Public Class frmTermBrowse
             If Not diag.Errors Then
                 MessageBox.Show("Auto Sync process has completed successfully.", "Simulate Auto Sync", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
+            diag.Dispose()
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
@@ -643,9 +656,10 @@ Public Class frmTermBrowse
 
         Dim dac As New Common.DataAccessComponent
         Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection
-        ' This is a shared flag and it is not reset here, so it stays on for calls made after this
-        ' one.
+        ' This is a shared flag, so its earlier value is put back once this call is done.
+        Dim blnNoTimeOut As Boolean = Common.DataAccessComponent.NoTimeOut
         Common.DataAccessComponent.NoTimeOut = True
+        Try
         params.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
         params.Add("@CourseList", SqlDbType.NVarChar).Value = ds.GetXml
         params.Add("@CourseDatesList", SqlDbType.NVarChar).Value = dsCourseTimes.GetXml
@@ -665,6 +679,9 @@ Public Class frmTermBrowse
             Next
             RepublishCourseDates(intDomainTermID, dvwCourseDates, strAutoSyncUserName)
         End If
+        Finally
+            Common.DataAccessComponent.NoTimeOut = blnNoTimeOut
+        End Try
 
         webService.Dispose()
         dac.Dispose()
@@ -813,6 +830,7 @@ Public Class frmTermBrowse
                 Dim strToken As String = String.Empty
                 Dim webService As New Common.TELLERACampusWebService.TelleraCampusService()
                 webService.Url = Variables.TELLERASettings.CampusWebServiceURL
+                Try
                 For Each assignment As RoomAssignment In alRooms
                     Try
                         If strAutoSyncNetworkID <> String.Empty Then
@@ -835,6 +853,9 @@ Public Class frmTermBrowse
                         Throw ex
                     End Try
                 Next
+                Finally
+                    webService.Dispose()
+                End Try
             End If
         Catch ex As Exception
             ErrorHandler(ex)
