@@ -221,8 +221,11 @@ Public Class frmTermCopyPreferences
             cmd.Add("@PasteDomainTermID", SqlDbType.Int).Value = dgvPasteTerm.RowSelected.Cells(dgvPasteTerm.ColumnsVisible).Value
             cmd.Add("@MatchingInstructorsOnly", SqlDbType.Bit).Value = chkMatchingInstructorsOnly.Checked
 
-            oDAC.Execute("tellera_CAM_CopyTermPreferences", cmd)
-            oDAC.Dispose()
+            Try
+                oDAC.Execute("tellera_CAM_CopyTermPreferences", cmd)
+            Finally
+                oDAC.Dispose()
+            End Try
             cmd = Nothing
 
             ' OK tells the caller the copy ran. Cancel already carries DialogResult.Cancel from
