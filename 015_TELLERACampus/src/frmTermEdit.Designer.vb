@@ -224,7 +224,7 @@ Partial Class frmTermEdit
         Me.txtDateLastSynchronized.ReadOnly = True
         Me.txtDateLastSynchronized.Size = New System.Drawing.Size(169, 20)
         Me.txtDateLastSynchronized.TabIndex = 4
-        Me.txtDateLastSynchronized.Tag = "EndDate"
+        Me.txtDateLastSynchronized.Tag = "DateLastSynchronized"
         '
         'Label8
         '
@@ -455,7 +455,7 @@ Partial Class frmTermEdit
         Me.txtTermDescription.ReadOnly = True
         Me.txtTermDescription.Size = New System.Drawing.Size(412, 20)
         Me.txtTermDescription.TabIndex = 1
-        Me.txtTermDescription.Tag = "TermCode"
+        Me.txtTermDescription.Tag = "TermDescription"
         '
         'txtStatus
         '
