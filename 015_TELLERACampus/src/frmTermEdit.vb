@@ -17,6 +17,7 @@ Public Class frmTermEdit
         Try
             If Not blnActivated Then
                 Me.txtStatus.Focus()
+                blnActivated = True
             End If
         Catch objException As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(objException)
