@@ -199,6 +199,7 @@ Public Class frmTimeBlockTemplateEdit
                 DeleteDays(True)
 
                 Dim objDAC As New TELLERA.Common.DataAccessComponent
+                Try
                 Dim spcImportPatterns As SqlClient.SqlParameterCollection = objDAC.ParameterCollection
                 spcImportPatterns.Add("@DomainTermID", SqlDbType.Int).Value = dlgTermPicker.DomainTermID
 
@@ -243,6 +244,9 @@ Public Class frmTimeBlockTemplateEdit
                 dvImportPatterns.Dispose() : dvImportPatterns = Nothing
                 objDAC.Dispose() : objDAC = Nothing
                 spcImportPatterns = Nothing
+                Finally
+                    If objDAC IsNot Nothing Then objDAC.Dispose()
+                End Try
             End If
 
             dlgTermPicker.Dispose()
