@@ -251,10 +251,13 @@ Public Class frmUnitEdit
         DirectCast(TELLERAObject, AcademicUnit).DomainID = cboDomain.CheckValueSelected
         DirectCast(TELLERAObject, AcademicUnit).Rooms = rpRooms.Rooms
         DirectCast(TELLERAObject, AcademicUnit).Subjects = pikSubjects.Items
+        DirectCast(TELLERAObject, AcademicUnit).PreferenceBuildingType = cboBuilding1.BuildingViewType
         DirectCast(TELLERAObject, AcademicUnit).PreferenceBuildingID = cboBuilding1.SelectedValue
         DirectCast(TELLERAObject, AcademicUnit).BuildingRequired = chkBuildingRequired.Checked
         If PatchNumber >= 201712180 Then
+            DirectCast(TELLERAObject, AcademicUnit).PreferenceSecondBuildingType = cboBuilding2.BuildingViewType
             DirectCast(TELLERAObject, AcademicUnit).PreferenceSecondBuildingID = cboBuilding2.SelectedValue
+            DirectCast(TELLERAObject, AcademicUnit).PreferenceThirdBuildingType = cboBuilding3.BuildingViewType
             DirectCast(TELLERAObject, AcademicUnit).PreferenceThirdBuildingID = cboBuilding3.SelectedValue
         End If
     End Sub
