@@ -145,7 +145,7 @@ Partial Public Class rptAcademicBook
                             ' whole-hour count is at least 1 and the remainder below never divides
                             ' by zero. For 135 minutes, 2.25 hours gives 2 hours with a 0.25
                             ' remainder, and that remainder becomes 1 tick.
-                            intHours = CType(intMinutes / 60, Decimal)
+                            intHours = intMinutes \ 60
                             intMinutes = CType(Decimal.Divide(Decimal.Remainder(intMinutes / 60, intHours), 25) * 100, Integer)
                         End If
 
@@ -180,7 +180,7 @@ Partial Public Class rptAcademicBook
                     intMinutes = CType(((intMinutes / 60) / 25) * 100, Integer)
                     intHours = 0
                 Else
-                    intHours = CType(intMinutes / 60, Decimal)
+                    intHours = intMinutes \ 60
                     intMinutes = CType(Decimal.Divide(Decimal.Remainder(intMinutes / 60, intHours), 25) * 100, Integer)
                 End If
 
@@ -257,7 +257,7 @@ Partial Public Class rptAcademicBook
                                 intMinutes = CType(((intMinutes / 60) / 25) * 100, Integer)
                                 intHours = 0
                             Else
-                                intHours = CType(intMinutes / 60, Decimal)
+                                intHours = intMinutes \ 60
                                 intMinutes = CType(Decimal.Divide(Decimal.Remainder(intMinutes / 60, intHours), 25) * 100, Integer)
                             End If
 
@@ -289,7 +289,7 @@ Partial Public Class rptAcademicBook
                         intMinutes = CType(((intMinutes / 60) / 25) * 100, Integer)
                         intHours = 0
                     Else
-                        intHours = CType(intMinutes / 60, Decimal)
+                        intHours = intMinutes \ 60
                         intMinutes = CType(Decimal.Divide(Decimal.Remainder(intMinutes / 60, intHours), 25) * 100, Integer)
                     End If
 
@@ -353,7 +353,7 @@ Partial Public Class rptAcademicBook
                 'Now we'll do a next day label.  Note that i is not incremented here
                 'We want to hit any next day labels after everything else so we can
                 'make sure they're in the right spot in the array
-                If (timeBookingEnd.Date > timeBookingStart.Date AndAlso (timeBookingEnd.Hour > intStartHour OrElse (timeBookingEnd.Hour = intStartHour AndAlso timeBookingEnd.Minute > 8))) OrElse (lblTempSetupTeardown IsNot Nothing AndAlso timeBookingEnd.Date > timeBookingStart.Date AndAlso (timeBookingEnd.Hour > intStartHour OrElse (timeBookingEnd.Hour = intStartHour AndAlso timeBookingEnd.Minute > 8))) AndAlso DateDiff(DateInterval.Day, dteStartDate, dteBookingDate) >= 0 Then
+                If ((timeBookingEnd.Date > timeBookingStart.Date AndAlso (timeBookingEnd.Hour > intStartHour OrElse (timeBookingEnd.Hour = intStartHour AndAlso timeBookingEnd.Minute > 8))) OrElse (lblTempSetupTeardown IsNot Nothing AndAlso timeBookingEnd.Date > timeBookingStart.Date AndAlso (timeBookingEnd.Hour > intStartHour OrElse (timeBookingEnd.Hour = intStartHour AndAlso timeBookingEnd.Minute > 8)))) AndAlso DateDiff(DateInterval.Day, dteStartDate, dteBookingDate) >= 0 AndAlso DateDiff(DateInterval.Day, dteStartDate, timeBookingEnd.Date) <= 6 Then
                     lblNextDayBooking = New DataDynamics.ActiveReports.Label
                     lblNextDayBooking.Border.Style = DataDynamics.ActiveReports.BorderLineStyle.Solid
                     lblNextDayBooking.Visible = False
@@ -386,7 +386,7 @@ Partial Public Class rptAcademicBook
                     timeBookingEnd = CType(drwBooking("TimeBookingEnd"), DateTime)
 
                     'OK, we want the date only
-                    dteBookingDate = DateOnly(drwBooking("TimeBookingStart"))
+                    dteBookingDate = DateOnly(drwBooking("TimeBookingEnd"))
 
                     'Find the day of the week
                     intDay = DateDiff(DateInterval.Day, dteStartDate, dteBookingDate)
@@ -438,7 +438,7 @@ Partial Public Class rptAcademicBook
                             intMinutes = CType(((intMinutes / 60) / 25) * 100, Integer)
                             intHours = 0
                         Else
-                            intHours = CType(intMinutes / 60, Decimal)
+                            intHours = intMinutes \ 60
                             intMinutes = CType(Decimal.Divide(Decimal.Remainder(intMinutes / 60, intHours), 25) * 100, Integer)
                         End If
 
@@ -507,7 +507,7 @@ Partial Public Class rptAcademicBook
                             intMinutes = CType(((intMinutes / 60) / 25) * 100, Integer)
                             intHours = 0
                         Else
-                            intHours = CType(intMinutes / 60, Decimal)
+                            intHours = intMinutes \ 60
                             intMinutes = CType(Decimal.Divide(Decimal.Remainder(intMinutes / 60, intHours), 25) * 100, Integer)
                         End If
 
