@@ -253,6 +253,7 @@ Partial Public Class rptAcademicBook
             ' 30 or 45 minutes for the quarter ticks. lblTick24 comes out exactly 24 hours after
             ' lblTick0. Tags use the user's short date-time format, so they hold formatted text,
             ' not DateTime values.
+            dte = dteStartDate
             lblTick0.Tag = Format(dte.AddHours(intStartHour), Globals.Variables.TELLERAUser.FormatDateTimeShort)
             lblTick015.Tag = Format(dte.AddHours(intStartHour).AddMinutes(15), Globals.Variables.TELLERAUser.FormatDateTimeShort)
             lblTick030.Tag = Format(dte.AddHours(intStartHour).AddMinutes(30), Globals.Variables.TELLERAUser.FormatDateTimeShort)
