@@ -5,7 +5,7 @@
 Public Class rptAcademicTimeBlockUtilization
     Inherits DataDynamics.ActiveReports.ActiveReport
     ''' <summary>
-    ''' Holds the description of the last detail row, and is kept across building groups.
+    ''' Holds the description of the last detail row, and is cleared when a building group starts.
     ''' </summary>
     Dim strRoomDescription As String
     ''' <summary>
@@ -721,6 +721,14 @@ Public Class rptAcademicTimeBlockUtilization
 
 
             End If
+        Catch ex As Exception
+            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+        End Try
+    End Sub
+
+    Private Sub ghBuilding_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghBuilding.Format
+        Try
+            strRoomDescription = Nothing
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
