@@ -803,7 +803,7 @@
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.OutputFormat = resources.GetString("TextBox1.OutputFormat")
         Me.TextBox1.Style = "text-align: right"
-        Me.TextBox1.SummaryGroup = "ghStartTime"
+        Me.TextBox1.SummaryGroup = "ghEndTime"
         Me.TextBox1.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
         Me.TextBox1.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.TextBox1.Text = "Courses"
@@ -841,7 +841,7 @@
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.OutputFormat = resources.GetString("TextBox3.OutputFormat")
         Me.TextBox3.Style = "text-align: right"
-        Me.TextBox3.SummaryGroup = "ghStartTime"
+        Me.TextBox3.SummaryGroup = "ghEndTime"
         Me.TextBox3.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
         Me.TextBox3.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.TextBox3.Text = "ClassMeetings"
@@ -856,7 +856,7 @@
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.OutputFormat = resources.GetString("TextBox5.OutputFormat")
         Me.TextBox5.Style = "text-align: right"
-        Me.TextBox5.SummaryGroup = "ghStartTime"
+        Me.TextBox5.SummaryGroup = "ghEndTime"
         Me.TextBox5.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
         Me.TextBox5.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.TextBox5.Text = "ClassHours"
@@ -872,7 +872,7 @@
         Me.TextBox9.OutputFormat = resources.GetString("TextBox9.OutputFormat")
         Me.TextBox9.Style = "text-align: right"
         Me.TextBox9.SummaryFunc = DataDynamics.ActiveReports.SummaryFunc.Avg
-        Me.TextBox9.SummaryGroup = "ghStartTime"
+        Me.TextBox9.SummaryGroup = "ghEndTime"
         Me.TextBox9.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
         Me.TextBox9.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.TextBox9.Text = "ActualEnrollment"
@@ -932,7 +932,7 @@
         Me.TextBox18.OutputFormat = resources.GetString("TextBox18.OutputFormat")
         Me.TextBox18.Style = "text-align: right"
         Me.TextBox18.SummaryFunc = DataDynamics.ActiveReports.SummaryFunc.Avg
-        Me.TextBox18.SummaryGroup = "ghStartTime"
+        Me.TextBox18.SummaryGroup = "ghEndTime"
         Me.TextBox18.SummaryRunning = DataDynamics.ActiveReports.SummaryRunning.Group
         Me.TextBox18.SummaryType = DataDynamics.ActiveReports.SummaryType.SubTotal
         Me.TextBox18.Text = "EstimatedEnrollment"
