@@ -96,6 +96,24 @@ Public Class rptCourseConflicts
         End Try
     End Sub
 
+    Private Sub rptCourseList_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        ' releases the fonts created in ReportStart
+        Try
+            If fntNormal IsNot Nothing Then
+                fntNormal.Dispose()
+                fntNormal = Nothing
+            End If
+            If fntConflict IsNot Nothing Then
+                fntConflict.Dispose()
+                fntConflict = Nothing
+            End If
+
+        Catch ex As Exception
+            Common.Globals.Functions.ErrorHandler(ex)
+
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Runs after the last detail row of each ConflictID group and lists that conflict's events
     ''' beneath it.

@@ -72,6 +72,7 @@ Namespace DataDynamics.ActiveReports
         Friend mCancelled As Boolean
 
         Public Event ReportStart As EventHandler
+        Public Event ReportEnd As EventHandler
         Public Event FetchData As FetchEventHandler
         Public Event NoData As EventHandler
         Public Event PageStart As EventHandler
@@ -141,6 +142,10 @@ Namespace DataDynamics.ActiveReports
 
         Friend Sub OnReportStart()
             RaiseEvent ReportStart(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Sub OnReportEnd()
+            RaiseEvent ReportEnd(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub OnFetchData(args As FetchEventArgs)

@@ -101,6 +101,7 @@ Namespace DataDynamics.ActiveReports
                 WriteSection(mReportFooter)
                 If mReport.mCancelled Then Return
                 FinishPage()
+                mReport.OnReportEnd()
             Finally
                 mReport.mRun = previous
                 If mReport.mCancelled Then mPages.Clear()
