@@ -1261,9 +1261,9 @@ Public Class rptCourseChanges2
             ' out. Any filter the view already has is kept with AND.
             If HistoryDateSince <> Nothing Then
                 If dvHistory.RowFilter = String.Empty Then
-                    dvHistory.RowFilter = "Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince) & "#"
+                    dvHistory.RowFilter = "Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 Else
-                    dvHistory.RowFilter &= " AND Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince) & "#"
+                    dvHistory.RowFilter &= " AND Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 End If
             End If
 
@@ -1417,9 +1417,9 @@ Public Class rptCourseChanges2
 
             If HistoryDateSince <> Nothing Then
                 If dvHistory.RowFilter = String.Empty Then
-                    dvHistory.RowFilter = "Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince) & "#"
+                    dvHistory.RowFilter = "Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 Else
-                    dvHistory.RowFilter &= " AND Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince) & "#"
+                    dvHistory.RowFilter &= " AND Date > #" & Common.Globals.Functions.ConvertAuditDate(HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 End If
             End If
 

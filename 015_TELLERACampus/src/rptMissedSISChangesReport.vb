@@ -833,9 +833,9 @@ Public Class rptMissedSISChangesReport
                     ' The date test is appended with AND so that any filter CourseHistory already
                     ' set on the view is kept.
                     If dvwHistory.RowFilter = String.Empty Then
-                        dvwHistory.RowFilter = "Date > #" & HistoryDateSince & "#"
+                        dvwHistory.RowFilter = "Date > #" & HistoryDateSince.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                     Else
-                        dvwHistory.RowFilter &= " AND Date > #" & HistoryDateSince & "#"
+                        dvwHistory.RowFilter &= " AND Date > #" & HistoryDateSince.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                     End If
                 End If
 
