@@ -86,9 +86,9 @@ Public Class rptRoomStatistics
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Try
-            ' This replaces the text the OutputFormat produced, using the raw field value instead.
-            txtUtilization.Text = TELLERA.Common.Globals.Functions.TrimPercent(CStr(txtUtilization.Value))
-            txtSeatFill.Text = TELLERA.Common.Globals.Functions.TrimPercent(CStr(txtSeatFill.Value))
+            ' This replaces the text the OutputFormat produced, formatting the raw field value under "p2" as the footers do.
+            txtUtilization.Text = TELLERA.Common.Globals.Functions.TrimPercent(Format(txtUtilization.Value, "p2"))
+            txtSeatFill.Text = TELLERA.Common.Globals.Functions.TrimPercent(Format(txtSeatFill.Value, "p2"))
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
