@@ -15,6 +15,8 @@ Public Class rptTimeBlockViolations
     Dim strReportName As String = "Time Block Violations"
     Dim intCourseID As Integer
     Dim blnShowUDFs As Boolean
+    Dim fntRegular As System.Drawing.Font
+    Dim fntBold As System.Drawing.Font
 
 #End Region
 
@@ -131,8 +133,8 @@ Public Class rptTimeBlockViolations
             ' Each field gets either the bold or the regular font for every record, so a violation
             ' row's bold never carries over to the rows after it.
             If ShowAll Then
-                Dim fntRegular As New System.Drawing.Font(Me.txtNotes.Font, System.Drawing.FontStyle.Regular)
-                Dim fntBold As New System.Drawing.Font(Me.txtNotes.Font, System.Drawing.FontStyle.Bold)
+                If fntRegular Is Nothing Then fntRegular = New System.Drawing.Font(Me.txtNotes.Font, System.Drawing.FontStyle.Regular)
+                If fntBold Is Nothing Then fntBold = New System.Drawing.Font(Me.txtNotes.Font, System.Drawing.FontStyle.Bold)
 
                 Call SetFont(CBool(Me.Fields("Violation").Value), Me.txtCourse, fntRegular, fntBold)
                 Call SetFont(CBool(Me.Fields("Violation").Value), Me.txtCRN, fntRegular, fntBold)

@@ -2,6 +2,8 @@ Public Class rptTimeBlockViolationsByUnitByCourse
     Private strReportName As String = "Time Block Violations"
     Private intCourseID As Integer
     Private blnShowUDFs As Boolean
+    Private fntRegular As Drawing.Font
+    Private fntBold As Drawing.Font
 #Region " Properties "
     Public WriteOnly Property ReportComment() As String
         Set(ByVal Value As String)
@@ -108,8 +110,10 @@ Public Class rptTimeBlockViolationsByUnitByCourse
             ' Fonts are reset per row only when ShowAll is True; otherwise every row keeps the
             ' designer styles. Both fonts are based on txtNotes, which is not itself bolded.
             If Me.ShowAll Then
-                Dim Regular As New Drawing.Font(txtNotes.Font, FontStyle.Regular)
-                Dim Bold As New Drawing.Font(txtNotes.Font, FontStyle.Bold)
+                If fntRegular Is Nothing Then fntRegular = New Drawing.Font(txtNotes.Font, FontStyle.Regular)
+                If fntBold Is Nothing Then fntBold = New Drawing.Font(txtNotes.Font, FontStyle.Bold)
+                Dim Regular As Drawing.Font = fntRegular
+                Dim Bold As Drawing.Font = fntBold
                 ' Violation is converted to Boolean for SetFont; a value that can't convert raises
                 ' and goes to ErrorHandler, leaving the remaining fonts unchanged for this row.
                 SetFont(Me.Fields("Violation").Value, Me.txtCourse, Regular, Bold)
