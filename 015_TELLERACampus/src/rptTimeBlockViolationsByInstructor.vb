@@ -12,6 +12,8 @@ Public Class rptTimeBlockViolationsByInstructor
     Dim strReportName As String = "Time Block Violations"
     Dim intCourseID As Integer
     Dim blnShowUDFs As Boolean
+    Dim fontRegular As System.Drawing.Font
+    Dim fontBold As System.Drawing.Font
 
 #End Region
 
@@ -124,8 +126,8 @@ Public Class rptTimeBlockViolationsByInstructor
             If ShowAll Then
                 ' Both fonts are taken from txtNotes, so every highlighted column uses the Notes
                 ' family and size, not its own.
-                Dim fontRegular As New System.Drawing.Font(txtNotes.Font, Drawing.FontStyle.Regular)
-                Dim fontBold As New System.Drawing.Font(txtNotes.Font, Drawing.FontStyle.Bold)
+                If fontRegular Is Nothing Then fontRegular = New System.Drawing.Font(txtNotes.Font, Drawing.FontStyle.Regular)
+                If fontBold Is Nothing Then fontBold = New System.Drawing.Font(txtNotes.Font, Drawing.FontStyle.Bold)
                 ' Fonts are set both ways on every row because the controls are reused across
                 ' rows; setting only bold would carry it onto later rows. A null Violation value
                 ' throws here, leaving that row with the fonts from the row before.
