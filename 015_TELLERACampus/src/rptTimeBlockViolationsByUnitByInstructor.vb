@@ -17,6 +17,8 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
         If disposing AndAlso Components IsNot Nothing Then
             Components.Dispose()
         End If
+        If disposing AndAlso fntRowRegular IsNot Nothing Then fntRowRegular.Dispose()
+        If disposing AndAlso fntRowBold IsNot Nothing Then fntRowBold.Dispose()
         MyBase.Dispose(disposing)
     End Sub
 
@@ -826,6 +828,8 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
 #End Region
 
     Private blnShowUDFs As Boolean
+    Private fntRowRegular As Font
+    Private fntRowBold As Font
 
     Public ReadOnly Property ReportName() As String
         Get
@@ -957,8 +961,10 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
             If ShowAll Then
                 ' Both fonts derive from txtNotes, so every restyled column keeps its family and
                 ' size and changes only weight. txtNotes itself is never restyled.
-                Dim fntRegular As New Font(txtNotes.Font, FontStyle.Regular)
-                Dim fntBold As New Font(txtNotes.Font, FontStyle.Bold)
+                If fntRowRegular Is Nothing Then fntRowRegular = New Font(txtNotes.Font, FontStyle.Regular)
+                If fntRowBold Is Nothing Then fntRowBold = New Font(txtNotes.Font, FontStyle.Bold)
+                Dim fntRegular As Font = fntRowRegular
+                Dim fntBold As Font = fntRowBold
 
                 SetFont(Me.Fields("Violation").Value, txtCourse, fntRegular, fntBold)
                 SetFont(Me.Fields("Violation").Value, txtCRN, fntRegular, fntBold)
