@@ -34,11 +34,11 @@ Public Class rptUDFs
 					' unfiltered and every modified date counts as within range.
 					If HistoryDateSince <> Nothing Then
 						If historydv.RowFilter = String.Empty Then
-							historydv.RowFilter = "Date >= #" & HistoryDateSince & "#"
+							historydv.RowFilter = "Date >= #" & HistoryDateSince.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
 						Else
 							' Appended with AND so any filter already set on the history view is
 							' kept.
-							historydv.RowFilter &= " AND Date >= #" & HistoryDateSince & "#"
+							historydv.RowFilter &= " AND Date >= #" & HistoryDateSince.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
 						End If
 					End If
 
