@@ -188,6 +188,8 @@ Public Class rptUDFs2
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
 
         Try
+            subDependentUDFs.Report = Nothing
+            subDependentUDFs.Visible = False
             Dim dvLinkedEntities As DataView
             ' Built on the whole table rather than the report's own view, so only the child filter
             ' applies.
@@ -225,11 +227,10 @@ Public Class rptUDFs2
                     If HistoryDateSince <> Nothing Then
                         ' Appends to the filter History already set instead of replacing it.
                         If dvUDFHistory.RowFilter = String.Empty Then
-                            dvUDFHistory.RowFilter = "Date >= #" & TELLERA.Common.Globals.Functions.ConvertAuditDate(HistoryDateSince) & "#"
+                            dvUDFHistory.RowFilter = "Date >= #" & TELLERA.Common.Globals.Functions.ConvertAuditDate(HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                         Else
-                            'the history data is stored in local time and sometimes RowFilter fails with 
-                            'conversion error in datetime value in database
-                            dvUDFHistory.RowFilter += " AND Date >= #" & TELLERA.Common.Globals.Functions.ConvertAuditDate(HistoryDateSince) & "#"
+                            'the history data is stored in local time
+                            dvUDFHistory.RowFilter += " AND Date >= #" & TELLERA.Common.Globals.Functions.ConvertAuditDate(HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                         End If
                     End If
 

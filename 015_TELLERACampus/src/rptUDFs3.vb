@@ -53,9 +53,9 @@ Public Class rptUDFs3
                         ' The history view may already carry a filter, so the date condition is
                         ' ANDed onto it rather than replacing it.
                         If dvHistory.RowFilter = String.Empty Then
-                            dvHistory.RowFilter = "Date >= #" & ConvertAuditDate(Me.HistoryDateSince) & "#"
+                            dvHistory.RowFilter = "Date >= #" & ConvertAuditDate(Me.HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                         Else
-                            dvHistory.RowFilter &= " AND Date >= #" & ConvertAuditDate(Me.HistoryDateSince) & "#"
+                            dvHistory.RowFilter &= " AND Date >= #" & ConvertAuditDate(Me.HistoryDateSince).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                         End If
                     End If
                     If Me.txtDateModified.Value >= Me.HistoryDateSince Then
