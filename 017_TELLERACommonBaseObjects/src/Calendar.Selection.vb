@@ -25,7 +25,7 @@ Partial Public Class Calendar
                     Dim pnlNext As Panel = CType(ctlNext, Panel)
                     For Each ctlNext2 As Control In pnlNext.Controls
                         If InStr(ctlNext2.Name, "Line") = 0 AndAlso alblDayTextLabels.Contains(ctlNext2) = False Then
-                            If Month(dteNext) = ctlNext2.Tag Then
+                            If Month(dteNext) = ctlNext2.Tag AndAlso DateAndTime.Year(dteNext) = LabelYear(ctlNext2) Then
                                 If DateAndTime.Day(dteNext) = CInt(Mid(ctlNext2.Text, 1, 2)) Then
                                     DeselectDate(ctlNext2)
                                     For Each stcNext As stcDayTextLabel In astcDayTextLabels
@@ -52,6 +52,12 @@ Partial Public Class Calendar
         RaiseEvent Updated()
 
     End Sub
+
+    Private Function LabelYear(ByVal ctl As Control) As Integer
+        If Me.intMonth = 1 AndAlso CInt(ctl.Tag) = 12 Then Return intYear - 1
+        If Me.intMonth = 12 AndAlso CInt(ctl.Tag) = 1 Then Return intYear + 1
+        Return intYear
+    End Function
 
     Private Sub ResetCalendarHeader()
 
@@ -283,7 +289,7 @@ Partial Public Class Calendar
     End Function
 
     Private Sub SelectMonth(ByVal blnIncludeWeekends As Boolean)
-        SetMonth(False, True)
+        SetMonth(False, blnIncludeWeekends)
     End Sub
 
     Private Sub SelectMonth()

@@ -21,6 +21,15 @@ Public Class CalendarTests
     End Function
 
     <Fact>
+    Public Sub RemovingADateKeepsTheSameDayOfAnotherYear()
+        Using cal As Calendar = ShowMonth(1, 2026)
+            cal.DatesSelected.Add(#12/29/2025#)
+            cal.RemoveDates(New ArrayList From {#12/29/2026#})
+            Assert.Equal({#12/29/2025#}, cal.DatesSelected.Cast(Of Date)())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MonthGridStartsOnTheSundayBeforeThe1st()
         ' 1 April 2026 is a Wednesday.
         Using cal As Calendar = ShowMonth(4, 2026)
