@@ -271,6 +271,8 @@ Partial Public Class Calendar
 
         Catch ex As Exception
             ErrorHandler(ex, False)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
     Public Sub SetCalendar(intMonthToDisplay As Integer, intYearToDisplay As Integer)
@@ -293,12 +295,12 @@ Partial Public Class Calendar
                     For Each ctlWeekDayControl As Control In CType(ctlCalendarControl, Panel).Controls
                         If InStr(ctlWeekDayControl.Name, "Line") = 0 Then
                             ' Day-text labels share these panels, so they are skipped. The year is
-                            ' taken from intYear, or one less for a cell month above the displayed
-                            ' month, or one more for a cell month below it.
+                            ' taken from intYear, or one less for a cell month more than one above
+                            ' the displayed month, or one more for a cell month more than one below it.
                             If Not Me.alblDayTextLabels.Contains(ctlWeekDayControl) AndAlso _
-                               ((Me.intYear = Year(dteDate) OrElse _
-                                 ctlWeekDayControl.Tag > Me.intMonth AndAlso Me.intYear - 1 = Year(dteDate) OrElse _
-                                 ctlWeekDayControl.Tag < Me.intMonth AndAlso Me.intYear + 1 = Year(dteDate)) AndAlso _
+                               ((ctlWeekDayControl.Tag <= Me.intMonth + 1 AndAlso ctlWeekDayControl.Tag >= Me.intMonth - 1 AndAlso Me.intYear = Year(dteDate) OrElse _
+                                 ctlWeekDayControl.Tag > Me.intMonth + 1 AndAlso Me.intYear - 1 = Year(dteDate) OrElse _
+                                 ctlWeekDayControl.Tag < Me.intMonth - 1 AndAlso Me.intYear + 1 = Year(dteDate)) AndAlso _
                                 (Month(dteDate) = ctlWeekDayControl.Tag AndAlso DateAndTime.Day(dteDate) = CInt(Mid(ctlWeekDayControl.Text, 1, 2)))) Then
                                 lblDayText = New Label
                                 ' The label sits over the lower half of the cell, inset 2 pixels

@@ -59,4 +59,19 @@ Public Class CalendarTests
         End Using
     End Sub
 
+    Private Shared Function ShowsText(ctl As Control, strText As String) As Boolean
+        Return ctl.Controls.Cast(Of Control).Any(Function(c) c.Text = strText OrElse ShowsText(c, strText))
+    End Function
+
+    <Fact>
+    Public Sub DayTextGoesOnlyToTheCellOfTheSameYear()
+        ' January 2026 shows 28 to 31 December 2025 in its first row.
+        Using cal As Calendar = ShowMonth(1, 2026)
+            cal.SetDayText(#12/29/2026#, "Later")
+            cal.SetDayText(#12/29/2025#, "Shown")
+            Assert.False(ShowsText(cal, "Later"))
+            Assert.True(ShowsText(cal, "Shown"))
+        End Using
+    End Sub
+
 End Class
