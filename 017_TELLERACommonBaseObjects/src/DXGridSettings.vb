@@ -409,6 +409,7 @@ Public Class DXGridSettings
         gintPercentColumns.Clear()
         gintTimeColumns.Clear()
         gintYearColumns.Clear()
+        gintMonthAndYearColumns.Clear()
         gintHiddenColumns.Clear()
     End Sub
 
