@@ -6,9 +6,12 @@ Imports TELLERA.Common.Globals
 ''' </summary>
 Public Class DependentUDFControl
 	Private UDF As DependentUDF
+	Private HandlersAttached As Boolean
+	Private Loading As Boolean
 
 	Public Sub SetDependentUDF(ByVal dependentUDF As DependentUDF)
 		Try
+			Me.Loading = True
 			Me.UDF = dependentUDF
 			' Reset to the base height first, because a multi-select list raises it to 180 and
 			' multiline text raises it to 100.
@@ -65,6 +68,8 @@ Public Class DependentUDFControl
 			SetUserDefinedField()
 		Catch ex As System.Exception
 			Functions.ErrorHandler(ex)
+		Finally
+			Me.Loading = False
 		End Try
 	End Sub
 
@@ -179,12 +184,15 @@ Public Class DependentUDFControl
 			End Select
 			' Handlers are attached after the values are loaded, so the first load does not raise
 			' Updated.
-			AddHandler Me.calFieldValue.DateValidated, AddressOf ValueUpdated
-			AddHandler Me.cboFieldValue.SelectionChangeCommitted, AddressOf ValueUpdated
-			AddHandler Me.cboFieldValue.SelectedValueValidated, AddressOf ValueUpdated
-			AddHandler Me.txtFieldValue.TextChanged, AddressOf ValueUpdated
-			AddHandler Me.txtFieldValueNumeric.ValueValidated, AddressOf ValueUpdated
-			AddHandler Me.dgvPicker.CheckChanged, AddressOf ValueUpdated
+			If Not Me.HandlersAttached Then
+				Me.HandlersAttached = True
+				AddHandler Me.calFieldValue.DateValidated, AddressOf ValueUpdated
+				AddHandler Me.cboFieldValue.SelectionChangeCommitted, AddressOf ValueUpdated
+				AddHandler Me.cboFieldValue.SelectedValueValidated, AddressOf ValueUpdated
+				AddHandler Me.txtFieldValue.TextChanged, AddressOf ValueUpdated
+				AddHandler Me.txtFieldValueNumeric.ValueValidated, AddressOf ValueUpdated
+				AddHandler Me.dgvPicker.CheckChanged, AddressOf ValueUpdated
+			End If
 		Catch ex As System.Exception
 			Functions.ErrorHandler(ex)
 		End Try
@@ -192,6 +200,7 @@ Public Class DependentUDFControl
 
 
 	Private Sub ValueUpdated()
+		If Me.Loading Then Return
 		RaiseEvent Updated()
 	End Sub
 
