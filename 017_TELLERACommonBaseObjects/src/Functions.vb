@@ -64,6 +64,8 @@ Public Class Functions
 	''' </summary>
 	Public Shared Sub SelectField(ByRef frm As Form, ByVal strTag As String)
 
+		ctlFocus = Nothing
+
 		Try
 
 			If strTag = String.Empty _
@@ -1312,7 +1314,7 @@ Public Class Functions
 
 		Try
 
-			For intRow As Integer = 0 To gvData.RowCount
+			For intRow As Integer = 0 To gvData.RowCount - 1
 				If gvData.IsDataRow(intRow) Then
 					If gvData.GetDataRow(intRow).Item(strColumnName) = objValue Then
 						gvData.FocusedRowHandle = intRow
@@ -1374,7 +1376,7 @@ Public Class Functions
 			If e.Column.DisplayFormat.FormatString = "c2" _
 			 AndAlso CType(sender, GridView).Columns("Symbol") IsNot Nothing _
 			  AndAlso CType(sender, GridView).Columns("TrailingSymbol") IsNot Nothing Then
-				e.DisplayText = Format(e.Value, TELLERA.Common.Globals.Functions.CurrencyFormat(CType(sender, GridView).GetRowCellValue(e.ListSourceRowIndex, "Symbol").ToString, CBool(CType(sender, GridView).GetRowCellValue(e.ListSourceRowIndex, "TrailingSymbol"))))
+				e.DisplayText = Format(e.Value, TELLERA.Common.Globals.Functions.CurrencyFormat(CType(sender, GridView).GetListSourceRowCellValue(e.ListSourceRowIndex, "Symbol").ToString, CBool(CType(sender, GridView).GetListSourceRowCellValue(e.ListSourceRowIndex, "TrailingSymbol"))))
 			End If
 
 		Catch ex As Exception
@@ -1574,7 +1576,7 @@ Public Class Functions
 
 			' Only the first ColumnsVisible columns are checked for memo display. Matching
 			' columns wrap text and are capped at 400 pixels wide.
-			For intColumn As Integer = 0 To objSettings.ColumnsVisible - 1
+			For intColumn As Integer = 0 To Math.Min(objSettings.ColumnsVisible, gvData.Columns.Count) - 1
 				Dim strColumnName As String = gvData.Columns(intColumn).FieldName
 				If astrAutoRowHeightColumns.Contains(strColumnName) Then
 					gvData.OptionsView.RowAutoHeight = True

@@ -641,6 +641,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return _list.IndexOf(item)
         End Function
 
+        Public Function GetListSourceRowCellValue(ByVal listSourceRowIndex As Integer, ByVal fieldName As String) As Object
+            If _list Is Nothing OrElse listSourceRowIndex < 0 OrElse listSourceRowIndex >= _list.Count Then Return Nothing
+            Return ValueOf(_list(listSourceRowIndex), fieldName)
+        End Function
+
         Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As GridColumn) As Object
             If column Is Nothing Then Return Nothing
             Return ValueOf(GetRow(rowHandle), column.FieldName)
