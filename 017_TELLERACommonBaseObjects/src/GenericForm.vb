@@ -663,8 +663,10 @@ Public Class GenericForm
 
 				If Not Me.DesignMode Then
 					If Not TypeOf ctl Is Label Then
+						RemoveHandler ctl.Enter, AddressOf Me.ctl_Enter
 						AddHandler ctl.Enter, AddressOf Me.ctl_Enter
 						If TypeOf ctl Is TextBox OrElse TypeOf ctl Is RichTextBox Then
+							RemoveHandler ctl.Leave, AddressOf Me.ctl_Leave
 							AddHandler ctl.Leave, AddressOf Me.ctl_Leave
 						End If
 					End If
@@ -690,9 +692,11 @@ Public Class GenericForm
 				SetComboBoxes(ctl1)
 			End If
 			If Not Me.DesignMode Then
-				If Not TypeOf ctl Is Label Then
+				If Not TypeOf ctl1 Is Label Then
+					RemoveHandler ctl1.Enter, AddressOf Me.ctl_Enter
 					AddHandler ctl1.Enter, AddressOf Me.ctl_Enter
 					If TypeOf ctl1 Is TextBox OrElse TypeOf ctl1 Is RichTextBox Then
+						RemoveHandler ctl1.Leave, AddressOf Me.ctl_Leave
 						AddHandler ctl1.Leave, AddressOf Me.ctl_Leave
 					End If
 				End If
