@@ -197,17 +197,19 @@ Public Class ReportPreviewForm
     End Sub
 
     ''' <summary>
-    ''' No value is assigned, so this returns False for every key.
+    ''' Escape closes the form; other keys go to the base dialog-key processing.
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Try
             'if the escape key is pressed close the review window
             If keyData = System.Windows.Forms.Keys.Escape Then
                 Me.Close()
+                Return True
             End If
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
+        Return MyBase.ProcessDialogKey(keyData)
     End Function
 
     Private Sub ReportPreviewForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
