@@ -158,6 +158,7 @@ Public MustInherit Class TELLERAObject
 
         'Check for Invalid columns
         SetColumns()
+        Return Not Me.objErrorList.ErrorsExist
     End Function
     Protected Overridable Sub SetColumns()
         'Get the columns from the stored procedure for populating class variables
@@ -172,12 +173,14 @@ Public MustInherit Class TELLERAObject
             objParameters = objDataAccess.ParameterCollection
             objParameters.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Add
             objParameters.Add("@ID", SqlDbType.Int).Value = -9999
-            dtrReader = objDataAccess.ExecuteReader(Me.strEditStoredProcedure, objParameters)
+            Try
+                dtrReader = objDataAccess.ExecuteReader(Me.strEditStoredProcedure, objParameters)
 
-            Me.dtbColumns = objDataAccess.GetSchemaTable(Me.strEditStoredProcedure, objParameters)
-
-            dtrReader.Close()
-            objDataAccess.Dispose()
+                Me.dtbColumns = objDataAccess.GetSchemaTable(Me.strEditStoredProcedure, objParameters)
+            Finally
+                If dtrReader IsNot Nothing Then dtrReader.Close()
+                objDataAccess.Dispose()
+            End Try
 
             objDataAccess = Nothing
             objParameters = Nothing
