@@ -65,7 +65,7 @@ Public Class WindowMenuItem
         'make the form that is represented by the menu item 
         'the active form when clicked on
         If frmForm IsNot Nothing Then
-            frmForm.Focus()
+            frmForm.Activate()
         End If
     End Sub
 #End Region
