@@ -388,6 +388,12 @@ Public Class frmAttendeePicker
             Next
         Catch ex As Exception
             Throw ex
+        Finally
+            If fldEntries IsNot Nothing Then Runtime.InteropServices.Marshal.ReleaseComObject(fldEntries)
+            If fldContacts IsNot Nothing Then Runtime.InteropServices.Marshal.ReleaseComObject(fldContacts)
+            typMapi.InvokeMember("Logoff", Reflection.BindingFlags.InvokeMethod, Nothing, nmsMapi, New Object() {})
+            Runtime.InteropServices.Marshal.ReleaseComObject(nmsMapi)
+            Runtime.InteropServices.Marshal.ReleaseComObject(appOutlook)
         End Try
 
         dvwOutlookAddressBook.Table = dtbOutlookAddressBook
@@ -475,9 +481,9 @@ Public Class frmAttendeePicker
             End If
 
             Dim ldapConnection As DirectoryServices.Protocols.LdapConnection = Globals.Functions.GetLdapConnection
-            ' Only {0}, the filter, is passed on this path, so the configured queries may use no
-            ' other placeholder here.
-            Dim strFilterSearch As String = String.Format(strSearchQuery, EscapeLdapFilterValue(strFilter))
+            ' {0} is the whole filter, {1} the last name and {2} the first name. The configured
+            ' query chooses which of them it uses.
+            Dim strFilterSearch As String = String.Format(strSearchQuery, EscapeLdapFilterValue(strFilter), EscapeLdapFilterValue(strLastName), EscapeLdapFilterValue(strFirstName))
             Dim srqRequest As New System.DirectoryServices.Protocols.SearchRequest(TELLERASettings.LDAPProtocolSearchRoot, strFilterSearch, System.DirectoryServices.Protocols.SearchScope.Subtree, New String() {TELLERASettings.LDAPMail, TELLERASettings.LDAPName})
             ldapConnection.Bind()
             Dim srpResponse As System.DirectoryServices.Protocols.SearchResponse = DirectCast(ldapConnection.SendRequest(srqRequest), System.DirectoryServices.Protocols.SearchResponse)
@@ -515,6 +521,7 @@ Public Class frmAttendeePicker
                 If TELLERASettings.LDAPRoot = String.Empty OrElse TELLERASettings.LDAPRoot = "LDAP://rootdse" Then
                     Dim rootDSE As New DirectoryServices.DirectoryEntry("LDAP://rootdse")
                     Dim pth As String = rootDSE.Properties("defaultNamingContext")(0).ToString
+                    rootDSE.Dispose()
                     deSearchRoot = New DirectoryServices.DirectoryEntry("LDAP://" & pth)
                 Else
                     deSearchRoot = New DirectoryServices.DirectoryEntry(TELLERASettings.LDAPRoot)
@@ -548,7 +555,7 @@ Public Class frmAttendeePicker
             dsaLDAPSearchAttendees.PropertiesToLoad.Add(TELLERASettings.LDAPName)
 
             Try
-                Dim dscSearchResults As DirectoryServices.SearchResultCollection = dsaLDAPSearchAttendees.FindAll()
+                Using dscSearchResults As DirectoryServices.SearchResultCollection = dsaLDAPSearchAttendees.FindAll()
                 For Each srResult As DirectoryServices.SearchResult In dscSearchResults
                     Try
                         Dim resPropertiesClone As DirectoryServices.ResultPropertyCollection = srResult.Properties
@@ -565,12 +572,16 @@ Public Class frmAttendeePicker
                         'users have seen an exception here, so just ignore it so a crash does not occur
                     End Try
                 Next
+                End Using
             Catch ex As Exception
                 ' The message shows only when nothing was collected, and only for the contact
                 ' query. A failing group query is ignored by the caller.
                 If dtbLDAPContacts.Rows.Count < 1 AndAlso Not distributionListsOnly Then
                     ErrorHandler(New Exception("Global Address List not available.  The LDAP connection is not set up."))
                 End If
+            Finally
+                dsaLDAPSearchAttendees.Dispose()
+                deSearchRoot.Dispose()
             End Try
 
         End If
@@ -591,6 +602,26 @@ Public Class frmAttendeePicker
         ' for "(" and ")", turning "a(b" into "a\5c28b" instead of "a\28b". "*" is left as is and
         ' still acts as a wildcard.
         Return strValue.Replace("\", "\5c").Replace("(", "\28").Replace(")", "\29").Replace(ChrW(0), "\00")
+
+    End Function
+
+    Private Function EscapeLikeValue(ByVal strValue As String) As String
+
+        ' Quotes are doubled, "*" is dropped as elsewhere it acts as a wildcard, and "[", "]" and
+        ' "%" are bracketed so they match literally inside '%...%'.
+        Dim sbValue As New System.Text.StringBuilder
+        For Each chrValue As Char In strValue
+            Select Case chrValue
+                Case "*"c
+                Case "["c, "]"c, "%"c
+                    sbValue.Append("[").Append(chrValue).Append("]")
+                Case "'"c
+                    sbValue.Append("''")
+                Case Else
+                    sbValue.Append(chrValue)
+            End Select
+        Next
+        Return sbValue.ToString
 
     End Function
 
@@ -648,10 +679,13 @@ Public Class frmAttendeePicker
                                 If dvwOutlookAddressBook Is Nothing Then dvwOutlookAddressBook = OutlookAddressBook()
                                 ' Single quotes are doubled because the text sits inside a
                                 ' DataView string literal.
-                                strOutlookFilter = "Description LIKE '%" & txtSearch.Text.Replace("'", "''") & "%'"
+                                strOutlookFilter = "Description LIKE '%" & EscapeLikeValue(txtSearch.Text) & "%'"
                                 dvwAttendeesAvailable = dvwOutlookAddressBook
                         End Select
                     End If
+                ElseIf Not blnSearchLDAPGroups AndAlso dvwAttendeesAvailable Is dvwOutlookAddressBook Then
+                    ' The cached Outlook view was not fetched again, so its name filter is rebuilt.
+                    strOutlookFilter = "Description LIKE '%" & EscapeLikeValue(txtSearch.Text) & "%'"
                 End If
             End If
 
@@ -747,6 +781,7 @@ Public Class frmAttendeePicker
                         ' 'a','b',.
                         strSelected &= "'" & dgrAvailable.Cells(1).Value.Replace("'", "''") & "',"
                     Next
+                    If strSelected = String.Empty Then Exit Try
                     ' This drops the trailing comma, so "'a','b'," becomes "'a','b'".
                     strSelected = Mid(strSelected, 1, strSelected.Length - 1)
                     If blnSearchLDAPGroups Then
@@ -814,6 +849,7 @@ Public Class frmAttendeePicker
                     For Each dgrAvailable As DataGridViewRow In dgvSelected.SelectedRows
                         strSelected &= "'" & dgrAvailable.Cells(1).Value.Replace("'", "''") & "',"
                     Next
+                    If strSelected = String.Empty Then Exit Try
                     strSelected = Mid(strSelected, 1, strSelected.Length - 1)
                     If blnSearchLDAPGroups Then
                         strSelected = "LDAPID In (" & strSelected & ")"
