@@ -416,7 +416,7 @@ Public Class frmChangeStatus
                     End If
                 End If
             ElseIf pnlBookings.Visible Then
-                btnFinish.Enabled = dgvItems.SelectedRows.Count <> 0
+                blnEnable = dgvItems.SelectedRows.Count <> 0
             End If
             btnFinish.Enabled = blnEnable
 
