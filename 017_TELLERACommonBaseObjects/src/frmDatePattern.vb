@@ -428,7 +428,7 @@ Public Class frmDatePattern
 
     Try
 
-      ' adteDates is created only here, once per load; SelectDates only appends to it.
+      ' adteDates is created only here, once per load; SelectDates empties it before each attempt.
       adteDates = New ArrayList
 
       dteDate = DateSerial(Year(Common.Functions.GetTodayOffSet), Month(Common.Functions.GetTodayOffSet), 1)
@@ -551,6 +551,7 @@ Public Class frmDatePattern
       btnOK.Focus()
       ValidateFields()
 
+      adteDates.Clear()
       dteProcessDate = calDateStart.DateSelected
 
       If rdoDaily.Checked Then
@@ -656,6 +657,9 @@ Public Class frmDatePattern
               End If
             Else
               adteDates.Add(New Date(dteProcessDate.Year, dteProcessDate.Month, CInt(numDayOfMonth.Value)))
+            End If
+            If adteDates.Count > 0 AndAlso CDate(adteDates(adteDates.Count - 1)) > calDateEnd.DateSelected Then
+              adteDates.RemoveAt(adteDates.Count - 1)
             End If
             ' AddMonths keeps the start date's day, clamped in shorter months. Only the loop test
             ' uses it; the added date takes its day from numDayOfMonth.

@@ -68,4 +68,23 @@ Public Class DatePatternTests
         Assert.Equal(-1, frm.AbsoluteDayOfMonth)
     End Sub
 
+    <Fact>
+    Public Sub MonthlyDayDatesStayWithinTheEndDateWhenOKIsPressedAgain()
+        Run("FillForm")
+        SetDates(#3/1/2026#, #5/20/2026#)
+        Field(Of RadioButton)("rdoMonthly").Checked = True
+        Field(Of RadioButton)("rdoMonthDay").Checked = True
+        Field(Of NumericTextBox)("numDayOfMonth").Value = 25
+        Field(Of NumericTextBox)("numMonths").Value = 1
+
+        ' The first holiday lookup fails, so the user presses OK again.
+        Using host As New AppFacadeHost(Function(r) Nothing) With {.StatusCode = 500}, watcher As New MessageWatcher
+            Run("SelectDates")
+            host.StatusCode = 200
+            Run("SelectDates")
+        End Using
+
+        Assert.Equal({#3/25/2026#, #4/25/2026#}, frm.DatesSelected.Cast(Of Date)())
+    End Sub
+
 End Class
