@@ -86,7 +86,7 @@ Public Class frmHolidays
 
         'Set the header text
         dgvHolidays.Columns(0).HeaderText = "Special Date" & " (" & dgvHolidays.Rows.Count & ")"
-        dgvHolidays.Rows(0).Selected = True
+        If dgvHolidays.Rows.Count > 0 Then dgvHolidays.Rows(0).Selected = True
 
     End Sub
 
