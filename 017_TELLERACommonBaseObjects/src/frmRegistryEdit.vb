@@ -671,11 +671,13 @@ Public Class frmRegistryEdit : Inherits EditForm
         Try
             Cursor.Current = Cursors.WaitCursor
             If opnImage.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
-            DisplayImage(opnImage.FileName, Image.FromFile(opnImage.FileName))
+            Dim byteArray As Byte() = My.Computer.FileSystem.ReadAllBytes(opnImage.FileName)
+            ' The image is built from a copy of the bytes so the file itself is not held open.
+            DisplayImage(opnImage.FileName, Image.FromStream(New IO.MemoryStream(byteArray)))
             DirectCast(TELLERAObject, Registry).DisplayValue = lblImageFileName.Text
             ' The raw file bytes go into Memo, so the Image case in SaveAndClose has nothing more
             ' to copy.
-            DirectCast(TELLERAObject, Registry).Memo = Convert.ToBase64String(My.Computer.FileSystem.ReadAllBytes(opnImage.FileName))
+            DirectCast(TELLERAObject, Registry).Memo = Convert.ToBase64String(byteArray)
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
@@ -685,6 +687,10 @@ Public Class frmRegistryEdit : Inherits EditForm
 
     Private Sub ClearImage()
         DisplayImage("", Nothing)
+    End Sub
+
+    Private Sub frmRegistryEdit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ClearImage()
     End Sub
 
     ''' <summary>
@@ -699,7 +705,9 @@ Public Class frmRegistryEdit : Inherits EditForm
             picImage.Top = 0
             picImage.Width = pnlImage.Width
             picImage.Height = pnlImage.Height
+            Dim imgOld As Image = picImage.Image
             picImage.Image = img
+            If imgOld IsNot Nothing AndAlso imgOld IsNot img Then imgOld.Dispose()
             If picImage.Image IsNot Nothing Then
                 ' Only an image larger than the pane switches to AutoSize with scrolling. Smaller
                 ' ones are drawn at the top-left at normal size.
