@@ -100,7 +100,7 @@ Public Class frmReportSetupMemorized
             If cboReportType.CheckValueSelected = -9999 Then
                 ' Turn the add-new choice back into a plain selection, so nothing is created from
                 ' this screen.
-                cboReportType.SelectedValue = -1
+                cboReportType.SelectedValue = 0
             End If
 
             'Reset the Memorized Report Setup list.
@@ -119,10 +119,10 @@ Public Class frmReportSetupMemorized
     Private Sub Delete()
         'Purpose: This procedure deletes a Memorized Report Setup from the Memorized Report Setup table.
 
-        Dim dac As DataAccessComponent
+        Dim dac As DataAccessComponent = Nothing
         Dim prmParameters As SqlParameterCollection
         Dim strWarning As String
-        Dim dtrReader As DataTableReader
+        Dim dtrReader As DataTableReader = Nothing
 
         Try
             'Create the Data Access Component object
@@ -205,14 +205,17 @@ Public Class frmReportSetupMemorized
         Catch ex As Exception
             'Error - Function: Delete
             Globals.Functions.ErrorHandler(ex)
+        Finally
+            If dtrReader IsNot Nothing Then dtrReader.Dispose()
+            If dac IsNot Nothing Then dac.Dispose()
         End Try
 
     End Sub
 
     Private Sub EditReportSetup()
         'Purpose: This procedure starts the Edit Memorized Report Setup process.
-        Dim frmReportSetupMemorize As frmReportSetupMemorize
-        Dim dac As DataAccessComponent
+        Dim frmReportSetupMemorize As frmReportSetupMemorize = Nothing
+        Dim dac As DataAccessComponent = Nothing
         Dim drvMemorizedReport As DataRowView
         Try
 
@@ -292,6 +295,9 @@ Public Class frmReportSetupMemorized
         Catch ex As Exception
             'Error - Function: Edit Memorized Report Setup
             Globals.Functions.ErrorHandler(ex)
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
+            If frmReportSetupMemorize IsNot Nothing Then frmReportSetupMemorize.Dispose()
         End Try
 
     End Sub
