@@ -348,7 +348,11 @@ Public Class frmSetUDFValue
                     Case Constants.UDFFieldType.Number
                         Me.numValue.Focus()
                     Case Constants.UDFFieldType.AlphaNum
-                        Me.txtValue.Focus()
+                        If blnMultiLineValue Then
+                            Me.txtMultiLineValue.Focus()
+                        Else
+                            Me.txtValue.Focus()
+                        End If
                 End Select
             End If
         Catch ex As Exception
