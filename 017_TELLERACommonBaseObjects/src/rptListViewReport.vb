@@ -139,7 +139,10 @@ Public Class rptListViewReport
       Dim c As New Control
       ' The control is created only to read the screen DPI, which converts on-screen pixel widths
       ' into report inches.
-      Dim dpiY As Single = c.CreateGraphics.DpiY ' Returns a scaling factor for painting with GDI+
+      Dim g As Drawing.Graphics = c.CreateGraphics
+      Dim dpiY As Single = g.DpiY ' Returns a scaling factor for painting with GDI+
+      g.Dispose()
+      c.Dispose()
       Dim intLabelsToPage As Single = 0.06F
 
       Dim PDFPageWidth As Single ' Calculated page width in inches
@@ -192,7 +195,7 @@ Public Class rptListViewReport
           ' Pixel width divided by screen DPI gives inches. A 96-pixel column at 96 DPI adds 1
           ' inch plus the 0.06 gap. The total starts at 0.06 to match the left offset of the first
           ' column.
-          PDFPageWidth += gvReportData.Columns(intVisibleColumnsIndex).Width / dpiY + 0.06
+          PDFPageWidth += gvReportData.VisibleColumns(intVisibleColumnsIndex).Width / dpiY + 0.06
 
         ElseIf dgvReportData IsNot Nothing Then
           If intVisibleColumnsIndex = (dgvReportData.ColumnsVisible - hiddenColumnCounter) Then
@@ -270,7 +273,7 @@ Public Class rptListViewReport
               ' Column 0 ascending is applied only when no sort exists yet. Any other column or a
               ' descending order replaces the sort, using the grid index minus the navigator shift
               ' as the data table column.
-              If rows.Sort = String.Empty AndAlso dgvReportData.SortedColumn.Index = 0 AndAlso dgvReportData.SortOrder <> SortOrder.Descending Then
+              If rows.Sort = String.Empty AndAlso dgvReportData.SortedColumn.Index - hiddenColumnCounter = 0 AndAlso dgvReportData.SortOrder <> SortOrder.Descending Then
                 rows.Sort = "[" & dataCol.ColumnName & "]"
               ElseIf dgvReportData.SortedColumn.Index - hiddenColumnCounter <> 0 OrElse dgvReportData.SortOrder = SortOrder.Descending Then
                 If dgvReportData.SortOrder = SortOrder.Descending Then
@@ -447,7 +450,7 @@ Public Class rptListViewReport
             TextBox1.OutputFormat = dgvReportData.TimeFormat
           End If
 
-          If dgvReportData.Columns(intColumnIndex).HeaderText.Trim.StartsWith("Booking Day Of The Week") OrElse dgvReportData.Columns(dgvReportData.Columns(intColumnIndex).DisplayIndex).HeaderText.Trim.StartsWith("Weekday") Then
+          If dgvReportData.Columns(intColumnIndex).HeaderText.Trim.StartsWith("Booking Day Of The Week") OrElse dgvReportData.Columns(intColumnIndex).HeaderText.Trim.StartsWith("Weekday") Then
             TextBox1.OutputFormat = "dddd"
           End If
 
