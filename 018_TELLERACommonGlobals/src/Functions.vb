@@ -46,7 +46,7 @@ Public Class Functions
 	End Function
 
 	Public Shared Function CheckForDuplicates(strTableName As String, strFieldName As String, strDescription As String, strIDFieldName As String, strExcludeID As String, ByRef objErrorList As ErrorList, strWhereClause As String, blnUseMasterDatabase As Boolean) As Boolean
-        Return CheckForDuplicates(strTableName, strFieldName, strDescription, strIDFieldName, strExcludeID, objErrorList, strWhereClause, False, ErrorList.Type.Error)
+        Return CheckForDuplicates(strTableName, strFieldName, strDescription, strIDFieldName, strExcludeID, objErrorList, strWhereClause, blnUseMasterDatabase, ErrorList.Type.Error)
 	End Function
 
 	Public Shared Function CheckForDuplicates(strTableName As String, strFieldName As String, strDescription As String, strIDFieldName As String, strExcludeID As String, ByRef objErrorList As ErrorList, strWhereClause As String, blnUseMasterDatabase As Boolean, intErrorType As ErrorList.Type) As Boolean
@@ -1803,6 +1803,7 @@ Public Class Functions
 				Else
 					dtrRead = objDAC.ExecuteReader(cnn, "tellera_CAM_PostPublishProcess", prms)
 				End If
+				blnSuccess = False
 				If dtrRead.Read Then blnSuccess = dtrRead.Item("Success")
 				dtrRead.Close()
 
@@ -2146,7 +2147,7 @@ Public Class Functions
 		If Not TELLERASettings.LDAPNotConnecting Then
 			Try
 				If TELLERASettings.LDAPUseAdvancedCommOptions Then
-					Dim connection As LdapConnection = GetLdapConnection()
+					Using connection As LdapConnection = GetLdapConnection()
 					' Here strSearch goes into the group query as given, while the
 					' DirectorySearcher path below puts a "*" in front of it.
 					Dim groupFilter As String = String.Format(TELLERASettings.LDAPGroupQuery, strSearch)
@@ -2175,8 +2176,9 @@ Public Class Functions
 							' DS_Replication_Get_Changes_All do not store LDAPCN names but extended rights. 
 						End Try
 					Next
+					End Using
 				Else
-					Dim rootEntry As DirectoryEntry
+					Dim rootEntry As DirectoryEntry = Nothing
 					Dim searcher As DirectorySearcher
 
 					If TELLERASettings.LDAPUseAD Then
@@ -2209,7 +2211,8 @@ Public Class Functions
 
 					searcher.PropertiesToLoad.Add(TELLERASettings.LDAPCN)
 					searcher.PropertiesToLoad.Add(TELLERASettings.LDAPOBJECTGUID)
-					For Each result As SearchResult In searcher.FindAll()
+					Dim results As SearchResultCollection = searcher.FindAll()
+					For Each result As SearchResult In results
 						properties = result.Properties
 						Try
 							drwEntry = dtbLDAPGroups.NewRow
@@ -2231,6 +2234,10 @@ Public Class Functions
 							' DS_Replication_Get_Changes_All do not store LDAPCN names but extended rights. 
 						End Try
 					Next
+					results.Dispose()
+					searcher.SearchRoot.Dispose()
+					searcher.Dispose()
+					If rootEntry IsNot Nothing Then rootEntry.Dispose()
 				End If
 			Catch ex As Exception
 				ErrorHandler(ex, blnShowError)
@@ -2265,7 +2272,7 @@ Public Class Functions
                         If Not String.IsNullOrEmpty(UserName) Then
                             ' Use the AD Object Model to retrieve groups
 
-                            Dim rootEntry As DirectoryEntry
+                            Dim rootEntry As DirectoryEntry = Nothing
                             Dim userEntry As DirectoryEntry
                             Dim searcher As DirectorySearcher
                             If TELLERASettings.LDAPUseAD Then
@@ -2305,7 +2312,8 @@ Public Class Functions
                                 searcher.PropertiesToLoad.Add(TELLERASettings.LDAPOBJECTGUID)
                                 searcher.PropertiesToLoad.Add("memberOf")
 
-                                For Each result As SearchResult In searcher.FindAll()
+                                Dim results As SearchResultCollection = searcher.FindAll()
+                                For Each result As SearchResult In results
                                     properties = result.Properties
                                     Try
                                         lGroup = 0
@@ -2324,11 +2332,15 @@ Public Class Functions
                                     Catch
                                     End Try
                                 Next
+                                results.Dispose()
                             End If
+                            searcher.SearchRoot.Dispose()
+                            searcher.Dispose()
+                            If rootEntry IsNot Nothing Then rootEntry.Dispose()
                         End If
 					Else ' Use the LdapConnection object to retrieve groups
 						If Not String.IsNullOrEmpty(UserName) Then
-							Dim connection As LdapConnection = GetLdapConnection()
+							Using connection As LdapConnection = GetLdapConnection()
 							Dim userFilter As String = String.Format(TELLERASettings.LDAPProtocolUserSearchFilter, EscapeLdapSearchFilter(UserName))
 							Dim request As New SearchRequest(TELLERASettings.LDAPProtocolSearchRoot, userFilter, System.DirectoryServices.Protocols.SearchScope.Subtree, TELLERASettings.LDAPCN, TELLERASettings.LDAPOBJECTGUID, "memberOf")
 							connection.Bind()
@@ -2345,18 +2357,19 @@ Public Class Functions
 												Dim user As String = GetAttributeValue(o)
 												' Uses the same prefix-and-comma parsing as the
 												' DirectorySearcher path.
+												drwEntry = dtbLDAPGroups.NewRow
 												drwEntry(0) = user.Substring(3, user.IndexOf(",") - 3)
+												dtbLDAPGroups.Rows.Add(drwEntry)
 											End If
 										Next
 									Next
-
-									dtbLDAPGroups.Rows.Add(drwEntry)
 								Catch exEntry As Exception
 									' Ignore entries that we cannot interpret. For example, the access control
 									' entries for DS_Replication_Get_Changes and for
 									' DS_Replication_Get_Changes_All do not store LDAPCN names but extended rights. 
 								End Try
 							Next
+							End Using
 						End If
 					End If
 				Catch ex As Exception

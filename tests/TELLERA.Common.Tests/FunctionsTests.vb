@@ -112,4 +112,12 @@ Public Class FunctionsTests
         Assert.False(New Common.Globals.User().SecurityAccess(Common.Constants.SecurityProcess.AdminStateList))
     End Sub
 
+    <Fact>
+    Public Sub CheckForDuplicates_AskedForTheMasterDatabase_FindsTheDuplicateThere()
+        ' The host holds the address only in TELLERA_Master's table.
+        Using New AppFacadeHost(Function(r) AppFacadeHost.Table({"Number:System.Int32"}, "{""Number"":" & If(r.Contains("TELLERA_Master.dbo.sWebUser"), 1, 0) & "}"))
+            Assert.True(GlobalFunctions.CheckForDuplicates("sWebUser", "EmailAddress", "pat@college.edu", "WebUserID", "0", New Common.Globals.ErrorList, "ToBeDeleted = 0", True))
+        End Using
+    End Sub
+
 End Class
