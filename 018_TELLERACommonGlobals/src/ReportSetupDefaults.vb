@@ -14,13 +14,16 @@ Public Class ReportSetupDefaults
     ''' </summary>
     Public Sub LoadReportSetupDefaults()
         Dim dac As New DataAccessComponent
+        Try
         dvwReportSetupDefaults = dac.Retrieve("SELECT UserID, ReportID, DefaultReportSetupID, 0 AS Changed " & _
                                                 "FROM tblUserReportSetupDefault " & _
                                                 "WHERE UserID = " & TELLERAUser.ID, CType(Nothing, List(Of SqlParameter)))
         dvwReportSetupDefaults.AllowDelete = True
         dvwReportSetupDefaults.AllowNew = True
+        Finally
         dac.Dispose()
         dac = Nothing
+        End Try
     End Sub
 
     Public Sub Save(intReportID As Integer, intDefaultReportSetupID As Integer)
@@ -55,6 +58,7 @@ Public Class ReportSetupDefaults
 
     Public Sub SaveAll()
         Dim dac As New DataAccessComponent(True)
+        Try
         Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection
         dvwReportSetupDefaults.RowFilter = "Changed <> 0"
         For Each dvwSetting As DataRowView In dvwReportSetupDefaults
@@ -64,8 +68,10 @@ Public Class ReportSetupDefaults
             params.Add("@DefaultReportSetupID", SqlDbType.Int).Value = dvwSetting("DefaultReportSetupID")
             dac.Execute("tellera_SYS_SaveReportSetupDefaults", params)
         Next
+        Finally
         dac.Dispose()
         dac = Nothing
+        End Try
     End Sub
 
     Private Function FindSetting(intReportID As Integer) As DataRowView
