@@ -23,6 +23,7 @@ Partial Public Class User
         objParameters.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
 
         dvData = objDB.Retrieve("tellera_RES_GetLastID", objParameters)
+        objDB.Dispose()
 
         If dvData.Count = 0 Then
 
@@ -60,6 +61,7 @@ Partial Public Class User
         objParameters.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
 
         dvData = objDB.Retrieve("tellera_RES_GetLastCRN", objParameters)
+        objDB.Dispose()
 
         If dvData.Count = 0 Then
 
@@ -478,7 +480,10 @@ Partial Public Class User
     Public Function LoginAppFacade(ByVal strUserName As String, ByVal strPassword As String) As Tuple(Of String, DateTime)
         Dim objdb As New DataAccessComponent()
 
-        Return objdb.LoginAppFacade(strUserName, strPassword)
+        Dim tplResult As Tuple(Of String, DateTime) = objdb.LoginAppFacade(strUserName, strPassword)
+        objdb.Dispose()
+
+        Return tplResult
 
     End Function
 
