@@ -826,6 +826,7 @@ Partial Public Class User
         Dim TELLERAKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\TELLERA Software\Version 44.1", True)
         If TELLERAKey IsNot Nothing Then
             stcUser.TELLERADictionaryPath = TELLERAKey.GetValue("TELLERADictionaryPath", Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\TELLERA")
+            TELLERAKey.Close()
         Else
             stcUser.TELLERADictionaryPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\TELLERA"
         End If
