@@ -71,7 +71,9 @@ Partial Public Class User
         ' Remove Windows registry entries
         Dim objRegistryKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\TELLERA Software\Version 44.1", True)
 
-        Dim dac As New DataAccessComponent
+        Dim dac As DataAccessComponent = Nothing
+        Try
+        dac = New DataAccessComponent
         dac.Execute("DELETE FROM sTask WHERE ID = " & TELLERAUser.TaskID)
 
         ' The key may not exist; TaskID is reset only when it does.
@@ -102,7 +104,10 @@ Partial Public Class User
             ' Don't blow it if it didn't delete
         End Try
 
-        dac.Dispose()
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
+            If objRegistryKey IsNot Nothing Then objRegistryKey.Close()
+        End Try
         dac = Nothing
         objRegistryKey = Nothing
 
