@@ -378,6 +378,9 @@ Public Class WindowSettings
 
         cmp.Execute("tellera_SYS_ResetWindowCoordinates", cmd)
 
+        cmp.Dispose()
+        cmp = Nothing
+
         ReloadWindowSettings()
     End Sub
 
