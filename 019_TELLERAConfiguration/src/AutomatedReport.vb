@@ -368,6 +368,9 @@ Public Class AutomatedReport
         ' Validation runs before the unused values are cleared, so it checks what the user
         ' entered. Returning Nothing from a Boolean function gives False.
         If Not Validated() Then
+            DataAccessComponent.PersistConnection = False
+            dac.Dispose()
+            dac = Nothing
             Return Nothing
         End If
 
@@ -440,7 +443,9 @@ Public Class AutomatedReport
             End If
         End If
 
-        SaveEmailAddresses()
+        If intSuccess <> 0 Then
+            SaveEmailAddresses()
+        End If
 
         ' PersistConnection is set through the type, so it is shared by all
         ' DataAccessComponent users. It is reset here only after the last database call of the
@@ -485,6 +490,9 @@ Public Class AutomatedReport
 
             ' Zero rows affected means nothing was deleted, and this is raised as an error.
             intRowsAffected = dac.Execute(StoredProcedure, cmd)
+            DataAccessComponent.PersistConnection = False
+            dac.Dispose()
+            dac = Nothing
 
             If intRowsAffected = 0 Then
                 Throw New Exception("Delete operation failed.", Variables.TELLERAException)
@@ -492,6 +500,7 @@ Public Class AutomatedReport
 
             Return True
         Else
+            DataAccessComponent.PersistConnection = False
             ' Dispose of the Data Access Component object
             dac.Dispose()
 

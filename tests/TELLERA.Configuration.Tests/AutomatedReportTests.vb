@@ -72,4 +72,21 @@ Public Class AutomatedReportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Save_UpdateRejectedAsChangedByAnotherUser_LeavesTheRecipientsUnwritten()
+        Using host As New AppFacadeHost(Function(r) If(r.Contains("EmailAddresses"), Nothing, AppFacadeHost.Table({"Success:System.Int32"}, "{""Success"":0}"))),
+              watcher As New MessageWatcher()
+            Dim objReport As New AutomatedReport()
+            objReport.ID = 7
+            objReport.Columns = TestGlobals.Columns("EmailFrom", 50, False)
+            objReport.EmailFrom = "events@test.edu"
+            objReport.FrequencyType = TELLERA.Common.Constants.ExecutionFrequency.Daily
+            objReport.EmailAddresses = Recipients("desk@test.edu")
+
+            Assert.Throws(Of Exception)(Function() objReport.Save())
+
+            Assert.DoesNotContain(host.Requests, Function(r) r.Contains("tellera_CFG_AutomatedReport_Edit_EmailAddresses"))
+        End Using
+    End Sub
+
 End Class
