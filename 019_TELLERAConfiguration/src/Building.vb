@@ -353,6 +353,7 @@ Public Class Building
 
         DataAccessComponent.PersistConnection = True
 
+        Try
         If Validated() Then
             If ID = 0 Then
                 intEditType = Constants.EditType.Add
@@ -419,6 +420,7 @@ Public Class Building
                     dtrSave.Close()
                 End If
             End If
+            dtrSave.Close()
 
             ' A nonzero intSuccess counts as success, so -1 from an add passes. If no row was
             ' read, intSuccess stays 0 and the other-user error is thrown.
@@ -440,6 +442,10 @@ Public Class Building
                 Return True
             End If
         End If
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
+            dac = Nothing
+        End Try
     End Function
 
     Public Overrides Function Delete(ByVal intBuildingID As Integer) As Boolean
@@ -447,6 +453,7 @@ Public Class Building
 
         Dim prm As SqlParameterCollection = dac.ParameterCollection
 
+        Try
         ' Any record found below blocks the delete rather than only warning.
         ErrorList.ErrorType = ErrorList.Type.Prevent
         DataAccessComponent.PersistConnection = True
@@ -472,6 +479,10 @@ Public Class Building
                 End If
             End If
         End If
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
+            dac = Nothing
+        End Try
     End Function
 
     Public Overrides Function Validated() As Boolean
