@@ -231,6 +231,8 @@ Public Class Calculation
             ' treated as a failed save. Invalid is set before the exception is thrown.
             If intSuccess = 0 Then
                 Me.Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
             End If
 
