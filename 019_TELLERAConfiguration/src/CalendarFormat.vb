@@ -160,17 +160,17 @@ Public Class CalendarFormat
 			sqlParameterCollection.Add("@ChangeCounter", SqlDbType.Int).Value = MyBase.ChangeCounter
 
 			' The setup takes the format's description. It is saved as new when the format is
-			' being added, otherwise as an edit of the memorized setup.
+			' being added or has no setup yet, otherwise as an edit of the memorized setup.
 			If blnReportSetupRequired Then
-				sqlParameterCollection.Add("@ReportSetupID", SqlDbType.Int).Value = objReportSetup.ReportSetupID
 				objReportSetup.Description = stcCurrentCalendarFormat.Description
-				If intEditType = Constants.EditType.Add Then
+				If intEditType = Constants.EditType.Add OrElse objReportSetup.ReportSetupID = 0 Then
 					objReportSetup.IsNew = True
 				Else
 					objReportSetup.IsNew = False
 					objReportSetup.EditMemorized = True
 				End If
 				objReportSetup.SaveSettings()
+				sqlParameterCollection.Add("@ReportSetupID", SqlDbType.Int).Value = objReportSetup.ReportSetupID
 			Else
 				' With filters switched off, any existing setup row is deleted and 0 is sent, so
 				' the format no longer refers to it.
@@ -201,6 +201,8 @@ Public Class CalendarFormat
 			' untouched.
 			If intSuccess = 0 Then
 				MyBase.Invalid = True
+				dac.Dispose()
+				dac = Nothing
 				Throw New Exception("Changes could not be saved. Another user has " &
 									 "made changes to this record.", TELLERAException)
 			Else
@@ -215,6 +217,10 @@ Public Class CalendarFormat
 			objReader = Nothing
 
 			Return True
+		Else
+			dac.Dispose()
+			dac = Nothing
+			sqlParameterCollection = Nothing
 		End If
 	End Function
 
@@ -267,6 +273,9 @@ Public Class CalendarFormat
 			sqlParameterCollection.Add("@ID", SqlDbType.Int).Value = intCalendarFormatID
 
 			Dim i = dac.Execute(MyBase.StoredProcedure, sqlParameterCollection)
+			dac.Dispose()
+			dac = Nothing
+			sqlParameterCollection = Nothing
 
 			If i = 0 Then
 				Throw New Exception("Delete operation failed.", TELLERAException)
