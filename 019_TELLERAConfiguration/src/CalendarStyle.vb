@@ -197,6 +197,9 @@ Public Class CalendarStyle
 			Else
 				Return True
 			End If
+		Else
+			dac.Dispose()
+			dac = Nothing
 		End If
 
 	End Function
@@ -216,12 +219,16 @@ Public Class CalendarStyle
 
 		If MyBase.ErrorList.ErrorsExist Then
 			MyBase.ErrorList.Show()
+			dac.Dispose()
+			dac = Nothing
 		Else
 			If VerifyDelete(MyBase.Name) Then
 				sqlParameterCollection.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
 				sqlParameterCollection.Add("@ID", SqlDbType.Int).Value = intCalendarStyleID
 
 				Dim i = dac.Execute(MyBase.StoredProcedure, sqlParameterCollection)
+				dac.Dispose()
+				dac = Nothing
 
 				If i = 0 Then
 					Throw New Exception("Delete operation failed.", TELLERAException)
