@@ -142,6 +142,8 @@ Public Class CancelReason
       End If
 
     End With
+    dac.Dispose()
+    dac = Nothing
     Return False
   End Function
 
@@ -161,11 +163,15 @@ Public Class CancelReason
 
       If ErrorList.ErrorsExist Then
         ErrorList.Show()
+        dac.Dispose()
+        dac = Nothing
         Exit Function
       End If
 
       ' Declining the confirmation returns False without touching the database.
       If Not Messages.VerifyDelete(Name) Then
+        dac.Dispose()
+        dac = Nothing
         Exit Function
       End If
 
@@ -175,6 +181,8 @@ Public Class CancelReason
       intDeleted = dac.Execute(StoredProcedure, dac.ParameterCollection)
 
       If intDeleted = 0 Then
+        dac.Dispose()
+        dac = Nothing
         Throw New Exception("Delete operation failed.", TELLERAException)
       End If
 
