@@ -231,6 +231,7 @@ Public Class Category
 
         dac = New DataAccessComponent
 
+        Try
         With dac.ParameterCollection
             ' This is set before any statement runs, and Save never resets it.
             DataAccessComponent.PersistConnection = True
@@ -349,6 +350,12 @@ Public Class Category
 
             End If
         End With
+        Finally
+            If dac IsNot Nothing Then
+                dac.Dispose()
+                dac = Nothing
+            End If
+        End Try
 
     End Function
 
@@ -508,6 +515,7 @@ Public Class Category
         prmParameterCollection = dac.ParameterCollection
         ErrorList.ErrorType = Common.Globals.ErrorList.Type.Error
 
+        Try
         DataAccessComponent.PersistConnection = True
 
         ' Any service order or resource still linked to the category blocks the delete. The errors
@@ -541,6 +549,12 @@ Public Class Category
 
             End If
         End If
+        Finally
+            If dac IsNot Nothing Then
+                dac.Dispose()
+                dac = Nothing
+            End If
+        End Try
 
     End Function
 
