@@ -153,6 +153,7 @@ Public Class Account
     Else
       Dim frmReassign As New frmDeleteReassign(frmDeleteReassign.ReassignType.Account, intAccountID)
       If frmReassign.ShowDialog(Common.DataAccessComponent.BaseForm) <> DialogResult.Cancel Then
+        frmReassign.Dispose()
         Return True
       End If
       frmReassign.Dispose()

@@ -126,6 +126,8 @@ Public Class CategoryGroup
             ' a conflicting change. Invalid is set before the throw.
             If intSuccess = 0 Then
                 Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
             dac.Dispose()
@@ -134,6 +136,8 @@ Public Class CategoryGroup
             sdrReader = Nothing
             Return True
         End If
+        dac.Dispose()
+        dac = Nothing
     End Function
 
     ''' <summary>
@@ -154,6 +158,8 @@ Public Class CategoryGroup
                 ' A result of 0 means no row was removed, and this is raised as an error rather
                 ' than returned as False.
                 If dac.Execute(StoredProcedure, cmmParams) = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
                 Else
                     dac.Dispose()
@@ -169,9 +175,15 @@ Public Class CategoryGroup
                 frmReassign.Dispose()
                 frmReassign = Nothing
             Else
+                frmReassign.Dispose()
+                frmReassign = Nothing
+                dac.Dispose()
+                dac = Nothing
                 Return True
             End If
         End If
+        dac.Dispose()
+        dac = Nothing
     End Function
 
     ''' <summary>
