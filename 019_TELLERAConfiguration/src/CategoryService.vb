@@ -137,12 +137,16 @@ Public Class CategoryService
             Else
                 Return True
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
     Public Overrides Function Delete(ByVal intCategoryServiceID As Integer) As Boolean
         dac = New Common.DataAccessComponent(True)
         Dim cmmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        Try
         ' Marks the errors collected below as reasons that block a delete.
         ErrorList.ErrorType = Common.Globals.ErrorList.Type.BeforeDelete
         Common.Globals.Functions.CheckForRecords("tblServiceOrder", "ServeTypeID", CStr(intCategoryServiceID), Name,
@@ -163,6 +167,10 @@ Public Class CategoryService
                 End If
             End If
         End If
+        Finally
+            dac.Dispose()
+            dac = Nothing
+        End Try
     End Function
 
     ''' <summary>
