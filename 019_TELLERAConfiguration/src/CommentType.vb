@@ -173,6 +173,9 @@ Public Class CommentType
             Else
                 Return True
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -192,12 +195,19 @@ Public Class CommentType
                 cmmParams.Add("@EditType", SqlDbType.Int).Value = EditType.Delete
                 cmmParams.Add("@ID", SqlDbType.Int).Value = intCommentTypeID
                 ' A result of 0 means no row was removed, and this is raised as an error.
-                If dac.Execute(StoredProcedure, cmmParams) = 0 Then
+                Dim intRowsAffected As Integer = dac.Execute(StoredProcedure, cmmParams)
+                dac.Dispose()
+                dac = Nothing
+                If intRowsAffected = 0 Then
                     Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
                 Else
                     Return True
                 End If
             End If
+        End If
+        If dac IsNot Nothing Then
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
