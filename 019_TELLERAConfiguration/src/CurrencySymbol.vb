@@ -109,6 +109,10 @@ Public Class CurrencySymbol
 				Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
 			End If
 			blnSaved = True
+		Else
+			dac.Dispose()
+			dac = Nothing
+			sqlParams = Nothing
 		End If
 
 		Return blnSaved
@@ -131,21 +135,28 @@ Public Class CurrencySymbol
 		CheckForRecords("tblBuilding", "CurrencySymbolID", CStr(intCurrencySymbolID), Me.Name, TELLERASettings.BuildingTitlePlural, Me.ErrorList, Nothing)
 		CheckForRecords("tblCalculation", "CurrencySymbolID", CStr(intCurrencySymbolID), Me.Name, "Calculation(s)", Me.ErrorList, Nothing)
 
-		If Me.ErrorList.ErrorsExist Then
-			Me.ErrorList.Show()
-		ElseIf Common.Globals.Messages.VerifyDelete(Me.Name) Then
-			sqlParams.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
-			sqlParams.Add("@ID", SqlDbType.Int).Value = intCurrencySymbolID
-			' Zero affected rows is treated as a failed delete.
-			If dac.Execute(Me.StoredProcedure, sqlParams) = 0 Then
-				Throw New Exception("Delete operation failed.", TELLERAException)
+		Try
+			If Me.ErrorList.ErrorsExist Then
+				Me.ErrorList.Show()
+			ElseIf Common.Globals.Messages.VerifyDelete(Me.Name) Then
+				sqlParams.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
+				sqlParams.Add("@ID", SqlDbType.Int).Value = intCurrencySymbolID
+				' Zero affected rows is treated as a failed delete.
+				If dac.Execute(Me.StoredProcedure, sqlParams) = 0 Then
+					Throw New Exception("Delete operation failed.", TELLERAException)
+				End If
+				blnDeleted = True
+			Else
+				dac.Dispose()
+				dac = Nothing
+				sqlParams = Nothing
 			End If
-			blnDeleted = True
-		Else
-			dac.Dispose()
-			dac = Nothing
-			sqlParams = Nothing
-		End If
+		Finally
+			If dac IsNot Nothing Then
+				dac.Dispose()
+				dac = Nothing
+			End If
+		End Try
 
 		Return blnDeleted
 	End Function
