@@ -61,6 +61,7 @@ Public Class DataTranslation
 		dac.Dispose()
 		dac = Nothing
 		sqlParams = Nothing
+		Return True
 	End Function
 #End Region
 
