@@ -526,6 +526,9 @@ Public Class Department
 
                 ' ** Set the Invalid property of the class.
                 MyBase.Invalid = True
+                drdDepartment.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made " & _
                                     "changes to this record.", Variables.TELLERAException)
 
@@ -620,6 +623,8 @@ Public Class Department
                 If dac.Execute(Me.StoredProcedure, prmParameters) = 0 Then
 
                     ' ** Throw an error if the record was not deleted.
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", Variables.TELLERAException)
                 End If
 
@@ -633,6 +638,11 @@ Public Class Department
                 Delete = True
             End If 'VerifyDelete
 
+        End If
+
+        If dac IsNot Nothing Then
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
@@ -767,7 +777,7 @@ Public Class Department
                             If Me.stcCurrentDepartment.InvoicePrefix = String.Empty AndAlso Me.stcCurrentDepartment.InvoiceSuffix = String.Empty Then
                                 Dim instanceIDs As New List(Of Integer)
 
-                                drd = dacA.ExecuteReader("SELECT ID FROM dbo.tblDepartment WHERE ID > 0 AND InvoicePrefix = ''")
+                                drd = dacA.ExecuteReader("SELECT ID FROM dbo.tblDepartment WHERE ID > 0 AND InvoicePrefix = '' AND ISNULL(InvoiceSuffix, '') = ''")
                                 While drd.Read()
                                     instanceIDs.Add(CInt(drd.Item("ID")))
                                 End While
@@ -807,6 +817,8 @@ Public Class Department
                             End If
 
                         End If
+
+                        dacA.Dispose()
 
                     Case "NextInvoiceNo"
                         ' The next invoice number must lie between 1 and 999999999.
@@ -865,6 +877,7 @@ Public Class Department
 
                 ' ** Close DataReader.
                 drd.Close()
+                dac.Dispose()
 
                 ' The first row's InvoiceNo is compared with the next number. Equal means the
                 ' very next invoice would repeat a saved one; lower means saved numbers
