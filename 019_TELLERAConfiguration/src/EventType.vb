@@ -220,7 +220,12 @@ Public Class EventType
 
             With drrEventType
                 If intNewRecord = Common.Constants.EditType.Insert Then
-                    If Not .Read Then Return Nothing
+                    If Not .Read Then
+                        .Close()
+                        dac.Dispose()
+                        dac = Nothing
+                        Return Nothing
+                    End If
                     ' The new key is read back so the link rows below are written against it.
                     ID = CInt(drrEventType("NextCounter"))
                     .Close()
@@ -240,6 +245,9 @@ Public Class EventType
                 ' matches the database.
                 If intSuccess = 0 Then
                     Invalid = True
+                    .Close()
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New System.Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
                 End If
 
@@ -255,6 +263,9 @@ Public Class EventType
 
                 Return True
             End With
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -346,12 +357,19 @@ Public Class EventType
                 ' Zero affected rows means nothing was deleted, and this is raised as an exception
                 ' rather than returned as False.
                 If dac.Execute(StoredProcedure, prmCollection) = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New System.Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
                 Else
+                    dac.Dispose()
+                    dac = Nothing
                     Return True
                 End If
             End If
         End If
+
+        dac.Dispose()
+        dac = Nothing
     End Function
 
     ''' <summary>
