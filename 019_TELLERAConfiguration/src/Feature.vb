@@ -146,7 +146,12 @@ Public Class Feature
             With drrFeature
                 If intNewRecord = Common.Constants.EditType.Insert Then
                     ' Return Nothing from a Boolean function yields False.
-                    If Not .Read Then Return Nothing
+                    If Not .Read Then
+                        .Close()
+                        dac.Dispose()
+                        dac = Nothing
+                        Return Nothing
+                    End If
                     Me.ID = CInt(drrFeature("NextCounter"))
                     .Close()
 
@@ -174,6 +179,9 @@ Public Class Feature
             End If
 
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -197,6 +205,8 @@ Public Class Feature
             prmCollection.Add("@ID", SqlDbType.Int).Value = intFeatureID
 
             If dac.Execute(StoredProcedure, prmCollection) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New System.Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             Else
                 dac.Dispose()
@@ -204,6 +214,9 @@ Public Class Feature
                 prmCollection = Nothing
                 Return True
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
