@@ -65,6 +65,7 @@ Public Class Floor
 			Me.ID = drReader("ID")
 			stcCurrentFloor.Description = drReader("Description")
 			stcCurrentFloor.SeqNo = drReader("SeqNo")
+			Me.Active = drReader("Active")
 			Me.DateAdded = drReader("DateAdded")
 			Me.AddedBy = drReader("AddedBy")
 			Me.DateChanged = drReader("DateChanged")
@@ -143,6 +144,9 @@ Public Class Floor
 				Return True
 			End If
 
+		Else
+			dac.Dispose()
+			dac = Nothing
 		End If
 
 	End Function
@@ -170,7 +174,12 @@ Public Class Floor
 			objPRMCollection.Add("@EditType", SqlDbType.Int).Value = EditType.Delete
 			objPRMCollection.Add("@ID", SqlDbType.Int).Value = intFloorID
 
-			intSuccess = dac.Execute(Me.StoredProcedure, objPRMCollection)
+			Try
+				intSuccess = dac.Execute(Me.StoredProcedure, objPRMCollection)
+			Finally
+				dac.Dispose()
+				dac = Nothing
+			End Try
 
 			' An Execute result of 0 counts as failure.
 			If intSuccess = 0 Then
