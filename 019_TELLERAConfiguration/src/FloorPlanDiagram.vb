@@ -220,6 +220,9 @@ Public Class FloorPlanDiagram
             'Concurrency check
             If intNumberRows = 0 Then
                 Me.Invalid = True
+                If Not drPR.IsClosed Then drPR.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New System.Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
 
@@ -234,6 +237,10 @@ Public Class FloorPlanDiagram
             drPR = Nothing
 
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
+            sprmParameterCollection = Nothing
         End If
 
     End Function
@@ -288,6 +295,9 @@ Public Class FloorPlanDiagram
             If dac.Execute(Me.StoredProcedure, sprmParameterCollection) = 0 Then
                 Throw New System.Exception("Delete operation failed.", TELLERAException)
             End If
+            dac.Dispose()
+            dac = Nothing
+            sprmParameterCollection = Nothing
             Return True
         Else
             dac.Dispose()
