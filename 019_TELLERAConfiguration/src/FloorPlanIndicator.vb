@@ -112,6 +112,7 @@ Public Class FloorPlanIndicator
 
 		dac = New Common.DataAccessComponent(True)
 		Parameters = dac.ParameterCollection
+		Try
 		If Validated() Then
 			If MyBase.ID = 0 Then
 				EditType = Common.Constants.EditType.Add
@@ -177,6 +178,12 @@ Public Class FloorPlanIndicator
 
 			Return True
 		End If
+		Finally
+			If dac IsNot Nothing Then
+				dac.Dispose()
+				dac = Nothing
+			End If
+		End Try
 
 	End Function
 
@@ -187,6 +194,7 @@ Public Class FloorPlanIndicator
 
 		dac = New Common.DataAccessComponent(True)
 		Parameters = dac.ParameterCollection
+		Try
 		GridIndex = String.Empty
 		' A declined confirmation skips the call and returns False.
 		If Messages.VerifyDelete(MyBase.Name) Then
@@ -206,6 +214,12 @@ Public Class FloorPlanIndicator
 			dac = Nothing
 			Parameters = Nothing
 		End If
+		Finally
+			If dac IsNot Nothing Then
+				dac.Dispose()
+				dac = Nothing
+			End If
+		End Try
 
 	End Function
 
