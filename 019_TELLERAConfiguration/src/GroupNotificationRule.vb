@@ -615,6 +615,9 @@ Public Class GroupNotificationRule
             ' A missing result row also leaves intSuccess at 0. So a save that returns no row is
             ' reported as a concurrency conflict.
             If intSuccess = 0 Then
+                dtr.Close()
+                dac.Dispose()
+                dac = Nothing
                 MyBase.Invalid = True
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
@@ -681,6 +684,9 @@ Public Class GroupNotificationRule
 
             Return True
 
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
@@ -837,6 +843,8 @@ Public Class GroupNotificationRule
             cmdParams.Add("@ID", SqlDbType.Int).Value = intGroupNotificationRuleID
             ' A zero result from Execute is treated as a failed delete.
             If dac.Execute(MyBase.StoredProcedure, cmdParams) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             End If
 
@@ -846,6 +854,9 @@ Public Class GroupNotificationRule
 
             Return True
 
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
