@@ -169,6 +169,9 @@ Public Class GroupType
                 ' Invalid is set before the throw so callers can tell the loaded data is
                 ' stale.
                 MyBase.Invalid = True
+                drResult.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
 
@@ -185,6 +188,9 @@ Public Class GroupType
             ' The result stays False when validation fails; in that case the errors have
             ' already been shown.
             blnReturn = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
         Return blnReturn
 
@@ -240,9 +246,13 @@ Public Class GroupType
                     .Add("@ID", SqlDbType.Int).Value = intGroupTypeID
                     ' A result of 0 from Execute is treated as failure.
                     If dac.Execute(MyBase.StoredProcedure, dac.ParameterCollection) = 0 Then
+                        dac.Dispose()
+                        dac = Nothing
                         Throw New Exception("Delete operation failed.", TELLERAException)
                     End If
                     blnReturn = True
+                    dac.Dispose()
+                    dac = Nothing
                     Return blnReturn
                 End If
             Else
@@ -250,6 +260,10 @@ Public Class GroupType
                 ' Any result other than Cancel counts as a completed delete.
                 If frmReassign.ShowDialog(DataAccessComponent.BaseForm) <> Windows.Forms.DialogResult.Cancel Then
                     blnReturn = True
+                    frmReassign.Dispose()
+                    frmReassign = Nothing
+                    dac.Dispose()
+                    dac = Nothing
                     Return blnReturn
                 Else
                     frmReassign.Dispose()
