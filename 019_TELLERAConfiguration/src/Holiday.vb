@@ -129,7 +129,7 @@ Public Class Holiday
 
                 .Add("@Date", SqlDbType.DateTime).Value = stcCurrentHoliday.Date
                 .Add("@Description", SqlDbType.NVarChar).Value = stcCurrentHoliday.Description
-                .Add("@Notes", SqlDbType.NVarChar).Value = stcCurrentHoliday.Notes
+                .Add("@Notes", SqlDbType.NVarChar).Value = If(stcCurrentHoliday.Notes Is Nothing, DBNull.Value, CObj(stcCurrentHoliday.Notes))
 
                 .Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
 
@@ -168,6 +168,9 @@ Public Class Holiday
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
             blnReturn = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
         Return blnReturn
 
@@ -183,6 +186,7 @@ Public Class Holiday
         dac = New DataAccessComponent
 
         Dim blnReturn As Boolean
+        Try
 
         ' Any errors already in the list block the delete and are shown instead.
         MyBase.ErrorList.ErrorType = ErrorList.Type.None
@@ -205,6 +209,12 @@ Public Class Holiday
                 blnReturn = True
             End If
         End If
+        Finally
+            If dac IsNot Nothing Then
+                dac.Dispose()
+                dac = Nothing
+            End If
+        End Try
         Return blnReturn
 
     End Function
