@@ -169,6 +169,9 @@ Public Class KioskMenu
             If intProcessed = 0 Then
                 ' Another user has made changes to the record.
                 Invalid = True
+                drdReader.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
 
@@ -182,6 +185,9 @@ Public Class KioskMenu
             prmCollection = Nothing
 
             blnSuccess = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
         Return blnSuccess
@@ -192,6 +198,7 @@ Public Class KioskMenu
     ''' </summary>
     Private Sub SaveTranslations()
         ' Retrieve only the translation records that were created or updated.
+        Dim strRowFilter As String = stcCurrentKioskMenu.Translations.RowFilter
         stcCurrentKioskMenu.Translations.RowFilter = "Edited <> 0"
 
         Dim drvTranslation As DataRowView
@@ -208,6 +215,8 @@ Public Class KioskMenu
             prmCollection.Add("@MenuDescription", SqlDbType.NVarChar).Value = drvTranslation("Description")
             dac.Execute("tellera_CFG_KioskMenu_Edit_Translations", prmCollection)
         Next
+
+        stcCurrentKioskMenu.Translations.RowFilter = strRowFilter
 
         prmCollection = Nothing
         drvTranslation = Nothing
