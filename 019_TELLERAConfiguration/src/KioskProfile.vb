@@ -286,6 +286,7 @@ Public Class KioskProfile
     Dim sqlParameterCollection As SqlClient.SqlParameterCollection = dac.ParameterCollection
 
     ' If the user declines the confirmation, nothing is sent and False is returned.
+    Try
     If Messages.VerifyDelete(MyBase.Name) Then
       sqlParameterCollection.Add("@EditType", SqlDbType.Int).Value = EditType.Delete
       sqlParameterCollection.Add("@ID", SqlDbType.Int).Value = intProfileID
@@ -301,6 +302,12 @@ Public Class KioskProfile
     Else
       Return False
     End If
+    Finally
+      If dac IsNot Nothing Then
+        dac.Dispose()
+        dac = Nothing
+      End If
+    End Try
   End Function
 
   Public Overrides Function Save() As Boolean
@@ -309,6 +316,7 @@ Public Class KioskProfile
     Dim intEditType As Integer
     Dim intSuccess As Integer
 
+    Try
     If Validated() Then
       If ID = 0 Then
         intEditType = EditType.Add
@@ -398,6 +406,12 @@ Public Class KioskProfile
     Else
       Return False
     End If
+    Finally
+      If dac IsNot Nothing Then
+        dac.Dispose()
+        dac = Nothing
+      End If
+    End Try
   End Function
 
   Private Sub SaveMenuItems()
