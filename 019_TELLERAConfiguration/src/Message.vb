@@ -153,6 +153,9 @@ Public Class Message
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
             Save = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function 'Save
 #End Region 'Save
@@ -167,12 +170,17 @@ Public Class Message
             prmParams.Add("@ID", SqlDbType.Int).Value = intMessageID
             ' Zero affected rows means the record was not removed.
             If dac.Execute(StoredProcedure, prmParams) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", TELLERAException)
             End If
             dac.Dispose()
             dac = Nothing
             prmParams = Nothing
             Delete = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function 'Delete
 #End Region 'Delete

@@ -224,6 +224,9 @@ Public Class PONumber
             End If
 
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
@@ -278,6 +281,8 @@ Public Class PONumber
                 'Run the stored procedure, if it fails throw the TELLERAError
                 If dac.Execute(StoredProcedure, paramColl) = 0 Then
 
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New System.Exception("Delete operation failed.", TELLERAException)
 
                 Else
@@ -292,6 +297,11 @@ Public Class PONumber
                 End If
 
             End If
+        End If
+
+        If dac IsNot Nothing Then
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
