@@ -184,6 +184,8 @@ Public Class NoShowNotificationRule
             If nResult = 0 Then
 
                 Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
 
             Else
@@ -239,6 +241,8 @@ Public Class NoShowNotificationRule
 
         End If
 
+        dac.Dispose()
+        dac = Nothing
         Return False
 
     End Function
@@ -365,6 +369,8 @@ Public Class NoShowNotificationRule
                 ' A zero result from the procedure is reported as an exception rather than as
                 ' False.
                 If nResult = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", TELLERAException)
                 Else
 
@@ -378,6 +384,8 @@ Public Class NoShowNotificationRule
             End If
         End With
 
+        dac.Dispose()
+        dac = Nothing
         Return False
 
     End Function
