@@ -280,6 +280,9 @@ Public Class NotificationRule
                 ' The object is flagged invalid before the exception. No child collection is saved
                 ' in this case.
                 MyBase.Invalid = True
+                drNotificationRule.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
             End If
 
@@ -290,6 +293,8 @@ Public Class NotificationRule
                 stcCurrentNotificationRule.Statuses.RowFilter = String.Empty
                 stcCurrentNotificationRule.EventTypes.RowFilter = String.Empty
                 stcCurrentNotificationRule.Users.RowFilter = String.Empty
+                stcCurrentNotificationRule.States.RowFilter = String.Empty
+                stcCurrentNotificationRule.Resources.RowFilter = String.Empty
 
                 'All other details left original, marking all details as new
                 For Each drvRoom As DataRowView In stcCurrentNotificationRule.Rooms
@@ -349,6 +354,9 @@ Public Class NotificationRule
             Return True
 
         End If
+
+        dac.Dispose()
+        dac = Nothing
 
     End Function
 
@@ -703,6 +711,8 @@ Public Class NotificationRule
             'should only return 0 if in multi-user situation another user has deleted this record
             Dim intSuccess As Integer = dac.Execute(StoredProcedure, cmdParameteres)
             If intSuccess = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Variables.TELLERAException)
             End If
 
@@ -714,6 +724,9 @@ Public Class NotificationRule
 
 
         End If
+
+        dac.Dispose()
+        dac = Nothing
 
     End Function
 
