@@ -37,7 +37,7 @@ Public Class PaymentType
     End Sub
 
     Public Overrides Sub Load(ByVal intPaymentTypeID As Integer)
-        Dim drReader As DataTableReader
+        Dim drReader As DataTableReader = Nothing
         Dim sqlParms As System.Data.SqlClient.SqlParameterCollection
 
         dac = New TELLERA.Common.DataAccessComponent
@@ -46,6 +46,7 @@ Public Class PaymentType
             .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.View
             .Add("@ID", SqlDbType.Int).Value = intPaymentTypeID
         End With
+        Try
         drReader = dac.ExecuteReader(Me.StoredProcedure, sqlParms)
         ' Columns holds the procedure's result schema. Validated reads AllowDBNull and
         ' ColumnSize from it, so Load must run before Validated or Save.
@@ -64,6 +65,8 @@ Public Class PaymentType
             End If
             .Close()
         End With
+        Finally
+        If drReader IsNot Nothing Then drReader.Close()
 
         'Note that the dac is set to nothing using Dispose().  
         'This must be done only when the dac is instantiated locally.
@@ -71,6 +74,7 @@ Public Class PaymentType
         dac = Nothing
         sqlParms = Nothing
         drReader = Nothing
+        End Try
     End Sub
 
     Public Overrides Function Save() As Boolean
@@ -137,6 +141,9 @@ Public Class PaymentType
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -146,6 +153,7 @@ Public Class PaymentType
         dac = New TELLERA.Common.DataAccessComponent(True)
         sqlParms = dac.ParameterCollection
 
+        Try
         ErrorList.ErrorType = 0
         ' Any group or reservation still using this payment type adds an error, and the delete
         ' is refused.
@@ -173,6 +181,10 @@ Public Class PaymentType
 
             Return True
         End If
+        Finally
+        If dac IsNot Nothing Then dac.Dispose()
+        dac = Nothing
+        End Try
     End Function
 
     Public Overrides Function Validated() As Boolean
