@@ -166,10 +166,13 @@ Public Class ProductionArea
                     rdr.Close()
                 End If
             End If
+            If Not rdr.IsClosed Then rdr.Close()
 
             'Check success value
             If intSuccess = 0 Then
                 Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
@@ -181,6 +184,9 @@ Public Class ProductionArea
 
             'Return successful save
             Save = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
@@ -220,6 +226,8 @@ Public Class ProductionArea
 
                 If intSuccess = 0 Then
 
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", TELLERA.Common.Globals.Variables.TELLERAException)
 
                 End If
@@ -234,6 +242,11 @@ Public Class ProductionArea
 
             End If
 
+        End If
+
+        If dac IsNot Nothing Then
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
