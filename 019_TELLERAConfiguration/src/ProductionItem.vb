@@ -145,10 +145,11 @@ Public Class ProductionItem
         'Instantiate a database access object
         Me.dac = New DataAccessComponent(True)
         'Instantiate a new parameter collection
-        Dim dtrReader As DataTableReader
+        Dim dtrReader As DataTableReader = Nothing
         Dim prms As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection()
         Dim intEditType As Integer
         Dim intSuccess As Integer
+        Try
         'Make sure that all required fields have data
         'before doing Save
         If Me.Validated Then
@@ -205,6 +206,13 @@ Public Class ProductionItem
             ' yields False.
             Return True
         End If
+        Finally
+            If dtrReader IsNot Nothing Then dtrReader.Close()
+            If Me.dac IsNot Nothing Then
+                Me.dac.Dispose()
+                Me.dac = Nothing
+            End If
+        End Try
 
     End Function
 
@@ -217,6 +225,7 @@ Public Class ProductionItem
         'Instantiate a database access object
         Me.dac = New DataAccessComponent(True)
         Dim prms As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection()
+        Try
 
         ' If the user declines, nothing is deleted and the function returns False.
         If Messages.VerifyDelete(Me.Name) Then
@@ -239,6 +248,12 @@ Public Class ProductionItem
             End If
 
         End If
+        Finally
+            If Me.dac IsNot Nothing Then
+                Me.dac.Dispose()
+                Me.dac = Nothing
+            End If
+        End Try
 
     End Function
 
