@@ -132,6 +132,8 @@ Public Class RatePlan
             ' calculation or rate-schedule changes.
             If intSuccess = 0 Then
                 Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
             ' Children follow the parent so that a new plan's ID is already set for
@@ -147,6 +149,9 @@ Public Class RatePlan
             drReader = Nothing
 
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -163,6 +168,8 @@ Public Class RatePlan
         ' Returns False without deleting when dependents exist or the user declines.
         If ErrorList.ErrorsExist Then
             ErrorList.Show()
+            dac.Dispose()
+            dac = Nothing
         ElseIf TELLERA.Common.Globals.Messages.VerifyDelete(Name) Then
             With sqlParms
                 .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
@@ -171,6 +178,8 @@ Public Class RatePlan
             If dac.Execute(Me.StoredProcedure, sqlParms) = 0 Then
                 Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             End If
+            dac.Dispose()
+            dac = Nothing
             Return True
         Else
             'Note that the dac is set to nothing using Dispose().  
