@@ -132,6 +132,10 @@ Public Class RateSchedule
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
             End If
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
+            sqlParms = Nothing
         End If
     End Function
 
@@ -177,6 +181,8 @@ Public Class RateSchedule
             End With
             ' A result of 0 from Execute is treated as nothing deleted.
             If dac.Execute(Me.StoredProcedure, sqlParms) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             End If
 
@@ -187,6 +193,10 @@ Public Class RateSchedule
             sqlParms = Nothing
 
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
+            sqlParms = Nothing
         End If
 
     End Function
