@@ -240,6 +240,12 @@ Public Class ReminderType
 
         End With
 
+        'Dispose of the DAC, then set to nothing so no one can use it
+        If dac IsNot Nothing Then
+            dac.Dispose()
+            dac = Nothing
+        End If
+
     End Function
 
     ''' <summary>
@@ -282,6 +288,8 @@ Public Class ReminderType
                     'If the delete failed, tell the user and leave
                     If intCount = 0 Then
 
+                        dac.Dispose()
+                        dac = Nothing
                         Throw New Exception("Delete operation failed.", Variables.TELLERAException)
                     End If
 
@@ -297,6 +305,12 @@ Public Class ReminderType
             End If
 
         End With
+
+        'Dispose of the DAC, then set to nothing so no one can use it
+        If dac IsNot Nothing Then
+            dac.Dispose()
+            dac = Nothing
+        End If
 
     End Function
 
