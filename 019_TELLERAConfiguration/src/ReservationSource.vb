@@ -213,7 +213,8 @@ Public Class ReservationSource
 
                     'If the delete failed, tell the user and leave
                     If intCount = 0 Then
-
+                        dac.Dispose()
+                        dac = Nothing
                         Throw New Exception("Delete operation failed.", Variables.TELLERAException)
                     End If
 
