@@ -215,6 +215,9 @@ Public Class ReservationWizardTemplate
             If intResult = False Then
 
                 Invalid = True
+                dtrReservationWizardTemplate.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
 
             Else
@@ -231,6 +234,11 @@ Public Class ReservationWizardTemplate
             dtrReservationWizardTemplate = Nothing
 
             Return True
+
+        Else
+
+            dac.Dispose()
+            dac = Nothing
 
         End If
 
@@ -322,13 +330,22 @@ Public Class ReservationWizardTemplate
             Parameters.Add("@ID", SqlDbType.Int).Value = intReservationWizardTemplateID
 
             'delete the record
-            If dac.Execute(MyBase.StoredProcedure, Parameters) = 0 Then Throw New Exception("Delete operation failed.", TELLERAException)
+            If dac.Execute(MyBase.StoredProcedure, Parameters) = 0 Then
+                dac.Dispose()
+                dac = Nothing
+                Throw New Exception("Delete operation failed.", TELLERAException)
+            End If
 
             dac.Dispose()
             dac = Nothing
             Parameters = Nothing
 
             Return True
+
+        Else
+
+            dac.Dispose()
+            dac = Nothing
 
         End If
 
