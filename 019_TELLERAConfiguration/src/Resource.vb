@@ -564,6 +564,8 @@ Public Class Resource
             If intSuccess = 0 Then
                 ' The object is marked invalid before the exception leaves Save.
                 MyBase.Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             Else 'If the changes were successful, then save the child collections
 
@@ -646,6 +648,8 @@ Public Class Resource
             ' Save returns True whenever validation passed and no exception was thrown.
             Return True
         End If
+        dac.Dispose()
+        dac = Nothing
     End Function
 
     'Deletes the object
@@ -670,6 +674,8 @@ Public Class Resource
 
                 'Execute the query and get the status from the resultset
                 If dac.Execute(StoredProcedure, prmParameters) = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New Exception("Delete operation failed.", TELLERAException)
                 End If
 
@@ -681,6 +687,8 @@ Public Class Resource
                 Return True
             End If
         End If
+        dac.Dispose()
+        dac = Nothing
 
     End Function
 
@@ -790,7 +798,7 @@ Public Class Resource
         Dim prmParameters As SqlParameterCollection
 
         'Only save those that are changed
-        dvwPricing = stcResource.Pricing
+        dvwPricing = New DataView(stcResource.Pricing.Table, stcResource.Pricing.RowFilter, stcResource.Pricing.Sort, stcResource.Pricing.RowStateFilter)
         ' The edited-row condition is appended to any existing filter rather than replacing it.
         ' Save's copy filter on PricingMethodID therefore still applies.
         If dvwPricing.RowFilter Is Nothing OrElse dvwPricing.RowFilter.Length = 0 Then
@@ -925,11 +933,10 @@ Public Class Resource
 #Region "Package"
 
     ''' <summary>
-    ''' This replaces the dac field with a new component. Nothing that still needs the previous
-    ''' component may call this in between.
+    ''' This uses its own component and disposes it, leaving the dac field as it was.
     ''' </summary>
     Private Function PackageResources() As DataView
-        dac = New DataAccessComponent()
+        Dim dac As New DataAccessComponent()
         Dim prmParameters As SqlParameterCollection = dac.ParameterCollection()
         prmParameters.Add("@EditType", SqlDbType.Int).Value = EditType.Load
         prmParameters.Add("@PackageResourceID", SqlDbType.Int).Value = MyBase.ID
@@ -942,6 +949,7 @@ Public Class Resource
         dvResult = dac.Retrieve("tellera_CFG_Package_Edit_Resources", "Grouping, Resource", prmParameters)
 
         prmParameters = Nothing
+        dac.Dispose()
         Return dvResult
     End Function
 
@@ -963,6 +971,7 @@ Public Class Resource
 
     Private Sub SavePackageItems()
         'Set the parameters collection
+        dac.Dispose()
         dac = New DataAccessComponent()
         Dim prmParameters As SqlParameterCollection = dac.ParameterCollection()
         prmParameters.Add("@EditType", SqlDbType.Int).Value = EditType.Update
