@@ -12,8 +12,8 @@ Public Class ResourceGroup
 #Region "Member Variables"
 
     ''' <summary>
-    ''' Items is a DataView whose RowFilter is changed by both Validated and SaveItems, so the
-    ''' visible rows depend on which ran last.
+    ''' Items is a DataView whose RowFilter is changed by Validated, so the
+    ''' visible rows depend on whether it has run.
     ''' </summary>
     Private Structure stcResourceGroup
         Public ResourceID As Integer
@@ -219,6 +219,8 @@ Public Class ResourceGroup
             ' it.
             If intSuccess = 0 Then
                 Me.Invalid = True
+                Me.dac.Dispose()
+                Me.dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
 
@@ -232,6 +234,9 @@ Public Class ResourceGroup
             dtrReader = Nothing
 
             Return True
+        Else
+            Me.dac.Dispose()
+            Me.dac = Nothing
         End If
 
     End Function
@@ -244,7 +249,7 @@ Public Class ResourceGroup
         ' This relies on Me.dac being open, as it is during Save.
         If Me.stcCurrentResourceGroup.Items IsNot Nothing Then
 
-            Dim dvwItems As DataView = Me.stcCurrentResourceGroup.Items
+            Dim dvwItems As DataView = New DataView(Me.stcCurrentResourceGroup.Items.Table)
             'Restrict the editing to those where detail information has been entered.
             dvwItems.RowFilter = "Edited <> 0"
             Dim rvwCurrent As DataRowView
@@ -257,7 +262,7 @@ Public Class ResourceGroup
 
                 ' A new row with a description is added under this group. A new row left blank
                 ' matches no branch and is not saved.
-                If rvwCurrent.Item("PreExisting") = 0 AndAlso (Functions.Nz(rvwCurrent.Item("Description"), Nothing) IsNot Nothing OrElse rvwCurrent.Item("Description").ToString.Length <> 0) Then
+                If rvwCurrent.Item("PreExisting") = 0 AndAlso (Functions.Nz(rvwCurrent.Item("Description"), Nothing) IsNot Nothing AndAlso rvwCurrent.Item("Description").ToString.Length <> 0) Then
                     ' Add and set the parameters to pass
                     prms.Add("@EditType", SqlDbType.Int).Value = INSERT
                     prms.Add("@ResourceGroupID", SqlDbType.Int).Value = Me.ID
@@ -316,7 +321,10 @@ Public Class ResourceGroup
             prms.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.[DELETE]
             prms.Add("@ID", SqlDbType.Int).Value = intResourceGroupID
 
-            If Me.dac.Execute(Me.StoredProcedure, prms) = 0 Then
+            Dim intResult As Integer = Me.dac.Execute(Me.StoredProcedure, prms)
+            Me.dac.Dispose()
+            Me.dac = Nothing
+            If intResult = 0 Then
                 Throw New Exception("Delete operation failed.", TELLERAException)
             Else
                 Return True
