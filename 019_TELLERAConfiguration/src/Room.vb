@@ -594,8 +594,8 @@ Public Class Room
         drdReader.Close()
 
 
-        ' The images-only path refreshes just Images and Pricing and leaves through Exit Sub, so
-        ' the dispose at the end of this method is not reached on this path.
+        ' The images-only path refreshes just Images and Pricing, releases the component and
+        ' leaves through Exit Sub before the dispose at the end of this method.
         If imagesAndPricingOnly Then
 
             '###################################################
@@ -606,6 +606,8 @@ Public Class Room
             Me.stcCurrentRoom.Images = TELLERA.Common.List.Images(Me.ID, ParentType.Room, False, Me.dtbImageColumns)
             Me.stcCurrentRoom.Pricing = TELLERA.Common.List.RoomPricing(Me.ID, Me.stcCurrentRoom.BuildingID)
 
+            Me.dac.Dispose()
+            Me.dac = Nothing
             Exit Sub
 
         Else
@@ -767,6 +769,8 @@ Public Class Room
             ' a concurrent change. Invalid is set before the throw, and no child rows are saved.
             If intReturn = 0 Then
                 Me.Invalid = True
+                Me.dac.Dispose()
+                Me.dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
             End If
 
@@ -839,7 +843,7 @@ Public Class Room
                 Me.stcCurrentRoom.SetupTypes.Table.AcceptChanges()
 
                 ' Only rows that carry a pricing method are flagged as new. The filter stays on
-                ' the view, and SavePricing appends " AND Edited <> 0" to it, so on a copy only
+                ' the view, and SavePricing appends " AND Edited <> 0" to a copy of it, so on a copy only
                 ' priced, edited rows reach the database.
                 stcCurrentRoom.Pricing.RowFilter = "PricingMethodID <> 0"
                 For Each drvRow As DataRowView In stcCurrentRoom.Pricing
@@ -892,6 +896,9 @@ Public Class Room
             drdReader = Nothing
 
             Return True
+        Else
+            Me.dac.Dispose()
+            Me.dac = Nothing
         End If
     End Function
 
@@ -907,7 +914,7 @@ Public Class Room
         ' Bookings, combo rooms and guest requests that point at this room block the delete. Each
         ' one found is added to ErrorList.
         TELLERA.Common.Globals.Functions.CheckForRecords("tblBooking", "RoomID", CStr(intRoomID), Me.Name, "Booking(s)", Me.ErrorList)
-        TELLERA.Common.Globals.Functions.CheckForRecords("tblRoomDef", "AssociatedRoomID", CStr(intRoomID), Me.Name, "Combo " & Variables.TELLERASettings.RoomTitlePlural, Me.ErrorList, "AssociatedRoomID <> " & CStr(intRoomID))
+        TELLERA.Common.Globals.Functions.CheckForRecords("tblRoomDef", "AssociatedRoomID", CStr(intRoomID), Me.Name, "Combo " & Variables.TELLERASettings.RoomTitlePlural, Me.ErrorList, "RoomID <> " & CStr(intRoomID))
         TELLERA.Common.Globals.Functions.CheckForRecords("tblWebRequest", "RoomID", CStr(intRoomID), Me.Name, "Guest Request(s)", Me.ErrorList)
 
         ' Whether links block it or the user declines to confirm, the function ends without a
@@ -1255,7 +1262,7 @@ Public Class Room
         Dim drvPricing As DataRowView
         Dim sqcParameters As SqlClient.SqlParameterCollection
 
-        dvwPricing = Me.stcCurrentRoom.Pricing
+        dvwPricing = New DataView(Me.stcCurrentRoom.Pricing.Table, Me.stcCurrentRoom.Pricing.RowFilter, Me.stcCurrentRoom.Pricing.Sort, Me.stcCurrentRoom.Pricing.RowStateFilter)
 
         ' Any filter already on the view is narrowed, not replaced. After a copy it reads
         ' "PricingMethodID <> 0 AND Edited <> 0", so unpriced rows are never sent.
@@ -1325,7 +1332,7 @@ Public Class Room
         Dim drvSetupTypes As DataRowView
         Dim sqcParameters As SqlClient.SqlParameterCollection
 
-        dvwSetupTypes = Me.stcCurrentRoom.SetupTypes
+        dvwSetupTypes = New DataView(Me.stcCurrentRoom.SetupTypes.Table, Me.stcCurrentRoom.SetupTypes.RowFilter, Me.stcCurrentRoom.SetupTypes.Sort, Me.stcCurrentRoom.SetupTypes.RowStateFilter)
 
         If dvwSetupTypes.RowFilter Is Nothing OrElse dvwSetupTypes.RowFilter.Length = 0 Then
             dvwSetupTypes.RowFilter = "Edited <> 0"
