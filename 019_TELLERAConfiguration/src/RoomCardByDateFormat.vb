@@ -217,6 +217,7 @@ Public Class RoomCardByDateFormat
         Load(intRoomCardFormatID, Nothing)
     End Sub
     Public Overloads Sub Load(intRoomCardFormatID As Integer, cnn As SqlClient.SqlConnection)
+        ID = intRoomCardFormatID
         dac = New Common.DataAccessComponent
 
         Dim parmCollection As SqlClient.SqlParameterCollection = dac.ParameterCollection()
@@ -340,6 +341,7 @@ Public Class RoomCardByDateFormat
     Private Sub SaveFields()
         Dim dacFields As New Common.DataAccessComponent
         Dim parmCollection As SqlClient.SqlParameterCollection = dacFields.ParameterCollection()
+        Try
 
         parmCollection.Add("@EditType", SqlDbType.Int).Value = EditType.Edit
         parmCollection.Add("@FormatID", SqlDbType.Int).Value = ID
@@ -457,8 +459,10 @@ Public Class RoomCardByDateFormat
         parmCollection.Add("@HeaderField", SqlDbType.Bit).Value = 0
         dacFields.Execute("tellera_CFG_RoomCardFormat_Edit_Fields", parmCollection)
 
+        Finally
         dacFields.Dispose()
         parmCollection = Nothing
+        End Try
     End Sub
 
     Public Overrides Function Delete(intRoomCardFormatID As Integer) As Boolean
