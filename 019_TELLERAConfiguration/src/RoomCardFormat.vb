@@ -435,6 +435,9 @@ Public Class RoomCardFormat
             ' flagged even though the exception leaves Save.
             If res = 0 Then
                 Invalid = True
+                drr.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
             End If
 
@@ -451,6 +454,8 @@ Public Class RoomCardFormat
 
         End If
 
+        dac.Dispose()
+        dac = Nothing
         Return False
 
     End Function
@@ -586,6 +591,7 @@ Public Class RoomCardFormat
         End If
 
         dac.Execute("tellera_CFG_RoomCardFormat_Edit_Fields", prmCollection)
+        dac.Dispose()
 
     End Sub
 
@@ -607,6 +613,8 @@ Public Class RoomCardFormat
                 Throw New Exception("Delete operation failed.", Variables.TELLERAException)
             End If
 
+            dac.Dispose()
+            dac = Nothing
             Return True
 
         End If
