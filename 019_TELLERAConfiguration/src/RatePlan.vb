@@ -176,6 +176,8 @@ Public Class RatePlan
                 .Add("@ID", SqlDbType.Int).Value = intRatePlanID
             End With
             If dac.Execute(Me.StoredProcedure, sqlParms) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             End If
             dac.Dispose()

@@ -929,6 +929,8 @@ Public Class Room
                 ' A result of 0 from Execute is treated as a failed delete and raised as an
                 ' exception.
                 If dac.Execute(Me.StoredProcedure, sqcParameters) = 0 Then
+                    Me.dac.Dispose()
+                    Me.dac = Nothing
                     Throw New Exception("Delete operation failed.", Variables.TELLERAException)
                 End If
 

@@ -610,6 +610,8 @@ Public Class RoomCardFormat
             ' Zero affected rows from the procedure raises an exception instead of returning
             ' False.
             If dac.Execute(StoredProcedure, prmCollection) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Variables.TELLERAException)
             End If
 

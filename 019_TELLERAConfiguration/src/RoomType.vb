@@ -173,6 +173,7 @@ Public Class RoomType : Inherits TELLERAObject
         Dim blnReturnFlag As Boolean
         ' Now we enter the database data.
         dac = New Common.DataAccessComponent(True)
+        Try
 
         ' create the parameter collection for the stored procedure
         Dim prmParameters As SqlParameterCollection = dac.ParameterCollection
@@ -235,6 +236,8 @@ Public Class RoomType : Inherits TELLERAObject
                 End If
             End If
 
+            dtrSave.Close()
+
             ' intSuccess also stays 0 when the procedure returns no row, so an empty result is
             ' reported as a concurrency conflict. Invalid is set before the throw.
             If intSuccess = 0 Then
@@ -249,6 +252,12 @@ Public Class RoomType : Inherits TELLERAObject
             dtrSave = Nothing
             blnReturnFlag = True
         End If
+        Finally
+            If dac IsNot Nothing Then
+                dac.Dispose()
+                dac = Nothing
+            End If
+        End Try
 
         Return blnReturnFlag
 
@@ -280,8 +289,10 @@ Public Class RoomType : Inherits TELLERAObject
 
                 ' if the delete failed then throw an error. otherwise return success
                 If dacRoomType.Execute(Me.StoredProcedure, prmParameters) = 0 Then
+                    dacRoomType.Dispose()
                     Throw New Exception("Delete operation failed.", TELLERAException)
                 Else
+                    dacRoomType.Dispose()
                     Return True
                 End If
             End If
@@ -290,6 +301,8 @@ Public Class RoomType : Inherits TELLERAObject
 
             ' show the form so the user can decide what to do about the orphans.
             If frmReassign.ShowDialog(Common.DataAccessComponent.BaseForm) <> DialogResult.Cancel Then
+                frmReassign.Dispose()
+                dacRoomType.Dispose()
                 Return True
             Else
                 frmReassign.Dispose()
