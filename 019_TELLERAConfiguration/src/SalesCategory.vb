@@ -181,6 +181,7 @@ Public Class SalesCategory
 
         ' A zero result from Execute is treated as a failed delete.
         If intSuccess = 0 Then
+            dac.Dispose()
             Throw New Exception("Delete operation failed.", Variables.TELLERAException)
         End If
 
