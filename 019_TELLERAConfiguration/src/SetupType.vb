@@ -166,6 +166,9 @@ Public Class SetupType
                 End If
                 Return True
 
+            Else
+                dac.Dispose()
+                dac = Nothing
             End If
         End With
 
@@ -194,6 +197,8 @@ Public Class SetupType
                 Me.ErrorList.Show()
                 ' Exit Function returns False here, and declining the prompt below also returns
                 ' False.
+                dac.Dispose()
+                dac = Nothing
                 Exit Function
             End If
 
@@ -204,16 +209,19 @@ Public Class SetupType
 
                 intResult = dac.Execute(StoredProcedure, dac.ParameterCollection)
 
+                dac.Dispose()
+                dac = Nothing
+
                 ' A result of 0 is treated as a failed delete.
                 If intResult = 0 Then
                     Throw New System.Exception("Delete operation failed.", TELLERAException)
                 End If
 
-                dac.Dispose()
-                dac = Nothing
-
                 Return True
 
+            Else
+                dac.Dispose()
+                dac = Nothing
             End If
 
         End With
