@@ -280,6 +280,8 @@ Public Class Status
                 ' of 0 on edit, are both reported as another user's change.
                 If intSuccess = 0 Then
                     Me.Invalid = True
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New System.Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
                 End If
 
@@ -288,6 +290,9 @@ Public Class Status
                 drReader = Nothing
                 Return True
 
+            Else
+                dac.Dispose()
+                dac = Nothing
             End If
         End With
 
@@ -314,6 +319,8 @@ Public Class Status
                 Me.ErrorList.Show()
                 ' Exit Function returns False here, and declining the prompt below also returns
                 ' False.
+                dac.Dispose()
+                dac = Nothing
                 Exit Function
             End If
 
@@ -326,12 +333,17 @@ Public Class Status
 
                 ' A result of 0 is treated as a failed delete.
                 If intResult = 0 Then
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New System.Exception("Delete operation failed.", TELLERAException)
                 End If
 
                 dac.Dispose()
                 dac = Nothing
                 Return True
+            Else
+                dac.Dispose()
+                dac = Nothing
             End If
         End With
 
