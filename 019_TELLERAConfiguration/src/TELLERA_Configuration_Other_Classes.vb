@@ -127,13 +127,14 @@ Public Class View
 
 	Public Overrides Function Save() As Boolean
 
-		Dim rdr As DataTableReader
+		Dim rdr As DataTableReader = Nothing
 		Dim intEditType As Integer
 		Dim intSuccess As Integer
 
 		Me.dac = New Common.DataAccessComponent(True)
 		Dim colParameters As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection
 
+		Try
 		' When validation fails, no database call is made and the function returns False.
 		If Me.Validated() Then
 
@@ -193,6 +194,13 @@ Public Class View
 			Save = True
 
 		End If
+		Finally
+			If rdr IsNot Nothing Then rdr.Close()
+			If Me.dac IsNot Nothing Then
+				Me.dac.Dispose()
+				Me.dac = Nothing
+			End If
+		End Try
 
 	End Function
 
@@ -210,6 +218,7 @@ Public Class View
 		Me.dac = New Common.DataAccessComponent(True)
 		Dim colParameters As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection
 
+		Try
 		' A building view is named with the area title in delete messages.
 		If intViewType = ViewType.Building Then
 			Me.Name = Variables.TELLERASettings.AreaTitleSingular
@@ -247,6 +256,12 @@ Public Class View
 			End If
 
 		End If
+		Finally
+			If Me.dac IsNot Nothing Then
+				Me.dac.Dispose()
+				Me.dac = Nothing
+			End If
+		End Try
 
 	End Function
 
@@ -459,13 +474,14 @@ Public Class WebMenu
 
 	Public Overrides Function Save() As Boolean
 
-		Dim rdr As DataTableReader
+		Dim rdr As DataTableReader = Nothing
 		Dim intEditType As Integer
 		Dim intSuccess As Integer
 
 		Me.dac = New Common.DataAccessComponent(True)
 		Dim colParameters As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection
 
+		Try
 		If Me.Validated() Then
 
 			If stcCurrentWebMenu.MenuID = 0 Then
@@ -524,6 +540,13 @@ Public Class WebMenu
 			Save = True
 
 		End If
+		Finally
+			If rdr IsNot Nothing Then rdr.Close()
+			If Me.dac IsNot Nothing Then
+				Me.dac.Dispose()
+				Me.dac = Nothing
+			End If
+		End Try
 
 	End Function
 
@@ -562,6 +585,7 @@ Public Class WebMenu
 		Me.dac = New Common.DataAccessComponent
 		Dim colParameters As SqlClient.SqlParameterCollection = Me.dac.ParameterCollection
 
+		Try
 		Me.ErrorList.ErrorType = Common.Globals.ErrorList.Type.newError
 
 		' Negative IDs mark built-in system menus, and this blocks their deletion before any
@@ -594,6 +618,12 @@ Public Class WebMenu
 			End If
 
 		End If
+		Finally
+			If Me.dac IsNot Nothing Then
+				Me.dac.Dispose()
+				Me.dac = Nothing
+			End If
+		End Try
 
 	End Function
 
@@ -643,7 +673,7 @@ Public Class WebMenu
 					End If
 				Case "Link"
 					If stcCurrentWebMenu.MenuID > -1 Then
-						ValidateFieldString(stcCurrentWebMenu.Link, "Link", datRow("AllowDBNull"), datRow("ColumnSize"), Me.ErrorList)
+						ValidateFieldString(stcCurrentWebMenu.Link, "Link", Not datRow("AllowDBNull"), datRow("ColumnSize"), Me.ErrorList)
 					End If
 			End Select
 
