@@ -338,6 +338,9 @@ Public Class UDFDefinition
             ' read. Invalid is set before throwing, and the throw skips SaveItems.
             If intSuccess = 0 Then
                 Invalid = True
+                dtrReader.Close()
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
 
@@ -351,6 +354,9 @@ Public Class UDFDefinition
 
             Return True
 
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -363,15 +369,17 @@ Public Class UDFDefinition
 
         ' save UDFDefinitionItems
         If stcCurrentUDFDefinition.Items IsNot Nothing Then
-            viwItems = stcCurrentUDFDefinition.Items
-            ' Only rows flagged as edited are written. This replaces the filter Validated left
-            ' on the same Items view.
+            viwItems = New DataView(stcCurrentUDFDefinition.Items.Table)
+            viwItems.Sort = stcCurrentUDFDefinition.Items.Sort
+            ' Only rows flagged as edited are written, read through a separate view so the
+            ' Items view keeps its own filter.
             viwItems.RowFilter = "Edited <> 0"
 
             prmParameters = dac.ParameterCollection
 
             For Each drvRowView In viwItems
                 prmParameters.Clear()
+                blnIsNew = False
 
                 Dim blnSave As Boolean = True
 
@@ -491,6 +499,9 @@ Public Class UDFDefinition
                 Return True
             End If
         End If
+
+        dac.Dispose()
+        dac = Nothing
     End Function
 
     Public Overrides Function Validated() As Boolean
