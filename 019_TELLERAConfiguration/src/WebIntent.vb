@@ -104,6 +104,7 @@ Public Class WebIntent
             Me.AddedBy = reader("AddedBy")
             Me.DateChanged = reader("DateChanged")
             Me.ChangedBy = reader("ChangedBy")
+            reader.Close()
         Else
             reader.Close()
         End If
@@ -119,6 +120,7 @@ Public Class WebIntent
         Dim parameters As SqlClient.SqlParameterCollection = dac.ParameterCollection
         Delete = False
         ' Nothing is deleted unless the user confirms, and declining returns False.
+        Try
         If Messages.VerifyDelete(Name) Then
             parameters.Add("@EditType", SqlDbType.Int).Value = EditType.Delete
             parameters.Add("@IntentID", SqlDbType.Int).Value = intID
@@ -132,6 +134,10 @@ Public Class WebIntent
             parameters = Nothing
             Return True
         End If
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
+            dac = Nothing
+        End Try
     End Function
 
     Public Overrides Function Save() As Boolean
@@ -145,6 +151,7 @@ Public Class WebIntent
         Dim intEditType As Int32 = If(stcCurrentWebIntent.IntentID = 0, EditType.Add, EditType.Update)
         Dim success As Integer
 
+        Try
         If Me.Validated Then
 
 
@@ -194,6 +201,10 @@ Public Class WebIntent
             End If
 
         End If
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
+            dac = Nothing
+        End Try
 
         Return Save
     End Function
