@@ -174,6 +174,8 @@ Public Class WebSecurityTemplate
             ' Any result other than Cancel counts as a successful delete. On Cancel, or when the
             ' confirmation is declined, the function returns False.
             If frmReassign.ShowDialog(DataAccessComponent.BaseForm) <> DialogResult.Cancel Then
+                frmReassign.Dispose()
+                frmReassign = Nothing
                 dac.Dispose()
                 dac = Nothing
                 prmParameters = Nothing
@@ -183,6 +185,11 @@ Public Class WebSecurityTemplate
                 frmReassign.Dispose()
                 frmReassign = Nothing
             End If
+        End If
+
+        If dac IsNot Nothing Then
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
@@ -277,7 +284,11 @@ Public Class WebSecurityTemplate
         ' A TemplateID of -1 skips validation and the template row write, so only the role and
         ' tooltip links below are saved.
         If stcCurrentWebTemplate.TemplateID <> -1 Then
-            If Not Me.Validated() Then Exit Function
+            If Not Me.Validated() Then
+                dac.Dispose()
+                dac = Nothing
+                Exit Function
+            End If
 
             ' Zero means a new template: it is inserted, otherwise the row with this ID is
             ' updated.
