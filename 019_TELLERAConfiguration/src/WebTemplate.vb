@@ -639,6 +639,8 @@ Public Class WebTemplate
 
     LoadUDFs()
     LoadLDAPGroups()
+    dac.Dispose()
+    dac = Nothing
 
     ' With a single time zone configured, the system time zone replaces the -1 default.
     If Not Variables.TELLERASettings.MultipleTimeZones Then
@@ -902,6 +904,8 @@ Public Class WebTemplate
       ' Invalid is set before throwing, and no child rows are saved when the header save fails.
       If intSuccess = 0 Then
         Invalid = True
+        dac.Dispose()
+        dac = Nothing
         Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
       End If
 
@@ -976,6 +980,9 @@ Public Class WebTemplate
       ' shown.
       Save = True
 
+    Else
+      dac.Dispose()
+      dac = Nothing
     End If
 
   End Function
@@ -1159,6 +1166,8 @@ Public Class WebTemplate
 
     If ErrorList.ErrorsExist Then
       ErrorList.Show()
+      dac.Dispose()
+      dac = Nothing
       Exit Function
     End If
 
@@ -1166,6 +1175,8 @@ Public Class WebTemplate
       dbcParameters.Add("@EditType", SqlDbType.Int).Value = EditType.Delete
       dbcParameters.Add("@TemplateID", SqlDbType.Int).Value = intTemplateID
       If dac.Execute(StoredProcedure, dbcParameters) = 0 Then
+        dac.Dispose()
+        dac = Nothing
         Throw New Exception("Delete operation failed.", Variables.TELLERAException)
       Else
         dac.Dispose()
@@ -1175,6 +1186,9 @@ Public Class WebTemplate
       End If
 
     End If
+
+    dac.Dispose()
+    dac = Nothing
 
   End Function
   ''' <summary>
