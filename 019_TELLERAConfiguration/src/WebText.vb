@@ -251,6 +251,8 @@ Public Class WebText
             ' With BypassSave set, Save reports success once validation passes but writes
             ' nothing.
             If blnBypassSave Then
+                dac.Dispose()
+                dac = Nothing
                 Return True
             Else
                 Dim intEditType As Integer = TELLERA.Common.Constants.EditType.Update
@@ -275,12 +277,14 @@ Public Class WebText
                     ' as a conflict.
                     If .Read Then
                         intChangeCounter = CType(.Item("Success"), Integer)
-                        .Close()
                     End If
+                    .Close()
                 End With
 
                 If intChangeCounter = 0 Then
                     MyBase.Invalid = True
+                    dac.Dispose()
+                    dac = Nothing
                     Throw New System.Exception("Changes could not be saved. Another user has made changes to this record.", TELLERA.Common.Globals.Variables.TELLERAException)
                 Else
                     'Save the translations
@@ -293,6 +297,9 @@ Public Class WebText
                 End If
 
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
@@ -349,6 +356,8 @@ Public Class WebText
                 If dac.Execute(StoredProcedure, dac.ParameterCollection) = 0 Then
                     Throw New System.Exception("Delete operation failed.", TELLERA.Common.Globals.Variables.TELLERAException)
                 Else
+                    dac.Dispose()
+                    dac = Nothing
                     Return True
                 End If
             End With
