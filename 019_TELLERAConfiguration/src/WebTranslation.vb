@@ -141,6 +141,9 @@ Public Class WebTranslation
             Else
                 Save = True
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
 
@@ -159,14 +162,18 @@ Public Class WebTranslation
         Me.ErrorList.ErrorType = ErrorList.Type.[Error]
         If Me.ErrorList.ErrorsExist Then
             Me.ErrorList.Show()
+            dac.Dispose()
+            dac = Nothing
 
         Else
             If Messages.VerifyDelete(Name) Then
                 parameters.Add("@EditType", SqlDbType.Int).Value = EditType.Delete
                 parameters.Add("@ID", SqlDbType.Int).Value = intWebTranslationID
-                ' Zero affected rows raises an exception, and the connection is not disposed on
-                ' this path.
-                If dac.Execute(Me.StoredProcedure, parameters) = 0 Then
+                ' Zero affected rows raises an exception.
+                Dim rowsAffected As Integer = dac.Execute(Me.StoredProcedure, parameters)
+                dac.Dispose()
+                dac = Nothing
+                If rowsAffected = 0 Then
                     Throw New Exception("Delete operation failed.", TELLERAException)
                 Else
                     Delete = True
