@@ -374,7 +374,11 @@ Public Class WebUser
         Dim Success As Integer
 
         ' Validate the object.
-        If Not Validated() Then Return False
+        If Not Validated() Then
+            dac.Dispose()
+            dac = Nothing
+            Return False
+        End If
 
         ' Add the parameters for the stored procedure.
         If Me.WebUserID = 0 Then
@@ -428,6 +432,9 @@ Public Class WebUser
             ' failure: the object is marked invalid and the exception is thrown before any groups,
             ' delegates or templates are written.
             Me.Invalid = True
+            dtrResult.Close()
+            dac.Dispose()
+            dac = Nothing
             Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
         End If
 
@@ -559,6 +566,8 @@ Public Class WebUser
         If ErrorList.ErrorsExist Then
             ' Display the errors
             ErrorList.Show()
+            dac.Dispose()
+            dac = Nothing
             Return False
         End If
 
@@ -587,6 +596,8 @@ Public Class WebUser
             Return True
         End If
         ' Returned when the user declines the confirmation, with nothing deleted.
+        dac.Dispose()
+        dac = Nothing
         Return False
     End Function
 
