@@ -142,6 +142,9 @@ Public Class WordMergeDocument
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
             End If
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
     Public Overrides Function Delete(ByVal intWordMergeDocumentID As Integer) As Boolean
@@ -164,6 +167,8 @@ Public Class WordMergeDocument
             success = dac.Execute(Me.StoredProcedure, cmd)
             ' A zero result from Execute is treated as a failed delete.
             If success = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Variables.TELLERAException)
             Else
                 ' object was successfully deleted, now clean up
@@ -172,6 +177,9 @@ Public Class WordMergeDocument
                 cmd = Nothing
                 Return True
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
