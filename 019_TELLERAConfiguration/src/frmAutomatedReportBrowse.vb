@@ -23,7 +23,9 @@ Public Class frmAutomatedReportBrowse
 		Me.TELLERAObject = New AutomatedReport
 		If MyBase.EditItem() Then
 			OpenItem(New frmAutomatedReportEdit(Me.TELLERAObject))
+			Return True
 		End If
+		Return False
 	End Function
 #End Region
 
@@ -74,6 +76,7 @@ Public Class frmAutomatedReportBrowse
 
 			' The Finally block still restores the cursor when this exits early.
 			If Not ItemSelected() Then Exit Sub
+			Me.TELLERAObject = New AutomatedReport
 			If MyBase.EditItem() Then
 				DirectCast(Me.TELLERAObject, AutomatedReport).Description = "Copy of " & DirectCast(Me.TELLERAObject, AutomatedReport).Description
 				' ID 0 is what these objects use for a record not yet saved. Last execution and
