@@ -113,9 +113,11 @@ Public Class frmBuildingEdit
 							' Image.FromFile cannot read SVG, so SVG is parsed and rasterised
 							' instead. Both branches also act as the validity test for the file.
 							Dim svgDoc As SvgDocument = SvgDocument.Open(fileName)
-							picImage.Image = svgDoc.Draw
+							Using imgCheck As Image = svgDoc.Draw
+							End Using
 						Else
-							picImage.Image = Image.FromFile(fileName)
+							Using imgCheck As Image = Image.FromFile(fileName)
+							End Using
 						End If
 					Catch
 						' A file that fails to decode is skipped, and the remaining files are
