@@ -30,6 +30,7 @@ Public Class frmBuildingHoursBrowse
 	Private Sub btnBack_Click(sender As System.Object, e As System.EventArgs) Handles btnBack.Click
 		Try
 			calDate.DateSelected = calDate.DateSelected.AddDays(-1)
+			dteDate = calDate.DateSelected
 			FillList()
 		Catch ex As Exception
 			Global.TELLERA.Common.Globals.Functions.ErrorHandler(ex)
@@ -38,6 +39,7 @@ Public Class frmBuildingHoursBrowse
 	Private Sub btnForward_Click(sender As System.Object, e As System.EventArgs) Handles btnForward.Click
 		Try
 			calDate.DateSelected = calDate.DateSelected.AddDays(1)
+			dteDate = calDate.DateSelected
 			FillList()
 		Catch ex As Exception
 			Global.TELLERA.Common.Globals.Functions.ErrorHandler(ex)
