@@ -396,6 +396,7 @@ Public Class frmBuildingHoursWizard
                     For Each dgvr As DataGridViewRow In dgvBuildingsAvailable.SelectedRows
                         strFilter = strFilter & dgvr.Cells(1).Value & ","
                     Next
+                    If strFilter.Length = 0 Then Exit Sub
                     ' Drops the trailing comma, e.g. "4,9," becomes "4,9", giving the filter "ID
                     ' In (4,9)".
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
@@ -408,6 +409,7 @@ Public Class frmBuildingHoursWizard
                     For Each dgvr As DataGridViewRow In dgvBuildingsSelected.SelectedRows
                         strFilter = strFilter & dgvr.Cells(1).Value & ","
                     Next
+                    If strFilter.Length = 0 Then Exit Sub
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
                     strFilter = "ID In (" & strFilter & ")"
 
