@@ -152,6 +152,7 @@ Public Class frmCalculationAssign
                 Dim sp As SqlClient.SqlParameterCollection = ec.ParameterCollection
                 Dim rowView As DataRowView
                 Dim List As DataView = pikCalculations.Items
+                Try
                 ' Only rows whose selection differs from the loaded value are written, so
                 ' unchanged rows cost no database call.
                 List.RowFilter = "Selected <> OriginalValue"
@@ -176,8 +177,10 @@ Public Class frmCalculationAssign
                     ec.Execute("tellera_CFG_Calculation_Assign", sp)
 
                 Next
+                Finally
                 DataAccessComponent.PersistConnection = False
                 ec.Dispose()
+                End Try
                 ec = Nothing
                 sp = Nothing
                 rowView = Nothing
