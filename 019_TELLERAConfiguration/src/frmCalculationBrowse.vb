@@ -44,7 +44,9 @@ Public Class frmCalculationBrowse
         ' The edit form opens only when the base call returns True.
         If MyBase.EditItem() Then
             OpenItem(New frmCalculationEdit(CType(TELLERAObject, Calculation)))
+            Return True
         End If
+        Return False
     End Function
 
 #End Region
