@@ -203,6 +203,8 @@ Public Class frmCalendarFormatEdit
     Private Sub MoveFields(intAction As ListAction)
 
         Try
+            If (intAction = ListAction.Add AndAlso dgvFieldsAvailable.SelectedRows.Count = 0) OrElse
+                (intAction = ListAction.Remove AndAlso dgvFieldsSelected.SelectedRows.Count = 0) Then Exit Sub
             DataChanged = True
             Cursor = Cursors.WaitCursor
 
@@ -215,7 +217,10 @@ Public Class frmCalendarFormatEdit
                     intNewListValue = 1
                     ' Added fields go after the current ones. Example: 3 selected fields and 2
                     ' added get Sequence 3 and 4, in dvwFields order rather than click order.
-                    intNewSequenceValue = dgvFieldsSelected.Rows.Count
+                    For Each dr As DataRow In dvwFields.Table.Rows
+                        If dr("Selected") = 1 AndAlso dr("Sequence") >= intNewSequenceValue Then _
+                            intNewSequenceValue = dr("Sequence") + 1
+                    Next dr
 
                     For Each row As DataGridViewRow In dgvFieldsAvailable.SelectedRows
                         strFilter = strFilter & row.Cells("ID").Value & ","
@@ -274,18 +279,26 @@ Public Class frmCalendarFormatEdit
                 If row.Cells("Sequence").Value < intMinSequence Then intMinSequence = row.Cells("Sequence").Value
                 If row.Cells("Sequence").Value > intMaxSequence Then intMaxSequence = row.Cells("Sequence").Value
             Next row
-            ' Rows are indexed by Sequence here: the grid is sorted by Sequence and numbered from
-            ' 0, so row index equals Sequence. Example: selected 2 and 3 become 3 and 4, and the
-            ' row at index 4 becomes 2. SetMoveButtons disables this when the last row is
-            ' selected, keeping index max + 1 in range.
-            Dim intReplaceFieldID As Integer = dgvFieldsSelected.Rows(intMaxSequence + 1).Cells("ID").Value
-            For Each row As DataGridViewRow In lstSelectedRows
-                row.Cells("Sequence").Value += 1
-            Next row
+            ' The grid is sorted by Sequence, so its rows are taken in display order. Working from
+            ' the bottom, each selected row changes places with the unselected row below it, so a
+            ' block of selected rows moves as one; Sequence is then renumbered from 0 in the new
+            ' order. SetMoveButtons disables this when the last row is selected.
+            Dim lstOrder = New List(Of DataGridViewRow)
             For Each row As DataGridViewRow In dgvFieldsSelected.Rows
-                If row.Cells("ID").Value = intReplaceFieldID Then _
-                    row.Cells("Sequence").Value = intMinSequence
+                lstOrder.Add(row)
             Next row
+            For intIndex As Integer = lstOrder.Count - 2 To 0 Step -1
+                If lstOrder(intIndex).Selected AndAlso Not lstOrder(intIndex + 1).Selected Then
+                    Dim rowSwap As DataGridViewRow = lstOrder(intIndex + 1)
+                    lstOrder(intIndex + 1) = lstOrder(intIndex)
+                    lstOrder(intIndex) = rowSwap
+                End If
+            Next intIndex
+            ' A set value can re-sort the grid's rows at once, so their data items are taken first.
+            Dim lstItems As List(Of DataRowView) = lstOrder.ConvertAll(Function(row) CType(row.DataBoundItem, DataRowView))
+            For intIndex As Integer = 0 To lstItems.Count - 1
+                lstItems(intIndex)("Sequence") = intIndex
+            Next intIndex
             ' Committing makes the view re-sort by Sequence, so rows change position; the
             ' selection is therefore cleared and restored by ID.
             DirectCast(dgvFieldsSelected.DataSource, DataView).Table.AcceptChanges()
@@ -313,17 +326,25 @@ Public Class frmCalendarFormatEdit
                 If row.Cells("Sequence").Value < intMinSequence Then intMinSequence = row.Cells("Sequence").Value
                 If row.Cells("Sequence").Value > intMaxSequence Then intMaxSequence = row.Cells("Sequence").Value
             Next row
-            ' Mirror of MoveFieldsDown. Example: selected 2 and 3 become 1 and 2, and the row at
-            ' index 1 takes 3. Move Up is disabled when row 0 is selected, so index min - 1 is
-            ' never negative.
-            Dim intReplaceFieldID As Integer = dgvFieldsSelected.Rows(intMinSequence - 1).Cells("ID").Value
-            For Each row As DataGridViewRow In lstSelectedRows
-                row.Cells("Sequence").Value -= 1
-            Next row
+            ' Mirror of MoveFieldsDown: working from the top, each selected row changes places with
+            ' the unselected row above it, then Sequence is renumbered from 0. Move Up is disabled
+            ' when row 0 is selected.
+            Dim lstOrder = New List(Of DataGridViewRow)
             For Each row As DataGridViewRow In dgvFieldsSelected.Rows
-                If row.Cells("ID").Value = intReplaceFieldID Then _
-                    row.Cells("Sequence").Value = intMaxSequence
+                lstOrder.Add(row)
             Next row
+            For intIndex As Integer = 1 To lstOrder.Count - 1
+                If lstOrder(intIndex).Selected AndAlso Not lstOrder(intIndex - 1).Selected Then
+                    Dim rowSwap As DataGridViewRow = lstOrder(intIndex - 1)
+                    lstOrder(intIndex - 1) = lstOrder(intIndex)
+                    lstOrder(intIndex) = rowSwap
+                End If
+            Next intIndex
+            ' A set value can re-sort the grid's rows at once, so their data items are taken first.
+            Dim lstItems As List(Of DataRowView) = lstOrder.ConvertAll(Function(row) CType(row.DataBoundItem, DataRowView))
+            For intIndex As Integer = 0 To lstItems.Count - 1
+                lstItems(intIndex)("Sequence") = intIndex
+            Next intIndex
             DirectCast(dgvFieldsSelected.DataSource, DataView).Table.AcceptChanges()
             dgvFieldsSelected.ClearSelection()
             For Each intFieldID In lstSelectedFields
