@@ -28,7 +28,7 @@ Public Class frmCalendarStyleEdit
             Try
                 ' A trial Font is built from the chosen name, size and style so that an unusable
                 ' font is rejected here. The ArgumentException becomes a user message, the trial
-                ' font is always disposed, and only fntTemp is kept.
+                ' font is always disposed, and only a copy of fntTemp is kept.
                 fntNew = New Font(fntTemp.Name, fntTemp.Size, TELLERA.Common.Globals.Functions.GetFontStyle(fntTemp.Bold, fntTemp.Italic, fntTemp.Underline, fntTemp.Strikeout))
             Catch exArg As ArgumentException
                 Throw New Exception("Font is not supported.", Variables.TELLERAException)
@@ -40,7 +40,7 @@ Public Class frmCalendarStyleEdit
 
             ' The font and colour change only after the trial font succeeds. On failure or Cancel
             ' the previous font, colour and text stay.
-            Me.CalendarStyleFont = fntTemp
+            Me.CalendarStyleFont = CType(fntTemp.Clone(), Font)
             ' clrFontColor is set by GetFont only when the dialog returns OK.
             Me.FontColor = Me.clrFontColor
             txtFont.Text = GetFontDescription(Me.CalendarStyleFont, Me.FontColor)
