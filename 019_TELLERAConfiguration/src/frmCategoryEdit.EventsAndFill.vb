@@ -288,7 +288,9 @@ Partial Public Class frmCategoryEdit
                 btnOK.Focus()
                 tabItem.Focus()
                 If tabItem.SelectedTab Is tabStates Then
-                    intDefaultValue = cboDefaultState.SelectedValue
+                    If cboDefaultState.DataSource IsNot Nothing Then
+                        intDefaultValue = cboDefaultState.SelectedValue
+                    End If
                     ' The combo is unbound while the grid is edited, and its value is kept in
                     ' intDefaultValue. It is rebuilt on a separate DataView when the Description
                     ' tab is shown, so its filter and sort stay independent of the grid's view.
