@@ -457,11 +457,14 @@ Partial Public Class frmCategoryEdit
       Try
          For Each dgvr In dgvStates.Rows
             ' Zero means no highlight, so a colour whose ARGB value is 0 (transparent black)
-            ' cannot be told apart from none. A null cell counts as 0. Rows with 0 keep whatever
-            ' style they already had.
+            ' cannot be told apart from none. A null cell counts as 0. Rows with 0 go back to the
+            ' grid's default colours.
             If (Nz(dgvr.Cells("HighlightColor").Value, 0) <> 0) Then
                dgvr.Cells("Color").Style.BackColor = Color.FromArgb(CInt(dgvr.Cells("HighlightColor").Value))
                dgvr.Cells("Color").Style.SelectionBackColor = Color.FromArgb(CInt(dgvr.Cells("HighlightColor").Value))
+            Else
+               dgvr.Cells("Color").Style.BackColor = Color.Empty
+               dgvr.Cells("Color").Style.SelectionBackColor = Color.Empty
             End If
          Next
       Catch ex As Exception
