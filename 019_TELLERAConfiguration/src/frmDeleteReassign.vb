@@ -178,6 +178,7 @@ Public Class frmDeleteReassign
                     End If
 
                     '2) Notification Rules
+                    If strMessage <> "" AndAlso intNotificationRules > 0 Then strMessage &= vbCrLf & vbCrLf
                     If intNotificationRules = 1 Then
                         strMessage &= "'" & strDelete & "' is referenced by " & intNotificationRules & " Notification Rule." _
                         & vbCrLf & vbCrLf & "Select a new " & strDeleteType & " to assign to this Notification Rule:"
@@ -263,6 +264,7 @@ Public Class frmDeleteReassign
                     objParameters = objDataAccess.ParameterCollection()
                     objCFGWebSecurityTemplate = New WebSecurityTemplate
                     objParameters.Add("@WebTemplateID", SqlDbType.Int).Value = intReassignID
+                    Try
                     objReader = objDataAccess.ExecuteReader("tellera_CFG_WebSecurityTemplate_Edit_DeleteCheck", objParameters)
 
                     ' If the procedure returns no row, intWebUserCount stays 0.
@@ -284,7 +286,10 @@ Public Class frmDeleteReassign
                     cboMoveTo.DataSource = List.WebSecurityTemplates(False, intReassignID, True)
                     cboMoveTo.DisplayMember = "Description"
                     cboMoveTo.ValueMember = "ID"
-                    objDataAccess.Dispose()
+                    Finally
+                        If objReader IsNot Nothing Then objReader.Close()
+                        objDataAccess.Dispose()
+                    End Try
                     objParameters = Nothing
                     objReader = Nothing
                     objCFGWebSecurityTemplate = Nothing
@@ -311,6 +316,7 @@ Public Class frmDeleteReassign
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
+            DataAccessComponent.PersistConnection = False
             'Set the cursor back to the default
             Me.Cursor = Cursors.Default
         End Try
@@ -357,10 +363,12 @@ Public Class frmDeleteReassign
             objParameters.Add("@NewID", SqlDbType.Int).Value = intNewID
 
             'Execute the stored procedure
-            objDataAccess.Execute("tellera_CFG_DeleteReassign", objParameters)
-
-            'Dispose of the data access object
-            objDataAccess.Dispose()
+            Try
+                objDataAccess.Execute("tellera_CFG_DeleteReassign", objParameters)
+            Finally
+                'Dispose of the data access object
+                objDataAccess.Dispose()
+            End Try
 
             'Set the parameter reference to nothing
             objParameters = Nothing
