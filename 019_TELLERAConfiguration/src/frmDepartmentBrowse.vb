@@ -42,8 +42,10 @@ Public Class frmDepartmentBrowse
         ' base call returns True.
         If MyBase.EditItem() Then
             OpenItem(New frmDepartmentEdit(CType(TELLERAObject, Department)))
-
+            Return True
         End If
+
+        Return False
 
     End Function
 
