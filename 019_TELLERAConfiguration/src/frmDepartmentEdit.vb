@@ -32,7 +32,10 @@ Public Class frmDepartmentEdit
                 Try
 
                     'get the selected image
-                    Me.picLogo.Image = System.Drawing.Image.FromFile(opnLogo.FileName)
+                    Dim objNewImage As System.Drawing.Image = System.Drawing.Image.FromFile(opnLogo.FileName)
+                    Dim objOldImage As System.Drawing.Image = Me.picLogo.Image
+                    Me.picLogo.Image = objNewImage
+                    If objOldImage IsNot Nothing Then objOldImage.Dispose()
 
                     'store the file name
                     CType(Me.TELLERAObject, Department).StoredFilePath = opnLogo.FileName
@@ -65,7 +68,9 @@ Public Class frmDepartmentEdit
         Try
 
             'clear the picture box
+            Dim objOldImage As System.Drawing.Image = picLogo.Image
             picLogo.Image = Nothing
+            If objOldImage IsNot Nothing Then objOldImage.Dispose()
 
             'clear the image from the object
             CType(Me.TELLERAObject, Department).StoredFile = Nothing
