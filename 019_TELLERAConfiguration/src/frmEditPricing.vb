@@ -129,8 +129,12 @@ Public Class frmEditPricing
             intCategoryID = Me.cboCategoryRateSchedule.SelectedValue
         End If
 
-        ' Reloading saves the old rows first. The rate schedule and category fields are updated
+        ' The old rows are saved first. The rate schedule and category fields are updated
         ' only afterwards so that save uses the values the rows were loaded with.
+        If Not Me.dgvPricing.DataSource Is Nothing Then
+            SavePricing()
+            Me.dgvPricing.DataSource = Nothing
+        End If
         SetGroupingComboBox()
         DisplayData()
 
@@ -552,6 +556,7 @@ Public Class frmEditPricing
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
+            DataAccessComponent.PersistConnection = False
             Cursor = Cursors.Default
         End Try
 
