@@ -1,6 +1,7 @@
 Option Explicit On
 
 Imports TELLERA.Common.Globals
+Imports System.Text.RegularExpressions
 
 Public Class frmFeatureResourcePicker
     Inherits TELLERA.Common.BaseObjects.GenericForm
@@ -214,9 +215,10 @@ Public Class frmFeatureResourcePicker
             'Set the filter
             If txtSearch.Text <> String.Empty Then
                 ' strFilter is wrapped in parentheses so an OR inside it cannot escape the AND.
-                ' Quotes are doubled to keep the LIKE literal intact, and a typed * becomes the %
-                ' wildcard, so "desk*2" matches "%desk%2%".
-                result.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                ' Quotes are doubled to keep the LIKE literal intact and [ ] are bracketed. A view
+                ' takes wildcards only at a pattern's ends, so a typed * or % splits the text into
+                ' parts that must each appear: "desk*2" gives LIKE '%desk%' AND ... LIKE '%2%'.
+                result.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & Regex.Replace(txtSearch.Text, "[\[\]]", "[$0]").Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
             Else
                 result.RowFilter = strFilter
             End If

@@ -88,9 +88,9 @@ Public Class frmProdutionItemBrowse
             End If
             If Me.txtSearch.Text <> String.Empty Then
                 If strFilter = String.Empty Then
-                    strFilter = "Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                    strFilter = "Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
                 Else
-                    strFilter = strFilter & " AND Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                    strFilter = strFilter & " AND Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
                 End If
             End If
             dvReportDataSource.RowFilter = strFilter
@@ -229,11 +229,11 @@ Public Class frmProdutionItemBrowse
         dv = CType(mybase.dgvBrowse.DataSource, DataView)
         If Me.txtSearch.Text <> String.Empty Then
             If Me.strFilter = String.Empty Then
-                ' Quotes are doubled and * becomes the % wildcard. For example, O'Brien*box gives
-                ' Description LIKE '%O''Brien%box%'.
-                dv.RowFilter = "Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                ' Quotes are doubled and * splits the text into parts that must each appear. For
+                ' example, O'Brien*box gives Description LIKE '%O''Brien%' AND ... LIKE '%box%'.
+                dv.RowFilter = "Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
             Else
-                dv.RowFilter = "(" & Me.strFilter & ") AND Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                dv.RowFilter = "(" & Me.strFilter & ") AND Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
             End If
         Else
             dv.RowFilter = Me.strFilter

@@ -245,9 +245,9 @@ Public Class frmResourceBrowse
         If txtSearch.Text <> String.Empty Then
             ' The search is ANDed onto the base filter rather than replacing it, so the
             ' active/inactive selection still applies. Quotes are doubled and * is mapped to %, so
-            ' typing O'Brien*Hall gives "(base) AND Description LIKE '%O''Brien%Hall%'".
+            ' O'Brien*Hall gives "(base) AND Description LIKE '%O''Brien%' AND ... LIKE '%Hall%'".
             dv.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & _
-                txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
         Else
             dv.RowFilter = strFilter
         End If

@@ -295,8 +295,8 @@ Public Class frmRoomBrowse
             ' The base filter is wrapped in brackets so an OR inside it cannot bind across the
             ' added AND. Single quotes are doubled for the DataView filter syntax, and * becomes %
             ' so users can type either wildcard. For example, base "A OR B" and search "O'Br*n"
-            ' give "(A OR B) AND Description LIKE '%O''Br%n%'".
-            view.RowFilter = "(" & strFilter & ")" & " AND " & "Description LIKE " & "'%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+            ' give "(A OR B) AND Description LIKE '%O''Br%' AND Description LIKE '%n%'".
+            view.RowFilter = "(" & strFilter & ")" & " AND " & "Description LIKE " & "'%" & txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
         Else
             view.RowFilter = strFilter
         End If

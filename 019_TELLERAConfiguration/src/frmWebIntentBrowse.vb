@@ -154,8 +154,8 @@ Public Class frmWebIntentBrowse
             If Not txtSearch.Text = String.Empty Then
                 ' Quotes are doubled so a name like O'Brien stays inside the filter literal, and *
                 ' is turned into % so users can type wildcards. For example, Bob's* gives
-                ' IntentName LIKE '%Bob''s%%'.
-                dv.RowFilter = "IntentName LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                ' IntentName LIKE '%Bob''s%' AND IntentName LIKE '%%'.
+                dv.RowFilter = "IntentName LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND IntentName LIKE '%") & "%'"
                 dgvBrowse.Columns(0).HeaderText = "Intents (" & dgvBrowse.Rows.Count & ")"
             Else
                 'else clear the filter

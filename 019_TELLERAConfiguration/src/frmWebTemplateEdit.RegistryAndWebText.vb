@@ -274,8 +274,8 @@ Partial Public Class frmWebTemplateEdit
                 ' Single quotes are doubled so the search text cannot end the LIKE literal, and *
                 ' is turned into the % wildcard. The base filter is kept in parentheses so its own
                 ' OR terms stay grouped. For example, typing Tax's*rate gives Description LIKE
-                ' '%Tax''s%rate%'.
-                dvwRegistry.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & txtSearchParameters.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                ' '%Tax''s%' AND Description LIKE '%rate%'.
+                dvwRegistry.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & txtSearchParameters.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
             Else
                 ' With an empty search box, only the base filter applies.
                 dvwRegistry.RowFilter = strFilter
