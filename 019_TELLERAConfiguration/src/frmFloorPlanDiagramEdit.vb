@@ -25,7 +25,9 @@ Public Class frmFloorPlanDiagramEdit
             Dim Document = SvgDocument.Open(opnImage.FileName)
             picImage.Image = Document.Draw()
           Else
+            Dim OldImage As Image = picImage.Image
             picImage.Image = Image.FromFile(opnImage.FileName)
+            If OldImage IsNot Nothing Then OldImage.Dispose()
           End If
 
           CType(TELLERAObject, FloorPlanDiagram).ImagePath = opnImage.FileName
