@@ -75,6 +75,7 @@ Public Class frmFloorPlanIndicatorBrowse
             ' The edit form opens only when the base routine returns True.
             If MyBase.EditItem = True Then
                 OpenItem(New frmFloorPlanIndicatorEdit(CType(Me.TELLERAObject, FloorPlanIndicator)))
+                Return True
             End If
 
         Catch ex As Exception
