@@ -644,6 +644,7 @@ Partial Public Class DataAccessComponent
     End Function
 
     Public Function GetSchemaTable(ByVal cnn As SqlConnection, ByVal strSQL As String, ByVal parameters As IEnumerable) As DataTable
+        If cnn Is Nothing Then Return GetSchemaTable(strSQL, parameters)
         Return SchemaTable(cnn, strSQL, parameters)
     End Function
 
