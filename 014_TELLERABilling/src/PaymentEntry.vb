@@ -290,7 +290,8 @@ Public Class PaymentEntry
         Dim intNewID As Integer, intSuccess As Integer
         If Validated() Then
             dac = New TELLERA.Common.DataAccessComponent(True)
-            With dac.ParameterCollection
+            Dim dpcPaymentEntry As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            With dpcPaymentEntry
                 ' ID 0 marks an entry that has never been saved, so it is created rather than
                 ' edited.
                 If Me.ID = 0 Then
@@ -322,7 +323,7 @@ Public Class PaymentEntry
 
             ' On create, the result row carries the new ID in NextCounter. On edit, it carries a
             ' Success flag.
-            Dim dtrPaymentEntry As DataTableReader = dac.ExecuteReader(Me.StoredProcedure, dac.ParameterCollection)
+            Dim dtrPaymentEntry As DataTableReader = dac.ExecuteReader(Me.StoredProcedure, dpcPaymentEntry)
 
             If intEditType = TELLERA.Common.Constants.EditType.Create Then
                 If dtrPaymentEntry.Read Then

@@ -802,18 +802,19 @@ Public Class CourseDates
     ''' </summary>
     Public Overloads Sub Load(ByVal intCampusCourseID As Integer, ByVal intScenarioID As Integer)
         dac = New TELLERA.Common.DataAccessComponent
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             .Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Load
             .Add("@ID", SqlDbType.Int).Value = intCampusCourseID
             .Add("@UserID", SqlDbType.Int).Value = Globals.Variables.TELLERAUser.ID
             .Add("@SelectedScenarioID", SqlDbType.Int).Value = intScenarioID
-            Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+            Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
             ' Columns holds the procedure's result schema, and Validated walks it. A field is
             ' only validated when this schema has a column of that name, and the Notes length
             ' limits come from its ColumnSize.
-            Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+            Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
             dtr.Close()
-            Dim dst As DataSet = dac.RetrieveDataset(StoredProcedure, dac.ParameterCollection)
+            Dim dst As DataSet = dac.RetrieveDataset(StoredProcedure, prmParams)
             Dim dvwPreferences As New DataView(dst.Tables(1))
 
             ' Get main dataset.
@@ -955,8 +956,8 @@ Public Class CourseDates
             ' The parameter collection is reused, and it was cleared just before this. Both
             ' list procedures therefore receive only @CourseDatesID.
             .Add("@CourseDatesID", SqlDbType.Int).Value = ID
-            stcCurrentCourseDates.CrossListDates = dac.Retrieve("tellera_CAM_List_CrossListDates", "Course, [Start Date], [Start Time], Location", dac.ParameterCollection)
-            CourseDatesSameRoom = dac.Retrieve("tellera_CAM_List_CourseDates_SameRoom", "Course, [Start Date], [Start Time], Location", dac.ParameterCollection)
+            stcCurrentCourseDates.CrossListDates = dac.Retrieve("tellera_CAM_List_CrossListDates", "Course, [Start Date], [Start Time], Location", prmParams)
+            CourseDatesSameRoom = dac.Retrieve("tellera_CAM_List_CourseDates_SameRoom", "Course, [Start Date], [Start Time], Location", prmParams)
         End With
 
         dac.Dispose()
@@ -1027,7 +1028,8 @@ Public Class CourseDates
     ''' </summary>
     Public Overrides Function Save() As Boolean
         dac = New TELLERA.Common.DataAccessComponent
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             If Me.Validated Then
                 Dim intEditType As Integer
                 ' An ID of 0 marks a record that has not been stored yet.
@@ -1101,7 +1103,7 @@ Public Class CourseDates
                 .Add("@Preferences", SqlDbType.Xml).Value = GetPreferences()
                 .Add("@CrossListDatesList", SqlDbType.Xml).Value = GetCrossListDates()
 
-                Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+                Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
 
                 Dim intReturn As Integer
                 ' On an add, the procedure returns the new ID as NextCounter, and a value of 0
@@ -1298,7 +1300,8 @@ Public Class CourseDates
     ''' </summary>
     Public Overloads Function Delete(ByVal intCampusCourseID As Integer, ByVal blnNoMessage As Boolean) As Boolean
         dac = New TELLERA.Common.DataAccessComponent
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             ' ErrorType is set to Halt before the existing errors are checked and shown.
             ErrorList.ErrorType = Globals.ErrorList.Type.Halt
             ' PersistConnection is set through the type, so it applies beyond this instance
@@ -1310,7 +1313,7 @@ Public Class CourseDates
             ElseIf blnNoMessage OrElse Globals.Messages.VerifyDelete(Me.Name) Then
                 .Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
                 .Add("@ID", SqlDbType.Int).Value = intCampusCourseID
-                If dac.Execute(StoredProcedure, dac.ParameterCollection) = 0 Then
+                If dac.Execute(StoredProcedure, prmParams) = 0 Then
                     Throw New Exception("Delete operation failed.", Globals.Variables.TELLERAException)
                 End If
                 dac.Dispose()
@@ -1331,7 +1334,8 @@ Public Class CourseDates
     Private Function TimeBlockViolation() As Boolean
         Dim objDAC As New TELLERA.Common.DataAccessComponent
         With objDAC
-            With .ParameterCollection
+            Dim prmParams As SqlClient.SqlParameterCollection = .ParameterCollection
+            With prmParams
                 .Add("@DomainTermID", SqlDbType.Int).Value = DomainTermID
                 .Add("@CourseDatesID", SqlDbType.Int).Value = ID
                 ' An unset time is sent as #1/2/1900#, the same value Save declines to store.
@@ -1353,7 +1357,7 @@ Public Class CourseDates
                 .Add("@Friday", SqlDbType.Bit).Value = Friday
                 .Add("@Saturday", SqlDbType.Bit).Value = Saturday
 
-                Dim dtr As DataTableReader = objDAC.ExecuteReader("tellera_CAM_TimeBlockViolation", objDAC.ParameterCollection)
+                Dim dtr As DataTableReader = objDAC.ExecuteReader("tellera_CAM_TimeBlockViolation", prmParams)
                 ' When no row comes back, the function returns its default of False, meaning
                 ' no violation.
                 If dtr.Read Then

@@ -46,11 +46,12 @@ Public Class Account
   Public Overrides Sub Load(ByVal intAccountID As Integer)
     dac = New DataAccessComponent
 
-    With dac.ParameterCollection
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    With prmParams
       .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Include
       .Add("@ID", SqlDbType.Int).Value = intAccountID
-      Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
-      Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+      Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
+      Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
       If dtr.Read Then
         ID = CType(dtr.Item("ID"), Integer)
         stcCurrentAccount.Description = CType(dtr.Item("Description"), String)
@@ -71,7 +72,8 @@ Public Class Account
 
   Public Overloads Overrides Function Save() As Boolean
     dac = New DataAccessComponent(True)
-    With dac.ParameterCollection
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    With prmParams
 
       Dim intEditType As Integer
       Dim intSuccess As Integer
@@ -92,7 +94,7 @@ Public Class Account
         .Add("@Active", SqlDbType.Bit).Value = Active
         .Add("@ChangeCounter", SqlDbType.Int).Value = ChangeCounter
 
-        Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+        Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
 
         If intEditType = Common.Constants.EditType.Add Then
           If dtr.Read Then
@@ -139,10 +141,11 @@ Public Class Account
       End If
 
       dac = New DataAccessComponent(True)
-      dac.ParameterCollection.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
-      dac.ParameterCollection.Add("@ID", SqlDbType.Int).Value = intAccountID
+      Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+      prmParams.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
+      prmParams.Add("@ID", SqlDbType.Int).Value = intAccountID
 
-      Dim intDeleted As Integer = dac.Execute(StoredProcedure, dac.ParameterCollection)
+      Dim intDeleted As Integer = dac.Execute(StoredProcedure, prmParams)
       dac.Dispose()
       dac = Nothing
 

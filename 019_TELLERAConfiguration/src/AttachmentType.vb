@@ -36,11 +36,12 @@ Public Class AttachmentType
   Public Overrides Sub Load(ByVal intAttachmentTypeID As Integer)
     dac = New DataAccessComponent
 
-    With dac.ParameterCollection
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    With prmParams
       .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Include
       .Add("@ID", SqlDbType.Int).Value = intAttachmentTypeID
-      Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
-      Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+      Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
+      Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
       If dtr.Read Then
         ID = CType(dtr.Item("ID"), Integer)
         stcCurrentAttachmentType.Description = CType(dtr.Item("Description"), String)
@@ -60,7 +61,8 @@ Public Class AttachmentType
 
   Public Overloads Overrides Function Save() As Boolean
     dac = New DataAccessComponent(True)
-    With dac.ParameterCollection
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    With prmParams
 
       Dim intEditType As Integer
       Dim intSuccess As Integer
@@ -80,7 +82,7 @@ Public Class AttachmentType
         .Add("@Active", SqlDbType.Bit).Value = Active
         .Add("@ChangeCounter", SqlDbType.Int).Value = ChangeCounter
 
-        Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+        Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
 
         If intEditType = Common.Constants.EditType.Add Then
           If dtr.Read Then
@@ -132,10 +134,11 @@ Public Class AttachmentType
     End If
 
     dac = New DataAccessComponent(True)
-    dac.ParameterCollection.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
-    dac.ParameterCollection.Add("@ID", SqlDbType.Int).Value = intAttachmentTypeID
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    prmParams.Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
+    prmParams.Add("@ID", SqlDbType.Int).Value = intAttachmentTypeID
 
-    Dim intDeleted As Integer = dac.Execute(StoredProcedure, dac.ParameterCollection)
+    Dim intDeleted As Integer = dac.Execute(StoredProcedure, prmParams)
     dac.Dispose()
     dac = Nothing
 

@@ -99,14 +99,15 @@ Public Class BillingReference
         'set the parameters and load the structure properties so that we can easily access them.
 
         dac = New DataAccessComponent
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             .Add("@EditType", SqlDbType.Int).Value = EditType.Normal
             .Add("@GroupID", SqlDbType.Int).Value = intGroupID
             .Add("@OriginalBillingReference", SqlDbType.NVarChar).Value = strBillingReference
-            Dim dtrReader As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+            Dim dtrReader As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
 
             ' get the list of columns.
-            Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+            Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
             ' If no row comes back, no property is set, so an object that was never loaded still
             ' saves as an insert.
             If dtrReader.Read Then
@@ -150,7 +151,8 @@ Public Class BillingReference
                 editTypeValue = EditType.Update
             End If
 
-            With dac.ParameterCollection
+            Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            With prmParams
                 .Add("@EditType", SqlDbType.Int).Value = editTypeValue
                 .Add("@GroupID", SqlDbType.Int).Value = GroupID
                 .Add("@OriginalBillingReference", SqlDbType.NVarChar).Value = strOriginalBillingReference
@@ -163,7 +165,7 @@ Public Class BillingReference
                 .Add("@Active", SqlDbType.Bit).Value = -CInt(Active)
                 .Add("@ChangeCounter", SqlDbType.Int).Value = ChangeCounter
 
-                Dim dtrReader As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+                Dim dtrReader As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
                 If dtrReader.Read Then
                     ' A Success of 0 means the row was changed elsewhere since it was loaded. If
                     ' no row is read, intSuccess stays 0 and the save is reported the same way.
@@ -206,7 +208,8 @@ Public Class BillingReference
 
         dac = New DataAccessComponent
 
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             ErrorList.ErrorType = ErrorList.Type.Windows
             DataAccessComponent.PersistConnection = True
             'Check for records linked to this BillingReference.
@@ -228,7 +231,7 @@ Public Class BillingReference
             .Add("@GroupID", SqlDbType.Int).Value = intGroupID
             .Add("@OriginalBillingReference", SqlDbType.NVarChar).Value = strBillingReference
             ' A result of 0 from Execute is treated as a failed delete.
-            If dac.Execute(StoredProcedure, dac.ParameterCollection) = 0 Then
+            If dac.Execute(StoredProcedure, prmParams) = 0 Then
                 Throw New Exception("Delete operation failed.", TELLERAException)
             End If
         End With
@@ -281,13 +284,14 @@ Public Class BillingReference
         ' layout.
         If Columns Is Nothing Then
             Dim dac As New DataAccessComponent
-            With dac.ParameterCollection
+            Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            With prmParams
                 .Add("@EditType", SqlDbType.Int).Value = EditType.Normal
                 .Add("@GroupID", SqlDbType.Int).Value = GroupID
                 .Add("@OriginalBillingReference", SqlDbType.NVarChar).Value = String.Empty
-                Dim dtrReader As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+                Dim dtrReader As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
 
-                Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+                Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
                 dtrReader.Close()
                 dac.Dispose()
                 dac = Nothing

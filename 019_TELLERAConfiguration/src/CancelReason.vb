@@ -52,12 +52,13 @@ Public Class CancelReason
   Public Overrides Sub Load(ByVal intCancelReasonID As Integer)
     dac = New DataAccessComponent
 
-    With dac.ParameterCollection
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    With prmParams
       .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Include
       .Add("@ID", SqlDbType.Int).Value = intCancelReasonID
-      Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+      Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
       ' Validated reads Columns for the column sizes and null rules, so Load must run before Save.
-      Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+      Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
       ' If no row matches the ID, the current field values stay unchanged.
       If dtr.Read Then
         ID = CType(dtr.Item("ID"), Integer)
@@ -84,7 +85,8 @@ Public Class CancelReason
   ''' </summary>
   Public Overloads Overrides Function Save() As Boolean
     dac = New DataAccessComponent(True)
-    With dac.ParameterCollection
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    With prmParams
 
       Dim intEditType As Integer
       Dim intSuccess As Integer
@@ -110,7 +112,7 @@ Public Class CancelReason
         ' rejected rather than overwritten.
         .Add("@ChangeCounter", SqlDbType.Int).Value = ChangeCounter
 
-        Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+        Dim dtr As DataTableReader = dac.ExecuteReader(StoredProcedure, prmParams)
 
         If intEditType = Common.Constants.EditType.Add Then
           If dtr.Read Then
@@ -149,7 +151,8 @@ Public Class CancelReason
 
   Public Overrides Function Delete(ByVal intCancelReasonID As Integer) As Boolean
     dac = New DataAccessComponent(True)
-    With dac.ParameterCollection
+    Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+    With prmParams
 
       Dim intDeleted As Integer
 
@@ -178,7 +181,7 @@ Public Class CancelReason
       .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
       .Add("@ID", SqlDbType.Int).Value = intCancelReasonID
 
-      intDeleted = dac.Execute(StoredProcedure, dac.ParameterCollection)
+      intDeleted = dac.Execute(StoredProcedure, prmParams)
 
       If intDeleted = 0 Then
         dac.Dispose()

@@ -232,7 +232,8 @@ Public Class Category
         dac = New DataAccessComponent
 
         Try
-        With dac.ParameterCollection
+        Dim prmParameterCollection As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParameterCollection
             ' This is set before any statement runs, and Save never resets it.
             DataAccessComponent.PersistConnection = True
 
@@ -304,7 +305,7 @@ Public Class Category
                 .Add("@Visitor", SqlDbType.Bit).Value = Me.Visitor
                 .Add("@ChangeCounter", SqlDbType.Int).Value = ChangeCounter
 
-                dtrCategory = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+                dtrCategory = dac.ExecuteReader(StoredProcedure, prmParameterCollection)
 
                 If intEditType = Constants.EditType.Add Then
                     If dtrCategory.Read Then

@@ -82,15 +82,16 @@ Public Class GroupType
     Public Overrides Sub Load(ByVal intGroupTypeID As Integer)
 
         dac = New DataAccessComponent
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             .Add("@EditType", SqlDbType.Int).Value = EditType.Load
             .Add("@ID", SqlDbType.Int).Value = intGroupTypeID
         End With
-        Dim drData As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, dac.ParameterCollection)
+        Dim drData As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, prmParams)
 
         ' The schema from the same procedure supplies AllowDBNull and ColumnSize to Validated,
         ' so Load must run before Save.
-        MyBase.Columns = dac.GetSchemaTable(MyBase.StoredProcedure, dac.ParameterCollection)
+        MyBase.Columns = dac.GetSchemaTable(MyBase.StoredProcedure, prmParams)
 
         ' If no row is found, the fields keep their earlier values and the child lists below
         ' are loaded for the current ID.
@@ -131,7 +132,8 @@ Public Class GroupType
             ' An ID of 0 marks an unsaved record, so it is inserted; any other ID is updated.
             If MyBase.ID = 0 Then intEditType = EditType.Add Else intEditType = EditType.Update
 
-            With dac.ParameterCollection
+            Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            With prmParams
                 .Add("@EditType", SqlDbType.Int).Value = intEditType
                 .Add("@ID", SqlDbType.Int).Value = MyBase.ID
 
@@ -143,7 +145,7 @@ Public Class GroupType
 
                 .Add("@ChangeCounter", SqlDbType.Int).Value = MyBase.ChangeCounter
             End With
-            Dim drResult As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, dac.ParameterCollection)
+            Dim drResult As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, prmParams)
 
             If intEditType = EditType.Add Then
                 If drResult.Read Then
@@ -205,10 +207,10 @@ Public Class GroupType
 
         stcCurrentGroupType.RoomTypes.RowFilter = "OriginalValue <> Selected"
 
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             For Each drvRoomType As DataRowView In stcCurrentGroupType.RoomTypes
-                ' This removes the parameters left from the record save and from the previous
-                ' row.
+                ' This removes the parameters left from the previous row.
                 .Clear()
 
                 If drvRoomType("Selected") = 1 Then
@@ -223,7 +225,7 @@ Public Class GroupType
                     .Add("@RoomTypeID", SqlDbType.Int).Value = drvRoomType("ID")
                 End If
 
-                dac.Execute("tellera_CFG_GroupType_Edit_RoomTypes", dac.ParameterCollection)
+                dac.Execute("tellera_CFG_GroupType_Edit_RoomTypes", prmParams)
 
             Next drvRoomType
         End With
@@ -239,13 +241,14 @@ Public Class GroupType
         Dim blnReturn As Boolean
 
         dac = New DataAccessComponent(True)
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             If CheckForRecords("tblGroup", "GroupTypeID", intGroupTypeID) = 0 Then
                 If Messages.VerifyDelete(MyBase.Name) Then
                     .Add("@EditType", SqlDbType.Int).Value = EditType.Delete
                     .Add("@ID", SqlDbType.Int).Value = intGroupTypeID
                     ' A result of 0 from Execute is treated as failure.
-                    If dac.Execute(MyBase.StoredProcedure, dac.ParameterCollection) = 0 Then
+                    If dac.Execute(MyBase.StoredProcedure, prmParams) = 0 Then
                         dac.Dispose()
                         dac = Nothing
                         Throw New Exception("Delete operation failed.", TELLERAException)

@@ -80,14 +80,15 @@ Public Class Holiday
     Public Overloads Overrides Sub Load(ByVal intHolidayID As Integer)
 
         dac = New DataAccessComponent
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             .Add("@EditType", SqlDbType.Int).Value = EditType.Load
             .Add("@ID", SqlDbType.Int).Value = intHolidayID
         End With
-        Dim drData As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, dac.ParameterCollection)
+        Dim drData As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, prmParams)
         ' Validated reads AllowDBNull and ColumnSize from this schema, so Load must run before
         ' Save.
-        MyBase.Columns = dac.GetSchemaTable(MyBase.StoredProcedure, dac.ParameterCollection)
+        MyBase.Columns = dac.GetSchemaTable(MyBase.StoredProcedure, prmParams)
         If drData.Read Then
             MyBase.ID = drData("ID")
             stcCurrentHoliday.Date = drData("Date")
@@ -123,7 +124,8 @@ Public Class Holiday
             ' An ID of 0 means a new record, so it is added; otherwise it is updated.
             If MyBase.ID = 0 Then intEditType = EditType.Add Else intEditType = EditType.Update
 
-            With dac.ParameterCollection
+            Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            With prmParams
                 .Add("@EditType", SqlDbType.Int).Value = intEditType
                 .Add("@ID", SqlDbType.Int).Value = MyBase.ID
 
@@ -139,7 +141,7 @@ Public Class Holiday
 
                 .Add("@ChangeCounter", SqlDbType.Int).Value = MyBase.ChangeCounter
             End With
-            Dim drResult As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, dac.ParameterCollection)
+            Dim drResult As DataTableReader = dac.ExecuteReader(MyBase.StoredProcedure, prmParams)
 
             If intEditType = EditType.Add Then
                 If drResult.Read Then
@@ -195,12 +197,13 @@ Public Class Holiday
         Else
             ' If blnIgnorePrompt is True, the confirmation is skipped.
             If blnIgnorePrompt OrElse Messages.VerifyDelete(MyBase.Name) Then
-                With dac.ParameterCollection
+                Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+                With prmParams
                     .Add("@EditType", SqlDbType.Int).Value = EditType.Delete
                     .Add("@ID", SqlDbType.Int).Value = intHolidayID
 
                     ' Zero rows affected raises an error, not a False result.
-                    If dac.Execute(MyBase.StoredProcedure, dac.ParameterCollection) = 0 Then
+                    If dac.Execute(MyBase.StoredProcedure, prmParams) = 0 Then
                         Throw New Exception("Delete operation failed.", TELLERAException)
                     End If
                 End With

@@ -67,14 +67,15 @@ Public Class SetupType
 
         dac = New Common.DataAccessComponent
 
-        With dac.ParameterCollection()
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection()
+        With prmParams
             .Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Read
             .Add("@ID", SqlDbType.Int).Value = intSetupTypeID
         End With
 
-        drReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+        drReader = dac.ExecuteReader(StoredProcedure, prmParams)
         ' Validated takes each column's size and nullability from this schema.
-        Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+        Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
 
         ' When no row comes back, the fields keep their earlier values, such as the constructor
         ' defaults.
@@ -109,7 +110,8 @@ Public Class SetupType
         Dim drReader As DataTableReader
 
         dac = New Common.DataAccessComponent
-        With dac.ParameterCollection()
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection()
+        With prmParams
             ' This is a shared setting reached through the type, so it applies beyond this
             ' instance. It is set before Validated runs, so it is already in effect for that
             ' method's lookups, and nothing in this class resets it.
@@ -135,7 +137,7 @@ Public Class SetupType
                 ' This is the counter as read by Load, sent back with the edit.
                 .Add("@ChangeCounter", SqlDbType.Int).Value = Me.ChangeCounter
 
-                drReader = dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+                drReader = dac.ExecuteReader(StoredProcedure, prmParams)
 
                 If intEditType = Common.Constants.EditType.Add Then
                     If drReader.Read Then
@@ -180,7 +182,8 @@ Public Class SetupType
 
         dac = New Common.DataAccessComponent
 
-        With dac.ParameterCollection()
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection()
+        With prmParams
 
             Me.ErrorList.ErrorType = TELLERA.Common.Globals.ErrorList.Type.Records
             Common.DataAccessComponent.PersistConnection = True
@@ -207,7 +210,7 @@ Public Class SetupType
                 .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
                 .Add("@ID", SqlDbType.Int).Value = intSetupTypeID
 
-                intResult = dac.Execute(StoredProcedure, dac.ParameterCollection)
+                intResult = dac.Execute(StoredProcedure, prmParams)
 
                 dac.Dispose()
                 dac = Nothing

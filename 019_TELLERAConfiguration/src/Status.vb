@@ -172,15 +172,16 @@ Public Class Status
 
         dac = New Common.DataAccessComponent
 
-        With dac.ParameterCollection()
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection()
+        With prmParams
             .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Read
             .Add("@ID", SqlDbType.Int).Value = intStatusID
         End With
 
-        drReader = dac.ExecuteReader(Me.StoredProcedure, dac.ParameterCollection)
+        drReader = dac.ExecuteReader(Me.StoredProcedure, prmParams)
         ' Validated reads column size and nullability from this schema. In this class it is filled
         ' only by Load.
-        Me.Columns = dac.GetSchemaTable(Me.StoredProcedure, dac.ParameterCollection)
+        Me.Columns = dac.GetSchemaTable(Me.StoredProcedure, prmParams)
 
         ' When no row comes back, the fields keep their earlier values, such as the constructor
         ' defaults.
@@ -229,7 +230,8 @@ Public Class Status
 
         dac = New Common.DataAccessComponent(True)
 
-        With dac.ParameterCollection()
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection()
+        With prmParams
 
             ' If validation fails, the function ends without a Return, so it yields False and no
             ' parameters are sent.
@@ -259,7 +261,7 @@ Public Class Status
                 ' This is the counter as read by Load, sent back with the edit.
                 .Add("@ChangeCounter", SqlDbType.Int).Value = Me.ChangeCounter
 
-                drReader = dac.ExecuteReader(Me.StoredProcedure, dac.ParameterCollection)
+                drReader = dac.ExecuteReader(Me.StoredProcedure, prmParams)
 
                 If intEditType = Common.Constants.EditType.Add Then
                     If drReader.Read Then
@@ -304,7 +306,8 @@ Public Class Status
 
         dac = New Common.DataAccessComponent(True)
 
-        With dac.ParameterCollection()
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection()
+        With prmParams
 
             Me.ErrorList.ErrorType = TELLERA.Common.Globals.ErrorList.Type.Records
 
@@ -329,7 +332,7 @@ Public Class Status
                 .Add("@EditType", SqlDbType.Int).Value = Common.Constants.EditType.Delete
                 .Add("@ID", SqlDbType.Int).Value = intStatusID
 
-                intResult = dac.Execute(Me.StoredProcedure, dac.ParameterCollection)
+                intResult = dac.Execute(Me.StoredProcedure, prmParams)
 
                 ' A result of 0 is treated as a failed delete.
                 If intResult = 0 Then

@@ -200,7 +200,8 @@ Public Class WebText
 
         dac = New TELLERA.Common.DataAccessComponent
 
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
             .Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Read
             .Add("@LookupKey", SqlDbType.NVarChar).Value = strLookupKey
             ' When ParentID is 0 the owner parameters are left out entirely instead of being
@@ -211,9 +212,9 @@ Public Class WebText
             End If
         End With
 
-        With dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+        With dac.ExecuteReader(StoredProcedure, prmParams)
             'Get the Columns for our edit page
-            Columns = dac.GetSchemaTable(StoredProcedure, dac.ParameterCollection)
+            Columns = dac.GetSchemaTable(StoredProcedure, prmParams)
 
             ' If no row matches, the fields keep their earlier values, and translations are
             ' still loaded for the current LookupKey.
@@ -257,7 +258,8 @@ Public Class WebText
             Else
                 Dim intEditType As Integer = TELLERA.Common.Constants.EditType.Update
 
-                With dac.ParameterCollection
+                Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+                With prmParams
                     .Add("@EditType", SqlDbType.Int).Value = intEditType
                     .Add("@LookupKey", SqlDbType.NVarChar).Value = stcCurrentWebText.LookupKey
                     .Add("@Text", SqlDbType.NVarChar).Value = stcCurrentWebText.Text
@@ -272,7 +274,7 @@ Public Class WebText
                     End If
                 End With
 
-                With dac.ExecuteReader(StoredProcedure, dac.ParameterCollection)
+                With dac.ExecuteReader(StoredProcedure, prmParams)
                     ' If no row comes back, intChangeCounter stays 0 and the save is treated
                     ' as a conflict.
                     If .Read Then
@@ -311,11 +313,12 @@ Public Class WebText
 
         Dim drvRow As DataRowView
 
-        With dac.ParameterCollection
+        Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        With prmParams
 
             For Each drvRow In stcCurrentWebText.Translations
-                ' The collection still holds the main save's parameters, or the previous
-                ' row's, so it must be cleared before each row.
+                ' The collection still holds the previous row's parameters, so it must be
+                ' cleared before each row.
                 .Clear()
                 .Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Update
                 .Add("@LookupKey", SqlDbType.NVarChar).Value = stcCurrentWebText.LookupKey
@@ -326,7 +329,7 @@ Public Class WebText
                 .Add("@TranslationID", SqlDbType.Int).Value = drvRow("ID")
                 .Add("@Text", SqlDbType.NVarChar).Value = drvRow("Text")
 
-                dac.Execute("tellera_CFG_WebText_Edit_Translations", dac.ParameterCollection)
+                dac.Execute("tellera_CFG_WebText_Edit_Translations", prmParams)
             Next
 
         End With
@@ -347,13 +350,14 @@ Public Class WebText
         ' If the user declines, nothing is deleted and the function returns False.
         If TELLERA.Common.Globals.Messages.VerifyDelete(MyBase.Name) Then
 
-            With dac.ParameterCollection
+            Dim prmParams As SqlClient.SqlParameterCollection = dac.ParameterCollection
+            With prmParams
                 .Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Delete
                 ' Only the lookup key is sent, so the delete is not scoped to the owner.
                 .Add("@LookupKey", SqlDbType.NVarChar).Value = strLookupKey
 
                 ' A result of 0 from Execute is treated as a failed delete.
-                If dac.Execute(StoredProcedure, dac.ParameterCollection) = 0 Then
+                If dac.Execute(StoredProcedure, prmParams) = 0 Then
                     Throw New System.Exception("Delete operation failed.", TELLERA.Common.Globals.Variables.TELLERAException)
                 Else
                     dac.Dispose()
