@@ -294,13 +294,10 @@ Partial Public Class Calendar
                 If InStr(ctlCalendarControl.Name, "pnlWeekDay") Then
                     For Each ctlWeekDayControl As Control In CType(ctlCalendarControl, Panel).Controls
                         If InStr(ctlWeekDayControl.Name, "Line") = 0 Then
-                            ' Day-text labels share these panels, so they are skipped. The year is
-                            ' taken from intYear, or one less for a cell month more than one above
-                            ' the displayed month, or one more for a cell month more than one below it.
+                            ' Day-text labels share these panels, so they are skipped. LabelYear
+                            ' gives the year of the cell's month.
                             If Not Me.alblDayTextLabels.Contains(ctlWeekDayControl) AndAlso _
-                               ((ctlWeekDayControl.Tag <= Me.intMonth + 1 AndAlso ctlWeekDayControl.Tag >= Me.intMonth - 1 AndAlso Me.intYear = Year(dteDate) OrElse _
-                                 ctlWeekDayControl.Tag > Me.intMonth + 1 AndAlso Me.intYear - 1 = Year(dteDate) OrElse _
-                                 ctlWeekDayControl.Tag < Me.intMonth - 1 AndAlso Me.intYear + 1 = Year(dteDate)) AndAlso _
+                               (LabelYear(ctlWeekDayControl) = Year(dteDate) AndAlso _
                                 (Month(dteDate) = ctlWeekDayControl.Tag AndAlso DateAndTime.Day(dteDate) = CInt(Mid(ctlWeekDayControl.Text, 1, 2)))) Then
                                 lblDayText = New Label
                                 ' The label sits over the lower half of the cell, inset 2 pixels

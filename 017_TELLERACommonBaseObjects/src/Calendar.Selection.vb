@@ -53,6 +53,11 @@ Partial Public Class Calendar
 
     End Sub
 
+    ''' <summary>
+    ''' The year of a day cell's month. The grid also shows days of the months before and after, so
+    ''' a December cell beside January is in the year before, and a January cell beside December in
+    ''' the year after.
+    ''' </summary>
     Private Function LabelYear(ByVal ctl As Control) As Integer
         If Me.intMonth = 1 AndAlso CInt(ctl.Tag) = 12 Then Return intYear - 1
         If Me.intMonth = 12 AndAlso CInt(ctl.Tag) = 1 Then Return intYear + 1
