@@ -2042,6 +2042,16 @@ Public Class Functions
     End Function
 
     ''' <summary>
+    ''' A DataView filter that the column holds the typed text. Quotes are doubled, and a typed * or %
+    ''' splits the text into parts that must each appear, as a view takes wildcards only at a
+    ''' pattern's ends: "Description" and "desk*2" give
+    ''' "Description LIKE '%desk%' AND Description LIKE '%2%'".
+    ''' </summary>
+    Public Shared Function LikeFilter(ByVal strColumn As String, ByVal strText As String) As String
+        Return strColumn & " LIKE '%" & strText.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND " & strColumn & " LIKE '%") & "%'"
+    End Function
+
+    ''' <summary>
     ''' Escapes the characters that carry meaning in an LDAP filter, backslash included, so "a*(b)"
     ''' gives "a\2a\28b\29".
     ''' </summary>

@@ -218,7 +218,7 @@ Public Class frmFeatureResourcePicker
                 ' Quotes are doubled to keep the LIKE literal intact and [ ] are bracketed. A view
                 ' takes wildcards only at a pattern's ends, so a typed * or % splits the text into
                 ' parts that must each appear: "desk*2" gives LIKE '%desk%' AND ... LIKE '%2%'.
-                result.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & Regex.Replace(txtSearch.Text, "[\[\]]", "[$0]").Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+                result.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", Regex.Replace(txtSearch.Text, "[\[\]]", "[$0]"))
             Else
                 result.RowFilter = strFilter
             End If

@@ -88,9 +88,9 @@ Public Class frmProdutionItemBrowse
             End If
             If Me.txtSearch.Text <> String.Empty Then
                 If strFilter = String.Empty Then
-                    strFilter = "Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+                    strFilter = LikeFilter("Description", Me.txtSearch.Text)
                 Else
-                    strFilter = strFilter & " AND Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+                    strFilter = strFilter & " AND " & LikeFilter("Description", Me.txtSearch.Text)
                 End If
             End If
             dvReportDataSource.RowFilter = strFilter
@@ -231,9 +231,9 @@ Public Class frmProdutionItemBrowse
             If Me.strFilter = String.Empty Then
                 ' Quotes are doubled and * splits the text into parts that must each appear. For
                 ' example, O'Brien*box gives Description LIKE '%O''Brien%' AND ... LIKE '%box%'.
-                dv.RowFilter = "Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+                dv.RowFilter = LikeFilter("Description", Me.txtSearch.Text)
             Else
-                dv.RowFilter = "(" & Me.strFilter & ") AND Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+                dv.RowFilter = "(" & Me.strFilter & ") AND " & LikeFilter("Description", Me.txtSearch.Text)
             End If
         Else
             dv.RowFilter = Me.strFilter

@@ -246,8 +246,7 @@ Public Class frmResourceBrowse
             ' The search is ANDed onto the base filter rather than replacing it, so the
             ' active/inactive selection still applies. Quotes are doubled and * is mapped to %, so
             ' O'Brien*Hall gives "(base) AND Description LIKE '%O''Brien%' AND ... LIKE '%Hall%'".
-            dv.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & _
-                txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+            dv.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", txtSearch.Text)
         Else
             dv.RowFilter = strFilter
         End If

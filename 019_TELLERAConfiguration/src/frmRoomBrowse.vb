@@ -296,7 +296,7 @@ Public Class frmRoomBrowse
             ' added AND. Single quotes are doubled for the DataView filter syntax, and * becomes %
             ' so users can type either wildcard. For example, base "A OR B" and search "O'Br*n"
             ' give "(A OR B) AND Description LIKE '%O''Br%' AND Description LIKE '%n%'".
-            view.RowFilter = "(" & strFilter & ")" & " AND " & "Description LIKE " & "'%" & txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+            view.RowFilter = "(" & strFilter & ")" & " AND " & LikeFilter("Description", txtSearch.Text)
         Else
             view.RowFilter = strFilter
         End If

@@ -155,7 +155,7 @@ Public Class frmWebIntentBrowse
                 ' Quotes are doubled so a name like O'Brien stays inside the filter literal, and *
                 ' is turned into % so users can type wildcards. For example, Bob's* gives
                 ' IntentName LIKE '%Bob''s%' AND IntentName LIKE '%%'.
-                dv.RowFilter = "IntentName LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND IntentName LIKE '%") & "%'"
+                dv.RowFilter = LikeFilter("IntentName", txtSearch.Text)
                 dgvBrowse.Columns(0).HeaderText = "Intents (" & dgvBrowse.Rows.Count & ")"
             Else
                 'else clear the filter

@@ -603,9 +603,9 @@ Public Class frmWebTemplateBrowse
                 If strFilter = String.Empty Then
                     ' Single quotes are doubled so they cannot end the string literal. For
                     ' example, O'Brien becomes Description LIKE '%O''Brien%'.
-                    dvView.RowFilter = "Description LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+                    dvView.RowFilter = LikeFilter("Description", txtSearch.Text)
                 Else
-                    dvView.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND Description LIKE '%") & "%'"
+                    dvView.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", txtSearch.Text)
                 End If
 
             Else
