@@ -491,9 +491,9 @@ Public Class frmRegistryBrowse
 
             If Me.txtSearch.Text <> String.Empty Then
                 ' The base filter is wrapped in parentheses so the search clause applies to all of
-                ' it. Quotes are doubled and * becomes the LIKE wildcard %.
+                ' it. Quotes are doubled and * splits the text into parts that must each appear.
                 dv.RowFilter = "(" & strFilter & ")" & _
-                    " AND Description LIKE '%" & Me.txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                    " AND " & LikeFilter("Description", Me.txtSearch.Text)
             Else
                 dv.RowFilter = strFilter
             End If

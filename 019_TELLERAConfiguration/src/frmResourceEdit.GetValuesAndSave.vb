@@ -264,10 +264,11 @@ Partial Public Class frmResourceEdit
 
     If txtSearch.Text <> String.Empty Then
       If strTemp = String.Empty Then
-        ' Quotes are doubled and * becomes %. For example, O'Ne*l gives Item LIKE '%O''Ne%l%'.
-        strTemp = "Item LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+        ' Quotes are doubled and * splits the text. For example, O'Ne*l gives Item LIKE '%O''Ne%'
+        ' AND Item LIKE '%l%'.
+        strTemp = LikeFilter("Item", txtSearch.Text)
       Else
-        strTemp = "(" & strTemp & ") AND Item LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+        strTemp = "(" & strTemp & ") AND " & LikeFilter("Item", txtSearch.Text)
       End If
     End If
 

@@ -186,20 +186,20 @@ Public Class frmCourseSharesSpaceSelector
 
             If txtCRN.Text <> String.Empty Then
                 If strFilter = String.Empty Then
-                    ' An asterisk is treated as a wildcard, quotes are doubled, and brackets and
-                    ' parentheses are removed. For example, "O'Ne*l (2)" becomes LIKE '%O''Ne%l
-                    ' 2%'.
-                    strFilter = "CRN LIKE '%" & txtCRN.Text.Replace("*", "%").Replace("'", "''").Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty) & "%'"
+                    ' An asterisk splits the text, quotes are doubled, and brackets and parentheses
+                    ' are removed. For example, "O'Ne*l (2)" becomes LIKE '%O''Ne%' AND ... LIKE
+                    ' '%l 2%'.
+                    strFilter = LikeFilter("CRN", txtCRN.Text.Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty))
                 Else
-                    strFilter &= " AND CRN LIKE '%" & txtCRN.Text.Replace("*", "%").Replace("'", "''").Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty) & "%'"
+                    strFilter &= " AND " & LikeFilter("CRN", txtCRN.Text.Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty))
                 End If
             End If
 
             If txtCourseTitle.Text <> String.Empty Then
                 If strFilter = String.Empty Then
-                    strFilter = "[Course Title] LIKE '%" & txtCourseTitle.Text.Replace("*", "%").Replace("'", "''").Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty) & "%'"
+                    strFilter = LikeFilter("[Course Title]", txtCourseTitle.Text.Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty))
                 Else
-                    strFilter &= " AND [Course Title] LIKE '%" & txtCourseTitle.Text.Replace("*", "%").Replace("'", "''").Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty) & "%'"
+                    strFilter &= " AND " & LikeFilter("[Course Title]", txtCourseTitle.Text.Replace("[", String.Empty).Replace("]", String.Empty).Replace("(", String.Empty).Replace(")", String.Empty))
                 End If
             End If
 

@@ -405,9 +405,9 @@ Partial Class frmDashboard
                 If strReminders = String.Empty Then
                     ' Quotes are doubled so the text cannot close the literal, and * is turned
                     ' into %. Example: o'brien becomes Notes LIKE '%o''brien%'.
-                    strReminders = "Notes LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                    strReminders = LikeFilter("Notes", txtSearch.Text)
                 Else
-                    strReminders &= " AND Notes LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                    strReminders &= " AND " & LikeFilter("Notes", txtSearch.Text)
                 End If
             End If
 

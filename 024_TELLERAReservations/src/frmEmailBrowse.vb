@@ -168,25 +168,25 @@ Partial Class frmEmailBrowse
                         ' Quotes are doubled so a ' in the text cannot end the RowFilter literal,
                         ' e.g. O'Brien gives '%O''Brien%'. From, Subject and Body are filtered
                         ' locally on the returned rows.
-                        sFilter = "[From] LIKE '%" & Me.txtFrom.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                        sFilter = LikeFilter("[From]", Me.txtFrom.Text)
                     Else
-                        sFilter &= " AND [From] LIKE '%" & Me.txtFrom.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                        sFilter &= " AND " & LikeFilter("[From]", Me.txtFrom.Text)
                     End If
                 End If
                 'Subject
                 If Me.txtSubject.Text <> String.Empty Then
                     If sFilter = String.Empty Then
-                        sFilter = "Subject LIKE '%" & Me.txtSubject.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                        sFilter = LikeFilter("Subject", Me.txtSubject.Text)
                     Else
-                        sFilter &= " AND Subject LIKE '%" & Me.txtSubject.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                        sFilter &= " AND " & LikeFilter("Subject", Me.txtSubject.Text)
                     End If
                 End If
                 'Body
                 If Me.txtBody.Text <> String.Empty Then
                     If sFilter = String.Empty Then
-                        sFilter = "Body LIKE '%" & Me.txtBody.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                        sFilter = LikeFilter("Body", Me.txtBody.Text)
                     Else
-                        sFilter &= " AND Body LIKE '%" & Me.txtBody.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                        sFilter &= " AND " & LikeFilter("Body", Me.txtBody.Text)
                     End If
                 End If
                 ' An empty filter string leaves every retrieved row visible.

@@ -18,35 +18,24 @@ Partial Public Class frmGroupBrowse
             If txtSearch.Text <> String.Empty Then
                 If strFilter = String.Empty Then
                     If GetSearchMethod() = GroupSearchMethod.GROUP_AND_CONTACT_NAME Then
-                        ' Quotes are doubled to keep the DataView literal intact and * becomes %,
-                        ' so "O'Neil*" gives LIKE '%O''Neil%%'. A wildcard typed mid-text makes
-                        ' RowFilter throw, which the Catch passes to ErrorHandler.
-                        fltrTemp.RowFilter = "[" & Variables.TELLERASettings.GroupTitleSingular & "] LIKE '%" + _
-                            txtSearch.Text.Replace("'", "''").Replace("*", "%") + "%' OR " + _
-                            "[Contact Name] LIKE '%" & txtSearch.Text.Replace("'", "''").Replace( _
-                                "*", "%") + _
-                            "%'"
+                        ' Quotes are doubled to keep the DataView literal intact and * splits the
+                        ' text, so "O'Ne*l" gives LIKE '%O''Ne%' AND ... LIKE '%l%'.
+                        fltrTemp.RowFilter = LikeFilter("[" & Variables.TELLERASettings.GroupTitleSingular & "]", txtSearch.Text) + " OR " + _
+                            LikeFilter("[Contact Name]", txtSearch.Text)
                     Else
-                        fltrTemp.RowFilter = "[" & Variables.TELLERASettings.GroupTitleSingular & "] LIKE '%" + _
-                           txtSearch.Text.Replace("'", "''").Replace("*", "%") + _
-                           "%'"
+                        fltrTemp.RowFilter = LikeFilter("[" & Variables.TELLERASettings.GroupTitleSingular & "]", txtSearch.Text)
                     End If
 
                 Else
                     If GetSearchMethod() = GroupSearchMethod.GROUP_AND_CONTACT_NAME Then
                         ' The OR pair is wrapped in parentheses so the base filter limits both
                         ' name matches, not just the first.
-                        fltrTemp.RowFilter = "(" & strFilter & ") AND ([" + _
-                                Variables.TELLERASettings.GroupTitleSingular + _
-                                "] LIKE '%" + txtSearch.Text.Replace("'", "''").Replace("*", "%") + "%' OR " + _
-                                "[Contact Name] LIKE '%" & txtSearch.Text.Replace("'", "''").Replace( _
-                                    "*", "%") + _
-                                "%')"
+                        fltrTemp.RowFilter = "(" & strFilter & ") AND (" + _
+                                LikeFilter("[" & Variables.TELLERASettings.GroupTitleSingular & "]", txtSearch.Text) + " OR " + _
+                                LikeFilter("[Contact Name]", txtSearch.Text) + ")"
                     Else
-                        fltrTemp.RowFilter = "(" & strFilter & ") AND [" + _
-                                Variables.TELLERASettings.GroupTitleSingular + _
-                                "] LIKE '%" + txtSearch.Text.Replace("'", "''").Replace("*", "%") + _
-                                "%'"
+                        fltrTemp.RowFilter = "(" & strFilter & ") AND " + _
+                                LikeFilter("[" & Variables.TELLERASettings.GroupTitleSingular & "]", txtSearch.Text)
                     End If
 
                 End If

@@ -146,7 +146,7 @@ Partial Public Class frmNavigatorTools
        If txtSearch.Text <> String.Empty Then
          ' strFilter is wrapped in parentheses so that an OR inside it can't escape the AND.
          ' Single quotes are doubled for the filter syntax, and a typed "*" becomes "%".
-         dvwResourcesAvailable.RowFilter = "(" & strFilter & ")" & " AND " & "Description LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+         dvwResourcesAvailable.RowFilter = "(" & strFilter & ")" & " AND " & LikeFilter("Description", txtSearch.Text)
        Else
          dvwResourcesAvailable.RowFilter = strFilter
        End If

@@ -737,11 +737,10 @@ Public Class frmResourcePicker
             ' RowFilter here filters the field view directly.
             Dim dvwResources As DataView = CType(dgvResources.DataSource, DataView)
             If Not txtSearch.Text = String.Empty Then
-                ' Single quotes are doubled so the text stays one DataView string literal, and *
-                ' is mapped to % so either wildcard works. For example, O'Ne*l becomes LIKE
-                ' '%O''Ne%l%'. strFilter is rebuilt each time, so the LIKE clauses never stack.
-                dvwResources.RowFilter = "(" & strFilter & ") AND Description LIKE '%" &
-                        txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                ' Single quotes are doubled so the text stays one DataView string literal, and a
+                ' typed * or % splits the text. For example, O'Ne*l becomes LIKE '%O''Ne%' AND
+                ' ... LIKE '%l%'. strFilter is rebuilt each time, so the LIKE clauses never stack.
+                dvwResources.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", txtSearch.Text)
             Else
                 dvwResources.RowFilter = strFilter
             End If

@@ -88,9 +88,9 @@ Public Class frmUserSelector
 
             If txtSearch.Text <> String.Empty Then
                 ' Search text is ANDed onto the list's own filter rather than replacing it. Quotes
-                ' are doubled so an apostrophe can't end the literal, and * becomes %, so "O'B*n"
-                ' yields Description LIKE '%O''B%n%'.
-                dvIn.RowFilter = "(" & strFilter & ") AND Description LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+                ' are doubled so an apostrophe can't end the literal, and * splits the text, so "O'B*n"
+                ' yields Description LIKE '%O''B%' AND Description LIKE '%n%'.
+                dvIn.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", txtSearch.Text)
             Else
                 dvIn.RowFilter = strFilter
             End If

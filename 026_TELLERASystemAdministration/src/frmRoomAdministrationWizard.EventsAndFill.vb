@@ -236,10 +236,10 @@ Partial Public Class frmRoomAdministrationWizard
         Dim dv As DataView = DirectCast(dgvRooms.DataSource, DataView)
 
         If txtSearch.Text <> String.Empty Then
-            ' Single quotes are doubled to keep the DataView string literal intact, and * is
-            ' turned into % so users can type either wildcard. For example, O'Brien gives
+            ' Single quotes are doubled to keep the DataView string literal intact, and a typed *
+            ' or % splits the text. For example, O'Brien gives
             ' Description LIKE '%O''Brien%'.
-            dv.RowFilter = "(" & Me.strFilter & ")" & " AND Description LIKE '%" & txtSearch.Text.Replace("'", "''").Replace("*", "%") & "%'"
+            dv.RowFilter = "(" & Me.strFilter & ")" & " AND " & LikeFilter("Description", txtSearch.Text)
         Else
             dv.RowFilter = strFilter
         End If
