@@ -94,6 +94,17 @@ Public Class frmFloorPlanIndicatorEdit
     End Function
 
     ''' <summary>
+    ''' Reads a raster file into an independent bitmap so the file is not kept open.
+    ''' </summary>
+    Private Function LoadBitmapCopy(ByVal strPath As String) As Bitmap
+        Using fs As New IO.FileStream(strPath, IO.FileMode.Open, IO.FileAccess.Read)
+            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                Return New Bitmap(img)
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
     ''' Follows the same size rule as the path overload but reads the SVG from a stream.
     ''' </summary>
     Private Function GetSvg(imageStream As IO.Stream) As Bitmap
@@ -134,7 +145,9 @@ Public Class frmFloorPlanIndicatorEdit
                         If System.IO.Path.GetExtension(opnImage.FileName).ToLower = ".svg" Then
                             picImage.Image = GetSvg(opnImage.FileName)
                         Else
-                            picImage.Image = System.Drawing.Bitmap.FromFile(opnImage.FileName)
+                            Dim imgOld As System.Drawing.Image = picImage.Image
+                            picImage.Image = LoadBitmapCopy(opnImage.FileName)
+                            If imgOld IsNot Nothing Then imgOld.Dispose()
                         End If
                         ' The path is recorded only after the picture loads, so an invalid file
                         ' leaves the stored path unchanged.
@@ -149,7 +162,9 @@ Public Class frmFloorPlanIndicatorEdit
                         If System.IO.Path.GetExtension(opnImage.FileName).ToLower = ".svg" Then
                             picSecondaryImage.Image = GetSvg(opnImage.FileName)
                         Else
-                            picSecondaryImage.Image = System.Drawing.Bitmap.FromFile(opnImage.FileName)
+                            Dim imgOldSecondary As System.Drawing.Image = picSecondaryImage.Image
+                            picSecondaryImage.Image = LoadBitmapCopy(opnImage.FileName)
+                            If imgOldSecondary IsNot Nothing Then imgOldSecondary.Dispose()
                         End If
                         CType(Me.TELLERAObject, FloorPlanIndicator).SecondaryImagePath = opnImage.FileName
                     End If
