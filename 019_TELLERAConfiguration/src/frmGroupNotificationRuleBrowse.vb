@@ -229,7 +229,10 @@ Public Class frmGroupNotificationRuleBrowse
 
         If MyBase.EditItem Then
             Me.OpenItem(New frmGroupNotificationRuleEdit(CType(Me.TELLERAObject, GroupNotificationRule)))
+            Return True
         End If
+
+        Return False
 
     End Function
 
