@@ -26,7 +26,9 @@ Public Class frmGroupTypeBrowse
             ' The cast needs TELLERAObject to still hold a GroupType after MyBase.EditItem, which
             ' is why one is assigned first.
             OpenItem(New frmGroupTypeEdit(CType(TELLERAObject, GroupType)))
+            Return True
         End If
+        Return False
     End Function
 
     Protected Overrides Function GetReportData() As DataView
