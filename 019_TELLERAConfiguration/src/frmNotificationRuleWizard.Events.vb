@@ -261,6 +261,10 @@ Partial Public Class frmNotificationRuleWizard : Inherits GenericForm
                 pnlNotificationType.Visible = True
                 pnlActivePanel = pnlNotificationType
 
+            ElseIf sender Is lblBookingDisplay Then
+                pnlNotificationType.Visible = True
+                pnlActivePanel = pnlNotificationType
+
             ElseIf sender Is lblDaySensitivity Then
                 pnlNotificationType.Visible = True
                 pnlActivePanel = pnlNotificationType
