@@ -562,7 +562,11 @@ Partial Public Class frmNotificationRuleWizard
 
             ' Update view to appropriate RowFilter
             If rdoAttendees.Checked Then
-                dvwCategories.RowFilter = "(" & strCategoriesFilter & ") AND ResourceCategoryTypeCode = 'ATT'"
+                If strCategoriesFilter = String.Empty Then
+                    dvwCategories.RowFilter = "ResourceCategoryTypeCode = 'ATT'"
+                Else
+                    dvwCategories.RowFilter = "(" & strCategoriesFilter & ") AND ResourceCategoryTypeCode = 'ATT'"
+                End If
                 ' For attendee rules only ATT categories are listed, and a prior selection is
                 ' restored only if it was ATT. Otherwise the combo stays empty.
                 blnFocusOnCategory = (strSelectedCategoryType = "ATT")

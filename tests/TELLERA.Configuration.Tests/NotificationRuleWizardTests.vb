@@ -96,4 +96,28 @@ Public Class NotificationRuleWizardTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AttendeeRule_WithNoBaseCategoryFilter_ListsOnlyAttendeeCategories()
+        Using watcher As New MessageWatcher()
+            Using frm As New frmNotificationRuleWizard(Nothing)
+                frm.Show()
+                Dim dtbCategories As New DataTable
+                dtbCategories.Columns.Add("ID", GetType(Integer))
+                dtbCategories.Columns.Add("Description", GetType(String))
+                dtbCategories.Columns.Add("ResourceCategoryTypeCode", GetType(String))
+                dtbCategories.Rows.Add(1, "Catering", "RES")
+                dtbCategories.Rows.Add(2, "Visitors", "ATT")
+                ' With UserGroups licensed, FillForm keeps the list's own filter, which is empty.
+                Member(frm, "dvwCategories").SetValue(frm, New DataView(dtbCategories))
+                Member(frm, "strCategoriesFilter").SetValue(frm, String.Empty)
+                Item(Of RadioButton)(frm, "rdoAttendees").Checked = True
+
+                Run(frm, "SetCategories")
+
+                Dim dvwListed As DataView = CType(Item(Of ComboBox)(frm, "cboCategory").DataSource, DataView)
+                Assert.Equal({2}, dvwListed.Cast(Of DataRowView).Select(Function(r) CInt(r("ID"))).ToArray())
+            End Using
+        End Using
+    End Sub
+
 End Class
