@@ -28,7 +28,12 @@ Partial Public Class frmNotificationRuleWizard
             '            if a notification rule has an entry for something on any one of the pages then show the summary for the notification rule
 
             '   resetting the panel to blank each time
+            Dim oldControls(pnlNotify.Controls.Count - 1) As Control
+            pnlNotify.Controls.CopyTo(oldControls, 0)
             pnlNotify.Controls.Clear()
+            For Each oldControl As Control In oldControls
+                If oldControl IsNot lblNotify Then oldControl.Dispose()
+            Next
 
             ' 1st check
             '           is there an entry somewhere on the generals page
@@ -341,8 +346,10 @@ Partial Public Class frmNotificationRuleWizard
                         ' built when that box is not checked.
                         If chkVisitorCheckIn.Checked Then
                             lblNotifcationType.Text = "Visitor Check In"
-                        ElseIf chkNewServiceOrders.Checked Then
-                            lblNotifcationType.Text = "New Service Orders"
+                        Else
+                            If chkNewServiceOrders.Checked Then
+                                lblNotifcationType.Text = "New Service Orders"
+                            End If
                             If chkServiceOrderChanges.Checked Then
                                 If lblNotifcationType.Text = String.Empty Then
                                     lblNotifcationType.Text = "Changes To Service Orders"
