@@ -325,7 +325,7 @@ Partial Public Class frmNotificationRuleWizard
 
             Dim resourcePicker As New frmSOResourcePicker(CInt(cboCategory.SelectedValue), CInt(cbo_Grouping.SelectedValue), objCurrentNotificationRule.Resources)
             resourcePicker.Top = cbo_Resource.Top + cbo_Resource.Height
-            resourcePicker.Left = cbo_Resource.Left - CInt(resourcePicker.Width = cbo_Resource.Width)
+            resourcePicker.Left = cbo_Resource.Left - CInt(resourcePicker.Width - cbo_Resource.Width)
 
             If resourcePicker.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.OK Then
 
@@ -391,7 +391,7 @@ Partial Public Class frmNotificationRuleWizard
 
             Dim statePicker As New frmCategoryStatePicker(CInt(cboCategory.SelectedValue), objCurrentNotificationRule.States)
             statePicker.Top = cboState.Top + cboState.Height
-            statePicker.Left = cboState.Left - CInt(statePicker.Width = cboState.Width)
+            statePicker.Left = cboState.Left - CInt(statePicker.Width - cboState.Width)
 
             If statePicker.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.OK Then
                 Dim containAllOption As Boolean = False
