@@ -183,7 +183,7 @@ Public Class frmBillingReferenceBrowse
 
     Protected Overrides Function GetReportData() As System.Data.DataView
 
-        Return TELLERA.Common.ReportData.BillingReferences("%" & txtFilter.Text & "%", chkActive.Checked, chkInactive.Checked, intGroupID, intBillToGroupID)
+        Return TELLERA.Common.ReportData.BillingReferences("%" & txtFilter.Text.Replace("*", "%") & "%", chkActive.Checked, chkInactive.Checked, intGroupID, intBillToGroupID)
 
     End Function
 

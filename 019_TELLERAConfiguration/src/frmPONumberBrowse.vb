@@ -201,7 +201,7 @@ Public Class frmPONumberBrowse
     End Function
 
     Protected Overrides Function GetReportData() As System.Data.DataView
-        Return TELLERA.Common.ReportData.PONumbers("%" & txtFilter.Text & "%", chkActive.Checked, chkInactive.Checked, intGroupID, intBillToGroupID)
+        Return TELLERA.Common.ReportData.PONumbers("%" & txtFilter.Text.Replace("*", "%") & "%", chkActive.Checked, chkInactive.Checked, intGroupID, intBillToGroupID)
     End Function
 
     Private Sub OpenPONumber()
