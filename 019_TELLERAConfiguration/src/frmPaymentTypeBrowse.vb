@@ -39,7 +39,9 @@ Partial Public Class frmPaymentTypeBrowse
     ''' </summary>
     Protected Overrides Function EditItem() As Boolean
         TELLERAObject = New PaymentType
-        If MyBase.EditItem() Then OpenItem(New frmPaymentTypeEdit(CType(TELLERAObject, PaymentType)))
+        Dim edited As Boolean = MyBase.EditItem()
+        If edited Then OpenItem(New frmPaymentTypeEdit(CType(TELLERAObject, PaymentType)))
+        Return edited
     End Function
 
 End Class
