@@ -54,6 +54,7 @@ Partial Public Class frmProdutionAreaBrowse
         TELLERAObject = New ProductionArea
         If MyBase.EditItem() Then
             OpenItem(New frmProductionAreaEdit(CType(TELLERAObject, ProductionArea), strCategory))
+            EditItem = True
         End If
     End Function
 
