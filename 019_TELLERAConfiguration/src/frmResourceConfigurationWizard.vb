@@ -232,6 +232,7 @@ Public Class frmResourceConfigurationWizard
 
 			Dim objData As New DataAccessComponent
 			Dim objParams As SqlClient.SqlParameterCollection = objData.ParameterCollection
+			Try
 
 			' Each property sends its Set flag and its value only when its box is checked, so an
 			' unchecked property adds no parameters at all.
@@ -287,7 +288,9 @@ Public Class frmResourceConfigurationWizard
 			End With
 
 			objData.Execute("tellera_CFG_ResourceConfiguration", objParams)
-			objData.Dispose()
+			Finally
+				objData.Dispose()
+			End Try
 			objParams = Nothing
 
 			MessageBox.Show("Resource Properties set successfully.", "Resource Configuration", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -320,6 +323,7 @@ Public Class frmResourceConfigurationWizard
 				dr("ID") = drv("ID")
 				dt.Rows.Add(dr)
 			Next
+			.RowFilter = String.Empty 'clean up.
 
 			GetResources = ds.GetXml()
 		End With
@@ -327,13 +331,16 @@ Public Class frmResourceConfigurationWizard
 
 	Private Function Resources() As DataView
 		Dim objData As New DataAccessComponent
-		Dim objParams As SqlClient.SqlParameterCollection = objData.ParameterCollection
+		Try
+			Dim objParams As SqlClient.SqlParameterCollection = objData.ParameterCollection
 
-		objParams.Add("@CategoryID", SqlDbType.Int).Value = intCategoryID
+			objParams.Add("@CategoryID", SqlDbType.Int).Value = intCategoryID
 
-		Resources = objData.Retrieve("tellera_CFG_ResourceConfiguration_Resources", "Description", objParams)
-		objData.Dispose()
-		objParams = Nothing
+			Resources = objData.Retrieve("tellera_CFG_ResourceConfiguration_Resources", "Description", objParams)
+			objParams = Nothing
+		Finally
+			objData.Dispose()
+		End Try
 	End Function
 
 
