@@ -82,6 +82,7 @@ Partial Public Class frmResourceEdit
         Dim intDescriptionMaxLength As Integer
         Dim drwColumn As DataRow
         Dim drwNewRow As DataRow
+        Dim imgPrevious As System.Drawing.Image
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -99,7 +100,9 @@ Partial Public Class frmResourceEdit
                     Try
                         ' Loading the file is the validity test. A file that fails to load is
                         ' skipped, and one message covers all failures.
+                        imgPrevious = picImage.Image
                         picImage.Image = System.Drawing.Image.FromFile(strFile)
+                        If imgPrevious IsNot Nothing Then imgPrevious.Dispose()
                     Catch
                         blnError = True
                         blnOneError = True
