@@ -457,11 +457,15 @@ Partial Public Class frmResourceEdit
         ' A package cannot override its description, keep inventory or be a production item, and
         ' its available quantity is forced to 0. Clearing chkProductionItem here raises its
         ' handler, which may prompt about deleting the production item.
+        chkProductionItem.Checked = False
+        If chkProductionItem.Checked Then
+          chkPackage.Checked = False
+          Exit Sub
+        End If
         chkOverrideDescription.Checked = False
         chkOverrideDescription.Enabled = False
         chkMaintainInventory.Checked = False
         chkMaintainInventory.Enabled = False
-        chkProductionItem.Checked = False
         chkProductionItem.Enabled = False
         txtQuantityAvailable.Value = 0
         chkUsePackageItemPrice.Enabled = True
@@ -641,7 +645,10 @@ Partial Public Class frmResourceEdit
       End If
       bteByte = GetStoredFile(dgvImages.Rows(dgvImages.CurrentCell.RowIndex).Cells("Image").Value)
       'We can return from here back to the calling process and avoid executing the following
-      If bteByte.Length = 0 Then Exit Sub
+      If bteByte.Length = 0 Then
+        picImage.Image = Nothing
+        Exit Sub
+      End If
       ' The layout is reset to fit the panel before loading. A previous large image therefore does
       ' not leave AutoSize or scrolling switched on.
       pnlImageBase.AutoScroll = False
@@ -653,7 +660,9 @@ Partial Public Class frmResourceEdit
       ' Image.FromStream needs its stream to stay open as long as the image is used, so the stream
       ' is not disposed here.
       ioStream = New MemoryStream(bteByte)
+      Dim imgOld As Image = picImage.Image
       picImage.Image = Image.FromStream(ioStream)
+      If imgOld IsNot Nothing Then imgOld.Dispose()
       ' An image larger than the panel is shown at full size with scrolling. A smaller one is
       ' shown unscaled at the top left.
       If picImage.Image.Width > picImage.Width OrElse picImage.Image.Height > picImage.Height Then
