@@ -116,6 +116,7 @@ Public Class frmResourceGroupEdit
 
             End If
         Catch ex As Exception
+            CellChanging = False
             ErrorHandler(ex)
         End Try
     End Sub
@@ -261,6 +262,7 @@ Public Class frmResourceGroupEdit
                     ' When the save fails, focus moves to the field the group reports.
                     Common.BaseObjects.Functions.SelectField(Me, CType(TELLERAObject, ResourceGroup).SelectedFieldName)
                     If CType(TELLERAObject, ResourceGroup).SelectedFieldName = "Items" Then dvwItems.RowFilter = "LEN(Description) <> 0"
+                    Exit Sub
 
                 Else
                     ' A successful save, or an object marked Invalid, closes the form with OK.

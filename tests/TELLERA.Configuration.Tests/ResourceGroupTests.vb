@@ -41,4 +41,23 @@ Public Class ResourceGroupTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ItemEdit_AfterATooLongDescriptionIsRejected_IsStillMarkedEdited()
+        Using host As New AppFacadeHost(AddressOf Reply), watcher As New MessageWatcher()
+            Dim objGroup As New ResourceGroup()
+            objGroup.Items.Table.Rows.Add(5, 1, "Fries", 1, DBNull.Value, 0)
+            objGroup.Items.Table.Rows.Add(6, 1, "Salad", 2, DBNull.Value, 0)
+            Member(objGroup, "dtbItemColumns").SetValue(objGroup, TestGlobals.Columns("Description", 10, False))
+            Using frm As New frmResourceGroupEdit(objGroup, "Sides")
+                frm.Show()
+                Dim dgvItems As DataGridView = Find(Of DataGridView)(frm, "dgvItems")
+
+                dgvItems.Rows(0).Cells("Description").Value = "Fries and more"
+                dgvItems.Rows(1).Cells("Description").Value = "Greens"
+
+                Assert.Equal(1, CInt(dgvItems.Rows(1).Cells("Edited").Value))
+            End Using
+        End Using
+    End Sub
+
 End Class
