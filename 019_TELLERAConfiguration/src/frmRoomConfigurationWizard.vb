@@ -631,7 +631,7 @@ Public Class frmRoomConfigurationWizard
                 prmParameters.Add("@PromptForBillingReference", SqlDbType.Bit).Value = rdoPromptForBillingReferenceYes.Checked
             End If
 
-            If DataAccessComponent.PatchNumber > 201705182 AndAlso chkRoomSize.Checked Then
+            If DataAccessComponent.PatchNumber >= 201705182 AndAlso chkRoomSize.Checked Then
                 prmParameters.Add("@SetRoomSize", SqlDbType.Bit).Value = True
                 prmParameters.Add("@RoomSize", SqlDbType.Real).Value = numRoomSize.Value
             End If
