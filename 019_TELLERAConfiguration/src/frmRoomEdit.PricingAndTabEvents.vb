@@ -268,7 +268,7 @@ Partial Public Class frmRoomEdit
                     End If
 
                     If tabItem.SelectedTab Is tabAttachments AndAlso blnAttachmentsSet = False Then
-                        blnAttachmentsSet = False
+                        blnAttachmentsSet = True
                         For Each row As DataGridViewRow In dgvAttachments.Rows
                             SetReadOnlyAttachmentCells(row.Index)
 
@@ -277,7 +277,7 @@ Partial Public Class frmRoomEdit
                     End If
 
                     If tabItem.SelectedTab Is tabDrawings AndAlso blnDrawingsSet = False Then
-                        blnDrawingsSet = False
+                        blnDrawingsSet = True
                         For Each row As DataGridViewRow In dgvDrawings.Rows
                             SetReadOnlyDrawingCells(row.Index)
 
