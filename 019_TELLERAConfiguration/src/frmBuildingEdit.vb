@@ -140,13 +140,12 @@ Public Class frmBuildingEdit
 
 						Dim dr2 As DataRow = dvwImages.Table.NewRow()
 						' New rows get negative IDs (-1, -2, ...) from a counter that FillForm
-						' starts at 1, so they never collide with stored IDs. The next line takes
-						' the text between the last backslash and the last four characters, then
-						' cuts it to intMaxSize. For example, "C:\pics\front.jpg" (length 17, last
-						' backslash at 8) gives Mid(..., 9, 17 - 4 - 8 = 5), which is "front".
+						' starts at 1, so they never collide with stored IDs. The description is
+						' the file name without its folder and extension, cut to intMaxSize. For
+						' example, "C:\pics\front.jpg" gives "front".
 						dr2("ID") = -intImageCounter
 						' Trim file name to column size limits
-						dr2("Description") = Microsoft.VisualBasic.Left(Mid(fileName, InStrRev(fileName, "\") + 1, fileName.Length - 4 - InStrRev(fileName, "\")), intMaxSize)
+						dr2("Description") = Microsoft.VisualBasic.Left(IO.Path.GetFileNameWithoutExtension(fileName), intMaxSize)
 						dr2("PreExisting") = 0
 						dr2("Edited") = 1
 						' The storage form follows the column type found in FillForm: Base64 text

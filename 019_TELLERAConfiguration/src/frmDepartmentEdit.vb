@@ -32,7 +32,10 @@ Public Class frmDepartmentEdit
                 Try
 
                     'get the selected image
-                    Dim objNewImage As System.Drawing.Image = System.Drawing.Image.FromFile(opnLogo.FileName)
+                    Dim objNewImage As System.Drawing.Image
+                    Using objFileImage As System.Drawing.Image = System.Drawing.Image.FromFile(opnLogo.FileName)
+                        objNewImage = New System.Drawing.Bitmap(objFileImage)
+                    End Using
                     Dim objOldImage As System.Drawing.Image = Me.picLogo.Image
                     Me.picLogo.Image = objNewImage
                     If objOldImage IsNot Nothing Then objOldImage.Dispose()
@@ -47,10 +50,9 @@ Public Class frmDepartmentEdit
                     'if the description is blank.
                     If (Me.txtLogoDescription.Text = String.Empty) Then
                         ' Builds a default description from the file name: drops the folder and
-                        ' the last four characters, then keeps at most 50 characters. For example,
-                        ' "C:\Logos\acme.jpg" gives a start of 9 + 1 and a length of 17 - 4 - 9 =
-                        ' 4, so the result is "acme".
-                        Me.txtLogoDescription.Text = Strings.Left(Mid$(opnLogo.FileName, InStrRev(opnLogo.FileName, "\") + 1, opnLogo.FileName.Length - 4 - InStrRev(opnLogo.FileName, "\")), 50)
+                        ' the extension, then keeps at most 50 characters. For example,
+                        ' "C:\Logos\acme.jpg" gives "acme".
+                        Me.txtLogoDescription.Text = Strings.Left(IO.Path.GetFileNameWithoutExtension(opnLogo.FileName), 50)
                     End If
                 Catch
                     ' Only a failure to load the image is reported here. The picture, stored path

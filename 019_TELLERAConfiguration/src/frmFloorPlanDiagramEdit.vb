@@ -26,7 +26,9 @@ Public Class frmFloorPlanDiagramEdit
             picImage.Image = Document.Draw()
           Else
             Dim OldImage As Image = picImage.Image
-            picImage.Image = Image.FromFile(opnImage.FileName)
+            Using imgFile As Image = Image.FromFile(opnImage.FileName)
+              picImage.Image = New Bitmap(imgFile)
+            End Using
             If OldImage IsNot Nothing Then OldImage.Dispose()
           End If
 

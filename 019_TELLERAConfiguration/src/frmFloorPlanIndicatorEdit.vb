@@ -153,10 +153,9 @@ Public Class frmFloorPlanIndicatorEdit
                         ' leaves the stored path unchanged.
                         CType(Me.TELLERAObject, FloorPlanIndicator).ImagePath = opnImage.FileName
                         If txtDescription.Text = String.Empty Then
-                            ' Takes the file name after the last backslash, drops its last four
-                            ' characters and keeps at most 50. For example, C:\Icons\Desk.png
-                            ' gives Desk.
-                            txtDescription.Text = Strings.Left(Mid(opnImage.FileName, InStrRev(opnImage.FileName, "\") + 1, opnImage.FileName.Length - 4 - InStrRev(opnImage.FileName, "\")), 50)
+                            ' Takes the file name after the last backslash, drops its extension
+                            ' and keeps at most 50. For example, C:\Icons\Desk.png gives Desk.
+                            txtDescription.Text = Strings.Left(System.IO.Path.GetFileNameWithoutExtension(opnImage.FileName), 50)
                         End If
                     Else
                         If System.IO.Path.GetExtension(opnImage.FileName).ToLower = ".svg" Then

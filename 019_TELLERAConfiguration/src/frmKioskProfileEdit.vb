@@ -79,7 +79,9 @@ Public Class frmKioskProfileEdit
                     Try
                         ' Loading into the picture box also checks the file. A file that does not
                         ' load is skipped, and one message is shown after the loop.
+                        Dim imgPrevious As Image = picImage.Image
                         picImage.Image = Image.FromFile(strFile)
+                        If imgPrevious IsNot Nothing Then imgPrevious.Dispose()
                     Catch
                         blnError = True
                         blnBadFile = True
@@ -102,12 +104,10 @@ Public Class frmKioskProfileEdit
                         ' New rows get IDs -1, -2, … in the order added. FillForm resets the
                         ' counter to 1.
                         dtrImage("ID") = -intImageCounter
-                        ' Drops the folder and exactly the last four characters, then cuts to the
-                        ' Description column size. For example, "C:\plans\lobby.jpg" has its last
-                        ' "\" at 9 and length 18, so Mid(…, 10, 18 - 4 - 9 = 5) gives "lobby". If
-                        ' no Description row is found, intImageSize stays 0 and the description is
-                        ' empty.
-                        dtrImage("Description") = Strings.Left(Mid(strFile, InStrRev(strFile, "\") + 1, strFile.Length - 4 - InStrRev(strFile, "\")), intImageSize)
+                        ' Drops the folder and the extension, then cuts to the Description column
+                        ' size. For example, "C:\plans\lobby.jpg" gives "lobby". If no Description
+                        ' row is found, intImageSize stays 0 and the description is empty.
+                        dtrImage("Description") = Strings.Left(IO.Path.GetFileNameWithoutExtension(strFile), intImageSize)
                         dtrImage("PreExisting") = 0
                         dtrImage("Edited") = 1
 

@@ -119,10 +119,10 @@ Partial Public Class frmResourceEdit
                         ' Each new row takes the negated counter, which then increments, so rows
                         ' added in this window get distinct non-positive IDs.
                         drwNewRow("ID") = -intImageCounter
-                        ' The description comes from the file name, with the path and the last
-                        ' four characters removed, and is cut to the column size. Example:
-                        ' "C:\pics\stage.jpg" gives Mid(s, 9, 17 - 4 - 8) = "stage".
-                        drwNewRow("Description") = Strings.Left(Mid(strFile, InStrRev(strFile, "\") + 1, strFile.Length - 4 - InStrRev(strFile, "\")), intDescriptionMaxLength)
+                        ' The description comes from the file name, with the path and the
+                        ' extension removed, and is cut to the column size. Example:
+                        ' "C:\pics\stage.jpg" gives "stage".
+                        drwNewRow("Description") = Strings.Left(IO.Path.GetFileNameWithoutExtension(strFile), intDescriptionMaxLength)
                         drwNewRow("PreExisting") = 0
                         drwNewRow("Edited") = 1
                         If blnImageColumnIsString Then

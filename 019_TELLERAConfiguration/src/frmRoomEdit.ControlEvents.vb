@@ -35,19 +35,23 @@ Partial Public Class frmRoomEdit
         DataChanged = True
         Dim intRowCount As Integer = dvwImages.Count
         Dim blnInvalidFileFound As Boolean = False
+        Dim imgLoaded As Image = Nothing
         ' With no sort, the view follows table order, so added rows come after the existing ones
         ' and the first new row sits at index intRowCount.
         dvwImages.Sort = Nothing
         For Each strFile As String In opnImage.FileNames
           Dim blnNotImageFile As Boolean = False
-          ' Mid from the last "." gives the extension with its dot. The comparison is
-          ' case-sensitive, so only a lowercase ".pdf" skips the bitmap check.
-          If Mid(strFile, InStrRev(strFile, ".")) <> ".pdf" Then
+          ' Mid from the last "." gives the extension with its dot. The comparison ignores
+          ' case, so ".pdf" in any case skips the bitmap check.
+          If Not String.Equals(Mid(strFile, InStrRev(strFile, ".")), ".pdf", StringComparison.OrdinalIgnoreCase) Then
             Try
               ' Loading the file as a bitmap is the validity test, and it also shows the file in
               ' the preview. Any file that fails to load is left out and reported once at the
               ' end.
-              picImage.Image = Bitmap.FromFile(strFile)
+              Dim imgNew As Image = Bitmap.FromFile(strFile)
+              picImage.Image = imgNew
+              If imgLoaded IsNot Nothing Then imgLoaded.Dispose()
+              imgLoaded = imgNew
             Catch
               blnNotImageFile = True
               blnInvalidFileFound = True
@@ -67,11 +71,9 @@ Partial Public Class frmRoomEdit
             ' New rows get the negated counter as a temporary ID, so each added image gets an ID
             ' one lower than the last.
             drwImage("ID") = -intImageCounter
-            ' The description is the file name with its folder and last four characters removed,
-            ' then cut to the Description column size. For example, "C:\Pics\lobby.jpg" has its
-            ' last "\" at 8 and a length of 17, so Mid takes 17 - 4 - 8 = 5 characters from
-            ' position 9, giving "lobby".
-            drwImage("Description") = Strings.Left(Mid(strFile, InStrRev(strFile, "\") + 1, strFile.Length - 4 - InStrRev(strFile, "\")), intDescriptionSize)
+            ' The description is the file name with its folder and extension removed, then cut
+            ' to the Description column size. For example, "C:\Pics\lobby.jpg" gives "lobby".
+            drwImage("Description") = Strings.Left(Path.GetFileNameWithoutExtension(strFile), intDescriptionSize)
             drwImage("PreExisting") = 0
             drwImage("Edited") = 1
             If blnImageColumnIsString Then
@@ -310,7 +312,7 @@ Partial Public Class frmRoomEdit
           intDrawingCounter -= 1
           drwDrawing = dvwDrawings.Table.NewRow
           drwDrawing("ID") = intDrawingCounter
-          drwDrawing("Description") = Strings.Left(Mid(strFile, InStrRev(strFile, "\") + 1, strFile.Length - 4 - InStrRev(strFile, "\")), intDescriptionSize)
+          drwDrawing("Description") = Strings.Left(Path.GetFileNameWithoutExtension(strFile), intDescriptionSize)
           drwDrawing("File Location") = strFile
           drwDrawing("PreExisting") = 0
           drwDrawing("Edited") = 1
@@ -336,7 +338,7 @@ Partial Public Class frmRoomEdit
 
     Try
       If e.RowIndex >= 0 Then
-        If e.ColumnIndex = dgvSetupTypes.Columns("In Use").DisplayIndex Then
+        If e.ColumnIndex = dgvSetupTypes.Columns("In Use").Index Then
           ' Clearing In Use zeroes both capacities before the cells are locked again.
           If Not dgvSetupTypes.Rows(e.RowIndex).Cells("In Use").Value Then
             dgvSetupTypes.Rows(e.RowIndex).Cells("Min Capacity").Value = 0

@@ -332,11 +332,10 @@ Partial Public Class frmRoomEdit
                     ' New rows get negative IDs from a rising counter, so they never share an ID
                     ' with one another within this form.
                     row("ID") = -intAttachmentCounter
-                    ' Description is the name after the last backslash with the last four
-                    ' characters cut off. File Name keeps them. For "C:\docs\plan.pdf" the slash
-                    ' is at 8 and the length is 16, giving "plan" and "plan.pdf". Both are cut to
-                    ' the Description column size.
-                    row("Description") = Strings.Left(Mid(strFileName, InStrRev(strFileName, "\") + 1, strFileName.Length - 4 - InStrRev(strFileName, "\")), intLimit)
+                    ' Description is the name after the last backslash without its extension.
+                    ' File Name keeps it. For "C:\docs\plan.pdf" this gives "plan" and
+                    ' "plan.pdf". Both are cut to the Description column size.
+                    row("Description") = Strings.Left(IO.Path.GetFileNameWithoutExtension(strFileName), intLimit)
                     row("File Name") = Strings.Left(Mid(strFileName, InStrRev(strFileName, "\") + 1, strFileName.Length - InStrRev(strFileName, "\")), intLimit)
                     row("PreExisting") = 0
                     row("Edited") = 1

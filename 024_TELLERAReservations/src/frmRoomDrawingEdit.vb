@@ -29,8 +29,8 @@ Public Class frmRoomDrawingEdit
                 Me.txtDrawing.Text = opnDrawing.FileName
                 If Me.txtDescription.Text = String.Empty Then
                     ' Only an empty description is filled, so text the user typed is kept. The
-                    ' last four characters are dropped, turning "Floor2.pdf" into "Floor2".
-                    Me.txtDescription.Text = Mid(file, 1, file.Length - 4)
+                    ' extension is dropped, turning "Floor2.pdf" into "Floor2".
+                    Me.txtDescription.Text = IO.Path.GetFileNameWithoutExtension(file)
                 End If
             End If
         Catch ex As Exception
