@@ -609,7 +609,10 @@ Public Class frmBuildingEdit
 
 			' Should return byte array containing binary of image
 			Dim buffer As Byte() = GetStoredFile(Me.dgvImages.Rows(dgvImages.CurrentCell.RowIndex).Cells("Image").Value)
-			If buffer.Length = 0 Then Exit Sub
+			If buffer.Length = 0 Then
+				Me.picImage.Image = Nothing
+				Exit Sub
+			End If
 
 			' The picture box is reset to the panel size before loading, so the size test below
 			' compares against the visible area.
@@ -625,7 +628,9 @@ Public Class frmBuildingEdit
 				Dim svgDoc As SvgDocument = SvgDocument.Open(Of SvgDocument)(New System.IO.MemoryStream(buffer))
 				picImage.Image = svgDoc.Draw
 			Else
+				Dim imgOld As Image = Me.picImage.Image
 				Me.picImage.Image = Image.FromStream(New System.IO.MemoryStream(buffer))
+				If imgOld IsNot Nothing Then imgOld.Dispose()
 			End If
 
 			' A larger image keeps its own size and the panel scrolls. A smaller one is drawn

@@ -366,6 +366,7 @@ Public Class frmKioskProfileEdit
             Dim bytImage As Byte() = TELLERA.Common.Globals.Functions.GetStoredFile(dgvImages.Rows(dgvImages.CurrentCell.RowIndex).Cells("Image").Value)
 
             If bytImage.Length = 0 Then
+                picImage.Image = Nothing
                 Exit Sub
             End If
 
@@ -386,7 +387,9 @@ Public Class frmKioskProfileEdit
             msImage = New System.IO.MemoryStream(bytImage)
             imgImage = System.Drawing.Image.FromStream(msImage)
 
+            Dim imgOld As Image = picImage.Image
             picImage.Image = imgImage
+            If imgOld IsNot Nothing Then imgOld.Dispose()
 
             If picImage.Image.Width > picImage.Width OrElse picImage.Image.Height > picImage.Height Then
                 pnlImageBase.AutoScroll = True

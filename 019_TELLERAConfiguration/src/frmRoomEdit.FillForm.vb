@@ -504,8 +504,11 @@ Partial Public Class frmRoomEdit
 
             bytImage = Functions.GetStoredFile(dgvImages.Rows(dgvImages.CurrentCell.RowIndex).Cells("Image").Value)
 
-            ' A zero-length stored file returns before the panel and picture box are reset.
-            If bytImage.Length = 0 Then Exit Sub
+            ' A zero-length stored file clears the picture and returns before the panel and picture box are reset.
+            If bytImage.Length = 0 Then
+                picImage.Image = Nothing
+                Exit Sub
+            End If
 
 
             ' The picture box is first sized to the panel with no scrolling. Only an image larger
@@ -521,7 +524,9 @@ Partial Public Class frmRoomEdit
 
             ' Image.FromStream needs its stream to stay open for as long as the Image is in use,
             ' so this MemoryStream is not disposed here.
+            Dim imgOld As Image = picImage.Image
             picImage.Image = Image.FromStream(New System.IO.MemoryStream(bytImage))
+            If imgOld IsNot Nothing Then imgOld.Dispose()
 
             If picImage.Image.Width > picImage.Width OrElse picImage.Image.Height > picImage.Height Then
                 pnlImageBase.AutoScroll = True
