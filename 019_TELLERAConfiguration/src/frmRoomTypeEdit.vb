@@ -113,6 +113,7 @@ Partial Public Class frmRoomTypeEdit
 				Else
 					Dim img As Image = Image.FromFile(opnImage.FileName)
 					If Not imageSizeValid(img.Height, img.Width) Then
+						img.Dispose()
 						MessageBox.Show("File size or aspect ratio is invalid")
 						Return
 					End If
@@ -192,7 +193,8 @@ Partial Public Class frmRoomTypeEdit
 
 		' Both "no image" and "custom" store -1 here.
 		CType(TELLERAObject, RoomType).DefaultImageID = If(rdoDefaultDisplayImages.Checked, CInt(cboDefaultDisplayImages.SelectedValue), -1)
-		' Cleared first so that "no image", or custom with no file chosen, saves no image
+		Dim existingImage As Byte() = CType(TELLERAObject, RoomType).Image
+		' Cleared first so that "no image", or custom with no image shown, saves no image
 		' bytes.
 		CType(TELLERAObject, RoomType).Image = Nothing
 		' In VB, a Nothing string equals String.Empty, so a path cleared by Remove also skips
@@ -201,6 +203,8 @@ Partial Public Class frmRoomTypeEdit
 			' The file is read again at save time, so it must still exist at the chosen path.
 			CType(TELLERAObject, RoomType).Image =
 			My.Computer.FileSystem.ReadAllBytes(CType(TELLERAObject, RoomType).ImagePath)
+		ElseIf (rdoCustomDisplayImage.Checked AndAlso picImage.Image IsNot Nothing) Then
+			CType(TELLERAObject, RoomType).Image = existingImage
 		ElseIf (rdoDefaultDisplayImages.Checked) Then
 			Dim varNameOfResource As String = cboDefaultDisplayImages.SelectedItem.Row(0).ToString().Replace(" ", "_")
 			Dim currBytes As Byte() = CType(My.Resources.ResourceManager.GetObject(varNameOfResource), Byte())
