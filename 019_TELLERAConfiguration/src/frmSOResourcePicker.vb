@@ -197,6 +197,13 @@ Public Class frmSOResourcePicker
             'First, clear out the resource IDs
             Me.intResourceIDs.Clear()
 
+            'Commit any pending tick and drop the text filter so every ticked row is read
+            Me.dgvResources.EndEdit()
+            If Me.dvw IsNot Nothing Then
+                Me.BindingContext(Me.dvw).EndCurrentEdit()
+                Me.dvw.RowFilter = Me.originalFilter
+            End If
+
             'Now check individual rows' checkboxes
             For Each dgvrRow As DataGridViewRow In Me.dgvResources.Rows
                 ' EditedFormattedValue includes a tick still being edited in the current cell.
