@@ -297,6 +297,7 @@ Public Class frmUDFDefinitionEdit
     Private Sub cboParentType_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboParentType.SelectionChangeCommitted, cboParentType.SelectedValueValidated
         SetParentType()
         SetDependentUpon()
+        RefreshAnswer()
     End Sub
 
     Private Sub cboDependentUpon_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDependentUpon.SelectionChangeCommitted, cboDependentUpon.SelectedValueValidated
