@@ -35,6 +35,7 @@ Partial Public Class frmViewBrowse
         Project = BrowseProject.Configuration
         If blnPublicViewMode Then
             ListType = "Public Views"
+            ReportName = "rptViews"
         Else
             ListType = "My Views"
             ReportName = "rptViews"
