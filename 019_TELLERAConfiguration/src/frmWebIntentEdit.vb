@@ -43,6 +43,7 @@ Partial Public Class frmWebIntentEdit
 
 
         Catch ex As Exception
+            ErrorHandler(ex)
         End Try
     End Sub
 
