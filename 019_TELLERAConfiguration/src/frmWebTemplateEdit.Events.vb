@@ -47,6 +47,7 @@ Partial Public Class frmWebTemplateEdit
                 AcceptButton = Nothing
                 chkAvailableAtCheckout.Visible = False
             ElseIf tabItem.SelectedTab Is tabCategories Then
+                AcceptButton = btnOK
                 chkAvailableAtCheckout.Visible = True
             Else
                 AcceptButton = btnOK
