@@ -397,6 +397,7 @@ Partial Public Class frmWebTemplateEdit
 
     Private Sub FillRegistry()
         Try
+            strFilter = String.Empty
             ' The numbers are stored WebTemplateMode codes. The unauthenticated template has its
             ' own fixed set, whatever cboMode shows.
             If CType(TELLERAObject, WebTemplate).TemplateID = -1 Then

@@ -275,7 +275,7 @@ Partial Public Class frmWebTemplateEdit
                 ' is turned into the % wildcard. The base filter is kept in parentheses so its own
                 ' OR terms stay grouped. For example, typing Tax's*rate gives Description LIKE
                 ' '%Tax''s%' AND Description LIKE '%rate%'.
-                dvwRegistry.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", txtSearchParameters.Text)
+                dvwRegistry.RowFilter = If(strFilter = String.Empty, String.Empty, "(" & strFilter & ") AND ") & LikeFilter("Description", txtSearchParameters.Text)
             Else
                 ' With an empty search box, only the base filter applies.
                 dvwRegistry.RowFilter = strFilter

@@ -37,4 +37,41 @@ Public Class WebTemplateEditTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The Registry tab lists the rows of the template's mode: after Request, a mode without its own
+    ''' set (Self Serve) lists every row again, and a search then narrows them.
+    ''' </summary>
+    <Fact>
+    Public Sub Registry_ModeChangedFromRequestToSelfServe_ListsEveryRowAgain()
+        Using host As New AppFacadeHost(Function(r) Nothing), watcher As New MessageWatcher()
+            Using frm As New frmWebTemplateEdit(New WebTemplate())
+                frm.BindingContext = New BindingContext
+                Dim dtbRegistry As New DataTable("Data")
+                dtbRegistry.Columns.Add("WebTemplateMode", GetType(Integer))
+                dtbRegistry.Columns.Add("Area", GetType(String))
+                dtbRegistry.Columns.Add("Description", GetType(String))
+                dtbRegistry.Rows.Add(2, "Booking", "Approval note")
+                dtbRegistry.Rows.Add(3, "Booking", "Calendar colour")
+                dtbRegistry.Rows.Add(-1, "General", "Site title")
+                Dim dvwRegistry As New DataView(dtbRegistry)
+                Member(frm, "dvwRegistry").SetValue(frm, dvwRegistry)
+                Dim cboArea As TELLERA.Common.Controls.ComboBox = CType(Member(frm, "_cboArea").GetValue(frm), TELLERA.Common.Controls.ComboBox)
+                TELLERA.Common.BaseObjects.Functions.SetAreas(dvwRegistry, cboArea)
+                Dim cboMode As TELLERA.Common.Controls.ComboBox = CType(Member(frm, "_cboMode").GetValue(frm), TELLERA.Common.Controls.ComboBox)
+                cboMode.DataSource = TELLERA.Common.LocalList.WebTemplateModes(False, False, True)
+
+                cboMode.SelectedValue = TELLERA.Common.Constants.WebTemplateMode.Request
+                Invoke(frm, "FillRegistry")
+                Assert.Equal(1, dvwRegistry.Count)
+
+                cboMode.SelectedValue = TELLERA.Common.Constants.WebTemplateMode.Reserve
+                Invoke(frm, "FillRegistry")
+                Assert.Equal(3, dvwRegistry.Count)
+                frm.Controls.Find("txtSearchParameters", True)(0).Text = "Site"
+                Assert.Equal(1, dvwRegistry.Count)
+                Assert.Empty(watcher.Messages)
+            End Using
+        End Using
+    End Sub
+
 End Class
