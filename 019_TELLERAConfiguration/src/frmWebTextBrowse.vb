@@ -109,7 +109,7 @@ Public Class frmWebTextBrowse
         If intParentID = 0 Then
             Return Common.LocalList.WebText(CInt(cboType.SelectedValue), chkObsolete.Checked)
         Else
-            Return Common.LocalList.WebText(CInt(cboType.SelectedValue), intParentTypeID, -1, chkObsolete.Checked)
+            Return Common.LocalList.WebText(CInt(cboType.SelectedValue), intParentTypeID, intParentID, chkObsolete.Checked)
         End If
 
     End Function
@@ -186,8 +186,8 @@ Public Class frmWebTextBrowse
                     Me.btnPrint.Top = Me.btnEdit.Top
                     Me.btnEdit.Top = Me.btnNew.Top
                 Else
-                    Me.btnEdit.Top = intEditTop
-                    Me.btnPrint.Top = intPrintTop
+                    Me.btnPrint.Top = intEditTop
+                    Me.btnEdit.Top = Me.btnNew.Top
                 End If
             End If
         Catch ex As Exception
