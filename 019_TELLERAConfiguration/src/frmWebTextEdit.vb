@@ -74,6 +74,7 @@ Public Class frmWebTextEdit
     End Sub
 
     Private Sub tmrSaveAndClose_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrSaveAndClose.Tick
+        tmrSaveAndClose.Enabled = False
         MyBase.SaveAndClose()
     End Sub
 
