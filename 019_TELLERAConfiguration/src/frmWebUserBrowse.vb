@@ -643,7 +643,7 @@ Public Class frmWebUserBrowse
             End If
 
             ' For example, 1234567 is shown as "1,234,567 Users".
-            lblWebUserCount.Text = Format(intCount, "###,###,###,###") & " Users"
+            lblWebUserCount.Text = Format(intCount, "###,###,###,##0") & " Users"
             lblWebUserCount.Visible = True
         Catch ex As Exception
             ErrorHandler(ex)
