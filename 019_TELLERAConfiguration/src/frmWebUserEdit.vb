@@ -384,7 +384,7 @@ Public Class frmWebUserEdit
             dvwDelegatesSelected.Sort = "Web User"
 
             ' set listboxes back to original, non filtered status for delegates
-            dvwDelegatesAvailable = CType(Me.TELLERAObject, WebUser).Delegates
+            If CType(Me.TELLERAObject, WebUser).Delegates IsNot Nothing Then dvwDelegatesAvailable = CType(Me.TELLERAObject, WebUser).Delegates
 
             ' The picker owns the template selection. GetFieldValues reads it back from
             ' pikTemplates.Items.
