@@ -106,6 +106,8 @@ Public Class rptGroupNotificationRules
                     rptDetail.ShowBuildingHeader = True
                     rptDetail.DataSource = dvwRooms
                     Me.subRooms.Report = rptDetail
+                Else
+                    Me.subRooms.Report = Nothing
                 End If
             End If
 
@@ -125,6 +127,8 @@ Public Class rptGroupNotificationRules
                     Else
                         Me.subStatuses.Top = Me.subRooms.Top + Me.subRooms.Height + 0.01
                     End If
+                Else
+                    Me.subStatuses.Report = Nothing
                 End If
             Else
                 ' Even with no statuses view, subStatuses is moved below subRooms, because
@@ -145,6 +149,8 @@ Public Class rptGroupNotificationRules
                     Else
                         Me.subEventTypes.Top = Me.subStatuses.Top + Me.subStatuses.Height + 0.01
                     End If
+                Else
+                    Me.subEventTypes.Report = Nothing
                 End If
             Else
                 ' Keeps subEventTypes at its stacked position so group types can be placed
@@ -165,6 +171,8 @@ Public Class rptGroupNotificationRules
                     Else
                         Me.subGroupTypes.Top = Me.subEventTypes.Top + Me.subEventTypes.Height + 0.01
                     End If
+                Else
+                    Me.subGroupTypes.Report = Nothing
                 End If
             Else
                 Me.subGroupTypes.Top = Me.subEventTypes.Top + Me.subEventTypes.Height + 0.01
