@@ -103,6 +103,8 @@ Public Class rptNoShowNotificationRules
                     rpt.DataSource = dvwRooms
                     Me.subRooms.Report = rpt
 
+                Else
+                    Me.subRooms.Report = Nothing
                 End If
 
             End If
@@ -131,6 +133,8 @@ Public Class rptNoShowNotificationRules
 
 					End If
 
+                Else
+                    Me.subStatuses.Report = Nothing
                 End If
 			else
 			' The position is set even without a view, so the later sub-lists still have a base to
@@ -158,6 +162,8 @@ Public Class rptNoShowNotificationRules
 
 					End If
 
+                Else
+                    Me.subEventTypes.Report = Nothing
                 End If
 
 			else
@@ -185,6 +191,8 @@ Public Class rptNoShowNotificationRules
 
 					End If
 
+                Else
+                    Me.subGroupTypes.Report = Nothing
                 End If
 			else
 			Me.subGroupTypes.Top = Me.subEventTypes.Top + Me.subEventTypes.Height + 0.01
