@@ -59,6 +59,9 @@ Public Class rptResourceCalculations
         Else
             txtDescription.Visible = False
         End If
+    End Sub
+
+    Private Sub GroupHeader1_Format(sender As Object, e As EventArgs) Handles GroupHeader1.Format
         Me.GroupHeader1.AddBookmark(CategoryGroupDescription.Text)
     End Sub
 

@@ -58,9 +58,15 @@ Public Class rptResourcePricing
   End Sub
 #End Region
 #Region "Detail"
-  Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
+  Private Sub GroupHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupHeader1.Format
     Try
       GroupHeader1.AddBookmark(CategoryGroupDescription.Text)
+    Catch ex As Exception
+      Functions.ErrorHandler(ex)
+    End Try
+  End Sub
+  Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
+    Try
       txtDiscountPercent.Text = Functions.TrimPercent(txtDiscountPercent.Text)
     Catch ex As Exception
       Functions.ErrorHandler(ex)
