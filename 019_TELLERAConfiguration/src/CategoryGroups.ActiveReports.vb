@@ -24,9 +24,7 @@ Partial Public Class rptCategoryGroups : Inherits DataDynamics.ActiveReports.Act
 	Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As EventArgs) Handles PageHeader.Format
 		Try
 			lblCompanyName.Text = TELLERASettings.CompanyName
-			' Rewritten on every page from strCategory, replacing the ReportStart title. If
-			' Category was never set, this shows " Groupings".
-			lblReportTitle.Text = strCategory & " Groupings"
+			lblReportTitle.Text = strReportName
 		Catch exp As System.Exception
 			ErrorHandler(exp)
 		End Try

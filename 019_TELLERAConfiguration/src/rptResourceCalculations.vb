@@ -26,7 +26,7 @@ Public Class rptResourceCalculations
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
         Try
             Me.lblCompanyName.Text = TELLERASettings.CompanyName
-            Me.lblReportTitle.Text = strCategory & " Calculations"
+            Me.lblReportTitle.Text = strReportName
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -62,6 +62,7 @@ Public Class rptResourceCalculations
     End Sub
 
     Private Sub GroupHeader1_Format(sender As Object, e As EventArgs) Handles GroupHeader1.Format
+        strResourceDescription = Nothing
         Me.GroupHeader1.AddBookmark(CategoryGroupDescription.Text)
     End Sub
 

@@ -46,9 +46,8 @@ Public Class rptResourceExchangeMailboxes
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
-            ' Rebuilds the title on every page, replacing the text set in ReportStart. If Category
-            ' was never set, the title is " Exchange Mailboxes" with a leading space.
-            lblReportTitle.Text = strCategory & " Exchange Mailboxes"
+            ' Sets the title on every page from ReportName, the same text set in ReportStart.
+            lblReportTitle.Text = strReportName
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -76,17 +75,20 @@ Public Class rptResourceExchangeMailboxes
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' Shows a description only when it differs from the previous row's, so rows sharing a
-        ' description print it once. The last value is kept across category groups, so a new group
-        ' starting with the same description hides it.
+        ' description print it once. The last value is cleared at the start of each category group.
         If strResourceDescription <> txtDescription.Value Then
             strResourceDescription = txtDescription.Value
             txtDescription.Visible = True
         Else
             txtDescription.Visible = False
         End If
-        ' Runs for every detail row and adds a bookmark with the current category text.
-        GroupHeader1.AddBookmark(CategoryGroupDescription.Text)
 
+    End Sub
+
+    Private Sub GroupHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupHeader1.Format
+        ' Runs once per category group: resets the last description and adds the group bookmark.
+        strResourceDescription = Nothing
+        GroupHeader1.AddBookmark(CategoryGroupDescription.Text)
     End Sub
 
 #Region " NO NEED TO REVIEW THIS CODE "

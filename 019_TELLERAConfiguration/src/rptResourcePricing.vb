@@ -32,7 +32,7 @@ Public Class rptResourcePricing
   Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
     Try
       lblCompanyName.Text = Variables.TELLERASettings.CompanyName
-      lblReportTitle.Text = strCategory & " Pricing"
+      lblReportTitle.Text = strReportName
     Catch ex As Exception
       Functions.ErrorHandler(ex)
     End Try
@@ -82,7 +82,7 @@ Public Class rptResourcePricing
       ' Replaces the designer's discount format; Detail_Format then passes the formatted text
       ' through TrimPercent.
       txtDiscountPercent.OutputFormat = "p4"
-      ' Each page header sets this again from strCategory.
+      ' Each page header sets this again.
       lblReportTitle.Text = strReportName
     Catch ex As Exception
       Functions.ErrorHandler(ex)

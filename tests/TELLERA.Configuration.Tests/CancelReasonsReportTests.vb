@@ -61,4 +61,26 @@ Public Class CancelReasonsReportTests
         Assert.Equal("Catering Production Areas", rpt.ReportName)
     End Sub
 
+    <Fact>
+    Public Sub ExchangeMailboxes_ANewCategoryGroupStartingWithTheLastRowsResource_PrintsItsDescription()
+        Dim dtb As New DataTable("Data")
+        For Each strColumn As String In {"CategoryGroupDescription", "ResourceDescription", "ExchangeMailbox"}
+            dtb.Columns.Add(strColumn, GetType(String))
+        Next
+        dtb.Columns.Add("ResourceID", GetType(Integer))
+        dtb.Rows.Add("Audio Visual", "Projector", "av-projector@college.test", 1)
+        dtb.Rows.Add("Lending", "Projector", "lending-projector@college.test", 2)
+
+        Dim rpt As New rptResourceExchangeMailboxes
+        rpt.Category = "Resources"
+        rpt.DataSource = New DataView(dtb)
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+        Assert.Contains(lines, Function(l) l.Contains("Projector") AndAlso l.Contains("lending-projector@college.test"))
+    End Sub
+
 End Class
