@@ -97,9 +97,10 @@ Public Class ArrivalsDepartures
 	''' Returns Nothing after ErrorHandler if the query fails.
 	''' </summary>
 	Private Function ArrivalsDeparturesData(ByVal intFormatID As Integer) As DataView
+		Dim objDataAccess As DataAccessComponent = Nothing
 		Try
 			' Declare objects.
-			Dim objDataAccess As New DataAccessComponent
+			objDataAccess = New DataAccessComponent
 			Dim prmCollection As SqlParameterCollection = objDataAccess.ParameterCollection
 			Dim strSort As String = String.Empty
 			Dim dv As DataView
@@ -137,6 +138,10 @@ Public Class ArrivalsDepartures
 		Catch ex As Exception
 			Functions.ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If objDataAccess IsNot Nothing Then
+				objDataAccess.Dispose()
+			End If
 		End Try
 	End Function
 
