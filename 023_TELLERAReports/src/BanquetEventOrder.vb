@@ -257,6 +257,7 @@ Public Class BanquetEventOrder
 
         Catch ex As Exception
             ' Errors are reported, not rethrown, so callers must handle a Nothing report.
+            Common.DataAccessComponent.PersistConnection = False
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
         End Try
@@ -311,8 +312,9 @@ Public Class BanquetEventOrder
 #Region " Private Methods "
 
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim dacReport As Common.DataAccessComponent = Nothing
         Try
-            Dim dacReport As New Common.DataAccessComponent()
+            dacReport = New Common.DataAccessComponent()
             Dim spcParameters As SqlClient.SqlParameterCollection = dacReport.ParameterCollection()
             Dim sqlDS As DataSet
 
@@ -399,6 +401,7 @@ Public Class BanquetEventOrder
             Return dtViews
 
         Catch ex As Exception
+            If dacReport IsNot Nothing Then dacReport.Dispose()
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
         End Try
