@@ -110,10 +110,12 @@ Public Class BookingConflictAnalysis
 
     Private Function LoadReportData(intFormatID As Integer) As DataView
 
+        Dim objDataAccess As DataAccessComponent = Nothing
+
         Try
 
             Dim dvwData As DataView = Nothing
-            Dim objDataAccess As New DataAccessComponent
+            objDataAccess = New DataAccessComponent
             Dim prmParams As SqlParameterCollection = objDataAccess.ParameterCollection
 
             prmParams.Add("@ReportStartDate", SqlDbType.DateTime).Value = StartDate
@@ -148,6 +150,10 @@ Public Class BookingConflictAnalysis
 
         Catch ex As Exception
             ' On failure the report is given a Nothing data source.
+            If objDataAccess IsNot Nothing Then
+                objDataAccess.Dispose()
+                objDataAccess = Nothing
+            End If
             ErrorHandler(ex)
             Return Nothing
         End Try
