@@ -85,13 +85,17 @@ Public Class Calendar
                 blnGreyOutAdjacentDays = GetSetting("GreyOutAdjacentCalendarDays", False)
                 blnByRoom = GetSetting("ByRoom", False)
                 Dim dacDescription As New DataAccessComponent
-                Dim rdrDescription As DataTableReader = dacDescription.ExecuteReader(Me.TempConnection, "SELECT Description FROM dbo.tblReportSetup WHERE ID = " & Me.ReportSetupID)
-                If rdrDescription.Read Then
-                    strDescription = rdrDescription("Description")
-                End If
-                ' The reader is closed before its component is disposed.
-                rdrDescription.Close()
-                dacDescription.Dispose()
+                Dim rdrDescription As DataTableReader = Nothing
+                Try
+                    rdrDescription = dacDescription.ExecuteReader(Me.TempConnection, "SELECT Description FROM dbo.tblReportSetup WHERE ID = " & Me.ReportSetupID)
+                    If rdrDescription.Read Then
+                        strDescription = rdrDescription("Description")
+                    End If
+                Finally
+                    ' The reader is closed before its component is disposed.
+                    If rdrDescription IsNot Nothing Then rdrDescription.Close()
+                    dacDescription.Dispose()
+                End Try
             End If
             DirectCast(rptNewReport, rptEventCalendar).CalendarMonth = intMonth
             DirectCast(rptNewReport, rptEventCalendar).CalendarYear = intYear
@@ -187,6 +191,7 @@ Public Class Calendar
                         rptNew.ShowAdjacentCalendarDays = blnShowAdjacent
                         rptNew.GreyOutAdjacentDays = blnGreyOutAdjacentDays
                         rptNew.RoomID = intRoomID
+                        If Me.FormatID <> 0 AndAlso Me.FormatID <> -1 Then rptNew.Description = strDescription
                         dvwRoomData = New DataView(dvwReportData.Table)
                         dvwRoomData.Sort = dvwReportData.Sort
                         dvwRoomData.RowFilter = "RoomID = " & intRoomID & " OR Holiday <> 0"
@@ -202,6 +207,7 @@ Public Class Calendar
                     rptNew.Weekly = blnWeekly
                     rptNew.ShowAdjacentCalendarDays = blnShowAdjacent
                     rptNew.GreyOutAdjacentDays = blnGreyOutAdjacentDays
+                    If Me.FormatID <> 0 AndAlso Me.FormatID <> -1 Then rptNew.Description = strDescription
                     ' All non-room pages share the one main view. Each page picks its own
                     ' month through CalendarMonth and CalendarYear.
                     rptNew.DataSource = dvwReportData
@@ -293,8 +299,9 @@ Public Class Calendar
     End Sub
 
     Private Function ReportData(intFormatID As Integer) As DataView
+        Dim dacCalendar As DataAccessComponent = Nothing
         Try
-            Dim dacCalendar As DataAccessComponent = New DataAccessComponent()
+            dacCalendar = New DataAccessComponent()
             Dim sprParameters As SqlClient.SqlParameterCollection = dacCalendar.ParameterCollection()
             Dim dstCalendar As DataSet
             Dim dvwCalendar As DataView = New DataView()
@@ -499,6 +506,7 @@ Public Class Calendar
             Return dvwCalendar
         Catch ex As Exception
             ErrorHandler(ex)
+            If dacCalendar IsNot Nothing Then dacCalendar.Dispose()
             Return Nothing
         End Try
     End Function
