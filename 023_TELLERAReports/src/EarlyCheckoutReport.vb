@@ -143,9 +143,11 @@ Public Class EarlyCheckoutReport
 
     Private Function ReportData(ByVal intFormatID As Integer) As DataView
 
+        Dim da As Common.DataAccessComponent = Nothing
+
         Try
 
-            Dim da As New Common.DataAccessComponent()
+            da = New Common.DataAccessComponent()
             Dim PC As SqlClient.SqlParameterCollection = da.ParameterCollection
 
             Dim dvwReportData As DataView
@@ -187,6 +189,8 @@ Public Class EarlyCheckoutReport
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If da IsNot Nothing Then da.Dispose()
         End Try
 
     End Function
