@@ -270,8 +270,9 @@ Public Class EventTypeAnalysis
 	End Function
 
 	Private Function LoadReportData(ByVal intFormatID As Integer, ByVal intBuildingID As Integer) As DataView
+		Dim dac As Common.DataAccessComponent = Nothing
 		Try
-			Dim dac As New Common.DataAccessComponent
+			dac = New Common.DataAccessComponent
 			Dim sqlParameters As SqlClient.SqlParameterCollection = dac.ParameterCollection()
 			Dim dvResults As DataView = Nothing
 
@@ -347,6 +348,8 @@ Public Class EventTypeAnalysis
 			Common.Globals.Functions.ErrorHandler(ex)
 			' Errors are reported and Nothing is returned instead of a view.
 			Return Nothing
+		Finally
+			If dac IsNot Nothing Then dac.Dispose()
 		End Try
 	End Function
 
