@@ -229,9 +229,10 @@ Public Class GroupStatistics
     ''' </summary>
     Private Function LoadReportData(intFormatID As Integer) As DataView
 
+        Dim cDA As DataAccessComponent = Nothing
         Try
 
-            Dim cDA As New DataAccessComponent()
+            cDA = New DataAccessComponent()
             Dim cParameters As SqlParameterCollection = cDA.ParameterCollection()
             Dim dvReportData As DataView = Nothing
             Dim strStoredProcedure As String = String.Empty
@@ -307,7 +308,7 @@ Public Class GroupStatistics
                 Functions.SetReportingDatabase(Me.ReportType)
             End If
 
-            If ReportingDatabaseConnection Is Nothing Then
+            If ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dvReportData = cDA.Retrieve(strStoredProcedure, strSortBy, cParameters)
                 Else
@@ -332,6 +333,8 @@ Public Class GroupStatistics
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If cDA IsNot Nothing Then cDA.Dispose()
         End Try
 
     End Function
