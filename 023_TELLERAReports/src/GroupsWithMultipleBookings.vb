@@ -148,9 +148,11 @@ Public Class GroupsWithMultipleBookings
 
     Private Function ReportData(intFormatID As Integer) As DataView
 
+        Dim cDA As DataAccessComponent = Nothing
+
         Try
 
-            Dim cDA As New DataAccessComponent()
+            cDA = New DataAccessComponent()
             Dim cParameters As SqlClient.SqlParameterCollection = cDA.ParameterCollection()
             Dim dvReportData As DataView
             Dim strSortBy As String = String.Empty
@@ -193,6 +195,10 @@ Public Class GroupsWithMultipleBookings
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If cDA IsNot Nothing Then
+                cDA.Dispose()
+            End If
         End Try
 
     End Function
