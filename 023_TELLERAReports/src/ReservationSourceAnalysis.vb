@@ -288,8 +288,8 @@ Public Class ReservationSourceAnalysis
         Return LoadReportData(intFormatID, -1)
     End Function
     Private Function LoadReportData(intFormatID As Integer, intBuildingID As Integer) As DataView
+        Dim DA As DataAccessComponent = Nothing
         Try
-            Dim DA As DataAccessComponent
             Dim params As SqlParameterCollection
             Dim dv As DataView = Nothing
             Dim SqlString As String
@@ -412,6 +412,7 @@ Public Class ReservationSourceAnalysis
             params = Nothing
             Return dv
         Catch ex As Exception
+            If DA IsNot Nothing Then DA.Dispose()
             ErrorHandler(ex)
             Return Nothing
         End Try
