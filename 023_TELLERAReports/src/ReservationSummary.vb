@@ -101,6 +101,7 @@ Public Class ReservationSummary
 					' This must run before the data source is assigned, because it fills
 					' dvwReportData and dvwUDFs, which the next lines read.
 					LoadReportData(ReportFormats.Standard)
+					If dvwReportData Is Nothing OrElse dvwUDFs Is Nothing Then Return Nothing
 					reportRequested.DataSource = dvwReportData
 					CType(reportRequested, rptReservationSummary).UDFs = dvwUDFs
 					CType(reportRequested, rptReservationSummary).ReportComment = BuildReportComment(String.Empty)
@@ -166,9 +167,11 @@ Public Class ReservationSummary
 	''' </summary>
 	Private Sub LoadReportData(ByVal intFormatID As Integer)
 
+		Dim oDABase As Common.DataAccessComponent = Nothing
+
 		Try
 
-			Dim oDABase As Common.DataAccessComponent = New Common.DataAccessComponent
+			oDABase = New Common.DataAccessComponent
 
 			Dim prmParameters As SqlClient.SqlParameterCollection = oDABase.ParameterCollection
 			prmParameters.Add("@ReportStartDate", SqlDbType.DateTime).Value = MyBase.StartDate
@@ -220,13 +223,18 @@ Public Class ReservationSummary
 
 			End Select
 
-			'Dispose of data access object
-			oDABase.Dispose()
-			oDABase = Nothing
 			prmParameters = Nothing
 
 		Catch ex As Exception
+			dvwReportData = Nothing
+			dvwUDFs = Nothing
 			ErrorHandler(ex)
+		Finally
+			'Dispose of data access object
+			If oDABase IsNot Nothing Then
+				oDABase.Dispose()
+				oDABase = Nothing
+			End If
 		End Try
 
 	End Sub

@@ -116,4 +116,29 @@ Public Class ReportSetupTests
         frmBase.Close()
     End Sub
 
+    ''' <summary>
+    ''' A run whose data cannot be read gives no report, not one that shows the rows of the run
+    ''' before. The data comes from a loopback host in the place of the server.
+    ''' </summary>
+    <Fact>
+    Public Sub ReservationSummary_RunWhoseDataFails_GivesNoReport_NotTheRowsOfTheRunBefore()
+        Dim frmBase As New Form With {.IsMdiContainer = True}
+        Dim strReservations As String = AppFacadeHost.Table({"ReservationID:System.Int32", "FirstBooking:System.DateTime", "GroupName:System.String"},
+                                                            "{""ReservationID"":12,""FirstBooking"":""2026-03-02T09:00:00"",""GroupName"":""Drama Club""}")
+        Dim strUDFs As String = AppFacadeHost.Table({"Sequence:System.Int32", "Field:System.String"})
+        Using watcher As New MessageWatcher()
+            Dim objSetup As New ReservationSummary()
+            objSetup.ShowForm(frmBase)
+            objSetup.FormatID = ReservationSummary.ReportFormats.Standard
+            Using host As New AppFacadeHost(Function(r) If(r.Contains("GetDataSet"), "{""Error"":false,""Tables"":[" & strReservations & "," & strUDFs & "]}", Nothing))
+                Assert.Equal(1, CType(objSetup.GetReport().DataSource, DataView).Count)
+
+                host.StatusCode = 500
+                Assert.Null(objSetup.GetReport())
+            End Using
+            objSetup.Form.Close()
+        End Using
+        frmBase.Close()
+    End Sub
+
 End Class
