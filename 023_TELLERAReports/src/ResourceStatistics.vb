@@ -111,9 +111,10 @@ Public Class ResourceStatistics
     ''' other than Detail.
     ''' </summary>
     Private Function LoadReportData(intFormatID As Integer) As DataView
+        Dim dac As DataAccessComponent = Nothing
 
         Try
-            Dim dac As New DataAccessComponent
+            dac = New DataAccessComponent
             Dim prms As SqlParameterCollection = dac.ParameterCollection
 
             Dim dv As DataView = Nothing
@@ -199,6 +200,7 @@ Public Class ResourceStatistics
             Return dv
         Catch ex As Exception
             ErrorHandler(ex)
+            If dac IsNot Nothing Then dac.Dispose()
             Return Nothing
         End Try
 
