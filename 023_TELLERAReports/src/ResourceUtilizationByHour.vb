@@ -190,8 +190,9 @@ Public Class ResourceUtilizationByHour
 
     End Sub
     Private Function CustomData(ByVal intFormatID As Integer) As DataView
+        Dim objData As DataAccessComponent = Nothing
         Try
-            Dim objData As DataAccessComponent = New DataAccessComponent
+            objData = New DataAccessComponent
             Dim prmParameters As SqlParameterCollection = objData.ParameterCollection
             Dim dtvData As DataView = Nothing
             Dim strColumnKeys As String = String.Empty
@@ -288,6 +289,8 @@ Public Class ResourceUtilizationByHour
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
+        Finally
+            If objData IsNot Nothing Then objData.Dispose()
         End Try
     End Function
 
