@@ -156,8 +156,9 @@ Public Class RoomAvailability
     Private Function ReportData(ByVal intFormatID As Integer) As DataView
         ' Any failure, including from Retrieve, goes to ErrorHandler and Nothing is returned
         ' as the data source.
+        Dim dac As DataAccessComponent = Nothing
         Try
-            Dim dac As New DataAccessComponent
+            dac = New DataAccessComponent
             Dim parms As SqlParameterCollection = dac.ParameterCollection
             Dim dvData As DataView
             Dim sort As String = String.Empty
@@ -207,6 +208,8 @@ Public Class RoomAvailability
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
         End Try
     End Function
 End Class
