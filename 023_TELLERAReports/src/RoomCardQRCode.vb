@@ -108,7 +108,7 @@ Public Class RoomCardQRCode
 
 	''' <summary>
 	''' Reads its options straight from the setup window, so it is only usable after ShowForm.
-	''' There is no Try here, so errors surface in GetReport's handler, which returns Nothing.
+	''' There is no Catch here, so errors surface in GetReport's handler, which returns Nothing.
 	''' </summary>
 	Private Function RoomCardQRCodeData(ByVal intFormatID As Integer) As DataView
 		' Declare objects.
@@ -116,44 +116,47 @@ Public Class RoomCardQRCode
 		Dim prmCollection As SqlParameterCollection = objDataAccess.ParameterCollection
 		Dim strSort As String
 		Dim dv As DataView = Nothing
+		Try
 
-		prmCollection.Add("@ReportSetupID", SqlDbType.Int).Value = Me.ReportSetupID
-		prmCollection.Add("@UserID", SqlDbType.Int).Value = Me.GetUserID()
+			prmCollection.Add("@ReportSetupID", SqlDbType.Int).Value = Me.ReportSetupID
+			prmCollection.Add("@UserID", SqlDbType.Int).Value = Me.GetUserID()
 
-		Dim printComboComponents As Boolean = CType(Me.Form, frmReportSetupDaily).chkPrintComboRoomComponents.Checked
-		Dim sortBySequence As Boolean = CType(Me.Form, frmReportSetupDaily).chkSortRoomCardsByBookSequence.Checked
+			Dim printComboComponents As Boolean = CType(Me.Form, frmReportSetupDaily).chkPrintComboRoomComponents.Checked
+			Dim sortBySequence As Boolean = CType(Me.Form, frmReportSetupDaily).chkSortRoomCardsByBookSequence.Checked
 
-		prmCollection.Add("@PrintComboComponents", SqlDbType.Bit).Value = printComboComponents
-		' When asked, BookSequence comes first, followed by the same building and room order.
-		If sortBySequence Then
-			strSort = "BookSequence, BuildingDescription, RoomDescription, RoomCards"
-		Else
-			strSort = "BuildingDescription, RoomDescription, RoomCards"
-		End If
-
-		' Unlike the other reports, the filter lists are always sent, and the default
-		' connection is always used.
-		prmCollection.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Building)
-		prmCollection.Add("@RoomTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.RoomType)
-		prmCollection.Add("@FloorList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Floor)
-
-		dv = objDataAccess.Retrieve("tellera_RPT_RoomCardQRCode", strSort, prmCollection)
-
-		' Each row gets RoomCards minus 1 extra copies, so one card prints per copy. RoomCards
-		' = 3 adds 2 rows, giving 3 in all. A value of 0 or 1 leaves the single row.
-		For Each drv As DataRowView In dv
-			Dim row As DataRow = drv.Row
-			Dim copies As Integer = CInt(drv("RoomCards"))
-			If copies > 1 Then
-				For i As Integer = 1 To copies - 1
-					dv.Table.ImportRow(row)
-				Next
+			prmCollection.Add("@PrintComboComponents", SqlDbType.Bit).Value = printComboComponents
+			' When asked, BookSequence comes first, followed by the same building and room order.
+			If sortBySequence Then
+				strSort = "BookSequence, BuildingDescription, RoomDescription, RoomCards"
+			Else
+				strSort = "BuildingDescription, RoomDescription, RoomCards"
 			End If
-		Next
 
-		objDataAccess.Dispose()
-		objDataAccess = Nothing
-		prmCollection = Nothing
+			' Unlike the other reports, the filter lists are always sent, and the default
+			' connection is always used.
+			prmCollection.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Building)
+			prmCollection.Add("@RoomTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.RoomType)
+			prmCollection.Add("@FloorList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.Floor)
+
+			dv = objDataAccess.Retrieve("tellera_RPT_RoomCardQRCode", strSort, prmCollection)
+
+			' Each row gets RoomCards minus 1 extra copies, so one card prints per copy. RoomCards
+			' = 3 adds 2 rows, giving 3 in all. A value of 0 or 1 leaves the single row.
+			For Each drv As DataRowView In dv
+				Dim row As DataRow = drv.Row
+				Dim copies As Integer = CInt(drv("RoomCards"))
+				If copies > 1 Then
+					For i As Integer = 1 To copies - 1
+						dv.Table.ImportRow(row)
+					Next
+				End If
+			Next
+
+		Finally
+			objDataAccess.Dispose()
+			objDataAccess = Nothing
+			prmCollection = Nothing
+		End Try
 
 		Return dv
 	End Function
