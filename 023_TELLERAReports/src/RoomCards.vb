@@ -92,12 +92,16 @@ Public Class RoomCards
                 ' Without a form, the department comes from the report's user record. If no row is
                 ' found, intDeptID stays 0.
                 Dim dac As New DataAccessComponent
-                Dim dtrUser As DataTableReader = dac.ExecuteReader(Me.TempConnection, "SELECT DepartmentID FROM dbo.tblUser WHERE ID = " & Me.ReportUserID)
-                If dtrUser.Read Then
-                    intDeptID = dtrUser("DepartmentID")
-                End If
-                dtrUser.Close()
-                dac.Dispose()
+                Dim dtrUser As DataTableReader = Nothing
+                Try
+                    dtrUser = dac.ExecuteReader(Me.TempConnection, "SELECT DepartmentID FROM dbo.tblUser WHERE ID = " & Me.ReportUserID)
+                    If dtrUser.Read Then
+                        intDeptID = dtrUser("DepartmentID")
+                    End If
+                Finally
+                    If dtrUser IsNot Nothing Then dtrUser.Close()
+                    dac.Dispose()
+                End Try
                 dtrUser = Nothing
             End If
 
@@ -399,6 +403,7 @@ Public Class RoomCards
         Dim strSort As String
         Dim dv As DataView
         Dim dacRoomCard As New DataAccessComponent
+        Try
         Dim sqlParams As SqlParameterCollection = dacRoomCard.ParameterCollection
         sqlParams.Add("@ReportStartDate", SqlDbType.DateTime).Value = Me.StartDate
         sqlParams.Add("@ReportEndDate", SqlDbType.DateTime).Value = Me.EndDate
@@ -560,12 +565,14 @@ Public Class RoomCards
             dvRoomCards = dv
         End If
 
-        ' The access component is disposed only on the normal path. The returned view stays usable
+        ' The access component is disposed on every path. The returned view stays usable
         ' because it wraps an in-memory DataTable.
-        dacRoomCard.Dispose()
-        dacRoomCard = Nothing
         sqlParams = Nothing
         Return dvRoomCards
+        Finally
+            dacRoomCard.Dispose()
+            dacRoomCard = Nothing
+        End Try
     End Function
 #End Region
 
