@@ -149,9 +149,11 @@ Public Class RoomOccupancySummary
 
     Private Function ReportData(ByVal intFormatID As Integer) As DataView
 
+        Dim datData As TELLERA.Common.DataAccessComponent = Nothing
+
         Try
 
-            Dim datData As New TELLERA.Common.DataAccessComponent
+            datData = New TELLERA.Common.DataAccessComponent
             Dim paramCollection As SqlClient.SqlParameterCollection = datData.ParameterCollection()
             Dim strOrderBy As String = String.Empty
             Dim viewData As DataView
@@ -192,6 +194,10 @@ Public Class RoomOccupancySummary
 
             ErrorHandler(ex)
             Return Nothing
+
+        Finally
+
+            If datData IsNot Nothing Then datData.Dispose()
 
         End Try
 
