@@ -111,9 +111,10 @@ Public Class ActivitySchedule
     ''' <summary>Returns the sorted bookings and replaces dvwActivities with the second result table.</summary>
     Private Function ActivityScheduleData(ByVal intFormatID As Integer) As DataView
 
+        Dim da As Common.DataAccessComponent = Nothing
         Try
 
-            Dim da As New Common.DataAccessComponent()
+            da = New Common.DataAccessComponent()
             Dim PC As SqlClient.SqlParameterCollection = da.ParameterCollection
             Dim dsData As DataSet
             Dim dvwBookings As New DataView
@@ -131,7 +132,7 @@ Public Class ActivitySchedule
 
             If Me.TempConnection Is Nothing Then Functions.SetReportingDatabase(Me.ReportType)
 
-            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dsData = da.RetrieveDataset(spname, PC)
                 Else
@@ -162,6 +163,8 @@ Public Class ActivitySchedule
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If da IsNot Nothing Then da.Dispose()
         End Try
 
     End Function

@@ -105,8 +105,9 @@ Public Class AttendeeVisitorReport
     End Function
 
     Private Function ReportData() As DataView
+        Dim dac As Common.DataAccessComponent = Nothing
         Try
-            Dim dac As New Common.DataAccessComponent
+            dac = New Common.DataAccessComponent
             Dim col As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim dvwData As DataView
             Const strSP As String = "tellera_RPT_AttendeeVisitorReport"
@@ -123,7 +124,7 @@ Public Class AttendeeVisitorReport
             End If
 
             If TempConnection Is Nothing Then Functions.SetReportingDatabase(ReportType)
-            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     dvwData = dac.Retrieve(strSP, strOrderBy, col)
                 Else
@@ -141,6 +142,8 @@ Public Class AttendeeVisitorReport
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
         End Try
     End Function
 

@@ -369,7 +369,7 @@ Public Class BanquetEventOrder
             ' The building, status, event type and category lists are sent only when a
             ' reporting database connection exists; otherwise the procedure gets no list
             ' parameters.
-            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     sqlDS = dacReport.RetrieveDataset("tellera_RPT_BanquetEventOrder", spcParameters)
                 Else
@@ -408,11 +408,12 @@ Public Class BanquetEventOrder
     End Function
 
     Private Function LoadBanquetEventOrderDetails(Optional ByVal cnn As SqlClient.SqlConnection = Nothing) As DataView
+        Dim dacBanquetEventOrder As Common.DataAccessComponent = Nothing
         Try
             Dim bnBookingStartsOnly As Boolean
             Dim intHighlightDays As Integer
             Dim dvwItems As DataView
-            Dim dacBanquetEventOrder As New Common.DataAccessComponent
+            dacBanquetEventOrder = New Common.DataAccessComponent
             Dim spcParameters As SqlClient.SqlParameterCollection = dacBanquetEventOrder.ParameterCollection
             Dim bnShowItemNotes, bnShowItemSpecialInstructions, bnShowItemSelections, bnShowItemSelectionNotes As Boolean
             Dim strReservationID As String
@@ -460,7 +461,7 @@ Public Class BanquetEventOrder
             '   set the report connection
             If TempConnection Is Nothing Then Functions.SetReportingDatabase(ReportType)
 
-            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     ' Details are sorted by BookingID first, so rows for one booking stay
                     ' together.
@@ -510,6 +511,8 @@ Public Class BanquetEventOrder
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If dacBanquetEventOrder IsNot Nothing Then dacBanquetEventOrder.Dispose()
         End Try
     End Function
 

@@ -189,14 +189,14 @@ Public Class BenchmarkMetricsReport
         Me.TotalDaysOpen = DateDiff(DateInterval.Day, StartDate, EndDate) / 7 * intDaysOpen
         Me.HoursOpenPerDay = intHoursOpen
 
-        ' A passed-in connection skips SetReportingDatabase. A reporting connection that is
-        ' already set still takes precedence over TempConnection.
+        ' A passed-in connection skips SetReportingDatabase and takes precedence over a
+        ' reporting connection that is already set.
         If TempConnection Is Nothing Then
             SetReportingDatabase(ReportType)
         End If
 
         'lets check for an added connection 3/5/2020
-        If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+        If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
 
             If TempConnection Is Nothing Then
                 dsData = objDataAccess.RetrieveDataset("tellera_RPT_BenchmarkMetricsReport", prmParams)

@@ -124,9 +124,10 @@ Public Class BookingNoticeStatistics
 
     Private Function ReportData(intFormatID As Integer) As DataView
 
+        Dim objDataAccess As DataAccessComponent = Nothing
         Try
 
-            Dim objDataAccess As New DataAccessComponent
+            objDataAccess = New DataAccessComponent
             Dim prmParams As SqlParameterCollection = objDataAccess.ParameterCollection
             Dim dvwData As DataView = Nothing
 
@@ -180,6 +181,8 @@ Public Class BookingNoticeStatistics
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
+        Finally
+            If objDataAccess IsNot Nothing Then objDataAccess.Dispose()
         End Try
 
 

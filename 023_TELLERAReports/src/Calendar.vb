@@ -341,7 +341,7 @@ Public Class Calendar
             End If
             ' The filter XML lists are sent only when going through the reporting database
             ' connection.
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dstCalendar = dacCalendar.RetrieveDataset("tellera_RPT_EventCalendar", sprParameters)
                 Else

@@ -128,9 +128,10 @@ Public Class CancellationReport
 	''' source.
 	''' </summary>
 	Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+		Dim objDataAccess As DataAccessComponent = Nothing
 		Try
 			' Declare objects.
-			Dim objDataAccess As New DataAccessComponent
+			objDataAccess = New DataAccessComponent
 			Dim prmCollection As SqlParameterCollection = objDataAccess.ParameterCollection
 			Dim strSort As String
 			Dim dv As DataView
@@ -169,6 +170,8 @@ Public Class CancellationReport
 		Catch ex As Exception
 			Functions.ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If objDataAccess IsNot Nothing Then objDataAccess.Dispose()
 		End Try
 	End Function
 

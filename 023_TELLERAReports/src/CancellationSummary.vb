@@ -110,9 +110,10 @@ Public Class CancellationSummary
 	''' Returns Nothing if the format is not Standard or if the query fails after ErrorHandler.
 	''' </summary>
 	Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+		Dim objDataAccess As DataAccessComponent = Nothing
 		Try
 			' Declare objects.
-			Dim objDataAccess As New DataAccessComponent
+			objDataAccess = New DataAccessComponent
 			Dim prmCollection As SqlParameterCollection = objDataAccess.ParameterCollection
 			Dim dv As DataView = Nothing
 			
@@ -152,6 +153,8 @@ Public Class CancellationSummary
 		Catch ex As Exception
 			Functions.ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If objDataAccess IsNot Nothing Then objDataAccess.Dispose()
 		End Try
 	End Function
 

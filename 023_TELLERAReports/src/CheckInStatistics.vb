@@ -135,9 +135,10 @@ Public Class CheckInStatistics
 #End Region
 #Region "Private Subs and Functions"
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim daTemp As DataAccessComponent = Nothing
         Try
 
-            Dim daTemp As New DataAccessComponent
+            daTemp = New DataAccessComponent
             Dim dvTemp As DataView
             Dim sprmTemp As SqlParameterCollection = daTemp.ParameterCollection
 
@@ -195,6 +196,8 @@ Public Class CheckInStatistics
             ErrorHandler(ex)
             ' Returning Nothing leaves the report without a data source.
             Return Nothing
+        Finally
+            If daTemp IsNot Nothing Then daTemp.Dispose()
         End Try
     End Function
 

@@ -321,9 +321,10 @@ Public Class EventSchedule
     ''' </summary>
     Private Function EventScheduleData(ByVal intFormatID As Integer) As DataView
 
+        Dim da As Common.DataAccessComponent = Nothing
         Try
 
-            Dim da As New Common.DataAccessComponent()
+            da = New Common.DataAccessComponent()
             Dim PC As SqlClient.SqlParameterCollection = da.ParameterCollection
             Dim dsData As DataSet
             Dim dvwEventSchedule As DataView
@@ -367,8 +368,7 @@ Public Class EventSchedule
             End Select
             spname = "tellera_RPT_EventSchedule"
 
-            ' If a reporting connection is already set, the branch below still uses it ahead of
-            ' TempConnection.
+            ' With TempConnection, the branch below uses it ahead of any reporting connection.
             If Me.TempConnection Is Nothing Then Functions.SetReportingDatabase(Me.ReportType)
 
             ' New views on every call, so holidays from an earlier run never carry over.
@@ -376,7 +376,7 @@ Public Class EventSchedule
             dvwHolidays = New DataView
 
             ' Create additional parameters and get the combined data set for reporting database.
-            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dsData = da.RetrieveDataset(spname, PC)
                 Else
@@ -437,6 +437,8 @@ Public Class EventSchedule
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If da IsNot Nothing Then da.Dispose()
         End Try
 
     End Function

@@ -315,7 +315,7 @@ Public Class EventTypeAnalysis
 				Functions.SetReportingDatabase(MyBase.ReportType)
 			End If
 
-			If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+			If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
 				If MyBase.TempConnection Is Nothing Then
 					dvResults = dac.Retrieve(strStoredProcedure, strSortFields, sqlParameters)
 				Else

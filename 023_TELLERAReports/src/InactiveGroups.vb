@@ -130,8 +130,9 @@ Public Class InactiveGroups
 	End Sub
 
     Public Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim cmdDataAccess As Common.DataAccessComponent = Nothing
         Try
-            Dim cmdDataAccess As New Common.DataAccessComponent
+            cmdDataAccess = New Common.DataAccessComponent
             Dim prmParameters As SqlClient.SqlParameterCollection = cmdDataAccess.ParameterCollection
             Dim strSort As String = String.Empty
             prmParameters.Add("@ReportStartDate", SqlDbType.DateTime).Value = StartDate
@@ -179,6 +180,8 @@ Public Class InactiveGroups
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If cmdDataAccess IsNot Nothing Then cmdDataAccess.Dispose()
         End Try
 
     End Function

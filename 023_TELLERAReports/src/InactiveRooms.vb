@@ -124,8 +124,9 @@ Public Class InactiveRooms
     End Sub
 
     Public Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim cmdDataAccess As Common.DataAccessComponent = Nothing
         Try
-            Dim cmdDataAccess As New Common.DataAccessComponent
+            cmdDataAccess = New Common.DataAccessComponent
             Dim prmParameters As SqlClient.SqlParameterCollection = cmdDataAccess.ParameterCollection
             Dim strSort As String = String.Empty
             Dim strProcedure As String = String.Empty
@@ -172,6 +173,8 @@ Public Class InactiveRooms
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If cmdDataAccess IsNot Nothing Then cmdDataAccess.Dispose()
         End Try
 
     End Function

@@ -107,8 +107,9 @@ Public Class InvalidBillingReferences
 	End Sub
 
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim cmdDataAccess As Common.DataAccessComponent = Nothing
         Try
-            Dim cmdDataAccess As New Common.DataAccessComponent
+            cmdDataAccess = New Common.DataAccessComponent
             Dim prmParameters As SqlClient.SqlParameterCollection = cmdDataAccess.ParameterCollection
             Dim strSort As String
             Dim dvwData As DataView = Nothing
@@ -149,6 +150,8 @@ Public Class InvalidBillingReferences
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If cmdDataAccess IsNot Nothing Then cmdDataAccess.Dispose()
         End Try
 
     End Function

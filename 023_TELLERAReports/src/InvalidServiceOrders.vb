@@ -110,8 +110,9 @@ Public Class InvalidServiceOrders
   End Sub
 
   Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+    Dim cmdDataAccess As Common.DataAccessComponent = Nothing
     Try
-      Dim cmdDataAccess As New Common.DataAccessComponent
+      cmdDataAccess = New Common.DataAccessComponent
       Dim prmParameters As SqlClient.SqlParameterCollection = cmdDataAccess.ParameterCollection
       Dim strSort As String
       Dim dvwData As DataView = Nothing
@@ -152,6 +153,8 @@ Public Class InvalidServiceOrders
     Catch ex As Exception
       Common.Globals.Functions.ErrorHandler(ex)
       Return Nothing
+    Finally
+      If cmdDataAccess IsNot Nothing Then cmdDataAccess.Dispose()
     End Try
 
   End Function

@@ -116,8 +116,8 @@ Public Class NoShowReport
 	End Function
 
 	Private Function ReportData(ByVal intFormatID As Integer) As DataView
+		Dim DA As DataAccessComponent = Nothing
 		Try
-			Dim DA As DataAccessComponent
 			Dim params As SqlParameterCollection
 			Dim dv As DataView
 
@@ -162,6 +162,8 @@ Public Class NoShowReport
 		Catch ex As Exception
 			ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If DA IsNot Nothing Then DA.Dispose()
 		End Try
 	End Function
 

@@ -237,10 +237,10 @@ Public Class ProductionAreaReport
 
         Select Case CType(intFormatID, ProductionAreaReport.ReportFormats)
             Case ProductionAreaReport.ReportFormats.SummaryByDateByItem
-                ' A reporting database connection, when present, is used even if a
+                ' A reporting database connection, when present, is used unless a
                 ' TempConnection was passed. Only that path sends the building, status and
                 ' category filter lists; the other paths call the procedure without them.
-                If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                     If TempConnection Is Nothing Then
                         ' Both summary formats use the same procedure and differ only in sort.
                         ' This one orders by booking date before area and item.
@@ -256,7 +256,7 @@ Public Class ProductionAreaReport
                 End If
 
             Case ProductionAreaReport.ReportFormats.SummaryByItemByDate
-                If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                     If TempConnection Is Nothing Then
                         ' Here area and item come before booking date, so each item's dates
                         ' appear together.
@@ -279,7 +279,7 @@ Public Class ProductionAreaReport
                 parms.Add("@ShowItemSelections", SqlDbType.Bit).Value = showItemSelections
 
                 If intFormatID = ProductionAreaReport.ReportFormats.Detail Then
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                         If TempConnection Is Nothing Then
                             ' Detail By Category sorts by category, date, area and item first,
                             ' then by start times.
@@ -294,7 +294,7 @@ Public Class ProductionAreaReport
                         dvData = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ProductionAreaReport_Detail", "Category, BookingDate, ProductionArea, ProductionItem, TimeSOStart, TimeEventStart, GroupName", parms)
                     End If
                 Else
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                         If TempConnection Is Nothing Then
                             ' Detail By Date/Time puts booking date and start times ahead of
                             ' category, so rows run in time order within each day.

@@ -36,7 +36,7 @@ Public Class ReservationSourceAnalysis
 
     ''' <summary>
     ''' A connection passed in is kept in TempConnection. LoadReportData then skips
-    ''' SetReportingDatabase and uses it when no reporting connection is set.
+    ''' SetReportingDatabase and uses it ahead of any reporting connection.
     ''' </summary>
     Public Sub New(Optional reportSetupID As Integer = 0 _
                        , Optional connection As SqlConnection = Nothing)
@@ -393,7 +393,7 @@ Public Class ReservationSourceAnalysis
             ' The XML filter lists go only to the reporting connection. Otherwise
             ' TempConnection is used when it was given, and the default connection when it
             ' wasn't.
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     dv = DA.Retrieve(SqlString, strSort, params)
                 Else

@@ -245,9 +245,10 @@ Public Class ResourceSchedule
 	''' </summary>
 	Private Function ResourceScheduleData(ByVal intFormatID As Integer) As DataView
 
+		Dim oDABase As DataAccessComponent = Nothing
 		Try
 			Dim dvwReportData As DataView = Nothing
-			Dim oDABase As DataAccessComponent = New DataAccessComponent
+			oDABase = New DataAccessComponent
 
 			Dim prmParameters As SqlParameterCollection = oDABase.ParameterCollection
 			prmParameters.Add("@ReportStartDate", SqlDbType.DateTime).Value = MyBase.StartDate
@@ -277,15 +278,15 @@ Public Class ResourceSchedule
 			prmParameters.Add("@HighlightDays", SqlDbType.Int).Value = intHighlightDays
 			prmParameters.Add("@OverbookedOnly", SqlDbType.Bit).Value = booOverbookedOnly
 
-			' When a TempConnection is given, the reporting database is not selected here. The
-			' branches below then test ReportingDatabaseConnection as it already stands.
+			' When a TempConnection is given, the reporting database is not selected here, and the
+			' branches below use TempConnection.
 			If MyBase.TempConnection Is Nothing Then SetReportingDatabase(MyBase.ReportType)
 
 			'Based upon the format, retrieve the appropriate data
 			Select Case CType(intFormatID, ResourceScheduleFormat)
 
 				Case ResourceScheduleFormat.ByDate
-					If ReportingDatabaseConnection Is Nothing Then
+					If ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
 
 						'TELLERA Database
 						If MyBase.TempConnection Is Nothing Then
@@ -310,7 +311,7 @@ Public Class ResourceSchedule
 					End If
 
 				Case ResourceScheduleFormat.ByResource
-					If ReportingDatabaseConnection Is Nothing Then
+					If ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
 
 						'TELLERA Database
 						If MyBase.TempConnection Is Nothing Then
@@ -334,7 +335,7 @@ Public Class ResourceSchedule
 					End If
 
 				Case ResourceScheduleFormat.SummarybyDate
-					If ReportingDatabaseConnection Is Nothing Then
+					If ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
 
 						'TELLERA Database
 						If MyBase.TempConnection Is Nothing Then
@@ -359,7 +360,7 @@ Public Class ResourceSchedule
 					End If
 
 				Case ResourceScheduleFormat.SummarybyResource
-					If ReportingDatabaseConnection Is Nothing Then
+					If ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
 
 						'TELLERA Database
 						If MyBase.TempConnection Is Nothing Then
@@ -394,6 +395,8 @@ Public Class ResourceSchedule
 		Catch ex As Exception
 			ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If oDABase IsNot Nothing Then oDABase.Dispose()
 		End Try
 
 	End Function

@@ -161,7 +161,7 @@ Public Class ResourceStatistics
                 Case ResourceStatisticsFormat.Detail
                     prms.Add("@IncludeInactiveRooms", SqlDbType.Bit).Value = IncludeInactive
 
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                         If TempConnection Is Nothing Then
                             dv = dac.Retrieve(strTable, "CategoryDescription, GroupingDescription, ResourceDescription", prms)
                         Else

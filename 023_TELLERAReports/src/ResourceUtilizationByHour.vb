@@ -261,7 +261,7 @@ Public Class ResourceUtilizationByHour
             Select Case intFormatID
                 Case CustomFormats.Standard
                     strColumnKeys = "Category, Resource"
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                         If Me.TempConnection Is Nothing Then
                             dtvData = objData.Retrieve("tellera_RPT_ResourceUtilizationByHour", strColumnKeys, prmParameters)
                         Else

@@ -186,9 +186,9 @@ Public Class RoomAvailability
 
             If TempConnection Is Nothing Then SetReportingDatabase(ReportType)
 
-            ' A reporting database connection, when present, is used even if TempConnection
+            ' A reporting database connection, when present, is used unless TempConnection
             ' was passed. Only then are the building, status and room type lists sent.
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     dvData = dac.Retrieve(strProcedure, sort, parms)
                 Else

@@ -404,171 +404,170 @@ Public Class RoomCards
         Dim dv As DataView
         Dim dacRoomCard As New DataAccessComponent
         Try
-        Dim sqlParams As SqlParameterCollection = dacRoomCard.ParameterCollection
-        sqlParams.Add("@ReportStartDate", SqlDbType.DateTime).Value = Me.StartDate
-        sqlParams.Add("@ReportEndDate", SqlDbType.DateTime).Value = Me.EndDate
-        sqlParams.Add("@ReportSetupID", SqlDbType.Int).Value = Me.ReportSetupID
-        sqlParams.Add("@UserID", SqlDbType.Int).Value = Me.GetUserID
+            Dim sqlParams As SqlParameterCollection = dacRoomCard.ParameterCollection
+            sqlParams.Add("@ReportStartDate", SqlDbType.DateTime).Value = Me.StartDate
+            sqlParams.Add("@ReportEndDate", SqlDbType.DateTime).Value = Me.EndDate
+            sqlParams.Add("@ReportSetupID", SqlDbType.Int).Value = Me.ReportSetupID
+            sqlParams.Add("@UserID", SqlDbType.Int).Value = Me.GetUserID
 
-        Dim blnBookingStartsOnly As Boolean
-        Dim blnPrintBlanks As Boolean
-        Dim blnPrintComboComponents As Boolean
-        Dim blnSuppressEndTime As Boolean
-        Dim blnSortBookSequence As Boolean
-        Dim blnExcludeCrossingMidnight As Boolean
-        If Not Me.Form Is Nothing Then
-            blnBookingStartsOnly = Me.Form.BookingStartsOnly
-            blnPrintBlanks = DirectCast(Me.Form, frmReportSetupDaily).chkPrintBlankRoomCards.Checked
-            blnPrintComboComponents = DirectCast(Me.Form, frmReportSetupDaily).chkPrintComboRoomComponents.Checked
-            blnSuppressEndTime = DirectCast(Me.Form, frmReportSetupDaily).chkSuppressEndTime.Checked
-            blnSortBookSequence = DirectCast(Me.Form, frmReportSetupDaily).chkSortRoomCardsByBookSequence.Checked
-            blnExcludeCrossingMidnight = DirectCast(Me.Form, frmReportSetupDaily).chkExcludeCrossingMidnight.Checked
-        Else
-            ' With no setup form, as in an unattended run, only booking starts are included. The
-            ' other options come from the saved settings, each defaulting to False.
-            blnBookingStartsOnly = True
-            blnPrintBlanks = Me.GetSetting("PrintBlankRoomCards", False)
-            blnPrintComboComponents = Me.GetSetting("PrintComboRoomComponents", False)
-            blnSuppressEndTime = Me.GetSetting("SuppressEndTime", False)
-            blnSortBookSequence = Me.GetSetting("SortRoomCardsByBookSequence", False)
-            blnExcludeCrossingMidnight = Me.GetSetting("ExcludeCrossingMidnight", False)
-        End If
-        sqlParams.Add("@BookingStartsOnly", SqlDbType.Bit).Value = blnBookingStartsOnly
-        sqlParams.Add("@PrintBlanks", SqlDbType.Bit).Value = blnPrintBlanks
-        sqlParams.Add("@PrintComboComponents", SqlDbType.Bit).Value = blnPrintComboComponents
-        sqlParams.Add("@SuppressEndTime", SqlDbType.Bit).Value = blnSuppressEndTime
-        ' This call must come before the ReportingDatabaseConnection checks below. When a
-        ' TempConnection was passed in, it is skipped and the current reporting connection is used
-        ' as is.
-        If Me.TempConnection Is Nothing Then
-            Functions.SetReportingDatabase(Me.ReportType)
-        End If
+            Dim blnBookingStartsOnly As Boolean
+            Dim blnPrintBlanks As Boolean
+            Dim blnPrintComboComponents As Boolean
+            Dim blnSuppressEndTime As Boolean
+            Dim blnSortBookSequence As Boolean
+            Dim blnExcludeCrossingMidnight As Boolean
+            If Not Me.Form Is Nothing Then
+                blnBookingStartsOnly = Me.Form.BookingStartsOnly
+                blnPrintBlanks = DirectCast(Me.Form, frmReportSetupDaily).chkPrintBlankRoomCards.Checked
+                blnPrintComboComponents = DirectCast(Me.Form, frmReportSetupDaily).chkPrintComboRoomComponents.Checked
+                blnSuppressEndTime = DirectCast(Me.Form, frmReportSetupDaily).chkSuppressEndTime.Checked
+                blnSortBookSequence = DirectCast(Me.Form, frmReportSetupDaily).chkSortRoomCardsByBookSequence.Checked
+                blnExcludeCrossingMidnight = DirectCast(Me.Form, frmReportSetupDaily).chkExcludeCrossingMidnight.Checked
+            Else
+                ' With no setup form, as in an unattended run, only booking starts are included. The
+                ' other options come from the saved settings, each defaulting to False.
+                blnBookingStartsOnly = True
+                blnPrintBlanks = Me.GetSetting("PrintBlankRoomCards", False)
+                blnPrintComboComponents = Me.GetSetting("PrintComboRoomComponents", False)
+                blnSuppressEndTime = Me.GetSetting("SuppressEndTime", False)
+                blnSortBookSequence = Me.GetSetting("SortRoomCardsByBookSequence", False)
+                blnExcludeCrossingMidnight = Me.GetSetting("ExcludeCrossingMidnight", False)
+            End If
+            sqlParams.Add("@BookingStartsOnly", SqlDbType.Bit).Value = blnBookingStartsOnly
+            sqlParams.Add("@PrintBlanks", SqlDbType.Bit).Value = blnPrintBlanks
+            sqlParams.Add("@PrintComboComponents", SqlDbType.Bit).Value = blnPrintComboComponents
+            sqlParams.Add("@SuppressEndTime", SqlDbType.Bit).Value = blnSuppressEndTime
+            ' This call must come before the ReportingDatabaseConnection checks below. When a
+            ' TempConnection was passed in, it is skipped and TempConnection is used.
+            If Me.TempConnection Is Nothing Then
+                Functions.SetReportingDatabase(Me.ReportType)
+            End If
 
-        Select Case CType(intFormatID, RoomCardFormat)
-            Case RoomCardFormat.ByDateEventTime, RoomCardFormat.ByDateLandscapeEventTime
-                If blnSortBookSequence = True Then
-                    ' BookSequence goes in front only when that option is ticked. The rest of the
-                    ' key groups cards by building, room and RoomCards, then date, start time and
-                    ' group.
-                    strSort = "BookSequence, BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
-                Else
-                    strSort = "BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
-                End If
-                If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
-                    If Me.TempConnection Is Nothing Then
-                        dvRoomCards = dacRoomCard.Retrieve("tellera_RPT_RoomCards", strSort, sqlParams)
+            Select Case CType(intFormatID, RoomCardFormat)
+                Case RoomCardFormat.ByDateEventTime, RoomCardFormat.ByDateLandscapeEventTime
+                    If blnSortBookSequence = True Then
+                        ' BookSequence goes in front only when that option is ticked. The rest of the
+                        ' key groups cards by building, room and RoomCards, then date, start time and
+                        ' group.
+                        strSort = "BookSequence, BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
                     Else
-                        dvRoomCards = dacRoomCard.Retrieve(Me.TempConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
+                        strSort = "BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
                     End If
-                Else
-                    ' The filter lists are sent only through the reporting connection. On the
-                    ' other two paths, the procedure gets just the dates, ReportSetupID, UserID
-                    ' and option flags.
-                    sqlParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
-                    sqlParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
-                    sqlParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
-                    dvRoomCards = dacRoomCard.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
-                End If
-            Case RoomCardFormat.ByDateReservedTime, RoomCardFormat.ByDateLandscapeReservedTime
-                ' Only the reserved-time formats send this flag. The event-time formats leave it
-                ' to the procedure's own default.
-                sqlParams.Add("@ShowReservedTime", SqlDbType.Bit).Value = True
-                If blnSortBookSequence = True Then
-                    strSort = "BookSequence, BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
-                Else
-                    strSort = "BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
-                End If
-                If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
-                    If Me.TempConnection Is Nothing Then
-                        dvRoomCards = dacRoomCard.Retrieve("tellera_RPT_RoomCards", strSort, sqlParams)
-                    Else
-                        dvRoomCards = dacRoomCard.Retrieve(Me.TempConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
-                    End If
-                Else
-                    sqlParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
-                    sqlParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
-                    sqlParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
-                    dvRoomCards = dacRoomCard.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
-                End If
-            Case Else
-                If blnSortBookSequence = True Then
-                    ' Stored formats sort on BookingID last, as a tiebreaker, in place of
-                    ' RoomCards and GroupName.
-                    strSort = "BookSequence, BuildingDescription, RoomDescription, BookingDate, TimeStart, BookingID"
-                Else
-                    strSort = "BuildingDescription, RoomDescription, BookingDate, TimeStart, BookingID"
-                End If
-                If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
-                    If Me.TempConnection Is Nothing Then
-                        dvRoomCards = dacRoomCard.Retrieve("tellera_RPT_RoomCards", strSort, sqlParams)
-                    Else
-                        dvRoomCards = dacRoomCard.Retrieve(Me.TempConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
-                    End If
-                Else
-                    sqlParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
-                    sqlParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
-                    sqlParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
-                    dvRoomCards = dacRoomCard.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
-                End If
-                ' These two columns exist only for stored formats. The by-room and by-event
-                ' reports bind to them through the Field*DataField names set in GetReport. The
-                ' by-date formats never get them.
-                dvRoomCards.Table.Columns.Add("EventTimes", Type.GetType("System.String"))
-                dvRoomCards.Table.Columns.Add("ReservedTimes", Type.GetType("System.String"))
-                Dim r As DataRowView
-                For Each r In dvRoomCards
-                    ' The times text is built only when both the start and end values are present.
-                    ' Otherwise the column stays null and the card shows no times for that row.
-                    If Not TELLERA.Common.Globals.Functions.IsNull(r("TimeEventStart")) AndAlso Not TELLERA.Common.Globals.Functions.IsNull(r("TimeEventEnd")) Then
-                        ' A display code of "3" adds a "< " prefix and a code of "4" adds a " >"
-                        ' suffix. Example: 9:00 to 17:00 with both codes gives "< 9:00 - 17:00 >",
-                        ' in whatever pattern the user's FormatTime produces. With SuppressEndTime
-                        ' on, it gives "< 9:00": the end time and the " >" suffix are both
-                        ' dropped.
-                        If TELLERA.Common.Globals.Functions.Nz(r("EventStartTimeDisplay"), String.Empty) = "3" Then
-                            r("EventTimes") = "< "
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
+                        If Me.TempConnection Is Nothing Then
+                            dvRoomCards = dacRoomCard.Retrieve("tellera_RPT_RoomCards", strSort, sqlParams)
+                        Else
+                            dvRoomCards = dacRoomCard.Retrieve(Me.TempConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
                         End If
-                        ' When no "< " prefix was set, the column still holds DBNull, and the &
-                        ' operator treats that as an empty string. So the value starts with the
-                        ' start time.
-                        r("EventTimes") &= Format(r("TimeEventStart"), Variables.TELLERAUser.FormatTime) _
-                            & IIf(blnSuppressEndTime, String.Empty, " - " & Format(r("TimeEventEnd"), Variables.TELLERAUser.FormatTime))
-                        If blnSuppressEndTime = False Then
-                            If TELLERA.Common.Globals.Functions.Nz(r("EventEndTimeDisplay"), String.Empty) = "4" Then
-                                r("EventTimes") &= " >"
+                    Else
+                        ' The filter lists are sent only through the reporting connection. On the
+                        ' other two paths, the procedure gets just the dates, ReportSetupID, UserID
+                        ' and option flags.
+                        sqlParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
+                        sqlParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
+                        sqlParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
+                        dvRoomCards = dacRoomCard.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
+                    End If
+                Case RoomCardFormat.ByDateReservedTime, RoomCardFormat.ByDateLandscapeReservedTime
+                    ' Only the reserved-time formats send this flag. The event-time formats leave it
+                    ' to the procedure's own default.
+                    sqlParams.Add("@ShowReservedTime", SqlDbType.Bit).Value = True
+                    If blnSortBookSequence = True Then
+                        strSort = "BookSequence, BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
+                    Else
+                        strSort = "BuildingDescription, RoomDescription, RoomCards, BookingDate, TimeStart, GroupName"
+                    End If
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
+                        If Me.TempConnection Is Nothing Then
+                            dvRoomCards = dacRoomCard.Retrieve("tellera_RPT_RoomCards", strSort, sqlParams)
+                        Else
+                            dvRoomCards = dacRoomCard.Retrieve(Me.TempConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
+                        End If
+                    Else
+                        sqlParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
+                        sqlParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
+                        sqlParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
+                        dvRoomCards = dacRoomCard.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
+                    End If
+                Case Else
+                    If blnSortBookSequence = True Then
+                        ' Stored formats sort on BookingID last, as a tiebreaker, in place of
+                        ' RoomCards and GroupName.
+                        strSort = "BookSequence, BuildingDescription, RoomDescription, BookingDate, TimeStart, BookingID"
+                    Else
+                        strSort = "BuildingDescription, RoomDescription, BookingDate, TimeStart, BookingID"
+                    End If
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
+                        If Me.TempConnection Is Nothing Then
+                            dvRoomCards = dacRoomCard.Retrieve("tellera_RPT_RoomCards", strSort, sqlParams)
+                        Else
+                            dvRoomCards = dacRoomCard.Retrieve(Me.TempConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
+                        End If
+                    Else
+                        sqlParams.Add("@BuildingList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Building)
+                        sqlParams.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
+                        sqlParams.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
+                        dvRoomCards = dacRoomCard.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomCards", strSort, sqlParams)
+                    End If
+                    ' These two columns exist only for stored formats. The by-room and by-event
+                    ' reports bind to them through the Field*DataField names set in GetReport. The
+                    ' by-date formats never get them.
+                    dvRoomCards.Table.Columns.Add("EventTimes", Type.GetType("System.String"))
+                    dvRoomCards.Table.Columns.Add("ReservedTimes", Type.GetType("System.String"))
+                    Dim r As DataRowView
+                    For Each r In dvRoomCards
+                        ' The times text is built only when both the start and end values are present.
+                        ' Otherwise the column stays null and the card shows no times for that row.
+                        If Not TELLERA.Common.Globals.Functions.IsNull(r("TimeEventStart")) AndAlso Not TELLERA.Common.Globals.Functions.IsNull(r("TimeEventEnd")) Then
+                            ' A display code of "3" adds a "< " prefix and a code of "4" adds a " >"
+                            ' suffix. Example: 9:00 to 17:00 with both codes gives "< 9:00 - 17:00 >",
+                            ' in whatever pattern the user's FormatTime produces. With SuppressEndTime
+                            ' on, it gives "< 9:00": the end time and the " >" suffix are both
+                            ' dropped.
+                            If TELLERA.Common.Globals.Functions.Nz(r("EventStartTimeDisplay"), String.Empty) = "3" Then
+                                r("EventTimes") = "< "
+                            End If
+                            ' When no "< " prefix was set, the column still holds DBNull, and the &
+                            ' operator treats that as an empty string. So the value starts with the
+                            ' start time.
+                            r("EventTimes") &= Format(r("TimeEventStart"), Variables.TELLERAUser.FormatTime) _
+                                & IIf(blnSuppressEndTime, String.Empty, " - " & Format(r("TimeEventEnd"), Variables.TELLERAUser.FormatTime))
+                            If blnSuppressEndTime = False Then
+                                If TELLERA.Common.Globals.Functions.Nz(r("EventEndTimeDisplay"), String.Empty) = "4" Then
+                                    r("EventTimes") &= " >"
+                                End If
                             End If
                         End If
-                    End If
-                    If Not TELLERA.Common.Globals.Functions.IsNull(r("TimeBookingStart")) AndAlso Not TELLERA.Common.Globals.Functions.IsNull(r("TimeBookingEnd")) Then
-                        If TELLERA.Common.Globals.Functions.Nz(r("BookingStartTimeDisplay"), String.Empty) = "3" Then
-                            r("ReservedTimes") = "< "
-                        End If
-                        r("ReservedTimes") &= Format(r("TimeBookingStart"), Variables.TELLERAUser.FormatTime) _
-                            & IIf(blnSuppressEndTime, String.Empty, " - " & Format(r("TimeBookingEnd"), Variables.TELLERAUser.FormatTime))
-                        If blnSuppressEndTime = False Then
-                            If TELLERA.Common.Globals.Functions.Nz(r("BookingEndTimeDisplay"), String.Empty) = "4" Then
-                                r("ReservedTimes") &= " >"
+                        If Not TELLERA.Common.Globals.Functions.IsNull(r("TimeBookingStart")) AndAlso Not TELLERA.Common.Globals.Functions.IsNull(r("TimeBookingEnd")) Then
+                            If TELLERA.Common.Globals.Functions.Nz(r("BookingStartTimeDisplay"), String.Empty) = "3" Then
+                                r("ReservedTimes") = "< "
+                            End If
+                            r("ReservedTimes") &= Format(r("TimeBookingStart"), Variables.TELLERAUser.FormatTime) _
+                                & IIf(blnSuppressEndTime, String.Empty, " - " & Format(r("TimeBookingEnd"), Variables.TELLERAUser.FormatTime))
+                            If blnSuppressEndTime = False Then
+                                If TELLERA.Common.Globals.Functions.Nz(r("BookingEndTimeDisplay"), String.Empty) = "4" Then
+                                    r("ReservedTimes") &= " >"
+                                End If
                             End If
                         End If
-                    End If
-                Next
-        End Select
+                    Next
+            End Select
 
-        ' This filter runs after the times loop, so every row is formatted first. It sets
-        ' RowFilter on the same view, so the sort from Retrieve is kept and the filtered-out rows
-        ' stay in the table. Code "3" on StartTimeDisplay is the same marker that the loop above
-        ' turns into "< ". A null StartTimeDisplay is kept explicitly, because a plain <>
-        ' comparison would drop it.
-        If blnExcludeCrossingMidnight Then
-            dv = dvRoomCards
-            dv.RowFilter = "(StartTimeDisplay Is Null OR StartTimeDisplay <> '3')"
-            dvRoomCards = dv
-        End If
+            ' This filter runs after the times loop, so every row is formatted first. It sets
+            ' RowFilter on the same view, so the sort from Retrieve is kept and the filtered-out rows
+            ' stay in the table. Code "3" on StartTimeDisplay is the same marker that the loop above
+            ' turns into "< ". A null StartTimeDisplay is kept explicitly, because a plain <>
+            ' comparison would drop it.
+            If blnExcludeCrossingMidnight Then
+                dv = dvRoomCards
+                dv.RowFilter = "(StartTimeDisplay Is Null OR StartTimeDisplay <> '3')"
+                dvRoomCards = dv
+            End If
 
-        ' The access component is disposed on every path. The returned view stays usable
-        ' because it wraps an in-memory DataTable.
-        sqlParams = Nothing
-        Return dvRoomCards
+            ' The access component is disposed on every path. The returned view stays usable
+            ' because it wraps an in-memory DataTable.
+            sqlParams = Nothing
+            Return dvRoomCards
         Finally
             dacRoomCard.Dispose()
             dacRoomCard = Nothing

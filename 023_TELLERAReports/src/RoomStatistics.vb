@@ -230,9 +230,11 @@ Public Class RoomStatistics
 
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
 
+        Dim datData As TELLERA.Common.DataAccessComponent = Nothing
+
         Try
 
-            Dim datData As New TELLERA.Common.DataAccessComponent
+            datData = New TELLERA.Common.DataAccessComponent
             Dim paramCollection As SqlClient.SqlParameterCollection = datData.ParameterCollection()
             Dim viewData As DataView = Nothing
 
@@ -299,10 +301,8 @@ Public Class RoomStatistics
             ' With a supplied connection, the reporting database is not set for this report type.
             If Me.TempConnection Is Nothing Then Functions.SetReportingDatabase(Me.ReportType)
 
-            ' A non-null ReportingDatabaseConnection takes priority, and in that case
-            ' TempConnection is not used. TempConnection applies only when no reporting connection
-            ' is set.
-            If TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            ' TempConnection, when given, takes priority over ReportingDatabaseConnection.
+            If TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
 
                 If Me.TempConnection Is Nothing Then
                     viewData = datData.Retrieve(strStoredProc, strOrderBy, paramCollection)
@@ -331,6 +331,7 @@ Public Class RoomStatistics
         Catch ex As Exception
 
             ErrorHandler(ex)
+            If datData IsNot Nothing Then datData.Dispose()
             Return Nothing
 
         End Try

@@ -156,9 +156,10 @@ Public Class SetupCountAnalysis
    ''' retrieves the rows.
    ''' </summary>
    Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+      Dim objData As DataAccessComponent = Nothing
       Try
 
-         Dim objData As New DataAccessComponent()
+         objData = New DataAccessComponent()
          Dim objParameters As SqlParameterCollection = objData.ParameterCollection()
 
          objParameters.Add("@ReportStartDate", SqlDbType.DateTime).Value = StartDate
@@ -228,9 +229,8 @@ Public Class SetupCountAnalysis
          ' in the analysis settings.
          AnalysisSettings.Parameters = objParameters
 
-         ' A connection passed to the constructor skips choosing the reporting database. It is
-         ' used only while ReportingDatabaseConnection is Nothing; otherwise the reporting
-         ' connection wins.
+         ' A connection passed to the constructor skips choosing the reporting database and is
+         ' used ahead of any ReportingDatabaseConnection.
          If TempConnection Is Nothing Then
             SetReportingDatabase(ReportType)
          End If
@@ -238,7 +238,7 @@ Public Class SetupCountAnalysis
          Dim dvwData As DataView
          ' When no reporting connection is set, the filter lists for buildings, statuses, event
          ' types, group types and room types are not sent, so the procedure runs without them.
-         If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+         If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
             If TempConnection Is Nothing Then
                dvwData = objData.Retrieve(strSQL, strFields, objParameters)
             Else
@@ -261,6 +261,8 @@ Public Class SetupCountAnalysis
       Catch ex As Exception
          ErrorHandler(ex)
          Return Nothing
+      Finally
+         If objData IsNot Nothing Then objData.Dispose()
       End Try
    End Function
 
@@ -392,9 +394,10 @@ Public Class InactiveWebTemplates
 #Region "Private Methods and Functions"
 
    Public Function LoadReportData(ByVal intFormatID As Integer) As DataView
+      Dim objData As DataAccessComponent = Nothing
       Try
 
-         Dim objData As New DataAccessComponent()
+         objData = New DataAccessComponent()
          Dim objParameters As SqlParameterCollection = objData.ParameterCollection()
          Dim strFields As String = String.Empty
 
@@ -442,6 +445,8 @@ Public Class InactiveWebTemplates
       Catch ex As Exception
          ErrorHandler(ex)
          Return Nothing
+      Finally
+         If objData IsNot Nothing Then objData.Dispose()
       End Try
    End Function
 

@@ -253,8 +253,9 @@ Public Class StatusChangesByReservation
     ''' settings before the filter lists are added.
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim data As DataAccessComponent = Nothing
         Try
-            Dim data As DataAccessComponent = New DataAccessComponent()
+            data = New DataAccessComponent()
             Dim params As SqlClient.SqlParameterCollection = data.ParameterCollection()
 
             Dim dv As DataView = Nothing
@@ -299,9 +300,9 @@ Public Class StatusChangesByReservation
             If TempConnection Is Nothing Then
                 Functions.SetReportingDatabase(ReportType)
             End If
-            ' A reporting database connection, when set, is used even if a temporary connection
+            ' A reporting database connection, when set, is used unless a temporary connection
             ' was passed in.
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     dv = data.Retrieve(storedProcName, "CurrencyDescription, Status, GroupName, EventName", params)
                 Else
@@ -334,6 +335,8 @@ Public Class StatusChangesByReservation
         Catch ex As Exception
             Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If data IsNot Nothing Then data.Dispose()
         End Try
     End Function
 #End Region

@@ -145,9 +145,10 @@ Public Class TransitionReport
 	End Function
 
 	Private Function ReportData(ByVal intFormatID As Integer) As DataView
+		Dim objData As Common.DataAccessComponent = Nothing
 		Try
 
-			Dim objData As New Common.DataAccessComponent
+			objData = New Common.DataAccessComponent
 			Dim cmdToExecute As SqlParameterCollection = objData.ParameterCollection
 			Dim dvData As DataView
 			Dim strSort As String = String.Empty
@@ -198,6 +199,8 @@ Public Class TransitionReport
 		Catch ex As Exception
 			ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If objData IsNot Nothing Then objData.Dispose()
 		End Try
 	End Function
 	''' <summary>
@@ -207,9 +210,10 @@ Public Class TransitionReport
 	''' together.
 	''' </summary>
 	Private Function LoadSetupWorksheetDetails() As DataView
+		Dim objData As Common.DataAccessComponent = Nothing
 		Try
 
-			Dim objData As New Common.DataAccessComponent
+			objData = New Common.DataAccessComponent
 			Dim cmdToExecute As SqlParameterCollection = objData.ParameterCollection
 			Dim dvData As DataView
 
@@ -229,6 +233,8 @@ Public Class TransitionReport
 		Catch ex As Exception
 			ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If objData IsNot Nothing Then objData.Dispose()
 		End Try
 	End Function
 

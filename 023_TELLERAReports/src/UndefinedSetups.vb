@@ -76,8 +76,9 @@ Public Class UndefinedSetups
 	End Function
 
 	Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+		Dim objData As Common.DataAccessComponent = Nothing
 		Try
-			Dim objData As New Common.DataAccessComponent
+			objData = New Common.DataAccessComponent
 			Dim cmdToExecute As SqlClient.SqlParameterCollection = objData.ParameterCollection
 			Dim dvData As DataView = Nothing
 
@@ -122,6 +123,8 @@ Public Class UndefinedSetups
 		Catch ex As Exception
 			ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If objData IsNot Nothing Then objData.Dispose()
 		End Try
 
 	End Function
