@@ -232,9 +232,9 @@ Public Class RoomUtilization
     Public Function LoadReportData(ByVal intFormatID As Integer) As DataView
         'Reload report data if settings have changed
 
+        Dim cmd As DataAccessComponent = Nothing
         Try
 
-            Dim cmd As DataAccessComponent
             Dim param As SqlClient.SqlParameterCollection
 
             'create command
@@ -528,6 +528,9 @@ Public Class RoomUtilization
             Return dv
 
         Catch ex As Exception
+            If cmd IsNot Nothing Then
+                cmd.Dispose()
+            End If
             ErrorHandler(ex)
             ' Callers get Nothing after an error. In GetReport that Nothing becomes the
             ' report's DataSource.
