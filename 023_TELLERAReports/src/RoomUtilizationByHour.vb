@@ -330,10 +330,10 @@ Public Class RoomUtilizationByHour
                 Case CustomFormats.DetailByBuilding, CustomFormats.SummaryByBuilding, CustomFormats.SummaryByBuildingByRoomType, CustomFormats.SummaryByRoomType
                     strDetail = "Building, Room"
 
-                    ' With a reporting database connection, the five filter lists go to the
-                    ' procedure as XML parameters. Without one, only the parameters already added
-                    ' are sent.
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    ' With a reporting database connection and no passed connection, the five filter
+                    ' lists go to the procedure as XML parameters. Otherwise, only the parameters
+                    ' already added are sent.
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                         If Me.TempConnection Is Nothing Then
                             dvData = cmdToExecute.Retrieve("tellera_RPT_RoomUtilizationByHour", strDetail, colParameters)
                         Else

@@ -2,7 +2,8 @@ Imports TELLERA.Reports
 
 ''' <summary>
 ''' The report setups' rules that need no server: the calendar's date range, the reporting period
-''' of the report comment, and the menu entry that opens a setup form.
+''' of the report comment, the menu entry that opens a setup form, and the connection that a
+''' setup built on one reads through.
 ''' </summary>
 Public Class ReportSetupTests
 
@@ -139,6 +140,48 @@ Public Class ReportSetupTests
             objSetup.Form.Close()
         End Using
         frmBase.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A setup built on a given connection, as the automated reports build it, reads its data
+    ''' through that connection, not through a reporting database connection that an earlier
+    ''' report left set.
+    ''' </summary>
+    <Fact>
+    Public Sub RoomUtilizationByHour_BuiltOnAConnection_ReadsItsDataThroughIt_NotThroughAReportingConnectionLeftSet()
+        Dim tcp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        tcp.Start()
+        Dim intConnections As Integer
+        Dim worker As New Threading.Thread(
+            Sub()
+                Try
+                    Do
+                        tcp.AcceptTcpClient().Close()
+                        Threading.Interlocked.Increment(intConnections)
+                    Loop
+                Catch ex As Exception
+                End Try
+            End Sub) With {.IsBackground = True}
+        worker.Start()
+        Dim tblSettings As New DataTable("Data")
+        tblSettings.Columns.Add("FieldName", GetType(String))
+        tblSettings.Columns.Add("FieldValue", GetType(String))
+        Try
+            Using watcher As New MessageWatcher()
+                Dim objSetup As New RoomUtilizationByHour(0, New SqlClient.SqlConnection("Data Source=localhost," & CType(tcp.LocalEndpoint, Net.IPEndPoint).Port & ";Initial Catalog=TELLERA;User ID=u;Password=p;Connect Timeout=1;Pooling=false"))
+                objSetup.Settings = New DataView(tblSettings)
+                objSetup.FormatID = RoomUtilizationByHour.CustomFormats.DetailByBuilding
+                ' The reporting database of an earlier report; no server answers there.
+                Common.DataAccessComponent.ReportingDatabaseConnection = New SqlClient.SqlConnection("Data Source=localhost,1;Initial Catalog=Reporting;User ID=u;Password=p;Connect Timeout=1")
+                Dim intBefore As Integer = intConnections
+
+                objSetup.GetReport()
+                Assert.True(Threading.SpinWait.SpinUntil(Function() intConnections > intBefore, 2000))
+            End Using
+        Finally
+            Common.DataAccessComponent.ReportingDatabaseConnection = Nothing
+            tcp.Stop()
+        End Try
     End Sub
 
 End Class
