@@ -105,8 +105,8 @@ Public Class SalesbyBillingReference
         End If
 
         strComment = strPeriod
-        ' Any ID other than -1 appends " - " and the group name to the period line.
-        If intGroupID <> -1 Then
+        ' A selected group (ID above 0) appends " - " and the group name to the period line.
+        If intGroupID > 0 Then
             strComment &= " - " & strGroupName
         End If
 
