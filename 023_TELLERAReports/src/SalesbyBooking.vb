@@ -340,11 +340,11 @@ cmp.Dispose()
 cmp = Nothing
 cmd = Nothing
 
-' Without no-charge rows, rows whose Charges or Amount is zero are dropped. The
+' Without no-charge rows, rows whose Charges is zero are dropped. The
 ' zero-amount check below appends to this filter rather than replacing it, so both
 ' conditions apply together.
 If Not noCharges Then
-	odv.RowFilter = "Charges <> 0 AND Amount <> 0"
+	odv.RowFilter = "Charges <> 0"
 End If
 
 If Not showZeroAmounts Then
