@@ -95,9 +95,9 @@ Public Class SalesbyCategory
 			End If
 		End If
 
-		' Only -1 drops the group suffix. A GroupID of 0, the settings default, still adds " - "
-		' with an empty group name, giving "Reporting Period: ... (Booking Dates) - ".
-		If groupID <> -1 Then
+		' Only a group ID above zero adds the group suffix. A GroupID of 0, the settings default,
+		' adds nothing.
+		If groupID > 0 Then
 			strComment &= " - " & strGroup
 		End If
 
