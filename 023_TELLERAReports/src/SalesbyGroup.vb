@@ -129,13 +129,17 @@ Public Class SalesbyGroup
                 ' empty.
                 If intGroupID > 0 Then
                     Dim da As New DataAccessComponent
-                    Dim dr As DataTableReader = da.ExecuteReader(.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & intGroupID)
-                    If dr.Read Then
-                        strGroupName = CType(dr.Item("GroupName"), String)
-                    End If
-                    ' The reader is closed before its data access component is disposed.
-                    dr.Close()
-                    da.Dispose()
+                    Dim dr As DataTableReader = Nothing
+                    Try
+                        dr = da.ExecuteReader(.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & intGroupID)
+                        If dr.Read Then
+                            strGroupName = CType(dr.Item("GroupName"), String)
+                        End If
+                    Finally
+                        ' The reader is closed before its data access component is disposed.
+                        If dr IsNot Nothing Then dr.Close()
+                        da.Dispose()
+                    End Try
                     dr = Nothing
                 End If
             End If
@@ -358,6 +362,7 @@ Public Class SalesbyGroup
             Dim sp As SqlClient.SqlParameterCollection = da.ParameterCollection
             Dim dvData As DataView = Nothing
 
+            Try
             With sp
 
                 'add parameters
@@ -451,7 +456,9 @@ Public Class SalesbyGroup
 
             End With
 
-            da.Dispose()
+            Finally
+                da.Dispose()
+            End Try
             da = Nothing
             sp = Nothing
 
