@@ -278,8 +278,9 @@ Public Class SalesbyGroupType
 	''' GetReport always passes 0 for the currency symbol.
 	''' </summary>
 	Private Function LoadReportData(ByVal intFormatID As Integer, ByVal intCurrencySymbolID As Integer) As DataView
+		Dim dac As TELLERA.Common.DataAccessComponent = Nothing
 		Try
-			Dim dac As New TELLERA.Common.DataAccessComponent
+			dac = New TELLERA.Common.DataAccessComponent
 			Dim params As SqlParameterCollection = dac.ParameterCollection
 			Dim dvw As DataView = Nothing
 			Dim strSproc As String
@@ -460,6 +461,7 @@ Public Class SalesbyGroupType
 			Return dvw
 		Catch ex As Exception
 			ErrorHandler(ex)
+			If dac IsNot Nothing Then dac.Dispose()
 			Return Nothing
 		End Try
 	End Function
