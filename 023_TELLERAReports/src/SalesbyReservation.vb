@@ -206,8 +206,9 @@ Public Class SalesbyReservation
     End Function
 
     Private Function LoadReportData(ByVal intFormatID As Integer, ByVal intCurrencySymbolID As Integer) As DataView
+        Dim dac As Common.DataAccessComponent = Nothing
         Try
-            Dim dac As New Common.DataAccessComponent
+            dac = New Common.DataAccessComponent
             Dim sqlParameters As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim ds As DataView = Nothing
             Dim blnbookingStartsOnly As Boolean
@@ -297,13 +298,16 @@ Public Class SalesbyReservation
             End If
 
 
-            ' On the success path only; an exception skips this disposal and returns Nothing.
+            ' On the success path; if an exception occurs, the catch below disposes it and returns Nothing.
             dac.Dispose()
             dac = Nothing
             sqlParameters = Nothing
 
             Return ds
         Catch ex As Exception
+            If dac IsNot Nothing Then
+                dac.Dispose()
+            End If
             Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
         End Try
