@@ -341,9 +341,9 @@ Public Class BanquetEventOrder
                 strReservationID = CType(Form, frmReportSetupBanquetEventOrder).txtReservationID.Text
                 strBookingID = CType(Form, frmReportSetupBanquetEventOrder).txtBookingID.Text
             Else
-                ' Without a form, BookingStartsOnly is always True and no reservation or
-                ' booking restriction is sent.
-                bnBookingStartsOnly = True
+                ' Without a form, BookingStartsOnly comes from the saved settings, defaulting to
+                ' True, and no reservation or booking restriction is sent.
+                bnBookingStartsOnly = CType(GetSetting("BookingStartsOnly", True), Boolean)
                 bnServiceOrderDetailsOnly = CType(GetSetting("ServiceOrderDetailsOnly", False), Boolean)
             End If
 
@@ -439,7 +439,7 @@ Public Class BanquetEventOrder
             Else
                 ' Without a form, the saved settings are used; HighlightDays defaults to 0 and
                 ' the item flags default to off.
-                bnBookingStartsOnly = True
+                bnBookingStartsOnly = CType(GetSetting("BookingStartsOnly", True), Boolean)
                 intHighlightDays = CInt(GetSetting("HighlightDays", 0))
                 bnShowItemNotes = CType(GetSetting("ShowItemNotes", False), Boolean)
                 bnShowItemSpecialInstructions = CType(GetSetting("ShowItemSpecialInstructions", False), Boolean)

@@ -325,8 +325,8 @@ Public Class Calendar
                 blnHideHolidays = (DirectCast(Me.Form, frmReportSetupCalendar)).chkHideHolidays.Checked
                 blnByRoom = (DirectCast(Me.Form, frmReportSetupCalendar)).chkByRoom.Checked
             Else
-                ' Without the form, booking starts only is always on.
-                blnBookingStartsOnly = True
+                ' Without the form, booking starts only comes from the saved settings, defaulting to on.
+                blnBookingStartsOnly = GetSetting("BookingStartsOnly", True)
                 blnUseCalendarStyles = GetSetting("UseCalendarStyles", False)
                 blnHideHolidays = GetSetting("HideHolidays", False)
                 blnByRoom = GetSetting("ByRoom", False)

@@ -288,9 +288,9 @@ Public Class EventTypeAnalysis
 				blnBookingStartsOnly = MyBase.Form.BookingStartsOnly
 				blnIncludeInactiveRooms = MyBase.Form.IncludeInactiveRooms
 			Else
-				' Unattended runs always count booking starts only. There is no saved setting
-				' for this.
-				blnBookingStartsOnly = True
+				' Unattended runs take booking starts only from the saved settings, defaulting
+				' to True.
+				blnBookingStartsOnly = CBool(MyBase.GetSetting("BookingStartsOnly", True))
 				blnIncludeInactiveRooms = CBool(MyBase.GetSetting("IncludeInactiveRooms", False))
 			End If
 

@@ -245,13 +245,13 @@ Public Class GroupStatistics
             cParameters.Add("@ReportSetupID", SqlDbType.Int).Value = Me.ReportSetupID
             cParameters.Add("@UserID", SqlDbType.Int).Value = Me.GetUserID()
 
-            ' Without a form, BookingStartsOnly is always True. It is not read from saved
-            ' settings.
+            ' Without a form, BookingStartsOnly comes from the saved settings, defaulting to
+            ' True.
             If Me.Form IsNot Nothing Then
                 bBookingStartsOnly = Me.Form.BookingStartsOnly
                 bIncludeInactiveRooms = Me.Form.IncludeInactiveRooms
             Else
-                bBookingStartsOnly = True
+                bBookingStartsOnly = CBool(Me.GetSetting("BookingStartsOnly", True))
                 bIncludeInactiveRooms = CBool(Me.GetSetting("IncludeInactiveRooms", False))
             End If
 

@@ -137,9 +137,9 @@ Public Class ResourceStatistics
                 ShowZeroAmounts = CType(Form, frmReportSetupStatistics).chkShowZeroQuantities.Checked
                 ShowInactiveResources = CType(Form, frmReportSetupStatistics).chkShowInactiveResources.Checked
             Else
-                ' Without the setup form, the booking-starts-only flag is always True,
-                ' whatever was saved.
-                BookingStartsOnly = True
+                ' Without the setup form, the booking-starts-only flag comes from the saved
+                ' settings, defaulting to True.
+                BookingStartsOnly = CBool(GetSetting("BookingStartsOnly", True))
                 IncludeInactive = CBool(GetSetting("IncludeInactiveRooms", False))
                 ShowZeroAmounts = CBool(GetSetting("ShowZeroQuantities", False))
                 ShowInactiveResources = CBool(GetSetting("ShowInactiveResources", False))

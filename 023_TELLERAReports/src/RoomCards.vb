@@ -424,9 +424,9 @@ Public Class RoomCards
                 blnSortBookSequence = DirectCast(Me.Form, frmReportSetupDaily).chkSortRoomCardsByBookSequence.Checked
                 blnExcludeCrossingMidnight = DirectCast(Me.Form, frmReportSetupDaily).chkExcludeCrossingMidnight.Checked
             Else
-                ' With no setup form, as in an unattended run, only booking starts are included. The
-                ' other options come from the saved settings, each defaulting to False.
-                blnBookingStartsOnly = True
+                ' With no setup form, as in an unattended run, the options come from the saved
+                ' settings, booking starts only defaulting to True and the others to False.
+                blnBookingStartsOnly = Me.GetSetting("BookingStartsOnly", True)
                 blnPrintBlanks = Me.GetSetting("PrintBlankRoomCards", False)
                 blnPrintComboComponents = Me.GetSetting("PrintComboRoomComponents", False)
                 blnSuppressEndTime = Me.GetSetting("SuppressEndTime", False)

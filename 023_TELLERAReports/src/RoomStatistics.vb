@@ -247,14 +247,13 @@ Public Class RoomStatistics
             Dim blnBookingStartsOnly As Boolean
             Dim blnIncludeInactiveRooms As Boolean
 
-            ' With a form, both options come from it. Without one, BookingStartsOnly is always
-            ' True, because no saved setting is read for it. IncludeInactiveRooms comes from the
-            ' saved setting and defaults to False.
+            ' With a form, both options come from it. Without one, they come from the saved
+            ' settings: BookingStartsOnly defaults to True and IncludeInactiveRooms to False.
             If Me.Form IsNot Nothing Then
                 blnBookingStartsOnly = Me.Form.BookingStartsOnly
                 blnIncludeInactiveRooms = Me.Form.IncludeInactiveRooms
             Else
-                blnBookingStartsOnly = True
+                blnBookingStartsOnly = CType(Me.GetSetting("BookingStartsOnly", True), Boolean)
                 blnIncludeInactiveRooms = CType(Me.GetSetting("IncludeInactiveRooms", False), Boolean)
             End If
 

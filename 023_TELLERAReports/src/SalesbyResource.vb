@@ -77,13 +77,17 @@ Public Class SalesbyResource
             intGroupID = CInt(Me.GetSetting("GroupID", 0))
             If intGroupID > 0 Then
                 Dim dac As New DataAccessComponent
-                Dim rdr As DataTableReader = dac.ExecuteReader(Me.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & CStr(intGroupID))
-                ' If no group row matches, strGroupName stays empty.
-                If rdr.Read() Then
-                    strGroupName = CStr(rdr("GroupName"))
-                End If
-                rdr.Close()
-                dac.Dispose()
+                Dim rdr As DataTableReader = Nothing
+                Try
+                    rdr = dac.ExecuteReader(Me.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & CStr(intGroupID))
+                    ' If no group row matches, strGroupName stays empty.
+                    If rdr.Read() Then
+                        strGroupName = CStr(rdr("GroupName"))
+                    End If
+                Finally
+                    If rdr IsNot Nothing Then rdr.Close()
+                    dac.Dispose()
+                End Try
                 rdr = Nothing
             End If
         End If
@@ -231,8 +235,9 @@ Public Class SalesbyResource
     ''' Both callers pass 0 for intCurrencySymbolID.
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer, ByVal intCurrencySymbolID As Integer) As DataView
+        Dim dac As DataAccessComponent = Nothing
         Try
-            Dim dac As New DataAccessComponent
+            dac = New DataAccessComponent
             Dim params As SqlParameterCollection = dac.ParameterCollection()
             Dim dvw As DataView = Nothing
 
@@ -255,8 +260,8 @@ Public Class SalesbyResource
                 intGroupID = CType(Me.Form, frmReportSetupSales).GroupID
                 bitShowZeroAmount = CType(Me.Form, frmReportSetupSales).chkShowZeroAmounts.Checked
             Else
-                ' Without a form, booking starts only is always True.
-                bitBookingStartsOnly = True
+                ' Without a form, booking starts only comes from the saved settings, defaulting to True.
+                bitBookingStartsOnly = CBool(Me.GetSetting("BookingStartsOnly", True))
                 intDisplayAmount = CInt(Me.GetSetting("DisplayAmount", 1))
                 bitIncludeInactiveRooms = CBool(Me.GetSetting("IncludeInactiveRooms", False))
                 intGroupID = CInt(Me.GetSetting("GroupID", 0))
@@ -289,7 +294,7 @@ Public Class SalesbyResource
 
             ' The building, status, event type, group type and category lists are passed only
             ' on the reporting-database path.
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dvw = dac.Retrieve(strProcedure, "CurrencyDescription, CategoryDescription, ResourceDescription", params)
                 Else
@@ -318,6 +323,8 @@ Public Class SalesbyResource
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
         End Try
     End Function
 
