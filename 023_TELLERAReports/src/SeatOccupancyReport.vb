@@ -204,7 +204,7 @@ Public Class SeatOccupancyReport
     ''' then becomes the report's DataSource.
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
-        Dim objDataAccess As DataAccessComponent
+        Dim objDataAccess As DataAccessComponent = Nothing
         Dim param As SqlClient.SqlParameterCollection
         Dim view As DataView
         Dim strSort As String
@@ -287,6 +287,7 @@ Public Class SeatOccupancyReport
             Return view
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
+            If objDataAccess IsNot Nothing Then objDataAccess.Dispose()
             Return Nothing
         End Try
 
