@@ -169,11 +169,12 @@ Public Class ServiceOrderChangeReport
     ''' </summary>
     ''' <returns>DataView of the report data</returns>
     Private Function ServiceOrderChangeReportData(ByVal intFormatID As Integer) As DataView
+        Dim objData As DataAccessComponent = Nothing
         Try
 
             ' Returns Nothing on any failure, including a Nothing result from Retrieve, which
             ' fails at the first RowFilter.
-            Dim objData As New DataAccessComponent
+            objData = New DataAccessComponent
             Dim objParams As SqlClient.SqlParameterCollection = objData.ParameterCollection
             Dim dv As DataView = Nothing
 
@@ -254,6 +255,10 @@ Public Class ServiceOrderChangeReport
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
+        Finally
+            If objData IsNot Nothing Then
+                objData.Dispose()
+            End If
         End Try
     End Function
 
