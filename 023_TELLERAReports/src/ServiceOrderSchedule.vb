@@ -169,8 +169,8 @@ Public Class ServiceOrderSchedule
 #Region " Private Methods "
 
     Private Sub ServiceOrderScheduleData()
+        Dim da As New DataAccessComponent
         Try
-            Dim da As New DataAccessComponent
             Dim parameters As SqlClient.SqlParameterCollection = da.ParameterCollection()
             parameters.Add("@ReportStartDate", SqlDbType.DateTime).Value = Me.StartDate
             parameters.Add("@ReportEndDate", SqlDbType.DateTime).Value = Me.EndDate
@@ -267,8 +267,11 @@ Public Class ServiceOrderSchedule
             da = Nothing
             parameters = Nothing
         Catch ex As Exception
-            ErrorHandler(ex)
+            Throw
         Finally
+            If da IsNot Nothing Then
+                da.Dispose()
+            End If
         End Try
     End Sub
 #End Region
