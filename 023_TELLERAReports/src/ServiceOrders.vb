@@ -48,8 +48,7 @@ Public Class ServiceOrders
             Dim rpt As ActiveReport = Nothing
             rpt = New rptServiceOrderForm
             ' Must run before DataSource is set, because it fills dvwMainData. A failure is
-            ' handled inside, and the fields then keep whatever the previous run left, or
-            ' Nothing on the first run.
+            ' passed on to the handler below, and no report is returned.
             ServiceOrderFormData(Me.FormatID)
             rpt.DataSource = dvwMainData
 
@@ -132,10 +131,11 @@ Public Class ServiceOrders
     End Sub
 
     Private Sub ServiceOrderFormData(ByVal intFormatID As Integer)
+        Dim dac As DataAccessComponent = Nothing
         Try
             ' One component serves every retrieval below. PersistConnection is set back to
             ' False before disposal.
-            Dim dac As New DataAccessComponent(True)
+            dac = New DataAccessComponent(True)
             Dim params As SqlParameterCollection = dac.ParameterCollection()
 
             params.Add("@ReportStartDate", SqlDbType.DateTime).Value = Me.StartDate
@@ -253,7 +253,12 @@ Public Class ServiceOrders
             dac = Nothing
             params = Nothing
         Catch ex As Exception
-            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+            Throw
+        Finally
+            If dac IsNot Nothing Then
+                DataAccessComponent.PersistConnection = False
+                dac.Dispose()
+            End If
         End Try
     End Sub
 
