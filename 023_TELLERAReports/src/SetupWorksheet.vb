@@ -291,8 +291,9 @@ Public Class SetupWorksheet
 #Region "Private Functions"
 
   Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+    Dim dac As DataAccessComponent = Nothing
     Try
-      Dim dac As New DataAccessComponent
+      dac = New DataAccessComponent
       Dim prm As SqlClient.SqlParameterCollection = dac.ParameterCollection
       Dim ds As DataSet
       Dim dvw As DataView
@@ -436,6 +437,8 @@ Public Class SetupWorksheet
     Catch ex As Exception
       Common.Globals.Functions.ErrorHandler(ex)
       Return Nothing
+    Finally
+      If dac IsNot Nothing Then dac.Dispose()
     End Try
   End Function
 
