@@ -127,7 +127,7 @@ Public Class ActivitySchedule
             If Me.Form IsNot Nothing Then
                 PC.Add("@BookingStartsOnly", SqlDbType.Bit).Value = Me.Form.BookingStartsOnly
             Else
-                PC.Add("@BookingStartsOnly", SqlDbType.Bit).Value = True
+                PC.Add("@BookingStartsOnly", SqlDbType.Bit).Value = Me.GetSetting("BookingStartsOnly", True)
             End If
 
             If Me.TempConnection Is Nothing Then Functions.SetReportingDatabase(Me.ReportType)

@@ -120,7 +120,7 @@ Public Class AttendeeVisitorReport
             If Form IsNot Nothing Then
                 col.Add("@BookingStartsOnly", SqlDbType.Bit).Value = Form.BookingStartsOnly
             Else
-                col.Add("@BookingStartsOnly", SqlDbType.Bit).Value = True
+                col.Add("@BookingStartsOnly", SqlDbType.Bit).Value = GetSetting("BookingStartsOnly", True)
             End If
 
             If TempConnection Is Nothing Then Functions.SetReportingDatabase(ReportType)

@@ -341,9 +341,9 @@ Public Class EventSchedule
                 PC.Add("@BookingStartsOnly", SqlDbType.Bit).Value = Me.Form.BookingStartsOnly
                 PC.Add("@ShowBuildingHours", SqlDbType.Bit).Value = CType(Me.Form, frmReportSetupDaily).chkShowBuildingHours.Checked
             Else
-                ' Without a form, BookingStartsOnly is always True and is not read from stored
-                ' settings.
-                PC.Add("@BookingStartsOnly", SqlDbType.Bit).Value = True
+                ' Without a form, BookingStartsOnly is read from stored settings, defaulting to
+                ' True.
+                PC.Add("@BookingStartsOnly", SqlDbType.Bit).Value = Me.GetSetting("BookingStartsOnly", True)
                 PC.Add("@ShowBuildingHours", SqlDbType.Bit).Value = Me.GetSetting("ShowBuildingHours", False)
             End If
 

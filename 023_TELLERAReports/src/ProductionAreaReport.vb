@@ -219,7 +219,7 @@ Public Class ProductionAreaReport
             showItemSpecialInstructions = CType(CType(Me.Form, Reports.frmReportSetupProductionAreaReport).chkShowItemSpecialInstructions, CheckBox).Checked
             showItemSelections = CType(CType(Me.Form, Reports.frmReportSetupProductionAreaReport).chkShowItemSelections, CheckBox).Checked
         Else
-            bookingStartsOnly = True ' this is always true for a production report
+            bookingStartsOnly = CBool(GetSetting("BookingStartsOnly", True))
             categoryID = CType(GetSetting("CategoryID", 0), Integer)
             productionAreaID = CType(GetSetting("ProductionAreaID", 0), Integer)
             showItemNotes = CBool(GetSetting("ShowItemNotes", False))

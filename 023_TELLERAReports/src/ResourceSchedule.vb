@@ -265,9 +265,9 @@ Public Class ResourceSchedule
 				intHighlightDays = CType(MyBase.Form, frmReportSetupDaily).HighlightDays
 				booOverbookedOnly = CType(MyBase.Form, frmReportSetupDaily).chkOverbookedOnly.Checked
 			Else
-				' Without a form, booking starts only is always True, not read from settings.
-				' Highlight days and overbooked-only do come from settings.
-				booBookingStarts = True
+				' Without a form, booking starts only, highlight days and overbooked-only come
+				' from settings; booking starts only defaults to True.
+				booBookingStarts = CType(MyBase.GetSetting("BookingStartsOnly", True), Boolean)
 				intHighlightDays = CType(MyBase.GetSetting("HighlightDays", 0), Integer)
 				booOverbookedOnly = CType(MyBase.GetSetting("OverbookedOnly", False), Boolean)
 			End If

@@ -297,9 +297,9 @@ Public Class RoomUtilization
                     _includeSpecialDates = CType(Me.Form, frmReportSetupUtilization).chkSpecialDates.Checked
                 End With
             Else
-                ' Without a form, BookingStartsOnly is always True. It is not read from saved
-                ' settings like the other options.
-                _bookingStartsOnly = True
+                ' Without a form, BookingStartsOnly comes from the saved settings like the other
+                ' options, defaulting to True.
+                _bookingStartsOnly = CBool(Me.GetSetting("BookingStartsOnly", True))
                 _inactiveRooms = CBool(Me.GetSetting("IncludeInactiveRooms", False))
                 _ShowCost = CBool(Me.GetSetting("IncludeCost", False))
                 _chkByUtilizationCategory = CBool(Me.GetSetting("GroupByUtilizationCategory", False))
@@ -496,9 +496,9 @@ Public Class RoomUtilization
             End If
 
             Dim dv As DataView
-            ' A passed-in TempConnection is used only when no reporting database connection is
-            ' set. When one exists, the reporting path wins even if TempConnection was given.
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            ' A passed-in TempConnection is always used. Without one, a reporting database
+            ' connection, when set, wins over the regular database.
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 'Regular database
                 If TempConnection Is Nothing Then
                     dv = cmd.Retrieve(byUtilizationCategory, strSortFields, param)

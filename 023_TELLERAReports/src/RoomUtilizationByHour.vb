@@ -252,8 +252,8 @@ Public Class RoomUtilizationByHour
     End Sub
 
     Private Function CustomData(intFormatID As Integer) As DataView
+        Dim cmdToExecute As New DataAccessComponent
         Try
-            Dim cmdToExecute As New DataAccessComponent
             Dim colParameters As SqlParameterCollection
             Dim dvData As DataView = Nothing
             Dim strDetail As String = String.Empty
@@ -321,7 +321,8 @@ Public Class RoomUtilizationByHour
             colParameters.Add("@TimeframeStart", SqlDbType.Int).Value = datTimeframe
 
             ' A connection passed to the constructor bypasses SetReportingDatabase. The shared
-            ' ReportingDatabaseConnection is then left as it was when the branch below is chosen.
+            ' ReportingDatabaseConnection is then left as it was, and the branch below reads
+            ' through the passed connection.
             If Me.TempConnection Is Nothing Then
                 Call SetReportingDatabase(Me.ReportType)
             End If
@@ -360,6 +361,8 @@ Public Class RoomUtilizationByHour
         Catch ex As Exception
             Call Functions.ErrorHandler(ex)
             Return Nothing
+        Finally
+            If cmdToExecute IsNot Nothing Then cmdToExecute.Dispose()
         End Try
     End Function
 

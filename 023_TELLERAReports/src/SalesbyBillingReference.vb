@@ -262,9 +262,9 @@ Public Class SalesbyBillingReference
     ''' GetReport always passes 0 for the currency symbol.
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer, ByVal intCurrencySymbolID As Integer) As DataView
+        Dim data As New DataAccessComponent
         Try
 
-            Dim data As New DataAccessComponent
             Dim params As SqlParameterCollection = data.ParameterCollection()
             Dim dv As DataView = Nothing
 
@@ -327,7 +327,7 @@ Public Class SalesbyBillingReference
                     ' The building, status, event type, group type and category lists are added
                     ' only on the reporting-connection path; the other two calls send the
                     ' procedure neither list.
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
                         If MyBase.TempConnection Is Nothing Then
                             ' The second argument is the sort order of the returned view:
                             ' currency, then billing reference, group and event.
@@ -362,7 +362,7 @@ Public Class SalesbyBillingReference
                     params.Add("@IncludeInactiveRooms", SqlDbType.Bit).Value = bitIncludeInactiveRooms
                     params.Add("@GroupID", SqlDbType.Int).Value = intGroupID
 
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
                         If MyBase.TempConnection Is Nothing Then
                             ' Resource rows are ordered by date and start time within each billing
                             ' reference.
@@ -398,7 +398,7 @@ Public Class SalesbyBillingReference
                     params.Add("@IncludeInactiveRooms", SqlDbType.Bit).Value = bitIncludeInactiveRooms
                     params.Add("@GroupID", SqlDbType.Int).Value = intGroupID
 
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse MyBase.TempConnection IsNot Nothing Then
                         If MyBase.TempConnection Is Nothing Then
                             ' The summary is ordered only by currency and billing reference.
                             dv = data.Retrieve(strSP, "CurrencyDescription, BillingReference", params)
@@ -444,6 +444,8 @@ Public Class SalesbyBillingReference
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
+        Finally
+            If data IsNot Nothing Then data.Dispose()
         End Try
     End Function
 #End Region

@@ -117,9 +117,8 @@ If id > 0 Then
 End If
 End If
 
-' Only -1 leaves out the group suffix. An ID of 0 still appends " - " with an empty
-' name.
-If (Not id = -1) Then
+' Only a selected group (ID above 0) adds the group suffix.
+If id > 0 Then
 str &= " - " & groupName
 End If
 
@@ -261,8 +260,8 @@ End Try
 End Sub
 
 Private Function LoadReportData(ByVal intFormatID As Integer, ByVal intCurrencySymbolID As Integer) As DataView
-Try
 Dim cmp As New DataAccessComponent()
+Try
 Dim cmd As SqlParameterCollection
 
 Dim odv As DataView = Nothing
@@ -288,8 +287,8 @@ If (Not Me.Form Is Nothing) Then
 	showZeroAmounts = CType(Me.Form, frmReportSetupSales).chkShowZeroAmounts.Checked
 	noCharges = CType(Me.Form, frmReportSetupSales).chkNoCharges.Checked
 Else
-	' From saved settings, @BookingStartsOnly is always True.
-	bookingStartsOnly = True 'cannot be a criteria on report setup screen
+	' From saved settings, @BookingStartsOnly defaults to True.
+	bookingStartsOnly = CType(Me.GetSetting("BookingStartsOnly", True), Boolean)
 	intDisplayAmount = CType(Me.GetSetting("DisplayAmount", 1), Integer)
 	showInactive = CType(Me.GetSetting("IncludeInactiveRooms", False), Boolean)
 	groupID = CType(Me.GetSetting("GroupID", 0), Integer)
@@ -315,7 +314,7 @@ Select Case CType(intFormatID, SalesbyBookingFormat)
 		' The building, status, event type, group type and category XML lists are
 		' only sent when a reporting database connection exists. Otherwise the
 		' procedure is called without them.
-		If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+		If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
 			If Me.TempConnection Is Nothing Then
 				odv = cmp.Retrieve(proc, "CurrencyDescription, Date, TimeEventStart, BookingID, Category", cmd)
 			Else
@@ -360,6 +359,8 @@ Return odv
 Catch ex As Exception
 TELLERA.Common.Globals.Functions.ErrorHandler(ex)
 Return Nothing
+Finally
+If cmp IsNot Nothing Then cmp.Dispose()
 End Try
 End Function
 

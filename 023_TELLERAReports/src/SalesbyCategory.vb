@@ -239,8 +239,8 @@ Public Class SalesbyCategory
 	''' Every call shown leaves the currency symbol at 0.
 	''' </summary>
 	Private Function LoadReportData(ByVal intFormatID As Integer, Optional ByVal intCurrencySymbolID As Integer = 0) As DataView
+		Dim dao As New DataAccessComponent
 		Try
-			Dim dao As New DataAccessComponent
 			Dim parameters As SqlParameterCollection = dao.ParameterCollection
 			Dim dv As DataView = Nothing
 
@@ -263,9 +263,9 @@ Public Class SalesbyCategory
 				groupID = CType(Form, frmReportSetupSales).GroupID
 				showZeroAmounts = CType(Form, frmReportSetupSales).chkShowZeroAmounts.Checked
 			Else
-				' Without a form, the booking-starts-only option is always True and cannot be read
-				' from settings.
-				startsOnly = True
+				' Without a form, the booking-starts-only option is read from settings, defaulting
+				' to True.
+				startsOnly = GetSetting("BookingStartsOnly", True)
 				intDisplayAmount = GetSetting("DisplayAmount", 1)
 				includeInactiveRooms = GetSetting("IncludeInactiveRooms", False)
 				groupID = GetSetting("GroupID", 0)
@@ -293,7 +293,7 @@ Public Class SalesbyCategory
 				SetReportingDatabase(ReportType)
 			End If
 
-			If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+			If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
 				If TempConnection Is Nothing Then
 					dv = dao.Retrieve(sproc, "CurrencyDescription, CategoryDescription, ServiceTypeDescription", parameters)
 				Else
@@ -325,6 +325,8 @@ Public Class SalesbyCategory
 		Catch ex As Exception
 			ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If dao IsNot Nothing Then dao.Dispose()
 		End Try
 
 	End Function

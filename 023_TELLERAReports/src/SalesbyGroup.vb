@@ -144,10 +144,9 @@ Public Class SalesbyGroup
                 End If
             End If
 
-            ' Only -1 leaves the group name off the header. Any other ID, including the
-            ' default 0, appends " - " and the name, which stays empty when no group was
-            ' found.
-            If intGroupID <> -1 Then
+            ' Only a selected group (ID above 0) appends " - " and the name, which stays
+            ' empty when no group was found.
+            If intGroupID > 0 Then
                 strText = strText & " - " & strGroupName
             End If
 
@@ -393,7 +392,7 @@ Public Class SalesbyGroup
                 Else
                     'report is run from existing saved report 
                     'get properties from stored report settings
-                    blnBookingStartsOnly = True
+                    blnBookingStartsOnly = CBool(Me.GetSetting("BookingStartsOnly", True))
                     intDisplayAmount = CInt(Me.GetSetting("DisplayAmount", 1))
                     blnIncludeInactiveRooms = CBool(Me.GetSetting("IncludeInactiveRooms", False))
                     intGroupID = CInt(Me.GetSetting("GroupID", 0))
@@ -421,7 +420,7 @@ Public Class SalesbyGroup
                 ' Only the reporting database call gets the five XML filter lists. The main
                 ' database call passes no building, status, event type, group type or category
                 ' filter parameters.
-                If ReportingDatabaseConnection Is Nothing Then
+                If ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
 
                     'get data from TELLERA database (passing the group level constraints)
                     If Me.TempConnection Is Nothing Then

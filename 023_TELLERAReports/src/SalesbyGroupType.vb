@@ -113,9 +113,9 @@ Public Class SalesbyGroupType
 			End If
 		End If
 
-		' Only an ID of -1 suppresses the suffix. Any other value, including 0, appends " - "
-		' followed by the group name, which is empty when no name was found.
-		If (intGroupID <> -1) Then
+		' Only a selected group (ID above 0) appends " - " followed by the group name, which
+		' is empty when no name was found.
+		If (intGroupID > 0) Then
 			strComment = strComment & " - " & strGroupName
 		End If
 
@@ -302,9 +302,8 @@ Public Class SalesbyGroupType
 				intGroupID = CType(Form, frmReportSetupSales).GroupID
 				blnShowZero = CType(Form, frmReportSetupSales).chkShowZeroAmounts.Checked
 			Else
-				' Without a form, BookingStartsOnly is always True. It is not read from
-				' settings.
-				blnBookingStartsOnly = True
+				' Without a form, BookingStartsOnly is read from settings, defaulting to True.
+				blnBookingStartsOnly = GetSetting("BookingStartsOnly", True)
 				intDisplayAmount = GetSetting("DisplayAmount", 1)
 				blnIncludeInactiveRooms = GetSetting("IncludeInactiveRooms", False)
 				intGroupID = GetSetting("GroupID", 0)
@@ -339,7 +338,7 @@ Public Class SalesbyGroupType
 				Case SalesbyGroupTypeFormat.ByBookingDate
 					strSproc = "tellera_RPT_SalesbyGroupType"
 
-					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) Then
+					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) OrElse (TempConnection IsNot Nothing) Then
 						If (TempConnection Is Nothing) Then
 							' The column list grows with the format: two columns for booking
 							' date and date added, three with category, and four with
@@ -370,7 +369,7 @@ Public Class SalesbyGroupType
 				Case SalesbyGroupTypeFormat.ByDateAdded
 					strSproc = "tellera_RPT_SalesbyGroupType_DateAdded"
 
-					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) Then
+					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) OrElse (TempConnection IsNot Nothing) Then
 						If (TempConnection Is Nothing) Then
 							dvw = dac.Retrieve(strSproc, "CurrencyDescription, GroupTypeDescription", params)
 						Else
@@ -393,7 +392,7 @@ Public Class SalesbyGroupType
 				Case SalesbyGroupTypeFormat.ByGroupTypeByCategory
 					strSproc = "tellera_RPT_SalesbyGroupType_Category"
 
-					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) Then
+					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) OrElse (TempConnection IsNot Nothing) Then
 						If (TempConnection Is Nothing) Then
 							dvw = dac.Retrieve(strSproc, "CurrencyDescription, GroupTypeDescription, CategoryDescription", params)
 						Else
@@ -418,7 +417,7 @@ Public Class SalesbyGroupType
 				Case SalesbyGroupTypeFormat.byGroupTypebyResource
 					strSproc = "tellera_RPT_SalesbyGroupType_Resource"
 
-					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) Then
+					If (TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing) OrElse (TempConnection IsNot Nothing) Then
 						If (TempConnection Is Nothing) Then
 							dvw = dac.Retrieve(strSproc, "CurrencyDescription, GroupTypeDescription, CategoryDescription, ResourceDescription", params)
 						Else

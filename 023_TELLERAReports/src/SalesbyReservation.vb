@@ -121,9 +121,8 @@ Public Class SalesbyReservation
             End If
         End If
 
-        ' Only -1 drops the group suffix. A group ID of 0 still appends " - " followed by an empty
-        ' name.
-        If intGroupID <> -1 Then
+        ' Only a selected group (ID above 0) appends " - " followed by its name.
+        If intGroupID > 0 Then
             strReturn &= " - " & strGroup
         End If
 
@@ -235,9 +234,9 @@ Public Class SalesbyReservation
                 intGroupID = CType(Me.Form, frmReportSetupSales).GroupID
                 blnShowZeroAmounts = CType(Me.Form, frmReportSetupSales).chkShowZeroAmounts.Checked
             Else
-                ' Without the form, booking starts only is always true; there is no saved setting
-                ' for it.
-                blnbookingStartsOnly = True
+                ' Without the form, booking starts only comes from the saved settings, defaulting
+                ' to True.
+                blnbookingStartsOnly = CBool(Me.GetSetting("BookingStartsOnly", True))
                 intAmount = CInt(Me.GetSetting("DisplayAmount", 1))
                 blnIncludeInactiveRooms = CBool(Me.GetSetting("IncludeInactiveRooms", False))
                 intGroupID = CInt(Me.GetSetting("GroupID", 0))
@@ -271,7 +270,7 @@ Public Class SalesbyReservation
             End If
 
             ' Get the data. We use a temporary connection if it is passed and the use the reporting database if it is available.
-            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     ' All three branches pass the same column list; keep them identical so the
                     ' rows come back the same whichever connection is used.

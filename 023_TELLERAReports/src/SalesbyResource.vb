@@ -92,9 +92,9 @@ Public Class SalesbyResource
             End If
         End If
 
-        ' Any ID other than -1 appends the group name. With 0 or an ID that has no row, the
-        ' name is empty and only " - " is appended.
-        If intGroupID <> -1 Then
+        ' A selected group (ID above 0) appends the group name. With an ID that has no row,
+        ' the name is empty and only " - " is appended.
+        If intGroupID > 0 Then
             strComment = strComment & " - " & strGroupName
         End If
 

@@ -225,9 +225,9 @@ Public Class SeatOccupancyReport
                 bookingStartsOnly = Form.BookingStartsOnly
                 includeInactiveRooms = Form.IncludeInactiveRooms
             Else
-                ' Without a form, booking-starts-only is always on; no saved setting is read for
-                ' it.
-                bookingStartsOnly = True
+                ' Without a form, booking-starts-only is read from the saved settings, on by
+                ' default.
+                bookingStartsOnly = GetSetting("BookingStartsOnly", True)
                 includeInactiveRooms = GetSetting("IncludeInactiveRooms", False)
             End If
             param.Add("@BookingStartsOnly", SqlDbType.Bit).Value = bookingStartsOnly
@@ -262,7 +262,7 @@ Public Class SeatOccupancyReport
                 SetReportingDatabase(ReportType)
             End If
 
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     view = objDataAccess.Retrieve(strSP, strSort, param)
                 Else

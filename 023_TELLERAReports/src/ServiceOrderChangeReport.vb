@@ -187,8 +187,8 @@ Public Class ServiceOrderChangeReport
             If Me.Form IsNot Nothing Then
                 bBookingStartsOnly = Me.Form.BookingStartsOnly
             Else
-                ' With no form to read from, only booking starts are reported.
-                bBookingStartsOnly = True
+                ' With no form to read from, the saved setting decides, defaulting to True.
+                bBookingStartsOnly = CBool(GetSetting("BookingStartsOnly", True))
             End If
 
             objParams.Add("@BookingStartsOnly", SqlDbType.Bit).Value = bBookingStartsOnly
@@ -203,14 +203,14 @@ Public Class ServiceOrderChangeReport
 
             End Select
 
-            ' ReportingDatabaseConnection is shared; if an earlier call set it, it is used
-            ' below even when a connection was passed in.
+            ' ReportingDatabaseConnection is shared and may be left set by an earlier report, so
+            ' a passed-in connection takes the first branch below.
             If Me.TempConnection Is Nothing Then
                 SetReportingDatabase(Me.ReportType)
             End If
 
             'Use normal conneciton
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dv = objData.Retrieve("tellera_RPT_ServiceOrderChangeReport", objParams)
                 Else

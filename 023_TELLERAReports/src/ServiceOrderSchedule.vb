@@ -189,9 +189,9 @@ Public Class ServiceOrderSchedule
                 showItemSpecialInstructions = DirectCast(Form, frmReportSetupDaily).chkShowItemSpecialInstructions.Checked
                 showBuildingHours = DirectCast(Form, frmReportSetupDaily).chkShowBuildingHours.Checked
             Else
-                ' With no setup form there is no saved setting for this, so a run from saved
-                ' values always counts booking starts only.
-                bookingStartsOnly = True
+                ' With no setup form, a run from saved values takes the saved setting, and
+                ' counts booking starts only when none is saved.
+                bookingStartsOnly = CBool(GetSetting("BookingStartsOnly", True))
                 highlightDays = CInt(GetSetting("HighlightDays", 0))
                 showItemNotes = CBool(GetSetting("ShowItemNotes", False))
                 showItemSpecialInstructions = CBool(GetSetting("ShowItemSpecialInstructions", False))
@@ -203,12 +203,12 @@ Public Class ServiceOrderSchedule
             parameters.Add("@PrintItemSpecialInstructions", SqlDbType.Bit).Value = showItemSpecialInstructions
 
             ' With a passed-in connection the reporting database is not chosen here. The branches
-            ' below then use TempConnection, unless ReportingDatabaseConnection was already set.
+            ' below then use TempConnection, even if ReportingDatabaseConnection was already set.
             If Me.TempConnection Is Nothing Then
                 SetReportingDatabase(ReportType)
             End If
             'UDFs
-            If ReportingDatabaseConnection Is Nothing Then
+            If ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dvwUDFs = da.Retrieve("tellera_RPT_ServiceOrderForm_UDFs", "SOID, Field", parameters)
                 Else
@@ -227,7 +227,7 @@ Public Class ServiceOrderSchedule
 
             'Notes
             If TELLERASettings.ServiceOrderNotesCategoryID > 0 Then
-                If ReportingDatabaseConnection Is Nothing Then
+                If ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                     If Me.TempConnection Is Nothing Then
                         dvwNotes = da.Retrieve("tellera_RPT_ServiceOrderForm_Notes", "SOID, SeqNo ", parameters)
                     Else
@@ -246,7 +246,7 @@ Public Class ServiceOrderSchedule
             dvwHolidays = New DataView
             ' Get the dataset of raw data
             Dim ds As DataSet
-            If ReportingDatabaseConnection Is Nothing Then
+            If ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     ds = da.RetrieveDataset("tellera_RPT_ServiceOrderSchedule", parameters)
                 Else

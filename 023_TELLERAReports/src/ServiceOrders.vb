@@ -153,8 +153,8 @@ Public Class ServiceOrders
                 bitShowItemNotes = CType(Me.Form, frmReportSetupDaily).chkShowItemNotes.Checked
                 bitShowItemSpecialInstructions = CType(Me.Form, frmReportSetupDaily).chkShowItemSpecialInstructions.Checked
             Else
-                ' Without a form, booking starts only is always True.
-                bitBookingStartsOnly = True
+                ' Without a form, booking starts only comes from the saved settings, defaulting to True.
+                bitBookingStartsOnly = CBool(Me.GetSetting("BookingStartsOnly", True))
                 intHighlightDays = CInt(Me.GetSetting("HighlightDays", 0))
                 bitShowItemNotes = CBool(Me.GetSetting("ShowItemNotes", False))
                 bitShowItemSpecialInstructions = CBool(Me.GetSetting("ShowItemSpecialInstructions", False))
@@ -172,7 +172,7 @@ Public Class ServiceOrders
             ' A format ID other than 1 or 2 leaves dvwMainData as it was.
             Select Case CType(intFormatID, ServiceOrderFormFormat)
                 Case ServiceOrderFormFormat.Standard
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                         If Me.TempConnection Is Nothing Then
                             dvwMainData = dac.Retrieve("tellera_RPT_ServiceOrderForm", "CategoryDescription, BookingDate, SOStartTime, GroupName, SOID, SeqNo", params)
                         Else
@@ -188,7 +188,7 @@ Public Class ServiceOrders
                         dvwMainData = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_ServiceOrderForm", "CategoryDescription, BookingDate, SOStartTime, GroupName, SOID, SeqNo", params)
                     End If
                 Case ServiceOrderFormFormat.DateTime
-                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                    If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                         If Me.TempConnection Is Nothing Then
                             dvwMainData = dac.Retrieve("tellera_RPT_ServiceOrderForm", "BookingDate, SOStartTime, CategoryDescription, SOID, SeqNo", params)
                         Else
@@ -204,7 +204,7 @@ Public Class ServiceOrders
 
             ' UDFs and comments are always fetched. Notes are fetched only when a notes
             ' category is configured, and activities only when that setting is on.
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dvwUDFs = dac.Retrieve("tellera_RPT_ServiceOrderForm_UDFs", "SOID, Field", params)
                 Else
@@ -215,7 +215,7 @@ Public Class ServiceOrders
             End If
 
             If Variables.TELLERASettings.ServiceOrderNotesCategoryID > 0 Then
-                If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                     If Me.TempConnection Is Nothing Then
                         dvwNotes = dac.Retrieve("tellera_RPT_ServiceOrderForm_Notes", "SOID, SeqNo ", params)
                     Else
@@ -226,7 +226,7 @@ Public Class ServiceOrders
                 End If
             End If
 
-            If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                 If Me.TempConnection Is Nothing Then
                     dvwComments = dac.Retrieve("tellera_RPT_ServiceOrderForm_Comments", "SOID, ID", params)
                 Else
@@ -237,7 +237,7 @@ Public Class ServiceOrders
             End If
 
             If Variables.TELLERASettings.ServiceOrderFormsIncludeActivities Then
-                If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+                If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
                     If Me.TempConnection Is Nothing Then
                         dvwActivities = dac.Retrieve("tellera_RPT_ServiceOrderForm_Activities", "SOID, CategoryDescription, TimeStart", params)
                     Else

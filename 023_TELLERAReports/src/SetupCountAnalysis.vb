@@ -174,7 +174,7 @@ Public Class SetupCountAnalysis
          If Me.Form IsNot Nothing Then
             bBookingStartsOnly = Me.Form.BookingStartsOnly
          Else
-            bBookingStartsOnly = True
+            bBookingStartsOnly = GetSetting("BookingStartsOnly", True)
          End If
          objParameters.Add("@BookingStartsOnly", SqlDbType.Bit).Value = bBookingStartsOnly
 

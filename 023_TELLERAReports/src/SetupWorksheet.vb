@@ -396,7 +396,7 @@ Public Class SetupWorksheet
       dvwHolidays = New DataView
       ' The four filter lists are sent only on the reporting-database path. The default and
       ' TempConnection paths pass no filter parameters.
-      If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+      If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
         If TempConnection Is Nothing Then
           ds = dac.RetrieveDataset(strSP, prm)
         Else
@@ -486,7 +486,7 @@ Public Class SetupWorksheet
       prm.Add("@ShowItemNotes", SqlDbType.Bit).Value = blnShowItemNotes
       prm.Add("@ShowItemSpecialInstructions", SqlDbType.Bit).Value = blnShowItemSpecialInstructions
 
-      If DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+      If DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
         If TempConnection Is Nothing Then
           ' The details are ordered by BookingID first, the same key as the ghBookingID group in
           ' the by-date layout.

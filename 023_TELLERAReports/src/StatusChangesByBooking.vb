@@ -142,9 +142,8 @@ Public Class StatusChangesByBooking
         End If
 
 
-        ' The name is appended unless the group ID is -1. An ID of 0 still adds " - " with an
-        ' empty name.
-        If intTmpGroupID <> -1 Then
+        ' The name is appended only for a selected group (ID above 0).
+        If intTmpGroupID > 0 Then
             strComment = strComment & " - " & strGroupName
         End If
 
@@ -252,8 +251,8 @@ Public Class StatusChangesByBooking
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
 
+        Dim dac As New DataAccessComponent
         Try
-            Dim dac As New DataAccessComponent
             Dim sqlParameters As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim vData As DataView = Nothing
 
@@ -280,9 +279,9 @@ Public Class StatusChangesByBooking
                 blnShowZeroAmounts = CType(Form, frmReportSetupSales).chkShowZeroAmounts.Checked
                 blnIncludeZeroCharges = CType(Form, frmReportSetupSales).chkNoCharges.Checked
             Else
-                ' Without a form, only booking starts are included. The form path takes this value
-                ' from the user.
-                blnBookingStartsOnly = True
+                ' Without a form, the saved setting decides, defaulting to booking starts only.
+                ' The form path takes this value from the user.
+                blnBookingStartsOnly = CBool(GetSetting("BookingStartsOnly", True))
                 ' Defaults to 1, which is Net Sales, when no setting is stored.
                 intDisplayAmount = CInt(GetSetting("DisplayAmount", 1))
                 blnIncludeInactiveRooms = CType(GetSetting("IncludeInactiveRooms", False), Boolean)
@@ -307,7 +306,7 @@ Public Class StatusChangesByBooking
             'This allows the report to run properly from within the reporting site too.
             If TempConnection Is Nothing Then SetReportingDatabase(ReportType)
 
-            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
+            If Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse TempConnection IsNot Nothing Then
                 If TempConnection Is Nothing Then
                     ' All three retrieval paths sort rows by currency, status, date, start time,
                     ' booking and category.
@@ -331,7 +330,7 @@ Public Class StatusChangesByBooking
             sqlParameters = Nothing
 
             If Not blnIncludeZeroCharges Then
-                vData.RowFilter = "Charges <> 0 AND Amount <> 0"
+                vData.RowFilter = "Charges <> 0"
             End If
 
             If Not blnShowZeroAmounts Then
@@ -350,6 +349,8 @@ Public Class StatusChangesByBooking
             ErrorHandler(ex)
             ' Returns Nothing on failure, which leaves the report with no data source.
             Return Nothing
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
         End Try
 
     End Function

@@ -89,9 +89,8 @@ Public Class StatusChangesByReservation
             End If
         End If
 
-        ' Only -1 leaves out the group name; any other ID, including 0, appends " - " and the
-        ' name.
-        If intGroupID <> -1 Then
+        ' Only a selected group (ID above 0) appends " - " and the name.
+        If intGroupID > 0 Then
             strReportComment = strReportComment & " - " & strGroupName
         End If
 
@@ -278,8 +277,8 @@ Public Class StatusChangesByReservation
                 intGroupID = CType(Form, frmReportSetupSales).GroupID
                 showZeroValues = CType(Form, frmReportSetupSales).chkShowZeroAmounts.Checked
             Else
-                ' Without a form, only booking starts are reported.
-                bookingStartsOnly = True
+                ' Without a form, the saved setting decides, defaulting to booking starts only.
+                bookingStartsOnly = GetSetting("BookingStartsOnly", True)
                 ' The default 1 is NetSales.
                 intDisplayAmount = Me.GetSetting("DisplayAmount", 1)
                 includeInactiveRooms = Me.GetSetting("IncludeInactiveRooms", False)

@@ -53,4 +53,28 @@ Public Class SalesReportDataTests
         Assert.Equal({1, 2}, BookingIDs(Function() New SalesbyBooking(), "tellera_RPT_SalesbyBooking", Bookings()))
     End Sub
 
+    <Fact>
+    Public Sub StatusChangesByBooking_WithoutZeroCharges_ButShowingZeroAmounts_KeepsAChargedBookingOfNoAmount()
+        Assert.Equal({1, 2}, BookingIDs(Function() New StatusChangesByBooking(), "tellera_RPT_StatusChangesByBooking", Bookings("Status:System.String")))
+    End Sub
+
+    ''' <summary>
+    ''' A memorized setup run without its form, as the automated reports run it, sends the saved
+    ''' Booking Starts Only choice to the procedure.
+    ''' </summary>
+    <Fact>
+    Public Sub SalesbyResource_RunFromItsSavedSettings_SendsTheSavedBookingStartsOnly()
+        Dim strSettings As String = AppFacadeHost.Table({"FieldName:System.String", "FieldValue:System.String"},
+            "{""FieldName"":""BookingStartsOnly"",""FieldValue"":""0""}")
+        Dim strSales As String = AppFacadeHost.Table({"CurrencyDescription:System.String", "CategoryDescription:System.String", "ResourceDescription:System.String", "Amount:System.Decimal"},
+            "{""CurrencyDescription"":""USD"",""CategoryDescription"":""Catering"",""ResourceDescription"":""Coffee"",""Amount"":40}")
+        Using watcher As New MessageWatcher(), host As New AppFacadeHost(Function(r) If(r.Contains("tellera_RPT_Settings"), strSettings, If(r.Contains("tellera_RPT_SalesbyResource"), strSales, Nothing)))
+            Dim objSetup As New SalesbyResource(5) With {.FormatID = 1}
+            Assert.Equal(1, CType(objSetup.GetReport().DataSource, DataView).Count)
+
+            Dim strRequest As String = host.Requests.Single(Function(r) r.Contains("tellera_RPT_SalesbyResource"))
+            Assert.Matches("""@BookingStartsOnly"",""Value"":false", strRequest)
+        End Using
+    End Sub
+
 End Class
