@@ -80,9 +80,11 @@ End Enum
 
 	Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
 
+		Dim objData As Common.DataAccessComponent = Nothing
+
 		Try
 
-			Dim objData As New Common.DataAccessComponent
+			objData = New Common.DataAccessComponent
 			Dim cmdToExecute As SqlClient.SqlParameterCollection = objData.ParameterCollection
 			Dim dvData As DataView = Nothing
 
@@ -128,6 +130,8 @@ End Enum
 		Catch ex As Exception
 			ErrorHandler(ex)
 			Return Nothing
+		Finally
+			If objData IsNot Nothing Then objData.Dispose()
 		End Try
 
 	End Function
