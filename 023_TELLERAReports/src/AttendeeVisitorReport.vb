@@ -140,6 +140,7 @@ Public Class AttendeeVisitorReport
 
             Return dvwData
         Catch ex As Exception
+            If dac IsNot Nothing Then dac.Dispose()
             ErrorHandler(ex)
             Return Nothing
         Finally

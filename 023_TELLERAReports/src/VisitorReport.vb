@@ -135,8 +135,9 @@ Public Class VisitorReport
     End Function
 
     Private Function ReportData(ByVal intFormatID As Integer) As DataView
+        Dim dac As Common.DataAccessComponent = Nothing
         Try
-            Dim dac As New Common.DataAccessComponent
+            dac = New Common.DataAccessComponent
             Dim col As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim dvwData As DataView
             Dim strOrderBy As String = String.Empty
@@ -174,6 +175,7 @@ Public Class VisitorReport
 
             Return dvwData
         Catch ex As Exception
+            If dac IsNot Nothing Then dac.Dispose()
             ErrorHandler(ex)
             Return Nothing
         End Try
