@@ -127,8 +127,9 @@ Public Class WaitList
     ''' Created - 2008.12.28
     ''' </remarks>
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
+        Dim dac As Common.DataAccessComponent = Nothing
         Try
-            Dim dac As New Common.DataAccessComponent
+            dac = New Common.DataAccessComponent
             Dim col As System.Data.SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim dv As DataView = Nothing
 
@@ -164,6 +165,7 @@ Public Class WaitList
 
             Return dv
         Catch ex As Exception
+            If dac IsNot Nothing Then dac.Dispose()
             ErrorHandler(ex)
             Return Nothing
         End Try
