@@ -167,10 +167,14 @@ Public Class frmReportSetupCalendar
             ' One Calendar object serves both ends, so the start date must be read before the
             ' second SetCalendar call. The range runs from the first day of the start month's
             ' calendar to the last day of the end month's calendar.
-            objCalendar.SetCalendar(CInt(cboStartMonth.SelectedValue), CInt(txtStartYear.Value))
-            calDateStart.DateSelected = objCalendar.StartDate
-            objCalendar.SetCalendar(CInt(cboEndMonth.SelectedValue), CInt(txtEndYear.Value))
-            calDateEnd.DateSelected = objCalendar.EndDate
+            If Not cboStartMonth.CheckValueSelected = -9999 Then
+                objCalendar.SetCalendar(CInt(cboStartMonth.SelectedValue), CInt(txtStartYear.Value))
+                calDateStart.DateSelected = objCalendar.StartDate
+            End If
+            If Not cboEndMonth.CheckValueSelected = -9999 Then
+                objCalendar.SetCalendar(CInt(cboEndMonth.SelectedValue), CInt(txtEndYear.Value))
+                calDateEnd.DateSelected = objCalendar.EndDate
+            End If
             objCalendar.Dispose()
             objCalendar = Nothing
 
