@@ -226,6 +226,8 @@ Public Class frmReportSetupSales
             Me.ReportSetup.IncludeMixedCurrencies = False
         Catch eError As Exception
             Functions.ErrorHandler(eError)
+        Finally
+            Me.ReportSetup.IncludeMixedCurrencies = False
         End Try
     End Sub
 
