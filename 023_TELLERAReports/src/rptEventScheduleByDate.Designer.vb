@@ -502,6 +502,7 @@ Public Class rptEventScheduleByDate
 
     Private intFooter As Integer
     Private strReportName As String = "Event Schedule"
+    Private fntDetailLast As Font
 
     Public WriteOnly Property ReportComment() As String
         Set(ByVal Value As String)
@@ -630,7 +631,8 @@ Public Class rptEventScheduleByDate
             txtLocation.Font = fntDetail
             txtLocation.ForeColor = clrForeColor
 
-            fntDetail.Dispose()
+            If Not fntDetailLast Is Nothing Then fntDetailLast.Dispose()
+            fntDetailLast = fntDetail
             fntDetail = Nothing
 
             clrForeColor = Nothing
@@ -640,6 +642,13 @@ Public Class rptEventScheduleByDate
         End Try
     End Sub
 
+
+    Private Sub rptEventScheduleByDate_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        If Not fntDetailLast Is Nothing Then
+            fntDetailLast.Dispose()
+            fntDetailLast = Nothing
+        End If
+    End Sub
 
     Private Sub rptEventScheduleByDate_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
