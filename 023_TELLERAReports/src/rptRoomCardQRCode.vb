@@ -91,6 +91,7 @@ Public Class rptRoomCardQRCode
     Private Sub rptRoomCard_PageStart(sender As Object, e As EventArgs) Handles Me.PageStart
 
         Try
+            picQRCode.Image = Nothing
             ' The DataSource must be a DataView, or the cast throws.
             Dim dvwData As System.Data.DataView = CType(sender.DataSource, DataView)
             Dim intRoomCount As Integer = dvwData.Count
@@ -111,9 +112,9 @@ Public Class rptRoomCardQRCode
                 Dim sb = New StringBuilder
                 sb.Append("{")
                 sb.Append(String.Format("""{0}"":{1},", "roomId", roomID))
-                sb.Append(String.Format("""{0}"":""{1}"",", "roomCode", room))
-                sb.Append(String.Format("""{0}"":""{1}"",", "roomDesc", desc))
-                sb.Append(String.Format("""{0}"":""{1}"",", "building", building))
+                sb.Append(String.Format("""{0}"":""{1}"",", "roomCode", room.Replace("\", "\\").Replace("""", "\""")))
+                sb.Append(String.Format("""{0}"":""{1}"",", "roomDesc", desc.Replace("\", "\\").Replace("""", "\""")))
+                sb.Append(String.Format("""{0}"":""{1}"",", "building", building.Replace("\", "\\").Replace("""", "\""")))
                 sb.Append(String.Format("""{0}"":{1}", "floor", floor))
                 sb.Append("}")
 
