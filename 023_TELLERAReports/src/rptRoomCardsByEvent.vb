@@ -226,16 +226,15 @@ Public Class rptRoomCardsByEvent
                 End If
             End If
 
-
+        Catch ex As Exception
+            ErrorHandler(ex)
+        Finally
             ' DateHeading has no controls and repeats on every page, so its height acts as a top
             ' margin on each page.
             DateHeading.Height = sngHeaderTopMargin
             ' ghBodyMargin has no data field and sits just above Detail, so its height pushes the
             ' three data fields down on every card.
             ghBodyMargin.Height = sngBodyTopMargin
-
-        Catch ex As Exception
-            ErrorHandler(ex)
         End Try
 
     End Sub

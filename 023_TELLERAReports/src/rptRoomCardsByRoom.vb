@@ -225,12 +225,12 @@ Public Class rptRoomCardsByRoom
                     End If
                 End If
             End If
-            ' An exception in any step above skips these margin settings, so the heights stay at
-            ' zero.
-            Me.ghRoomCode.Height = sngHeaderTopMargin
-            Me.ghBodyMargin.Height = sngBodyTopMargin
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+        Finally
+            ' These margin settings run even when a step above fails.
+            Me.ghRoomCode.Height = sngHeaderTopMargin
+            Me.ghBodyMargin.Height = sngBodyTopMargin
         End Try
     End Sub
 
