@@ -174,7 +174,7 @@ Public Class rptRoomUtilizationByBuilding
 
         ' Zero or missing hours available gives 0 instead of dividing. For example, 30 used of 40
         ' available gives 75, and 50 of 40 gives 125, or 100 when Cap100 is set.
-        If Functions.IsNull(Me.txtHoursAvailable.Value) Or Functions.IsNull(Me.txtHoursUsed.Value) Or Me.txtHoursAvailable.Value = 0 Then
+        If Functions.IsNull(Me.txtHoursAvailable.Value) OrElse Functions.IsNull(Me.txtHoursUsed.Value) OrElse Me.txtHoursAvailable.Value = 0 Then
             Me.txtPercent.Value = 0
         Else
             If blnCap100 AndAlso ((Me.txtHoursUsed.Value / Me.txtHoursAvailable.Value) * 100 > 100) Then
