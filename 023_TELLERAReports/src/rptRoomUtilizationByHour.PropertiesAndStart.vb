@@ -138,6 +138,7 @@ Partial Public Class rptRoomUtilizationByHour
             txtColumn11.OutputFormat = "f1"
             txtColumn12.OutputFormat = "f1"
             txtColumn13.OutputFormat = "f1"
+            txtColumn14.OutputFormat = "f1"
 
             ' Summary mode hides the per-building totals and the grand totals in the report
             ' footer.
