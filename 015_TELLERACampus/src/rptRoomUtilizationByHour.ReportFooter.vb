@@ -64,7 +64,7 @@ Partial Public Class rptRoomUtilizationByHour
             txtReportTotal.Value /= intResultsCount
 
             'Now use that information to determine bar chart length
-            Dim intMaxWidth As Integer = CInt(shpChart.Width)
+            Dim intMaxWidth As Single = shpChart.Width
 
             ' Bar width is the chart width scaled by the fraction: 25 percent of a width of 6
             ' gives 1.5. Values above 100 make a bar wider than the chart.

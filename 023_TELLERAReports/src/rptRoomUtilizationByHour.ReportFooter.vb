@@ -42,7 +42,7 @@ Partial Public Class rptRoomUtilizationByHour
             txtReportTotal.Value /= intResultsCount
 
             'Draw Bar Chart
-            Dim sngChartWidth As Integer = CInt(shpChart.Width)
+            Dim sngChartWidth As Single = shpChart.Width
             ' The width is the chart width times the share. For example, a chart 5 wide and a
             ' value of 25 give a bar 1.25 wide. Values above 100 would draw a bar wider than the
             ' chart.
