@@ -226,7 +226,7 @@ Public Class rptRoomUtilizationByRoomType
     ''' dividing. With Cap100 set, 30 used of 24 available prints 100 rather than 125.
     ''' </summary>
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
-        If IsNull(txtHoursAvailable.Value) Or IsNull(txtHoursUsed.Value) Or (txtHoursAvailable.Value = 0) Then
+        If IsNull(txtHoursAvailable.Value) OrElse IsNull(txtHoursUsed.Value) OrElse (txtHoursAvailable.Value = 0) Then
             txtPercent.Value = 0
         Else
             If blnCap100 Then
