@@ -153,7 +153,7 @@ Public Class rptRoomUtilizationWithCost
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' Null or zero available hours show 0% instead of dividing. The percent is worked out here
         ' because the control has no DataField.
-        If IsNull(txtHoursAvailable.Value) Or IsNull(txtHoursUsed.Value) Or txtHoursAvailable.Value = 0 Then
+        If IsNull(txtHoursAvailable.Value) OrElse IsNull(txtHoursUsed.Value) OrElse txtHoursAvailable.Value = 0 Then
             txtPercent.Value = 0
         Else
             ' Cap100 caps only the shown percent; the hours stay as they are. For example, 12 used
