@@ -111,6 +111,8 @@ Public Class rptSalesByGroupType_Resource
 
     Private Sub ghCurrency_BeforePrint(sender As Object, e As EventArgs) Handles ghCurrency.BeforePrint
         Try
+            ' A new currency group always shows the category on its first row.
+            strCategory = Nothing
             'Set the currency format
             'The fields collection is working off of data from the detail region. This works unless someone adds a totals iteration
             CurrencySymbol = Fields("Symbol").Value
