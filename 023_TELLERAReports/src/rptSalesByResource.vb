@@ -93,6 +93,10 @@ Public Class rptSalesByResource
 
 #Region "Group Header"
 
+    Private Sub ghCurrency_Format(ByVal sender As Object, ByVal e As EventArgs) Handles ghCurrency.Format
+        strCategory = Nothing
+    End Sub
+
     ''' <summary>
     ''' Sets the currency format for the detail rows and subtotals that follow this group's header.
     ''' The data source must supply Symbol and TrailingSymbol columns.
