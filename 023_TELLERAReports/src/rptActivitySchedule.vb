@@ -42,12 +42,9 @@ Public Class rptActivitySchedule
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
-            ' intFooter is set in FetchData and never reset. Once any row carries a day marker,
-            ' the legend shows on every footer formatted after that.
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
             lblReportFooterDate.Text = Functions.GetReportFooterDate()
         Catch ex As Exception
             Functions.ErrorHandler(ex)
@@ -83,6 +80,11 @@ Public Class rptActivitySchedule
         End Try
     End Sub
 
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
+    End Sub
+
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Try
             ' A date is shown only on the first booking of that date; later rows with the same
@@ -113,14 +115,12 @@ Public Class rptActivitySchedule
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                intFooter = 1
             End If
 
             If Functions.IsNull(Fields.Item("EndTimeDisplay").Value) Then
                 txtNextDay.Visible = False
             Else
                 txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             Functions.ErrorHandler(ex)

@@ -44,7 +44,8 @@ Public Class rptActivityScheduleByBuilding
   Private Sub PageFooter_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageFooter.Format
     Try
 
-      If intFooter > 0 Then lblFooterLabel1.Visible = True : lblFooterLabel2.Visible = True
+      lblFooterLabel1.Visible = (intFooter > 0) : lblFooterLabel2.Visible = (intFooter > 0)
+      intFooter = 0
       lblReportFooterDate.Text = GetReportFooterDate()
     Catch ex As Exception
       ErrorHandler(ex)
@@ -87,6 +88,11 @@ Public Class rptActivityScheduleByBuilding
 
 #End Region
 #Region "Detail Group"
+
+  Private Sub Detail_BeforePrint(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+    ' A marker counts for the page its row prints on; each page footer clears the count.
+    If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
+  End Sub
 
   Private Sub Detail_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Detail.Format
     Try
@@ -137,19 +143,15 @@ Public Class rptActivityScheduleByBuilding
 
   Private Sub rptActivitySchedulebyBuilding_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
     Try
-      ' Any row with a marker sets intFooter, and nothing resets it. From then on the footer
-      ' legend stays visible on every later page.
       If IsNull(Fields("StartTimeDisplay").Value) Then
         txtPrevDay.Visible = False
       Else
         txtPrevDay.Visible = True
-        intFooter = 1
       End If
       If IsNull(Fields("EndTimeDisplay").Value) Then
         txtNextDay.Visible = False
       Else
         txtNextDay.Visible = True
-        intFooter = 1
       End If
 
     Catch ex As Exception

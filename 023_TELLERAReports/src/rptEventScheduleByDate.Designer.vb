@@ -541,10 +541,9 @@ Public Class rptEventScheduleByDate
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
             lblReportFooterDate.Text = TELLERA.Common.Globals.Functions.GetReportFooterDate
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
@@ -594,6 +593,11 @@ Public Class rptEventScheduleByDate
         End Try
     End Sub
 
+
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
+    End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Try
@@ -656,14 +660,12 @@ Public Class rptEventScheduleByDate
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                intFooter = 1
             End If
 
             If Common.Globals.Functions.IsNull(Me.Fields("EndTimeDisplay").Value) Then
                 txtNextDay.Visible = False
             Else
                 txtNextDay.Visible = True
-                intFooter = 1
             End If
 
         Catch ex As Exception

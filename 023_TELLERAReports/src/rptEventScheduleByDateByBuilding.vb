@@ -48,10 +48,9 @@ Public Class rptEventScheduleByDateByBuilding
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As EventArgs) Handles PageFooter.Format
         Try
-            If intFooter > 0 Then
-                Me.lblFooterLabel1.Visible = True
-                Me.lblFooterLabel2.Visible = True
-            End If
+            Me.lblFooterLabel1.Visible = (intFooter > 0)
+            Me.lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
             Me.lblReportFooterDate.Text = Common.Globals.Functions.GetReportFooterDate
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
@@ -126,6 +125,11 @@ Public Class rptEventScheduleByDateByBuilding
         End Try
     End Sub
 
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If Me.txtPrevDay.Visible OrElse Me.txtNextDay.Visible Then intFooter = 1
+    End Sub
+
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.Format
         Try
             Dim objFont As Font
@@ -180,13 +184,11 @@ Public Class rptEventScheduleByDateByBuilding
                 Me.txtPrevDay.Visible = False
             Else
                 Me.txtPrevDay.Visible = True
-                intFooter = 1
             End If
             If Common.Globals.Functions.IsNull(Me.Fields("EndTimeDisplay").Value) Then
                 Me.txtNextDay.Visible = False
             Else
                 Me.txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)

@@ -53,12 +53,9 @@ Public Class rptEventScheduleByDateByEventTimeByReservation
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As EventArgs) Handles PageFooter.Format
         Try
-            ' intFooter is only ever set to 1 and is never reset here, so once any row shows a
-            ' marker, every later page footer also shows the legend.
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
 
             lblReportFooterDate.Text = Functions.GetReportFooterDate
         Catch ex As Exception
@@ -121,6 +118,11 @@ Public Class rptEventScheduleByDateByEventTimeByReservation
             Functions.ErrorHandler(ex)
         End Try
 
+    End Sub
+
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.Format
@@ -188,14 +190,12 @@ Public Class rptEventScheduleByDateByEventTimeByReservation
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                intFooter = 1
             End If
 
             If Functions.IsNull(Me.Fields("EndTimeDisplay").Value) Then
                 txtNextDay.Visible = False
             Else
                 txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             Functions.ErrorHandler(ex)

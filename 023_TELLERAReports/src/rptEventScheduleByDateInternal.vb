@@ -62,10 +62,9 @@ Public Class rptEventScheduleByDateInternal
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
             lblReportFooterDate.Text = TELLERA.Common.Globals.Functions.GetReportFooterDate
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
@@ -123,6 +122,11 @@ Public Class rptEventScheduleByDateInternal
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
+    End Sub
+
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If Me.txtPrevDay.Visible OrElse Me.txtNextDay.Visible Then intFooter = 1
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
@@ -206,16 +210,12 @@ Public Class rptEventScheduleByDateInternal
                 Me.txtPrevDay.Visible = False
             Else
                 Me.txtPrevDay.Visible = True
-                ' This flag is never reset, so every page footer formatted after this point shows
-                ' the legend.
-                intFooter = 1
             End If
 
             If TELLERA.Common.Globals.Functions.IsNull(Me.Fields("EndTimeDisplay").Value) Then
                 Me.txtNextDay.Visible = False
             Else
                 Me.txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)

@@ -45,11 +45,9 @@ Public Class rptEventScheduleByDateSummary
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
             'show footer?
-            If intFooter > 0 Then
-                'yes
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
 
             lblReportFooterDate.Text = TELLERA.Common.Globals.Functions.GetReportFooterDate()
         Catch ex As Exception
@@ -110,6 +108,11 @@ Public Class rptEventScheduleByDateSummary
         End Try
     End Sub
 
+    Private Sub ghTimeEventStart_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghTimeEventStart.BeforePrint
+        ' A marker counts for the page its header prints on; each page footer clears the count.
+        If txtPrevDay.Visible Then intFooter = 1
+    End Sub
+
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Try
             Dim objFont As System.Drawing.Font
@@ -160,9 +163,6 @@ Public Class rptEventScheduleByDateSummary
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                ' Once any fetched row has a previous-day start, the footer legend shows on this
-                ' page and every later page, since nothing resets the flag.
-                intFooter = 1
             End If
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)

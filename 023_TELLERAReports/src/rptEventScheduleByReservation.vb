@@ -46,10 +46,9 @@ Public Class rptEventScheduleByReservation
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
 
             lblReportFooterDate.Text = GetReportFooterDate()
 
@@ -106,6 +105,11 @@ Public Class rptEventScheduleByReservation
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
+    End Sub
+
+    Private Sub Detail_BeforePrint(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
     End Sub
 
     Private Sub Detail_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Detail.Format
@@ -171,16 +175,12 @@ Public Class rptEventScheduleByReservation
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                ' Once any row starts the previous day or ends the next day, the footer legend
-                ' stays on for every page formatted after it, because intFooter is never reset.
-                intFooter = 1
             End If
 
             If IsNull(Fields.Item("EndTimeDisplay").Value) Then
                 txtNextDay.Visible = False
             Else
                 txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             ErrorHandler(ex)

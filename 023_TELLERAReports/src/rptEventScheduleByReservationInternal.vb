@@ -46,12 +46,9 @@ Public Class rptEventScheduleByReservationInternal
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
 
-            ' intFooter is never reset. Once any fetched row has a previous-day or next-day
-            ' marker, the legend shows on that page and on every later page.
-            If intFooter > 0 Then
-                Me.lblFooterLabel1.Visible = True
-                Me.lblFooterLabel2.Visible = True
-            End If
+            Me.lblFooterLabel1.Visible = (intFooter > 0)
+            Me.lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
 
             Me.lblReportFooterDate.Text = GetReportFooterDate()
 
@@ -109,6 +106,11 @@ Public Class rptEventScheduleByReservationInternal
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
+    End Sub
+
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If Me.txtPrevDay.Visible OrElse Me.txtNextDay.Visible Then intFooter = 1
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
@@ -190,14 +192,12 @@ Public Class rptEventScheduleByReservationInternal
                 Me.txtPrevDay.Visible = False
             Else
                 Me.txtPrevDay.Visible = True
-                Me.intFooter = 1
             End If
 
             If Functions.IsNull(Me.Fields("EndTimeDisplay").Value) Then
                 Me.txtNextDay.Visible = False
             Else
                 Me.txtNextDay.Visible = True
-                Me.intFooter = 1
             End If
 
         Catch ex As Exception

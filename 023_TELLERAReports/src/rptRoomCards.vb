@@ -403,10 +403,9 @@ Public Class rptRoomCards
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
             'Display footer info if intFooter is more than 0
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -638,6 +637,11 @@ Public Class rptRoomCards
         End Set
     End Property
 
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
+    End Sub
+
     ''' <summary>
     ''' The dash shows only when times are visible and both start and end text are non-empty, so a
     ''' booking missing either time shows no dangling dash.
@@ -663,9 +667,7 @@ Public Class rptRoomCards
 
     ''' <summary>
     ''' Runs once per fetched record and sets the previous-day and next-day markers from that
-    ''' record's StartTimeDisplay and EndTimeDisplay fields. A null field hides its marker. Any
-    ''' non-null one sets intFooter to 1, which is never reset, so the footer legend appears on that
-    ''' page and every later page.
+    ''' record's StartTimeDisplay and EndTimeDisplay fields. A null field hides its marker.
     ''' </summary>
     Private Sub rptRoomCards_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
@@ -676,14 +678,12 @@ Public Class rptRoomCards
                     txtPrevDay.Visible = False
                 Else
                     txtPrevDay.Visible = True
-                    intFooter = 1
                 End If
 
                 If IsNull(Me.Fields("EndTimeDisplay").Value) Then
                     txtNextDay.Visible = False
                 Else
                     txtNextDay.Visible = True
-                    intFooter = 1
                 End If
             Else
                 txtPrevDay.Visible = False

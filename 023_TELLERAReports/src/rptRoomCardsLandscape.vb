@@ -149,10 +149,9 @@ Partial Public Class rptRoomCardsLandscape
 
     Private Sub PageFooter_Format(sender As Object, e As EventArgs) Handles PageFooter.Format
         Try
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
         Catch Ex As Exception
             ErrorHandler(Ex)
         End Try
@@ -228,6 +227,11 @@ Partial Public Class rptRoomCardsLandscape
         End Try
     End Sub
 
+    Private Sub Detail_BeforePrint(sender As Object, e As EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
+    End Sub
+
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         Try
             If txtStart.Visible = True Then
@@ -257,16 +261,12 @@ Partial Public Class rptRoomCardsLandscape
                     txtPrevDay.Visible = False
                 Else
                     txtPrevDay.Visible = True
-                    ' intFooter is only ever set to 1 and never cleared, so once any row shows an
-                    ' arrow, the footer legend stays on for every page formatted after it.
-                    intFooter = 1
                 End If
 
                 If IsNull(Fields("EndTimeDisplay").Value) Then
                     txtNextDay.Visible = False
                 Else
                     txtNextDay.Visible = True
-                    intFooter = 1
                 End If
             Else
                 txtPrevDay.Visible = False

@@ -123,7 +123,7 @@ Public Class rptSalesByResource
     ''' <summary>
     ''' Shows the category text only on the first detail row of each run of equal
     ''' CategoryDescription values and hides it on the rows after it. strCategory holds the last
-    ''' value shown and is never reset here.
+    ''' value shown; each currency group header clears it.
     ''' </summary>
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.Format
         Try

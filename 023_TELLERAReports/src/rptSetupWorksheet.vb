@@ -82,10 +82,9 @@ Public Class rptSetupWorksheet
 
         Try
 
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
 
             lblReportFooterDate.Text = Common.Globals.Functions.GetReportFooterDate()
 
@@ -173,16 +172,12 @@ Public Class rptSetupWorksheet
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                ' intFooter is never reset. Once any row shows a day marker, the legend appears in
-                ' that page footer and in every later one.
-                intFooter = 1
             End If
 
             If Common.Globals.Functions.IsNull(Fields("EndTimeDisplay").Value) Then
                 txtNextDay.Visible = False
             Else
                 txtNextDay.Visible = True
-                intFooter = 1
             End If
 
             ' Highlight must be a non-null number for this comparison.
@@ -203,6 +198,14 @@ Public Class rptSetupWorksheet
             Common.Globals.Functions.ErrorHandler(ex)
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Counts a day marker for the page the row prints on; the next row is fetched before a page
+    ''' break, so FetchData would count it for the page before. Each page footer clears the count.
+    ''' </summary>
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format

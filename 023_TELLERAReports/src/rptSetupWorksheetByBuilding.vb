@@ -73,10 +73,9 @@ Public Class rptSetupWorksheetByBuilding
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
 
             lblReportFooterDate.Text = GetReportFooterDate()
         Catch ex As Exception
@@ -143,6 +142,11 @@ Public Class rptSetupWorksheetByBuilding
             ErrorHandler(ex)
         End Try
 
+    End Sub
+
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
@@ -233,15 +237,11 @@ Public Class rptSetupWorksheetByBuilding
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                ' intFooter is never reset, so once any row shows a marker the legend stays on for
-                ' the rest of the report.
-                intFooter = 1
             End If
             If TELLERA.Common.Globals.Functions.IsNull(Me.Fields("EndTimeDisplay").Value) = True Then
                 txtNextDay.Visible = False
             Else
                 txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             ErrorHandler(ex)

@@ -79,10 +79,9 @@ Public Class rptSetupWorksheetByBuildingByRoom
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
             'Show Footnotes for each footenote on set up worksheet
-            If intFooter > 0 Then
-                Me.lblFooterLabel1.Visible = True
-                Me.lblFooterLabel2.Visible = True
-            End If
+            Me.lblFooterLabel1.Visible = (intFooter > 0)
+            Me.lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
             'Report Date
             Me.lblReportFooterDate.Text = Functions.GetReportFooterDate
         Catch ex As Exception
@@ -134,6 +133,11 @@ Public Class rptSetupWorksheetByBuildingByRoom
         Catch ex As Exception
             Functions.ErrorHandler(ex)
         End Try
+    End Sub
+
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If Me.txtPrevDay.Visible OrElse Me.txtNextDay.Visible Then intFooter = 1
     End Sub
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
@@ -227,16 +231,12 @@ Public Class rptSetupWorksheetByBuildingByRoom
                 Me.txtPrevDay.Visible = False
             Else
                 Me.txtPrevDay.Visible = True
-                ' This is never reset, so once any booking has a marker, the legend shows on that
-                ' page footer and on every later one.
-                intFooter = 1
             End If
 
             If Functions.IsNull(Me.Fields("EndTimeDisplay").Value) = True Then
                 Me.txtNextDay.Visible = False
             Else
                 Me.txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             Functions.ErrorHandler(ex)

@@ -113,12 +113,9 @@ Public Class rptSetupWorksheetByReservation
 
 	Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
 		Try
-			' intFooter is never reset. Once any fetched row has a marker, the legend shows on
-			' that footer and every later one.
-			If intFooter > 0 Then
-				lblFooterLabel1.Visible = True
-				lblFooterLabel2.Visible = True
-			End If
+			lblFooterLabel1.Visible = (intFooter > 0)
+			lblFooterLabel2.Visible = (intFooter > 0)
+			intFooter = 0
 
             lblReportFooterDate.Text = Common.Globals.Functions.GetReportFooterDate()
 		Catch ex As Exception
@@ -194,6 +191,11 @@ Public Class rptSetupWorksheetByReservation
         End Try
     End Sub
 
+	Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.BeforePrint
+		' A marker counts for the page its row prints on; each page footer clears the count.
+		If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
+	End Sub
+
 	Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
 
 		Dim dvwSubDetails As rptSetupWorksheet_Details
@@ -256,14 +258,12 @@ Public Class rptSetupWorksheetByReservation
                 txtPrevDay.Visible = False
 			Else
 				txtPrevDay.Visible = True
-                intFooter = 1
 			End If
             If Common.Globals.Functions.IsNull(Fields("EndTimeDisplay").Value) Then
 				'don't display an indicator
                 txtNextDay.Visible = False
 			Else
                 txtNextDay.Visible = True
-                intFooter = 1
 			End If
 
 		Catch ex As Exception

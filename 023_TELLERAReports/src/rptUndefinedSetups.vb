@@ -33,11 +33,10 @@ Public Class rptUndefinedSetups
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         Try
-            ' The legend stays hidden until a row with a marker has been fetched.
-            If intFooter > 0 Then
-                lblFooterLabel1.Visible = True
-                lblFooterLabel2.Visible = True
-            End If
+            ' The legend shows only on a page where a row with a marker printed.
+            lblFooterLabel1.Visible = (intFooter > 0)
+            lblFooterLabel2.Visible = (intFooter > 0)
+            intFooter = 0
 
             lblReportFooterDate.Text = GetReportFooterDate()
         Catch ex As Exception
@@ -79,14 +78,17 @@ Public Class rptUndefinedSetups
         End Try
     End Sub
 
+    Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.BeforePrint
+        ' A marker counts for the page its row prints on; each page footer clears the count.
+        If txtPrevDay.Visible OrElse txtNextDay.Visible Then intFooter = 1
+    End Sub
+
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.Format
 
     End Sub
 
     ''' <summary>
-    ''' Visibility is set on every row because the same controls are reused for each record. Any row
-    ''' with a start or end marker sets intFooter, and it is never cleared, so the legend shows on
-    ''' that page's footer and every later one.
+    ''' Visibility is set on every row because the same controls are reused for each record.
     ''' </summary>
     Private Sub rptUndefinedSetups_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
@@ -94,13 +96,11 @@ Public Class rptUndefinedSetups
                 txtPrevDay.Visible = False
             Else
                 txtPrevDay.Visible = True
-                intFooter = 1
             End If
             If IsNull(Me.Fields("EndTimeDisplay").Value) Then
                 txtNextDay.Visible = False
             Else
                 txtNextDay.Visible = True
-                intFooter = 1
             End If
         Catch ex As Exception
             ErrorHandler(ex)

@@ -185,4 +185,145 @@ Public Class ReportRunTests
         Assert.DoesNotContain(lstApril, Function(l) l.Contains("Chess Open") OrElse l.Contains("Spring Gala"))
     End Sub
 
+    ''' <summary>
+    ''' The legend of the day markers prints in the footer of each page that shows a marked booking,
+    ''' and of no other page: a marked booking that opens a page has it on that page, not the one before.
+    ''' </summary>
+    <Fact>
+    Public Sub SetupWorksheet_PrintsTheDayMarkerLegendOnlyOnPagesWithAMarkedBooking()
+        Dim dtb As New DataTable("Data")
+        For Each strColumn As String In {"EventName", "GroupName", "RoomDescription", "StartTimeDisplay", "EndTimeDisplay"}
+            dtb.Columns.Add(strColumn, GetType(String))
+        Next
+        For Each strColumn As String In {"BookingID", "ReservationID", "Highlight"}
+            dtb.Columns.Add(strColumn, GetType(Integer))
+        Next
+        dtb.Columns.Add("BookingDate", GetType(Date))
+        dtb.Columns.Add("TimeEventStart", GetType(Date))
+        dtb.Columns.Add("TimeEventEnd", GetType(Date))
+        ' Four bookings fill a page: the first is marked, and so is the ninth, which opens page 3.
+        For intRow As Integer = 1 To 15
+            Dim blnMarked As Boolean = (intRow = 1 OrElse intRow = 9)
+            dtb.Rows.Add(If(blnMarked, "Marked " & intRow, "Event " & intRow), "Chess Society", "Room 101", If(blnMarked, "*", Nothing), Nothing, intRow, 100 + intRow, 0, #3/2/2026#, #3/2/2026 9:00:00 AM#, #3/2/2026 10:00:00 AM#)
+        Next
+        Dim dtbDetails As New DataTable("Data")
+        dtbDetails.Columns.Add("BookingID", GetType(Integer))
+
+        Dim rpt As New rptSetupWorksheet
+        rpt.DataSource = New DataView(dtb)
+        rpt.SubReportData = New DataView(dtbDetails)
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Assert.Equal(4, rpt.Document.Pages.Count)
+        Assert.Contains(rpt.Document.Pages(2).Lines, Function(l) l.StartsWith("Marked 9"))
+        For Each objPage As DataDynamics.ActiveReports.Document.Page In rpt.Document.Pages
+            Dim blnMarkedRow As Boolean = objPage.Lines.Any(Function(l) l.Contains("Marked "))
+            Dim blnLegend As Boolean = objPage.Lines.Any(Function(l) l.Contains("Indicates event starts on previous day"))
+            Assert.True(blnMarkedRow = blnLegend, String.Join(" | ", objPage.Lines))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A room type without available hours (a null from the query) prints 0 percent; the report
+    ''' still runs and its totals take the other rows.
+    ''' </summary>
+    <Fact>
+    Public Sub RoomUtilizationByRoomType_PrintsZeroPercentForARoomTypeWithoutAvailableHours()
+        Dim dtb As New DataTable("Data")
+        For Each strColumn As String In {"RoomType", "BuildingDescription", "LevelDescription", "CurrencyDescription", "Symbol"}
+            dtb.Columns.Add(strColumn, GetType(String))
+        Next
+        For Each strColumn As String In {"NumberOfRooms", "BookingCount", "Level", "SymbolID"}
+            dtb.Columns.Add(strColumn, GetType(Integer))
+        Next
+        For Each strColumn As String In {"HoursUsed", "HoursAvailable"}
+            dtb.Columns.Add(strColumn, GetType(Decimal))
+        Next
+        dtb.Columns.Add("TrailingSymbol", GetType(Boolean))
+        dtb.Rows.Add("Lecture Hall", "Main Hall", "Ground", "US Dollar", "$", 2, 6, 1, 1, 30D, 40D, False)
+        dtb.Rows.Add("Storage", "Main Hall", "Ground", "US Dollar", "$", 1, 0, 1, 1, 0D, DBNull.Value, False)
+
+        Dim rpt As New rptRoomUtilizationByRoomType
+        rpt.DataSource = New DataView(dtb)
+        rpt.ReportComment = "Reporting Period: 3/1/2026 thru 3/31/2026"
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = TestGlobals.Lines(rpt)
+        Assert.Matches("Lecture Hall\s+2\s+6\s+30\s+40\s+75\.00\b", lines.Single(Function(l) l.StartsWith("Lecture Hall")))
+        ' The empty hours box is skipped in the line: 1 room, 0 bookings, 0 hours used, 0 percent.
+        Assert.Matches("^Storage\s+1\s+0\s+0\s+0\s+UtilizationCategory$", lines.Single(Function(l) l.StartsWith("Storage")))
+        Assert.Matches("Grand Total\s+6\s+30\s+40\s+75\.00", lines.Single(Function(l) l.Contains("Grand Total")))
+    End Sub
+
+    ''' <summary>
+    ''' Each card's QR code is made for its own room: a room whose code cannot be made (no floor)
+    ''' gets none rather than the card before it.
+    ''' </summary>
+    <Fact>
+    Public Sub RoomCardQRCode_ACardWhoseCodeCannotBeMade_ShowsNoOtherRoomsCode()
+        Dim dtb As New DataTable("Data")
+        For Each strColumn As String In {"Room", "RoomDescription", "BuildingDescription"}
+            dtb.Columns.Add(strColumn, GetType(String))
+        Next
+        dtb.Columns.Add("ID", GetType(Integer))
+        dtb.Columns.Add("FloorID", GetType(Integer))
+        dtb.Rows.Add("101", "Room 101", "Main Hall", 12, 3)
+        dtb.Rows.Add("102", "Room 102", "Main Hall", 13, DBNull.Value)
+
+        Dim rpt As New rptRoomCardQRCode
+        rpt.DataSource = New DataView(dtb)
+        Dim sec As DataDynamics.ActiveReports.Section = rpt.Sections("Detail")
+        Dim pic As DataDynamics.ActiveReports.Picture = sec.Controls.OfType(Of DataDynamics.ActiveReports.Picture)().Single(Function(p) p.Name = "picQRCode")
+        Dim lstImages As New List(Of Image)
+        AddHandler sec.BeforePrint, Sub(sender As Object, e As EventArgs) lstImages.Add(pic.Image)
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            ' The null floor is reported.
+            Assert.Single(watcher.Messages)
+        End Using
+
+        Assert.Equal(2, lstImages.Count)
+        Assert.NotNull(lstImages(0))
+        Assert.Null(lstImages(1))
+    End Sub
+
+    ''' <summary>
+    ''' Each currency group names the category of its first row, even when the group before it ended
+    ''' in the same category.
+    ''' </summary>
+    <Fact>
+    Public Sub SalesByResource_ANewCurrencyGroupNamesItsFirstCategory()
+        Dim dtb As New DataTable("Data")
+        For Each strColumn As String In {"CurrencyDescription", "Symbol", "CategoryDescription", "ResourceDescription"}
+            dtb.Columns.Add(strColumn, GetType(String))
+        Next
+        dtb.Columns.Add("SymbolID", GetType(Integer))
+        dtb.Columns.Add("TrailingSymbol", GetType(Boolean))
+        dtb.Columns.Add("Amount", GetType(Decimal))
+        dtb.Columns.Add("QuantityUsed", GetType(Integer))
+        dtb.Rows.Add("US Dollar", "$", "Catering", "Coffee", 1, False, 40D, 20)
+        dtb.Rows.Add("US Dollar", "$", "Catering", "Lunch", 1, False, 300D, 30)
+        dtb.Rows.Add("Euro", "EUR ", "Catering", "Coffee", 2, False, 25D, 10)
+
+        Dim rpt As New rptSalesByResource
+        rpt.DataSource = New DataView(dtb)
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = TestGlobals.Lines(rpt)
+        Dim intEuro As Integer = lines.IndexOf("Euro")
+        Assert.True(intEuro > 0)
+        Assert.StartsWith("Catering" & vbTab & "Coffee" & vbTab & "10", lines(intEuro + 1))
+        ' Within a group the category prints once.
+        Assert.StartsWith("Lunch", lines.Single(Function(l) l.Contains("Lunch")))
+    End Sub
+
 End Class
