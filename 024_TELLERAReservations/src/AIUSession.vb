@@ -317,6 +317,9 @@ Public Class AIUSession
 			End If
 
 			Save = True
+		Else
+			dac.Dispose()
+			dac = Nothing
 		End If
 	End Function
 
@@ -334,6 +337,8 @@ Public Class AIUSession
 			prmDAC.Add("@SessionID", SqlDbType.Int).Value = intAIUSessionID
 			' A result of 0 from Execute is treated as a failed delete.
 			If dac.Execute(StoredProcedure, prmDAC) = 0 Then
+				dac.Dispose()
+				dac = Nothing
 				Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
 			End If
 
@@ -341,6 +346,9 @@ Public Class AIUSession
 			dac = Nothing
 			prmDAC = Nothing
 			Delete = True
+		Else
+			dac.Dispose()
+			dac = Nothing
 		End If
 	End Function
 
