@@ -251,6 +251,9 @@ Public Class Attachment : Inherits TELLERAObject
             ' If validation fails, control skips to the end of the function and the caller gets
             ' False.
             Return True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -273,6 +276,8 @@ Public Class Attachment : Inherits TELLERAObject
             intSuccess = dac.Execute(StoredProcedure, Params)
             ' A zero result from Execute is treated as failure and raised as an exception.
             If intSuccess = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             Else
                 dac.Dispose()
@@ -280,6 +285,9 @@ Public Class Attachment : Inherits TELLERAObject
                 Params = Nothing
                 Return True
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
