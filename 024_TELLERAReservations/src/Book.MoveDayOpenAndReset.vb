@@ -256,7 +256,7 @@ Partial Public Class Book
                 ' the selected date, the selected date is kept. Otherwise the view moves to a
                 ' neighbouring day. For example, with a start hour of 7 and a booking date of the
                 ' 5th, a start of the 5th at 06:00 selects the 4th.
-                If (Me.lblBooking.StartDateTime >= dtReserve AndAlso
+                If (Me.lblBooking.StartDateTime >= dtReserve.AddHours(intDayStartHour) AndAlso
                     Me.lblBooking.StartDateTime <= dtReserve.AddHours(intDayStartHour).AddHours(24) AndAlso
                     dtReserve = Me.mdtDate.DateSelected) Then
                 ElseIf (Me.lblBooking.StartDateTime < DateOnly(frmReservationWizard.BookingDate).AddHours(intDayStartHour)) Then
@@ -279,10 +279,11 @@ Partial Public Class Book
             End If
             frmReservationWizard.Dispose()
             frmReservationWizard = Nothing
-            Me.Cursor = Cursors.Default
             SetAutoScrollPosition()
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
