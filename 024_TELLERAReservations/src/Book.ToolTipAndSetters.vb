@@ -136,27 +136,28 @@ Partial Public Class Book
             ' Screen position of the mouse, moved up by the header height.
             Dim p As Point = New Point(Control.MousePosition.X, Control.MousePosition.Y - pnlBookingsHeader.Height)
             ' The tip is placed 16 pixels right of and below the cursor, keeping a 48 pixel margin
-            ' inside the MDI parent. If it would overflow on the right it flips to the left, and
+            ' inside the MDI parent, or the form itself when it has none. If it would overflow on the right it flips to the left, and
             ' if it would overflow at the bottom it goes above. With a parent 1000 wide, intLeft
             ' 700 and a tip 300 wide, 1000 is more than 952, so LeftOffset is 700 - 300 - 16 =
             ' 384.
-            Dim intLeft As Integer = p.X - ParentForm.MdiParent.Left + 8
-            If (intLeft + objToolTip.Width <= ParentForm.MdiParent.Width - 48) AndAlso (p.Y + Me.Cursor.Size.Height + objToolTip.Height <= ParentForm.MdiParent.Height - 48) Then
+            Dim frmHost As Form = If(ParentForm.MdiParent IsNot Nothing, ParentForm.MdiParent, ParentForm)
+            Dim intLeft As Integer = p.X - frmHost.Left + 8
+            If (intLeft + objToolTip.Width <= frmHost.Width - 48) AndAlso (p.Y + Me.Cursor.Size.Height + objToolTip.Height <= frmHost.Height - 48) Then
                 objToolTip.LeftOffset = intLeft + 16
                 objToolTip.TopOffset = p.Y + Me.Cursor.Size.Height + 16
             Else
-                If intLeft + objToolTip.Width > ParentForm.MdiParent.Width - 48 Then
+                If intLeft + objToolTip.Width > frmHost.Width - 48 Then
                     objToolTip.LeftOffset = intLeft - objToolTip.Width - 16
                 Else
                     objToolTip.LeftOffset = intLeft + 16
                 End If
-                If p.Y + Me.Cursor.Size.Height + objToolTip.Height > ParentForm.MdiParent.Height - 48 Then
+                If p.Y + Me.Cursor.Size.Height + objToolTip.Height > frmHost.Height - 48 Then
                     objToolTip.TopOffset = p.Y - objToolTip.Height
                 Else
                     objToolTip.TopOffset = p.Y + Me.Cursor.Size.Height + 16
                 End If
             End If
-            objToolTip.ShowToolTip(ParentForm.MdiParent)
+            objToolTip.ShowToolTip(frmHost)
         End If
     End Sub
     ''' <summary>
@@ -235,7 +236,10 @@ Partial Public Class Book
     Private Sub SetLabelTextToSize(ByRef lbl As Label)
         ' A width of 5000 leaves the text effectively unwrapped. Text wider than the label is
         ' cleared rather than cut short.
-        Dim sngWidth As Single = Me.CreateGraphics.MeasureString(lbl.Text, lbl.Font, 5000).Width
+        Dim sngWidth As Single
+        Using g As Graphics = Me.CreateGraphics
+            sngWidth = g.MeasureString(lbl.Text, lbl.Font, 5000).Width
+        End Using
         If lbl.Width < sngWidth Then lbl.Text = String.Empty
         Exit Sub
     End Sub
