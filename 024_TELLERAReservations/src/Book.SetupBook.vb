@@ -182,7 +182,7 @@ Partial Public Class Book
 								blnMonth = True
 								' In the 31 January case, 28 becomes 29, so the next label gets 31
 								' - 29 = 2 days of March.
-								intDaysTotal = intDaysTotal + 1
+								intDaysTotal = intDaysTotal + Date.DaysInMonth(Year(mdtDate.DateSelected), Month(mdtDate.DateSelected)) - mdtDate.DateSelected.Day + 1
 							End If
 						End If
 						If lblBook.DateTime <> Nothing Then
@@ -220,7 +220,7 @@ Partial Public Class Book
 				alblHeaderLabels.Add(lblPrevious)
 				pnlBookingsHeader.Controls.Add(lblPrevious)
 				lblPrevious.DateTime = DateAdd(DateInterval.Month, 2, mdtDate.DateSelected)
-				intDaysTotal = 31 - intDaysTotal
+				intDaysTotal = 31 - intDaysTotal - (Date.DaysInMonth(Year(mdtDate.DateSelected), Month(mdtDate.DateSelected)) - mdtDate.DateSelected.Day + 1)
 				lblPrevious.Left = lblPrevious.TickLabel.Left + lblPrevious.TickLabel.Width
 				lblPrevious.Width = (intDaysTotal * BookDayWidth)
 				lblPrevious.Text = Format(lblPrevious.DateTime, "MMMM") & " " & Year(lblPrevious.DateTime)
