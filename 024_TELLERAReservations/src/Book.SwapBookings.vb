@@ -154,9 +154,15 @@ Partial Public Class Book
                     End If
                 Catch ex As Exception
                     Common.Globals.Functions.ErrorHandler(ex, False)
+                    If Not rPAM Is Nothing Then
+                        rPAM.Dispose()
+                    End If
                     ' Answering No leaves the database swap in place but skips the grid refresh,
                     ' the inventory check and the calendar updates.
-                    If MessageBox.Show("Error connecting to " & Common.Globals.Variables.TELLERASettings.SISTitle & " Web Service. See Event Log for details. Do you wish to continue updating TELLERA?", "Web Service Error", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+                    If MessageBox.Show("Error connecting to " & Common.Globals.Variables.TELLERASettings.SISTitle & " Web Service. See Event Log for details. Do you wish to continue updating TELLERA?", "Web Service Error", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                        dtTemp.Dispose()
+                        Exit Sub
+                    End If
                     blnExceptionError = True
                 End Try
 
@@ -214,6 +220,8 @@ Partial Public Class Book
                         MessageBox.Show("Cannot swap due to a Booking conflict.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         lblBooking.HighlightOff()
                         lblSwapBooking.HighlightOff()
+                        dtTemp.Dispose()
+                        Exit Sub
                     Else
                         ' The value is set through the derived type, because a member it shadows
                         ' would not be reached through a BookLabel reference.
@@ -350,10 +358,11 @@ Partial Public Class Book
     End Sub
 
     Private Sub ViewRoom(ByVal intRoomID As Integer, ByVal blnRoomInfo As Boolean)
+        Dim dtTemp As DataAccessComponent = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            Dim dtTemp As DataAccessComponent = New DataAccessComponent
+            dtTemp = New DataAccessComponent
             Dim dpcTemp As SqlClient.SqlParameterCollection = dtTemp.ParameterCollection
 
             Dim dtmStartDate As Date
@@ -398,7 +407,12 @@ Partial Public Class Book
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             Common.Globals.Functions.ErrorHandler(ex)
+        Finally
+            If Not dtTemp Is Nothing Then
+                dtTemp.Dispose()
+            End If
         End Try
     End Sub
 
