@@ -249,6 +249,7 @@ Partial Public Class Book
                     If dvwResults.Count > 0 Then
                         System.Windows.Forms.MessageBox.Show("Booking could not be changed due to a conflict.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Me.RefreshBook()
+                        objForm.Dispose()
                         Exit Sub
                     End If
                 End If
