@@ -93,7 +93,7 @@ Partial Public Class Book
                 origTimeEventEnd = origTimeBookingEnd
             Else
 
-                origTimeBookingEnd = origTimeBookingEnd.AddMinutes(minDiffAdd)
+                origTimeBookingEnd = origTimeBookingEnd.AddMinutes(minDiffAdd - minDiffRem)
             End If
 
             ' Applied after the clamp above, so even the collapsed case ends minDiffRem
