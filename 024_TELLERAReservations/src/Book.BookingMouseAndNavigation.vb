@@ -55,7 +55,7 @@ Partial Public Class Book
                         blnMovingStartTimeLeft = intBookingMouseX < CType(sender, TELLERA.Common.Controls.BookLabel).Left AndAlso blnSizingWEStartTime
                         blnMovingStartTimeRight = intBookingMouseX > CType(sender, TELLERA.Common.Controls.BookLabel).Left AndAlso blnSizingWEStartTime
                         blnMovingEndTimeLeft = intBookingMouseX < CType(sender, TELLERA.Common.Controls.BookLabel).Left + CType(sender, TELLERA.Common.Controls.BookLabel).Width
-                        blnMovingStartTimeLeft = intBookingMouseX > CType(sender, TELLERA.Common.Controls.BookLabel).Left + CType(sender, TELLERA.Common.Controls.BookLabel).Width
+                        blnMovingEndTimeRight = intBookingMouseX > CType(sender, TELLERA.Common.Controls.BookLabel).Left + CType(sender, TELLERA.Common.Controls.BookLabel).Width
                     Else
                         ' With no button held, the resize cursor appears only in view 0 and within
                         ' 5 pixels of either edge. Anywhere else it is the normal cursor.
@@ -97,7 +97,7 @@ Partial Public Class Book
                                     blnMovingStartTimeLeft = intBookingMouseX < CType(sender, TELLERA.Common.Controls.BookLabel).Left AndAlso blnSizingWEStartTime
                                     blnMovingStartTimeRight = intBookingMouseX > CType(sender, TELLERA.Common.Controls.BookLabel).Left AndAlso blnSizingWEStartTime
                                     blnMovingEndTimeLeft = intBookingMouseX < CType(sender, TELLERA.Common.Controls.BookLabel).Left + CType(sender, TELLERA.Common.Controls.BookLabel).Width
-                                    blnMovingStartTimeLeft = intBookingMouseX > CType(sender, TELLERA.Common.Controls.BookLabel).Left + CType(sender, TELLERA.Common.Controls.BookLabel).Width
+                                    blnMovingEndTimeRight = intBookingMouseX > CType(sender, TELLERA.Common.Controls.BookLabel).Left + CType(sender, TELLERA.Common.Controls.BookLabel).Width
                                 End If
                             End If
                         Else
