@@ -253,12 +253,12 @@ Partial Public Class Book
 
     Private Sub NextMonths_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            ' Index 0 jumps to the current month and keeps the selected day. DateSerial rolls an
-            ' overflowing day forward, so day 31 in a 30-day month lands on the 1st of the next
-            ' month. Index n moves n - 1 months ahead: index 3 is two months. AddMonths clamps to
+            ' Index 0 jumps to the current month and keeps the selected day. A day past the end
+            ' of the current month is clamped, so day 31 in a 30-day month lands on the 30th.
+            ' Index n moves n - 1 months ahead: index 3 is two months. AddMonths clamps to
             ' the month's last day.
             If CType(sender, MenuItem).Index = 0 Then
-                mdtDate.DateSelected = DateSerial(GetTodayOffSet.Year, GetTodayOffSet.Month, mdtDate.DateSelected.Day)
+                mdtDate.DateSelected = DateSerial(GetTodayOffSet.Year, GetTodayOffSet.Month, Math.Min(mdtDate.DateSelected.Day, DateTime.DaysInMonth(GetTodayOffSet.Year, GetTodayOffSet.Month)))
             Else
                 mdtDate.DateSelected = mdtDate.DateSelected.AddMonths(CType(sender, MenuItem).Index - 1)
             End If
@@ -275,7 +275,7 @@ Partial Public Class Book
     Private Sub PreviousMonths_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If CType(sender, MenuItem).Index = 0 Then
-                mdtDate.DateSelected = DateSerial(GetTodayOffSet.Year, GetTodayOffSet.Month, mdtDate.DateSelected.Day)
+                mdtDate.DateSelected = DateSerial(GetTodayOffSet.Year, GetTodayOffSet.Month, Math.Min(mdtDate.DateSelected.Day, DateTime.DaysInMonth(GetTodayOffSet.Year, GetTodayOffSet.Month)))
             Else
                 ' Index n moves n - 1 months back, so index 1 leaves the month unchanged.
                 mdtDate.DateSelected = mdtDate.DateSelected.AddMonths((CType(sender, MenuItem).Index - 1) * -1)
