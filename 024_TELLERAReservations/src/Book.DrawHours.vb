@@ -181,7 +181,7 @@ Partial Public Class Book
                                 ' The first week day divider is moved in by the left margin; later
                                 ' ones follow straight after the previous 2-wide divider.
                                 lblHeaderDivider.Left = Me.intCurrentXHR + BookLeftRightMarginWidth
-                                Me.intCurrentXHR += BookLeftRightMarginWidth
+                                Me.intCurrentXHR += BookLeftRightMarginWidth + 2
                             Else
                                 lblHeaderDivider.Left = Me.intCurrentXHR
                                 Me.intCurrentXHR += 2
@@ -335,7 +335,10 @@ Partial Public Class Book
                 Else
                     ' The text width is measured before AutoSize so the label can be centred on
                     ' the tick, for example 10 left of it for text 20 wide.
-                    Dim sizLabel As Single = lblSubHeaderLabel.CreateGraphics.MeasureString(lblSubHeaderLabel.Text, lblSubHeaderLabel.Font).Width
+                    Dim sizLabel As Single
+                    Using grfLabel As Graphics = lblSubHeaderLabel.CreateGraphics
+                        sizLabel = grfLabel.MeasureString(lblSubHeaderLabel.Text, lblSubHeaderLabel.Font).Width
+                    End Using
 
                     lblSubHeaderLabel.AutoSize = True
                     lblSubHeaderLabel.Left = intCurrentX - (sizLabel / 2)
@@ -493,7 +496,7 @@ Partial Public Class Book
                     End Select
 
                     lblHeaderHours.Left = Me.intCurrentXHR
-                    lblHeaderHours.Width = intCurrentX - 2
+                    lblHeaderHours.Width = intCurrentX - 2 - Me.intCurrentXHR
 
                     SetLabelTextToSize(lblHeaderHours)
 
