@@ -51,6 +51,7 @@ Partial Public Class Book
 
         '// Make sure we unhook all room label before continuing. Holds all the lables that we are unhooking
         Dim colRooms As New List(Of BookRoomLabel)
+        Dim objGraphics As System.Drawing.Graphics = Nothing
 
         Try
 
@@ -88,7 +89,7 @@ Partial Public Class Book
             '// press on the refresh rooms button.
             blnFillBookings = blnResetBook OrElse blnRedrawRooms
 
-            Dim objGraphics As System.Drawing.Graphics = Me.CreateGraphics
+            objGraphics = Me.CreateGraphics
             Dim sngTextLength As Single
 
             '// Holds the room labels whose bookings are filled
@@ -649,6 +650,8 @@ Partial Public Class Book
 
             '// Show default cursor
             Cursor = Cursors.Default
+
+            If Not objGraphics Is Nothing Then objGraphics.Dispose()
 
         End Try
 
