@@ -864,10 +864,9 @@ Public Class BookToolTip
 
             pnlField.Width = intFieldWidth
 
-            ' This loop has no Visible check, so hidden value labels also count toward the value
-            ' column width.
+            ' Only visible value labels count toward the value column width.
             For Each lblItem In pnlValue.Controls
-                If lblItem.Width > intValueWidth Then
+                If lblItem.Visible AndAlso lblItem.Width > intValueWidth Then
                     intValueWidth = lblItem.Width
                 End If
             Next
@@ -988,9 +987,11 @@ Public Class BookToolTip
                     lblCategory.Text = "Services:"
                     ' The field column only widens, with 8 px of padding. It never shrinks below
                     ' the width SetLabels found.
-                    If CreateGraphics.MeasureString(lblCategory.Text, lblCategory.Font).Width > intFieldWidth Then
-                        intFieldWidth = CInt(CreateGraphics.MeasureString(lblCategory.Text, lblCategory.Font).Width + 8)
-                    End If
+                    Using g As System.Drawing.Graphics = CreateGraphics()
+                        If g.MeasureString(lblCategory.Text, lblCategory.Font).Width > intFieldWidth Then
+                            intFieldWidth = CInt(g.MeasureString(lblCategory.Text, lblCategory.Font).Width + 8)
+                        End If
+                    End Using
                 End If
 
                 lblItem.Text = CStr(drv("Category"))
@@ -1004,9 +1005,11 @@ Public Class BookToolTip
 
                 ' Unlike SetLabels, this width has no 500 px cap, so a long service line widens
                 ' the card to its full measured width plus 8 px.
-                If CreateGraphics.MeasureString(lblItem.Text, lblItem.Font).Width > intValueWidth Then
-                    intValueWidth = CInt(CreateGraphics.MeasureString(lblItem.Text, lblItem.Font).Width + 8)
-                End If
+                Using g As System.Drawing.Graphics = CreateGraphics()
+                    If g.MeasureString(lblItem.Text, lblItem.Font).Width > intValueWidth Then
+                        intValueWidth = CInt(g.MeasureString(lblItem.Text, lblItem.Font).Width + 8)
+                    End If
+                End Using
 
                 ' New labels need the same handlers as the designer labels. Without them, moving
                 ' or clicking over a service line would not hide the card.
