@@ -263,7 +263,7 @@ Public Class Booking
     End Get
     Set(ByVal value As String)
       ' Keeps only the value before the last change: A to B to C leaves B. Load writes the field
-      ' directly, so loading does not set it.
+      ' directly and sets this baseline itself.
       If Me.stcCurrentBooking.EventName <> value Then
         Me.strInitialEventName = Me.stcCurrentBooking.EventName
       End If
@@ -928,6 +928,7 @@ Public Class Booking
       Me.stcCurrentBooking.StatusTypeID = rdr.Item("StatusTypeID")
       Me.stcCurrentBooking.StatusDate = Nz(rdr.Item("StatusDate"), #12:00:00 AM#)
       Me.stcCurrentBooking.EventName = Nz(rdr.Item("EventName"), CStr(String.Empty))
+      Me.strInitialEventName = Me.stcCurrentBooking.EventName
       Me.stcCurrentBooking.EventTypeID = rdr.Item("EventTypeID")
       Me.stcCurrentBooking.SetupTypeID = rdr.Item("SetupTypeID")
       Me.stcCurrentBooking.SetupCount = rdr.Item("SetupCount")
@@ -1038,10 +1039,14 @@ Public Class Booking
 
     If Me.blnFieldsValidated = False Then
 
+      dac.Dispose()
+      dac = Nothing
       Return False
 
     ElseIf blnIgnoreWarnings = False AndAlso Me.CheckErrorsWarnings = False Then
 
+      dac.Dispose()
+      dac = Nothing
       Return False
 
     Else
@@ -1354,6 +1359,8 @@ Public Class Booking
         parAny.Add("@ID", SqlDbType.Int).Value = intBookingID
         parAny.Add("@User", SqlDbType.NVarChar).Value = Variables.TELLERAUser.Name
         intSuccess = dac.Execute(MyBase.StoredProcedure, parAny)
+        dac.Dispose()
+        dac = Nothing
 
         ' A zero result from the procedure throws rather than returning False.
         If intSuccess = 0 Then
@@ -1363,6 +1370,9 @@ Public Class Booking
         Return True
       End If
     End If
+
+    dac.Dispose()
+    dac = Nothing
 
   End Function
 
