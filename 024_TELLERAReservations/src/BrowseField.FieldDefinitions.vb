@@ -1659,7 +1659,7 @@ Partial Public MustInherit Class BrowseField
                                                                                 "FROM dbo.tblBooking AS CSPB INNER JOIN dbo.tblRoom AS CSPR ON CSPB.RoomID = CSPR.ID " & _
                                                                                     "INNER JOIN dbo.tblCategoryGroup AS CSPCG ON CSPR.GroupingID = CSPCG.ID " & _
                                                                                 "WHERE CSPB.ID = (SELECT MIN (SPB.ID) FROM dbo.tblBooking AS SPB WHERE SPB.CourseDatesID = tblCampusCourseDates.ID))", _
-                                         "tblCampusCourseDates.RoomID", FieldDataType.List, BrowseOperator.EqualTo, True)
+                                         "tblCampusCourseDatesRoomType.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
                         Else
                             SetVariables(strCourseDates, Variables.TELLERASettings.RoomTitleSingular & "Type", "CASE tblCampusCourseDatesRoom.ID WHEN -1 THEN NULL ELSE tblCampusCourseDatesRoomType.Description END", _
                                          "tblCampusCourseDatesRoomType.ID", FieldDataType.List, BrowseOperator.EqualTo, True)
