@@ -224,7 +224,7 @@ Partial Public MustInherit Class BrowseField
                     ElseIf intField = TELLERA.Common.Constants.BrowseFieldType.DateDayOfWeek Then
                         strFilterSQL = DateDayOfWeek(strTableFieldFilter) & " <> '" & Replace$(CStr(objValue1), "'", "''") & "' "
                     ElseIf intField = TELLERA.Common.Constants.BrowseFieldType.DateMonthYear Then
-                        strFilterSQL = "MONTH(" & strTableFieldFilter & ") = '" & Replace$(CStr(objValue1), "'", "''") & "' AND YEAR(" & strTableFieldFilter & ") = '" & Replace$(CStr(objValue2), "'", "''") & "' "
+                        strFilterSQL = "NOT (MONTH(" & strTableFieldFilter & ") = '" & Replace$(CStr(objValue1), "'", "''") & "' AND YEAR(" & strTableFieldFilter & ") = '" & Replace$(CStr(objValue2), "'", "''") & "') "
                     ElseIf intFieldDataType = FieldDataType.Date OrElse blnIsDate _
                                 OrElse (intFieldDataType = FieldDataType.DateTime AndAlso Not blnDateAndTime) Then
                         If blnDateAndTime Then
@@ -242,7 +242,7 @@ Partial Public MustInherit Class BrowseField
                                 If objValue1 < -100 Then
                                     strFilterSQL = "(" & strTableFieldFilter & " <> " & ToSqlNumber(objValue1) & " OR LEN(ISNULL(tblTransaction.InvoiceNo, '')) = 0) "
                                 Else
-                                    strFilterSQL = strTableFieldFilter & " <> " & ToSqlNumber(objValue1) & " OR CASE tblTransactionType.TransactionType WHEN -84 THEN LEN(ISNULL(tblTransaction.InvoiceNo, '')) ELSE 0 END <> 0 "
+                                    strFilterSQL = "(" & strTableFieldFilter & " <> " & ToSqlNumber(objValue1) & " OR CASE tblTransactionType.TransactionType WHEN -84 THEN LEN(ISNULL(tblTransaction.InvoiceNo, '')) ELSE 0 END <> 0) "
                                 End If
                             Else
                                 strFilterSQL = strTableFieldFilter & " <> " & ToSqlNumber(objValue1) & " "
@@ -452,9 +452,8 @@ Partial Public MustInherit Class BrowseField
                     ElseIf intFieldDataType = FieldDataType.Date OrElse blnIsDate _
                                 OrElse (intFieldDataType = FieldDataType.DateTime AndAlso Not blnDateAndTime) Then
                         If blnDateAndTime Then
-                            ' With DateOnly applied, the bound is midnight at the start of the
-                            ' chosen day.
-                            strFilterSQL = strTableFieldFilter & " <= '" & GetUSDateTimeSQL(DateOnly(CType(objValue1, Date))) & "' "
+                            ' The bound is the chosen date and time.
+                            strFilterSQL = strTableFieldFilter & " <= '" & GetUSDateTimeSQL(CType(objValue1, Date)) & "' "
                         Else
                             ' DateOnly strips the time first, so the bound is 23:59:00 on the
                             ' chosen day whatever time objValue1 carried.
@@ -541,6 +540,9 @@ Partial Public MustInherit Class BrowseField
                         ' ToSqlNumber reads them.
                         strDescription += " between " & o1 & " and " & o2 & " "
                     ElseIf blnIsPercent Then
+                        If Not IsNumeric(objValue2) AndAlso (objValue2 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator OrElse objValue2 = String.Empty) Then
+                            objValue2 = 0
+                        End If
                         ' Values are formatted only when both are numeric. Otherwise the raw
                         ' values go into the description.
                         If IsNumeric(objValue1) AndAlso IsNumeric(objValue2) Then

@@ -30,6 +30,18 @@ Public Class BrowseFieldTests
     End Sub
 
     <Fact>
+    Public Sub DateAndTimeAtMostKeepsTheChosenTime()
+        Dim objFilter As New BrowseFilter()
+        Dim objField As BrowseField = objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.BookingDate, False), False)
+        objField.DateAndTime = True
+
+        objField.SetFilter(BrowseOperator.LessThanOrEqualTo, #3/10/2026 2:30:00 PM#)
+
+        ' Bookings of that day up to 14:30 are kept.
+        Assert.Equal("tblBooking.TimeBookingStart <= '3/10/2026 14:30'", objField.GetWhereSQL().Trim())
+    End Sub
+
+    <Fact>
     Public Sub FirstContactSearchesTheTypedInContactToo()
         Dim objFilter As New BrowseFilter()
         Dim objField As BrowseField = objFilter.AddField(New BrowseFieldReservation(objFilter, BrowseFieldType.ReservationFirstContact, False), False)
