@@ -416,7 +416,7 @@ Partial Public MustInherit Class BrowseField
     End Sub
 
     Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As BrowseFieldType, ByVal strFieldName As String)
-        Me.New(objBrowseFilter, intBrowseField, True, String.Empty, False)
+        Me.New(objBrowseFilter, intBrowseField, True, strFieldName, False)
     End Sub
 
     Public Sub New(ByRef objBrowseFilter As BrowseFilter, ByVal intBrowseField As BrowseFieldType, ByVal blnShowField As Boolean, ByVal strFieldName As String)
