@@ -184,9 +184,11 @@ Public Class BrowseFieldAcademic
                 Case BrowseFieldType.AcademicTermName, BrowseFieldType.AcademicTermCode, BrowseFieldType.AcademicTermStartDate, BrowseFieldType.AcademicTermEndDate,
                     BrowseFieldType.AcademicTermDescription, BrowseFieldType.AcademicTermType, BrowseFieldType.AcademicTermYear, BrowseFieldType.AcademicTermIsActive,
                     BrowseFieldType.AcademicTermSortOrder, BrowseFieldType.AcademicTermID
-                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Term))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.CourseDates))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.AcademicBooking))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.AcademicRoom))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.AcademicArea))
+                    Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.Term))
                 Case BrowseFieldType.AcademicPeriod
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.RoomOnlyBookingDetail))
                     Filter.AddTable(New BrowseTableJoinAcademic(BrowseTableAcademic.AcademicPeriod))
