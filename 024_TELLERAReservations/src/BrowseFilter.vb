@@ -823,7 +823,7 @@ Public Class BrowseFilter
                 End If
                 aobjJoins.Add(objJoin)
             End If
-        ElseIf aobjJoins.BinarySearch(objJoin, New BrowseTableComparer) < 0 Then
+        ElseIf Not JoinListed(objJoin) Then
             ' Only one tblTransaction join is kept, even when the comparer treats two of them as
             ' different.
             If TypeOf objJoin Is BrowseTableJoinBilling AndAlso CType(objJoin, BrowseTableJoinBilling).Table = BrowseTableBilling.tblTransaction Then
@@ -919,6 +919,14 @@ Public Class BrowseFilter
         End If
     End Sub
 
+    Private Function JoinListed(ByVal objJoin As BrowseTableJoin) As Boolean
+        Dim objComparer As System.Collections.IComparer = New BrowseTableComparer
+        For Each objExisting As Object In aobjJoins
+            If objComparer.Compare(objExisting, objJoin) = 0 Then Return True
+        Next
+        Return False
+    End Function
+
     ''' <summary>
     ''' Puts a field type into OrFields when a second filter of that type exists, so GetSQL joins
     ''' their conditions with OR instead of AND. Range and all filters never qualify. OrFields holds
@@ -993,11 +1001,10 @@ Public Class BrowseFilter
             Else
                 Delete = True
             End If
-        Else
-            dac.Dispose()
-            dac = Nothing
-            objParameter = Nothing
         End If
+        dac.Dispose()
+        dac = Nothing
+        objParameter = Nothing
 
     End Function
 
@@ -1579,7 +1586,15 @@ Public Class BrowseFilter
                         ' A UDF filter opens a parenthesis only when another filter on the same
                         ' UDF has a different description. Otherwise it is written without one.
                         If blnFound AndAlso TypeOf objField Is BrowseFieldReservation AndAlso DirectCast(objField, BrowseFieldReservation).UDF Then
-                            blnFound = Not FindFieldUDF(ParentType.Reservation, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
+                            If objField.Field = BrowseFieldType.OchAppointmentTypeUDF Then
+                                blnFound = Not FindFieldUDF(ParentType.OchAppointment, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
+                            ElseIf objField.Field = BrowseFieldType.BookingUDF Then
+                                blnFound = Not FindFieldUDF(ParentType.Booking, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
+                            ElseIf objField.Field = BrowseFieldType.ServiceOrderUDF Then
+                                blnFound = Not FindFieldUDF(ParentType.ServiceOrder, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
+                            Else
+                                blnFound = Not FindFieldUDF(ParentType.Reservation, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
+                            End If
                         End If
 
                         If blnFound AndAlso TypeOf objField Is BrowseFieldGroup AndAlso DirectCast(objField, BrowseFieldGroup).UDF Then
@@ -2225,6 +2240,8 @@ Public Class BrowseFilter
                                     objTempField = New BrowseFieldReservation(Me, objField.Field, objField.Show)
                                 Case BrowseMode.Group
                                     objTempField = New BrowseFieldGroup(Me, objField.Field, objField.Show)
+                                Case BrowseMode.Academic
+                                    objTempField = New BrowseFieldAcademic(Me, objField.Field, objField.Show)
                             End Select
 
                             objTempField.AdvancedFilter = True
@@ -2317,6 +2334,8 @@ Public Class BrowseFilter
             ' user's change, or from an empty result.
             If intSuccess = 0 Then
                 MyBase.Invalid = True
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
             Else
                 ' Fields and users are written with the ID from the header insert, so they must
@@ -2331,6 +2350,9 @@ Public Class BrowseFilter
                 Return True
             End If
         End If
+        dac.Dispose()
+        dac = Nothing
+        objParameter = Nothing
 
     End Function
 
@@ -2658,8 +2680,8 @@ Public Class BrowseFilter
         End If
 
         Select Case stcCurrentFilter.ChartType
-            ' For these chart types, a trailing run of more than one chartable column is rejected.
-            Case ChartType.Bar, ChartType.Line, ChartType.StackedBar, ChartType.StackedLine
+            ' For pie and donut charts, a trailing run of more than one chartable column is rejected.
+            Case ChartType.Pie2D, ChartType.Pie3D, ChartType.Donut2D, ChartType.Donut3D
                 If FilterType = BrowseMode.RecursiveBooking AndAlso stcCurrentFilter.ChartType <> ChartType.None AndAlso intDisplayMarkerCount > 1 Then
                     MyBase.ErrorList.Add("Pie Charts can use a maximum of one Chartable column.")
                     MyBase.SetSelectedField("DisplayFields")

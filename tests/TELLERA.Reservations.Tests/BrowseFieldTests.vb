@@ -71,4 +71,16 @@ Public Class BrowseFieldTests
         Assert.DoesNotContain("tblCampusCourse", strSQL)
     End Sub
 
+    <Fact>
+    Public Sub ShownAcademicColumnFilterIsOredWithItsAdvancedFilter()
+        Dim objFilter As New BrowseFilter(BrowseMode.Academic)
+        objFilter.AddField(New BrowseFieldAcademic(objFilter, BrowseFieldType.CampusTermCode)).SetFilter(BrowseOperator.Contains, "FA")
+        Dim objAdvanced As New BrowseFieldAcademic(objFilter, BrowseFieldType.CampusTermCode, False) With {.AdvancedFilter = True}
+        objFilter.AddField(objAdvanced, False).SetFilter(BrowseOperator.Contains, "SP")
+
+        Dim strSQL As String = objFilter.GetSQL()
+        ' The shown column's filter and the advanced one are alternatives.
+        Assert.Contains("(tblCampusTerm.TermCode LIKE N'FA%'  OR tblCampusTerm.TermCode LIKE N'SP%' )", strSQL)
+    End Sub
+
 End Class
