@@ -199,6 +199,10 @@ Public Class Comment
 			End If
 
 			blnRtnValue = True
+		Else
+			dac.Dispose()
+			dac = Nothing
+			colParameters = Nothing
 		End If
 
 		Return blnRtnValue
@@ -226,15 +230,19 @@ Public Class Comment
 			colParameters.Add("@ID", SqlDbType.Int).Value = intCommentID
 			colParameters.Add("@User", SqlDbType.NVarChar).Value = TELLERA.Common.Globals.Variables.TELLERAUser.Name
 			Dim intReturnValue As Integer = dac.Execute(Me.StoredProcedure, colParameters)
+			dac.Dispose()
+			dac = Nothing
+			colParameters = Nothing
 			' if no action was performed then throw an exception
 			If intReturnValue = 0 Then
 				Throw New Exception("Delete operation failed.", TELLERA.Common.Globals.Variables.TELLERAException)
 			End If
+
+			blnRtnValue = True
+		Else
 			dac.Dispose()
 			dac = Nothing
 			colParameters = Nothing
-
-			blnRtnValue = True
 		End If
 
 		Return blnRtnValue
