@@ -141,9 +141,9 @@ Partial Public Class Confirmation
           If Me.Form IsNot Nothing Then
             If DirectCast(Me.Form, frmReportSetupConfirmation).chkPromptForAttachments.Checked Then
               Dim dvwAttachments As DataView = List.ReservationAttachments(intReservationID)
-              ' The picker opens only when there are two or more stored attachments. With zero
-              ' or one, no dialog is shown and nothing from this list is attached.
-              If dvwAttachments.Count > 1 Then
+              ' The picker opens when there is at least one stored attachment. With none, no
+              ' dialog is shown and nothing from this list is attached.
+              If dvwAttachments.Count > 0 Then
                 Dim frmAttachments As New frmReservationAttachments
                 frmAttachments.Attachments = dvwAttachments
                 Dim att As Attachment
@@ -662,13 +662,12 @@ PreOutlook:
             objOutlookMessage.Attachments.Add(strFileName)
           End If
         End If
-        ' On the Outlook path, strConfirmationFile is attached only when an ICS file was
-        ' requested and created. On the frmEmail path it is attached whenever it is non-empty.
+        ' As on the frmEmail path, strConfirmationFile is attached whenever it is non-empty.
+        If strConfirmationFile <> String.Empty Then
+          objOutlookMessage.Attachments.Add(strConfirmationFile)
+        End If
         If blnAttachICSFile Then
           If CreateICSFile(intReservationID) Then
-            If strConfirmationFile <> String.Empty Then
-              objOutlookMessage.Attachments.Add(strConfirmationFile)
-            End If
             objOutlookMessage.Attachments.Add(Variables.TELLERAUser.TempFilePath & "Confirmation.ics")
           End If
         End If
@@ -676,7 +675,7 @@ PreOutlook:
 
           If DirectCast(Me.Form, frmReportSetupConfirmation).chkPromptForAttachments.Checked Then
             Dim dvwAttachments As DataView = List.ReservationAttachments(intReservationID)
-            If dvwAttachments.Count > 1 Then
+            If dvwAttachments.Count > 0 Then
               Dim frmAttachments As New frmReservationAttachments
               frmAttachments.Attachments = dvwAttachments
               Dim att As Attachment
