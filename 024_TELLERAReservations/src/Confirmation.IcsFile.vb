@@ -88,7 +88,7 @@ Partial Public Class Confirmation
 
                 ' Every call overwrites the same Confirmation.ics. TempFilePath is joined by
                 ' plain concatenation, so it must end with a path separator.
-                Dim icsFile As New StreamWriter(Variables.TELLERAUser.TempFilePath & "Confirmation.ics")
+                Using icsFile As New StreamWriter(Variables.TELLERAUser.TempFilePath & "Confirmation.ics")
                 Dim strExceptionDates As String = String.Empty
 
                 icsFile.WriteLine("BEGIN:VCALENDAR")
@@ -131,7 +131,7 @@ Partial Public Class Confirmation
                         Dim dtmStandard As New Date(1980, 1, 1, 2, 0, 0)
                         Dim dtmDaylight As Date = Date.MinValue
                         Dim intTempMinutes As Integer = 0
-                        Dim intDaylightMinutes As Integer = 0
+                        Dim intDaylightMinutes As Integer = intMinutes
                         ' A zone counts as observing daylight time only when start, end and
                         ' delta are all set; otherwise no DAYLIGHT block is written.
                         Dim boolHasDaylight As Boolean = (dst.Start <> Date.MinValue AndAlso dst.End <> Date.MinValue AndAlso dst.Delta <> TimeSpan.FromTicks(0))
@@ -167,7 +167,7 @@ Partial Public Class Confirmation
 
                                 intMinutes += intTempMinutes
                             Else
-                                intDaylightMinutes = intMinutes + intTempMinutes
+                                intDaylightMinutes = intMinutes - intTempMinutes
                             End If
 
                         End If
@@ -812,6 +812,7 @@ Partial Public Class Confirmation
                 ' The file is only complete on disk once the writer is closed.
                 icsFile.Close()
                 icsFile.Dispose()
+                End Using
 
                 dtsDates.Dispose()
                 dtbMinStartMaxEnd.Dispose()
