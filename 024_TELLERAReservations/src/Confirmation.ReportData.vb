@@ -61,8 +61,8 @@ Partial Public Class Confirmation
     ''' was used.
     ''' </summary>
     Public Sub LoadReportData(intFormatID As ConfirmationFormat)
+        Dim objData As DataAccessComponent = Nothing
         Try
-            Dim objData As DataAccessComponent
             Dim params As Data.SqlClient.SqlParameterCollection
             Dim dtst As DataSet
             Dim drwDepartment As DataRow
@@ -381,6 +381,11 @@ Partial Public Class Confirmation
             PrepareConfirmationDetail(dvwDetail, False, intReservationID)
 
         Catch exc As Exception
+            DataAccessComponent.PersistConnection = False
+            If objData IsNot Nothing Then
+                objData.Dispose()
+                objData = Nothing
+            End If
             ErrorHandler(exc)
         End Try
     End Sub
