@@ -428,6 +428,9 @@ Public Class Contact
             Else
                 Return True
             End If
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -439,6 +442,7 @@ Public Class Contact
         Dim sqlParameterCollection As System.Data.SqlClient.SqlParameterCollection
 
         dac = New TELLERA.Common.DataAccessComponent(True)
+        Try
         sqlParameterCollection = dac.ParameterCollection
         ' References found below are recorded as errors, not warnings, so any booking that uses
         ' this contact blocks the delete.
@@ -471,6 +475,10 @@ Public Class Contact
                 End If
             End If
         End If
+        Finally
+            dac.Dispose()
+            dac = Nothing
+        End Try
     End Function
 
     ''' <summary>
