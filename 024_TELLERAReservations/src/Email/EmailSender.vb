@@ -81,6 +81,7 @@ Public Class EmailSender
             If ex.StatusCode = SmtpStatusCode.InsufficientStorage Then
                 'non-permance troubleshooting
                 SmtpSend(emailMessage)
+                emailSent = True
             Else
                 Throw
             End If
