@@ -56,6 +56,7 @@ Partial Public Class Functions
             cnnTemp = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
         End If
         cnnTemp.Open()
+        Try
 
         'Initialize settings and user
         Variables.TELLERASettings = New Settings
@@ -156,6 +157,9 @@ Partial Public Class Functions
 
         'Return the count
         Return lstAutomatedReports.Count
+        Finally
+            cnnTemp.Close()
+        End Try
 
     End Function
 
@@ -188,6 +192,7 @@ Partial Public Class Functions
             cnnTemp = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
         End If
         cnnTemp.Open()
+        Try
 
         'Initialize settings and user
         Dim GeneralSettings As New Settings
@@ -321,6 +326,9 @@ Partial Public Class Functions
 
         Catch ex As Exception
             LogEmailNotificationError(ex)
+        End Try
+        Finally
+            cnnTemp.Close()
         End Try
     End Function
 
