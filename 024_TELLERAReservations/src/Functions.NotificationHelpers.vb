@@ -209,7 +209,7 @@ Partial Public Class Functions
             strError.Append(ex.StackTrace)
         End If
 
-        el.WriteEntry(strError.ToString, EventLogEntryType.Information)
+        el.WriteEntry(strError.ToString, EventLogEntryType.Error)
         el.Dispose()
         el = Nothing
         strError = Nothing
