@@ -184,6 +184,7 @@ Partial Public Class Functions
 
         cmn.Dispose()
         prmCollection.Clear()
+        cnn.Dispose()
 
         Return readyToSend
     End Function
@@ -423,7 +424,7 @@ Partial Public Class Functions
         ' saved query held. The field is added first when the query has none.
         browseFields.SetFilter(BrowseOperator.BETWEEN,
                                    Format(reportDates.StartDate.Date, TELLERAUser.FormatDateShort),
-                                   Format(reportDates.EndDate.Date, TELLERAUser.FormatDateTimeShort))
+                                   Format(reportDates.EndDate, TELLERAUser.FormatDateTimeShort))
 
         ' The form is never shown. It only hosts the grid while exporting and is disposed
         ' afterwards.
