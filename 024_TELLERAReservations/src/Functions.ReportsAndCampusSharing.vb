@@ -161,7 +161,7 @@ Partial Public Class Functions
         ' and get the name that way when you login and change session
         ' That is an easier solution to coding but you must be
         ' consistent with the mail files on the server
-        strNotesDB = strUserName.Substring(1, 1) & _
+        strNotesDB = strUserName.Substring(0, 1) & _
             strUserName.Substring(strUserName.IndexOf(" ")) & _
             ".nsf"
         ' The notes database object 
