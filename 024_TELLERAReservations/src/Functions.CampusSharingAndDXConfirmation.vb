@@ -43,7 +43,7 @@ Partial Public Class Functions
                     For Each clsCourse As frmCourseSharesSpaceSelector.SharesSpaceCourse In frm.Courses
                         ' A nonzero CrossListParentID means the course is already linked to a
                         ' parent. The whole share stops before anything is written.
-                        If clsCourse.CrossListParentID Then Throw New Exception("One or more selected Courses already Share Space.", TELLERAException)
+                        If clsCourse.CrossListParentID Then frm.Dispose() : Throw New Exception("One or more selected Courses already Share Space.", TELLERAException)
 
                         ' gintParents and gintCourses belong to the caller and are extended in
                         ' place. A course picked twice, or already in the list, is added only
