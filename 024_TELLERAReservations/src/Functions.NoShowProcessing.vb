@@ -48,6 +48,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
             End If
 
             Connection.Open()
+            Try
 
             Dim settings As New TELLERA.Common.Globals.Settings
             settings.Load(Connection)
@@ -134,12 +135,14 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
                                     message.Body = message.Body.Replace(virtualWebLink, GetNotificationLink(settings.VirtualURL, strServer, strDatabase, ReservationID))
                                 End If
 
-                                sender.Send(message, AddressOf LogEmailNotificationError)
-                                Try
-                                    message.Save(Connection, _user)
-                                Catch ex As Exception
-                                    LogEmailNotificationError(ex)
-                                End Try
+                                If GroupEmail <> String.Empty Then
+                                    sender.Send(message, AddressOf LogEmailNotificationError)
+                                    Try
+                                        message.Save(Connection, _user)
+                                    Catch ex As Exception
+                                        LogEmailNotificationError(ex)
+                                    End Try
+                                End If
                                 If message IsNot Nothing Then
                                     message.Dispose()
                                 End If
@@ -174,7 +177,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
                                 If TELLERA.Common.Globals.Functions.Nz(drv("ContactEmailAddress"), String.Empty) <> String.Empty Then
                                     If GroupEmail = String.Empty Then
                                         GroupEmail = drv("ContactEmailAddress")
-                                    ElseIf Not GroupEmail.Contains(drv("ContactEmailAddress")) Then
+                                    ElseIf Array.IndexOf(GroupEmail.Split(";"c), CStr(drv("ContactEmailAddress"))) < 0 Then
                                         GroupEmail = GroupEmail & ";" & drv("ContactEmailAddress")
                                     End If
                                 End If
@@ -183,7 +186,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
                                 If TELLERA.Common.Globals.Functions.Nz(drv("AltContactEmailAddress"), String.Empty) <> String.Empty Then
                                     If GroupEmail = String.Empty Then
                                         GroupEmail = drv("AltContactEmailAddress")
-                                    ElseIf Not GroupEmail.Contains(drv("AltContactEmailAddress")) Then
+                                    ElseIf Array.IndexOf(GroupEmail.Split(";"c), CStr(drv("AltContactEmailAddress"))) < 0 Then
                                         GroupEmail = GroupEmail & ";" & drv("AltContactEmailAddress")
                                     End If
                                 End If
@@ -192,7 +195,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
                                 If TELLERA.Common.Globals.Functions.Nz(drv("AltContactEmailAddress"), String.Empty) <> String.Empty Then
                                     If GroupEmail = String.Empty Then
                                         GroupEmail = drv("AltContactEmailAddress")
-                                    ElseIf Not GroupEmail.Contains(drv("AltContactEmailAddress")) Then
+                                    ElseIf Array.IndexOf(GroupEmail.Split(";"c), CStr(drv("AltContactEmailAddress"))) < 0 Then
                                         GroupEmail = GroupEmail & ";" & drv("AltContactEmailAddress")
                                     End If
                                 End If
@@ -201,7 +204,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
                                 If TELLERA.Common.Globals.Functions.Nz(drv("WebUserEmailAddress"), String.Empty) <> String.Empty Then
                                     If GroupEmail = String.Empty Then
                                         GroupEmail = drv("WebUserEmailAddress")
-                                    ElseIf Not GroupEmail.Contains(drv("WebUserEmailAddress")) Then
+                                    ElseIf Array.IndexOf(GroupEmail.Split(";"c), CStr(drv("WebUserEmailAddress"))) < 0 Then
                                         GroupEmail = GroupEmail & ";" & drv("WebUserEmailAddress")
                                     End If
                                 End If
@@ -344,6 +347,9 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
             If lstBookingIds.Count > 0 Then
                 db.Execute(Connection, "tellera_RES_NoShowNotification_EmailSent", Parameters)
             End If
+            Finally
+                Connection.Dispose()
+            End Try
         End If
     End Function
 
