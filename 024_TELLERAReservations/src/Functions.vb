@@ -207,6 +207,7 @@ Partial Public Class Functions
 
         ' Any nonzero output counts as available, so 1 and 2 both give True and 0 gives False.
         CheckAvailability = Not prmIsAvailable.Value = 0
+        dcpData.Dispose()
 
     End Function
 
