@@ -90,16 +90,19 @@ Public Class PAMUpdate
     ''' </summary>
     Public Function Update() As Boolean
         Dim bAns As Boolean = Update(False, True, True)
+        Return bAns
     End Function
     ''' <summary>
-    ''' Passes a room change along with the cancel flag, so the edit branch below takes precedence
-    ''' over the cancel.
+    ''' Passes a room change only when not cancelling, so a cancel is not taken over by the edit
+    ''' branch below.
     ''' </summary>
     Public Function Update(ByVal blnCancel As Boolean) As Boolean
-        Dim bAns As Boolean = Update(blnCancel, True, False)
+        Dim bAns As Boolean = Update(blnCancel, Not blnCancel, False)
+        Return bAns
     End Function
     Public Function Update(ByVal blnCancel As Boolean, ByVal blnChangeRoom As Boolean) As Boolean
         Dim bAns As Boolean = Update(blnCancel, blnChangeRoom, False)
+        Return bAns
     End Function
     ''' <summary>
     ''' The calendar call runs on a background task that is not awaited, so this returns before the
@@ -126,8 +129,9 @@ Public Class PAMUpdate
             If TELLERASettings.LicenseKeys.Contains(LicenseKey.rpt) AndAlso DataAccessComponent.PatchNumber >= 201711150 Then
                 Dim objDac = New DataAccessComponent
                 Dim dtrReader = objDac.ExecuteReader("SELECT R.CalendarSystem, R.WebUserID, R.RecurrencePattern, WU.EmailAddress FROM dbo.tblReservation AS R INNER JOIN sWebUser AS WU ON R.WebUserID = WU.WebUserID WHERE R.ID = " & intReservationID.ToString())
+                Try
                 If dtrReader.Read Then
-                    enmCalendarSystem = Nz(dtrReader("CalendarSystem"), String.Empty)
+                    enmCalendarSystem = Nz(dtrReader("CalendarSystem"), "0")
                     intUserWebID = Nz(dtrReader("WebUserID"), String.Empty)
                     strEmailAddress = Nz(dtrReader("EmailAddress"), String.Empty)
                     strRecurrencePattern = Nz(dtrReader("RecurrencePattern"), String.Empty)
@@ -139,11 +143,13 @@ Public Class PAMUpdate
                        blnIsRecurrenceSeries = True
                     End If
                 End If
+                Finally
                 ' The reader is closed here, before the task starts, so the task depends only on
                 ' the copied values.
                 dtrReader.Close()
                 dtrReader = Nothing
                 objDac.Dispose()
+                End Try
             End If
 
 
@@ -194,7 +200,7 @@ Public Class PAMUpdate
 
                                          ' Returning here ends only the background work; the
                                          ' caller has already returned.
-                                         If dtsEvents.Tables.Count = 0 Then Return False
+                                         If dtsEvents.Tables.Count = 0 OrElse dtsEvents.Tables(0).Rows.Count = 0 Then Return False
 
                                          Dim row As DataRow = dtsEvents.Tables(0).Rows(0)
                                          If row Is Nothing Then Return False
@@ -243,6 +249,7 @@ Public Class PAMUpdate
                              ErrorHandler(ex, False)
                          End Try
                      End Function)
+            Return True
 
 
         Catch ex As Exception
@@ -279,7 +286,13 @@ Public Class PAMUpdate
             Next
 
             ' Errors raised by the service call happen on the task and do not reach this Catch.
-            Dim task1 As Task = New Task(Sub() objPAM.SyncMeetingDatesAndSendInvitations(reservationId, dateList))
+            Dim task1 As Task = New Task(Sub()
+                                             Try
+                                                 objPAM.SyncMeetingDatesAndSendInvitations(reservationId, dateList)
+                                             Catch ex As Exception
+                                                 ErrorHandler(ex, False)
+                                             End Try
+                                         End Sub)
             task1.Start()
 
         Catch ex As Exception
