@@ -235,6 +235,9 @@ Public Class Reminder
                 Return True
             End If
 
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
@@ -258,6 +261,8 @@ Public Class Reminder
 
             ' Zero affected rows means nothing was deleted, which is raised as an error.
             If dac.Execute(StoredProcedure, prmReminder) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", TELLERAException)
             End If
 
@@ -267,6 +272,9 @@ Public Class Reminder
 
             Return True
 
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
 
     End Function
