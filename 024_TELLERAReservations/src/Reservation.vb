@@ -668,6 +668,8 @@ Public Class Reservation : Inherits TELLERAObject
         ' already been shown by Validated.
         If Not blnSkipValidation Then
             If Not Validated() Then
+                dac.Dispose()
+                dac = Nothing
                 Return False
             End If
         End If
@@ -773,12 +775,16 @@ Public Class Reservation : Inherits TELLERAObject
         ErrorList.ErrorType = ErrorList.Type.Form
         If ErrorList.ErrorsExist Then
             ErrorList.Show()
+            dac.Dispose()
+            dac = Nothing
             Exit Function
         End If
 
         ' The user must confirm before anything is sent. Declining leaves Delete returning
         ' False.
         If Not VerifyDelete(Name) Then
+            dac.Dispose()
+            dac = Nothing
             Exit Function
         End If
 
@@ -789,9 +795,13 @@ Public Class Reservation : Inherits TELLERAObject
 
         ' A zero row count is treated as failure, for example when the ID no longer exists.
         If dac.Execute(StoredProcedure, prmParameterCollection) = 0 Then
+            dac.Dispose()
+            dac = Nothing
             Throw New Exception("Delete operation failed.", TELLERAException)
         End If
 
+        dac.Dispose()
+        dac = Nothing
         Delete = True
     End Function
     ''' <summary>
