@@ -214,6 +214,9 @@ Public Class ReservationAttendee
         End If
 
         Return True
+      Else
+        dac.Dispose()
+        dac = Nothing
       End If
     End With
   End Function
@@ -243,7 +246,10 @@ Public Class ReservationAttendee
         .Add("@EditType", SqlDbType.Int).Value = Constants.EditType.DeleteItem
         .Add("@ID", SqlDbType.Int).Value = intReservationAttendeeID
         ' A result of 0 from Execute is treated as nothing deleted.
-        If dac.Execute(StoredProcedure, colParameters) = 0 Then
+        Dim intResult As Integer = dac.Execute(StoredProcedure, colParameters)
+        dac.Dispose()
+        dac = Nothing
+        If intResult = 0 Then
           Throw New Exception("Delete operation failed.", TELLERAException)
         End If
 
