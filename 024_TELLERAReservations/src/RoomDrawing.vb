@@ -188,6 +188,9 @@ Public Class RoomDrawing
         End If
 
         Return True
+      Else
+        dac.Dispose()
+        dac = Nothing
       End If
     End With
   End Function
@@ -216,6 +219,8 @@ Public Class RoomDrawing
         .Add("@ID", SqlDbType.Int).Value = intDrawingID
         ' Zero affected rows from Execute counts as a failed delete.
         If dac.Execute(StoredProcedure, colParameters) = 0 Then
+          dac.Dispose()
+          dac = Nothing
           Throw New Exception("Delete operation failed.", TELLERAException)
         End If
         dac.Dispose()
@@ -223,6 +228,9 @@ Public Class RoomDrawing
         colParameters = Nothing
 
         Return True
+      Else
+        dac.Dispose()
+        dac = Nothing
       End If
     End With
   End Function
