@@ -385,6 +385,10 @@ Public Class ServiceOrder
 			' When validation fails, Save returns False without throwing, and ErrorList has
 			' already been shown.
 			Save = True ' Return true
+		Else
+			' Dispose of data access component
+			dac.Dispose()
+			dac = Nothing
 		End If
 
 	End Function
@@ -460,6 +464,8 @@ Public Class ServiceOrder
 
 			' Execute command and get return value
 			If dac.Execute(Me.StoredProcedure, cmdParameters) = 0 Then
+				dac.Dispose()
+				dac = Nothing
 				Throw New Exception("Delete operation failed.", TELLERA.Common.Globals.Variables.TELLERAException)
 			End If
 			'****************************************
@@ -475,6 +481,9 @@ Public Class ServiceOrder
 			boolDeleteSuccessful = True
 		End If
 
+		' Dispose of data access component
+		dac.Dispose()
+		dac = Nothing
 		' This returns False without an exception when the user declines the confirmation.
 		Delete = boolDeleteSuccessful ' Return success status
 	End Function
