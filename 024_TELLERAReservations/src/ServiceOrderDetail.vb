@@ -444,6 +444,9 @@ Public Class ServiceOrderDetail
       dtrServiceOrderDetail = Nothing
 
       Save = True
+    Else
+      dac.Dispose()
+      dac = Nothing
     End If
 
   End Function
@@ -481,6 +484,8 @@ Public Class ServiceOrderDetail
       ' Zero affected rows is treated as a failure and raised as an exception, not returned as
       ' False.
       If dac.Execute(StoredProcedure, dacParams) = 0 Then
+        dac.Dispose()
+        dac = Nothing
         Throw New Exception("Delete operation failed.", TELLERAException)
       Else
 
@@ -510,6 +515,8 @@ Public Class ServiceOrderDetail
       End If
       Delete = True
     End If
+    dac.Dispose()
+    dac = Nothing
 
   End Function
 
@@ -725,6 +732,7 @@ Public Class ServiceOrderDetail
 
           If blnInventoryConflict AndAlso MessageBox.Show("Inventory for this Resource is " & dblResourceQuantityAvailalble & ". This will commit " & dblQuantityUsed & "." & vbCrLf & vbCrLf & "Is it OK to proceed?", "Inventory Conflict", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.No Then
             SelectedFieldName = "Quantity"
+            InvDac.Dispose()
             Return False
           End If
           InvDac.Dispose()
