@@ -48,11 +48,11 @@ Public Class TELLERAAutomatedReportsLogic
             Try
 
                 strbMessage.Append(strMessage)
-                elLog.WriteEntry(strbMessage.ToString, EventLogEntryType.Information)
-                elLog.Dispose()
+                elLog.WriteEntry(strbMessage.ToString, If(blnError, EventLogEntryType.Error, EventLogEntryType.Information))
 
             Catch
             Finally
+                elLog.Dispose()
                 elLog = Nothing
                 strbMessage = Nothing
             End Try
