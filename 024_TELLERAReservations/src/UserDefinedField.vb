@@ -276,6 +276,8 @@ Public Class UserDefinedField
             For Each objChildUDF As UserDefinedField In dependentUDFs
                 'if one is not validated, then return and the parent is not validated
                 If Not objChildUDF.Validated Then
+                    dac.Dispose()
+                    dac = Nothing
                     Exit Function
                 End If
             Next
@@ -337,6 +339,9 @@ Public Class UserDefinedField
             End If
 
             Save = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
@@ -357,12 +362,17 @@ Public Class UserDefinedField
             objPrm.Add("@User", SqlDbType.NVarChar).Value = Variables.TELLERAUser.Name
             ' Zero rows affected is treated as a failed delete.
             If dac.Execute(StoredProcedure, objPrm) = 0 Then
+                dac.Dispose()
+                dac = Nothing
                 Throw New Exception("Delete operation failed.", Variables.TELLERAException)
             End If
             dac.Dispose()
             dac = Nothing
             objPrm = Nothing
             Delete = True
+        Else
+            dac.Dispose()
+            dac = Nothing
         End If
     End Function
 
