@@ -58,6 +58,7 @@ Public Class frmAIUSessionBrowse
         Me.TELLERAObject = New AIUSession
         If MyBase.EditItem() Then
             Me.OpenItem(New frmAIUSessionEdit(Me.TELLERAObject))
+            Return True
         End If
 
     End Function
@@ -77,11 +78,14 @@ Public Class frmAIUSessionBrowse
 
         Try
             Dim Data As New TELLERA.Common.DataAccessComponent
-            Dim Sessions As DataView = Data.Retrieve("tellera_RES_AIU_Sessions", _
-                                                     "SessionCode")
-            Data.Dispose()
+            Try
+                Dim Sessions As DataView = Data.Retrieve("tellera_RES_AIU_Sessions", _
+                                                         "SessionCode")
 
-            Return Sessions
+                Return Sessions
+            Finally
+                Data.Dispose()
+            End Try
 
         Catch ex As Exception
             ErrorHandler(ex)
