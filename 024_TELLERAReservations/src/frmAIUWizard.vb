@@ -255,6 +255,7 @@ Public Class frmAIUWizard
 
                 'If more than one row was selected, ask if OK
                 If dgvRooms.SelectedRows.Count <> 1 AndAlso MessageBox.Show("Are you sure you want to assign these " & CType(dgvRooms.SelectedRows.Count, String) & " selected items to the same " & Variables.TELLERASettings.RoomTitleSingular & "?", "Assign " & Variables.TELLERASettings.RoomTitleSingular, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+                    frmPicker.Dispose()
                     Exit Sub
                 End If
 
@@ -490,10 +491,11 @@ Public Class frmAIUWizard
     End Sub
 
     Private Function LoadSessionDataFile(ByRef dst As DataSet) As Boolean
+        Dim reader As StreamReader = Nothing
         Try
             'Design the Import File Table
             Dim dtbData As DataTable = dst.Tables.Add("Data")
-            Dim reader As StreamReader = New StreamReader(txtFileName.Text)
+            reader = New StreamReader(txtFileName.Text)
             Dim drwNew As DataRow
             Dim col As DataColumn
             Dim strLine As String
@@ -707,6 +709,7 @@ Public Class frmAIUWizard
             Return True
 
         Catch ex As System.Exception
+            If reader IsNot Nothing Then reader.Close()
             ErrorHandler(ex)
             Return False
         End Try
@@ -815,6 +818,7 @@ Public Class frmAIUWizard
         Catch ex As System.Exception
             ErrorHandler(ex)
         Finally
+            DataAccessComponent.NoTimeOut = False
             'Set mouse cursor to Default
             Me.Cursor = System.Windows.Forms.Cursors.Default
         End Try
