@@ -62,10 +62,12 @@ Public Class frmAlerts
 
     Private Sub frmAlerts_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Try
-            ' Runs on every activation, not only the first. The guard covers an empty result.
-            If dgvTicklerType.Rows.Count > 0 Then
+            ' Selects the first row on the first activation only. The guard covers an empty result.
+            Static blnActivated As Boolean
+            If Not blnActivated AndAlso dgvTicklerType.Rows.Count > 0 Then
                 dgvTicklerType.Rows(0).Selected = True
             End If
+            blnActivated = True
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
