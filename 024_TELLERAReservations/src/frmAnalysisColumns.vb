@@ -63,12 +63,14 @@ Public Class frmAnalysisColumns
 
             Dim i As Integer
             For Each objColumn As AnalysisField In gobjSelectedColumns
-                ' Each passed column must match a listed row by its FieldID and UDFID pair. The
-                ' order passed becomes Sequence 0, 1, 2 and so on.
+                ' Each passed column is matched to a listed row by its FieldID and UDFID pair, and
+                ' one with no listed row is skipped. The order passed becomes Sequence 0, 1, 2 and so on.
                 dvwFields.RowFilter = "FieldID = " & objColumn.Field & " AND UDFID = " & objColumn.UDFID
-                dvwFields.Item(0)("Selected") = 1
-                dvwFields.Item(0)("Sequence") = i
-                i += 1
+                If dvwFields.Count > 0 Then
+                    dvwFields.Item(0)("Selected") = 1
+                    dvwFields.Item(0)("Sequence") = i
+                    i += 1
+                End If
             Next
 
             ' SetFieldList already bound the grids once; this second pass shows the selections
@@ -144,14 +146,18 @@ Public Class frmAnalysisColumns
                 End If
             Next
 
-            'move the unselected id previously above the selection to the bottom
+            'move each unselected row above a selected run to the bottom of that run
             For Each dgvRow As DataGridViewRow In dgvSelected.Rows
-                If dgvRow.Cells("ID").Value = intTopUnselectedId Then
+                If Not dgvRow.Selected AndAlso dgvRow.Index < dgvSelected.Rows.Count - 1 AndAlso dgvSelected.Rows(dgvRow.Index + 1).Selected Then
+                    Dim intRunEnd As Integer = dgvRow.Index + 1
+                    Do While intRunEnd < dgvSelected.Rows.Count - 1 AndAlso dgvSelected.Rows(intRunEnd + 1).Selected
+                        intRunEnd += 1
+                    Loop
                     dvwFields.RowFilter = "ID = " & dgvRow.Cells("ID").Value
                     If dvwFields.Count = 1 Then
                         ' Example: rows 2, 3 and 4 with 3 and 4 selected; the block becomes 2 and
-                        ' 3, and the displaced row takes 4, the highest selected Sequence.
-                        dvwFields.Item(0)("Sequence") = intMaxSelectedSequence
+                        ' 3, and the displaced row takes 4, the last Sequence of the run.
+                        dvwFields.Item(0)("Sequence") = intRunEnd
                     End If
                 End If
             Next
@@ -208,14 +214,18 @@ Public Class frmAnalysisColumns
                 End If
             Next
 
-            'get the unselected id previously at the bottom
+            'move each unselected row below a selected run to the top of that run
             For Each dgvRow As DataGridViewRow In dgvSelected.Rows
-                If dgvRow.Cells("ID").Value = intBottomUnselectedId Then
+                If Not dgvRow.Selected AndAlso dgvRow.Index > 0 AndAlso dgvSelected.Rows(dgvRow.Index - 1).Selected Then
+                    Dim intRunStart As Integer = dgvRow.Index - 1
+                    Do While intRunStart > 0 AndAlso dgvSelected.Rows(intRunStart - 1).Selected
+                        intRunStart -= 1
+                    Loop
                     dvwFields.RowFilter = "ID = " & dgvRow.Cells("ID").Value
                     If dvwFields.Count = 1 Then
                         ' Example: rows 2, 3 and 4 with 2 and 3 selected; the block becomes 3 and
                         ' 4, and the row from 4 takes 2.
-                        dvwFields.Item(0)("Sequence") = intMaxSelectedSequence
+                        dvwFields.Item(0)("Sequence") = intRunStart
                     End If
                 End If
             Next
@@ -538,14 +548,18 @@ Public Class frmAnalysisColumns
                         intMaxSelectedSequence = dgvRow.Index
                     End If
                 Next
-                'minus one for all the columns greater than the ones deleted
+                'minus the number deleted above for each remaining column
                 For Each dgvRow As DataGridViewRow In Me.dgvSelected.Rows
-                    ' Later rows close the gap by the number removed. Example: with rows 0 to 4,
-                    ' removing 1 and 2 gives a maximum of 2, so rows 3 and 4 become 1 and 2.
-                    If dgvRow.Cells("Sequence").Value > intMaxSelectedSequence Then
+                    ' Remaining rows close the gap by the number removed above them. Example: with
+                    ' rows 0 to 4, removing 1 and 3 makes row 2 become 1 and row 4 become 2.
+                    If Not dgvRow.Selected Then
+                        Dim intRemovedAbove As Integer = 0
+                        For Each dgvSelectedRow As DataGridViewRow In Me.dgvSelected.SelectedRows
+                            If dgvSelectedRow.Index < dgvRow.Index Then intRemovedAbove += 1
+                        Next
                         dvwFields.RowFilter = "ID = " & dgvRow.Cells("ID").Value
                         If dvwFields.Count = 1 Then
-                            dvwFields.Item(0)("Sequence") -= CInt(Me.dgvSelected.SelectedRows.Count)
+                            dvwFields.Item(0)("Sequence") -= intRemovedAbove
                         End If
                     End If
                 Next
