@@ -123,7 +123,7 @@ Public Class frmAnalyze
             ' In summary mode the Open button drills into details, so its caption says so.
             If Not blnDetails Then btnOpen.Text = "&Details"
             ' Column selection writes back to the report setup, which detail windows don't have.
-            mnuColumns.Enabled = Not blnDetails
+            mnuColumns.Enabled = Not blnDetails AndAlso objCurrentReportSetup IsNot Nothing
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -167,6 +167,7 @@ Public Class frmAnalyze
                 ' The default detail columns grow with the level. For example, MasterSub adds the
                 ' service order fields, FirstSub adds attendees, and SecondSub also adds expected
                 ' and actual attendees.
+                If objCurrentAnalysisSettings IsNot Nothing Then
                 Select Case objCurrentAnalysisSettings.IDLevel
                     Case AnalysisIDLevel.MasterSub, AnalysisIDLevel.FirstSub, AnalysisIDLevel.SecondSub
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.[SODDateAdded], "Date"))
@@ -189,6 +190,7 @@ Public Class frmAnalyze
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.NumExpectedAttendees))
                         objBrowseField = objBrowseFilter.AddField(New BrowseFieldReservation(objBrowseFilter, BrowseFieldType.NumActualAttendees))
                 End Select
+                End If
             End If
 
             If objCurrentAnalysisSettings Is Nothing Then
@@ -238,7 +240,7 @@ Public Class frmAnalyze
             ' service order fields give 10. Adding ID and Booking ID gives 12. 12 - 2 = 10.
             objSettings.ColumnsVisible = objBrowseFilter.Fields.Count - intSummaryColumns
             ' The detail window reads this level in OpenItem to choose which IDs to pass.
-            objSettings.IDLevel = objCurrentAnalysisSettings.IDLevel
+            If objCurrentAnalysisSettings IsNot Nothing Then objSettings.IDLevel = objCurrentAnalysisSettings.IDLevel
 
             dvwData = objDataAccess.Retrieve(objBrowseFilter.GetSQL(0), Nothing)
             Functions.SetAuditDateValues(dvwData)
