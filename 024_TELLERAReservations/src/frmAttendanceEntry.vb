@@ -250,12 +250,14 @@ Partial Public Class frmAttendanceEntry
 
     Private Sub SaveBookings()
 
+        Dim DAC As DataAccessComponent = Nothing
+
         Try
             If dvwBookings Is Nothing Then Exit Sub
 
             Cursor.Current = Cursors.WaitCursor
 
-            Dim DAC As New DataAccessComponent(True)
+            DAC = New DataAccessComponent(True)
             Dim objPC As SqlClient.SqlParameterCollection = DAC.ParameterCollection()
 
             ' Only rows flagged by the CellValueChanged handler are sent, one update call per
@@ -281,6 +283,7 @@ Partial Public Class frmAttendanceEntry
         Finally
             ' The connection flag is reset in Finally, so it is cleared even when an update
             ' fails.
+            If DAC IsNot Nothing Then DAC.Dispose()
             DataAccessComponent.PersistConnection = False
             Cursor.Current = Cursors.Default
         End Try
