@@ -219,7 +219,7 @@ Public Class frmBookingCheckIn
 
             If cboRoom.CheckValueSelected = -9999 Then
                 cboRoom.Focus()
-                Throw New Exception(Global.TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitleSingular & " is required.")
+                Throw New Exception(Global.TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitleSingular & " is required.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
             If cboGroupType.CheckValueSelected = -9999 Then
