@@ -683,6 +683,7 @@ Public Class frmBookingEdit
                 Exit Sub
             End If
             dteHolidayCheck = calDate.DateSelected
+            tipHoliday.SetToolTip(lblHoliday, String.Empty)
 
             dtvHolidays = List.Holidays(intBuildingID, dteHolidayCheck, dteHolidayCheck)
             ' An empty LinkArea (0, 0) leaves nothing clickable. One or more matches make the
@@ -714,7 +715,7 @@ Public Class frmBookingEdit
         ElseIf CType(TELLERAObject, Booking).Holiday <> String.Empty Then
             lblHoliday.Text = "Special Date"
             lblHoliday.LinkArea = New System.Windows.Forms.LinkArea(0, lblHoliday.Text.Length)
-            ' Only a single special date gets its name as a tooltip. SetHoliday sets no tooltip.
+            ' Only a single special date gets its name as a tooltip. SetHoliday clears the tooltip.
             tipHoliday.SetToolTip(lblHoliday, CType(TELLERAObject, Booking).Holiday)
         ElseIf CType(TELLERAObject, Booking).Holiday = String.Empty Then
             lblHoliday.Text = String.Empty
@@ -791,6 +792,13 @@ Public Class frmBookingEdit
                     frmCancel = New frmBookingCancel
                     If frmCancel.ShowDialog(Me) = DialogResult.Cancel Then
                         cboStatus.SelectedValue = intStatusID
+                        If intStatusType <> StatusType.Canceled Then
+                            intCancelReasonID = 0
+                            strCancelBy = String.Empty
+                            strCancelReason = String.Empty
+                            dteCancelDate = Nothing
+                            pnlCanceled.Visible = False
+                        End If
                     Else
 
                         intCancelReasonID = frmCancel.CancelReasonID
