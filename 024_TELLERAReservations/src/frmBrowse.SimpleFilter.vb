@@ -146,6 +146,7 @@ Partial Public Class frmBrowse
                 blnResetBookingStartsOrEnds = False
                 objField = objFilter.FindField(Common.Constants.BrowseFieldType.StartingDateNoLimit, False, True)
                 If objField IsNot Nothing Then objFilter.RemoveField(objField)
+                objField = objFilter.FindField(Common.Constants.BrowseFieldType.StartingDateNoLimit, False)
             Else
                 objField = objFilter.FindField(Common.Constants.BrowseFieldType.StartingDateNoLimit, False)
             End If
