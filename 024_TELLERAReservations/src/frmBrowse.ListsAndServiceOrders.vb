@@ -20,7 +20,7 @@ Partial Public Class frmBrowse
             If objField.FilterDescription <> String.Empty Then
                 ' Fields are listed in the order objFilter.Fields holds them.
                 If Not blnCalendar OrElse (Not blnBillingMode AndAlso Not blnAcademicMode AndAlso objField.Field <> Common.Constants.BrowseFieldType.BookedCategoryId _
-                        OrElse objField.Field <> Common.Constants.BrowseFieldType.BookingTime) Then
+                        AndAlso objField.Field <> Common.Constants.BrowseFieldType.BookingTime) Then
                     objRow = objData.NewRow
                     objRow("Filter Summary") = objField.FilterDescription
                     objRow("FieldID") = objField.Field
@@ -495,6 +495,9 @@ Partial Public Class frmBrowse
                 objParameters.Add("@StateID", SqlDbType.Int).Value = objForm.CategoryStateID
                 objParameters.Add("@UserID", SqlDbType.Int).Value = Variables.TELLERAUser.ID
                 objData.Execute("tellera_RES_ServiceOrders_ChangeState", objParameters)
+                objData.Dispose()
+                objData = Nothing
+                objParameters = Nothing
 
                 Me.RefreshData()
                 Common.BaseObjects.Functions.SelectGridViewRows(gv, "Service Order ID", aintServiceOrderIDs)
