@@ -420,6 +420,7 @@ Partial Public Class frmBrowse
         Finally
             ' The cursor is restored even when the query or the dialog fails.
             Cursor.Current = Cursors.Default
+            If objData IsNot Nothing Then objData.Dispose()
         End Try
     End Sub
 
@@ -573,7 +574,7 @@ Partial Public Class frmBrowse
                 objFilter = New BrowseFilter(BrowseMode.Academic)
             Else
                 objFilter = New BrowseFilter
-                objFilter.IncludeComboRoomComponents = mnuIncludeComboRoomComponents.Checked
+                objFilter.IncludeComboRoomComponents = TELLERAUser.BrowseIncludeComboRoomComponents
             End If
 
             ' Academic mode always starts unlimited; other modes follow the user's saved count,
