@@ -478,6 +478,7 @@ Partial Public Class frmBrowse
 
             Cursor = Cursors.Default
         Catch ex As Exception
+            Cursor = Cursors.Default
             If blnClosing Then
                 ErrorHandler(ex, False)
             Else
