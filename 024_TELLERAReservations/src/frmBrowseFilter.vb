@@ -274,9 +274,9 @@ Partial Public Class frmBrowseFilter
 						
 						calDateTimeValue1.DateSelected = TELLERA.Common.Functions.DateOnly(CType(objValue1, Date))
 						
-						' Only the hour is tested, so a stored value such as 00:30 has Hour 0
-						' and loads as a date alone with Show Times left unchecked.
-						If CType(objValue1, Date).Hour <> 0 Then
+						' Any time of day other than midnight, such as 00:30, checks Show Times
+						' and loads the time part.
+						If CType(objValue1, Date).TimeOfDay <> TimeSpan.Zero Then
 							
 							chkShowTimes.Checked = True
 							timDateTimeValue1.TimeSelected = TELLERA.Common.Globals.Functions.TimeOnly(CType(objValue1, Date))
@@ -289,7 +289,7 @@ Partial Public Class frmBrowseFilter
 						
 						calDateTimeValue2.DateSelected = TELLERA.Common.Functions.DateOnly(CType(objValue2, Date))
 						
-						If CType(objValue2, Date).Hour <> 0 Then
+						If CType(objValue2, Date).TimeOfDay <> TimeSpan.Zero Then
 							
 							chkShowTimes.Checked = True
 							timDateTimeValue2.TimeSelected = TELLERA.Common.Globals.Functions.TimeOnly(CType(objValue2, Date))

@@ -146,4 +146,20 @@ Public Class BrowseFormFieldTests
         End Using
     End Sub
 
+    ''' <summary>A date-time filter of 00:30 opens with its time shown and OK hands the time back.</summary>
+    <Fact>
+    Public Sub DateTimeFilterAfterMidnightKeepsItsTime()
+        Using New MessageWatcher()
+            Dim frm As New frmBrowseFilter(New BrowseFieldReservation(New BrowseFilter(BrowseMode.Reservation), BrowseFieldType.ReservationDateAdded))
+            frm.InitialOperator = BrowseOperator.EqualTo
+            frm.InitialValue1 = #3/2/2026 12:30:00 AM#
+            frm.Show()
+            Application.DoEvents()
+
+            Find(Of Button)(frm, "btnOK").PerformClick()
+            Assert.True(frm.DateAndTime)
+            Assert.Equal(Format(#3/2/2026 12:30:00 AM#, Variables.TELLERAUser.FormatDateTimeShort), frm.Value1)
+        End Using
+    End Sub
+
 End Class
