@@ -5,7 +5,7 @@ Public Class frmCategoryPicker
 
     Private Sub frmCategoryPicker_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
-        Dim Activated As Boolean
+        Static Activated As Boolean
         If Not Activated Then
             Activated = True
             dgvCategories.SetColumnWidths(False)
