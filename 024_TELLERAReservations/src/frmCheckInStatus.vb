@@ -94,7 +94,7 @@ Public Class frmCheckInStatus
 
     Private Sub tabChildren_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabChildren.SelectedIndexChanged
         Try
-            If tabChildren.SelectedTab Is tabWithBookings Then
+            If tabChildren.SelectedTab Is tabBookings Then
                 FillBookings()
             Else
                 FillHistory()
@@ -366,7 +366,7 @@ Public Class frmCheckInStatus
                     ' In building view, a group checked into a different building still counts as
                     ' not checked in, so its row stays visible. Single quotes in the name are
                     ' doubled to suit the DataView filter syntax.
-                    strRowFilter = "Status = '' OR Building <> '" & cboBuilding.Text.Replace("'", "''") & "'"
+                    strRowFilter = "(Status = '' OR Building <> '" & cboBuilding.Text.Replace("'", "''") & "')"
                 Else
                     strRowFilter = "Status = ''"
                 End If
@@ -720,12 +720,11 @@ Public Class frmCheckInStatus
                dtmTimeBookingEndOriginal.AddMinutes(intMinutesFromOriginalEndToNow) < dtmTimeEventEndOriginal Then
                 dtmTimeBookingEndOriginal = objBooking.TimeEventStart.AddMinutes(1)
                 dtmTimeEventEndOriginal = dtmTimeBookingEndOriginal
+                ' The collapsed case gets the original gap added back.
+                dtmTimeBookingEndOriginal = DateAdd(DateInterval.Minute, intMinutesEventToBookingEndTimeOriginal, dtmTimeBookingEndOriginal)
             Else
                 dtmTimeBookingEndOriginal = dtmTimeBookingEndOriginal.AddMinutes(intMinutesFromOriginalEndToNow)
             End If
-            ' This runs after both branches, so the collapsed case also gets the original gap
-            ' added back.
-            dtmTimeBookingEndOriginal = DateAdd(DateInterval.Minute, intMinutesEventToBookingEndTimeOriginal, dtmTimeBookingEndOriginal)
 
             objBooking.TimeBookingEnd = dtmTimeBookingEndOriginal
             objBooking.TimeEventEnd = dtmTimeEventEndOriginal
