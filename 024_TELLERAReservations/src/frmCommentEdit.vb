@@ -14,6 +14,7 @@ Public Class frmCommentEdit
 #Region " Private Variables "
 
     Private blnFormActivated As Boolean
+    Private objCommentTypeShown As Object
 
 #End Region
 
@@ -37,12 +38,16 @@ Public Class frmCommentEdit
 #Region " Overridden Methods "
 
     ''' <summary>
-    ''' Validation also triggers this, so the notes are reset to the type's default and typed edits
-    ''' are lost.
+    ''' Validation also triggers this; the fields are only reset when the type actually differs
+    ''' from the one last shown.
     ''' </summary>
     Private Sub cboCommentType_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCommentType.SelectionChangeCommitted, cboCommentType.SelectedValueValidated
 
-        SetComment()
+        If Object.Equals(Me.cboCommentType.SelectedValue, Me.objCommentTypeShown) Then
+            SetComment(False)
+        Else
+            SetComment()
+        End If
 
     End Sub
 
@@ -124,6 +129,7 @@ Public Class frmCommentEdit
 
         Try
 
+            Me.objCommentTypeShown = Me.cboCommentType.SelectedValue
             ' Any type change wipes the description, including a switch away from -38.
             If blnUpdateFields Then
                 Me.txtDescription.Text = String.Empty
