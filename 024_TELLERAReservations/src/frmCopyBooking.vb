@@ -418,6 +418,12 @@ Public Class frmCopyBooking
                     Dim objCancel As New frmBookingCancel
                     If objCancel.ShowDialog(Me) = DialogResult.Cancel Then
                         cboStatus.SelectedValue = intStatusID
+                        If intStatusType <> Constants.StatusType.Cancel Then
+                            intCancelReasonID = 0
+                            strCancelBy = String.Empty
+                            strCancelReason = String.Empty
+                            dteCancelDate = Nothing
+                        End If
                     Else
                         ' Get values
                         intCancelReasonID = objCancel.CancelReasonID
@@ -452,6 +458,7 @@ Public Class frmCopyBooking
                 Else
                     ' Moving away from a Cancel status drops the cancel details taken earlier, so
                     ' they are not sent with the copy.
+                    intCancelReasonID = 0
                     strCancelBy = String.Empty
                     strCancelReason = String.Empty
                     dteCancelDate = Nothing
@@ -473,6 +480,7 @@ Public Class frmCopyBooking
             ' With no date chosen, the label is left as it is.
             If calDate.DateSelected = Nothing Then Exit Sub
             Dim dteDate As Date = calDate.DateSelected
+            tipHoliday.SetToolTip(lblHoliday, String.Empty)
             Dim dvwData As DataView = List.Holidays(intBuildingID, dteDate, dteDate)
             ' No holidays hide the link, one holiday shows "Holiday", and more than one shows the
             ' multiple label. Every case that shows text makes it clickable.
