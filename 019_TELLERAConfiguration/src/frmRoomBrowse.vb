@@ -464,6 +464,7 @@ Public Class frmRoomBrowse
         Dim row As DataRow
         Dim RoomMaxLength As Integer
         Dim DescriptionMaxLength As Integer
+        Dim dac As DataAccessComponent = Nothing
 
         Try
 
@@ -488,7 +489,7 @@ Public Class frmRoomBrowse
             ' could not be imported.
             If Not (opnImport.ShowDialog(MdiParent) = DialogResult.OK) Then Exit Sub
 
-            Dim dac As New DataAccessComponent
+            dac = New DataAccessComponent
             Dim prm As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim arrProcessedRooms As New List(Of String)
             Dim objErrors As New ErrorList
@@ -617,6 +618,10 @@ Public Class frmRoomBrowse
                 stream.Dispose()
             End If
 
+            If Not (dac Is Nothing) Then
+                dac.Dispose()
+            End If
+
         End Try
 
     End Sub
@@ -706,11 +711,13 @@ Public Class frmRoomBrowse
 
     Private Sub PrintAcademicRoomInventory()
 
+        Dim dac As DataAccessComponent = Nothing
+
         Try
 
             Dim rpt As New rptAcademicRoomInventory
 
-            Dim dac As New DataAccessComponent
+            dac = New DataAccessComponent
             Dim prm As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim dv As DataView
 
@@ -731,6 +738,7 @@ Public Class frmRoomBrowse
             End If
 
             dac.Dispose()
+            dac = Nothing
             prm = Nothing
 
             Report = rpt
@@ -740,6 +748,12 @@ Public Class frmRoomBrowse
         Catch ex As Exception
 
             ErrorHandler(ex)
+
+        Finally
+
+            If Not (dac Is Nothing) Then
+                dac.Dispose()
+            End If
 
         End Try
 
