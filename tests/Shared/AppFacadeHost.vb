@@ -36,6 +36,11 @@ Friend NotInheritable Class AppFacadeHost
         Return "{""Error"":false,""RecordsAffected"":0,""Tables"":[],""Columns"":[" & strColumns & "],""Data"":""" & strData.Replace("\", "\\").Replace("""", "\""") & """}"
     End Function
 
+    ''' <summary>A GetDataSet reply holding the tables made by Table, in order.</summary>
+    Public Shared Function DataSet(ByVal ParamArray astrTables() As String) As String
+        Return "{""Error"":false,""Tables"":[" & String.Join(",", astrTables) & "]}"
+    End Function
+
     Private Sub Serve()
         Try
             Do

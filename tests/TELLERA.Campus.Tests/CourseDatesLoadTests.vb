@@ -19,7 +19,7 @@ Public Class CourseDatesLoadTests
                                                            "{""PreferenceType"":" & CInt(CampusPreferenceType.Feature) & ",""PreferenceValue"":7,""PreferenceRequired"":true,""BuildingViewType"":0}")
         ' The cross-listed and same-room lists are empty.
         Dim strDates As String = AppFacadeHost.Table({"Course:System.String", "Start Date:System.DateTime", "Start Time:System.DateTime", "Location:System.String"})
-        Using New AppFacadeHost(Function(r) If(r.Contains("GetDataSet"), "{""Error"":false,""Tables"":[" & strMain & "," & strPreferences & "]}", strDates))
+        Using New AppFacadeHost(Function(r) If(r.Contains("GetDataSet"), AppFacadeHost.DataSet(strMain, strPreferences), strDates))
             Dim objCourseDates As New CourseDates
             objCourseDates.Load(5)
             objCourseDates.Load(5)

@@ -6,7 +6,7 @@ Imports TELLERA.Common.Controls
 
 ''' <summary>
 ''' The date pattern dialog's own rules: the checks before dates are generated and the reading of
-''' the monthly "nth weekday" choice. Nothing here reaches the database.
+''' the monthly "nth weekday" choice, and a retried OK after a failed holiday lookup.
 ''' </summary>
 Public Class DatePatternTests
 

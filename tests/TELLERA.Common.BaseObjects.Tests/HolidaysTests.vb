@@ -18,7 +18,7 @@ Public Class HolidaysTests
         Dim strNone As String = AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Date:System.DateTime"})
 
         Using host As New AppFacadeHost(Function(r) strNone), frm As New frmHolidays(#3/2/2026#)
-            Dim dgv As DataGridView = CType(frm.Controls.Find("dgvHolidays", True)(0), DataGridView)
+            Dim dgv As DataGridView = FormReflection.Find(Of DataGridView)(frm, "dgvHolidays")
             Assert.Equal("Special Date (0)", dgv.Columns(0).HeaderText)
         End Using
     End Sub

@@ -1,13 +1,22 @@
 Imports TELLERA.Configuration
 
 ''' <summary>
-''' A configuration list report run through the ActiveReports stand-in on rows made here.
+''' The configuration list reports, run through the ActiveReports stand-in on rows made here.
 ''' </summary>
 Public Class CancelReasonsReportTests
 
     Public Sub New()
         TestGlobals.SetUp()
     End Sub
+
+    ''' <summary>Runs the report, which must show no message, and gives the lines of its pages.</summary>
+    Private Shared Function Run(ByVal rpt As DataDynamics.ActiveReports.ActiveReport) As List(Of String)
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+        Return rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+    End Function
 
     <Fact>
     Public Sub Run_OnATable_PrintsTitleCompanyEachReasonAndThePageCount()
@@ -20,12 +29,7 @@ Public Class CancelReasonsReportTests
         Dim rpt As New rptCancelReasons
         rpt.DataSource = New DataView(dtb)
 
-        Using watcher As New MessageWatcher()
-            rpt.Run()
-            Assert.Empty(watcher.Messages)
-        End Using
-
-        Dim lines As List(Of String) = rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+        Dim lines As List(Of String) = Run(rpt)
         Assert.Contains(lines, Function(l) l.Contains("Cancel Reasons"))
         Assert.Contains(lines, Function(l) l.Contains("Test College"))
         Assert.Contains(lines, Function(l) l.Contains("Weather"))
@@ -47,12 +51,8 @@ Public Class CancelReasonsReportTests
         Dim rpt As New rptProductionAreas
         rpt.Category = "Catering"
         rpt.DataSource = New DataView(dtb)
-        Using watcher As New MessageWatcher()
-            rpt.Run()
-            Assert.Empty(watcher.Messages)
-        End Using
 
-        Dim lines As List(Of String) = rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+        Dim lines As List(Of String) = Run(rpt)
         Assert.Contains("Test College", lines)
         Assert.Contains("Catering Production Areas", lines)
         Assert.Contains("Description" & vbTab & "Active", lines)
@@ -74,13 +74,44 @@ Public Class CancelReasonsReportTests
         Dim rpt As New rptResourceExchangeMailboxes
         rpt.Category = "Resources"
         rpt.DataSource = New DataView(dtb)
-        Using watcher As New MessageWatcher()
-            rpt.Run()
-            Assert.Empty(watcher.Messages)
-        End Using
 
-        Dim lines As List(Of String) = rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
+        Dim lines As List(Of String) = Run(rpt)
         Assert.Contains(lines, Function(l) l.Contains("Projector") AndAlso l.Contains("lending-projector@college.test"))
+    End Sub
+
+    <Fact>
+    Public Sub GroupRules_ARuleWithoutRoomsOrStatusesAfterOneWithThem_PrintsNoListsOfItsOwn()
+        Dim dtbRules As New DataTable("Data")
+        dtbRules.Columns.Add("ID", GetType(Integer))
+        For Each strColumn As String In {"Description", "Abbreviation", "HeaderMessage", "FooterMessage", "EmailGroup", "EmailContact", "EmailAltContact", "DaySensitivity"}
+            dtbRules.Columns.Add(strColumn, GetType(String))
+        Next
+        dtbRules.Columns.Add("ExecutionTime", GetType(DateTime))
+        dtbRules.Columns.Add("LastExecution", GetType(DateTime))
+        dtbRules.Rows.Add(1, "Weekly reminder", "", "", "", "True", "True", "False", "7", #8:00:00 AM#, #1/5/2026#)
+        dtbRules.Rows.Add(2, "Daily digest", "", "", "", "True", "True", "False", "1", #9:00:00 AM#, #1/6/2026#)
+
+        Dim dtbRooms As New DataTable("Data")
+        dtbRooms.Columns.Add("GroupNotificationRuleID", GetType(Integer))
+        dtbRooms.Columns.Add("Building", GetType(String))
+        dtbRooms.Columns.Add("Description", GetType(String))
+        dtbRooms.Rows.Add(1, "Main Hall", "Room 101")
+        Dim dtbStatuses As New DataTable("Data")
+        dtbStatuses.Columns.Add("GroupNotificationRuleID", GetType(Integer))
+        dtbStatuses.Columns.Add("Description", GetType(String))
+        dtbStatuses.Rows.Add(1, "Confirmed")
+
+        Dim rpt As New rptGroupNotificationRules
+        rpt.Rooms = New DataView(dtbRooms)
+        rpt.Statuses = New DataView(dtbStatuses)
+        rpt.DataSource = New DataView(dtbRules)
+
+        Dim lines As List(Of String) = Run(rpt)
+        Dim intDigest As Integer = lines.FindIndex(Function(l) l.Contains("Daily digest"))
+        Assert.True(intDigest >= 0)
+        Assert.Equal(1, lines.Where(Function(l) l.Contains("Rooms")).Count())
+        Assert.Equal(1, lines.Where(Function(l) l.Contains("Statuses")).Count())
+        Assert.DoesNotContain(lines.Skip(intDigest), Function(l) l.Contains("Rooms") OrElse l.Contains("Statuses"))
     End Sub
 
 End Class

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports TELLERA.Configuration
 
 ''' <summary>
@@ -35,7 +34,7 @@ Public Class UDFDefinitionTests
             Dim drwRed As DataRow = objUDF.Items.Table.Select("ID = 7")(0)
             drwRed("Description") = "Crimson"
             drwRed("Edited") = 1
-            GetType(UDFDefinition).GetField("dac", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(objUDF, New TELLERA.Common.DataAccessComponent(True))
+            Member(objUDF, "dac").SetValue(objUDF, New TELLERA.Common.DataAccessComponent(True))
 
             objUDF.SaveItems()
 

@@ -131,7 +131,7 @@ Public Class ReportSetupTests
             Dim objSetup As New ReservationSummary()
             objSetup.ShowForm(frmBase)
             objSetup.FormatID = ReservationSummary.ReportFormats.Standard
-            Using host As New AppFacadeHost(Function(r) If(r.Contains("GetDataSet"), "{""Error"":false,""Tables"":[" & strReservations & "," & strUDFs & "]}", Nothing))
+            Using host As New AppFacadeHost(Function(r) If(r.Contains("GetDataSet"), AppFacadeHost.DataSet(strReservations, strUDFs), Nothing))
                 Assert.Equal(1, CType(objSetup.GetReport().DataSource, DataView).Count)
 
                 host.StatusCode = 500

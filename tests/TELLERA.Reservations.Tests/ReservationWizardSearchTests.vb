@@ -47,11 +47,11 @@ Public Class ReservationWizardSearchTests
     ''' </summary>
     <Fact>
     Public Sub StandardSearch_AddSelectedAndRemoveSelected_MoveTheHighlightedRoom()
-        Dim strRooms As String = "{""Error"":false,""Tables"":[" &
+        Dim strRooms As String = AppFacadeHost.DataSet(
             AppFacadeHost.Table({"Room:System.String", "Description:System.String", "BuildingDescription:System.String", "ID:System.Int32", "Available:System.Int32", "AvailableAllDay:System.Int32", "Selected:System.Int32", "AssociatedRoomID:System.Int32", "Alert:System.String"},
                                 "{""Room"":""N-101"",""Description"":""Seminar Room"",""BuildingDescription"":""North Hall"",""ID"":11,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
-                                "{""Room"":""N-102"",""Description"":""Studio"",""BuildingDescription"":""North Hall"",""ID"":12,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}") & "," &
-            AppFacadeHost.Table({"Room:System.String"}) & "]}"
+                                "{""Room"":""N-102"",""Description"":""Studio"",""BuildingDescription"":""North Hall"",""ID"":12,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}"),
+            AppFacadeHost.Table({"Room:System.String"}))
         Dim dteDate As New Date(2027, 3, 15)
         Using host As New AppFacadeHost(Function(strRequest)
                                             If strRequest.Contains("tellera_RES_Availability_ListRooms") Then Return strRooms

@@ -20,7 +20,7 @@ Public Class ReprintInvoicesTests
         Dim strRow As String = "{{""ReservationID"":{0},""TransactionID"":{1},""Paid"":false,""InvoicePrefix"":""{2}"",""InvoiceSort"":{3}}}"
         Dim strHeader As String = AppFacadeHost.Table({"ReservationID:System.Int32", "TransactionID:System.Int32", "Paid:System.Boolean", "InvoicePrefix:System.String", "InvoiceSort:System.Int32"},
             String.Format(strRow, 30, 301, "B", 1), String.Format(strRow, 10, 101, "A", 2), String.Format(strRow, 20, 201, "A", 1))
-        Dim strReply As String = "{""Error"":false,""Tables"":[" & String.Join(",", {AppFacadeHost.Table({"ReservationID:System.Int32", "Sequence:System.Int32"}), strHeader, AppFacadeHost.Table({"DepartmentID:System.Int32"}), AppFacadeHost.Table({"FieldID:System.Int32"}), AppFacadeHost.Table({"TransactionID:System.Int32"})}) & "]}"
+        Dim strReply As String = AppFacadeHost.DataSet(AppFacadeHost.Table({"ReservationID:System.Int32", "Sequence:System.Int32"}), strHeader, AppFacadeHost.Table({"DepartmentID:System.Int32"}), AppFacadeHost.Table({"FieldID:System.Int32"}), AppFacadeHost.Table({"TransactionID:System.Int32"}))
 
         Using watcher As New MessageWatcher(), host As New AppFacadeHost(Function(r) If(r.Contains("tellera_BIL_Invoices_Reprint"), strReply, Nothing))
             Dim frmMain As New TELLERA.frmBase
