@@ -218,12 +218,8 @@ Public Class frmReportSetupSales
             ' Mixed currencies are turned on only for this analysis. They are turned off again
             ' whether SetReport fails or the analysis finishes.
             Me.ReportSetup.IncludeMixedCurrencies = True
-            If Not Me.SetReport Then
-                Me.ReportSetup.IncludeMixedCurrencies = False
-                Exit Sub
-            End If
+            If Not Me.SetReport Then Exit Sub
             CType(Me.MdiParent, BaseObjects.BaseForm).AnalyzeData(Me.ReportData, Me.ReportSetup)
-            Me.ReportSetup.IncludeMixedCurrencies = False
         Catch eError As Exception
             Functions.ErrorHandler(eError)
         Finally
