@@ -156,7 +156,6 @@ Public Class ActivitySchedule
             dvwActivities.Sort = "CategoryID, TimeStart"
 
             dsData.Dispose()
-            da.Dispose()
 
             Return dvwBookings
 

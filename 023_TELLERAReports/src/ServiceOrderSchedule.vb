@@ -266,8 +266,6 @@ Public Class ServiceOrderSchedule
             da.Dispose()
             da = Nothing
             parameters = Nothing
-        Catch ex As Exception
-            Throw
         Finally
             If da IsNot Nothing Then
                 da.Dispose()

@@ -252,8 +252,6 @@ Public Class ServiceOrders
             dac.Dispose()
             dac = Nothing
             params = Nothing
-        Catch ex As Exception
-            Throw
         Finally
             If dac IsNot Nothing Then
                 DataAccessComponent.PersistConnection = False

@@ -225,7 +225,6 @@ Public Class TransitionReport
 
 			dvData = objData.Retrieve("tellera_RPT_SetupWorksheetDetails", "BookingID, PrintSequence, CategoryDescription, SOStartTime, SOID, ActStartTime, SeqNo", cmdToExecute)
 
-			objData.Dispose()
 			cmdToExecute = Nothing
 
 			Return dvData
