@@ -136,11 +136,9 @@ Public Class AttendeeVisitorReport
                 col.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupType)
                 dvwData = dac.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, strSP, strOrderBy, col)
             End If
-            dac.Dispose()
 
             Return dvwData
         Catch ex As Exception
-            If dac IsNot Nothing Then dac.Dispose()
             ErrorHandler(ex)
             Return Nothing
         Finally

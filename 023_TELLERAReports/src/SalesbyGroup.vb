@@ -355,13 +355,13 @@ Public Class SalesbyGroup
     ''' </summary>
     Private Function LoadReportData(ByVal intFormatID As Integer, ByVal intCurrencySymbolID As Integer) As DataView
 
+        Dim da As DataAccessComponent = Nothing
         Try
 
-            Dim da As New DataAccessComponent
+            da = New DataAccessComponent
             Dim sp As SqlClient.SqlParameterCollection = da.ParameterCollection
             Dim dvData As DataView = Nothing
 
-            Try
             With sp
 
                 'add parameters
@@ -455,9 +455,7 @@ Public Class SalesbyGroup
 
             End With
 
-            Finally
-                da.Dispose()
-            End Try
+            da.Dispose()
             da = Nothing
             sp = Nothing
 
@@ -467,6 +465,8 @@ Public Class SalesbyGroup
             ErrorHandler(ex)
             ' Any error is passed to ErrorHandler and Nothing is returned.
             Return Nothing
+        Finally
+            If da IsNot Nothing Then da.Dispose()
         End Try
 
     End Function
