@@ -225,8 +225,6 @@ Public Class frmCalendarFormatEdit
                     For Each row As DataGridViewRow In dgvFieldsAvailable.SelectedRows
                         strFilter = strFilter & row.Cells("ID").Value & ","
                     Next row
-                    ' At least one row must be selected; with none, the string is empty and
-                    ' trimming its last character fails.
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
                     strFilter = "ID In (" & strFilter & ")"
 
@@ -267,17 +265,9 @@ Public Class frmCalendarFormatEdit
     Private Sub MoveFieldsDown()
 
         Try
-            Dim lstSelectedRows = New List(Of DataGridViewRow)
             Dim lstSelectedFields = New List(Of Integer)
-            ' Rows.Count is above every Sequence, so any selected row lowers this minimum; the
-            ' maximum starts at 0.
-            Dim intMinSequence As Integer = dgvFieldsSelected.Rows.Count
-            Dim intMaxSequence As Integer
             For Each row As DataGridViewRow In dgvFieldsSelected.SelectedRows
-                lstSelectedRows.Add(row)
                 lstSelectedFields.Add(row.Cells("ID").Value)
-                If row.Cells("Sequence").Value < intMinSequence Then intMinSequence = row.Cells("Sequence").Value
-                If row.Cells("Sequence").Value > intMaxSequence Then intMaxSequence = row.Cells("Sequence").Value
             Next row
             ' The grid is sorted by Sequence, so its rows are taken in display order. Working from
             ' the bottom, each selected row changes places with the unselected row below it, so a
@@ -316,15 +306,9 @@ Public Class frmCalendarFormatEdit
     Private Sub MoveFieldsUp()
 
         Try
-            Dim lstSelectedRows = New List(Of DataGridViewRow)
             Dim lstSelectedFields = New List(Of Integer)
-            Dim intMinSequence As Integer = dgvFieldsSelected.Rows.Count
-            Dim intMaxSequence As Integer
             For Each row As DataGridViewRow In dgvFieldsSelected.SelectedRows
-                lstSelectedRows.Add(row)
                 lstSelectedFields.Add(row.Cells("ID").Value)
-                If row.Cells("Sequence").Value < intMinSequence Then intMinSequence = row.Cells("Sequence").Value
-                If row.Cells("Sequence").Value > intMaxSequence Then intMaxSequence = row.Cells("Sequence").Value
             Next row
             ' Mirror of MoveFieldsDown: working from the top, each selected row changes places with
             ' the unselected row above it, then Sequence is renumbered from 0. Move Up is disabled

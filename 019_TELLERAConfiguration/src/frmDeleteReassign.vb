@@ -272,7 +272,6 @@ Public Class frmDeleteReassign
                         'Get the record count information.
                         intWebUserCount = CInt(objReader("WebUserCount"))
                     End If
-                    objReader.Close()
                     'Load the data
                     objCFGWebSecurityTemplate.Load(intReassignID)
 
@@ -309,9 +308,6 @@ Public Class frmDeleteReassign
             lblMoveTo.Text = strMessage
             ' For an account described as Main, this gives "Delete Account (Main)".
             Me.Text = "Delete " & strDeleteType & " (" & strDelete & ")"
-
-            'Persist the connection
-            DataAccessComponent.PersistConnection = False
 
         Catch ex As Exception
             ErrorHandler(ex)
