@@ -24,7 +24,6 @@ Partial Public Class rptCategoryGroups : Inherits DataDynamics.ActiveReports.Act
 	Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As EventArgs) Handles PageHeader.Format
 		Try
 			lblCompanyName.Text = TELLERASettings.CompanyName
-			lblReportTitle.Text = strReportName
 		Catch exp As System.Exception
 			ErrorHandler(exp)
 		End Try

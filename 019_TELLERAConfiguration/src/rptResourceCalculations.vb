@@ -5,7 +5,6 @@ Public Class rptResourceCalculations
 
     Private strResourceDescription As String
     Private strReportName As String = "Calculations"
-    Private strCategory As String
 
     Public ReadOnly Property ReportName As String
         Get
@@ -18,7 +17,6 @@ Public Class rptResourceCalculations
     ''' </summary>
     Public WriteOnly Property Category As String
         Set(value As String)
-            strCategory = value
             strReportName = value & " Calculations"
         End Set
     End Property
@@ -26,7 +24,6 @@ Public Class rptResourceCalculations
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
         Try
             Me.lblCompanyName.Text = TELLERASettings.CompanyName
-            Me.lblReportTitle.Text = strReportName
         Catch ex As Exception
             ErrorHandler(ex)
         End Try

@@ -11,7 +11,6 @@ Public Class rptResourceExchangeMailboxes
     Private WithEvents PageFooter As DataDynamics.ActiveReports.PageFooter
     Private strResourceDescription As String
     Private strReportName As String = "Exchange Mailboxes"
-    Private strCategory As String
 
     Public Sub New()
         MyBase.New()
@@ -38,7 +37,6 @@ Public Class rptResourceExchangeMailboxes
     ''' </summary>
     WriteOnly Property Category() As String
         Set(ByVal Value As String)
-            strCategory = Value
             strReportName = Value & " Exchange Mailboxes"
         End Set
     End Property
@@ -46,8 +44,6 @@ Public Class rptResourceExchangeMailboxes
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
-            ' Sets the title on every page from ReportName, the same text set in ReportStart.
-            lblReportTitle.Text = strReportName
         Catch ex As Exception
             ErrorHandler(ex)
         End Try

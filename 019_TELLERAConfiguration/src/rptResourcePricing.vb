@@ -6,7 +6,6 @@ Public Class rptResourcePricing
 
 #Region "Class Level Variables"
   Private strReportName As String = "Pricing"
-  Private strCategory As String
 
 #End Region
 
@@ -18,7 +17,6 @@ Public Class rptResourcePricing
   End Property
   Public WriteOnly Property Category() As String
     Set(ByVal Value As String)
-      strCategory = Value
       ' Setting "Rooms" gives ReportName "Rooms Pricing".
       strReportName = Value & " Pricing"
     End Set
@@ -32,7 +30,6 @@ Public Class rptResourcePricing
   Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
     Try
       lblCompanyName.Text = Variables.TELLERASettings.CompanyName
-      lblReportTitle.Text = strReportName
     Catch ex As Exception
       Functions.ErrorHandler(ex)
     End Try
@@ -82,7 +79,6 @@ Public Class rptResourcePricing
       ' Replaces the designer's discount format; Detail_Format then passes the formatted text
       ' through TrimPercent.
       txtDiscountPercent.OutputFormat = "p4"
-      ' Each page header sets this again.
       lblReportTitle.Text = strReportName
     Catch ex As Exception
       Functions.ErrorHandler(ex)
