@@ -131,7 +131,7 @@ Public Class Holiday
 
                 .Add("@Date", SqlDbType.DateTime).Value = stcCurrentHoliday.Date
                 .Add("@Description", SqlDbType.NVarChar).Value = stcCurrentHoliday.Description
-                .Add("@Notes", SqlDbType.NVarChar).Value = If(stcCurrentHoliday.Notes Is Nothing, DBNull.Value, CObj(stcCurrentHoliday.Notes))
+                .Add("@Notes", SqlDbType.NVarChar).Value = Nz(stcCurrentHoliday.Notes, DBNull.Value)
 
                 .Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
 

@@ -257,15 +257,7 @@ Partial Public Class frmNotificationRuleWizard : Inherits GenericForm
                 pnlEventTypes.Visible = True
                 pnlActivePanel = pnlEventTypes
 
-            ElseIf sender Is lblSource Then
-                pnlNotificationType.Visible = True
-                pnlActivePanel = pnlNotificationType
-
-            ElseIf sender Is lblBookingDisplay Then
-                pnlNotificationType.Visible = True
-                pnlActivePanel = pnlNotificationType
-
-            ElseIf sender Is lblDaySensitivity Then
+            ElseIf sender Is lblSource OrElse sender Is lblBookingDisplay OrElse sender Is lblDaySensitivity Then
                 pnlNotificationType.Visible = True
                 pnlActivePanel = pnlNotificationType
 

@@ -33,12 +33,11 @@ Partial Public Class frmViewBrowse
         MyBase.SetObjects()
         TELLERAObject = New View
         Project = BrowseProject.Configuration
+        ReportName = "rptViews"
         If blnPublicViewMode Then
             ListType = "Public Views"
-            ReportName = "rptViews"
         Else
             ListType = "My Views"
-            ReportName = "rptViews"
         End If
         HideViewOptions = True
     End Sub

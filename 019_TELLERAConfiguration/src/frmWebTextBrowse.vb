@@ -8,7 +8,6 @@ Public Class frmWebTextBrowse
     ''' AlignControls reads the zero as "not stored yet".
     ''' </summary>
     Private intEditTop As Integer
-    Private intPrintTop As Integer
     Private intParentTypeID As Common.Constants.ParentType
     Private intParentID As Integer
     Private strParentDescription As String
@@ -85,9 +84,8 @@ Public Class frmWebTextBrowse
 
         End Select
 
-        ' Both positions must be read before the buttons are moved below.
+        ' The Edit position must be read before the buttons are moved below.
         intEditTop = Me.btnEdit.Top
-        intPrintTop = Me.btnPrint.Top
         Me.btnNew.Visible = False
         Me.btnDelete.Visible = False
         ' Print takes Edit's slot before Edit moves up into the slot of the hidden New button, so
@@ -184,11 +182,10 @@ Public Class frmWebTextBrowse
             If btnEdit IsNot Nothing Then
                 If intEditTop = 0 Then
                     Me.btnPrint.Top = Me.btnEdit.Top
-                    Me.btnEdit.Top = Me.btnNew.Top
                 Else
                     Me.btnPrint.Top = intEditTop
-                    Me.btnEdit.Top = Me.btnNew.Top
                 End If
+                Me.btnEdit.Top = Me.btnNew.Top
             End If
         Catch ex As Exception
             Functions.ErrorHandler(ex)
