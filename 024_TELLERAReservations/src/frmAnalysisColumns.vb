@@ -118,7 +118,6 @@ Public Class frmAnalysisColumns
         Try
             Dim lstSelectedRows As New List(Of DataGridViewRow)
             Dim lstSelectedIds As New List(Of Integer)
-            Dim intMaxSelectedSequence As Integer
             Dim intBottomUnselectedSequence As Integer = dgvSelected.Rows.Count
             'get the selected rows
             For Each dgvSelectedRow As DataGridViewRow In dgvSelected.SelectedRows
@@ -130,9 +129,6 @@ Public Class frmAnalysisColumns
                     ' Each comparison is against the previous lowest value plus one, so this ends
                     ' as the lowest selected Sequence plus one.
                     intBottomUnselectedSequence = CInt(dgvSelectedRow.Cells("Sequence").Value + 1)
-                End If
-                If dgvSelectedRow.Cells("Sequence").Value > intMaxSelectedSequence Then
-                    intMaxSelectedSequence = CInt(dgvSelectedRow.Cells("Sequence").Value)
                 End If
             Next
             'get the unselected id above the selection
@@ -188,17 +184,11 @@ Public Class frmAnalysisColumns
             Dim lstSelectedRows As New List(Of DataGridViewRow)
             Dim lstSelectedIds As New List(Of Integer)
             Dim intTopUnselectedSequence As Integer = -1
-            Dim intMaxSelectedSequence As Integer = dgvSelected.Rows.Count
             'get the selected rows
             For Each dgvSelectedRow As DataGridViewRow In dgvSelected.SelectedRows
                 lstSelectedRows.Add(dgvSelectedRow)
                 lstSelectedIds.Add(CInt(dgvSelectedRow.Cells("ID").Value))
                 'get starting points to work with
-                If dgvSelectedRow.Cells("Sequence").Value < intMaxSelectedSequence Then
-                    ' intMaxSelectedSequence ends as the lowest selected Sequence. That is the
-                    ' slot the displaced row moves into.
-                    intMaxSelectedSequence = CInt(dgvSelectedRow.Cells("Sequence").Value)
-                End If
                 If dgvSelectedRow.Cells("Sequence").Value > intTopUnselectedSequence Then
                     intTopUnselectedSequence = CInt(dgvSelectedRow.Cells("Sequence").Value)
                 End If
@@ -531,7 +521,6 @@ Public Class frmAnalysisColumns
                 gintSelectedColumnIDs.Clear()
             Else
 
-                Dim intMaxSelectedSequence As Integer
                 For Each dgvRow As DataGridViewRow In Me.dgvSelected.SelectedRows
                     dvwFields.RowFilter = "ID = " & dgvRow.Cells("ID").Value
                     If dvwFields.Count = 1 Then
@@ -541,14 +530,10 @@ Public Class frmAnalysisColumns
                             gintSelectedColumnIDs.Remove(CInt(dgvRow.Cells("ID").Value))
                         End If
                     End If
-
-                    ' dgvSelected shows a copy of the table, so its cells and indexes still hold
-                    ' the values from before these edits.
-                    If dgvRow.Index > intMaxSelectedSequence Then
-                        intMaxSelectedSequence = dgvRow.Index
-                    End If
                 Next
                 'minus the number deleted above for each remaining column
+                ' dgvSelected shows a copy of the table, so its cells, indexes and selection still
+                ' hold the values from before these edits.
                 For Each dgvRow As DataGridViewRow In Me.dgvSelected.Rows
                     ' Remaining rows close the gap by the number removed above them. Example: with
                     ' rows 0 to 4, removing 1 and 3 makes row 2 become 1 and row 4 become 2.
