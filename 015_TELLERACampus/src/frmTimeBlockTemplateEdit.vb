@@ -242,7 +242,6 @@ Public Class frmTimeBlockTemplateEdit
                 Next drImportPattern
                 MessageBox.Show("Import successful!", "Import", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 dvImportPatterns.Dispose() : dvImportPatterns = Nothing
-                objDAC.Dispose() : objDAC = Nothing
                 spcImportPatterns = Nothing
                 Finally
                     If objDAC IsNot Nothing Then objDAC.Dispose()

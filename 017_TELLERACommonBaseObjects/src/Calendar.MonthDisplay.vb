@@ -267,8 +267,6 @@ Partial Public Class Calendar
             ' This is raised after every render, including a redraw of the same month.
             RaiseEvent MonthChanged()
 
-            Me.Cursor = Cursors.Default
-
         Catch ex As Exception
             ErrorHandler(ex, False)
         Finally

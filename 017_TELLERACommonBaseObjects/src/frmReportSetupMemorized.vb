@@ -288,10 +288,6 @@ Public Class frmReportSetupMemorized
                 blnDataChanged = True
             End If
 
-            'Dispose of the form.
-            frmReportSetupMemorize.Dispose()
-            frmReportSetupMemorize = Nothing
-
         Catch ex As Exception
             'Error - Function: Edit Memorized Report Setup
             Globals.Functions.ErrorHandler(ex)

@@ -79,7 +79,6 @@ Partial Public Class User
         ' The key may not exist; TaskID is reset only when it does.
         If objRegistryKey IsNot Nothing Then
             objRegistryKey.SetValue("TaskID", 0)
-            objRegistryKey.Close()
         End If
 
         DataAccessComponent.ClearDashboardItems()

@@ -616,8 +616,6 @@ Partial Public Class Book
                 End If
 
             End If
-            objGraphics.Dispose()
-            objGraphics = Nothing
 
             ' Raised only when the fill completes without an exception.
             RaiseEvent Updated()

@@ -809,9 +809,7 @@ Partial Public Class Confirmation
 
                 icsFile.WriteLine("END:VCALENDAR")
 
-                ' The file is only complete on disk once the writer is closed.
-                icsFile.Close()
-                icsFile.Dispose()
+                ' The file is only complete on disk once End Using closes the writer.
                 End Using
 
                 dtsDates.Dispose()

@@ -152,7 +152,7 @@ Partial Public Class Functions
         End If
 
         'Remove Data Components
-        cnnTemp.Close() : objData.Dispose()
+        objData.Dispose()
         lstParams.Clear()
 
         'Return the count
