@@ -353,7 +353,7 @@ Partial Public Class rptAcademicBook
                 'Now we'll do a next day label.  Note that i is not incremented here
                 'We want to hit any next day labels after everything else so we can
                 'make sure they're in the right spot in the array
-                If ((timeBookingEnd.Date > timeBookingStart.Date AndAlso (timeBookingEnd.Hour > intStartHour OrElse (timeBookingEnd.Hour = intStartHour AndAlso timeBookingEnd.Minute > 8))) OrElse (lblTempSetupTeardown IsNot Nothing AndAlso timeBookingEnd.Date > timeBookingStart.Date AndAlso (timeBookingEnd.Hour > intStartHour OrElse (timeBookingEnd.Hour = intStartHour AndAlso timeBookingEnd.Minute > 8)))) AndAlso DateDiff(DateInterval.Day, dteStartDate, dteBookingDate) >= 0 AndAlso DateDiff(DateInterval.Day, dteStartDate, timeBookingEnd.Date) <= 6 Then
+                If (timeBookingEnd.Date > timeBookingStart.Date AndAlso (timeBookingEnd.Hour > intStartHour OrElse (timeBookingEnd.Hour = intStartHour AndAlso timeBookingEnd.Minute > 8))) AndAlso DateDiff(DateInterval.Day, dteStartDate, dteBookingDate) >= 0 AndAlso DateDiff(DateInterval.Day, dteStartDate, timeBookingEnd.Date) <= 6 Then
                     lblNextDayBooking = New DataDynamics.ActiveReports.Label
                     lblNextDayBooking.Border.Style = DataDynamics.ActiveReports.BorderLineStyle.Solid
                     lblNextDayBooking.Visible = False

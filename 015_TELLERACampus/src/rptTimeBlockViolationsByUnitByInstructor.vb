@@ -17,8 +17,8 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
         If disposing AndAlso Components IsNot Nothing Then
             Components.Dispose()
         End If
-        If disposing AndAlso fntRowRegular IsNot Nothing Then fntRowRegular.Dispose()
-        If disposing AndAlso fntRowBold IsNot Nothing Then fntRowBold.Dispose()
+        If disposing AndAlso fntRegular IsNot Nothing Then fntRegular.Dispose()
+        If disposing AndAlso fntBold IsNot Nothing Then fntBold.Dispose()
         MyBase.Dispose(disposing)
     End Sub
 
@@ -828,8 +828,8 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
 #End Region
 
     Private blnShowUDFs As Boolean
-    Private fntRowRegular As Font
-    Private fntRowBold As Font
+    Private fntRegular As Font
+    Private fntBold As Font
 
     Public ReadOnly Property ReportName() As String
         Get
@@ -961,10 +961,8 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
             If ShowAll Then
                 ' Both fonts derive from txtNotes, so every restyled column keeps its family and
                 ' size and changes only weight. txtNotes itself is never restyled.
-                If fntRowRegular Is Nothing Then fntRowRegular = New Font(txtNotes.Font, FontStyle.Regular)
-                If fntRowBold Is Nothing Then fntRowBold = New Font(txtNotes.Font, FontStyle.Bold)
-                Dim fntRegular As Font = fntRowRegular
-                Dim fntBold As Font = fntRowBold
+                If fntRegular Is Nothing Then fntRegular = New Font(txtNotes.Font, FontStyle.Regular)
+                If fntBold Is Nothing Then fntBold = New Font(txtNotes.Font, FontStyle.Bold)
 
                 SetFont(Me.Fields("Violation").Value, txtCourse, fntRegular, fntBold)
                 SetFont(Me.Fields("Violation").Value, txtCRN, fntRegular, fntBold)

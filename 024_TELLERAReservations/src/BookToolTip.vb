@@ -970,6 +970,7 @@ Public Class BookToolTip
             lblItem = Nothing
 
             ' With no rows, the loop is skipped and the size set below is the same as before.
+            Using g As System.Drawing.Graphics = CreateGraphics()
             For Each drv As DataRowView In dvServices
                 ' A category label is made for every row, but only the first one gets text. The
                 ' blank ones keep the two columns stepping down together at 16 px per row.
@@ -987,11 +988,10 @@ Public Class BookToolTip
                     lblCategory.Text = "Services:"
                     ' The field column only widens, with 8 px of padding. It never shrinks below
                     ' the width SetLabels found.
-                    Using g As System.Drawing.Graphics = CreateGraphics()
-                        If g.MeasureString(lblCategory.Text, lblCategory.Font).Width > intFieldWidth Then
-                            intFieldWidth = CInt(g.MeasureString(lblCategory.Text, lblCategory.Font).Width + 8)
-                        End If
-                    End Using
+                    Dim sngCategoryWidth As Single = g.MeasureString(lblCategory.Text, lblCategory.Font).Width
+                    If sngCategoryWidth > intFieldWidth Then
+                        intFieldWidth = CInt(sngCategoryWidth + 8)
+                    End If
                 End If
 
                 lblItem.Text = CStr(drv("Category"))
@@ -1005,11 +1005,10 @@ Public Class BookToolTip
 
                 ' Unlike SetLabels, this width has no 500 px cap, so a long service line widens
                 ' the card to its full measured width plus 8 px.
-                Using g As System.Drawing.Graphics = CreateGraphics()
-                    If g.MeasureString(lblItem.Text, lblItem.Font).Width > intValueWidth Then
-                        intValueWidth = CInt(g.MeasureString(lblItem.Text, lblItem.Font).Width + 8)
-                    End If
-                End Using
+                Dim sngItemWidth As Single = g.MeasureString(lblItem.Text, lblItem.Font).Width
+                If sngItemWidth > intValueWidth Then
+                    intValueWidth = CInt(sngItemWidth + 8)
+                End If
 
                 ' New labels need the same handlers as the designer labels. Without them, moving
                 ' or clicking over a service line would not hide the card.
@@ -1023,6 +1022,7 @@ Public Class BookToolTip
                 pnlValue.Controls.Add(lblItem)
                 intFieldTop += 16
             Next
+            End Using
 
             ' Same sizing as SetLabels. Five service rows after a layout ending at 160 give a
             ' height of 160 + 5 * 16 + 2 = 242.

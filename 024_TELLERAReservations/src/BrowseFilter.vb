@@ -551,15 +551,7 @@ Public Class BrowseFilter
         Dim objSearchField As BrowseField
         objField.Show = blnShow
         If TypeOf objField Is BrowseFieldReservation AndAlso DirectCast(objField, BrowseFieldReservation).UDF Then
-            If objField.Field = BrowseFieldType.OchAppointmentTypeUDF Then
-                objSearchField = FindFieldUDF(ParentType.OchAppointment, DirectCast(objField, BrowseFieldReservation).UDFID)
-            ElseIf objField.Field = BrowseFieldType.BookingUDF Then
-                objSearchField = FindFieldUDF(ParentType.Booking, DirectCast(objField, BrowseFieldReservation).UDFID)
-            ElseIf objField.Field = BrowseFieldType.ServiceOrderUDF Then
-                objSearchField = FindFieldUDF(ParentType.ServiceOrder, DirectCast(objField, BrowseFieldReservation).UDFID)
-            Else
-                objSearchField = FindFieldUDF(ParentType.Reservation, DirectCast(objField, BrowseFieldReservation).UDFID)
-            End If
+            objSearchField = FindFieldUDF(ReservationUDFParentType(objField), DirectCast(objField, BrowseFieldReservation).UDFID)
         Else
             objSearchField = FindField(objField.Field)
         End If
@@ -941,15 +933,7 @@ Public Class BrowseFilter
             ' Filters on different UDFs share one field type. So for UDFs the match must have the
             ' same parent type and UDFID and a different filter description.
             If TypeOf objField Is BrowseFieldReservation AndAlso DirectCast(objField, BrowseFieldReservation).UDF Then
-                If objField.Field = BrowseFieldType.OchAppointmentTypeUDF Then
-                    blnFound = Not FindFieldUDF(ParentType.OchAppointment, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                ElseIf objField.Field = BrowseFieldType.BookingUDF Then
-                    blnFound = Not FindFieldUDF(ParentType.Booking, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                ElseIf objField.Field = BrowseFieldType.ServiceOrderUDF Then
-                    blnFound = Not FindFieldUDF(ParentType.ServiceOrder, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                Else
-                    blnFound = Not FindFieldUDF(ParentType.Reservation, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                End If
+                blnFound = Not FindFieldUDF(ReservationUDFParentType(objField), DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
             End If
         End If
 
@@ -1046,6 +1030,23 @@ Public Class BrowseFilter
         Next
 
         Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The UDF parent type of a reservation-side UDF field: appointment type, booking and service
+    ''' order UDFs have their own, and any other field type is taken as a reservation UDF.
+    ''' </summary>
+    Private Shared Function ReservationUDFParentType(ByVal objField As BrowseField) As ParentType
+        Select Case objField.Field
+            Case BrowseFieldType.OchAppointmentTypeUDF
+                Return ParentType.OchAppointment
+            Case BrowseFieldType.BookingUDF
+                Return ParentType.Booking
+            Case BrowseFieldType.ServiceOrderUDF
+                Return ParentType.ServiceOrder
+            Case Else
+                Return ParentType.Reservation
+        End Select
     End Function
 
     Public Function FindFieldUDF(ByVal intParentType As ParentType, ByVal intUDFID As Integer) As BrowseField
@@ -1586,15 +1587,7 @@ Public Class BrowseFilter
                         ' A UDF filter opens a parenthesis only when another filter on the same
                         ' UDF has a different description. Otherwise it is written without one.
                         If blnFound AndAlso TypeOf objField Is BrowseFieldReservation AndAlso DirectCast(objField, BrowseFieldReservation).UDF Then
-                            If objField.Field = BrowseFieldType.OchAppointmentTypeUDF Then
-                                blnFound = Not FindFieldUDF(ParentType.OchAppointment, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            ElseIf objField.Field = BrowseFieldType.BookingUDF Then
-                                blnFound = Not FindFieldUDF(ParentType.Booking, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            ElseIf objField.Field = BrowseFieldType.ServiceOrderUDF Then
-                                blnFound = Not FindFieldUDF(ParentType.ServiceOrder, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            Else
-                                blnFound = Not FindFieldUDF(ParentType.Reservation, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            End If
+                            blnFound = Not FindFieldUDF(ReservationUDFParentType(objField), DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
                         End If
 
                         If blnFound AndAlso TypeOf objField Is BrowseFieldGroup AndAlso DirectCast(objField, BrowseFieldGroup).UDF Then
@@ -1795,15 +1788,7 @@ Public Class BrowseFilter
                         End If
 
                         If blnFound AndAlso TypeOf objField Is BrowseFieldReservation AndAlso DirectCast(objField, BrowseFieldReservation).UDF Then
-                            If objField.Field = BrowseFieldType.OchAppointmentTypeUDF Then
-                                blnFound = Not FindFieldUDF(ParentType.OchAppointment, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            ElseIf objField.Field = BrowseFieldType.BookingUDF Then
-                                blnFound = Not FindFieldUDF(ParentType.Booking, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            ElseIf objField.Field = BrowseFieldType.ServiceOrderUDF Then
-                                blnFound = Not FindFieldUDF(ParentType.ServiceOrder, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            Else
-                                blnFound = Not FindFieldUDF(ParentType.Reservation, DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
-                            End If
+                            blnFound = Not FindFieldUDF(ReservationUDFParentType(objField), DirectCast(objField, BrowseFieldReservation).UDFID, DirectCast(objField, BrowseFieldReservation).FilterDescription) Is Nothing
                         End If
 
                         If blnFound AndAlso TypeOf objField Is BrowseFieldGroup AndAlso DirectCast(objField, BrowseFieldGroup).UDF Then

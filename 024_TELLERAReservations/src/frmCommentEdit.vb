@@ -43,11 +43,7 @@ Public Class frmCommentEdit
     ''' </summary>
     Private Sub cboCommentType_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCommentType.SelectionChangeCommitted, cboCommentType.SelectedValueValidated
 
-        If Object.Equals(Me.cboCommentType.SelectedValue, Me.objCommentTypeShown) Then
-            SetComment(False)
-        Else
-            SetComment()
-        End If
+        SetComment(Not Object.Equals(Me.cboCommentType.SelectedValue, Me.objCommentTypeShown))
 
     End Sub
 
