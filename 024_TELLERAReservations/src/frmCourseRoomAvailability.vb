@@ -234,8 +234,8 @@ Public Class frmCourseRoomAvailability
             Throw New Exception("Time Zone is required.", TELLERAException)
         End If
 
-        ' Errors from here on are handled inside this method, so MoveNext still switches to the
-        ' rooms panel when the query fails.
+        ' Errors from here on are passed on to MoveNext, whose handler reports them and leaves the
+        ' search panel showing when the query fails.
         Try
 
             'change the cursor into a hour glass in case
@@ -273,7 +273,7 @@ Public Class frmCourseRoomAvailability
             params = Nothing
 
         Catch ex As Exception
-            ErrorHandler(ex)
+            Throw
 
             'change the cursor back to the default cursor
         Finally

@@ -6,7 +6,7 @@ Imports TELLERA.Reservations
 ''' <summary>
 ''' The Room Selector as its callers open it with a building: it lists the buildings, shows the one
 ''' it was given and lists that building's rooms, which the server (a loopback App Facade host)
-''' returns here.
+''' returns here; and the course room search, whose lists the server returns too.
 ''' </summary>
 Public Class RoomPickerTests
     Implements IDisposable
@@ -31,6 +31,12 @@ Public Class RoomPickerTests
                                         "GroupingID:System.Int32", "SeqNo:System.Int32", "BuildingCode:System.String", "BuildingDescription:System.String", "HasSyncMailboxes:System.Int32",
                                         "RequiresCheckIn:System.Int32", "Available:System.String", "ViewID:System.Int32", "TimeZoneID:System.Int32", "Alert:System.String"},
                                        "{""Room"":""S-101"",""Description"":""Lecture Theatre"",""Building"":""South Hall"",""Capacity"":80,""ID"":41,""MinCapacity"":0,""RoomTypeID"":2,""RoomType"":" & CInt(RoomClassification.Standard) & ",""BuildingID"":7,""Active"":1,""RoomAccess"":1,""ViewRoom"":1,""GroupingID"":0,""SeqNo"":1,""BuildingCode"":""SH"",""BuildingDescription"":""South Hall"",""HasSyncMailboxes"":0,""RequiresCheckIn"":0,""Available"":"""",""ViewID"":0,""TimeZoneID"":1,""Alert"":""""}")
+        ElseIf strRequest.Contains("tellera_CAM_List_RoomTypes") Then
+            Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String"}, "{""ID"":2,""Description"":""Lecture""}")
+        ElseIf strRequest.Contains("tellera_CAM_List_Features") Then
+            Return AppFacadeHost.Table({"ID:System.Int32", "Feature:System.String"})
+        ElseIf strRequest.Contains("tellera_COM_List_TimeZones") Then
+            Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String"}, "{""ID"":1,""Description"":""Eastern""}")
         End If
         Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "PublicRecord:System.Int32"})
     End Function
@@ -70,6 +76,23 @@ Public Class RoomPickerTests
 
             Assert.Equal(DialogResult.OK, frm.DialogResult)
             Assert.Equal("Lecture Theatre", frm.RoomName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The course room search: when the availability query fails, Next reports it and stays on the
+    ''' search, so Finish cannot hand back a room from an earlier search.
+    ''' </summary>
+    <Fact>
+    Public Sub CourseRoomSearch_FailedQueryStaysOnTheSearch()
+        Using frm As New frmCourseRoomAvailability(5)
+            frm.Show()
+            Find(Of ComboBox)(frm, "cboRoomType").SelectedValue = 2
+            host.StatusCode = 500
+            Find(Of Button)(frm, "btnNext").PerformClick()
+
+            Assert.True(Find(Of Panel)(frm, "pnlSearch").Visible)
+            Assert.False(Find(Of Panel)(frm, "pnlRooms").Visible)
         End Using
     End Sub
 
