@@ -468,8 +468,9 @@ Partial Public Class frmDashboard
         ' other type uses @RecordID. This mirrors the parameters sent to
         ' tellera_RES_Notification_Edit.
         If intNotificationType = TELLERA.Common.Constants.NotificationType.NewCatering OrElse _
-            CType(row.Cells("UDFParentType").Value, TELLERA.Common.Constants.ParentType) = TELLERA.Common.Constants.ParentType.Reservation OrElse _
-            CType(row.Cells("UDFParentType").Value, TELLERA.Common.Constants.ParentType) = TELLERA.Common.Constants.ParentType.Booking Then
+            (intNotificationType = TELLERA.Common.Constants.NotificationType.UDF AndAlso _
+            (CType(row.Cells("UDFParentType").Value, TELLERA.Common.Constants.ParentType) = TELLERA.Common.Constants.ParentType.Reservation OrElse _
+            CType(row.Cells("UDFParentType").Value, TELLERA.Common.Constants.ParentType) = TELLERA.Common.Constants.ParentType.Booking)) Then
             pcParameters.Add("@ReservationID", SqlDbType.Int).Value = intID
         Else
             pcParameters.Add("@RecordID", SqlDbType.Int).Value = intID
