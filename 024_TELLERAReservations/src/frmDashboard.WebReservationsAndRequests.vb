@@ -332,13 +332,14 @@ Partial Public Class frmDashboard
                 Next
 
                 dvwWebReservations = List.WebReservations(datStart, datEnd, intStatuses, intBuildingIDs, TELLERAUser.ID)
+                cmdList.Dispose()
             End If
             Return dvwWebReservations
         Catch ex As Exception
             ErrorHandler(ex)
             Return Nothing
         Finally
-            blnRefreshReminders = False
+            blnRefreshWebReservations = False
         End Try
     End Function
 
