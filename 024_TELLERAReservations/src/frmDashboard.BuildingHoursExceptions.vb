@@ -171,7 +171,7 @@ Partial Public Class frmDashboard
             ' After the error is reported, Nothing is returned to the caller.
             Return Nothing
         Finally
-            blnRefreshReminders = False
+            blnRefreshBuildingHoursExceptions = False
         End Try
 
     End Function
