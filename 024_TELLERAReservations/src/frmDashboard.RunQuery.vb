@@ -129,10 +129,14 @@ Partial Public Class frmDashboard
             ' On Cancel or error the method leaves before binding, so the grid stays as it was
             ' after the reset above.
             If progress.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.Cancel Then
+                progress.Dispose()
                 MessageBox.Show("Query has been cancelled.", "Cancelled", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
-            If progress.Errors Then Exit Sub
+            If progress.Errors Then
+                progress.Dispose()
+                Exit Sub
+            End If
 
             dgvResults.DataSource = progress.Results
             progress.Dispose()
