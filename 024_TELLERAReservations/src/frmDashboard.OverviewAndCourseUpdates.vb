@@ -414,51 +414,54 @@ Partial Public Class frmDashboard
 			If blnDomainTermChange = False AndAlso dgvCourses.RowSelected IsNot Nothing AndAlso dgvCourses.SelectedRows.Count = 1 Then intSelectedCourseDatesID = CInt(dgvCourses.RowSelected.Cells("ID").Value)
 
 			Dim dac As New TELLERA.Common.DataAccessComponent()
-			Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection()
-			Dim intDomainTermID As Integer = If(dgvDomainTerms.RowSelected Is Nothing, 0, CInt(dgvDomainTerms.RowSelected.Cells("ID").Value))
+			Try
+				Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection()
+				Dim intDomainTermID As Integer = If(dgvDomainTerms.RowSelected Is Nothing, 0, CInt(dgvDomainTerms.RowSelected.Cells("ID").Value))
 
-			params.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
+				params.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
 
-			Dim DataSet = dac.RetrieveDataset("tellera_CAM_PostPublishCourses", params)
-			dvwCourseDates = New DataView(DataSet.Tables(0))
-			dvwCourseDates.Sort = "ChangeType, [Change Status], Course"
-			CourseDatesXList = New DataView(DataSet.Tables(1))
+				Dim DataSet = dac.RetrieveDataset("tellera_CAM_PostPublishCourses", params)
+				dvwCourseDates = New DataView(DataSet.Tables(0))
+				dvwCourseDates.Sort = "ChangeType, [Change Status], Course"
+				CourseDatesXList = New DataView(DataSet.Tables(1))
 
-			FillCourseUpdates()
+				FillCourseUpdates()
 
-			' Room assignments belong to the courses of the previous term, so a term change drops
-			' them. A plain refresh reapplies them to the reloaded rows, because the grid was
-			' rebuilt from new data.
-			If blnDomainTermChange = True Then
-				gRoomAssignments.Clear()
-			Else
-				SetRoomAssignments()
-			End If
-
-			If blnDomainTermChange = False AndAlso intSelectedCourseDatesID > 0 AndAlso dgvCourses.RowCount > 0 Then
-				dgvCourses.SelectItem(intSelectedCourseDatesID)
-			End If
-
-			' When nothing is left to review, the term's auto-sync flag is cleared and the term
-			' list is reloaded.
-			If blnDomainTermChange = False AndAlso dvwCourseDates.Count = 0 AndAlso dvwCrosslistings.Count = 0 Then
-				If intDomainTermID <> 0 Then
-					params.Clear()
-					params.Add("@ID", SqlDbType.Int).Value = intDomainTermID
-					params.Add("@AutoSyncUpdatesExist", SqlDbType.Bit).Value = False
-
-					dac.Execute("tellera_CAM_AutoSyncDomainTerm_Update", params)
+				' Room assignments belong to the courses of the previous term, so a term change drops
+				' them. A plain refresh reapplies them to the reloaded rows, because the grid was
+				' rebuilt from new data.
+				If blnDomainTermChange = True Then
+					gRoomAssignments.Clear()
+				Else
+					SetRoomAssignments()
 				End If
 
-				FillDomainTerms()
-			End If
+				If blnDomainTermChange = False AndAlso intSelectedCourseDatesID > 0 AndAlso dgvCourses.RowCount > 0 Then
+					dgvCourses.SelectItem(intSelectedCourseDatesID)
+				End If
 
-			SetCourseUpdatesButtons()
-			EnableCourseUpdatesButtons()
+				' When nothing is left to review, the term's auto-sync flag is cleared and the term
+				' list is reloaded.
+				If blnDomainTermChange = False AndAlso dvwCourseDates.Count = 0 AndAlso dvwCrosslistings.Count = 0 Then
+					If intDomainTermID <> 0 Then
+						params.Clear()
+						params.Add("@ID", SqlDbType.Int).Value = intDomainTermID
+						params.Add("@AutoSyncUpdatesExist", SqlDbType.Bit).Value = False
 
-			dac.Dispose()
-			dac = Nothing
-			params = Nothing
+						dac.Execute("tellera_CAM_AutoSyncDomainTerm_Update", params)
+					End If
+
+					FillDomainTerms()
+				End If
+
+				SetCourseUpdatesButtons()
+				EnableCourseUpdatesButtons()
+
+				params = Nothing
+			Finally
+				dac.Dispose()
+				dac = Nothing
+			End Try
 
 		Catch ex As Exception
 			ErrorHandler(ex)
