@@ -167,11 +167,11 @@ Partial Public Class frmDashboard
 						oError = True
 					End Try
 
-					If oError Then
-						MessageBox.Show("Course Date(s) were published in TELLERA. However an error occurred while publishing to the " & Variables.TELLERASettings.SISTitle & ". See Event Log for details.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-					End If
-
 				Next
+
+				If oError Then
+					MessageBox.Show("Course Date(s) were published in TELLERA. However an error occurred while publishing to the " & Variables.TELLERASettings.SISTitle & ". See Event Log for details.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				End If
 			Else
 				' With manual publishing there are no web service calls. One entry is logged
 				' against the selected domain term instead of one per course.
