@@ -256,48 +256,51 @@ Partial Public Class frmDashboard
 
             Dim DataAccess As New Common.DataAccessComponent
             Dim parameters As SqlParameterCollection = DataAccess.ParameterCollection
+            Try
 
-            parameters.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
+                parameters.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
 
-            dvwCrosslistings = DataAccess.Retrieve("tellera_CAM_PostPublishCrosslistValidation", "Course", parameters)
+                dvwCrosslistings = DataAccess.Retrieve("tellera_CAM_PostPublishCrosslistValidation", "Course", parameters)
 
-            FillCrosslistValidation()
+                FillCrosslistValidation()
 
-            ' The view moves to the crosslist tab only when it was on Courses, Courses is empty
-            ' and crosslistings exist. In every other case the Courses tab is selected, even if
-            ' the crosslist tab was active.
-            If dvwCourseDates.Count = 0 AndAlso dvwCrosslistings.Count > 0 AndAlso tabPostPublishCourses.SelectedTab Is tabCourses Then
-                tabPostPublishCourses.SelectedTab = tabCrosslistValidation
-            Else
-                tabPostPublishCourses.SelectedTab = tabCourses
-            End If
-
-            If intCrosslistingID > 0 Then
-                If dgvCrosslistValidation.RowCount > 0 Then
-                    dgvCrosslistValidation.SelectItem(intCrosslistingID)
-                End If
-            End If
-
-            ' When both lists are empty, the term's AutoSyncUpdatesExist flag is cleared and the
-            ' term list is reloaded. A domain term change skips this step.
-            If Not blnDomainTermChange AndAlso dvwCourseDates.Count = 0 AndAlso dvwCrosslistings.Count = 0 Then
-                If intDomainTermID <> 0 Then
-                    ' The collection still holds @DomainTermID from the retrieve, so it is cleared
-                    ' before the update parameters are added.
-                    parameters.Clear()
-                    parameters.Add("@ID", SqlDbType.Int).Value = intDomainTermID
-                    parameters.Add("@AutoSyncUpdatesExist", SqlDbType.Bit).Value = False
-                    DataAccess.Execute("tellera_CAM_AutoSyncDomainTerm_Update", parameters)
+                ' The view moves to the crosslist tab only when it was on Courses, Courses is empty
+                ' and crosslistings exist. In every other case the Courses tab is selected, even if
+                ' the crosslist tab was active.
+                If dvwCourseDates.Count = 0 AndAlso dvwCrosslistings.Count > 0 AndAlso tabPostPublishCourses.SelectedTab Is tabCourses Then
+                    tabPostPublishCourses.SelectedTab = tabCrosslistValidation
+                Else
+                    tabPostPublishCourses.SelectedTab = tabCourses
                 End If
 
-                FillDomainTerms()
+                If intCrosslistingID > 0 Then
+                    If dgvCrosslistValidation.RowCount > 0 Then
+                        dgvCrosslistValidation.SelectItem(intCrosslistingID)
+                    End If
+                End If
 
-            End If
+                ' When both lists are empty, the term's AutoSyncUpdatesExist flag is cleared and the
+                ' term list is reloaded. A domain term change skips this step.
+                If Not blnDomainTermChange AndAlso dvwCourseDates.Count = 0 AndAlso dvwCrosslistings.Count = 0 Then
+                    If intDomainTermID <> 0 Then
+                        ' The collection still holds @DomainTermID from the retrieve, so it is cleared
+                        ' before the update parameters are added.
+                        parameters.Clear()
+                        parameters.Add("@ID", SqlDbType.Int).Value = intDomainTermID
+                        parameters.Add("@AutoSyncUpdatesExist", SqlDbType.Bit).Value = False
+                        DataAccess.Execute("tellera_CAM_AutoSyncDomainTerm_Update", parameters)
+                    End If
+
+                    FillDomainTerms()
+
+                End If
 
 
-            DataAccess.Dispose()
-            DataAccess = Nothing
-            parameters = Nothing
+                parameters = Nothing
+            Finally
+                DataAccess.Dispose()
+                DataAccess = Nothing
+            End Try
 
         Catch ex As Exception
             Functions.ErrorHandler(ex)
@@ -405,6 +408,7 @@ Partial Public Class frmDashboard
             parameters.Add("@CourseDatesID", SqlDbType.Int).Value = intCourseDatesID
             parameters.Add("@SwapCourseDatesID", SqlDbType.Int).Value = intSwapCourseDatesID
             data.Execute("tellera_CAM_PostPublishSwap_UnassignRooms", parameters)
+            data.Dispose()
 
             ' Course dates are reloaded only when processing returns True.
             If ProcessCourses() Then
@@ -474,6 +478,8 @@ Partial Public Class frmDashboard
         Catch ex As Exception
             Functions.ErrorHandler(ex)
         Finally
+            If oData IsNot Nothing Then oData.Dispose()
+            If frm IsNot Nothing Then frm.Dispose()
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -497,6 +503,7 @@ Partial Public Class frmDashboard
             parameters.Add("@RoomID", SqlDbType.Int).Value = dgvCourses.RowSelected.Cells("TELLERARoomID").Value
 
             Dim dvwConflicts As DataView = data.Retrieve("tellera_CAM_PostPublish_Conflicts", "Date, TimeBookingStart, Room", parameters)
+            data.Dispose()
 
             Dim frm As New frmViewBookings(dvwConflicts)
             frm.Text = "View Conflicts"
