@@ -79,12 +79,14 @@ Partial Public Class frmDashboard
             Select Case intDashboardType
                 Case DashboardType.WebReservations
                     blnCheckWebReservations = True
+                    blnRefreshWebReservations = True
                     FillWebReservations()
                 Case DashboardType.WebRequests
                     blnCheckWebRequests = True
                     SetWebRequests()
                 Case DashboardType.WaitList
                     blnCheckWaitList = True
+                    blnRefreshWaitList = True
                     FillWaitList()
                 Case DashboardType.ReconfirmDates
                     blnCheckReconfirmDates = True
@@ -205,7 +207,7 @@ Partial Public Class frmDashboard
     ''' </summary>
     Private Sub btnGoTo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGoTo.Click, dgvNotifications.DoubleClick
         If btnGoTo.Enabled Then
-            blnDoubleClicked = True
+            blnDoubleClicked = tmrDoubleClick.Enabled
             GoToNotificationRecord()
         End If
     End Sub

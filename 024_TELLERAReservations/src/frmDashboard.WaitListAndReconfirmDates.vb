@@ -170,8 +170,8 @@ Partial Public Class frmDashboard
             ' When the query fails, Nothing is returned and the grid is bound to it.
             Return Nothing
         Finally
-            ' blnRefreshReminders is cleared whether the query succeeds or fails.
-            blnRefreshReminders = False
+            ' blnRefreshWaitList is cleared whether the query succeeds or fails.
+            blnRefreshWaitList = False
         End Try
     End Function
     Private Sub GoToWaitListBooking()
@@ -346,7 +346,7 @@ Partial Public Class frmDashboard
             Globals.Functions.ErrorHandler(ex)
             Return Nothing
         Finally
-            blnRefreshReminders = False
+            blnRefreshReconfirmDates = False
         End Try
     End Function
     Private Sub GoToReconfirmDateBooking()
