@@ -408,7 +408,7 @@ Partial Public Class frmDashboard
         Static blnFormLoaded As Boolean
         Try
             If Not blnFormLoaded Then
-                blnFormLoaded = False
+                blnFormLoaded = True
                 dgvDomainTerms.DateFormat = TELLERAUser.FormatDateTimeShort
                 FillDomainTerms()
                 If dgvDomainTerms.RowCount = 0 Then
