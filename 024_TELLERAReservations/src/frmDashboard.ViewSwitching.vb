@@ -303,7 +303,7 @@ Partial Public Class frmDashboard
         Finally
             ' Redraw, repaint and cursor are restored here so that an error in any view still
             ' leaves the form usable.
-            If splDashboard IsNot Nothing Then
+            If splDashboard IsNot Nothing AndAlso Not Me.IsDisposed Then
                 splDashboard.Visible = True
                 SendMessage(Me.Handle, WM_SETREDRAW, 1, 0)
                 ' Invalidate(True) repaints the child controls too, because their painting was
