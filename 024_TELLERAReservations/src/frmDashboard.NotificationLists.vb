@@ -203,6 +203,8 @@ Partial Public Class frmDashboard
     ''' </summary>
     Private Sub FillNotificationLists()
 
+        Dim blnShowDeleted As Boolean = ReservationNode.ShowDeleted
+
         Try
             Cursor = Cursors.WaitCursor
 
@@ -220,7 +222,6 @@ Partial Public Class frmDashboard
             Dim row As DataGridViewRow = dgvNotificationRule.RowSelected
             Dim nodServiceOrder As ServiceOrderNode
             Dim booking As ReservationNode
-            Dim blnShowDeleted As Boolean
 
             ' This is captured before any branch below expands the panel. The scroll adjustment
             ' further down then only happens when the panel was collapsed and has just opened.
@@ -342,6 +343,7 @@ Partial Public Class frmDashboard
             ErrorHandler(ex)
 
         Finally
+            ReservationNode.ShowDeleted = blnShowDeleted
             Cursor = Cursors.Default
         End Try
 
