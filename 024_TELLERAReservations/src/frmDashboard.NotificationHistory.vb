@@ -380,11 +380,13 @@ Partial Public Class frmDashboard
             dgvHistory.DateFormat = Variables.TELLERAUser.FormatDateTimeShort
             dgvHistory.DataSource = dvwHistory
             dgvHistory.ClearSelection()
-            ' Tabs are rebuilt only if History is absent or New is present. Otherwise the current
-            ' tabs and the selected tab are left as they are.
+            ' Tabs are rebuilt only if History is absent or New or Deleted is present. Otherwise the
+            ' current tabs and the selected tab are left as they are.
             If tabNotification.TabPages.Contains(tabHistory) = False OrElse
-                    tabNotification.TabPages.Contains(tabNew) = True Then
+                    tabNotification.TabPages.Contains(tabNew) = True OrElse
+                    tabNotification.TabPages.Contains(tabDeleted) = True Then
                 If tabNotification.TabPages.Contains(tabNew) Then tabNotification.TabPages.Remove(tabNew)
+                If tabNotification.TabPages.Contains(tabHistory) Then tabNotification.TabPages.Remove(tabHistory)
                 If tabNotification.TabPages.Contains(tabDeleted) Then tabNotification.TabPages.Remove(tabDeleted)
                 If tabNotification.TabPages.Contains(tabNotified) Then tabNotification.TabPages.Remove(tabNotified)
                 tabNotification.TabPages.Add(tabHistory)
