@@ -80,6 +80,7 @@ Public Class frmDataExtractionBrowse
             TELLERAObject.Load(row.Cells(3).Value)
             OpenItem(New frmDataExtractionEdit(CType(TELLERAObject, BrowseFilter)))
             CType(MdiParent, BaseForm).ResetQueries()
+            Return True
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
