@@ -67,16 +67,20 @@ Partial Public Class frmDataExtractionEdit
             CType(TELLERAObject, BrowseFilter).FilterType = CType(cboFilterType.SelectedValue, BrowseMode)
 
             ' The navigator list is rebound on every mode change, so the WorkOrders branch below
-            ' sets index 0 on the fresh list. Employees and Locations do not enable the navigator
-            ' combo here; chkDisplayInBrowser_CheckedChanged decides that.
+            ' sets index 0 on the fresh list. Employees and Locations enable the navigator combo
+            ' to follow the checkbox, as chkDisplayInBrowser_CheckedChanged does.
             cboOpenInNavigator.DataSource = OpenNavigatorModes()
             Select Case CType(TELLERAObject, BrowseFilter).BrowseMode
                 Case BrowseMode.Employees
                     chkDisplayInBrowser.Enabled = True
                     lblDisplayInBrowser.Enabled = True
+                    cboOpenInNavigator.Enabled = chkDisplayInBrowser.Checked
+                    lblOpenInNavigator.Enabled = chkDisplayInBrowser.Checked
                 Case BrowseMode.Locations
                     chkDisplayInBrowser.Enabled = True
                     lblDisplayInBrowser.Enabled = True
+                    cboOpenInNavigator.Enabled = chkDisplayInBrowser.Checked
+                    lblOpenInNavigator.Enabled = chkDisplayInBrowser.Checked
                 Case BrowseMode.WorkOrders
                     chkDisplayInBrowser.Enabled = True
                     lblDisplayInBrowser.Enabled = True
@@ -335,7 +339,7 @@ Partial Public Class frmDataExtractionEdit
                                 Case BrowseFieldType.UDFEmployeeYearMonth
                                     oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Employee, CType(oRow.Cells(3).Value, Integer))
                                 Case BrowseFieldType.UDFEmployeeTimeUnits
-                                    oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Vehicle, CType(oRow.Cells(3).Value, Integer))
+                                    oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Employee, CType(oRow.Cells(3).Value, Integer))
                                 Case BrowseFieldType.UDFvendorAdmin
                                     oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Vendor, CType(oRow.Cells(3).Value, Integer))
                                 Case BrowseFieldType.UDFencroachments
@@ -409,7 +413,7 @@ Partial Public Class frmDataExtractionEdit
                                 Case BrowseFieldType.UDFEmployeeYearMonth
                                     oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Employee, CType(oRow.Cells(3).Value, Integer))
                                 Case BrowseFieldType.UDFEmployeeTimeUnits
-                                    oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Vehicle, CType(oRow.Cells(3).Value, Integer))
+                                    oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Employee, CType(oRow.Cells(3).Value, Integer))
                                 Case BrowseFieldType.UDFvendorAdmin
                                     oField = CType(TELLERAObject, BrowseFilter).FindFieldUDF(ParentType.Vendor, CType(oRow.Cells(3).Value, Integer))
                                 Case BrowseFieldType.UDFencroachments
