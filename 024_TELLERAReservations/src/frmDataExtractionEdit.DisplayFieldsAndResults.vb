@@ -515,6 +515,7 @@ Partial Public Class frmDataExtractionEdit : Inherits EditForm
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             ErrorHandler(ex)
         End Try
 
