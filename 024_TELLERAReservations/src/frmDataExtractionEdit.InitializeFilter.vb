@@ -25,6 +25,7 @@ Partial Public Class frmDataExtractionEdit
         Try
             Dim i As Integer, iSeq As Integer
             Dim NewField As BrowseField = Nothing
+            Dim FirstField As BrowseField = Nothing
             Dim Field As BrowseField
             ' Copy the field list before Clear. ArrayList.Clone is shallow: the old field objects
             ' are shared, but the list survives Clear, so the criteria set earlier can be restored
@@ -89,6 +90,7 @@ Partial Public Class frmDataExtractionEdit
                 End Select
                 ' Output columns get sequences 0, 1, 2 and so on. When this loop ends, iSeq equals
                 ' the number of output columns.
+                If iSeq = 0 Then FirstField = NewField
                 NewField.Sequence = iSeq : iSeq += 1
             Next
 
@@ -224,11 +226,11 @@ Partial Public Class frmDataExtractionEdit
                         If NewField Is Nothing OrElse Not (NewField.FilterDescription = String.Empty) Then
                             If NewField Is Nothing Then
                                 ' In this branch i is only ever raised, never lowered. The
-                                ' filter's UDFCount is bumped only when it already exceeds i.
+                                ' filter's UDFCount is then set past i.
                                 If CType(TELLERAObject, BrowseFilter).UDFCount > i Then
                                     i = CType(TELLERAObject, BrowseFilter).UDFCount
-                                    CType(TELLERAObject, BrowseFilter).UDFCount += 1
                                 End If
+                                CType(TELLERAObject, BrowseFilter).UDFCount = i + 1
                             Else
                                 If NewField.UDFCount > i Then
                                     i = NewField.UDFCount
@@ -297,9 +299,9 @@ Partial Public Class frmDataExtractionEdit
                     ' restored AdvancedFilter and DateAndTime.
                     NewField.AdvancedFilter = Field.AdvancedFilter
                     NewField.DateAndTime = Field.DateAndTime
-                    ' A field still at sequence 0 takes iSeq, which places it after all output
-                    ' columns. Example: with 3 output columns it gets 3.
-                    If NewField.Sequence = 0 Then NewField.Sequence = iSeq
+                    ' An added field still at sequence 0 takes iSeq, which places it after all
+                    ' output columns. Example: with 3 output columns it gets 3.
+                    If NewField.Sequence = 0 AndAlso Not NewField Is FirstField Then NewField.Sequence = iSeq : iSeq += 1
                     NewField.SetFilter(Field.Operator, Field.Value1, Field.Value2, Field.ValueDescription)
                 End If
             Next
