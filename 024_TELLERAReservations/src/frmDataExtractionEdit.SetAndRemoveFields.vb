@@ -14,7 +14,7 @@ Partial Public Class frmDataExtractionEdit
             ' the old filter instead of adding to it.
             dvwFilterFields = New DataView(CType(dgvFields.DataSource, DataView).Table)
             If txtFilterFieldSearch.Text <> String.Empty Then
-                dvwFilterFields.RowFilter = "Field LIKE '*" & txtFilterFieldSearch.Text & "*'"
+                dvwFilterFields.RowFilter = LikeFilter("Field", txtFilterFieldSearch.Text)
             End If
             dgvFields.DataSource = dvwFilterFields
             dgvFields.Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
@@ -39,7 +39,7 @@ Partial Public Class frmDataExtractionEdit
             If txtFieldSearch.Text = String.Empty Then
                 dvwAvailableFields.RowFilter = "Selected = 0"
             Else
-                dvwAvailableFields.RowFilter = "Selected = 0 AND Field LIKE '*" & txtFieldSearch.Text & "*'"
+                dvwAvailableFields.RowFilter = "Selected = 0 AND " & LikeFilter("Field", txtFieldSearch.Text)
             End If
             dvwAvailableFields.Sort = "Level, SortSequence, Field"
 
@@ -138,7 +138,6 @@ Partial Public Class frmDataExtractionEdit
             Dim alFieldsToRemove As ArrayList = New ArrayList
             Dim field As BrowseField
             Dim lst As New List(Of BrowseField)
-            Dim y As Integer
 
             If blnRemoveAll = True Then
                 For Each row As DataGridViewRow In dgvSelected.Rows
@@ -171,19 +170,23 @@ Partial Public Class frmDataExtractionEdit
                         dvwFields(0).Item("Sequence") = 0
                         dvwFields(0).Item("OrderBySequence") = 0
                     End If
-                    ' y ends as the highest selected grid index. Rows after it are renumbered
-                    ' below, which relies on the grid order matching Sequence.
-                    If row.Index > y Then y = row.Index
                 Next
                 For Each row As DataGridViewRow In dgvSelected.Rows
-                    ' Example: with rows at indices 2 and 3 selected, y is 3, and each row whose
-                    ' Sequence is above 3 drops by 2.
-                    If row.Cells("Sequence").Value > y Then
+                    ' Each unselected row drops by the selected rows above it, which relies on the
+                    ' grid order matching Sequence. Example: with rows 1 and 3 selected, row 2
+                    ' drops by 1 and row 4 by 2.
+                    Dim intRemovedBefore As Integer = 0
+                    If Not row.Selected Then
+                        For Each selRow As DataGridViewRow In dgvSelected.SelectedRows
+                            If selRow.Index < row.Index Then intRemovedBefore += 1
+                        Next
+                    End If
+                    If intRemovedBefore > 0 Then
                         dvwFields.RowFilter = "ID = " & row.Cells("ID").Value
                         If dvwFields.Count = 1 Then
                             ' dgvSelected is bound to a copy, so the Sequence values read here are
                             ' those before this removal.
-                            dvwFields(0).Item("Sequence") -= dgvSelected.SelectedRows.Count
+                            dvwFields(0).Item("Sequence") -= intRemovedBefore
                         End If
                     End If
                 Next
