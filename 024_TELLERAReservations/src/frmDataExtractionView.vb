@@ -502,9 +502,11 @@ Public Class frmDataExtractionView
       ' on screen.
       If objProgress.ShowDialog(Me.MdiParent) = Windows.Forms.DialogResult.Cancel Then
         Windows.Forms.MessageBox.Show("Query has been cancelled.", "Cancelled", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
+        objProgress.Dispose()
         Exit Sub
       End If
       If objProgress.Errors Then
+        objProgress.Dispose()
         Exit Sub
       End If
 
@@ -831,6 +833,8 @@ Public Class frmDataExtractionView
       Me.Cursor = Cursors.Default
     Catch ex As Exception
       Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+    Finally
+      Me.Cursor = Cursors.Default
     End Try
 
   End Sub
