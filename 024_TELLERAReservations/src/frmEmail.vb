@@ -360,7 +360,7 @@ Public Class frmEmail
             If blnDisableTextChangeEvent Then Return
             blnDisableCheckBoxEvent = True
 
-            If InStr(txtTo.Text, strContactEmailAddress) = 0 OrElse strContactEmailAddress = String.Empty Then
+            If InStr(1, txtTo.Text, strContactEmailAddress, CompareMethod.Text) = 0 OrElse strContactEmailAddress = String.Empty Then
                 If chkToContact.Checked Then
                     chkToContact.Checked = False
                 End If
@@ -368,7 +368,7 @@ Public Class frmEmail
                 chkToContact.Checked = True
             End If
 
-            If InStr(txtTo.Text, strAltContactEmailAddress) = 0 OrElse strAltContactEmailAddress = String.Empty Then
+            If InStr(1, txtTo.Text, strAltContactEmailAddress, CompareMethod.Text) = 0 OrElse strAltContactEmailAddress = String.Empty Then
                 If chkToAltContact.Checked Then
                     chkToAltContact.Checked = False
                 End If
@@ -376,7 +376,7 @@ Public Class frmEmail
                 chkToAltContact.Checked = True
             End If
 
-            If InStr(txtTo.Text, strGroupEmailAddress) = 0 OrElse strGroupEmailAddress = String.Empty Then
+            If InStr(1, txtTo.Text, strGroupEmailAddress, CompareMethod.Text) = 0 OrElse strGroupEmailAddress = String.Empty Then
                 If chkToGroup.Checked Then
                     chkToGroup.Checked = False
                 End If
@@ -402,7 +402,7 @@ Public Class frmEmail
             If blnDisableTextChangeEvent Then Return
             blnDisableCheckBoxEvent = True
 
-            If InStr(txtCC.Text, strContactEmailAddress) = 0 OrElse strContactEmailAddress = String.Empty Then
+            If InStr(1, txtCC.Text, strContactEmailAddress, CompareMethod.Text) = 0 OrElse strContactEmailAddress = String.Empty Then
                 If chkCCContact.Checked Then
                     chkCCContact.Checked = False
                 End If
@@ -410,7 +410,7 @@ Public Class frmEmail
                 chkCCContact.Checked = True
             End If
 
-            If InStr(txtCC.Text, strAltContactEmailAddress) = 0 OrElse strAltContactEmailAddress = String.Empty Then
+            If InStr(1, txtCC.Text, strAltContactEmailAddress, CompareMethod.Text) = 0 OrElse strAltContactEmailAddress = String.Empty Then
                 If chkCCAltContact.Checked Then
                     chkCCAltContact.Checked = False
                 End If
@@ -418,7 +418,7 @@ Public Class frmEmail
                 chkCCAltContact.Checked = True
             End If
 
-            If InStr(txtCC.Text, strGroupEmailAddress) = 0 OrElse strGroupEmailAddress = String.Empty Then
+            If InStr(1, txtCC.Text, strGroupEmailAddress, CompareMethod.Text) = 0 OrElse strGroupEmailAddress = String.Empty Then
                 If chkCCGroup.Checked Then
                     chkCCGroup.Checked = False
                 End If
@@ -1045,10 +1045,11 @@ Public Class frmEmail
 #End Region
 
     Protected Overridable Sub SendEmail()
+        Dim strAttachment As String = String.Empty
+        Dim emlMessage As EmailMessage = Nothing
         Try
 
-            Dim strAttachment As String = String.Empty
-            Dim emlMessage As New EmailMessage
+            emlMessage = New EmailMessage
             If txtTo.Text = String.Empty Then
                 Me.SelectControl(txtTo)
                 Throw New Exception("Recipient is required.", Variables.TELLERAException)
@@ -1110,7 +1111,7 @@ Public Class frmEmail
                             TiffExport.Export(rptReport.Document, strAttachment)
                     End Select
 
-                    gstrAttachments.Add(strAttachment)
+                    If Not gstrAttachments.Contains(strAttachment) Then gstrAttachments.Add(strAttachment)
 
                     If Not blnConfirmation Then
                         emlMessage.Source = EmailSource.Report
@@ -1203,7 +1204,7 @@ Public Class frmEmail
                     Case EmailFormat.HTML
                         emlMessage.IsBodyHtml = True
                     Case EmailFormat.PlainText
-                        If emlMessage.Body.IndexOf(vbCrLf) = -1 Then
+                        If strBodyHeader.IndexOf(vbCrLf) = -1 Then
                             strBodyHeader = strBodyHeader.Replace(vbLf, vbCrLf)
                         End If
                     Case Else
@@ -1313,6 +1314,14 @@ Public Class frmEmail
             ErrorHandler(ex)
         Finally
             System.Windows.Forms.Cursor.Current = Cursors.Default
+            Try
+                If emlMessage IsNot Nothing Then emlMessage.Dispose()
+                If rptReport IsNot Nothing AndAlso System.IO.File.Exists(strAttachment) Then
+                    System.IO.File.Delete(strAttachment)
+                End If
+            Catch ex As Exception
+                ErrorHandler(ex)
+            End Try
         End Try
     End Sub
 End Class
