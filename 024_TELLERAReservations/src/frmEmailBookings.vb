@@ -216,6 +216,7 @@ Public Class frmEmailBookings
             ' Bookings are fetched on the first send only. Later sends on this form reuse the same
             ' view, so the IDs must be set before the first send.
             If dvwBookings Is Nothing Then GetBookings()
+            If dvwBookings Is Nothing Then Exit Sub
 
             prgEmail.Maximum = dvwBookings.Count
             prgEmail.Value = 0
@@ -388,17 +389,23 @@ Public Class frmEmailBookings
                                 End If
                             Catch exc As Exception
                                 Throw exc
+                            Finally
+                                client.Dispose()
                             End Try
                         Catch exc As Exception
+                            oMessage.Dispose()
                             ' An HttpException is logged and replaced by a message asking the user
                             ' to check the SMTP server settings.
                             If TypeOf exc Is System.Web.HttpException Then
                                 TELLERA.Common.Globals.Functions.ErrorHandler(exc, False)
                                 Throw New Exception("Message was not sent. Verify SMTP Server Information.")
+                            Else
+                                Throw
                             End If
                         End Try
                     End If
                     oMessage.Save()
+                    oMessage.Dispose()
                 End If
             Next
 

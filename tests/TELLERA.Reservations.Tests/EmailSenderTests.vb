@@ -63,4 +63,28 @@ Public Class EmailSenderTests
         Assert.NotEmpty(lstLogged)
     End Sub
 
+    ''' <summary>Email Bookings: a server that refuses the connection stops the run; nothing is saved as sent.</summary>
+    <Fact>
+    Public Sub EmailBookingsReportsARefusedServerAndSavesNothing()
+        Dim tcp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        tcp.Start()
+        Common.Globals.Variables.TELLERASettings.SMTPServerPort = CType(tcp.LocalEndpoint, Net.IPEndPoint).Port
+        tcp.Stop()
+        Common.Globals.Variables.TELLERAUser.SMTPServer = "127.0.0.1"
+        Dim strBookings As String = AppFacadeHost.Table({"ReservationID:System.Int32", "GroupName:System.String", "EventName:System.String", "BookingDate:System.DateTime", "BuildingCode:System.String", "RoomCode:System.String", "Location:System.String", "EmailAddress:System.String", "AltEmailAddress:System.String", "GroupEmailAddress:System.String", "WebUserEmailAddress:System.String"},
+                                                         "{""ReservationID"":1042,""GroupName"":""Acme"",""EventName"":""Gala"",""BookingDate"":""2024-03-09T00:00:00"",""BuildingCode"":""A"",""RoomCode"":""101"",""Location"":"""",""EmailAddress"":""ann@example.com"",""AltEmailAddress"":"""",""GroupEmailAddress"":"""",""WebUserEmailAddress"":""""}")
+        Using host As New AppFacadeHost(Function(r) If(r.Contains("tellera_RES_EmailBookings"), strBookings, Nothing)), watcher As New MessageWatcher()
+            Dim frm As New frmEmailBookings With {.BookingIDs = New List(Of Integer) From {5}}
+            Invoke(frm, "FillForm")
+            Find(Of TextBox)(frm, "txtFrom").Text = "desk@example.com"
+            Find(Of CheckBox)(frm, "chkToContact").Checked = True
+
+            Dim ex As Exception = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Invoke(frm, "EmailBookings"))
+            Assert.IsType(Of Net.Mail.SmtpException)(ex.InnerException)
+
+            Assert.DoesNotContain(host.Requests, Function(r) r.Contains("tellera_RES_EmailMessage_Edit"))
+            Assert.DoesNotContain("Messages have been sent.", watcher.Messages)
+        End Using
+    End Sub
+
 End Class
