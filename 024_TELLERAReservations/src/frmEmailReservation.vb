@@ -62,11 +62,12 @@ Public Class frmEmailReservation
 	End Sub
 
     Protected Overrides Sub SendEmail()
-        Dim eml As EmailMessage
+        Dim eml As EmailMessage = Nothing
         Dim drvReservation As DataRowView
         Dim MessageHeader As TELLERA.Configuration.Message = Nothing
         Dim MessageFooter As TELLERA.Configuration.Message = Nothing
         Dim blnInvoices As Boolean
+        Dim strInvoice As String = Nothing
 
         Try
             Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -225,11 +226,11 @@ Public Class frmEmailReservation
                 If TELLERAUser.UseLotusNotes Then
                     eml.AttachmentFileNames = Attachments
                     If blnInvoices Then
-                        eml.AttachmentFileNames.Add(GetInvoice(drvReservation))
+                        strInvoice = GetInvoice(drvReservation)
+                        eml.AttachmentFileNames.Add(strInvoice)
                     End If
                     Functions.SendLotusNotesEmail(eml)
                 Else
-                    Attachments.Clear()
                     eml.AttachmentFileNames = Attachments
                     For Each strAttachment As String In Attachments
                         eml.Attachments.Add(New System.Net.Mail.Attachment(strAttachment))
@@ -237,7 +238,7 @@ Public Class frmEmailReservation
                     Next
 
                     If blnInvoices Then
-                        Dim strInvoice As String = GetInvoice(drvReservation)
+                        strInvoice = GetInvoice(drvReservation)
                         eml.AttachmentFileNames.Add(strInvoice)
                         eml.Attachments.Add(New System.Net.Mail.Attachment(strInvoice))
                         eml.Attachment = True
@@ -274,6 +275,12 @@ Public Class frmEmailReservation
                     eml.Save()
                 End If
 
+                If strInvoice IsNot Nothing Then
+                    Attachments.Remove(strInvoice)
+                    strInvoice = Nothing
+                End If
+                eml.Dispose()
+
             Next
             ' The form closes only after every message has gone. On an exception the loop stops
             ' and the form stays open, but messages sent before the failure are already out and
@@ -283,6 +290,12 @@ Public Class frmEmailReservation
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         Finally
             Cursor.Current = Cursors.Default
+            If strInvoice IsNot Nothing Then
+                Attachments.Remove(strInvoice)
+            End If
+            If eml IsNot Nothing Then
+                eml.Dispose()
+            End If
         End Try
     End Sub
 
