@@ -314,7 +314,7 @@ Partial Public Class frmGroupAssignWebUsers
     Private Sub AssignGroup()
 
         'Local Declarations
-        Dim clsComponent As DataAccessComponent
+        Dim clsComponent As DataAccessComponent = Nothing
         Dim sprParameters As SqlParameterCollection
         Dim dstWebUsers As DataSet
         Dim dstGroups As DataSet
@@ -378,6 +378,8 @@ Partial Public Class frmGroupAssignWebUsers
             Me.Close()
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+        Finally
+            If clsComponent IsNot Nothing Then clsComponent.Dispose()
         End Try
 
     End Sub
