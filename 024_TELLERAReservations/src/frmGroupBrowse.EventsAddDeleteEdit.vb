@@ -516,6 +516,7 @@ Partial Public Class frmGroupBrowse
             ' the user cannot reach.
             If Me.Modal Then
                 frmTemp.ShowDialog()
+                frmTemp.Dispose()
             Else
                 frmTemp.MdiParent = Me.MdiParent
                 frmTemp.Show()
