@@ -184,6 +184,9 @@ Partial Public Class frmGroupBrowse
 
             objDV = objDA.Retrieve("tellera_RES_GroupItemCounts", objParams)
 
+            objDA.Dispose()
+            objParams = Nothing
+
             ' With no row returned, the tab captions keep their previous counts.
             If objDV.Count > 0 Then
                 tabReminders.Text = "Reminders (" & objDV.Item(0).Item("ReminderCount") & ")"
