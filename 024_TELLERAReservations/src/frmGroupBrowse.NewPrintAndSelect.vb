@@ -260,9 +260,11 @@ Partial Public Class frmGroupBrowse
                 intSalesRepID = dr("SalesRepID")
                 intPayTypeID = dr("PayTypeID")
                 blnVIP = dr("VIP")
-                ' Whatever contact was chosen above, intContactID ends up as the row's
+                ' When no contact was chosen above, intContactID ends up as the row's
                 ' DefaultContactID.
-                intContactID = dr("DefaultContactID")
+                If Not blnContactSelected AndAlso intLastSearchMethod <> GroupSearchMethod.GroupName Then
+                    intContactID = dr("DefaultContactID")
+                End If
                 blnContactRequired = dr("ContactRequired")
                 enumGroupStatus = CInt(dr("GroupStatusID"))
 
