@@ -76,7 +76,7 @@ Partial Public Class frmGroupBrowse
 
             ' Detail panes follow only a single selected data row. Multi-selection or a grouping
             ' header row resets them.
-            If gvData.SelectedRowsCount <= 1 AndAlso Not row Is Nothing AndAlso Not gvData.IsGroupRow(gvData.GetSelectedRows(0)) Then
+            If gvData.SelectedRowsCount = 1 AndAlso Not row Is Nothing AndAlso Not gvData.IsGroupRow(gvData.GetSelectedRows(0)) Then
                 ' On the Contacts tab with exactly one contact chosen, that contact is kept.
                 ' Otherwise the current contact falls back to the group's default contact.
                 If tabGroups.SelectedTab IsNot tabContacts OrElse dgvGroupItems.SelectedRows.Count <> 1 Then
