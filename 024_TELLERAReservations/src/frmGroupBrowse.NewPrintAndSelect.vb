@@ -236,7 +236,7 @@ Partial Public Class frmGroupBrowse
                 If blnContactSelected Then
                     intContactID = dgvGroupItems.RowSelected.Cells("ID").Value
                 Else
-                    If intLastSearchMethod = GroupSearchMethod.GroupName Then
+                    If intLastSearchMethod = GroupSearchMethod.ContactName Then
                         intContactID = dr("ContactID")
                     End If
                 End If
@@ -262,7 +262,7 @@ Partial Public Class frmGroupBrowse
                 blnVIP = dr("VIP")
                 ' When no contact was chosen above, intContactID ends up as the row's
                 ' DefaultContactID.
-                If Not blnContactSelected AndAlso intLastSearchMethod <> GroupSearchMethod.GroupName Then
+                If Not blnContactSelected AndAlso intLastSearchMethod <> GroupSearchMethod.ContactName Then
                     intContactID = dr("DefaultContactID")
                 End If
                 blnContactRequired = dr("ContactRequired")

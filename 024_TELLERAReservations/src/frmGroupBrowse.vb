@@ -253,7 +253,7 @@ Partial Public Class frmGroupBrowse
 
 			' Whether a contact row is highlighted decides if the selection carries a contact
 			' along with the group.
-			blnContactSelected = (dgvGroupItems.RowSelected IsNot Nothing) : Call SelectGroup()
+			blnContactSelected = (tabGroups.SelectedTab Is tabContacts AndAlso dgvGroupItems.RowSelected IsNot Nothing) : Call SelectGroup()
 
 		Catch ex As Exception
 
@@ -541,7 +541,7 @@ Partial Public Class frmGroupBrowse
 
 			' The flag must be set before SplitPosition changes, because that change raises
 			' SplitterMoved.
-			blnSplitterHAutoSize = True : Variables.TELLERAUser.BookSplitterHPosition = 0 : splGroups.SplitPosition = splGroups.MinSize
+			blnSplitterHAutoSize = True : Variables.TELLERAUser.GroupBrowseSplitterHPosition = 0 : splGroups.SplitPosition = splGroups.MinSize
 
 		Catch ex As Exception
 
@@ -587,6 +587,7 @@ Partial Public Class frmGroupBrowse
 			' administrator, access -152 or a valid department, plus its own access right.
 			If gvData.SelectedRowsCount = 1 Then
 
+				mnuPrintTransactionReport.Visible = True : mnuPrintStatements.Visible = True : mnuVoidedTransactionReport.Visible = True : mnuGeneralLedgerDistribution.Visible = True : mnuAgeingReport.Visible = True
 				mnuPrintTransactionReport.Enabled = (Variables.TELLERAUser.Type = Common.Constants.UserType.Administrator OrElse Variables.TELLERAUser.SecurityAccess(-152) OrElse Variables.TELLERAUser.DepartmentIsValid) AndAlso Variables.TELLERAUser.SecurityAccess(-53)
 				mnuPrintStatements.Enabled = (Variables.TELLERAUser.Type = Common.Constants.UserType.Administrator OrElse Variables.TELLERAUser.SecurityAccess(-152) OrElse Variables.TELLERAUser.DepartmentIsValid) AndAlso Variables.TELLERAUser.SecurityAccess(-95)
 				mnuVoidedTransactionReport.Enabled = (Variables.TELLERAUser.Type = Common.Constants.UserType.Administrator OrElse Variables.TELLERAUser.SecurityAccess(-152) OrElse Variables.TELLERAUser.DepartmentIsValid) AndAlso Variables.TELLERAUser.SecurityAccess(-82)
