@@ -218,14 +218,16 @@ Partial Public Class frmGroupNavigator
 
 #Region "Reassign"
     Private Sub ReassignReservations()
+        Dim frmReassign As frmGroupReassign = Nothing
+        Dim objDataAccess As DataAccessComponent = Nothing
         Try
             If gvParentList.GetFocusedDataRow Is Nothing OrElse gvParentList.SelectedRowsCount = 0 OrElse gvParentList.IsGroupRow(gvParentList.GetSelectedRows(0)) Then Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
 
-            Dim frmReassign As New frmGroupReassign
+            frmReassign = New frmGroupReassign
             ' AndAlso short-circuits, so the confirmation only appears after the reassign dialog
             ' returns OK, and its wording uses the group name picked there.
             If frmReassign.ShowDialog(MdiParent) = DialogResult.OK AndAlso System.Windows.Forms.MessageBox.Show("Is it OK to reassign the " & Variables.TELLERASettings.GroupTitleSingular & " on the selected Reservations to '" & frmReassign.GroupName & "'?", "Reassign Reservations", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                Dim objDataAccess As New DataAccessComponent
+                objDataAccess = New DataAccessComponent
                 Dim colParams As SqlParameterCollection = objDataAccess.ParameterCollection
                 Dim dstReservations As New DataSet("Reservations")
                 Dim dtbReservations As DataTable = dstReservations.Tables.Add("Data")
@@ -272,15 +274,15 @@ Partial Public Class frmGroupNavigator
 
                 SetParentList()
 
-                objDataAccess.Dispose()
-                objDataAccess = Nothing
                 colParams = Nothing
             End If
-            frmReassign.Dispose()
-            frmReassign = Nothing
 
         Catch exc As Exception
             Functions.ErrorHandler(exc)
+        Finally
+            ' Released on every path, also when the reassign procedure throws.
+            If objDataAccess IsNot Nothing Then objDataAccess.Dispose()
+            If frmReassign IsNot Nothing Then frmReassign.Dispose()
         End Try
     End Sub
 #End Region
