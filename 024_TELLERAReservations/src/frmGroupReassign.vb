@@ -300,11 +300,12 @@ Public Class frmGroupReassign
 
 	Private Sub GetGroup(ByVal blnGroupBrowse As Boolean, ByVal blnCheckGroupAlerts As Boolean)
 		Dim intContactID As Integer
+		Dim frmGroup As frmGroupBrowse = Nothing
 		Try
 			Cursor.Current = Cursors.WaitCursor
 
 			' Display the groups (if no predefined group specified)
-			Dim frmGroup As New frmGroupBrowse
+			frmGroup = New frmGroupBrowse
 			If TELLERASettings.AutoFillGroupFields Then
 				If blnGroupBrowse Then
 					If frmGroup.ShowDialog(Me) <> DialogResult.Cancel Then
@@ -428,6 +429,7 @@ Public Class frmGroupReassign
 		Catch ex As Exception
 			ErrorHandler(ex)
 		Finally
+			If frmGroup IsNot Nothing Then frmGroup.Dispose()
 			Cursor.Current = Cursors.Default
 		End Try
 	End Sub
