@@ -730,7 +730,7 @@ Public Class frmManageServices
             If Me.gvData.IsGroupRow(intRow) = False AndAlso Me.gvData.IsValidRowHandle(intRow) Then
                 alIDs.Add(CType(Me.gvData.GetRowCellDisplayText(intRow, "ServiceOrderID"), Integer))
                 ' Stops at the first deleted order, before any query is made.
-                If CBool(Me.gvData.GetRowCellDisplayText(intRow, "Deleted")) = True Then strError = "One or more Service Orders are deleted and cannot be changed." : Exit Sub
+                If CBool(Me.gvData.GetRowCellDisplayText(intRow, "Deleted")) = True Then strError = "One or more Service Orders are deleted and cannot be changed." : dac.Dispose() : Exit Sub
             End If
         Next
         prms.Add("@ServiceOrderList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(alIDs, "ServiceOrders")
@@ -860,6 +860,9 @@ Public Class frmManageServices
             prms.Add("@StateID", SqlDbType.Int).Value = intStateID
             prms.Add("@UserID", SqlDbType.Int).Value = Variables.TELLERAUser.ID
             dac.Execute("tellera_RES_ServiceOrders_ChangeState", prms)
+            dac.Dispose()
+            dac = Nothing
+            prms = Nothing
             Me.GetData()
             Common.BaseObjects.Functions.SelectGridViewRows(gvData, "ServiceOrderID", alIDs)
             Me.SetServiceOrderDetails()
