@@ -262,7 +262,11 @@ Public Class frmNagivatorExplodeComboRoom
         pc.Add("@Source", SqlDbType.Int).Value = Common.Constants.NotificationSource.None
 
         ' DialogResult and Close are reached only if Execute returns without an exception.
-        dac.Execute("tellera_RES_Navigator_ExplodeCombo", pc)
+        Try
+            dac.Execute("tellera_RES_Navigator_ExplodeCombo", pc)
+        Finally
+            dac.Dispose()
+        End Try
         Me.DialogResult = DialogResult.OK
         Me.Close()
 
