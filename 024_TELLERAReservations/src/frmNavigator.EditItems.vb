@@ -229,6 +229,7 @@ Partial Public Class frmNavigator
                             ' True here also skips SetContextMenu.
                             CType(treBooking.Parent, ReservationNode).Refresh = True
                             FillTree()
+                            f.Dispose()
                             Return True
                         End If
                     End If
