@@ -69,6 +69,8 @@ Partial Public Class frmNavigator
 
                 With dxgGridSettings
                     .Captions.Add(New DXGridCaption("EventColor", " "))
+                    .Captions.Add(New DXGridCaption("Building", TELLERA.Common.Globals.Variables.TELLERASettings.BuildingTitleSingular))
+                    .Captions.Add(New DXGridCaption("Room", TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitleSingular))
                     .DateColumns.Add(2)
                     .TimeColumns.Add(3)
                     .TimeColumns.Add(4)
@@ -154,8 +156,8 @@ Partial Public Class frmNavigator
             'need to get the currently grouped columns before changing the datasource
             Dim lstGridGroupByFields As New List(Of Integer)
             ' Grouped column handles are read before the columns are cleared. They are kept only
-            ' when the list type matches the previous call, because they are reapplied by position
-            ' to the newly generated columns.
+            ' when the list type matches the previous call that rebuilt the list, because they are
+            ' reapplied by position to the newly generated columns.
             If intListType = intLastListType Then
                 If gvData.GroupedColumns.Count > 0 Then
                     For i As Integer = 0 To gvData.GroupedColumns.Count - 1
@@ -164,7 +166,7 @@ Partial Public Class frmNavigator
                 End If
             End If
 
-            intLastListType = intListType
+            If Not TypeOf treNode Is ServiceOrderDetailNode Then intLastListType = intListType
 
             ' The layout about to be replaced is saved under the previous list type, so each list
             ' type keeps its own layout. blnSaveGridView is cleared below, so a list that was only
@@ -268,11 +270,6 @@ Partial Public Class frmNavigator
                 If lstGridGroupByFields.Count > 0 Then gvData.ExpandAllGroups()
 
                 intPreviousListType = intListType
-
-                If TypeOf treNode Is ReservationNode Then
-                    dxgGridSettings.Captions.Add(New DXGridCaption("Building", TELLERA.Common.Globals.Variables.TELLERASettings.BuildingTitleSingular))
-                    dxgGridSettings.Captions.Add(New DXGridCaption("Room", TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitleSingular))
-                End If
             End If
 
             SetHeader(treSelectedNode)
