@@ -325,6 +325,8 @@ Partial Public Class frmNavigator
 		Catch exError As System.Exception
 			Common.Globals.Functions.ErrorHandler(exError)
 		Finally
+			Common.DataAccessComponent.PersistConnection = False
+			treNavigator.Visible = True
 			SendMessage(Me.Handle, &HB, 1, 0) 'Enables screen redrawing
 			' Child controls are invalidated too, since nothing was painted while redraw was off.
 			Me.Invalidate(True)
@@ -457,7 +459,7 @@ Partial Public Class frmNavigator
 		For Each mnuMenuItem In ctxCommonNew.MenuItems
 			If mnuMenuItem Is mnuNewReminder AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationAdd) = True AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.[AccessReminders]) = True Then
 				mnuReservationNew.MenuItems.Add(mnuMenuItem.CloneMenu)
-			ElseIf Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationAdd) = True Then
+			ElseIf Not mnuMenuItem Is mnuNewReminder AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReservationAdd) = True Then
 				mnuReservationNew.MenuItems.Add(mnuMenuItem.CloneMenu)
 			End If
 		Next
