@@ -95,6 +95,8 @@ Partial Public Class frmNavigator
 
                     ' This returns before the shared tail below, so the reservation is not added
                     ' to the list, the tree is not filled again and nothing is reselected.
+                    frmTools.Dispose()
+                    frmTools = Nothing
                     Exit Sub
 
                 Case frmNavigatorTools.Tool.CopyReservation, _
