@@ -53,6 +53,7 @@ Partial Public Class frmNavigator
 				' set, and the category outputs are left as they were.
 				If CDbl(gvData.GetRowCellDisplayText(intRow, "Deleted")) <> 0 Then
 					strError = "One or more Service Orders are deleted and cannot be changed."
+					cmd.Dispose()
 					Exit Sub
 				End If
 			End If
@@ -468,8 +469,9 @@ Partial Public Class frmNavigator
 
 	Private Sub PrintServiceOrder(treNode As ServiceOrderNode)
 
+		Dim cmd As DataAccessComponent = Nothing
+
 		Try
-			Dim cmd As DataAccessComponent
 			Dim par As SqlClient.SqlParameterCollection
 
 			Dim dtvData As DataView
@@ -556,6 +558,7 @@ Partial Public Class frmNavigator
 
 		Finally
 
+			If cmd IsNot Nothing Then cmd.Dispose()
 			Cursor = Cursors.Default
 
 		End Try
@@ -668,7 +671,7 @@ Partial Public Class frmNavigator
 			dtv = cmd.Retrieve("tellera_RES_Reservation_TransactionReport", "CurrencyDescription, Date, Type, InvoiceNo", par)
 			' An empty result raises an error before Report is replaced, so the previous
 			' report stays assigned.
-			If dtv.Count = 0 Then Throw New Exception("No data to print.", TELLERAException)
+			If dtv.Count = 0 Then cmd.Dispose() : Throw New Exception("No data to print.", TELLERAException)
 			rpt = New rptTransactionReport
 			Report = rpt
 			' The data source is set after Report is assigned, and RunReport follows.
@@ -700,7 +703,7 @@ Partial Public Class frmNavigator
 			' A selected booking gives an order for that booking. Any other node gives one
 			' spanning the reservation's first to last booking.
 			If TypeOf treSelectedNode Is BookingNode Then
-				beo = New BanquetEventOrder(intReservationID, CType(treSelectedNode, BookingNode).ID, CType(treSelectedNode, BookingNode).TimeBookingStart, CType(treSelectedNode, BookingNode).TimeBookingStart, 0, Nothing)
+				beo = New BanquetEventOrder(intReservationID, CType(treSelectedNode, BookingNode).ID, CType(treSelectedNode, BookingNode).TimeBookingStart, CType(treSelectedNode, BookingNode).TimeBookingEnd, 0, Nothing)
 			Else
 				rsn = FindReservation(intReservationID)
 				beo = New BanquetEventOrder(rsn.ID, 0, rsn.FirstBooking, rsn.LastBooking, 0, Nothing)
