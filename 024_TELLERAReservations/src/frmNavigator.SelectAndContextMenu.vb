@@ -34,7 +34,9 @@ Partial Public Class frmNavigator
                 ' the tree. The count is recalculated first so the display text, tab text and this
                 ' check all use the new value.
                 If CType(treNode.Parent, ReservationNode).UserDefinedFieldCount = 0 Then
+                    Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
                     treNode.Remove()
+                    treNode = treParent
                 End If
             ElseIf TypeOf treNode.Parent Is BookingNode Then
                 'Recalculate the number of user defined fields
@@ -44,7 +46,9 @@ Partial Public Class frmNavigator
                 'Update the user defined field tab's text
                 tabUserDefinedFields.Text = "User Defined Fields (" & CType(treNode.Parent, BookingNode).UserDefinedFieldCount & ")"
                 If CType(treNode.Parent, BookingNode).UserDefinedFieldCount = 0 Then
+                    Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
                     treNode.Remove()
+                    treNode = treParent
                 End If
             ElseIf TypeOf treNode.Parent Is ServiceOrderNode Then
                 'Recalculate the number of user defined fields
@@ -54,7 +58,9 @@ Partial Public Class frmNavigator
                 'Update the user defined field tab's text
                 tabUserDefinedFields.Text = "User Defined Fields (" & CType(treNode.Parent, ServiceOrderNode).UserDefinedFieldCount & ")"
                 If CType(treNode.Parent, ServiceOrderNode).UserDefinedFieldCount = 0 Then
+                    Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
                     treNode.Remove()
+                    treNode = treParent
                 End If
             End If
         End If
