@@ -226,6 +226,7 @@ Partial Public Class frmNavigator
             btnPropertiesEdit.Enabled = False
             btnPropertiesPrint.Enabled = False
             Me.ctxBooking.MenuItems.Clear()
+            Me.mnuNewDrawing.Visible = False
             Exit Sub
         End If
 
@@ -292,7 +293,7 @@ Partial Public Class frmNavigator
                 TELLERAUser.SecurityAccess(SecurityProcess.BookingDeskAccess) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders]) AndAlso _
                 treNode.RoomAccess AndAlso treNode.StatusAccess Then
                     Me.mnuBookingNew.MenuItems.Add(mnuContext.CloneMenu)
-                ElseIf (DateIsLocked(treNode.StartDate) = False) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.BookingDeskAccess) AndAlso treNode.RoomAccess AndAlso treNode.StatusAccess Then
+                ElseIf mnuContext IsNot Me.mnuNewReminder AndAlso (DateIsLocked(treNode.StartDate) = False) AndAlso TELLERAUser.SecurityAccess(SecurityProcess.BookingDeskAccess) AndAlso treNode.RoomAccess AndAlso treNode.StatusAccess Then
                     Me.mnuBookingNew.MenuItems.Add(mnuContext.CloneMenu)
                 End If
             Next
@@ -359,7 +360,6 @@ Partial Public Class frmNavigator
         If DateIsLocked(treNode.StartDate) = False AndAlso TELLERAUser.SecurityAccess(SecurityProcess.UpdateStatus) AndAlso treNode.Invoiced = False AndAlso treNode.RoomAccess AndAlso treNode.StatusAccess AndAlso treNode.ParentCrossListBookingID = 0 AndAlso treNode.StatusType = BookingStatusType.Definite AndAlso Not treNode.BookingDepositExists Then
             If blnStart Then Me.ctxBooking.MenuItems.Add(Me.mnuBookingSplitter.CloneMenu)
             Me.ctxBooking.MenuItems.Add(Me.mnuCommonDelete.CloneMenu)
-            If (intCopyType = CopyType.Bookings AndAlso aintCopy.Count > 0) Then Me.ctxBooking.MenuItems.Add(Me.mnuCommonPaste.CloneMenu)
             blnStart = True
         End If
 
@@ -560,13 +560,14 @@ Partial Public Class frmNavigator
             Select Case treNode.CategoryType
 
                 ' Housekeeping and subcontractor orders get every common New item except
-                ' attachments, plus a user-defined field. Special events get only the user-defined
-                ' field. Other categories get only the new item.
+                ' attachments (reminders only with the Reminders right), plus a user-defined field.
+                ' Special events get only the user-defined field. Other categories get only the
+                ' new item.
                 Case CategoryType.Housekeeping, CategoryType.Subcontractor
                     Me.mnuServiceOrderNew.MenuItems.Add(Me.mnuServiceOrderNewSplitter.CloneMenu)
                     Dim mnuContext As MenuItem
                     For Each mnuContext In Me.ctxCommonNew.MenuItems
-                        If Not mnuContext Is Me.mnuNewAttachment Then
+                        If Not mnuContext Is Me.mnuNewAttachment AndAlso (Not mnuContext Is Me.mnuNewReminder OrElse TELLERAUser.SecurityAccess(SecurityProcess.[AccessReminders])) Then
                             Me.mnuServiceOrderNew.MenuItems.Add(mnuContext.CloneMenu)
                         End If
                     Next
