@@ -111,6 +111,8 @@ Partial Class frmNavigator
                     lblWebUser.Visible = False
                 Else
                     lblWebUser.Text = DirectCast(treNode, ReservationNode).WebUser.Replace("&", "&&")
+                    lblWebUserLabel.Visible = True
+                    lblWebUser.Visible = True
                 End If
 
                 ' The e-mail menu is rebuilt from empty on each reservation, so it only offers
