@@ -365,7 +365,7 @@ Partial Public Class frmNavigator
 
 						' don't need to show selections tab because they are at the ServiceOrderDetail level
 						If Not TELLERAUser.NavigatorHideEmptyTabs OrElse CType(treNode, ServiceOrderNode).History Then
-							tabNavigator.Controls.AddRange(New TabPage() {tabSummary, tabProperties})
+							tabNavigator.Controls.AddRange(New TabPage() {tabSummary, tabProperties, tabHistory})
 						Else
 							tabNavigator.Controls.Add(tabSummary)
 							tabNavigator.Controls.Add(tabProperties)
@@ -385,7 +385,7 @@ Partial Public Class frmNavigator
 				End If
 
 				If TypeOf treNode Is ServiceOrderDetailNode Then
-					If Not TELLERAUser.NavigatorHideEmptyTabs OrElse Not CType(treNode, ServiceOrderDetailNode).History Then
+					If Not TELLERAUser.NavigatorHideEmptyTabs OrElse CType(treNode, ServiceOrderDetailNode).History Then
 
 						' The Selections tab appears only when the detail has sub-items.
 						If CType(treNode, ServiceOrderDetailNode).SubItemsExist Then
@@ -398,6 +398,7 @@ Partial Public Class frmNavigator
 
 					Else
 						tabNavigator.Controls.Add(tabProperties)
+						If CType(treNode, ServiceOrderDetailNode).SubItemsExist Then tabNavigator.Controls.Add(tabSelections)
 					End If
 
 				End If

@@ -1,0 +1,49 @@
+Imports System.Reflection
+Imports TELLERA.Common.Constants
+Imports TELLERA.Common.Globals
+Imports TELLERA.Reservations
+
+''' <summary>
+''' The navigator, for a selected node: its tabs (a service order or service order detail with
+''' history shows the History tab, whether the user shows empty tabs or hides them) and its New
+''' menu (a user who may add reservations but lacks the Reminders right is not offered a new
+''' reminder; the categories the menus read come through the App Facade host as an empty list).
+''' </summary>
+Public Class NavigatorTests
+
+    Public Sub New()
+        TestGlobals.SetUp()
+    End Sub
+
+    <Fact>
+    Public Sub AServiceOrderWithHistory_ShowsTheHistoryTab()
+        Assert.True(ShowsHistory(New TELLERA.Common.Controls.ServiceOrderNode With {.CategoryType = TELLERA.Common.Constants.CategoryType.Catering, .History = True}))
+    End Sub
+
+    <Fact>
+    Public Sub ADetailWithHistory_ShowsTheHistoryTab_WhenEmptyTabsAreHidden()
+        TELLERA.Common.Globals.Variables.TELLERAUser.NavigatorHideEmptyTabs = True
+        Assert.True(ShowsHistory(New TELLERA.Common.Controls.ServiceOrderDetailNode With {.History = True}))
+    End Sub
+
+    ''' <summary>Whether the navigator's SetTabs, run for the node, puts the History tab among the tabs.</summary>
+    Private Shared Function ShowsHistory(ByVal treNode As TELLERA.Common.Controls.NavigatorNode) As Boolean
+        Using watcher As New MessageWatcher(), frm As New frmNavigator()
+            FormReflection.Invoke(frm, "SetTabs", treNode, True)
+            Return CType(FormReflection.Member(frm, "_tabNavigator").GetValue(frm), TabControl).TabPages.Contains(CType(FormReflection.Member(frm, "_tabHistory").GetValue(frm), TabPage))
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub WithoutTheRemindersRight_TheReservationNewMenuOffersNoReminder()
+        GetType(User).GetField("gintSecurityProcesses", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Variables.TELLERAUser, New List(Of SecurityProcess) From {SecurityProcess.ReservationAdd})
+        Using host As New AppFacadeHost(Function(r) AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Boolean", "ResourceCategoryTypeCode:System.String"})), watcher As New MessageWatcher(), frm As New frmNavigator()
+            FormReflection.Invoke(frm, "InitializeContextMenus")
+            Dim strReminder As String = CType(FormReflection.Member(frm, "_mnuNewReminder").GetValue(frm), MenuItem).Text
+            Dim mnuNew As MenuItem = CType(FormReflection.Member(frm, "_mnuReservationNew").GetValue(frm), MenuItem)
+            Assert.DoesNotContain(strReminder, mnuNew.MenuItems.Cast(Of MenuItem)().Select(Function(m) m.Text))
+            Assert.Contains(CType(FormReflection.Member(frm, "_mnuNewComment").GetValue(frm), MenuItem).Text, mnuNew.MenuItems.Cast(Of MenuItem)().Select(Function(m) m.Text))
+        End Using
+    End Sub
+
+End Class
