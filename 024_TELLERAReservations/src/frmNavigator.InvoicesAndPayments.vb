@@ -404,6 +404,7 @@ Partial Public Class frmNavigator
 				' Cancelling the reason dialog exits before anything is voided.
 				If .ShowDialog(MyBase.MdiParent) <> Windows.Forms.DialogResult.OK Then
 
+					.Dispose()
 					Exit Sub
 
 				End If
@@ -460,6 +461,7 @@ Partial Public Class frmNavigator
 
 				If .ShowDialog(MyBase.MdiParent) <> Windows.Forms.DialogResult.OK Then
 
+					.Dispose()
 					Exit Sub
 
 				End If
