@@ -56,6 +56,8 @@ Partial Public Class frmNavigator
 
                 Case 0
 
+                    dvwTimes.Dispose()
+                    dac.Dispose()
                     Throw New Exception("Cannot update " & TELLERASettings.SISTitle & ". No corresponding " & TELLERASettings.RoomTitleSingular & " exists in the SIS.", TELLERAException)
 
                 Case 1
@@ -74,6 +76,8 @@ Partial Public Class frmNavigator
                         ' The dialog is disposed here because Exit Sub skips the Dispose below.
                         frmTimes.Dispose()
                         frmTimes = Nothing
+                        dvwTimes.Dispose()
+                        dac.Dispose()
 
                         Exit Sub
 
@@ -106,6 +110,9 @@ Partial Public Class frmNavigator
             Catch exError As Exception
 
                 ErrorHandler(exError, False)
+                myWebService.Dispose()
+                dvwTimes.Dispose()
+                dac.Dispose()
                 Throw New Exception("An error occurred while attempting to connect to the " & TELLERASettings.SISTitle & ". See Event Log for details.")
 
             End Try
@@ -210,6 +217,7 @@ Partial Public Class frmNavigator
             ' An empty history shows a message and no report is run.
             If dvwHistory.Count = 0 Then
 
+                dac.Dispose()
                 Throw New Exception("No data to print.", TELLERAException)
 
             Else
