@@ -818,7 +818,7 @@ Partial Public Class frmNavigator
         Me.dgvAttachments.FrozenColumns = CType(resources.GetObject("dgvAttachments.FrozenColumns"), System.Collections.Generic.List(Of Integer))
         Me.dgvAttachments.GroupBrowse = False
         Me.dgvAttachments.HiddenColumns = CType(resources.GetObject("dgvAttachments.HiddenColumns"), System.Collections.Generic.List(Of Integer))
-        Me.dgvAttachments.IDColumn = 4
+        Me.dgvAttachments.IDColumn = 5
         Me.dgvAttachments.IgnoreSpecialColumns = False
         Me.dgvAttachments.Location = New System.Drawing.Point(0, 0)
         Me.dgvAttachments.Margin = New System.Windows.Forms.Padding(4)
