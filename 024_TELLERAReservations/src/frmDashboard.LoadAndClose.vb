@@ -129,7 +129,7 @@ Partial Public Class frmDashboard
             ' SplitterDistance only accepts values between Panel1MinSize and the size less
             ' Panel2MinSize. A saved position outside that range is skipped, which leaves the
             ' default layout.
-            If TELLERAUser.NotificationVSplitterPosition >= Me.splNotifications.Panel1MinSize AndAlso TELLERAUser.NotificationVSplitterPosition <= Me.splNotifications.Width - Me.splNotifications.Panel2MinSize Then
+            If TELLERAUser.NotificationVSplitterPosition >= Me.splNotifications.Panel1MinSize AndAlso TELLERAUser.NotificationVSplitterPosition <= Me.splNotifications.Height - Me.splNotifications.Panel2MinSize Then
 				Me.splNotifications.SplitterDistance = TELLERAUser.NotificationVSplitterPosition
 			End If
             ' The same range guard applies to the dashboard splitter.

@@ -116,12 +116,13 @@ Partial Public Class frmNavigator
         Try
             ' One-shot timer: it is disabled first so the saved positions are applied only once.
             tmrSetSplitters.Enabled = False
-            ' A saved distance is applied only when it lies between Panel1MinSize and Width minus
-            ' Panel2MinSize. Outside that range it is ignored, and the designer position stays.
+            ' A saved distance is applied only when it lies between Panel1MinSize and Width (Height
+            ' for the horizontal splItems) minus Panel2MinSize. Outside that range it is ignored,
+            ' and the designer position stays.
             If TELLERAUser.NavigatorSplitterPositionV >= splNavigator.Panel1MinSize AndAlso TELLERAUser.NavigatorSplitterPositionV <= splNavigator.Width - splNavigator.Panel2MinSize Then
                 splNavigator.SplitterDistance = TELLERAUser.NavigatorSplitterPositionV
             End If
-            If TELLERAUser.NavigatorSplitterPositionH >= splItems.Panel1MinSize AndAlso TELLERAUser.NavigatorSplitterPositionH <= splItems.Width - splItems.Panel2MinSize Then
+            If TELLERAUser.NavigatorSplitterPositionH >= splItems.Panel1MinSize AndAlso TELLERAUser.NavigatorSplitterPositionH <= splItems.Height - splItems.Panel2MinSize Then
                 splItems.SplitterDistance = TELLERAUser.NavigatorSplitterPositionH
             End If
         Catch ex As Exception
@@ -465,10 +466,12 @@ Partial Public Class frmNavigator
                         ' row.
                         dstVCHosts.Tables(0).DefaultView.RowFilter = "ID = " & frmPick.BookingID
                         drvHost = dstVCHosts.Tables(0).DefaultView(0)
+                        frmPick.Dispose()
                     Else
 
                         ' Cancelling the picker abandons the new booking. Finally still restores
                         ' the cursor.
+                        frmPick.Dispose()
                         Exit Sub
                     End If
 
@@ -575,6 +578,7 @@ Partial Public Class frmNavigator
                         End If
                 End Select
 
+                If frmDetail IsNot Nothing Then frmDetail.Dispose()
                 frmDetail = New frmServiceOrderDetailEdit(objServiceOrderDetail)
                 ' Notes editing and inventory checking apply only to resource categories.
                 ' Inventory checking follows the booking's CommitsInventory.
