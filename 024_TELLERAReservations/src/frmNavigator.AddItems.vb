@@ -132,6 +132,9 @@ Partial Public Class frmNavigator
                                                 sodServiceOrderDetail.Quantity = sorServiceOrder.EstimatedCount
                                             End If
                                     End Select
+                                    If Not frmServiceOrderDetail Is Nothing Then
+                                        frmServiceOrderDetail.Dispose()
+                                    End If
                                     frmServiceOrderDetail = New frmServiceOrderDetailEdit(sodServiceOrderDetail)
                                     ' Inventory is checked only when the booking commits
                                     ' inventory and the order maintains it. In this branch
@@ -231,6 +234,9 @@ Partial Public Class frmNavigator
                                                 sodServiceOrderDetail.Quantity = sorServiceOrder.EstimatedCount
                                             End If
                                     End Select
+                                    If Not frmServiceOrderDetail Is Nothing Then
+                                        frmServiceOrderDetail.Dispose()
+                                    End If
                                     frmServiceOrderDetail = New frmServiceOrderDetailEdit(sodServiceOrderDetail)
                                     frmServiceOrderDetail.CheckInventory = (ndeBooking.CommitsInventory AndAlso sorServiceOrder.MaintainInventory)
                                     frmServiceOrderDetail.AllowNotesEdit = blnAllowNotesEdit
@@ -547,7 +553,7 @@ Partial Public Class frmNavigator
                 ' Recurrence is set up only when the first occurrence does not already end on
                 ' the pattern end date. Otherwise a single appointment is created.
                 If Not drwDate("End") = drwDate("PatternEndDate") Then
-                    If outAppointment.RecurrencePattern = TELLERA.Outlook.Appointment.RecurrenceType.NoRecurrence AndAlso tblExceptions.Rows.Count > 10 Then
+                    If CType(drwDate("Recurrence"), TELLERA.Outlook.Appointment.RecurrenceType) = TELLERA.Outlook.Appointment.RecurrenceType.NoRecurrence AndAlso tblExceptions.Rows.Count > 10 Then
                         Throw New Exception("Some Bookings do not fall into a pattern.", TELLERAException)
                     End If
                     outAppointment.PatternEndDate = CDate(drwDate("PatternEndDate"))
@@ -564,9 +570,10 @@ Partial Public Class frmNavigator
                             outAppointment.MonthNthWeek = CInt(drwDate("NthWeek"))
                     End Select
 
-                    If blnMeeting Then
-                        outAppointment.Meeting = True
-                    End If
+                End If
+
+                If blnMeeting Then
+                    outAppointment.Meeting = True
                 End If
 
                 For Each drwWeekDay As DataRow In tblWeekDays.Rows
