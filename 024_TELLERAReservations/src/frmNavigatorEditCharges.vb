@@ -342,6 +342,7 @@ Public Class frmNavigatorEditCharges
             ' Reset the variable.
             blnAlreadyFiredOnce = False
         Catch ex As Exception
+            blnAlreadyFiredOnce = False
             Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
 
@@ -395,7 +396,7 @@ Public Class frmNavigatorEditCharges
             If Not dgvPricing.CurrentCell Is Nothing Then
                 ' Enable the temporary editing timer.
                 tmrEditNextCell.Enabled = True
-                Call SetReadOnlyPricingCells()
+                Call SetReadOnlyPricingCells(e.RowIndex)
             End If
         Catch ex As Exception
             Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)
@@ -631,6 +632,7 @@ Public Class frmNavigatorEditCharges
         Catch ex As Exception
             Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         Finally
+            If Not (obj Is Nothing) Then obj.Dispose()
             Cursor = Cursors.Default
         End Try
 
@@ -881,7 +883,7 @@ Public Class frmNavigatorEditCharges
         Dim intOriginalRow As Integer
         Dim intNewRecordID As Integer
         Dim arlEditedRecords As ArrayList
-        Dim blnPersistOriginalValue As Boolean
+        Dim blnPersistOriginalValue As Boolean = True
 
         Try
 
@@ -969,6 +971,7 @@ Public Class frmNavigatorEditCharges
         Catch ex As Exception
             Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         Finally
+            If Not blnPersistOriginalValue Then TELLERA.Common.DataAccessComponent.PersistConnection = False
             Me.Cursor = Cursors.Default
         End Try
 
