@@ -140,6 +140,7 @@ Partial Public Class frmNavigatorTools
                                 If MessageBox.Show(TELLERASettings.RoomTitleSingular & " contains more than 50 characters and will be truncated. Is it OK to continue?", TELLERASettings.RoomTitleSingular & " Description", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
                                     txtTempRoomDescription.Focus()
                                     intPageCount -= 1
+                                    btnPrevious.Visible = (intPageCount <> 0 AndAlso (intPageCount <> 1 OrElse blnShowMenuPanel))
                                     Exit Sub
                                 End If
                             End If
@@ -528,6 +529,7 @@ Partial Public Class frmNavigatorTools
                                     Next
 
                                 End If
+                                frmSelect.Dispose()
                             End If
                         Next
 
