@@ -167,6 +167,7 @@ Partial Public Class frmNavigatorTools
 						For Each dtrSelections In aldtrSelections
 							dstSelections.Tables(0).Rows.Remove(dtrSelections)
 						Next
+						aldtrSelections.Clear()
 					Next
 					For Each dtrResourcesSelected In alSelected
 						dtb.Rows.Remove(dtrResourcesSelected)
@@ -192,6 +193,7 @@ Partial Public Class frmNavigatorTools
 							For Each dtrSelections In aldtrSelections
 								dstSelections.Tables(0).Rows.Remove(dtrSelections)
 							Next
+							aldtrSelections.Clear()
 						End If
 					Next
 					For Each dtrResourcesSelected In alSelected
@@ -390,7 +392,7 @@ Partial Public Class frmNavigatorTools
 					If blnMoveUp Then
 						'--- simple, unless we have to resequence!
 						drwOther = dvwResourcesSelected.Item(intCounter - 1)
-						If Not alSelectedIDs.Contains(drwOther("ID").ToString) Then
+						If Not alSelectedIDs.Contains(drwOther("ID")) Then
 							drwOther("Sequence") += (1 + intResequence)
 							intResequence = 0
 						Else
