@@ -256,8 +256,10 @@ Partial Public Class frmNavigatorTools
     ''' returns Nothing.
     ''' </summary>
     Private Function ReservationCategoriesAvailable() As DataView
+        Dim objDataAccess As DataAccessComponent = Nothing
+
         Try
-            Dim objDataAccess As New DataAccessComponent
+            objDataAccess = New DataAccessComponent
             Dim objParameters As SqlParameterCollection = objDataAccess.ParameterCollection
             Dim strFilter As String = "AllowAdd <> 0"
 
@@ -268,6 +270,10 @@ Partial Public Class frmNavigatorTools
         Catch objException As Exception
             Functions.ErrorHandler(objException)
             Return Nothing
+        Finally
+            If objDataAccess IsNot Nothing Then
+                objDataAccess.Dispose()
+            End If
         End Try
     End Function
 
