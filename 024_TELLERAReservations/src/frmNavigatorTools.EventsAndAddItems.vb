@@ -520,8 +520,9 @@ Partial Public Class frmNavigatorTools
     ''' ItemsAddedUpdateERS and does not change the result.
     ''' </summary>
     Private Function AddItems() As Boolean
+        Dim dac As DataAccessComponent = Nothing
         Try
-            Dim dac As New DataAccessComponent
+            dac = New DataAccessComponent
             Dim prms As SqlClient.SqlParameterCollection = dac.ParameterCollection
 
             Dim dgrAddCategorySelected As DataGridViewRow = dgvAddItemCategories.RowSelected
@@ -609,6 +610,8 @@ Partial Public Class frmNavigatorTools
 
         Catch ex As Exception
             ErrorHandler(ex)
+        Finally
+            If dac IsNot Nothing Then dac.Dispose()
         End Try
     End Function
 
