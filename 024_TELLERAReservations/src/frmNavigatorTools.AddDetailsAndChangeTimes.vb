@@ -64,15 +64,16 @@ Partial Public Class frmNavigatorTools
     ''' selected category row. Returns True on success.
     ''' </summary>
     Private Function AddBookingDetails() As Boolean
+        Dim dac As Common.DataAccessComponent = Nothing
         Try
-            Dim dac As New Common.DataAccessComponent
+            dac = New Common.DataAccessComponent
             Dim prm As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim rowCategory As DataGridViewRow = CType(Me.dgvAddBookingDetailCategories.RowSelected, DataGridViewRow)
             Dim strResourceCategoryTypeCode As String = rowCategory.Cells("ResourceCategoryTypeCode").Value.ToString
             ' Only these category types carry resources, so only they are checked for exclusions.
             ' Cancelling here stops before anything is sent.
             If strResourceCategoryTypeCode = "CAT" OrElse strResourceCategoryTypeCode = "RSO" OrElse strResourceCategoryTypeCode = "RES" Then
-                If Me.AllowResourceExclusions(False) = False Then
+                If Me.AllowResourceExclusions(False, Nothing) = False Then
                     Return (False)
                 End If
             End If
@@ -168,6 +169,10 @@ Partial Public Class frmNavigatorTools
 
         Catch ex As Exception
             Globals.Functions.ErrorHandler(ex)
+        Finally
+            If dac IsNot Nothing Then
+                dac.Dispose()
+            End If
         End Try
 
     End Function
