@@ -31,8 +31,9 @@ Partial Public Class frmNavigatorTools
     ''' </summary>
     Private Sub ChangeBookingStatus()
 
+        Dim objData As Common.DataAccessComponent = Nothing
         Try
-            Dim objData As New Common.DataAccessComponent
+            objData = New Common.DataAccessComponent
             Dim sprmParamCollection As SqlParameterCollection = objData.ParameterCollection
 
             Dim drvStatus As DataRowView = CType(cboChangeBookingStatus.SelectedItem, DataRowView)
@@ -164,6 +165,8 @@ Partial Public Class frmNavigatorTools
             sprmParamCollection = Nothing
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
+        Finally
+            If objData IsNot Nothing Then objData.Dispose()
         End Try
 
     End Sub
@@ -174,8 +177,9 @@ Partial Public Class frmNavigatorTools
     ''' </summary>
     Private Sub ChangeMiscellaneousBookingInformation()
 
+        Dim objData As Common.DataAccessComponent = Nothing
         Try
-            Dim objData As New Common.DataAccessComponent
+            objData = New Common.DataAccessComponent
             Dim sprmParamCollection As SqlParameterCollection = objData.ParameterCollection
 
             sprmParamCollection.Add("@BookingList", SqlDbType.NVarChar).Value = GetItems(ItemType.Bookings)
@@ -204,6 +208,8 @@ Partial Public Class frmNavigatorTools
             objData.Execute("tellera_RES_NavigatorTools_ChangeBooking_Miscellaneous", sprmParamCollection)
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
+        Finally
+            If objData IsNot Nothing Then objData.Dispose()
         End Try
 
     End Sub
@@ -234,6 +240,7 @@ Partial Public Class frmNavigatorTools
 
         Dim dvwRooms As DataView = objData.Retrieve("tellera_RES_NavigatorTools_ChangeRoom_Bookings", sprmParamCollection)
         dvwRooms.Sort = "Date, [Event Name], Status"
+        objData.Dispose()
         Return dvwRooms
 
     End Function
@@ -294,6 +301,8 @@ Partial Public Class frmNavigatorTools
                 Catch ex As Exception
                     Common.Globals.Functions.ErrorHandler(ex, False)
                     If MessageBox.Show("Error connecting to " & Variables.TELLERASettings.SISTitle & " Web Service. See Event Log for details. Do you wish to continue updating TELLERA?", "Web Service Error", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+                        objData.Dispose()
+                        If service IsNot Nothing Then service.Dispose()
                         Exit Sub
                     Else
                         ' After Yes, the booking change still runs, but the student system update
