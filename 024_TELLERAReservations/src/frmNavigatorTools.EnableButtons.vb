@@ -102,7 +102,7 @@ Partial Public Class frmNavigatorTools
                             Select Case CType(cboChangeBookingTime.SelectedValue, TimeChangeType)
                                 Case TimeChangeType.MoveAllForward, TimeChangeType.MoveAllBackward, TimeChangeType.MoveStartTimeForward,
                                         TimeChangeType.MoveStartTimeBackward, TimeChangeType.MoveEndTimeForward, TimeChangeType.MoveEndTimeBackward
-                                    blnEnable = (txtNumberOfHoursMinutes.ProposedValue <> 0) AndAlso Not (cboHoursMinutes.CheckValueSelected = -9999)
+                                    blnEnable = blnEnable AndAlso (txtNumberOfHoursMinutes.ProposedValue <> 0) AndAlso Not (cboHoursMinutes.CheckValueSelected = -9999)
                                 Case TimeChangeType.MoveSpecific
                                     If timReservedStart.TimeSelected = DateTime.MinValue OrElse timReservedStart.TimeSelected = #1/2/1900# Then blnEnable = False
                                     If timEventStart.TimeSelected = DateTime.MinValue OrElse timEventStart.TimeSelected = #1/2/1900# Then blnEnable = False
