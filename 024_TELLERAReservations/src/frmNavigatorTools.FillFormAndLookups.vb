@@ -425,9 +425,11 @@ Partial Class frmNavigatorTools
 
     Private Sub MoveBookings()
 
+        Dim dac As DataAccessComponent = Nothing
+
         Try
 
-            Dim dac As New DataAccessComponent
+            dac = New DataAccessComponent
             Dim parameters As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim reservationID As SqlClient.SqlParameter = Nothing
 
@@ -451,6 +453,10 @@ Partial Class frmNavigatorTools
 
         Catch ex As Exception
             Functions.ErrorHandler(ex)
+        Finally
+            If dac IsNot Nothing Then
+                dac.Dispose()
+            End If
         End Try
 
     End Sub
