@@ -148,6 +148,9 @@ Public Class frmNavigatorToolsResourceDetails
             txtUnitPriceResource.Enabled = blnShowPricingInfo
             numDiscountPercent.Enabled = blnShowPricingInfo
             pnlUnitPriceResource.Enabled = blnShowPricingInfo
+            pnlHourlyPriceResource.Enabled = blnShowPricingInfo
+            pnlHalfDayFullDayPriceResource.Enabled = blnShowPricingInfo
+            pnlHoursResource.Enabled = blnShowPricingInfo
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
