@@ -74,8 +74,8 @@ Partial Public Class frmNavigatorToolsResults
       If row Is Nothing Then
         Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
       End If
-      ' A closed navigator is replaced, and the new one is kept for later Go To clicks.
-      If Not Me.frmNavigator Is Nothing AndAlso Not Me.frmNavigator.IsDisposed Then
+      ' A closed navigator is replaced, and a new one opens each time when rows span reservations; the new one is kept for later Go To clicks.
+      If Me.intReservationID <> 0 AndAlso Not Me.frmNavigator Is Nothing AndAlso Not Me.frmNavigator.IsDisposed Then
         Me.frmNavigator.SelectBooking(CType(row.Cells("ID").Value, Integer))
         Me.frmNavigator.Focus()
       Else
