@@ -246,7 +246,7 @@ Public Class frmNoShowWizard
             Return intChangedBookings
 
         Catch ex As Exception
-            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+            Throw
         End Try
 
     End Function
@@ -394,56 +394,60 @@ Public Class frmNoShowWizard
                             If bUseGmail Then
                                 iPort = 587
                             End If
-                            Dim objSMTPClient As New System.Net.Mail.SmtpClient(TELLERAUser.SMTPServer, iPort)
-                            objSMTPClient.EnableSsl = If(TELLERASettings.SMTPUseSSL = True, True, bUseGmail)
+                            Using objSMTPClient As New System.Net.Mail.SmtpClient(TELLERAUser.SMTPServer, iPort)
+                                objSMTPClient.EnableSsl = If(TELLERASettings.SMTPUseSSL = True, True, bUseGmail)
 
-                            If TELLERASettings.SMTPSecurityProtocol <> 0 OrElse bUseGmail Then
-                                If TELLERASettings.SMTPSecurityProtocol = 1 OrElse bUseGmail Then
-                                    System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls
-                                ElseIf TELLERASettings.SMTPSecurityProtocol = 2 Then
-                                    System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Ssl3
-                                ElseIf TELLERASettings.SMTPSecurityProtocol = 3 Then
-                                    System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls11
-                                ElseIf TELLERASettings.SMTPSecurityProtocol = 4 Then
-                                    System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
+                                If TELLERASettings.SMTPSecurityProtocol <> 0 OrElse bUseGmail Then
+                                    If TELLERASettings.SMTPSecurityProtocol = 1 OrElse bUseGmail Then
+                                        System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls
+                                    ElseIf TELLERASettings.SMTPSecurityProtocol = 2 Then
+                                        System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Ssl3
+                                    ElseIf TELLERASettings.SMTPSecurityProtocol = 3 Then
+                                        System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls11
+                                    ElseIf TELLERASettings.SMTPSecurityProtocol = 4 Then
+                                        System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
+                                    End If
                                 End If
-                            End If
 
-                            Select Case TELLERAUser.SMTPMode
-                                Case SMTPMode.Credentials
-                                    Dim objNetworkCreds As New Net.NetworkCredential(TELLERAUser.SMTPUserName, TELLERA.Common.Functions.Decrypt(TELLERAUser.SMTPPassword))
-                                    objSMTPClient.Credentials = objNetworkCreds
-                                Case SMTPMode.UseDefaultCredentials
-                                    objSMTPClient.UseDefaultCredentials = True
-                            End Select
+                                Select Case TELLERAUser.SMTPMode
+                                    Case SMTPMode.Credentials
+                                        Dim objNetworkCreds As New Net.NetworkCredential(TELLERAUser.SMTPUserName, TELLERA.Common.Functions.Decrypt(TELLERAUser.SMTPPassword))
+                                        objSMTPClient.Credentials = objNetworkCreds
+                                    Case SMTPMode.UseDefaultCredentials
+                                        objSMTPClient.UseDefaultCredentials = True
+                                End Select
 
-                            Try
-                                objSMTPClient.Send(objEmail)
-                            Catch ex As Net.Mail.SmtpException
-                                If ex.StatusCode = Net.Mail.SmtpStatusCode.InsufficientStorage Then
-                                    ' mailbox temporarily unavailable, send again
-                                    Try
-                                        objSMTPClient.Send(objEmail)
-                                    Catch exex As Exception
-                                        Throw (exex)
-                                    End Try
-                                Else
-                                    ' Throw original SmtpException
+                                Try
+                                    objSMTPClient.Send(objEmail)
+                                Catch ex As Net.Mail.SmtpException
+                                    If ex.StatusCode = Net.Mail.SmtpStatusCode.InsufficientStorage Then
+                                        ' mailbox temporarily unavailable, send again
+                                        Try
+                                            objSMTPClient.Send(objEmail)
+                                        Catch exex As Exception
+                                            Throw (exex)
+                                        End Try
+                                    Else
+                                        ' Throw original SmtpException
+                                        Throw (ex)
+                                    End If
+                                Catch ex As Exception
+                                    ' Throw original Exception
                                     Throw (ex)
-                                End If
-                            Catch ex As Exception
-                                ' Throw original Exception
-                                Throw (ex)
-                            End Try
+                                End Try
+                            End Using
 
                         Catch ex As Exception
                             If TypeOf ex Is Web.HttpException Then
                                 TELLERA.Common.Globals.Functions.ErrorHandler(ex, False)
                                 Throw New Exception("Message was not sent. Verify SMTP Server Information.")
+                            Else
+                                Throw
                             End If
                         End Try
                     End If
                     objEmail.Save()
+                    objEmail.Attachments.Dispose()
                 End If
             Next
 
@@ -543,7 +547,7 @@ Public Class frmNoShowWizard
             objParameters = Nothing
 
         Catch ex As Exception
-            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+            Throw
         End Try
     End Sub
     Private Sub MoveNext()

@@ -87,4 +87,31 @@ Public Class EmailSenderTests
         End Using
     End Sub
 
+    ''' <summary>No Show: a server that refuses the connection stops the run; nothing is saved as sent.</summary>
+    <Fact>
+    Public Sub NoShowReportsARefusedServerAndSavesNothing()
+        Dim tcp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        tcp.Start()
+        Common.Globals.Variables.TELLERASettings.SMTPServerPort = CType(tcp.LocalEndpoint, Net.IPEndPoint).Port
+        tcp.Stop()
+        Common.Globals.Variables.TELLERAUser.SMTPServer = "127.0.0.1"
+        Dim strBookings As String = AppFacadeHost.Table({"ReservationID:System.Int32", "GroupName:System.String", "EventName:System.String", "BookingDate:System.DateTime", "BuildingCode:System.String", "RoomCode:System.String", "Location:System.String", "EmailAddress:System.String", "AltEmailAddress:System.String", "GroupEmailAddress:System.String", "WebUserEmailAddress:System.String"},
+                                                         "{""ReservationID"":1042,""GroupName"":""Acme"",""EventName"":""Gala"",""BookingDate"":""2024-03-09T00:00:00"",""BuildingCode"":""A"",""RoomCode"":""101"",""Location"":"""",""EmailAddress"":""ann@example.com"",""AltEmailAddress"":"""",""GroupEmailAddress"":"""",""WebUserEmailAddress"":""""}")
+        Dim strList As String = AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Boolean", "StatusTypeID:System.Int32", "ReconfirmDate:System.Boolean", "Sequence:System.Int32"})
+        Using host As New AppFacadeHost(Function(r) If(r.Contains("tellera_RES_NoShow_Bookings"), strBookings, strList)), watcher As New MessageWatcher()
+            Dim frm As New frmNoShowWizard
+            frm.Show()
+            Find(Of TextBox)(frm, "txtFrom").Text = "desk@example.com"
+            Find(Of CheckBox)(frm, "chkToContact").Checked = True
+            Find(Of Panel)(frm, "pnlWizard1").Visible = False
+            Find(Of Panel)(frm, "pnlWizard2").Visible = True
+
+            Invoke(frm, "MoveNext")
+
+            Assert.DoesNotContain(host.Requests, Function(r) r.Contains("tellera_RES_EmailMessage_Edit"))
+            Assert.DoesNotContain("Messages have been sent.", watcher.Messages)
+            Assert.NotEmpty(watcher.Messages)
+        End Using
+    End Sub
+
 End Class
