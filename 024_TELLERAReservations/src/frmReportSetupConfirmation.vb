@@ -660,15 +660,18 @@ Public Class frmReportSetupConfirmation
             If Not SetReport() Then Exit Sub
 
             Dim objForm As New frmWordMergeDocumentPicker
+            Try
 
-            ' The document is generated only when the picker closes with OK. Any other result just
-            ' disposes it.
-            If objForm.ShowDialog(MdiParent) = Windows.Forms.DialogResult.OK Then
-                DirectCast(ReportSetup, Confirmation).GenerateWordMergeDocument(objForm.WordMergeDocumentID, chkSuppressLocation.Checked, objForm.SaveAsAttachment, objForm.AttachmentTypeID)
-            End If
+                ' The document is generated only when the picker closes with OK. Any other result just
+                ' disposes it.
+                If objForm.ShowDialog(MdiParent) = Windows.Forms.DialogResult.OK Then
+                    DirectCast(ReportSetup, Confirmation).GenerateWordMergeDocument(objForm.WordMergeDocumentID, chkSuppressLocation.Checked, objForm.SaveAsAttachment, objForm.AttachmentTypeID)
+                End If
 
-            objForm.Dispose()
-            objForm = Nothing
+            Finally
+                objForm.Dispose()
+                objForm = Nothing
+            End Try
 
         Catch e As Exception
             ErrorHandler(e)
