@@ -199,7 +199,11 @@ Partial Public Class frmReservationEdit
 	Private Sub cboGroup_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cboGroup.Leave
 		' The lookup runs only when the text changed after the last committed selection, so
 		' tabbing through an untouched combo does nothing.
-		If blnCheckGroupStatusOnLeave Then GetGroup(False, True)
+		If blnCheckGroupStatusOnLeave Then
+			blnCheckGroupStatusOnLeave = False
+			GetGroup(False, True)
+			blnCheckGroupStatusOnLeave = False
+		End If
 	End Sub
 
 	Private Sub cboBillToContact_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -600,6 +604,8 @@ Partial Public Class frmReservationEdit
 		Catch PopException As Exception
 			' Handle the exception
 			Functions.ErrorHandler(PopException)
+		Finally
+			Cursor = Cursors.Default
 		End Try
 	End Sub
 
@@ -658,13 +664,12 @@ Partial Public Class frmReservationEdit
 	''' </summary>
 	Private Sub GetBillToGroup(ByVal blnGroupBrowse As Boolean)
 		Dim intBillToContactID As Integer
+		Dim frmGroupBrowse As frmGroupBrowse = Nothing
 
 		Try
 			' Cursor.Current is used here, and the Finally block puts it back even when an
 			' exception is handled.
 			Cursor.Current = Cursors.WaitCursor
-			' Declare variables
-			Dim frmGroupBrowse As frmGroupBrowse
 
 			' Create a new group lookup form
 			frmGroupBrowse = New frmGroupBrowse
@@ -812,6 +817,7 @@ Partial Public Class frmReservationEdit
 			Functions.ErrorHandler(PopException)
 		Finally
 			Cursor.Current = Cursors.Default
+			If frmGroupBrowse IsNot Nothing Then frmGroupBrowse.Dispose()
 		End Try
 	End Sub
 
