@@ -286,27 +286,31 @@ Partial Public Class frmReservationEdit
 
         ' The group lookup runs on a thread pool thread, so GetLDAPGroupsForUser must not touch
         ' any control; all UI updates stay after the Await.
-        Dim ldapGroups As List(Of String) = Await Task.Run(Function() GetLDAPGroupsForUser())
-        ' The flag is cleared whenever SetWebTemplate takes the non-loading path, so a lookup that
-        ' finishes after that is ignored and cannot overwrite the list set there.
-        If blnLoadingTemplates Then
-            cboWebTemplate.DataSource = [List].WebTemplates(False, DirectCast(TELLERAObject, Reservation).WebUserID, DirectCast(TELLERAObject, Reservation).Rooms, DirectCast(TELLERAObject, Reservation).WebTemplateID, ldapGroups)
-            lblWebTemplate.Enabled = True
-            cboWebTemplate.Enabled = True
-            ' On first load the saved template is restored. Later reloads pick the only template
-            ' if there is exactly one, and otherwise clear the choice.
-            If blnInitialize Then
-                cboWebTemplate.SelectNothingFlag = False
-                cboWebTemplate.SelectedValue = DirectCast(TELLERAObject, Reservation).WebTemplateID
-            Else
-                If DirectCast(cboWebTemplate.DataSource, DataView).Count = 1 Then
+        Try
+            Dim ldapGroups As List(Of String) = Await Task.Run(Function() GetLDAPGroupsForUser())
+            ' The flag is cleared whenever SetWebTemplate takes the non-loading path, so a lookup that
+            ' finishes after that is ignored and cannot overwrite the list set there.
+            If blnLoadingTemplates Then
+                cboWebTemplate.DataSource = [List].WebTemplates(False, DirectCast(TELLERAObject, Reservation).WebUserID, DirectCast(TELLERAObject, Reservation).Rooms, DirectCast(TELLERAObject, Reservation).WebTemplateID, ldapGroups)
+                lblWebTemplate.Enabled = True
+                cboWebTemplate.Enabled = True
+                ' On first load the saved template is restored. Later reloads pick the only template
+                ' if there is exactly one, and otherwise clear the choice.
+                If blnInitialize Then
                     cboWebTemplate.SelectNothingFlag = False
-                    cboWebTemplate.SelectedIndex = 0
+                    cboWebTemplate.SelectedValue = DirectCast(TELLERAObject, Reservation).WebTemplateID
                 Else
-                    cboWebTemplate.SelectNothing()
+                    If DirectCast(cboWebTemplate.DataSource, DataView).Count = 1 Then
+                        cboWebTemplate.SelectNothingFlag = False
+                        cboWebTemplate.SelectedIndex = 0
+                    Else
+                        cboWebTemplate.SelectNothing()
+                    End If
                 End If
             End If
-        End If
+        Catch ex As Exception
+            ErrorHandler(ex)
+        End Try
         lblLoadingTemplates.Visible = False
         picLoadingTemplates.Visible = False
         blnLoadingTemplates = False
