@@ -71,6 +71,15 @@ Public Class frmReservationOpen
             ErrorHandler(ex)
         End Try
     End Sub
+    Private Sub txtCRN_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCRN.Enter
+        Try
+            ' Clearing the grid selection makes ValidateCRN use the typed CRN, because a selected
+            ' grid row always wins over txtCRN.
+            Me.dgvOpen.ClearSelection()
+        Catch ex As Exception
+            ErrorHandler(ex)
+        End Try
+    End Sub
     Private Sub cboDomain_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDomain.SelectedValueValidated, cboDomain.SelectionChangeCommitted
         SetTerms()
     End Sub
