@@ -349,6 +349,8 @@ Partial Public Class frmReservationWizard
 						cboPaymentType.SelectedIndex = 0
 					End If
 				End If
+
+				frmTemp.Dispose() : frmTemp = Nothing
 			End If
 
 			' A -9999 group in auto-fill mode gets contact lists for group 0, cleared and
