@@ -76,24 +76,27 @@ Partial Public Class frmReservationWizard
 
         ' Set only around the two contact list loads and cleared afterwards.
         PersistConnection = True
+        Try
 
-        cboFirstContact.DataSource = List.Contacts(intGroupID, Not blnContactRequired, True, intContactID, True)
-        cboFirstContact.DisplayMember = "Description"
-        cboFirstContact.ValueMember = "ID"
+            cboFirstContact.DataSource = List.Contacts(intGroupID, Not blnContactRequired, True, intContactID, True)
+            cboFirstContact.DisplayMember = "Description"
+            cboFirstContact.ValueMember = "ID"
 
-        ' Saved before rebinding, because a new DataSource resets the selection. If the old
-        ' contact is not in the new list, the first item is used.
-        Dim intSecondContactID As Integer = cboSecondContact.SelectedValue
+            ' Saved before rebinding, because a new DataSource resets the selection. If the old
+            ' contact is not in the new list, the first item is used.
+            Dim intSecondContactID As Integer = cboSecondContact.SelectedValue
 
-        cboSecondContact.DataSource = List.Contacts(intGroupID, True, True)
-        cboSecondContact.DisplayMember = "Description"
-        cboSecondContact.ValueMember = "ID"
-        cboSecondContact.SelectedValue = intSecondContactID
-        If cboSecondContact.SelectedIndex = -1 Then
-            cboSecondContact.SelectedIndex = 0
-        End If
+            cboSecondContact.DataSource = List.Contacts(intGroupID, True, True)
+            cboSecondContact.DisplayMember = "Description"
+            cboSecondContact.ValueMember = "ID"
+            cboSecondContact.SelectedValue = intSecondContactID
+            If cboSecondContact.SelectedIndex = -1 Then
+                cboSecondContact.SelectedIndex = 0
+            End If
 
-        PersistConnection = False
+        Finally
+            PersistConnection = False
+        End Try
     End Sub
 
     Private Sub GetGroup()

@@ -195,19 +195,22 @@ Partial Public Class frmReservationWizard
         If Not Me.blnPanel3DataIsSet Then
             ' Keep every lookup call between the PersistConnection True and False assignments.
             DataAccessComponent.PersistConnection = True
-            cboAddBookingsEventType.DataSource = List.EventTypes(True)
-            cboAddBookingsEventType.DisplayMember = "Description"
-            cboAddBookingsEventType.ValueMember = "ID"
+            Try
+                cboAddBookingsEventType.DataSource = List.EventTypes(True)
+                cboAddBookingsEventType.DisplayMember = "Description"
+                cboAddBookingsEventType.ValueMember = "ID"
 
-            cboAddBookingsSetupType.DataSource = List.SetupTypes(True, False, True)
-            cboAddBookingsSetupType.DisplayMember = "Description"
-            cboAddBookingsSetupType.ValueMember = "ID"
+                cboAddBookingsSetupType.DataSource = List.SetupTypes(True, False, True)
+                cboAddBookingsSetupType.DisplayMember = "Description"
+                cboAddBookingsSetupType.ValueMember = "ID"
 
-            ' The stored event type is restored only when intReservationStatusID is nonzero.
-            If Me.intReservationStatusID <> 0 Then
-                cboAddBookingsEventType.SelectedValue = Me.intReservationEventTypeID
-            End If
-            DataAccessComponent.PersistConnection = False
+                ' The stored event type is restored only when intReservationStatusID is nonzero.
+                If Me.intReservationStatusID <> 0 Then
+                    cboAddBookingsEventType.SelectedValue = Me.intReservationEventTypeID
+                End If
+            Finally
+                DataAccessComponent.PersistConnection = False
+            End Try
 
             Me.SetRequiredField(CType(ReservationRequiredFields.[SetupCount], ReservationRequiredFields))
             Me.SetRequiredField(CType(ReservationRequiredFields.[EventType], ReservationRequiredFields))
@@ -245,89 +248,92 @@ Partial Public Class frmReservationWizard
         If Not Me.blnPanel3DataIsSet Then
 
             DataAccessComponent.PersistConnection = True
-            cboEventCoordinator.DataSource = List.EventCoordinators()
-            cboEventCoordinator.DisplayMember = "Description"
-            cboEventCoordinator.ValueMember = "ID"
+            Try
+                cboEventCoordinator.DataSource = List.EventCoordinators()
+                cboEventCoordinator.DisplayMember = "Description"
+                cboEventCoordinator.ValueMember = "ID"
 
-            cboCalendarStyle.DataSource = List.CalendarStyles(True)
-            cboCalendarStyle.DisplayMember = "Description"
-            cboCalendarStyle.ValueMember = "ID"
+                cboCalendarStyle.DataSource = List.CalendarStyles(True)
+                cboCalendarStyle.DisplayMember = "Description"
+                cboCalendarStyle.ValueMember = "ID"
 
-            ' The calendar style defaults to 0 only when no setting row with ID 15 exists.
-            ' RowFilter changes the filter on dvSettings itself, so each check sets its own filter
-            ' first.
-            dvSettings.RowFilter = "ID = " & 15
-            If dvSettings.Count = 0 Then
-                cboCalendarStyle.SelectNothingFlag = False
-                cboCalendarStyle.SelectedValue = 0
-            End If
-
-            lblCalendarStyle.Visible = TELLERASettings.UseCalendarStyles
-            cboCalendarStyle.Visible = TELLERASettings.UseCalendarStyles
-
-            cboEventType.DataSource = List.EventTypes(True)
-            cboEventType.DisplayMember = "Description"
-            cboEventType.ValueMember = "ID"
-
-            cboReservationSource.DataSource = List.ReservationSources(True)
-            cboReservationSource.DisplayMember = "Description"
-            cboReservationSource.ValueMember = "ID"
-
-            If TELLERASettings.AutoFillGroupFields Then
-                cboGroup.Visible = True
-                txtGroup.Visible = False
-                cboGroup.DisplayMember = "Description"
-                cboGroup.ValueMember = "ID"
-                ' The typed text is wrapped for a contains match, and each * becomes a % wildcard.
-                ' For example, "ab*c" is sent as "%ab%c%".
-                cboGroup.SearchFunction = Function(query) List.Groups(False, False, "%" & query.Replace("*", "%") & "%", 100)
-            Else
-                cboGroup.Visible = False
-                txtGroup.Visible = True
-            End If
-
-            ' Both contact lists start from List.Contacts with 0 and no selection. They are loaded
-            ' again once a group is chosen.
-            cboFirstContact.DataSource = List.Contacts(0, True, True)
-            cboSecondContact.DataSource = List.Contacts(0, True, True)
-            cboFirstContact.SelectedValue = -1
-            cboSecondContact.SelectedValue = -1
-
-            cboRoomSetupType.DataSource = List.SetupTypes(True, False, True)
-            cboRoomSetupType.DisplayMember = "Description"
-            cboRoomSetupType.ValueMember = "ID"
-            ' With no main setup type, the room setup type defaults to -10 when no row with ID 2
-            ' exists, and to 0 otherwise. The same rule is repeated in the return branch below, so
-            ' change both places together.
-            If cboSetupType.SelectedValue = -1 Then
-                dvSettings.RowFilter = "ID = " & 2
+                ' The calendar style defaults to 0 only when no setting row with ID 15 exists.
+                ' RowFilter changes the filter on dvSettings itself, so each check sets its own filter
+                ' first.
+                dvSettings.RowFilter = "ID = " & 15
                 If dvSettings.Count = 0 Then
-                    cboRoomSetupType.SelectedValue = -10
+                    cboCalendarStyle.SelectNothingFlag = False
+                    cboCalendarStyle.SelectedValue = 0
+                End If
+
+                lblCalendarStyle.Visible = TELLERASettings.UseCalendarStyles
+                cboCalendarStyle.Visible = TELLERASettings.UseCalendarStyles
+
+                cboEventType.DataSource = List.EventTypes(True)
+                cboEventType.DisplayMember = "Description"
+                cboEventType.ValueMember = "ID"
+
+                cboReservationSource.DataSource = List.ReservationSources(True)
+                cboReservationSource.DisplayMember = "Description"
+                cboReservationSource.ValueMember = "ID"
+
+                If TELLERASettings.AutoFillGroupFields Then
+                    cboGroup.Visible = True
+                    txtGroup.Visible = False
+                    cboGroup.DisplayMember = "Description"
+                    cboGroup.ValueMember = "ID"
+                    ' The typed text is wrapped for a contains match, and each * becomes a % wildcard.
+                    ' For example, "ab*c" is sent as "%ab%c%".
+                    cboGroup.SearchFunction = Function(query) List.Groups(False, False, "%" & query.Replace("*", "%") & "%", 100)
                 Else
-                    cboRoomSetupType.SelectedValue = 0
+                    cboGroup.Visible = False
+                    txtGroup.Visible = True
                 End If
-            Else
-                If cboSetupType.CheckValueSelected <> Constants.EMSIDNothing Then
-                    cboRoomSetupType.SelectedValue = cboSetupType.SelectedValue
+
+                ' Both contact lists start from List.Contacts with 0 and no selection. They are loaded
+                ' again once a group is chosen.
+                cboFirstContact.DataSource = List.Contacts(0, True, True)
+                cboSecondContact.DataSource = List.Contacts(0, True, True)
+                cboFirstContact.SelectedValue = -1
+                cboSecondContact.SelectedValue = -1
+
+                cboRoomSetupType.DataSource = List.SetupTypes(True, False, True)
+                cboRoomSetupType.DisplayMember = "Description"
+                cboRoomSetupType.ValueMember = "ID"
+                ' With no main setup type, the room setup type defaults to -10 when no row with ID 2
+                ' exists, and to 0 otherwise. The same rule is repeated in the return branch below, so
+                ' change both places together.
+                If cboSetupType.SelectedValue = -1 Then
+                    dvSettings.RowFilter = "ID = " & 2
+                    If dvSettings.Count = 0 Then
+                        cboRoomSetupType.SelectedValue = -10
+                    Else
+                        cboRoomSetupType.SelectedValue = 0
+                    End If
+                Else
+                    If cboSetupType.CheckValueSelected <> Constants.EMSIDNothing Then
+                        cboRoomSetupType.SelectedValue = cboSetupType.SelectedValue
+                    End If
                 End If
-            End If
 
-            cboRatePlan.DataSource = List.RatePlans(True)
-            cboRatePlan.DisplayMember = "Description"
-            cboRatePlan.ValueMember = "ID"
+                cboRatePlan.DataSource = List.RatePlans(True)
+                cboRatePlan.DisplayMember = "Description"
+                cboRatePlan.ValueMember = "ID"
 
-            cboPaymentType.DataSource = List.PaymentTypes(True)
-            cboPaymentType.DisplayMember = "Description"
-            cboPaymentType.ValueMember = "ID"
+                cboPaymentType.DataSource = List.PaymentTypes(True)
+                cboPaymentType.DisplayMember = "Description"
+                cboPaymentType.ValueMember = "ID"
 
-            cboSalesCategory.DataSource = List.SalesCategories(True)
-            cboSalesCategory.DisplayMember = "Description"
-            cboSalesCategory.ValueMember = "ID"
+                cboSalesCategory.DataSource = List.SalesCategories(True)
+                cboSalesCategory.DisplayMember = "Description"
+                cboSalesCategory.ValueMember = "ID"
 
-            cboSalesPerson.DataSource = List.SalesPersons()
-            cboSalesPerson.DisplayMember = "Description"
-            cboSalesPerson.ValueMember = "ID"
-            DataAccessComponent.PersistConnection = False
+                cboSalesPerson.DataSource = List.SalesPersons()
+                cboSalesPerson.DisplayMember = "Description"
+                cboSalesPerson.ValueMember = "ID"
+            Finally
+                DataAccessComponent.PersistConnection = False
+            End Try
 
             txtSetupCount.Value = txtCapacity.Value
 
