@@ -327,16 +327,16 @@ Partial Public Class frmReservationWizard
 
             Select Case selectedSearchMethod
                 Case Common.Constants.SearchMethod.BestFit
-                    ' Best fit attempts one booking per row of dsRoomDates. The existing count and
-                    ' the count read back after the insert are subtracted from that.
-                    intRoomCount = dsRoomDates.Tables(0).Rows.Count - intExistingBookingCount - intBookingCount
+                    ' Best fit attempts one booking per row of dsRoomDates. The bookings added, the
+                    ' count read back after the insert less the existing count, are subtracted from that.
+                    intRoomCount = dsRoomDates.Tables(0).Rows.Count - (intBookingCount - intExistingBookingCount)
                 Case Common.Constants.SearchMethod.Standard
                     ' Attempted bookings are rooms times dates. For example, 3 rooms by 4 dates is
-                    ' 12, less 2 existing and a count of 9, which leaves 1. A result of 0 or less
-                    ' shows no message.
-                    intRoomCount = ((dsRooms.Tables(0).Rows.Count * dsDates.Tables(0).Rows.Count) - intExistingBookingCount) - intBookingCount
+                    ' 12; a count of 13 with 2 existing means 11 were added, which leaves 1. A result
+                    ' of 0 or less shows no message.
+                    intRoomCount = (dsRooms.Tables(0).Rows.Count * dsDates.Tables(0).Rows.Count) - (intBookingCount - intExistingBookingCount)
                 Case Common.Constants.SearchMethod.SpecificRoom
-                    intRoomCount = dsDates.Tables(0).Rows.Count - intExistingBookingCount - intBookingCount
+                    intRoomCount = dsDates.Tables(0).Rows.Count - (intBookingCount - intExistingBookingCount)
             End Select
 
             If intRoomCount = 1 Then
