@@ -33,7 +33,9 @@ Partial Public Class frmReservationWizard
 		InitializeComponent()
         SetPanel3MainData()
 		intGroupID = objGroup.ID
-		intContactID = objGroup.ContactID
+		If intContactID = 0 Then
+			intContactID = objGroup.ContactID
+		End If
 		intWizardTemplateID = intWizardTemplate
 
 		#Region " Populate Group Information "
