@@ -268,6 +268,7 @@ Partial Public Class frmReservationWizard
                         Else
                             dvwTempSelected.RowFilter = strHasSync
                         End If
+                        If objSearchMethod = SearchMethod.Standard Then dgvSelected.Columns(0).HeaderText = "Selected (" & dgvSelected.Rows.Count & ")"
                     End If
 
                     '*Do not use auto resize for column size size for grid view because the width set in the view is important*
@@ -511,18 +512,22 @@ Partial Public Class frmReservationWizard
 
                     '** SET TIME ZONE INFO *
                     Dim objDataComponent As New DataAccessComponent
-                    myParamCollection = objDataComponent.ParameterCollection
-                    myParamCollection.Add("@TimeZoneID", SqlDbType.Int).Value = cboTimeZone.SelectedValue
-                    myParamCollection.Add("@Date", SqlDbType.DateTime).Value = vcAddBookingSettings.Dates(0)
+                    Dim tableNew As DataTableReader = Nothing
+                    Try
+                        myParamCollection = objDataComponent.ParameterCollection
+                        myParamCollection.Add("@TimeZoneID", SqlDbType.Int).Value = cboTimeZone.SelectedValue
+                        myParamCollection.Add("@Date", SqlDbType.DateTime).Value = vcAddBookingSettings.Dates(0)
 
-                    Dim tableNew As DataTableReader = objDataComponent.ExecuteReader("tellera_RES_TimeZoneOffset", myParamCollection)
+                        tableNew = objDataComponent.ExecuteReader("tellera_RES_TimeZoneOffset", myParamCollection)
 
-                    ' The offset applies to the selected time zone on the first booking date.
-                    ' If the procedure returns no row, the offset stays 0 and the GMT times
-                    ' are used unchanged.
-                    If tableNew.Read Then intBuildingOffset = CInt(tableNew("Minutes"))
-
-                    tableNew.Close()
+                        ' The offset applies to the selected time zone on the first booking date.
+                        ' If the procedure returns no row, the offset stays 0 and the GMT times
+                        ' are used unchanged.
+                        If tableNew.Read Then intBuildingOffset = CInt(tableNew("Minutes"))
+                    Finally
+                        If tableNew IsNot Nothing Then tableNew.Close()
+                        objDataComponent.Dispose()
+                    End Try
 
                     tableNew = Nothing
 
@@ -595,42 +600,51 @@ Partial Public Class frmReservationWizard
         ' thread.
         Application.DoEvents()
 
-        Dim objDataComponent As New DataAccessComponent
-        Dim tableUser As DataTableReader = objDataComponent.ExecuteReader("SELECT NetworkID FROM dbo.sWebUser WHERE WebUserID = " & intWebUserID)
-        Dim strNetworkID As String = ""
-        ' If several rows come back, the last one wins. With no row, the network ID stays
-        ' empty.
-        While tableUser.Read
-            strNetworkID = CStr(Nz(tableUser("NetworkID"), ""))
-        End While
-        tableUser.Close()
-        objDataComponent.Dispose()
-        objDataComponent = Nothing
-        tableUser = Nothing
+        Try
+            Dim objDataComponent As New DataAccessComponent
+            Dim tableUser As DataTableReader = objDataComponent.ExecuteReader("SELECT NetworkID FROM dbo.sWebUser WHERE WebUserID = " & intWebUserID)
+            Dim strNetworkID As String = ""
+            ' If several rows come back, the last one wins. With no row, the network ID stays
+            ' empty.
+            While tableUser.Read
+                strNetworkID = CStr(Nz(tableUser("NetworkID"), ""))
+            End While
+            tableUser.Close()
+            objDataComponent.Dispose()
+            objDataComponent = Nothing
+            tableUser = Nothing
 
-        ' The LDAP lookup runs off the UI thread. The code after Await resumes on the form's
-        ' thread, so the controls can be updated there.
-        Dim lstGroups As List(Of String) = Await Task.Run(Function() GetLDAPGroupsForUser(strNetworkID))
+            ' The LDAP lookup runs off the UI thread. The code after Await resumes on the form's
+            ' thread, so the controls can be updated there.
+            Dim lstGroups As List(Of String) = Await Task.Run(Function() GetLDAPGroupsForUser(strNetworkID))
 
-        If blnLoadingTemplates Then
-            ' -9999 is passed where the combos elsewhere use it to mean no selection.
-            cboWebTemplate.DataSource = TELLERA.Common.List.WebTemplates(False, intWebUserID, gintRoomIDs, -9999, lstGroups)
-            lblWebTemplate.Enabled = True
-            cboWebTemplate.Enabled = True
-            ' A single template is selected automatically. Otherwise nothing is selected, so
-            ' the user has to pick one.
-            If CType(cboWebTemplate.DataSource, DataView).Count = 1 Then
-                cboWebTemplate.SelectNothingFlag = False
-                cboWebTemplate.SelectedIndex = 0
-            Else
-                cboWebTemplate.SelectNothing()
+            If blnLoadingTemplates Then
+                ' -9999 is passed where the combos elsewhere use it to mean no selection.
+                cboWebTemplate.DataSource = TELLERA.Common.List.WebTemplates(False, intWebUserID, gintRoomIDs, -9999, lstGroups)
+                lblWebTemplate.Enabled = True
+                cboWebTemplate.Enabled = True
+                ' A single template is selected automatically. Otherwise nothing is selected, so
+                ' the user has to pick one.
+                If CType(cboWebTemplate.DataSource, DataView).Count = 1 Then
+                    cboWebTemplate.SelectNothingFlag = False
+                    cboWebTemplate.SelectedIndex = 0
+                Else
+                    cboWebTemplate.SelectNothing()
+                End If
             End If
-        End If
 
-        ' The indicators are hidden whether or not the result was used.
-        lblLoadingTemplates.Visible = False
-        picLoadingTemplates.Visible = False
-        blnLoadingTemplates = False
+        Catch fatalExc As Exception
+            ErrorHandler(fatalExc)
+            If blnLoadingTemplates Then
+                lblWebTemplate.Enabled = True
+                cboWebTemplate.Enabled = True
+            End If
+        Finally
+            ' The indicators are hidden whether or not the result was used.
+            lblLoadingTemplates.Visible = False
+            picLoadingTemplates.Visible = False
+            blnLoadingTemplates = False
+        End Try
 
     End Sub
 
