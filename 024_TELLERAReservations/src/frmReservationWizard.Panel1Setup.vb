@@ -86,6 +86,7 @@ Partial Public Class frmReservationWizard
       If blnInitialized Then SetRooms()
 
     Catch ex As Exception
+      If blnRefresh Then DataAccessComponent.PersistConnection = False
       Functions.ErrorHandler(ex)
     End Try
 
@@ -360,61 +361,64 @@ Partial Public Class frmReservationWizard
     Dim dvTemplates As DataView
 
     DataAccessComponent.PersistConnection = True
+    Try
 
-    ' Set the Search Criteria form
-    dvTemplates = TELLERA.Common.List.ReservationWizardTemplates(True)
-    mcbWizardTemplate.DataSource = dvTemplates
+        ' Set the Search Criteria form
+        dvTemplates = TELLERA.Common.List.ReservationWizardTemplates(True)
+        mcbWizardTemplate.DataSource = dvTemplates
 
-    ' With only one template there is nothing to choose, so the chooser is hidden.
-    If dvTemplates.Count = 1 Then
-      lblWizardTemplate.Visible = False
-      mcbWizardTemplate.Visible = False
-    End If
+        ' With only one template there is nothing to choose, so the chooser is hidden.
+        If dvTemplates.Count = 1 Then
+          lblWizardTemplate.Visible = False
+          mcbWizardTemplate.Visible = False
+        End If
 
-    cboRoomType.DataSource = TELLERA.Common.List.RoomTypes(False, True)
-    cboRoomType.DisplayMember = "Description"
-    cboRoomType.ValueMember = "ID"
+        cboRoomType.DataSource = TELLERA.Common.List.RoomTypes(False, True)
+        cboRoomType.DisplayMember = "Description"
+        cboRoomType.ValueMember = "ID"
 
-    cboFloor.DataSource = TELLERA.Common.List.Floors(False, True, cboBuilding.SelectedValue)
-    cboFloor.DisplayMember = "Description"
-    cboFloor.ValueMember = "ID"
+        cboFloor.DataSource = TELLERA.Common.List.Floors(False, True, cboBuilding.SelectedValue)
+        cboFloor.DisplayMember = "Description"
+        cboFloor.ValueMember = "ID"
 
-    cboSetupType.DataSource = TELLERA.Common.List.SetupTypes(False, True, False)
-    cboSetupType.DisplayMember = "Description"
-    cboSetupType.ValueMember = "ID"
+        cboSetupType.DataSource = TELLERA.Common.List.SetupTypes(False, True, False)
+        cboSetupType.DisplayMember = "Description"
+        cboSetupType.ValueMember = "ID"
 
-    dgvFeatures.DataSource = TELLERA.Common.List.Features()
-    ' The header shows the feature row count.
-    dgvFeatures.Columns(0).HeaderText = "Features (" & dgvFeatures.Rows.Count() & ")"
-    If Not dgvFeatures.ColumnsSaved Then
-      dgvFeatures.AutoResizeColumn(0, DataGridViewAutoSizeColumnMode.DisplayedCells)
-    End If
+        dgvFeatures.DataSource = TELLERA.Common.List.Features()
+        ' The header shows the feature row count.
+        dgvFeatures.Columns(0).HeaderText = "Features (" & dgvFeatures.Rows.Count() & ")"
+        If Not dgvFeatures.ColumnsSaved Then
+          dgvFeatures.AutoResizeColumn(0, DataGridViewAutoSizeColumnMode.DisplayedCells)
+        End If
 
-    cboStatus.DataSource = TELLERA.Common.List.Statuses(False, Variables.TELLERAUser.ID)
-    cboStatus.DisplayMember = "Description"
-    cboStatus.ValueMember = "ID"
+        cboStatus.DataSource = TELLERA.Common.List.Statuses(False, Variables.TELLERAUser.ID)
+        cboStatus.DisplayMember = "Description"
+        cboStatus.ValueMember = "ID"
 
-    If Variables.TELLERAUser.DefaultStatusID <> Nothing Then
-      cboStatus.InitialValueIsNothing = False
-      cboStatus.SelectedValue = Variables.TELLERAUser.DefaultStatusID
-    End If
+        If Variables.TELLERAUser.DefaultStatusID <> Nothing Then
+          cboStatus.InitialValueIsNothing = False
+          cboStatus.SelectedValue = Variables.TELLERAUser.DefaultStatusID
+        End If
 
-    If lblBooking IsNot Nothing OrElse objWebRequest IsNot Nothing Then
+        If lblBooking IsNot Nothing OrElse objWebRequest IsNot Nothing Then
 
-      'We may not always want to default to the users default building view  
-      ' this code was brought in line with the EMWeb method of setImportedWizard method
-      cboBuilding.BuildingViewType = Variables.TELLERAUser.DefaultBuildingType
-      ' Set the view type before the lists are rebuilt, and set blnInitialized only afterwards so
-      ' SetBuildings does not call SetRooms before the default building is selected.
-      SetBuildings(True)
-      blnInitialized = True
-      cboBuilding.SelectedValue = Variables.TELLERAUser.DefaultBuildingID
+          'We may not always want to default to the users default building view  
+          ' this code was brought in line with the EMWeb method of setImportedWizard method
+          cboBuilding.BuildingViewType = Variables.TELLERAUser.DefaultBuildingType
+          ' Set the view type before the lists are rebuilt, and set blnInitialized only afterwards so
+          ' SetBuildings does not call SetRooms before the default building is selected.
+          SetBuildings(True)
+          blnInitialized = True
+          cboBuilding.SelectedValue = Variables.TELLERAUser.DefaultBuildingID
 
-      SetRooms()
-      SetSpecificRoom()
-    End If
+          SetRooms()
+          SetSpecificRoom()
+        End If
 
-    DataAccessComponent.PersistConnection = False
+    Finally
+        DataAccessComponent.PersistConnection = False
+    End Try
 
   End Sub
   Private Sub SetStatus()
