@@ -152,8 +152,9 @@ Partial Public Class frmReservationWizard
                         ' the user's date format.
                         strDateList &= "#" & Month(dt) & "/" & DateAndTime.Day(dt) & "/" & Year(dt) & "#" & ","
                     Next
-                    ' This drops the trailing comma. With no rows selected the string is empty,
-                    ' Mid is given a length of -1 and throws, and the error goes to ErrorHandler.
+                    ' This drops the trailing comma. With no rows selected the string is empty
+                    ' and nothing is changed.
+                    If strDateList = String.Empty Then Exit Try
                     strDateList = Mid(strDateList, 1, strDateList.Length - 1)
                     dvw.RowFilter = "Date In (" & strDateList & ")"
                     For Each drv As DataRowView In dvw
@@ -168,6 +169,7 @@ Partial Public Class frmReservationWizard
                         Dim dt As Date = CDate(strDate)
                         strDateList &= "#" & Month(dt) & "/" & DateAndTime.Day(dt) & "/" & Year(dt) & "#" & ","
                     Next
+                    If strDateList = String.Empty Then Exit Try
                     strDateList = Mid(strDateList, 1, strDateList.Length - 1)
                     dvw.RowFilter = "Date In (" & strDateList & ")"
                     For Each drv As DataRowView In dvw
@@ -284,9 +286,9 @@ Partial Public Class frmReservationWizard
                             If alRooms.Contains(dv("ID")) Then
                                 dvwRoomDates.RowFilter = "ID = " & dv("ID")
                                 dvNew = dvwRoomDates.Item(0)
-                                ' Remove adds back one day for every room that offers a freed
-                                ' date, whatever its Available value, and applies no upper limit.
-                                dvNew("Days Available") += 1
+                                ' Remove adds back one day for every available room that offers a
+                                ' freed date, up to its original count.
+                                If dvNew("Available") <> 0 AndAlso dvNew("Days Available") < dvNew("OriginalDaysAvailable") Then dvNew("Days Available") += 1
                             End If
                         Next
                     Next
