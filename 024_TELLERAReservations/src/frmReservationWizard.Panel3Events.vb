@@ -92,6 +92,14 @@ Partial Public Class frmReservationWizard
               End If
             End If
           Next
+          ' Recheck every selected row against all related IDs, including rows that had no
+          ' related setups of their own or were checked before their main room.
+          For Each r As DataGridViewRow In dgvAvailable.SelectedRows
+            If alIDs.Contains(CInt(r.Cells("ID").Value)) Then
+              alIDs = Nothing
+              Throw New Exception("Selecting related " & Variables.TELLERASettings.RoomTitleSingular & " Components is not allowed.", Variables.TELLERAException)
+            End If
+          Next
           leftList = Mid(leftList, 1, leftList.Length - 1)
           leftList = "ID In (" & leftList & ")"
           ' Only rows still marked Available are moved, even when related setup rows share the

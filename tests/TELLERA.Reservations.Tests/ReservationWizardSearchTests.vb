@@ -84,6 +84,44 @@ Public Class ReservationWizardSearchTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Standard search: adding a room together with one of its own components (listed again as an
+    ''' unavailable setup of the room) is refused and neither is chosen, so the same space is not
+    ''' booked twice.
+    ''' </summary>
+    <Fact>
+    Public Sub StandardSearch_AddingARoomWithItsComponent_IsRefused()
+        Dim strRooms As String = AppFacadeHost.DataSet(
+            AppFacadeHost.Table({"Room:System.String", "Description:System.String", "BuildingDescription:System.String", "ID:System.Int32", "Available:System.Int32", "AvailableAllDay:System.Int32", "Selected:System.Int32", "AssociatedRoomID:System.Int32", "Alert:System.String"},
+                                "{""Room"":""N-200"",""Description"":""Great Hall"",""BuildingDescription"":""North Hall"",""ID"":20,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
+                                "{""Room"":""N-200A"",""Description"":""Great Hall A"",""BuildingDescription"":""North Hall"",""ID"":21,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
+                                "{""Room"":""N-200A"",""Description"":""Great Hall A"",""BuildingDescription"":""North Hall"",""ID"":21,""Available"":0,""AvailableAllDay"":0,""Selected"":0,""AssociatedRoomID"":20,""Alert"":""""}"),
+            AppFacadeHost.Table({"Room:System.String"}))
+        Using host As New AppFacadeHost(Function(strRequest)
+                                            If strRequest.Contains("tellera_RES_Availability_ListRooms") Then Return strRooms
+                                            If strRequest.Contains("tellera_RES_SetHolidayBuildingClosures") Then Return AppFacadeHost.Table({"Date:System.DateTime"}, "{""Date"":""2027-03-15T00:00:00""}")
+                                            Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Int32", "PublicRecord:System.Int32", "SeqNo:System.Int32"})
+                                        End Function)
+            Using watcher As New MessageWatcher With {.AnswerYes = True}
+                Using frm As New frmReservationWizard()
+                    frm.Show()
+                    Find(Of RadioButton)(frm, "rdoStandard").Checked = True
+                    Find(Of TELLERA.Common.BaseObjects.Calendar)(frm, "calCalendar").AddDate(New Date(2027, 3, 15))
+                    FormReflection.Invoke(frm, "MoveNext")
+                    Dim dgvAvailable As DataGridView = Find(Of DataGridView)(frm, "dgvAvailable")
+                    watcher.Messages.Clear()
+
+                    dgvAvailable.Rows(0).Selected = True
+                    dgvAvailable.Rows(1).Selected = True
+                    Find(Of Button)(frm, "btnAddSelected").PerformClick()
+                    Assert.Empty(RoomIDs(Find(Of DataGridView)(frm, "dgvSelected")))
+                    Assert.Equal({20, 21}, RoomIDs(dgvAvailable))
+                    Assert.Contains("Components is not allowed.", Assert.Single(watcher.Messages))
+                End Using
+            End Using
+        End Using
+    End Sub
+
     Private Shared Function RoomIDs(ByVal dgv As DataGridView) As Integer()
         Return dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells("ID").Value)).ToArray()
     End Function
