@@ -162,6 +162,8 @@ Public Class frmRoomInfo
 
 		End If
 
+		Me.Text = Variables.TELLERASettings.RoomTitleSingular & " Info"
+
 		' These calls may remove the Images and Pricing tabs when empty, which is why the tab
 		' choice below checks Contains.
 		SetImagesAndPricing()
@@ -180,7 +182,6 @@ Public Class frmRoomInfo
 
 
 		'set the correct heading.
-		Me.Text = Variables.TELLERASettings.RoomTitleSingular & " Info"
 		tabRoom.Text = Variables.TELLERASettings.RoomTitleSingular
 
 		SetEditButton()
@@ -397,11 +398,14 @@ Public Class frmRoomInfo
 				Case "RoomType"
 					dr(0) = Variables.TELLERASettings.RoomTitleSingular & " Type"
 				Case "Notes"
-					txtNotes.Text = Functions.Nz(row(col.ColumnName), String.Empty).ToString()
+					strNotes = Functions.Nz(row(col.ColumnName), String.Empty).ToString()
+					txtNotes.Text = strNotes
 				Case "RoomURL"
-					txtRoomURL.Text = Functions.Nz(row(col.ColumnName), String.Empty).ToString()
+					strRoomURL = Functions.Nz(row(col.ColumnName), String.Empty).ToString()
+					txtRoomURL.Text = strRoomURL
 				Case "BuildingURL"
-					txtBuildingURL.Text = Functions.Nz(row(col.ColumnName), String.Empty).ToString()
+					strBuildingURL = Functions.Nz(row(col.ColumnName), String.Empty).ToString()
+					txtBuildingURL.Text = strBuildingURL
 				Case "Size"
 					dr(0) = Variables.TELLERASettings.RoomSizeTitle
 				Case "DefaultSetupTypeID"
