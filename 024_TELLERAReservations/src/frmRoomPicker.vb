@@ -21,6 +21,7 @@ Public Class frmRoomPicker
     Private strBuildingCode As String
     Private strAlert As String
     Private dvwRooms As DataView
+    Private dgvcolAvailable As DataGridViewTextBoxColumn
     Private blnBookableRoomsOnly As Boolean
     Private blnOverrideDescriptionRoomsOnly As Boolean
     Private blnExcludeOverrideDescriptionRooms As Boolean
@@ -475,7 +476,10 @@ Public Class frmRoomPicker
         ' reason, so keep the two in step.
         If intBookingID <> 0 Then
             dgvRooms.ColumnsVisible = 4
-            Dim dgvcolAvailable As New DataGridViewTextBoxColumn
+            If dgvcolAvailable IsNot Nothing AndAlso dgvRooms.Columns.Contains(dgvcolAvailable) Then
+                dgvRooms.Columns.Remove(dgvcolAvailable)
+            End If
+            dgvcolAvailable = New DataGridViewTextBoxColumn
             dgvcolAvailable.DataPropertyName = "Available"
             dgvcolAvailable.Name = "Available"
             dgvcolAvailable.HeaderText = "Available"

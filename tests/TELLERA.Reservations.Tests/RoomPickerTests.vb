@@ -96,6 +96,24 @@ Public Class RoomPickerTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Booking Edit's call, with the booking and its times: the user clears Available Only, so the
+    ''' rooms are listed again, and OK gives the room picked.
+    ''' </summary>
+    <Fact>
+    Public Sub WithABooking_RoomsListedAgain_OKGivesThePickedRoom()
+        Using frm As New frmRoomPicker(BuildingViewType.Booking, 7, 12, #3/2/2026 9:00:00 AM#, #3/2/2026 10:00:00 AM#) With {.BookableRoomsOnly = True}
+            frm.Show()
+
+            Find(Of CheckBox)(frm, "chkAvailableOnly").Checked = False
+            Find(Of DataGridView)(frm, "dgvRooms").Rows(0).Selected = True
+            Find(Of Button)(frm, "btnOK").PerformClick()
+
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.Equal(41, frm.RoomID)
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         watcher.Dispose()
         host.Dispose()
