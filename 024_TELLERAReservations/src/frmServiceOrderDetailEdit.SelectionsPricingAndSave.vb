@@ -25,6 +25,10 @@ Partial Public Class frmServiceOrderDetailEdit
 
                 ' Panels for the previous resource are removed before building for the new
                 ' one.
+                For Each dgvOld As TELLERA.Common.Controls.DataGridView In gGrids
+                    dgvOld.Parent.Dispose()
+                Next
+                gGrids.Clear()
                 pnlSelections.Controls.Clear()
 
                 objSelections = New Selections(CInt(cboResource.SelectedValue))
