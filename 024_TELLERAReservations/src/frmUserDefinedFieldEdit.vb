@@ -388,6 +388,7 @@ Public Class frmUserDefinedFieldEdit
                 ' With nothing checked there is nothing to look up, and the form keeps no
                 ' dependent fields.
                 If ardt.Count = 0 Then
+                    pnlMultiSelect.Dock = DockStyle.Fill
                     Exit Sub
                 End If
             Else
