@@ -226,7 +226,7 @@ Public Class frmViewBookings
 
     Private Sub ExportBookings()
         Try
-            TELLERA.Common.BaseObjects.Functions.OutputToExcel(dgvBookings, "Final Exam Bookings")
+            TELLERA.Common.BaseObjects.Functions.OutputToExcel(dgvBookings, If(blnFinalExamBookings, "Final Exam Bookings", "Bookings"))
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
