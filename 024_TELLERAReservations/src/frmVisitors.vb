@@ -564,11 +564,13 @@ Public Class frmVisitors
         Dim lstIDs As List(Of Integer)
         Dim dgvr As DataGridViewRow
         Dim intID As Integer
+        Dim mdeAction As CheckInMode
 
         Try
             If dgv.SelectedRows.Count = 0 Then
                 Throw New Exception("Select (highlight) an item from the list.", TELLERAException)
             End If
+            mdeAction = intMode
             DAC = New DataAccessComponent
             spcParameters = DAC.ParameterCollection
             ' IDs are collected first because the refresh below rebinds the grid and drops the
@@ -606,7 +608,7 @@ Public Class frmVisitors
                 dgv.SelectItem(intID)
             Next
             ' A badge prints only after a real check-in, for the row current after reselection.
-            If intMode = CheckInMode.CheckIn AndAlso Not blnUndo Then
+            If mdeAction = CheckInMode.CheckIn AndAlso Not blnUndo Then
                 PrintBadge(dgv)
             End If
         Catch ex As Exception
@@ -733,8 +735,8 @@ Public Class frmVisitors
             FillGroupVisitors()
             blnRefreshVisitors = True
             dgvGroupVisitors.SelectItem(intVisitorID)
-            ' The check reads the visitors-tab badge button, not the group one.
-            If intVisitorID <> 0 AndAlso btnPrintBadge.Enabled Then
+            ' The check reads whether the badge library is present.
+            If intVisitorID <> 0 AndAlso blnBadgeDLL Then
                 PrintBadge(dgvGroupVisitors)
             End If
         Catch ex As Exception
@@ -742,6 +744,8 @@ Public Class frmVisitors
         Finally
             ' The wait cursor is reset in Finally so an error or cancel cannot leave it showing.
             Cursor = Cursors.Default
+            If dac IsNot Nothing Then dac.Dispose()
+            If frmNew IsNot Nothing Then frmNew.Dispose()
         End Try
     End Sub
 
