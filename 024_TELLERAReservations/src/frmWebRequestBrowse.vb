@@ -92,7 +92,7 @@ Public Class frmWebRequestBrowse
 
         ' Edit works on one request, so it is disabled when more than one row is selected. Delete
         ' still accepts several rows.
-        btnEdit.Enabled = dgvBrowse.SelectedRows.Count <= 1
+        btnEdit.Enabled = btnEdit.Enabled AndAlso dgvBrowse.SelectedRows.Count <= 1
 
     End Sub
 
