@@ -400,7 +400,7 @@ Public Class frmWebRequestProcessDetails
                     End If
                 End If
                 If blnProcess Then
-                    If aintNoBookings.Contains(objServiceOrderRow.Item("ID").ToString) Then
+                    If aintNoBookings.Contains(objServiceOrderRow.Item("ID")) Then
                         blnProcess = False
                     End If
                 End If
@@ -468,10 +468,13 @@ Public Class frmWebRequestProcessDetails
 
             ' Reached only when the procedure call succeeds. On an error the dialog stays open,
             ' and the Finally block still restores the cursor.
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
 
         Catch excError As Exception
             ErrorHandler(excError)
+            objCurrentWebRequest.ServiceOrders.RowFilter = "Processed Is Null"
+            SetServiceOrderDetails()
         Finally
             Cursor.Current = Cursors.Default
         End Try
