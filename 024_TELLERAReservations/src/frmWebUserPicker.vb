@@ -236,20 +236,20 @@ Public Class frmWebUserPicker
                     End If
                 End If
                 dvWebUsers.RowFilter = strRowFilter
-                If Me.WebSecurityTemplatesOnly Then
-                    ' The existing filter is wrapped in parentheses so the added AND applies to
-                    ' all of it. For example, "A OR B" becomes "(A OR B) AND LEN(...) > 0".
-                    If dvWebUsers.RowFilter.Length > 0 Then
-                        dvWebUsers.RowFilter = "(" & dvWebUsers.RowFilter & ") AND "
-                    End If
-                    dvWebUsers.RowFilter = dvWebUsers.RowFilter & " LEN(Trim([Security Template])) > 0"
-                End If
             Else
                 If blnReservationsOnly Then
                     Me.Text = "Everyday Users With Reservations"
                 Else
                     Me.Text = "Everyday Users"
                 End If
+            End If
+            If Me.WebSecurityTemplatesOnly Then
+                ' The existing filter is wrapped in parentheses so the added AND applies to
+                ' all of it. For example, "A OR B" becomes "(A OR B) AND LEN(...) > 0".
+                If dvWebUsers.RowFilter.Length > 0 Then
+                    dvWebUsers.RowFilter = "(" & dvWebUsers.RowFilter & ") AND "
+                End If
+                dvWebUsers.RowFilter = dvWebUsers.RowFilter & " LEN(Trim([Security Template])) > 0"
             End If
 
             dgvWebUsers.DataSource = dvWebUsers
