@@ -255,9 +255,9 @@ Partial Public Class rptBookBookings
                     End If
 
                     ' After the loop, dteTick and objLine hold the last tick. An end past the last
-                    ' tick on the same date stretches to it; otherwise the first tick is used.
+                    ' tick on the same or a later date stretches to it; otherwise the first tick is used.
                     If objLine2 Is Nothing Then
-                        If DateSerial(Year(dteTick), Month(dteTick), Microsoft.VisualBasic.Day(dteTick)) = DateSerial(Year(dteEnd), Month(dteEnd), Microsoft.VisualBasic.Day(dteEnd)) Then
+                        If DateSerial(Year(dteTick), Month(dteTick), Microsoft.VisualBasic.Day(dteTick)) <= DateSerial(Year(dteEnd), Month(dteEnd), Microsoft.VisualBasic.Day(dteEnd)) Then
                             objLine2 = objLine
                         Else
                             objLine2 = objEndLine
@@ -384,7 +384,7 @@ Partial Public Class rptBookBookings
                 End If
 
                 If objLine2 Is Nothing Then
-                    If DateSerial(Year(dteTick), Month(dteTick), Microsoft.VisualBasic.Day(dteTick)) = DateSerial(Year(dteEnd), Month(dteEnd), Microsoft.VisualBasic.Day(dteEnd)) Then
+                    If DateSerial(Year(dteTick), Month(dteTick), Microsoft.VisualBasic.Day(dteTick)) <= DateSerial(Year(dteEnd), Month(dteEnd), Microsoft.VisualBasic.Day(dteEnd)) Then
                         objLine2 = objLine
                     Else
                         objLine2 = objStartLine
