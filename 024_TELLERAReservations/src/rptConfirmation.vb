@@ -224,17 +224,11 @@ Public Class rptConfirmation
                 txtPageHeaderStatus.Visible = aintHeaderFields.Contains(Constants.DepartmentHeaderField.ReservationStatus)
             End If
 
-            ' Keeps the designer watermark before it may be cleared. The choice is made once here
-            ' for the whole run, and the watermark is kept only on reprints whose Void field is
-            ' not 0.
+            ' Keeps the designer watermark before it may be cleared. On reprints the choice is made
+            ' per group in ghReservationID_Format, and the watermark is kept only when the Void
+            ' field is not 0.
             imgWatermark = Me.Watermark
-            If blnInvoiceReprint Then
-                If Me.Fields("Void").Value = 0 Then
-                    Me.Watermark = Nothing
-                Else
-                    Me.Watermark = imgWatermark
-                End If
-            Else
+            If Not blnInvoiceReprint Then
                 Me.Watermark = Nothing
             End If
 
@@ -276,6 +270,14 @@ Public Class rptConfirmation
             intReservationID = CInt(txtReservationID.Value)
             txtPageHeaderReservationID.Value = intReservationID
             txtPageHeaderStatus.Value = strReservationStatus
+
+            If blnInvoiceReprint Then
+                If Me.Fields("Void").Value = 0 Then
+                    Me.Watermark = Nothing
+                Else
+                    Me.Watermark = imgWatermark
+                End If
+            End If
 
             ' A separate view over the same table, so filtering it leaves the filter on the
             ' report's own DataSource untouched.
