@@ -78,7 +78,9 @@ Public Class rptConfirmationDetails
 
                 txtDisplayText.Width = CSng(txtTextWidth.Value)
                 txtDisplayText.Left = CSng(txtTextLeft.Value)
+                Dim oldFont As Font = txtDisplayText.Font
                 txtDisplayText.Font = New Font(CStr(txtFontName.Value), CSng(txtFontSize.Value), tmpStyle)
+                If oldFont IsNot Nothing Then oldFont.Dispose()
 
                 'Set Visibility of Function Text Boxes
                 txtQuantity.Visible = CBool(txtQuantityVisible.Value)
