@@ -174,6 +174,7 @@ Public Class rptDXConfirmation
         Static firstHeaderSkipped As Boolean
         If Not firstHeaderSkipped Then
             firstHeaderSkipped = True
+            e.Cancel = True
             Return
         End If
 
@@ -195,28 +196,34 @@ Public Class rptDXConfirmation
         'Group Heading
         lblGroup.Text = Common.Globals.Variables.TELLERASettings.GroupTitleSingular
 
-        'Page Header 
-        txtPageHeaderReservationID.DataBindings.Add("Text", Me.DataSource, "ReservationID")
+        ' Bindings and group fields are added only once per report object.
+        Static bindingsAdded As Boolean
+        If Not bindingsAdded Then
+            bindingsAdded = True
 
-        'ReservationInfo
-        txtReservationID.DataBindings.Add("Text", Me.DataSource, "ReservationID")
-        txtPageHeaderStatus.DataBindings.Add("Text", Me.DataSource, "StatusDescription")
+            'Page Header 
+            txtPageHeaderReservationID.DataBindings.Add("Text", Me.DataSource, "ReservationID")
 
-        'Detail Item
-        txtInvoiceNo.DataBindings.Add("Text", Me.DataSource, "InvoiceNo")
-        txtPageHeaderInvoiceNo.DataBindings.Add("Text", Me.DataSource, "InvoiceNo")
+            'ReservationInfo
+            txtReservationID.DataBindings.Add("Text", Me.DataSource, "ReservationID")
+            txtPageHeaderStatus.DataBindings.Add("Text", Me.DataSource, "StatusDescription")
 
-        ' On a reprint each TransactionID starts its own group. The group footer then puts every
-        ' group's transactions after the first onto a new page.
-        If InvoiceReprint Then
-            ghReservationID.GroupFields.Add(New GroupField("TransactionID"))
-        Else
-            ghReservationID.GroupFields.Add(New GroupField("ReservationID"))
+            'Detail Item
+            txtInvoiceNo.DataBindings.Add("Text", Me.DataSource, "InvoiceNo")
+            txtPageHeaderInvoiceNo.DataBindings.Add("Text", Me.DataSource, "InvoiceNo")
+
+            ' On a reprint each TransactionID starts its own group. The group footer then puts every
+            ' group's transactions after the first onto a new page.
+            If InvoiceReprint Then
+                ghReservationID.GroupFields.Add(New GroupField("TransactionID"))
+            Else
+                ghReservationID.GroupFields.Add(New GroupField("ReservationID"))
+            End If
+
+            ' ghDetailHeader keeps the default level 0, so it sits inside ghReservationID (level 1)
+            ' and restarts the column headings for each reservation.
+            ghDetailHeader.GroupFields.Add(New GroupField("ReservationID"))
         End If
-
-        ' ghDetailHeader keeps the default level 0, so it sits inside ghReservationID (level 1)
-        ' and restarts the column headings for each reservation.
-        ghDetailHeader.GroupFields.Add(New GroupField("ReservationID"))
 
         ' For invoices the invoice number replaces the reservation ID in both the group header and
         ' the page header.
