@@ -40,7 +40,6 @@ Public Class rptDXConfirmationHeader
         SetDepartmentField(Constants.DepartmentHeaderField.BillingReference, "BillingReference", lblBillingReference, txtBillingReference)
         SetDepartmentField(Constants.DepartmentHeaderField.PONumber, "PONumber", lblPONumber, txtPONumber)
         SetDepartmentField(Constants.DepartmentHeaderField.SalesCategory, "SalesCategoryDescription", lblSalesCategory, txtSalesCategory)
-        SetDepartmentField(Constants.DepartmentHeaderField.EmailAddress, "EmailAddress", lblEmailAddress, txtEmailAddress)
         SetDepartmentField(Constants.DepartmentHeaderField.EventCoordinator, "EventCoordinator", lblEventCoordinator, txtEventCoordinator)
         SetDepartmentField(Constants.DepartmentHeaderField.Salesperson, "Salesperson", lblSalesperson, txtSalesperson)
         SetDepartmentField(Constants.DepartmentHeaderField.AlternateContact, "AltContact", lblAltContact, txtAltContact)
