@@ -54,7 +54,6 @@ Public Class rptDXConfirmationInvoiceHeader
         SetDepartmentField(Constants.DepartmentHeaderField.BillingReference, "BillingReference", lblBillingReference, txtBillingReference)
         SetDepartmentField(Constants.DepartmentHeaderField.PONumber, "PONumber", lblPONumber, txtPONumber)
         SetDepartmentField(Constants.DepartmentHeaderField.SalesCategory, "SalesCategoryDescription", lblSalesCategory, txtSalesCategoryDescription)
-        SetDepartmentField(Constants.DepartmentHeaderField.OrderingContactEmail, "EmailAddress", lblEmailAddress, txtEmailAddress)
         SetDepartmentField(Constants.DepartmentHeaderField.EventCoordinator, "EventCoordinator", lblEventCoordinator, txtEventCoordinator)
         SetDepartmentField(Constants.DepartmentHeaderField.Salesperson, "Salesperson", lblSalesperson, txtSalesperson)
         SetDepartmentField(Constants.DepartmentHeaderField.AltContact, "AltContact", lblAltContact, txtAltContact)
