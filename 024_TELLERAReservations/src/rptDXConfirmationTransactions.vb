@@ -9,6 +9,11 @@ Public Class rptDXConfirmationTransactions
     Public Property CurrencySymbol As String
     Public Property TrailingSymbol As Boolean
     Private Sub rptDXConfirmationTransactions_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
+        For Each ctl As XRControl In New XRControl() {txtDepartment, txtDate, txtType, txtCheckNo, txtAmount, txtVoidDate, txtVoidComment, lblIncludeInTotal, txtNotes, txtTotal, txtGrandTotal}
+            ctl.DataBindings.Clear()
+        Next
+        ghInvoiceNo.GroupFields.Clear()
+        ghDepartmentID.GroupFields.Clear()
         txtDepartment.DataBindings.Add("Text", DataSource, "Department")
         txtDate.DataBindings.Add("Text", DataSource, "Date", "{0:" & Variables.TELLERAUser.FormatDateShort & "}")
         txtType.DataBindings.Add("Text", DataSource, "Type")
