@@ -44,7 +44,7 @@ Public Class rptDXEmailMessage
   Private Sub Detail_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
     ' The Else branch matters: the same controls print for every row, so a BCC line hidden for one
     ' message would stay hidden for later ones.
-    If Me.txtBCC.Text = String.Empty Then
+    If Convert.ToString(Me.GetCurrentColumnValue("BCC")) = String.Empty Then
       Me.txtBCC.Visible = False
       Me.lblBCC.Visible = False
     Else

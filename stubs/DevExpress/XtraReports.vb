@@ -506,6 +506,7 @@ Namespace DevExpress.XtraReports.UI
         Private ReadOnly _bands As BandCollection
         Private ReadOnly _printingSystem As New PrintingSystem
         Private ReadOnly _watermark As New Watermark
+        Private _run As ReportRun
 
         Public Sub New()
             _bands = New BandCollection(Me)
@@ -547,6 +548,7 @@ Namespace DevExpress.XtraReports.UI
         ''' <summary>Runs the report over its data and makes its pages.</summary>
         Public Sub CreateDocument()
             Dim run As New ReportRun(Me)
+            _run = run
             Dim pages As List(Of Page) = run.MakePages()
             _printingSystem.Pages.Clear()
             _printingSystem.Pages.AddRange(pages)
@@ -559,7 +561,14 @@ Namespace DevExpress.XtraReports.UI
         ''' <summary>Makes the subreport's rows (without page bands) for a band that holds it.</summary>
         Friend Function RunAsSubreport() As List(Of PrintedLine)
             Dim run As New ReportRun(Me)
+            _run = run
             Return run.BodyLines()
+        End Function
+
+        ''' <summary>The named column's value in the row being printed.</summary>
+        Public Function GetCurrentColumnValue(ByVal columnName As String) As Object
+            If _run Is Nothing Then Return Nothing
+            Return _run.CurrentValue(columnName)
         End Function
 
         Public Sub ExportToPdf(ByVal path As String)
