@@ -61,63 +61,67 @@ Public Class Functions
 
         fstSQLFile = New FileStream(strFileName, FileMode.Open)
         srdSQLFile = New StreamReader(fstSQLFile)
+        Try
 
-        ' Counts every occurrence of the uppercase text GO, including inside other words. For
-        ' "SELECT 1" GO "SELECT 2" GO on four lines the count is 2. The result only sets the
-        ' progress bar maximum.
-        While intIndex <> 0
-            intIndex = InStr(intIndex, strWholeScript, "GO")
-            If intIndex <> 0 Then
-                intIndex = intIndex + 1
-                intLoopNumber = intLoopNumber + 1
-            End If
-        End While
-
-
-        ' Setup the progress bar.
-        prgScripting.Maximum = intLoopNumber
-        prgScripting.Value = 0
-        prgScripting.Visible = True
-
-        intLoopNumber = 0
-        If cntConnection.State = ConnectionState.Closed Then
-            cntConnection.Open()
-        End If
-
-        Do
-            strReader = srdSQLFile.ReadLine
-            ' At a GO statement, so execute the script.
-            If Trim(strReader) = "GO" Then
-                DBA.Execute(cntConnection, strSmallSql.ToString)
-                strSmallSql.Remove(0, strSmallSql.ToString.Length)
-                blnLoading = False
-                ' Entering a new script block.
-            Else
-                ' Log the script execution in case there are errors.
-                If Not blnLoading AndAlso strReader <> String.Empty Then
-                    Functions.LogAction(strReader)
-                    intLoopCode += 1
-                    prgScripting.Value = intLoopCode
-                    ' Lets the form repaint the progress bar while the script runs on the UI
-                    ' thread.
-                    Application.DoEvents()
-                    prgScripting.FindForm.Cursor = Cursors.WaitCursor
-                    blnLoading = True
+            ' Counts every occurrence of the uppercase text GO, including inside other words. For
+            ' "SELECT 1" GO "SELECT 2" GO on four lines the count is 2. The result only sets the
+            ' progress bar maximum.
+            While intIndex <> 0
+                intIndex = InStr(intIndex, strWholeScript, "GO")
+                If intIndex <> 0 Then
+                    intIndex = intIndex + 1
+                    intLoopNumber = intLoopNumber + 1
                 End If
-                ' Add to the script.
-                strSmallSql.Append(strReader & vbNewLine)
+            End While
+
+
+            ' Setup the progress bar.
+            prgScripting.Maximum = intLoopNumber + 1
+            prgScripting.Value = 0
+            prgScripting.Visible = True
+
+            intLoopNumber = 0
+            If cntConnection.State = ConnectionState.Closed Then
+                cntConnection.Open()
             End If
-        Loop Until strReader Is Nothing
 
-        blnScriptComplete = True
-        ' Execute any remaining SQL
-        If strSmallSql.ToString <> String.Empty Then
-            DBA.Execute(cntConnection, strSmallSql.ToString)
-        End If
+            Do
+                strReader = srdSQLFile.ReadLine
+                ' At a GO statement, so execute the script.
+                If Trim(strReader) = "GO" Then
+                    DBA.Execute(cntConnection, strSmallSql.ToString)
+                    strSmallSql.Remove(0, strSmallSql.ToString.Length)
+                    blnLoading = False
+                    ' Entering a new script block.
+                Else
+                    ' Log the script execution in case there are errors.
+                    If Not blnLoading AndAlso strReader <> String.Empty Then
+                        Functions.LogAction(strReader)
+                        intLoopCode += 1
+                        prgScripting.Value = intLoopCode
+                        ' Lets the form repaint the progress bar while the script runs on the UI
+                        ' thread.
+                        Application.DoEvents()
+                        prgScripting.FindForm.Cursor = Cursors.WaitCursor
+                        blnLoading = True
+                    End If
+                    ' Add to the script.
+                    strSmallSql.Append(strReader & vbNewLine)
+                End If
+            Loop Until strReader Is Nothing
 
-        ' Close the open files.
-        srdSQLFile.Close()
-        fstSQLFile.Close()
+            blnScriptComplete = True
+            ' Execute any remaining SQL
+            If strSmallSql.ToString <> String.Empty Then
+                DBA.Execute(cntConnection, strSmallSql.ToString)
+            End If
+
+        Finally
+            ' Close the open files.
+            srdSQLFile.Close()
+            fstSQLFile.Close()
+            cntConnection.Dispose()
+        End Try
         ' Dispose of objects.
         strSmallSql = Nothing
         fstSQLFile = Nothing
@@ -157,7 +161,7 @@ Public Class Functions
             writLog.WriteLine(strAction)
             writLog.Close()
         Catch ex As Exception
-            ShowErrorMessage(ex)
+            TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
 
@@ -245,7 +249,9 @@ Public Class Functions
 
         ' All SPIDs mark here.
         While drBackupDatabase.Read
-            arbSPID.Add(drBackupDatabase("spid"))
+            If Not arbSPID.Contains(drBackupDatabase("spid")) Then
+                arbSPID.Add(drBackupDatabase("spid"))
+            End If
         End While
 
         drBackupDatabase.Close()
@@ -276,9 +282,9 @@ Public Class Functions
         End If
 
 
-        ' Retries with no delay or limit until the lock query returns a row. SQL errors while the
-        ' database is unavailable are ignored.
-        Do While Not blnResultFound
+        ' After a successful restore, retries with no delay or limit until the lock query returns
+        ' a row. SQL errors while the database is unavailable are ignored.
+        Do While Not blnResultFound AndAlso blnRestoreComplete
             Try
                 drBackupDatabase = DBA.ExecuteReader(cntConnection, "SELECT sys.dm_tran_locks.request_session_id AS spid FROM sys.dm_tran_locks INNER JOIN sys.databases ON sys.dm_tran_locks.resource_database_id = sys.databases.database_id WHERE sys.databases.name = '" & Replace(strDatabase, "'", "''") & "'")
 
