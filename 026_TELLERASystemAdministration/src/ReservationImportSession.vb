@@ -203,6 +203,8 @@ Public Class ReservationImportSession
 			End If
 			Return True
 		End If
+		dac.Dispose()
+		dac = Nothing
 	End Function
 	''' <summary>Deletes the Reservation Import Session with the specified ID and its related Reservations</summary>
 	''' <param name="intSessionID">Specifies the Session ID to be deleted</param>
@@ -219,6 +221,8 @@ Public Class ReservationImportSession
 			prmParameters.Add("@ID", SqlDbType.Int).Value = intSessionID
 			' A result of 0 means no row was deleted, and that is raised as an error.
 			If dac.Execute(StoredProcedure, prmParameters) = 0 Then
+				dac.Dispose()
+				dac = Nothing
 				Throw New Exception("Delete operation failed.", TELLERA.Common.Globals.Variables.TELLERAException)
 			End If
 			dac.Dispose()
@@ -226,6 +230,8 @@ Public Class ReservationImportSession
 			prmParameters = Nothing
 			Return True
 		End If
+		dac.Dispose()
+		dac = Nothing
 	End Function
 	#End Region
 	#Region "Protected Subs and Functions"
