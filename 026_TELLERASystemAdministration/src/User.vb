@@ -537,6 +537,7 @@ Public Class User
 
         If ErrorList.ErrorsExist Then
             ErrorList.Show()
+            dac.Dispose()
             Exit Function
         End If
 
@@ -544,14 +545,14 @@ Public Class User
         ' salesperson triggers the warning.
         If CheckForRecords("tblReservation", "EventCoordID", intUserID) + CheckForRecords("tblReservation", "SalesRepID", intUserID) > 0 Then strVerify = "Deleting this User will delete ALL references to Event Coordinator and Salesperson for this User on existing Reservations."
 
-        If Not VerifyDelete(strType, strVerify) Then Exit Function
+        If Not VerifyDelete(strType, strVerify) Then dac.Dispose() : Exit Function
 
         prm.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
         prm.Add("@ID", SqlDbType.Int).Value = intUserID
 
         ' Zero rows affected means nothing was deleted. The exception carries TELLERAException as
         ' its inner exception.
-        If dac.Execute(Me.StoredProcedure, prm) = 0 Then Throw New Exception("Delete operation failed.", Variables.TELLERAException)
+        If dac.Execute(Me.StoredProcedure, prm) = 0 Then dac.Dispose() : Throw New Exception("Delete operation failed.", Variables.TELLERAException)
 
         dac.Dispose()
         dac = Nothing
@@ -687,11 +688,12 @@ Public Class User
             If ErrorList.ErrorsExist Then
                 ErrorList.Show()
                 ' Returns False without touching the database.
+                dac.Dispose()
                 Exit Function
             End If
 
         Else
-            If Not Validated() Then Exit Function
+            If Not Validated() Then dac.Dispose() : Exit Function
         End If
 
         ' ID 0 means the record has not been saved yet.
@@ -776,6 +778,8 @@ Public Class User
         ' Invalid is set before the throw.
         If lngSuccess = 0 Then
             Invalid = True
+            dtr.Close()
+            dac.Dispose()
             Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Variables.TELLERAException)
         End If
 
