@@ -212,6 +212,7 @@ Public Class frmBookingMoveChangeStatusWizard
             _SPC.Add("@EventTypeID", SqlDbType.Int).Value = cboEventType.SelectedValue
 
             Dim _DV As DataView = _DA.Retrieve("tellera_ADM_CancelMoveBookingWizard_Bookings", "Date, Start, Room", _SPC)
+            _DA.Dispose()
             ' Invoiced bookings and cross-listed child bookings are hidden here. Because selection
             ' only reaches visible rows, they are never sent to Move or Change Status.
             _DV.RowFilter = "Invoiced = 0 AND ParentCrossListBookingID = 0"
