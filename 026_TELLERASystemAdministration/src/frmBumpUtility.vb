@@ -185,6 +185,7 @@ Public Class frmBumpUtility
                     lblFirstContactTemp.Enabled = True
                     txtFirstContactTemp.Focus()
                 Else
+                    txtFirstContactTemp.Text = String.Empty
                     txtFirstContactTemp.Enabled = False
                     lblFirstContactTemp.Enabled = False
                 End If
@@ -282,9 +283,10 @@ Public Class frmBumpUtility
 
     Private Sub GetGroup(ByVal blnGroupBrowse As Boolean, ByVal blnCheckGroupAlerts As Boolean)
         Dim intContactID As Integer
+        Dim frmGroupBrowse As Reservations.frmGroupBrowse = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
-            Dim frmGroupBrowse As New Reservations.frmGroupBrowse
+            frmGroupBrowse = New Reservations.frmGroupBrowse
             ' With AutoFillGroupFields off, a group can be chosen only through the browse dialog
             ' and is shown in the read-only txtGroup.
             If Variables.TELLERASettings.AutoFillGroupFields = True Then
@@ -395,6 +397,7 @@ Public Class frmBumpUtility
             ErrorHandler(ex)
         Finally
             Cursor.Current = Cursors.Default
+            If frmGroupBrowse IsNot Nothing Then frmGroupBrowse.Dispose()
         End Try
     End Sub
 
@@ -452,6 +455,7 @@ Public Class frmBumpUtility
 
             Dim dvData As DataView
             dvData = DataComponent.Retrieve("tellera_ADM_BumpUtility_Bookings", Params)
+            DataComponent.Dispose()
             ' Rows are shown by date, then start time, then room.
             dvData.Sort = "Date, TimeBookingStart, Room"
 
