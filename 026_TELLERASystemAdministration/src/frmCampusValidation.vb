@@ -81,7 +81,7 @@ Public Class frmCampusValidation
                 Token = Functions.GetPublicToken(objWebService.AuthenticateUser(Variables.TELLERAUser.UserName, Common.Functions.Decrypt(Variables.TELLERAUser.Password)))
             End If
         Else
-            Token = Functions.GetPublicToken(objWebService.AuthenticateUser(txtUserName.Text, Common.Functions.Decrypt(txtPassword.Text)))
+            Token = Functions.GetPublicToken(objWebService.AuthenticateUser(txtUserName.Text, txtPassword.Text))
         End If
 
         objWebService.Dispose()
@@ -161,7 +161,12 @@ Public Class frmCampusValidation
             lblSISSubjectsHaveCampusCodes.Text = "SIS Subjects Campus Codes: "
             lblSISCoursesHaveCampusCodes.Text = "SIS Courses Have Campus Codes: "
 
-            Dim dvView As DataView = objDA.Retrieve("SELECT * FROM dbo.tblCampusSubject", Nothing)
+            Dim dvView As DataView = Nothing
+            Try
+                dvView = objDA.Retrieve("SELECT * FROM dbo.tblCampusSubject", Nothing)
+            Finally
+                objDA.Dispose()
+            End Try
             If dvView.Count = 0 Then
                 lblTELLERASubjectsHaveCampusCodes.Text &= "(no subjects synced)"
             Else
