@@ -129,6 +129,7 @@ Public Class frmConfirmationEmailSubjectLine
                 If dtrSubjectLine("Success") <> 0 Then
 
                     dtrSubjectLine.Close()
+                    objDB.Dispose()
 
                     ' The cached setting changes only after the database reports success.
                     Common.Globals.Variables.TELLERASettings.EmailSubjectLine = txtSubjectLine.Text
@@ -138,6 +139,7 @@ Public Class frmConfirmationEmailSubjectLine
                 Else
 
                     dtrSubjectLine.Close()
+                    objDB.Dispose()
 
                     Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
 
