@@ -64,9 +64,9 @@ Public Class frmCreateCalendaringTBDRooms
 			txtRoomCode.Text = "TBD"
 			txtDescription.Text = "TBD"
 
-			Dim dac As New TELLERA.Common.DataAccessComponent
-			Dim cmdParams As SqlParameterCollection = dac.ParameterCollection()
-			cmdParams.Add("EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Detail
+			Using dac As New TELLERA.Common.DataAccessComponent
+				Dim cmdParams As SqlParameterCollection = dac.ParameterCollection()
+				cmdParams.Add("EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Detail
 
 			Dim dvTemp As DataView = dac.Retrieve(storedProcedure, cmdParams)
 
@@ -77,7 +77,7 @@ Public Class frmCreateCalendaringTBDRooms
 			noData = dvTemp.Count = 0
 
 			cmdParams = Nothing
-			dac.Dispose()
+			End Using
 
 			tmrOpen.Enabled = True
 		Catch ex As Exception
@@ -113,8 +113,8 @@ Public Class frmCreateCalendaringTBDRooms
 				Exit Sub
 			End If
 
-			Dim dac As New TELLERA.Common.DataAccessComponent
-			Dim cmdParams As SqlParameterCollection = dac.ParameterCollection()
+			Using dac As New TELLERA.Common.DataAccessComponent
+				Dim cmdParams As SqlParameterCollection = dac.ParameterCollection()
 
 			Dim idList As New List(Of Integer)
 			' The confirmed count and the ID list both come from pikBuildings.Items, so they
@@ -132,6 +132,7 @@ Public Class frmCreateCalendaringTBDRooms
 			cmdParams.Add("@User", SqlDbType.NVarChar).Value = Variables.TELLERAUser.Name
 
 			dac.Execute(storedProcedure, cmdParams)
+			End Using
 			MessageBox.Show(calendaringProduct & " TBD " & TELLERASettings.RoomTitlePlural & " created successfully.", "Create " & calendaringProduct & " TBD " & TELLERASettings.RoomTitlePlural, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 			Me.Close()
