@@ -219,6 +219,9 @@ Public Class frmGroupChangeWizard
                     'Reassign values
                     ReassignValues()
 
+                    'Stay on the last page so the change can be made again
+                    Exit Sub
+
                 Case Else
                     'Do nothing
 
@@ -336,19 +339,23 @@ Public Class frmGroupChangeWizard
             prmParameterCollection.Add("@NewPropertyID", SqlDbType.Int).Value = cboNewValue.SelectedValue
             prmParameterCollection.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
 
-            Dim drData As DataTableReader
+            Dim drData As DataTableReader = Nothing
             Dim intSuccess As Integer
 
             Me.Cursor = Cursors.WaitCursor
-            drData = objDA.ExecuteReader("tellera_ADM_ChangeGroupWizard", prmParameterCollection)
+            Try
+                drData = objDA.ExecuteReader("tellera_ADM_ChangeGroupWizard", prmParameterCollection)
 
-            ' If no row comes back, intSuccess stays 0 and the save is reported as failed.
-            If drData.Read() Then
-                intSuccess = drData.Item("Success")
-            End If
+                ' If no row comes back, intSuccess stays 0 and the save is reported as failed.
+                If drData.Read() Then
+                    intSuccess = drData.Item("Success")
+                End If
 
-            drData.Close()
-            Me.Cursor = Cursors.Default
+            Finally
+                If drData IsNot Nothing Then drData.Close()
+                objDA.Dispose()
+                Me.Cursor = Cursors.Default
+            End Try
 
             ' Only a positive Success value counts as saved. Zero or a negative value raises the
             ' error below instead.
