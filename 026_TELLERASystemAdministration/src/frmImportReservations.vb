@@ -735,7 +735,7 @@ Public Class frmImportReservations
                 ' Several selected rows will all go to one room, so that case needs confirmation,
                 ' with No as the default button.
                 If dgvRooms.SelectedRows.Count <> 1 Then
-                    If MessageBox.Show("Are you sure you want to assign these " & dgvRooms.SelectedRows.Count & " selected items to the same " & TELLERASettings.RoomTitleSingular & "?", "Assign " & TELLERASettings.RoomTitleSingular, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then Exit Sub
+                    If MessageBox.Show("Are you sure you want to assign these " & dgvRooms.SelectedRows.Count & " selected items to the same " & TELLERASettings.RoomTitleSingular & "?", "Assign " & TELLERASettings.RoomTitleSingular, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then frmRoom.Dispose() : Exit Sub
                 End If
                 AssignRooms(frmRoom.RoomID)
             End If
@@ -808,7 +808,7 @@ Public Class frmImportReservations
                 ' Several selected rows will all go to one group, so that case needs confirmation,
                 ' with No as the default button.
                 If dgvGroups.SelectedRows.Count <> 1 Then
-                    If MessageBox.Show("Are you sure you want to assign these " & dgvGroups.SelectedRows.Count & " selected items to the same " & TELLERASettings.GroupTitleSingular & "?", "Assign " & TELLERASettings.GroupTitleSingular, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then Exit Sub
+                    If MessageBox.Show("Are you sure you want to assign these " & dgvGroups.SelectedRows.Count & " selected items to the same " & TELLERASettings.GroupTitleSingular & "?", "Assign " & TELLERASettings.GroupTitleSingular, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then frmGroup.Dispose() : Exit Sub
                 End If
                 AssignGroups(frmGroup.GroupID)
             End If
