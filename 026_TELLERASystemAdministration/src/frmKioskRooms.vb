@@ -11,8 +11,9 @@ Public Class frmKioskRooms
         Me.Close()
     End Sub
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Dim db As DataAccessComponent = Nothing
         Try
-            Dim db As New DataAccessComponent
+            db = New DataAccessComponent
             Dim pc As SqlClient.SqlParameterCollection = db.ParameterCollection()
             Dim rowView As DataRowView
             Dim dv As DataView = rpRooms.Rooms
@@ -44,6 +45,11 @@ Public Class frmKioskRooms
             Me.Close()
         Catch ex As Exception
             ErrorHandler(ex)
+        Finally
+            If db IsNot Nothing Then
+                db.Dispose()
+                db = Nothing
+            End If
         End Try
     End Sub
 #End Region
