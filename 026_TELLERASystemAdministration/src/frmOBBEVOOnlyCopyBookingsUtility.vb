@@ -80,23 +80,26 @@ Public Class frmOBBEVOOnlyCopyBookingsUtility
             Dim objDat As New DataAccessComponent()
             Dim colPar As SqlClient.SqlParameterCollection
 
-            colPar = objDat.ParameterCollection
-            With colPar
-                .Add("@StartDate", SqlDbType.DateTime).Value = calSourceStartDate.DateSelected
-                ' AddMinutes(1439) moves a midnight end date to 23:59 of that day, so the whole
-                ' end day is included, e.g. 10 Mar 00:00 becomes 10 Mar 23:59.
-                .Add("@EndDate", SqlDbType.DateTime).Value = calSourceEndDate.DateSelected.AddMinutes(1439)
-                ' Counts whole day boundaries from source start to target start, e.g. 1 Mar to 8
-                ' Mar gives 7; an earlier target gives a negative offset.
-                .Add("@DaysOffset", SqlDbType.Int).Value = DateDiff(DateInterval.Day, calSourceStartDate.DateSelected, calTargetStartDate.DateSelected)
+            Try
+                colPar = objDat.ParameterCollection
+                With colPar
+                    .Add("@StartDate", SqlDbType.DateTime).Value = calSourceStartDate.DateSelected
+                    ' AddMinutes(1439) moves a midnight end date to 23:59 of that day, so the whole
+                    ' end day is included, e.g. 10 Mar 00:00 becomes 10 Mar 23:59.
+                    .Add("@EndDate", SqlDbType.DateTime).Value = calSourceEndDate.DateSelected.AddMinutes(1439)
+                    ' Counts whole day boundaries from source start to target start, e.g. 1 Mar to 8
+                    ' Mar gives 7; an earlier target gives a negative offset.
+                    .Add("@DaysOffset", SqlDbType.Int).Value = DateDiff(DateInterval.Day, calSourceStartDate.DateSelected, calTargetStartDate.DateSelected)
 
-                .Add("@ConflictStatusID", SqlDbType.Int).Value = cboConflictStatus.SelectedValue
-                .Add("@BuildingID", SqlDbType.Int).Value = cboBuilding.SelectedValue
-            End With
+                    .Add("@ConflictStatusID", SqlDbType.Int).Value = cboConflictStatus.SelectedValue
+                    .Add("@BuildingID", SqlDbType.Int).Value = cboBuilding.SelectedValue
+                End With
 
-            objDat.Execute("TELLERA_SYS_CopyAllBookings", colPar)
+                objDat.Execute("TELLERA_SYS_CopyAllBookings", colPar)
 
-            objDat.Dispose()
+            Finally
+                objDat.Dispose()
+            End Try
             colPar = Nothing
 
 
