@@ -74,11 +74,12 @@ Public Class frmPatch
                 Dim frm As Form = Activator.CreateInstance(asm.GetType("TELLERA.Patch.frmPatch"))
                 ' Server is set through a late-bound call on the patch form before it is shown.
                 CObj(frm).Server = Common.DataAccessComponent.Server
-                frm.ShowDialog(Me.MdiParent)
+                Dim patchResult As Windows.Forms.DialogResult = frm.ShowDialog(Me.MdiParent)
                 frm.Dispose()
                 frm = Nothing
-                ' The new number is stored after the patch dialog closes, so installing the same
-                ' file again reports it as applied.
+                If patchResult <> Windows.Forms.DialogResult.OK Then Exit Sub
+                ' The new number is stored after the patch dialog closes with OK, so installing the
+                ' same file again reports it as applied.
                 DataAccessComponent.PatchNumber = patchNumber
 
                 MessageBox.Show("Patch installed successfully.", "Patch Installed", MessageBoxButtons.OK, MessageBoxIcon.Information)
