@@ -209,6 +209,7 @@ Public Class frmRecoveryBrowse
                     dt.Rows.Add(dr)
                 End If
             Next
+            DataAccessComponent.Dispose()
 
             dv.Table = dt
             ' The list is sorted by name, so tables from both databases interleave. A name present
@@ -334,8 +335,9 @@ Public Class frmRecoveryBrowse
     End Sub
 
     Private Sub ResetAdministrators()
+        Dim DataAccessComponent As Common.DataAccessComponent = Nothing
         Try
-            Dim DataAccessComponent As New Common.DataAccessComponent
+            DataAccessComponent = New Common.DataAccessComponent
             Dim parameters As System.Data.SqlClient.SqlParameterCollection = DataAccessComponent.ParameterCollection
             Dim process As Common.Constants.SecurityProcess
             Dim ds As New DataSet("Processes")
@@ -358,12 +360,15 @@ Public Class frmRecoveryBrowse
             parameters.Add("@ProcessList", SqlDbType.Xml).Value = ds.GetXml
 
             DataAccessComponent.Execute("tellera_SYS_ResetAdministrators", parameters)
-            DataAccessComponent.Dispose()
-            DataAccessComponent = Nothing
             MessageBox.Show("Security for all Administrators has been reset.", "Reset Administrator Security", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch exception As Exception
             Common.Globals.Functions.ErrorHandler(exception)
+        Finally
+            If DataAccessComponent IsNot Nothing Then
+                DataAccessComponent.Dispose()
+                DataAccessComponent = Nothing
+            End If
         End Try
     End Sub
 
