@@ -230,7 +230,7 @@ Public Class frmRecoveryEditData
                 adpTable.Update(dstTable, "Data")
             End If
         Catch ex As Exception
-            Functions.ErrorHandler(ex)
+            Throw
         End Try
     End Sub
 
