@@ -307,7 +307,7 @@ Public Class frmReportSetupVDI
                     ' This is the file name without folder or extension, cut at the first dot. For
                     ' example, "C:\Exports\vdi.xls" gives "vdi".
                     Dim sFileName As String = txtExportFilePath.Text.Substring(txtExportFilePath.Text.LastIndexOf("\") + 1)
-                    sFileName = sFileName.Substring(0, sFileName.IndexOf("."))
+                    If sFileName.IndexOf(".") >= 0 Then sFileName = sFileName.Substring(0, sFileName.IndexOf("."))
                     TELLERA.Common.BaseObjects.Functions.OutputToExcel(lvsExcel, sFileName, txtExportFilePath.Text, False)
             End Select
 
