@@ -457,6 +457,7 @@ Public Class frmReservationChangeWizard
                     End Select
                     ' Saves only after every check on the last page has passed.
                     ReassignValues()
+                    Exit Sub
             End Select
 
             ' A failed check above throws before this line, so the wizard stays on the same page.
@@ -565,6 +566,7 @@ Public Class frmReservationChangeWizard
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             ErrorHandler(ex)
         End Try
     End Sub
