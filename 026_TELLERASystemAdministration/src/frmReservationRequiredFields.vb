@@ -123,6 +123,7 @@ Public Class frmReservationRequiredFields
 
                 objParams.Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Retrieve
                 dvwFields = objDA.Retrieve("tellera_ADM_ReservationRequiredFields_Edit", "Description", objParams)
+                objDA.Dispose()
 
             End If
 
@@ -241,7 +242,7 @@ Public Class frmReservationRequiredFields
 
     Private Sub SaveFields()
 
-        Dim objDA As DataAccessComponent
+        Dim objDA As DataAccessComponent = Nothing
         Dim sqlParams As SqlClient.SqlParameterCollection
         Dim drwField As DataRowView
 
@@ -274,6 +275,10 @@ Public Class frmReservationRequiredFields
         Catch ex As Exception
 
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
+
+        Finally
+
+            If objDA IsNot Nothing Then objDA.Dispose()
 
         End Try
 
