@@ -121,6 +121,7 @@ Public Class frmRestoreDatabase
 
                 objConn.Dispose()
                 objConn = Nothing
+                objDAC.Dispose()
 
             End Try
 
@@ -156,7 +157,12 @@ Public Class frmRestoreDatabase
                 'quotes are removed or doubled so the file name cannot leave the command
                 Dim strFileName As String = Convert.ToString(dgvFiles.RowSelected.Cells(1).Value).Replace("""", String.Empty).Replace("'", "''")
 
-                objDAC.Execute(objConn, "exec master..xp_cmdshell 'del """ & strFileName & """'")
+                Try
+                    objDAC.Execute(objConn, "exec master..xp_cmdshell 'del """ & strFileName & """'")
+                Finally
+                    objConn.Dispose()
+                    objDAC.Dispose()
+                End Try
 
                 FillList()
 
@@ -219,12 +225,15 @@ Public Class frmRestoreDatabase
                     _objConn = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString_Old(DataAccessComponent.Server, strDatabase_Restored, True))
                 End If
 
-                _dac.Execute(_objConn, "IF EXISTS (select name from sysusers where name = 'TELLERAUser') EXEC sp_dropuser TELLERAUser")
-                _dac.Execute(_objConn, "tellera_SYS_CreateTELLERAUserLogin")
-                _objConn.Close()
-                _objConn.Dispose()
-                _objConn = Nothing
-                _dac.Dispose()
+                Try
+                    _dac.Execute(_objConn, "IF EXISTS (select name from sysusers where name = 'TELLERAUser') EXEC sp_dropuser TELLERAUser")
+                    _dac.Execute(_objConn, "tellera_SYS_CreateTELLERAUserLogin")
+                Finally
+                    _objConn.Close()
+                    _objConn.Dispose()
+                    _objConn = Nothing
+                    _dac.Dispose()
+                End Try
 
                 MessageBox.Show("Database successfully restored!" & vbNewLine & vbNewLine & "TELLERA will shut down and will need to be restarted.", "Restore Database", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
