@@ -57,7 +57,7 @@ Public Class frmRestoreFromFile
             ' any KILL is sent.
             Dim tempDataTableReader As DataTableReader = tempDAC.ExecuteReader(tempSQLConnection, "SELECT sys.dm_tran_locks.request_session_id AS spid FROM sys.dm_tran_locks INNER JOIN sys.databases ON sys.dm_tran_locks.resource_database_id = sys.databases.database_id WHERE sys.databases.name = '" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "'")
             While tempDataTableReader.Read = True
-                tempList.Add(CType(tempDataTableReader("spid"), Integer))
+                If Not tempList.Contains(CType(tempDataTableReader("spid"), Integer)) Then tempList.Add(CType(tempDataTableReader("spid"), Integer))
             End While
             tempDataTableReader.Close()
             For Each tempInt As Integer In tempList
