@@ -40,8 +40,10 @@ Public Class frmSQL
             ElseIf keyData = (Keys.A Or Keys.Control) Then
                 ' A multiline TextBox does not select all on Ctrl+A by itself, so it is done here.
                 txtSQL.SelectAll()
+            Else
+                Return MyBase.ProcessDialogKey(keyData)
             End If
-            MyBase.ProcessDialogKey(keyData)
+            Return True
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -84,7 +86,12 @@ Public Class frmSQL
                     CType(ctlControl, DataGridView).DataSource = Nothing
                 End If
             Next
+            Dim ctlRemoved(tabResults.Controls.Count - 1) As Control
+            tabResults.Controls.CopyTo(ctlRemoved, 0)
             tabResults.Controls.Clear()
+            For Each ctlControl In ctlRemoved
+                ctlControl.Dispose()
+            Next
             txtMessages.Text = String.Empty
         Catch ex As Exception
             ErrorHandler(ex)
