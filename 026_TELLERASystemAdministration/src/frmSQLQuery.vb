@@ -107,7 +107,7 @@ Public Class frmSQLQuery
                 Dim dsTemp As DataSet
                 Dim i As Integer
                 Dim strMessages As String = String.Empty
-                Dim sqlConnection As SqlClient.SqlConnection = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(DataAccessComponent.Server, DataAccessComponent.Database, False))
+                Dim sqlConnection As SqlClient.SqlConnection = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(DataAccessComponent.Server, CStr(IIf(CInt(mcbDatabase.SelectedValue) = 0, DataAccessComponent.Database, "TELLERA_Master")), False))
 
                 'Use the correct database
                 If CInt(mcbDatabase.SelectedValue) = 0 Then
@@ -194,6 +194,13 @@ Public Class frmSQLQuery
                 ' strBatch always holds at least the USE line, so a final batch is sent even when
                 ' the script ends with GO. Only the first-line check applies here.
                 If Not strBatch.ToString = String.Empty Then
+                    If (InStr(strBatch.ToString, "CREATE ") <> 0 OrElse _
+                        InStr(strBatch.ToString, "ALTER ") <> 0) AndAlso _
+                        (InStr(strBatch.ToString, " PROCEDURE") <> 0 OrElse _
+                        InStr(strBatch.ToString, " TRIGGER") <> 0 OrElse _
+                        InStr(strBatch.ToString, " FUNCTION") <> 0) Then
+                        strBatch.Insert(0, "--")
+                    End If
                     If bNewExecuteCommand = True Then
                         DA.Execute(sqlConnection, strBatch.ToString)
                         strMessages += "(Executed successfully)" & vbCrLf
