@@ -48,6 +48,8 @@ Partial Public Class frmUserNavigatorEdit
                     cboAcademicUnit.SelectedValue = -1
                     lblAcademicUnit.Enabled = False
                     cboAcademicUnit.Enabled = False
+                    lblAcademicTemplate.Enabled = True
+                    cboAcademicTemplate.Enabled = True
 
                     If (cboAcademicTemplate.SelectedValue = 0) Then
                         If Not treAcademicProperties.Nodes.Contains(treAcademicProcesses) Then
