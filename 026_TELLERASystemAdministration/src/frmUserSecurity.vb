@@ -203,6 +203,8 @@ Public Class frmUserSecurity
 
                     intSelected = 1
 
+                    If dgvAvailable.SelectedRows.Count = 0 Then Exit Sub
+
                     For Each dgrRow As DataGridViewRow In dgvAvailable.SelectedRows
                         ' Column 1 is the ID column (IDColumn = 1 in the designer). Example: with
                         ' IDs 4 and 9 selected, the text becomes "4,9,", then "4,9" after the
@@ -210,8 +212,6 @@ Public Class frmUserSecurity
                         strFilter += dgrRow.Cells(1).Value & ","
                     Next
 
-                    ' This needs at least one selected row. ButtonControl enables the
-                    ' selected-move buttons only when the grid has a selection.
                     strFilter = Mid(strFilter, 1, strFilter.Length - 1)
 
                     strFilter = "ID In (" & strFilter & ")"
@@ -231,6 +231,8 @@ Public Class frmUserSecurity
                 Case ListAction.RemoveSelected
 
                     intSelected = 0
+
+                    If dgvSelected.SelectedRows.Count = 0 Then Exit Sub
 
                     For Each dgrRow As DataGridViewRow In dgvSelected.SelectedRows
                         strFilter += dgrRow.Cells(1).Value & ","
@@ -283,7 +285,7 @@ Public Class frmUserSecurity
 
                     intSelected = 1
 
-                    strFilter = strFilterAvailable
+                    strFilter = strFilterAvailable & " AND Administrator = 0"
 
                 Case ListAction.AddSelected
 
@@ -307,6 +309,8 @@ Public Class frmUserSecurity
                 Case ListAction.RemoveSelected
 
                     intSelected = 0
+
+                    If dgvSelectedViewOnly.SelectedRows.Count = 0 Then Exit Sub
 
                     For Each dgrRow As DataGridViewRow In dgvSelectedViewOnly.SelectedRows
                         strFilter += dgrRow.Cells(1).Value & ","
@@ -547,6 +551,7 @@ Public Class frmUserSecurity
             dgvAvailable.DataSource = Nothing
             dgvSelected.DataSource = Nothing
             dgvAdministrator.DataSource = Nothing
+            dgvSelectedViewOnly.DataSource = Nothing
 
         Catch ex As Exception
 
@@ -562,6 +567,7 @@ Public Class frmUserSecurity
             ' Pending moves for the previous room are saved before the room list is replaced.
             SaveUsers()
             SetEmptyColumns()
+            dvwUsers = Nothing
 
             cboValue.DataSource = List.Rooms(cboBuilding.SelectedValue, False, CInt(cboBuilding.SelectedValue) = -10)
             cboValue.DisplayMember = "Description"
@@ -581,6 +587,7 @@ Public Class frmUserSecurity
 
             SaveUsers()
             SetEmptyColumns()
+            dvwUsers = Nothing
 
             ' This is assigned after SaveUsers, so unsaved moves are still written under the type
             ' that was active when they were made.

@@ -94,4 +94,35 @@ Public Class UserSecurityTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Moves are saved once, under the type and value they were made on: switching the type saves
+    ''' them, and closing the form afterwards sends no save under the new type.
+    ''' </summary>
+    <Fact>
+    Public Sub SwitchingType_SavesTheMovesOnceUnderTheirOwnType()
+        NoSavedGrids()
+        Dim strUsers As String = AppFacadeHost.Table({"User:System.String", "ID:System.Int32", "Selected:System.Int32", "Active:System.Int32", "Administrator:System.Int32", "ViewOnly:System.Int32", "OriginalValue:System.Int32"}, "{""User"":""Ann"",""ID"":4,""Selected"":0,""Active"":1,""Administrator"":0,""ViewOnly"":0,""OriginalValue"":0}")
+        Dim strList As String = AppFacadeHost.Table({"Description:System.String", "ID:System.Int32", "Active:System.Int32"}, "{""Description"":""Lectures"",""ID"":5,""Active"":1}")
+        Using host As New AppFacadeHost(Function(r) If(r.Contains("tellera_ADM_UserSecurity_Users"), strUsers, strList))
+            Using watcher As New MessageWatcher()
+                Using frm As New frmUserSecurity()
+                    frm.Show()
+                    Application.DoEvents()
+                    Dim cboValue As TELLERA.Common.Controls.ComboBox = Find(Of TELLERA.Common.Controls.ComboBox)(frm, "cboValue")
+                    cboValue.SelectedValue = 5
+                    cboValue.SelectNothingFlag = False
+                    Invoke(frm, "cboValue_SelectionChangeCommitted", cboValue, EventArgs.Empty)
+                    Invoke(frm, "btnAddAll_Click", Nothing, EventArgs.Empty)
+                    Find(Of TELLERA.Common.Controls.ComboBox)(frm, "cboType").SelectedValue = TELLERA.Common.Constants.UserSecurityType.Process
+                    Invoke(frm, "cboType_SelectionChangeCommitted", Nothing, EventArgs.Empty)
+                    Invoke(frm, "frmUserSecurity_Closing", frm, New System.ComponentModel.CancelEventArgs())
+                    Assert.Empty(watcher.Messages)
+                End Using
+            End Using
+            Dim strSave As String = Assert.Single(host.Requests.Where(Function(r) r.StartsWith("/AppFacadeService.svc/Execute ")))
+            Assert.Contains("""ParameterName"":""@SecurityType"",""Value"":" & CInt(TELLERA.Common.Constants.UserSecurityType.Category) & ",", strSave)
+            Assert.Contains("""ParameterName"":""@Value"",""Value"":5,", strSave)
+        End Using
+    End Sub
+
 End Class
