@@ -130,8 +130,8 @@ Partial Class frmEmailBrowse
                 DateSent = temp.Table.Columns(0).ColumnName
                 Return temp
             Else
-                Dim dac As New TELLERA.Common.DataAccessComponent
-                Dim oSQLParameterCollection As System.Data.SqlClient.SqlParameterCollection
+                Using dac As New TELLERA.Common.DataAccessComponent
+                    Dim oSQLParameterCollection As System.Data.SqlClient.SqlParameterCollection
 
                 oSQLParameterCollection = dac.ParameterCollection
 
@@ -154,6 +154,7 @@ Partial Class frmEmailBrowse
 
                 Dim dv As DataView
                 dv = dac.Retrieve("tellera_RES_EmailHistory", oSQLParameterCollection)
+                DateSent = dv.Table.Columns(0).ColumnName
 
                 'filters
                 Dim sFilter As String = String.Empty
@@ -192,11 +193,10 @@ Partial Class frmEmailBrowse
                 ' An empty filter string leaves every retrieved row visible.
                 dv.RowFilter = sFilter
 
-                dac.Dispose()
-
                 oSQLParameterCollection = Nothing
 
                 Emails = dv
+                End Using
             End If
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
@@ -265,8 +265,8 @@ Partial Class frmEmailBrowse
                 request.EmailIds = idList
                 dv = TELLERA.AppFacadeTranslator.Reservations.EmailHistory.GetEmails(request)
             Else
-                Dim dac As New TELLERA.Common.DataAccessComponent
-                Dim oSQLParameterCollection As System.Data.SqlClient.SqlParameterCollection
+                Using dac As New TELLERA.Common.DataAccessComponent
+                    Dim oSQLParameterCollection As System.Data.SqlClient.SqlParameterCollection
 
                 oSQLParameterCollection = dac.ParameterCollection
 
@@ -290,10 +290,8 @@ Partial Class frmEmailBrowse
 
                 dv = dac.Retrieve("tellera_RES_EmailHistory", oSQLParameterCollection)
 
-                dac.Dispose()
-                dac = Nothing
-
                 oSQLParameterCollection = Nothing
+                End Using
 
                 For Each drv As DataRowView In dv
                     ' A body is kept as HTML if it starts with '<' or ends with '>'. Any other
