@@ -722,9 +722,9 @@ Public Class ServiceOrderDetail
             ' than the available inventory. For example, with 10 available, 8 used and a quantity
             ' of 3, the total is 11. Since 11 is more than 10, the prompt says "This will commit
             ' 11".
-            If (dtrResourceQty.Item("QuantityUsed") + stcCurrentServiceOrderDetail.Quantity) > dblResourceQuantityAvailalble Then
+            If (Functions.Nz(dtrResourceQty.Item("QuantityUsed"), 0) + stcCurrentServiceOrderDetail.Quantity) > dblResourceQuantityAvailalble Then
               blnInventoryConflict = True
-              dblQuantityUsed = dtrResourceQty.Item("QuantityUsed") + stcCurrentServiceOrderDetail.Quantity
+              dblQuantityUsed = Functions.Nz(dtrResourceQty.Item("QuantityUsed"), 0) + stcCurrentServiceOrderDetail.Quantity
             End If
           End If
 

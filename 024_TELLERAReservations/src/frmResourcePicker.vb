@@ -560,7 +560,7 @@ Public Class frmResourcePicker
                     ' people. With quantity 1 it prompts for an estimated count of 12 but not 8.
                     ' No default button is given, so Yes is the default, unlike the other prompts.
                     If (Not blnCancel AndAlso Not Common.Globals.Functions.Nz(dgvRow.Cells("Serves").Value, 0) = 0) AndAlso
-                            (numQuantity.Value <> 1 OrElse (intEstimatedCount < Common.Globals.Functions.Nz(dgvRow.Cells("Serves").Value, 0))) Then
+                            (numQuantity.Value <> 1 OrElse (intEstimatedCount > Common.Globals.Functions.Nz(dgvRow.Cells("Serves").Value, 0))) Then
                         If MessageBox.Show("Quantity specified for " & dgvRow.Cells("Description").Value & " (Serves " &
                                 dgvRow.Cells("Serves").Value & ") will serve " &
                                 numQuantity.Value * dgvRow.Cells("Serves").Value & " people. " &
@@ -597,7 +597,7 @@ Public Class frmResourcePicker
                                     dgvRow.Cells("QuantityAvailable").Value Then
 
                                 blnInventoryConflict = True
-                                dblTotalInventoryCommitted = CDbl(drr("QuantityUsed")) + numQuantity.Value
+                                dblTotalInventoryCommitted = CDbl(Common.Globals.Functions.Nz(drr("QuantityUsed"), 0)) + numQuantity.Value
                             End If
                         Else
                             ' When no usage row comes back, only the requested quantity is
