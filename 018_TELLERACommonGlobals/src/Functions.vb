@@ -2042,13 +2042,13 @@ Public Class Functions
     End Function
 
     ''' <summary>
-    ''' A DataView filter that the column holds the typed text. Quotes are doubled, and a typed * or %
-    ''' splits the text into parts that must each appear, as a view takes wildcards only at a
-    ''' pattern's ends: "Description" and "desk*2" give
+    ''' A DataView filter that the column holds the typed text. Quotes are doubled, [ and ] are
+    ''' bracketed, and a typed * or % splits the text into parts that must each appear, as a view
+    ''' takes wildcards only at a pattern's ends: "Description" and "desk*2" give
     ''' "Description LIKE '%desk%' AND Description LIKE '%2%'".
     ''' </summary>
     Public Shared Function LikeFilter(ByVal strColumn As String, ByVal strText As String) As String
-        Return strColumn & " LIKE '%" & strText.Replace("'", "''").Replace("*", "%").Replace("%", "%' AND " & strColumn & " LIKE '%") & "%'"
+        Return strColumn & " LIKE '%" & System.Text.RegularExpressions.Regex.Replace(strText, "[\[\]]", "[$0]").Replace("'", "''").Replace("*", "%").Replace("%", "%' AND " & strColumn & " LIKE '%") & "%'"
     End Function
 
     ''' <summary>

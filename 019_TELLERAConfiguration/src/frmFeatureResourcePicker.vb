@@ -1,7 +1,6 @@
 Option Explicit On
 
 Imports TELLERA.Common.Globals
-Imports System.Text.RegularExpressions
 
 Public Class frmFeatureResourcePicker
     Inherits TELLERA.Common.BaseObjects.GenericForm
@@ -218,7 +217,7 @@ Public Class frmFeatureResourcePicker
                 ' Quotes are doubled to keep the LIKE literal intact and [ ] are bracketed. A view
                 ' takes wildcards only at a pattern's ends, so a typed * or % splits the text into
                 ' parts that must each appear: "desk*2" gives LIKE '%desk%' AND ... LIKE '%2%'.
-                result.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", Regex.Replace(txtSearch.Text, "[\[\]]", "[$0]"))
+                result.RowFilter = "(" & strFilter & ") AND " & LikeFilter("Description", txtSearch.Text)
             Else
                 result.RowFilter = strFilter
             End If
