@@ -290,7 +290,20 @@ Partial Public Class Functions
         'encrypt the link data
         Dim Buffer() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(strData)
         Dim DerivedPass As New System.Security.Cryptography.PasswordDeriveBytes(strKey, Nothing)
-        TDESalg.Key = DerivedPass.CryptDeriveKey("TripleDES", "SHA1", 192, key)
+        Try
+            TDESalg.Key = DerivedPass.CryptDeriveKey("TripleDES", "SHA1", 192, key)
+        Catch ex As NotSupportedException
+            ' Mono has no CryptoAPI. The key is derived as CryptoAPI documents it: the SHA-1 hash of
+            ' the key text, XORed into 64 bytes of &H36 and into 64 bytes of &H5C, each hashed, and
+            ' the first 24 bytes of the two hashes.
+            Dim bytHash() As Byte = System.Security.Cryptography.SHA1.Create().ComputeHash(System.Text.Encoding.UTF8.GetBytes(strKey))
+            Dim bytInner(63) As Byte, bytOuter(63) As Byte
+            For i As Integer = 0 To 63
+                bytInner(i) = If(i < bytHash.Length, bytHash(i), CByte(0)) Xor CByte(&H36)
+                bytOuter(i) = If(i < bytHash.Length, bytHash(i), CByte(0)) Xor CByte(&H5C)
+            Next
+            TDESalg.Key = System.Security.Cryptography.SHA1.Create().ComputeHash(bytInner).Concat(System.Security.Cryptography.SHA1.Create().ComputeHash(bytOuter)).Take(24).ToArray()
+        End Try
         TDESalg.IV = key
         Dim strEncryptData As String = Convert.ToBase64String(TDESalg.CreateEncryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
 
