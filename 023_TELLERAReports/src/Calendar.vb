@@ -85,17 +85,13 @@ Public Class Calendar
                 blnGreyOutAdjacentDays = GetSetting("GreyOutAdjacentCalendarDays", False)
                 blnByRoom = GetSetting("ByRoom", False)
                 Dim dacDescription As New DataAccessComponent
-                Dim rdrDescription As DataTableReader = Nothing
-                Try
-                    rdrDescription = dacDescription.ExecuteReader(Me.TempConnection, "SELECT Description FROM dbo.tblReportSetup WHERE ID = " & Me.ReportSetupID)
-                    If rdrDescription.Read Then
-                        strDescription = rdrDescription("Description")
-                    End If
-                Finally
-                    ' The reader is closed before its component is disposed.
-                    If rdrDescription IsNot Nothing Then rdrDescription.Close()
-                    dacDescription.Dispose()
-                End Try
+                Dim rdrDescription As DataTableReader = dacDescription.ExecuteReader(Me.TempConnection, "SELECT Description FROM dbo.tblReportSetup WHERE ID = " & Me.ReportSetupID)
+                If rdrDescription.Read Then
+                    strDescription = rdrDescription("Description")
+                End If
+                ' The reader is closed before its component is disposed.
+                rdrDescription.Close()
+                dacDescription.Dispose()
             End If
             DirectCast(rptNewReport, rptEventCalendar).CalendarMonth = intMonth
             DirectCast(rptNewReport, rptEventCalendar).CalendarYear = intYear

@@ -92,16 +92,12 @@ Public Class RoomCards
                 ' Without a form, the department comes from the report's user record. If no row is
                 ' found, intDeptID stays 0.
                 Dim dac As New DataAccessComponent
-                Dim dtrUser As DataTableReader = Nothing
-                Try
-                    dtrUser = dac.ExecuteReader(Me.TempConnection, "SELECT DepartmentID FROM dbo.tblUser WHERE ID = " & Me.ReportUserID)
-                    If dtrUser.Read Then
-                        intDeptID = dtrUser("DepartmentID")
-                    End If
-                Finally
-                    If dtrUser IsNot Nothing Then dtrUser.Close()
-                    dac.Dispose()
-                End Try
+                Dim dtrUser As DataTableReader = dac.ExecuteReader(Me.TempConnection, "SELECT DepartmentID FROM dbo.tblUser WHERE ID = " & Me.ReportUserID)
+                If dtrUser.Read Then
+                    intDeptID = dtrUser("DepartmentID")
+                End If
+                dtrUser.Close()
+                dac.Dispose()
                 dtrUser = Nothing
             End If
 

@@ -129,17 +129,13 @@ Public Class SalesbyGroup
                 ' empty.
                 If intGroupID > 0 Then
                     Dim da As New DataAccessComponent
-                    Dim dr As DataTableReader = Nothing
-                    Try
-                        dr = da.ExecuteReader(.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & intGroupID)
-                        If dr.Read Then
-                            strGroupName = CType(dr.Item("GroupName"), String)
-                        End If
-                    Finally
-                        ' The reader is closed before its data access component is disposed.
-                        If dr IsNot Nothing Then dr.Close()
-                        da.Dispose()
-                    End Try
+                    Dim dr As DataTableReader = da.ExecuteReader(.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & intGroupID)
+                    If dr.Read Then
+                        strGroupName = CType(dr.Item("GroupName"), String)
+                    End If
+                    ' The reader is closed before its data access component is disposed.
+                    dr.Close()
+                    da.Dispose()
                     dr = Nothing
                 End If
             End If

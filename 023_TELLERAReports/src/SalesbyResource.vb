@@ -77,17 +77,13 @@ Public Class SalesbyResource
             intGroupID = CInt(Me.GetSetting("GroupID", 0))
             If intGroupID > 0 Then
                 Dim dac As New DataAccessComponent
-                Dim rdr As DataTableReader = Nothing
-                Try
-                    rdr = dac.ExecuteReader(Me.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & CStr(intGroupID))
-                    ' If no group row matches, strGroupName stays empty.
-                    If rdr.Read() Then
-                        strGroupName = CStr(rdr("GroupName"))
-                    End If
-                Finally
-                    If rdr IsNot Nothing Then rdr.Close()
-                    dac.Dispose()
-                End Try
+                Dim rdr As DataTableReader = dac.ExecuteReader(Me.TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & CStr(intGroupID))
+                ' If no group row matches, strGroupName stays empty.
+                If rdr.Read() Then
+                    strGroupName = CStr(rdr("GroupName"))
+                End If
+                rdr.Close()
+                dac.Dispose()
                 rdr = Nothing
             End If
         End If
