@@ -160,18 +160,19 @@ Public Class frmReportSetupCalendar
 
         Try
 
-            If cboStartMonth.CheckValueSelected = -9999 Then calDateStart.DateSelected = Date.MinValue
-            If cboEndMonth.CheckValueSelected = -9999 Then calDateEnd.DateSelected = Date.MinValue
-
             objCalendar = New BaseObjects.Calendar
             ' One Calendar object serves both ends, so the start date must be read before the
             ' second SetCalendar call. The range runs from the first day of the start month's
             ' calendar to the last day of the end month's calendar.
-            If Not cboStartMonth.CheckValueSelected = -9999 Then
+            If cboStartMonth.CheckValueSelected = -9999 Then
+                calDateStart.DateSelected = Date.MinValue
+            Else
                 objCalendar.SetCalendar(CInt(cboStartMonth.SelectedValue), CInt(txtStartYear.Value))
                 calDateStart.DateSelected = objCalendar.StartDate
             End If
-            If Not cboEndMonth.CheckValueSelected = -9999 Then
+            If cboEndMonth.CheckValueSelected = -9999 Then
+                calDateEnd.DateSelected = Date.MinValue
+            Else
                 objCalendar.SetCalendar(CInt(cboEndMonth.SelectedValue), CInt(txtEndYear.Value))
                 calDateEnd.DateSelected = objCalendar.EndDate
             End If
