@@ -104,9 +104,6 @@ Public Class frmResourceGroupEdit
                         ' Restores the description captured in CellEnter, so a duplicate entry is
                         ' undone rather than kept.
                         dgvItems.Rows(e.RowIndex).Cells("Description").Value = strCurrentItem
-                        ' The flag must be cleared before throwing, or every later edit would be
-                        ' ignored.
-                        CellChanging = False
                         Throw New Exception("'" & dgrw.Cells("Description").Value & "' already exists in the item list.", TELLERAException)
                     End If
                 Next
