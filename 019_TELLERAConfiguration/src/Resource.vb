@@ -580,7 +580,7 @@ Public Class Resource
                     Next
                     stcResource.Calculations.Table.AcceptChanges()
                     ' This filter stays on the view, and SavePricing appends " AND Edited <> 0" to
-                    ' it. A copy therefore inserts only pricing rows that have a pricing method.
+                    ' a copy of it. A copy therefore inserts only pricing rows that have a pricing method.
                     stcResource.Pricing.RowFilter = "PricingMethodID <> 0"
                     For Each drvPricing As DataRowView In stcResource.Pricing
                         With drvPricing
