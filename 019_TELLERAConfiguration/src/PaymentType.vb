@@ -173,10 +173,6 @@ Public Class PaymentType
                 Throw New Exception("Delete operation failed.", Common.Globals.Variables.TELLERAException)
             End If
 
-            'Note that the dac is set to nothing using Dispose().  
-            'This must be done only when the dac is instantiated locally.
-            dac.Dispose()
-            dac = Nothing
             sqlParms = Nothing
 
             Return True

@@ -196,9 +196,6 @@ Public Class ProductionItem
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
 
-            'Dispose of Data Access Object
-            Me.dac.Dispose()
-            Me.dac = Nothing
             prms = Nothing
             dtrReader = Nothing
 
@@ -239,9 +236,6 @@ Public Class ProductionItem
             If Me.dac.Execute(Me.StoredProcedure, prms) = 0 Then
                 Throw New Exception("Delete operation failed.", TELLERAException)
             Else
-                'Dispose of Data Access Object
-                Me.dac.Dispose()
-                Me.dac = Nothing
                 prms = Nothing
 
                 Return True

@@ -246,8 +246,6 @@ Public Class RoomType : Inherits TELLERAObject
             End If
 
             ' clean up
-            dac.Dispose()
-            dac = Nothing
             prmParameters = Nothing
             dtrSave = Nothing
             blnReturnFlag = True

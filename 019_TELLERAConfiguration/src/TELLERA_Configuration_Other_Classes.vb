@@ -186,8 +186,6 @@ Public Class View
 			' ID.
 			SaveChildren.Rooms(Me)
 
-			dac.Dispose()
-			dac = Nothing
 			colParameters = Nothing
 			rdr = Nothing
 
@@ -247,8 +245,6 @@ Public Class View
 					Throw New Exception("Delete operation failed.", Variables.TELLERAException)
 				End If
 
-				dac.Dispose()
-				dac = Nothing
 				colParameters = Nothing
 
 				Delete = True
@@ -532,8 +528,6 @@ Public Class WebMenu
 			' MenuID.
 			SaveTranslations()
 
-			dac.Dispose()
-			dac = Nothing
 			colParameters = Nothing
 			rdr = Nothing
 
@@ -609,8 +603,6 @@ Public Class WebMenu
 					Throw New Exception("Delete operation failed.", Variables.TELLERAException)
 				End If
 
-				dac.Dispose()
-				dac = Nothing
 				colParameters = Nothing
 
 				Delete = True

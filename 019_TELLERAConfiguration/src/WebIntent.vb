@@ -129,8 +129,6 @@ Public Class WebIntent
             If dac.Execute(Me.StoredProcedure, parameters) = 0 Then
                 Throw New Exception("Delete operation failed.", TELLERAException)
             End If
-            dac.Dispose()
-            dac = Nothing
             parameters = Nothing
             Return True
         End If
