@@ -241,10 +241,8 @@ Public Class ReminderType
         End With
 
         'Dispose of the DAC, then set to nothing so no one can use it
-        If dac IsNot Nothing Then
-            dac.Dispose()
-            dac = Nothing
-        End If
+        dac.Dispose()
+        dac = Nothing
 
     End Function
 
@@ -307,10 +305,8 @@ Public Class ReminderType
         End With
 
         'Dispose of the DAC, then set to nothing so no one can use it
-        If dac IsNot Nothing Then
-            dac.Dispose()
-            dac = Nothing
-        End If
+        dac.Dispose()
+        dac = Nothing
 
     End Function
 
