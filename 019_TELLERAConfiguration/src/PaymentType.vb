@@ -63,7 +63,6 @@ Public Class PaymentType
                 ChangeCounter = CType(drReader("ChangeCounter"), Integer)
                 Active = CType(drReader("Active"), Boolean)
             End If
-            .Close()
         End With
         Finally
         If drReader IsNot Nothing Then drReader.Close()

@@ -223,7 +223,6 @@ Public Class RoomType : Inherits TELLERAObject
                     ' On add, the new key comes back in the NextCounter column and replaces
                     ' the ID of 0.
                     Me.ID = CInt(dtrSave("NextCounter"))
-                    dtrSave.Close()
                     ' CInt(True) is -1 in Visual Basic, so a successful add leaves intSuccess
                     ' at -1, not 1. Only the comparison with 0 below matters.
                     intSuccess = CInt(Me.ID > 0)
@@ -232,7 +231,6 @@ Public Class RoomType : Inherits TELLERAObject
                 ' get the success code out of the datareader
                 If dtrSave.Read Then
                     intSuccess = CInt(dtrSave("Success"))
-                    dtrSave.Close()
                 End If
             End If
 

@@ -104,10 +104,8 @@ Public Class WebIntent
             Me.AddedBy = reader("AddedBy")
             Me.DateChanged = reader("DateChanged")
             Me.ChangedBy = reader("ChangedBy")
-            reader.Close()
-        Else
-            reader.Close()
         End If
+        reader.Close()
         dac.Dispose()
         dac = Nothing
         parameters = Nothing
