@@ -63,16 +63,21 @@ Public Class EmailSenderTests
         Assert.NotEmpty(lstLogged)
     End Sub
 
-    ''' <summary>Email Bookings: a server that refuses the connection stops the run; nothing is saved as sent.</summary>
-    <Fact>
-    Public Sub EmailBookingsReportsARefusedServerAndSavesNothing()
+    ''' <summary>Points the server at a loopback port that refuses connections; returns one booking (Acme, Gala) to mail.</summary>
+    Private Shared Function BookingsForARefusingServer() As String
         Dim tcp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         tcp.Start()
         Common.Globals.Variables.TELLERASettings.SMTPServerPort = CType(tcp.LocalEndpoint, Net.IPEndPoint).Port
         tcp.Stop()
         Common.Globals.Variables.TELLERAUser.SMTPServer = "127.0.0.1"
-        Dim strBookings As String = AppFacadeHost.Table({"ReservationID:System.Int32", "GroupName:System.String", "EventName:System.String", "BookingDate:System.DateTime", "BuildingCode:System.String", "RoomCode:System.String", "Location:System.String", "EmailAddress:System.String", "AltEmailAddress:System.String", "GroupEmailAddress:System.String", "WebUserEmailAddress:System.String"},
-                                                         "{""ReservationID"":1042,""GroupName"":""Acme"",""EventName"":""Gala"",""BookingDate"":""2024-03-09T00:00:00"",""BuildingCode"":""A"",""RoomCode"":""101"",""Location"":"""",""EmailAddress"":""ann@example.com"",""AltEmailAddress"":"""",""GroupEmailAddress"":"""",""WebUserEmailAddress"":""""}")
+        Return AppFacadeHost.Table({"ReservationID:System.Int32", "GroupName:System.String", "EventName:System.String", "BookingDate:System.DateTime", "BuildingCode:System.String", "RoomCode:System.String", "Location:System.String", "EmailAddress:System.String", "AltEmailAddress:System.String", "GroupEmailAddress:System.String", "WebUserEmailAddress:System.String"},
+                                   "{""ReservationID"":1042,""GroupName"":""Acme"",""EventName"":""Gala"",""BookingDate"":""2024-03-09T00:00:00"",""BuildingCode"":""A"",""RoomCode"":""101"",""Location"":"""",""EmailAddress"":""ann@example.com"",""AltEmailAddress"":"""",""GroupEmailAddress"":"""",""WebUserEmailAddress"":""""}")
+    End Function
+
+    ''' <summary>Email Bookings: a server that refuses the connection stops the run; nothing is saved as sent.</summary>
+    <Fact>
+    Public Sub EmailBookingsReportsARefusedServerAndSavesNothing()
+        Dim strBookings As String = BookingsForARefusingServer()
         Using host As New AppFacadeHost(Function(r) If(r.Contains("tellera_RES_EmailBookings"), strBookings, Nothing)), watcher As New MessageWatcher()
             Dim frm As New frmEmailBookings With {.BookingIDs = New List(Of Integer) From {5}}
             Invoke(frm, "FillForm")
@@ -90,13 +95,7 @@ Public Class EmailSenderTests
     ''' <summary>No Show: a server that refuses the connection stops the run; nothing is saved as sent.</summary>
     <Fact>
     Public Sub NoShowReportsARefusedServerAndSavesNothing()
-        Dim tcp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        tcp.Start()
-        Common.Globals.Variables.TELLERASettings.SMTPServerPort = CType(tcp.LocalEndpoint, Net.IPEndPoint).Port
-        tcp.Stop()
-        Common.Globals.Variables.TELLERAUser.SMTPServer = "127.0.0.1"
-        Dim strBookings As String = AppFacadeHost.Table({"ReservationID:System.Int32", "GroupName:System.String", "EventName:System.String", "BookingDate:System.DateTime", "BuildingCode:System.String", "RoomCode:System.String", "Location:System.String", "EmailAddress:System.String", "AltEmailAddress:System.String", "GroupEmailAddress:System.String", "WebUserEmailAddress:System.String"},
-                                                         "{""ReservationID"":1042,""GroupName"":""Acme"",""EventName"":""Gala"",""BookingDate"":""2024-03-09T00:00:00"",""BuildingCode"":""A"",""RoomCode"":""101"",""Location"":"""",""EmailAddress"":""ann@example.com"",""AltEmailAddress"":"""",""GroupEmailAddress"":"""",""WebUserEmailAddress"":""""}")
+        Dim strBookings As String = BookingsForARefusingServer()
         Dim strList As String = AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Boolean", "StatusTypeID:System.Int32", "ReconfirmDate:System.Boolean", "Sequence:System.Int32"})
         Using host As New AppFacadeHost(Function(r) If(r.Contains("tellera_RES_NoShow_Bookings"), strBookings, strList)), watcher As New MessageWatcher()
             Dim frm As New frmNoShowWizard

@@ -47,24 +47,11 @@ Public Class ReservationWizardSearchTests
     ''' </summary>
     <Fact>
     Public Sub StandardSearch_AddSelectedAndRemoveSelected_MoveTheHighlightedRoom()
-        Dim strRooms As String = AppFacadeHost.DataSet(
-            AppFacadeHost.Table({"Room:System.String", "Description:System.String", "BuildingDescription:System.String", "ID:System.Int32", "Available:System.Int32", "AvailableAllDay:System.Int32", "Selected:System.Int32", "AssociatedRoomID:System.Int32", "Alert:System.String"},
-                                "{""Room"":""N-101"",""Description"":""Seminar Room"",""BuildingDescription"":""North Hall"",""ID"":11,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
-                                "{""Room"":""N-102"",""Description"":""Studio"",""BuildingDescription"":""North Hall"",""ID"":12,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}"),
-            AppFacadeHost.Table({"Room:System.String"}))
-        Dim dteDate As New Date(2027, 3, 15)
-        Using host As New AppFacadeHost(Function(strRequest)
-                                            If strRequest.Contains("tellera_RES_Availability_ListRooms") Then Return strRooms
-                                            ' The building is open on the date.
-                                            If strRequest.Contains("tellera_RES_SetHolidayBuildingClosures") Then Return AppFacadeHost.Table({"Date:System.DateTime"}, "{""Date"":""2027-03-15T00:00:00""}")
-                                            Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Int32", "PublicRecord:System.Int32", "SeqNo:System.Int32"})
-                                        End Function)
+        Using host As New AppFacadeHost(RoomsReply("{""Room"":""N-101"",""Description"":""Seminar Room"",""BuildingDescription"":""North Hall"",""ID"":11,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
+                                                   "{""Room"":""N-102"",""Description"":""Studio"",""BuildingDescription"":""North Hall"",""ID"":12,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}"))
             Using watcher As New MessageWatcher With {.AnswerYes = True}
                 Using frm As New frmReservationWizard()
-                    frm.Show()
-                    Find(Of RadioButton)(frm, "rdoStandard").Checked = True
-                    Find(Of TELLERA.Common.BaseObjects.Calendar)(frm, "calCalendar").AddDate(dteDate)
-                    FormReflection.Invoke(frm, "MoveNext")
+                    OpenPanel2(frm)
                     Dim dgvAvailable As DataGridView = Find(Of DataGridView)(frm, "dgvAvailable")
                     Dim dgvSelected As DataGridView = Find(Of DataGridView)(frm, "dgvSelected")
                     Assert.Equal({11, 12}, RoomIDs(dgvAvailable))
@@ -91,23 +78,12 @@ Public Class ReservationWizardSearchTests
     ''' </summary>
     <Fact>
     Public Sub StandardSearch_AddingARoomWithItsComponent_IsRefused()
-        Dim strRooms As String = AppFacadeHost.DataSet(
-            AppFacadeHost.Table({"Room:System.String", "Description:System.String", "BuildingDescription:System.String", "ID:System.Int32", "Available:System.Int32", "AvailableAllDay:System.Int32", "Selected:System.Int32", "AssociatedRoomID:System.Int32", "Alert:System.String"},
-                                "{""Room"":""N-200"",""Description"":""Great Hall"",""BuildingDescription"":""North Hall"",""ID"":20,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
-                                "{""Room"":""N-200A"",""Description"":""Great Hall A"",""BuildingDescription"":""North Hall"",""ID"":21,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
-                                "{""Room"":""N-200A"",""Description"":""Great Hall A"",""BuildingDescription"":""North Hall"",""ID"":21,""Available"":0,""AvailableAllDay"":0,""Selected"":0,""AssociatedRoomID"":20,""Alert"":""""}"),
-            AppFacadeHost.Table({"Room:System.String"}))
-        Using host As New AppFacadeHost(Function(strRequest)
-                                            If strRequest.Contains("tellera_RES_Availability_ListRooms") Then Return strRooms
-                                            If strRequest.Contains("tellera_RES_SetHolidayBuildingClosures") Then Return AppFacadeHost.Table({"Date:System.DateTime"}, "{""Date"":""2027-03-15T00:00:00""}")
-                                            Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Int32", "PublicRecord:System.Int32", "SeqNo:System.Int32"})
-                                        End Function)
+        Using host As New AppFacadeHost(RoomsReply("{""Room"":""N-200"",""Description"":""Great Hall"",""BuildingDescription"":""North Hall"",""ID"":20,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
+                                                   "{""Room"":""N-200A"",""Description"":""Great Hall A"",""BuildingDescription"":""North Hall"",""ID"":21,""Available"":1,""AvailableAllDay"":1,""Selected"":0,""AssociatedRoomID"":0,""Alert"":""""}",
+                                                   "{""Room"":""N-200A"",""Description"":""Great Hall A"",""BuildingDescription"":""North Hall"",""ID"":21,""Available"":0,""AvailableAllDay"":0,""Selected"":0,""AssociatedRoomID"":20,""Alert"":""""}"))
             Using watcher As New MessageWatcher With {.AnswerYes = True}
                 Using frm As New frmReservationWizard()
-                    frm.Show()
-                    Find(Of RadioButton)(frm, "rdoStandard").Checked = True
-                    Find(Of TELLERA.Common.BaseObjects.Calendar)(frm, "calCalendar").AddDate(New Date(2027, 3, 15))
-                    FormReflection.Invoke(frm, "MoveNext")
+                    OpenPanel2(frm)
                     Dim dgvAvailable As DataGridView = Find(Of DataGridView)(frm, "dgvAvailable")
                     watcher.Messages.Clear()
 
@@ -120,6 +96,27 @@ Public Class ReservationWizardSearchTests
                 End Using
             End Using
         End Using
+    End Sub
+
+    ''' <summary>The server's answers to a standard search on 2027-03-15 that lists the given rooms.</summary>
+    Private Shared Function RoomsReply(ByVal ParamArray astrRooms() As String) As Func(Of String, String)
+        Dim strRooms As String = AppFacadeHost.DataSet(
+            AppFacadeHost.Table({"Room:System.String", "Description:System.String", "BuildingDescription:System.String", "ID:System.Int32", "Available:System.Int32", "AvailableAllDay:System.Int32", "Selected:System.Int32", "AssociatedRoomID:System.Int32", "Alert:System.String"}, astrRooms),
+            AppFacadeHost.Table({"Room:System.String"}))
+        Return Function(strRequest)
+                   If strRequest.Contains("tellera_RES_Availability_ListRooms") Then Return strRooms
+                   ' The building is open on the date.
+                   If strRequest.Contains("tellera_RES_SetHolidayBuildingClosures") Then Return AppFacadeHost.Table({"Date:System.DateTime"}, "{""Date"":""2027-03-15T00:00:00""}")
+                   Return AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Int32", "PublicRecord:System.Int32", "SeqNo:System.Int32"})
+               End Function
+    End Function
+
+    ''' <summary>Shows the wizard and runs a standard search on 2027-03-15, which opens panel 2.</summary>
+    Private Shared Sub OpenPanel2(ByVal frm As frmReservationWizard)
+        frm.Show()
+        Find(Of RadioButton)(frm, "rdoStandard").Checked = True
+        Find(Of TELLERA.Common.BaseObjects.Calendar)(frm, "calCalendar").AddDate(New Date(2027, 3, 15))
+        FormReflection.Invoke(frm, "MoveNext")
     End Sub
 
     Private Shared Function RoomIDs(ByVal dgv As DataGridView) As Integer()
