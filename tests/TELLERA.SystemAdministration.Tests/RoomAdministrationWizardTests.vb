@@ -19,10 +19,10 @@ Public Class RoomAdministrationWizardTests
         dtb.Rows.Add("101", "Lab [B]", 1)
         dtb.Rows.Add("102", "Lab B", 1)
         Using frm As New frmRoomAdministrationWizard()
-            Dim dgvRooms As DataGridView = CType(frm.Controls.Find("dgvRooms", True)(0), DataGridView)
+            Dim dgvRooms As DataGridView = Find(Of DataGridView)(frm, "dgvRooms")
             dgvRooms.DataSource = New DataView(dtb)
-            GetType(frmRoomAdministrationWizard).GetField("strFilter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, "Active = 1")
-            frm.Controls.Find("txtSearch", True)(0).Text = "Lab [B"
+            Member(frm, "strFilter").SetValue(frm, "Active = 1")
+            Find(Of TextBox)(frm, "txtSearch").Text = "Lab [B"
 
             Assert.Equal({"Lab [B]"}, CType(dgvRooms.DataSource, DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("Description"))).ToArray())
         End Using
