@@ -1,7 +1,7 @@
 Imports TELLERA.Configuration
 
 ''' <summary>
-''' The Web Template's LDAP Groups and Registry tabs: Add Selected and Remove Selected move the highlighted
+''' The Web Template's LDAP Groups tab: Add Selected and Remove Selected move the highlighted
 ''' group in and out of the selected list. The groups come from the directory, which is off here,
 ''' so two are put in the list that FillLDAPGroups loads (each move reloads it, empty). Without the
 ''' user's saved grid layouts (read at log-in) the grids report an error, so an empty set stands in.
