@@ -162,11 +162,7 @@ Public Class frmGroupReassign
 	Private Sub cboGroup_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cboGroup.Leave
 		' Runs the lookup on leaving the combo only if text was typed since the last committed
 		' selection or browse.
-		If blnCheckGroupStatusOnLeave Then
-			blnCheckGroupStatusOnLeave = False
-			GetGroup(False, True)
-			blnCheckGroupStatusOnLeave = False
-		End If
+		If blnCheckGroupStatusOnLeave Then GetGroup(sender, e)
 	End Sub
 
 	Private Sub cboGroup_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboGroup.TextChanged

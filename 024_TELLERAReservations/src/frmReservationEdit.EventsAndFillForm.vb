@@ -199,11 +199,7 @@ Partial Public Class frmReservationEdit
 	Private Sub cboGroup_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cboGroup.Leave
 		' The lookup runs only when the text changed after the last committed selection, so
 		' tabbing through an untouched combo does nothing.
-		If blnCheckGroupStatusOnLeave Then
-			blnCheckGroupStatusOnLeave = False
-			GetGroup(False, True)
-			blnCheckGroupStatusOnLeave = False
-		End If
+		If blnCheckGroupStatusOnLeave Then GetGroup(sender, e)
 	End Sub
 
 	Private Sub cboBillToContact_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) _
