@@ -205,49 +205,44 @@ Public Class frmNoShowWizard
         Dim dtrInsert As DataRow
         Dim dvw As DataView
 
-        Try
-            objDAC = New TELLERA.Common.DataAccessComponent
-            objParameters = objDAC.ParameterCollection
+        objDAC = New TELLERA.Common.DataAccessComponent
+        objParameters = objDAC.ParameterCollection
 
-            dtsBookingList = New DataSet("Bookings")
-            dtsBookingList.Tables.Add("Data")
-            ' build the schema for the table that will hold the selected bookings for this status change
-            dtsBookingList.Tables("Data").Columns.Add("ID", Type.GetType("System.String")).ColumnMapping = Data.MappingType.Attribute
-            If dvwBookings Is Nothing Then
-                GetBookings()
-            End If
-            ' load the booking list xml data island
-            For Each drwView In dvwBookings
-                dtrInsert = dtsBookingList.Tables("Data").NewRow
-                dtrInsert("ID") = drwView("ID")
-                dtsBookingList.Tables("Data").Rows.Add(dtrInsert)
-            Next
-            ' build the parameter collection
-            objParameters.Add("@BookingList", Data.SqlDbType.NVarChar).Value = dtsBookingList.GetXml
+        dtsBookingList = New DataSet("Bookings")
+        dtsBookingList.Tables.Add("Data")
+        ' build the schema for the table that will hold the selected bookings for this status change
+        dtsBookingList.Tables("Data").Columns.Add("ID", Type.GetType("System.String")).ColumnMapping = Data.MappingType.Attribute
+        If dvwBookings Is Nothing Then
+            GetBookings()
+        End If
+        ' load the booking list xml data island
+        For Each drwView In dvwBookings
+            dtrInsert = dtsBookingList.Tables("Data").NewRow
+            dtrInsert("ID") = drwView("ID")
+            dtsBookingList.Tables("Data").Rows.Add(dtrInsert)
+        Next
+        ' build the parameter collection
+        objParameters.Add("@BookingList", Data.SqlDbType.NVarChar).Value = dtsBookingList.GetXml
 
-            objParameters.Add("@StatusID", Data.SqlDbType.Int).Value = cboStatus.SelectedValue
-            drwView = cboStatus.SelectedItem
-            If drwView("StatusTypeID") = StatusType.Canceled Then
-                objParameters.Add("@CancelBy", Data.SqlDbType.NVarChar).Value = TELLERAUser.Name
-                objParameters.Add("@CancelReason", Data.SqlDbType.NVarChar).Value = "No Show"
-                objParameters.Add("@CancelDate", Data.SqlDbType.DateTime).Value = TELLERA.Common.Functions.GetNowOffSet
-            End If
-            objParameters.Add("@User", Data.SqlDbType.NVarChar).Value = TELLERAUser.Name
+        objParameters.Add("@StatusID", Data.SqlDbType.Int).Value = cboStatus.SelectedValue
+        drwView = cboStatus.SelectedItem
+        If drwView("StatusTypeID") = StatusType.Canceled Then
+            objParameters.Add("@CancelBy", Data.SqlDbType.NVarChar).Value = TELLERAUser.Name
+            objParameters.Add("@CancelReason", Data.SqlDbType.NVarChar).Value = "No Show"
+            objParameters.Add("@CancelDate", Data.SqlDbType.DateTime).Value = TELLERA.Common.Functions.GetNowOffSet
+        End If
+        objParameters.Add("@User", Data.SqlDbType.NVarChar).Value = TELLERAUser.Name
 
-            dvw = objDAC.Retrieve("tellera_RES_NavigatorTools_ChangeBooking_Status", objParameters)
-            dvw.RowFilter = "Changed <> 0"
-            intChangedBookings = dvw.Count
+        dvw = objDAC.Retrieve("tellera_RES_NavigatorTools_ChangeBooking_Status", objParameters)
+        dvw.RowFilter = "Changed <> 0"
+        intChangedBookings = dvw.Count
 
-            dvw.Dispose()
-            objDAC.Dispose()
-            objDAC = Nothing
-            objParameters = Nothing
+        dvw.Dispose()
+        objDAC.Dispose()
+        objDAC = Nothing
+        objParameters = Nothing
 
-            Return intChangedBookings
-
-        Catch ex As Exception
-            Throw
-        End Try
+        Return intChangedBookings
 
     End Function
     Private Sub EmailNoShow()
@@ -514,41 +509,36 @@ Public Class frmNoShowWizard
         Dim dttData As DataTable
         Dim dtrInsert As DataRow
 
-        Try
-            objDAC = New TELLERA.Common.DataAccessComponent
-            objParameters = objDAC.ParameterCollection
+        objDAC = New TELLERA.Common.DataAccessComponent
+        objParameters = objDAC.ParameterCollection
 
-            ' build the schema for the table that will hold the selected management groups
-            dtsGroups = New DataSet("Groups")
-            dttData = dtsGroups.Tables.Add("Data")
-            dttData.Columns.Add("ID", Type.GetType("System.Int32"))
-            ' load the management group list used in this process
-            For Each intGroupID In gintGroupIDs
-                dtrInsert = dttData.NewRow
-                dtrInsert("ID") = intGroupID
-                dttData.Rows.Add(dtrInsert)
-            Next
-            ' set the parameter collection
-            objParameters.Add("@GroupList", SqlDbType.Xml).Value = dtsGroups.GetXml
-            objParameters.Add("@UserID", SqlDbType.Int).Value = TELLERAUser.ID
+        ' build the schema for the table that will hold the selected management groups
+        dtsGroups = New DataSet("Groups")
+        dttData = dtsGroups.Tables.Add("Data")
+        dttData.Columns.Add("ID", Type.GetType("System.Int32"))
+        ' load the management group list used in this process
+        For Each intGroupID In gintGroupIDs
+            dtrInsert = dttData.NewRow
+            dtrInsert("ID") = intGroupID
+            dttData.Rows.Add(dtrInsert)
+        Next
+        ' set the parameter collection
+        objParameters.Add("@GroupList", SqlDbType.Xml).Value = dtsGroups.GetXml
+        objParameters.Add("@UserID", SqlDbType.Int).Value = TELLERAUser.ID
 
-            objParameters.Add("@Date", SqlDbType.DateTime).Value = dteNoShowDate
-            objParameters.Add("@BuildingID", SqlDbType.Int).Value = intBuildingID
-            objParameters.Add("@BookableOnly", SqlDbType.Bit).Value = chkChangeStatus.Checked
+        objParameters.Add("@Date", SqlDbType.DateTime).Value = dteNoShowDate
+        objParameters.Add("@BuildingID", SqlDbType.Int).Value = intBuildingID
+        objParameters.Add("@BookableOnly", SqlDbType.Bit).Value = chkChangeStatus.Checked
 
-            dvwBookings = objDAC.Retrieve("tellera_RES_NoShow_Bookings", objParameters)
+        dvwBookings = objDAC.Retrieve("tellera_RES_NoShow_Bookings", objParameters)
 
-            dtsGroups.Dispose()
-            dtsGroups = Nothing
-            dttData.Dispose()
-            dttData = Nothing
-            objDAC.Dispose()
-            objDAC = Nothing
-            objParameters = Nothing
-
-        Catch ex As Exception
-            Throw
-        End Try
+        dtsGroups.Dispose()
+        dtsGroups = Nothing
+        dttData.Dispose()
+        dttData = Nothing
+        objDAC.Dispose()
+        objDAC = Nothing
+        objParameters = Nothing
     End Sub
     Private Sub MoveNext()
 
