@@ -830,7 +830,6 @@ Public Class frmDataExtractionView
           Call TELLERA.Common.BaseObjects.Functions.OutputToExcel(Me.gvData, Me.objCurrentFilter.Description, DevExpress.XtraPrinting.TextExportMode.Value, "")
         End If
       End If
-      Me.Cursor = Cursors.Default
     Catch ex As Exception
       Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)
     Finally

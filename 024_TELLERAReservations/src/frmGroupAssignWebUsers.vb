@@ -370,8 +370,6 @@ Partial Public Class frmGroupAssignWebUsers
 
             'Dispose
             dstWebUsers.Dispose()
-            clsComponent.Dispose()
-            clsComponent = Nothing
             sprParameters = Nothing
             ' Reached only after Execute succeeds. On any error the catch keeps the form open with
             ' both lists intact.

@@ -324,14 +324,10 @@ Public Class frmGroupReassign
 						cboGroup.SelectedValue = frmGroup.GroupID
 					Else
 						' User chose not to enter a group
-						frmGroup.Dispose()
 						' Cancelling the browse returns before any contact fields are touched, so
 						' the previous group and contacts stay in place.
-						frmGroup = Nothing
 						Return
 					End If
-					frmGroup.Dispose()
-					frmGroup = Nothing
 				Else
 					' -9999 is treated here as no group picked, which leaves the group at 0 and
 					' the contact at -1.
@@ -389,12 +385,8 @@ Public Class frmGroupReassign
 					txtGroup.Text = frmGroup.GroupName
 				Else
 					' User chose not to enter a group
-					frmGroup.Dispose()
-					frmGroup = Nothing
 					Return
 				End If
-				frmGroup.Dispose()
-				frmGroup = Nothing
 			End If
 
 			' Now enter the contact information into the contact fields.

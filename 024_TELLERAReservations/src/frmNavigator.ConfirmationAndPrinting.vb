@@ -548,8 +548,6 @@ Partial Public Class frmNavigator
 			rpvPrintPreview.MdiParent = MdiParent
 			rpvPrintPreview.Show()
 
-			cmd.Dispose()
-			cmd = Nothing
 			par = Nothing
 
 		Catch exp As Exception

@@ -626,8 +626,6 @@ Public Class frmNavigatorEditCharges
             ' Dispose of the objects.
             dst.Dispose()
             dst = Nothing
-            obj.Dispose()
-            obj = Nothing
             col = Nothing
         Catch ex As Exception
             Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)

@@ -160,8 +160,6 @@ Partial Public Class frmNavigatorTools
                     End Try
                 Next
             End If
-            objData.Dispose()
-            objData = Nothing
             sprmParamCollection = Nothing
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)

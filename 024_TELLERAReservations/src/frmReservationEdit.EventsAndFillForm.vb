@@ -594,9 +594,6 @@ Partial Public Class frmReservationEdit
 				txtRegistrationURL.Top = cboCalendarStyle.Top
 
 			End If
-
-			' We're done working
-			Cursor = Cursors.Default
 		Catch PopException As Exception
 			' Handle the exception
 			Functions.ErrorHandler(PopException)
@@ -690,8 +687,6 @@ Partial Public Class frmReservationEdit
 					Else
 						Exit Sub
 					End If
-					frmGroupBrowse.Dispose()
-					frmGroupBrowse = Nothing
 				Else
 					'Are we resetting it back to nothing?
 					If cboBillToGroup.CheckValueSelected = -9999 Then
@@ -799,8 +794,6 @@ Partial Public Class frmReservationEdit
 					End If
 
 				End If
-				frmGroupBrowse.Dispose()
-				frmGroupBrowse = Nothing
 			End If
 
 			' Alerts are shown only when blnGroupBrowse is False. A group picked through the
