@@ -951,8 +951,6 @@ Public Class frmNavigatorEditCharges
 
             'Accept the pending changes to the data
             dvwPricing.Table.AcceptChanges()
-            'turn off hold open
-            If Not blnPersistOriginalValue Then TELLERA.Common.DataAccessComponent.PersistConnection = False
 
             ' When the grid is about to be rebound, the filter and current cell are left as they
             ' are. Otherwise the original filter comes back and the same row and column index is
