@@ -314,8 +314,6 @@ Partial Public Class frmDashboard
                         datEnd = calWebReservationsDateEnd.DateSelected
                 End Select
 
-                Dim cmdList As New TELLERA.Common.DataAccessComponent
-                Dim prmList As SqlClient.SqlParameterCollection = cmdList.ParameterCollection
                 Dim intStatuses As New List(Of Integer)
                 Dim intBuildingIDs As New List(Of Integer)
                 ' EditedFormattedValue reflects a checkbox the user is still editing, so a tick
@@ -332,7 +330,6 @@ Partial Public Class frmDashboard
                 Next
 
                 dvwWebReservations = List.WebReservations(datStart, datEnd, intStatuses, intBuildingIDs, TELLERAUser.ID)
-                cmdList.Dispose()
             End If
             Return dvwWebReservations
         Catch ex As Exception
