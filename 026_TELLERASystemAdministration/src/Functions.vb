@@ -167,15 +167,6 @@ Public Class Functions
 
 #End Region
 
-    ''' <summary>
-    ''' Shows the Error Message.
-    ''' </summary>
-    ''' <param name="ex">Exception to be handled.</param>
-    Private Shared Sub ShowErrorMessage(ByVal ex As Exception)
-        LogAction(ex.Message)
-        TELLERA.Common.Globals.Functions.ErrorHandler(ex)
-    End Sub
-
 #End Region
 
 #Region "Functions"
