@@ -224,14 +224,10 @@ Public Class frmRecoveryEditData
     End Sub
 
     Private Sub SaveData()
-        Try
-            If dstTable IsNot Nothing Then
-                blnSaveData = True
-                adpTable.Update(dstTable, "Data")
-            End If
-        Catch ex As Exception
-            Throw
-        End Try
+        If dstTable IsNot Nothing Then
+            blnSaveData = True
+            adpTable.Update(dstTable, "Data")
+        End If
     End Sub
 
 End Class
