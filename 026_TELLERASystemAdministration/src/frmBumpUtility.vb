@@ -303,8 +303,6 @@ Public Class frmBumpUtility
                         cboGroup.DataSource = List.Groups(False, False)
                         cboGroup.SelectedValue = frmGroupBrowse.GroupID
                     Else
-                        frmGroupBrowse.Dispose()
-                        frmGroupBrowse = Nothing
                         Exit Sub
                     End If
                     frmGroupBrowse.Dispose()
@@ -359,8 +357,6 @@ Public Class frmBumpUtility
                     txtGroup.Text = frmGroupBrowse.GroupName
 
                 Else
-                    frmGroupBrowse.Dispose()
-                    frmGroupBrowse = Nothing
                     Exit Sub
                 End If
                 frmGroupBrowse.Dispose()

@@ -37,8 +37,6 @@ Public Class frmKioskRooms
             Next
             dv.Dispose()
             dv = Nothing
-            db.Dispose()
-            db = Nothing
             pc = Nothing
             ' The dialog closes only after every changed row has been sent. If any call throws,
             ' the error handler runs and the dialog stays open.

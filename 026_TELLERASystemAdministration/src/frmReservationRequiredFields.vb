@@ -263,8 +263,6 @@ Public Class frmReservationRequiredFields
                 objDA.Execute("tellera_ADM_ReservationRequiredFields_Edit", sqlParams)
             Next
 
-            objDA.Dispose()
-            objDA = Nothing
             sqlParams = Nothing
             drwField = Nothing
 
