@@ -122,6 +122,7 @@ Public Class frmConfirmationEmailSubjectLine
             Common.Globals.Functions.ValidateFieldString(txtSubjectLine.Text, "Subject Line", False, 255)
 
             dtrSubjectLine = objDB.ExecuteReader("tellera_ADM_ConfirmationEmailSubjectLine_Edit", sqlParameters)
+            objDB.Dispose()
 
             If dtrSubjectLine.Read Then
 
@@ -129,7 +130,6 @@ Public Class frmConfirmationEmailSubjectLine
                 If dtrSubjectLine("Success") <> 0 Then
 
                     dtrSubjectLine.Close()
-                    objDB.Dispose()
 
                     ' The cached setting changes only after the database reports success.
                     Common.Globals.Variables.TELLERASettings.EmailSubjectLine = txtSubjectLine.Text
@@ -139,16 +139,12 @@ Public Class frmConfirmationEmailSubjectLine
                 Else
 
                     dtrSubjectLine.Close()
-                    objDB.Dispose()
 
                     Throw New Exception("Changes could not be saved. Another user has made changes to this record.", Common.Globals.Variables.TELLERAException)
 
                 End If
 
             End If
-
-            objDB.Dispose()
-            objDB = Nothing
 
             sqlParameters = Nothing
 
