@@ -435,10 +435,6 @@ Public Class Building
                 SaveChildren.Images(Me)
                 SaveChildren.UserDefinedFields(Me)
 
-                dac.Dispose()
-                dac = Nothing
-                prm = Nothing
-
                 Return True
             End If
         End If
@@ -472,9 +468,6 @@ Public Class Building
                 If dac.Execute(StoredProcedure, prm) = 0 Then
                     Throw New Exception("Delete operation failed.", Variables.TELLERAException)
                 Else
-                    dac.Dispose()
-                    dac = Nothing
-                    prm = Nothing
                     Return True
                 End If
             End If

@@ -343,10 +343,6 @@ Public Class Category
                     SaveRequiredFields()
                 End If
 
-                dac.Dispose()
-                dac = Nothing
-                dtrCategory = Nothing
-
                 Return True
 
             End If
@@ -541,10 +537,6 @@ Public Class Category
                 If dac.Execute(StoredProcedure, prmParameterCollection) = 0 Then
                     Throw New Exception("Delete operation failed.", Variables.TELLERAException)
                 End If
-
-                dac.Dispose()
-                dac = Nothing
-                prmParameterCollection = Nothing
 
                 Return True
 

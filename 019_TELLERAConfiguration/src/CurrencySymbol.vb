@@ -146,10 +146,6 @@ Public Class CurrencySymbol
 					Throw New Exception("Delete operation failed.", TELLERAException)
 				End If
 				blnDeleted = True
-			Else
-				dac.Dispose()
-				dac = Nothing
-				sqlParams = Nothing
 			End If
 		Finally
 			If dac IsNot Nothing Then

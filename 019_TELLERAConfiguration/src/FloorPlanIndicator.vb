@@ -164,11 +164,6 @@ Public Class FloorPlanIndicator
 				End If
 			End If
 
-			dac.Dispose()
-			dac = Nothing
-			Parameters = Nothing
-			MyRows = Nothing
-
 			' Success also stays 0 when the procedure returns no row, and that case is
 			' reported as a concurrency conflict too.
 			If Success = 0 Then
@@ -209,10 +204,6 @@ Public Class FloorPlanIndicator
 			End If
 
 			Return True
-		Else
-			dac.Dispose()
-			dac = Nothing
-			Parameters = Nothing
 		End If
 		Finally
 			If dac IsNot Nothing Then

@@ -207,8 +207,6 @@ Public Class Holiday
                         Throw New Exception("Delete operation failed.", TELLERAException)
                     End If
                 End With
-                dac.Dispose()
-                dac = Nothing
                 blnReturn = True
             End If
         End If

@@ -294,9 +294,6 @@ Public Class KioskProfile
       If dac.Execute(MyBase.StoredProcedure, sqlParameterCollection) = 0 Then
         Throw New Exception("Delete operation failed.", Variables.TELLERAException)
       End If
-      dac.Dispose()
-      dac = Nothing
-      sqlParameterCollection = Nothing
 
       Return True
     Else
@@ -396,11 +393,6 @@ Public Class KioskProfile
       SaveTranslations()
       SaveParameters()
       SaveWebText()
-
-      dac.Dispose()
-      dac = Nothing
-      sqlParameterCollection = Nothing
-      drdProfile = Nothing
 
       Return True
     Else
