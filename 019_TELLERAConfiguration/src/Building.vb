@@ -409,7 +409,6 @@ Public Class Building
             If intEditType = Constants.EditType.Add Then
                 If dtrSave.Read Then
                     ID = CInt(dtrSave("NextCounter"))
-                    dtrSave.Close()
                     intSuccess = CInt(ID > 0)
                 End If
             Else
@@ -417,7 +416,6 @@ Public Class Building
                     ' An edit returns Success. A value of 0 means the change counter did not
                     ' match.
                     intSuccess = CInt(dtrSave("Success"))
-                    dtrSave.Close()
                 End If
             End If
             dtrSave.Close()
