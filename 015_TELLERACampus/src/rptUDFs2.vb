@@ -188,6 +188,7 @@ Public Class rptUDFs2
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
 
         Try
+            ' Cleared so that the children of a previous row are not shown again.
             subDependentUDFs.Report = Nothing
             subDependentUDFs.Visible = False
             Dim dvLinkedEntities As DataView
@@ -204,10 +205,6 @@ Public Class rptUDFs2
                 rpt.DataSource = dvLinkedEntities
                 subDependentUDFs.Report = rpt
                 subDependentUDFs.Visible = True
-            Else
-                ' Cleared so that the children of a previous row are not shown again.
-                subDependentUDFs.Report = Nothing
-                subDependentUDFs.Visible = False
             End If
 
             If Me.HighlightUDFChanges Then
