@@ -142,7 +142,7 @@ Partial Public Class rptAcademicBook
             glinTicks.Add(lblTick2345)
             glinTicks.Add(lblTick24)
 
-            ' dte is declared outside the loop and is still used after it, by the tick tags below.
+            ' dte is reused below for the tick tags, from dteStartDate.
             Dim dte As DateTime
             Dim str As String
             ' lbl starts as Nothing. The Select below covers every value from 0 to 23, so it is
