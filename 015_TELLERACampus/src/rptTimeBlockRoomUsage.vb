@@ -1200,10 +1200,9 @@ Public Class rptTimeBlockRoomUsage
             lblLargeRange.Text = "(" & Row("LargeRoom") & "+)"
             lblHighAvailability.Text = "> " & TrimPercent(HighAvailability * 100)
             ' The middle band runs from one above Low to one below High. With High 0.8 and Low 0.2
-            ' its bounds are 21 and 79. A High of 1% or less forces the lower bound to 0. A High
-            ' of 1% or less also forces the upper bound to 0. IIf evaluates both
-            ' branches every time.
-            lblMediumAvailability.Text = "" & IIf(HighAvailability * 100 <= 1, TrimPercent(0), TrimPercent(LowAvailability * 100 + 1)) & " - " & IIf(HighAvailability * 100 <= 1, TrimPercent(0), TrimPercent(HighAvailability * 100 - 1))
+            ' its bounds are 21 and 79. A High of 1% or less forces both bounds to 0. IIf evaluates
+            ' both branches every time.
+            lblMediumAvailability.Text = "" & IIf(HighAvailability * 100 <= 1, TrimPercent(0) & " - " & TrimPercent(0), TrimPercent(LowAvailability * 100 + 1) & " - " & TrimPercent(HighAvailability * 100 - 1))
             lblLowAvailability.Text = "< " & TrimPercent(LowAvailability * 100)
         Catch ex As Exception
             ErrorHandler(ex)
