@@ -2188,7 +2188,7 @@ Public Class Functions
 					Next
 					End Using
 				Else
-					Dim rootEntry As DirectoryEntry = Nothing
+					Dim rootEntry As DirectoryEntry
 					Dim searcher As DirectorySearcher
 
 					If TELLERASettings.LDAPUseAD Then
@@ -2198,6 +2198,7 @@ Public Class Functions
 						If TELLERASettings.LDAPRoot = String.Empty OrElse TELLERASettings.LDAPRoot = "LDAP://rootdse" Then
 							rootEntry = New DirectoryEntry("LDAP://rootdse")
 							Dim strDefaultNamingContext As String = rootEntry.Properties("defaultNamingContext")(0).ToString()
+							rootEntry.Dispose()
 
 							groupsEntry = New DirectoryEntry("LDAP://" & strDefaultNamingContext)
 						Else
@@ -2247,7 +2248,6 @@ Public Class Functions
 					results.Dispose()
 					searcher.SearchRoot.Dispose()
 					searcher.Dispose()
-					If rootEntry IsNot Nothing Then rootEntry.Dispose()
 				End If
 			Catch ex As Exception
 				ErrorHandler(ex, blnShowError)
@@ -2282,13 +2282,14 @@ Public Class Functions
                         If Not String.IsNullOrEmpty(UserName) Then
                             ' Use the AD Object Model to retrieve groups
 
-                            Dim rootEntry As DirectoryEntry = Nothing
+                            Dim rootEntry As DirectoryEntry
                             Dim userEntry As DirectoryEntry
                             Dim searcher As DirectorySearcher
                             If TELLERASettings.LDAPUseAD Then
                                 If TELLERASettings.LDAPRoot = String.Empty OrElse TELLERASettings.LDAPRoot = "LDAP://rootdse" Then
                                     rootEntry = New DirectoryEntry("LDAP://rootdse")
                                     Dim strDefaultNamingContext As String = rootEntry.Properties("defaultNamingContext")(0).ToString()
+                                    rootEntry.Dispose()
 
                                     userEntry = New DirectoryEntry("LDAP://" & strDefaultNamingContext)
                                 Else
@@ -2346,7 +2347,6 @@ Public Class Functions
                             End If
                             searcher.SearchRoot.Dispose()
                             searcher.Dispose()
-                            If rootEntry IsNot Nothing Then rootEntry.Dispose()
                         End If
 					Else ' Use the LdapConnection object to retrieve groups
 						If Not String.IsNullOrEmpty(UserName) Then
