@@ -24,6 +24,7 @@ Public Class frmSyncSubjects
 
     Private Function Subjects() As DataView
         Dim axTELLERACampus As New TelleraCampusService
+        Dim dac As Common.DataAccessComponent = Nothing
         Try
         axTELLERACampus.Url = Common.Globals.Variables.TELLERASettings.CampusWebServiceURL
         Dim wsToken As String
@@ -39,17 +40,14 @@ Public Class frmSyncSubjects
             dc.ColumnMapping = MappingType.Attribute
         Next
 
-        Dim dac As New Common.DataAccessComponent
-        Try
+        dac = New Common.DataAccessComponent
         Dim cms As SqlClient.SqlParameterCollection = dac.ParameterCollection
         ' The whole subject list goes to the procedure as a single XML parameter.
         cms.Add("@SubjectList", SqlDbType.Xml).Value = ds.GetXml()
         Dim dv As DataView = dac.Retrieve("tellera_CAM_ImportSISSubjects", cms)
         Return dv
         Finally
-            dac.Dispose()
-        End Try
-        Finally
+            If dac IsNot Nothing Then dac.Dispose()
             axTELLERACampus.Dispose()
         End Try
     End Function
