@@ -213,17 +213,17 @@ Public Class frmSyncSubjects
             Next
             cms.Add("@SubjectList", SqlDbType.Xml).Value = ds.GetXml
             Dim unsync As Boolean
-            Dim dtr As DataTableReader = Nothing
+            Dim dtr As DataTableReader
             Try
-            dtr = dac.ExecuteReader("tellera_CAM_UnsyncSubjectsCheck", cms)
+                dtr = dac.ExecuteReader("tellera_CAM_UnsyncSubjectsCheck", cms)
+            Finally
+                dac.Dispose()
+            End Try
             ' If no row comes back, unsync stays False and the unsync is refused.
             If dtr.Read Then
                 unsync = dtr.Item("Unsync")
             End If
-            Finally
-                If dtr IsNot Nothing Then dtr.Close()
-                dac.Dispose()
-            End Try
+            dtr.Close()
             dtr = Nothing
             dac = Nothing
             cms = Nothing

@@ -283,14 +283,11 @@ Public Class frmTermBrowse
             Try
             Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection
             Dim dtr As DataTableReader = dac.ExecuteReader("SELECT PreviousDateSynchronized FROM dbo.tblCampusDomainTerm WHERE ID = " & intDomainTermID)
-            Try
-                If dtr.Read Then
-                    ' A null column passes Nothing to CDate, which yields the default Date value.
-                    historyDateSince = CDate(Nz(dtr.Item("PreviousDateSynchronized"), Nothing))
-                End If
-            Finally
-                dtr.Close()
-            End Try
+            If dtr.Read Then
+                ' A null column passes Nothing to CDate, which yields the default Date value.
+                historyDateSince = CDate(Nz(dtr.Item("PreviousDateSynchronized"), Nothing))
+            End If
+            dtr.Close()
             dtr = Nothing
 
             params.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
