@@ -62,19 +62,10 @@ Public Class frmReservationOpen
     Private Sub cboType_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboType.SelectedValueValidated, cboType.SelectionChangeCommitted
         SetType()
     End Sub
-    Private Sub txtID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtID.Enter
+    Private Sub txtID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtID.Enter, txtCRN.Enter
         Try
-            ' Clearing the grid selection makes Open and ValidateID use the typed number, because
-            ' a selected grid row always wins over txtID.
-            Me.dgvOpen.ClearSelection()
-        Catch ex As Exception
-            ErrorHandler(ex)
-        End Try
-    End Sub
-    Private Sub txtCRN_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCRN.Enter
-        Try
-            ' Clearing the grid selection makes ValidateCRN use the typed CRN, because a selected
-            ' grid row always wins over txtCRN.
+            ' Clearing the grid selection makes Open and ValidateID use the typed number, and
+            ' ValidateCRN the typed CRN, because a selected grid row always wins over txtID and txtCRN.
             Me.dgvOpen.ClearSelection()
         Catch ex As Exception
             ErrorHandler(ex)
