@@ -15,7 +15,7 @@ Partial Public Class frmNavigatorTools
     ''' clashes exist and the user answers No.
     ''' </summary>
     Private Function AllowResourceExclusions(ByVal serviceOrders As Boolean,
-                                   Optional ByVal resources As String = "") As Boolean
+                                   Optional ByVal resources As String = Nothing) As Boolean
         Dim dac As New Common.DataAccessComponent
         Dim prm As SqlClient.SqlParameterCollection = dac.ParameterCollection
         Dim rdr As DataTableReader
@@ -26,8 +26,8 @@ Partial Public Class frmNavigatorTools
         Else
             prm.Add("@ServiceOrderList", SqlDbType.NVarChar).Value = Me.GetItems(ItemType.ServiceOrders)
         End If
-        ' Passing Nothing sends the XML of the current resource selections; any other value is
-        ' sent as given.
+        ' Leaving out resources (Nothing) sends the XML of the current resource selections; any
+        ' other value is sent as given.
         If resources Is Nothing Then
             prm.Add("@ResourceList", SqlDbType.NVarChar).Value = Me.dstResources.GetXml
         Else
@@ -73,7 +73,7 @@ Partial Public Class frmNavigatorTools
             ' Only these category types carry resources, so only they are checked for exclusions.
             ' Cancelling here stops before anything is sent.
             If strResourceCategoryTypeCode = "CAT" OrElse strResourceCategoryTypeCode = "RSO" OrElse strResourceCategoryTypeCode = "RES" Then
-                If Me.AllowResourceExclusions(False, Nothing) = False Then
+                If Me.AllowResourceExclusions(False) = False Then
                     Return (False)
                 End If
             End If

@@ -534,7 +534,7 @@ Partial Public Class frmNavigatorTools
                 Case "CAT", "RSO", "RES"
                     ' Exclusions are checked before anything is built or saved, so refusing
                     ' them leaves the database untouched.
-                    If AllowResourceExclusions(True, Nothing) = False Then Return False
+                    If AllowResourceExclusions(True) = False Then Return False
             End Select
 
             SetPackageResources()
