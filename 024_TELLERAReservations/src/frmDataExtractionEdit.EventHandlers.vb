@@ -71,12 +71,7 @@ Partial Public Class frmDataExtractionEdit
             ' to follow the checkbox, as chkDisplayInBrowser_CheckedChanged does.
             cboOpenInNavigator.DataSource = OpenNavigatorModes()
             Select Case CType(TELLERAObject, BrowseFilter).BrowseMode
-                Case BrowseMode.Employees
-                    chkDisplayInBrowser.Enabled = True
-                    lblDisplayInBrowser.Enabled = True
-                    cboOpenInNavigator.Enabled = chkDisplayInBrowser.Checked
-                    lblOpenInNavigator.Enabled = chkDisplayInBrowser.Checked
-                Case BrowseMode.Locations
+                Case BrowseMode.Employees, BrowseMode.Locations
                     chkDisplayInBrowser.Enabled = True
                     lblDisplayInBrowser.Enabled = True
                     cboOpenInNavigator.Enabled = chkDisplayInBrowser.Checked
