@@ -436,8 +436,8 @@ Public Class frmRoomInfo
 		dvwFeatures.Sort = "Feature"
 		dgvFeatures.DataSource = dvwFeatures
 
-		' These cached values are what the TextChanged handlers write back, so they must be
-		' captured only after the text boxes are filled above.
+		' The TextChanged handlers write these cached values back. They are set before each box is
+		' filled above, so that write-back keeps the new text, and re-read here as the boxes return it.
 		strNotes = txtNotes.Text
 		strRoomURL = txtRoomURL.Text
 		strBuildingURL = txtBuildingURL.Text
