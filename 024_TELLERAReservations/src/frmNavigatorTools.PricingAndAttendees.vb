@@ -145,7 +145,8 @@ Partial Public Class frmNavigatorTools
 
        If txtSearch.Text <> String.Empty Then
          ' strFilter is wrapped in parentheses so that an OR inside it can't escape the AND.
-         ' Single quotes are doubled for the filter syntax, and a typed "*" becomes "%".
+         ' Single quotes are doubled for the filter syntax, [ and ] are bracketed, and a typed
+         ' * or % splits the text into parts that must each appear.
          dvwResourcesAvailable.RowFilter = "(" & strFilter & ")" & " AND " & LikeFilter("Description", txtSearch.Text)
        Else
          dvwResourcesAvailable.RowFilter = strFilter
