@@ -272,9 +272,6 @@ Public Class frmCourseRoomAvailability
             dac.Dispose()
             params = Nothing
 
-        Catch ex As Exception
-            Throw
-
             'change the cursor back to the default cursor
         Finally
             Me.Cursor = Cursors.Default

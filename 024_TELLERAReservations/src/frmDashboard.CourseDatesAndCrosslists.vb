@@ -471,9 +471,6 @@ Partial Public Class frmDashboard
                 End If
             End If
 
-            frm.Dispose()
-            frm = Nothing
-
 
         Catch ex As Exception
             Functions.ErrorHandler(ex)
