@@ -381,8 +381,8 @@ Partial Public Class Confirmation
             PrepareConfirmationDetail(dvwDetail, False, intReservationID)
 
         Catch exc As Exception
-            DataAccessComponent.PersistConnection = False
             If objData IsNot Nothing Then
+                DataAccessComponent.PersistConnection = False
                 objData.Dispose()
                 objData = Nothing
             End If

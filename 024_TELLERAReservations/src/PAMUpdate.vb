@@ -89,20 +89,17 @@ Public Class PAMUpdate
     ''' edited rather than cancelled.
     ''' </summary>
     Public Function Update() As Boolean
-        Dim bAns As Boolean = Update(False, True, True)
-        Return bAns
+        Return Update(False, True, True)
     End Function
     ''' <summary>
     ''' Passes a room change only when not cancelling, so a cancel is not taken over by the edit
     ''' branch below.
     ''' </summary>
     Public Function Update(ByVal blnCancel As Boolean) As Boolean
-        Dim bAns As Boolean = Update(blnCancel, Not blnCancel, False)
-        Return bAns
+        Return Update(blnCancel, Not blnCancel, False)
     End Function
     Public Function Update(ByVal blnCancel As Boolean, ByVal blnChangeRoom As Boolean) As Boolean
-        Dim bAns As Boolean = Update(blnCancel, blnChangeRoom, False)
-        Return bAns
+        Return Update(blnCancel, blnChangeRoom, False)
     End Function
     ''' <summary>
     ''' The calendar call runs on a background task that is not awaited, so this returns before the

@@ -250,7 +250,6 @@ Partial Public Class frmDashboard
                     End If
 
                     tabItems.Text = "New Bookings"
-                    blnShowDeleted = ReservationNode.ShowDeleted
                     booking = New ReservationNode
                     ' ShowDeleted is a shared setting, so the caller's value is saved first and
                     ' put back once the bookings are loaded. Only this load should include deleted
@@ -290,7 +289,6 @@ Partial Public Class frmDashboard
                     nodServiceOrder = New ServiceOrderNode
                     ' The service order load also switches ReservationNode.ShowDeleted and
                     ' restores it afterwards, in the same way as the Changes branch.
-                    blnShowDeleted = ReservationNode.ShowDeleted
                     ReservationNode.ShowDeleted = True
                     nodServiceOrder.ID = dgvNotifications.RowSelected.Cells("ServiceOrderID").Value
                     nodServiceOrder.Refresh = True
