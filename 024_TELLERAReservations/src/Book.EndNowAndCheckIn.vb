@@ -63,8 +63,8 @@ Partial Public Class Book
             ' Negative because the end is still ahead of now; end 12:00 with now 11:00 gives
             ' -60, so each time shifted by it moves one hour earlier.
             Dim minDiffAdd As Integer = DateDiff(DateInterval.Minute, origGMTEndTime, dateNowGMT)
-            ' Minutes between event end and booking end. They are re-added to the booking end
-            ' afterwards so this gap is kept.
+            ' Minutes between event end and booking end. In the collapsed case below they are
+            ' added back to the booking end so this gap is kept.
             Dim minDiffRem As Integer = DateDiff(DateInterval.Minute, origTimeEventEnd, origTimeBookingEnd)
 
             'Now we have to calculate how much downtime to add to the pre & post event times.
@@ -91,14 +91,12 @@ Partial Public Class Book
 
                 origTimeBookingEnd = booking.TimeEventStart.AddMinutes(1)
                 origTimeEventEnd = origTimeBookingEnd
+                ' The collapsed case ends minDiffRem minutes after the event end.
+                origTimeBookingEnd = DateAdd(DateInterval.Minute, minDiffRem, origTimeBookingEnd)
             Else
 
-                origTimeBookingEnd = origTimeBookingEnd.AddMinutes(minDiffAdd - minDiffRem)
+                origTimeBookingEnd = origTimeBookingEnd.AddMinutes(minDiffAdd)
             End If
-
-            ' Applied after the clamp above, so even the collapsed case ends minDiffRem
-            ' minutes after the event end.
-            origTimeBookingEnd = DateAdd(DateInterval.Minute, minDiffRem, origTimeBookingEnd)
 
             booking.TimeBookingEnd = origTimeBookingEnd
             booking.TimeEventEnd = origTimeEventEnd

@@ -136,11 +136,11 @@ Partial Public Class Book
             ' Screen position of the mouse, moved up by the header height.
             Dim p As Point = New Point(Control.MousePosition.X, Control.MousePosition.Y - pnlBookingsHeader.Height)
             ' The tip is placed 16 pixels right of and below the cursor, keeping a 48 pixel margin
-            ' inside the MDI parent, or the form itself when it has none. If it would overflow on the right it flips to the left, and
-            ' if it would overflow at the bottom it goes above. With a parent 1000 wide, intLeft
-            ' 700 and a tip 300 wide, 1000 is more than 952, so LeftOffset is 700 - 300 - 16 =
-            ' 384.
-            Dim frmHost As Form = If(ParentForm.MdiParent IsNot Nothing, ParentForm.MdiParent, ParentForm)
+            ' inside the MDI parent, or the form itself when it has none. If it would overflow on
+            ' the right it flips to the left, and if it would overflow at the bottom it goes
+            ' above. With a parent 1000 wide, intLeft 700 and a tip 300 wide, 1000 is more than
+            ' 952, so LeftOffset is 700 - 300 - 16 = 384.
+            Dim frmHost As Form = If(ParentForm.MdiParent, ParentForm)
             Dim intLeft As Integer = p.X - frmHost.Left + 8
             If (intLeft + objToolTip.Width <= frmHost.Width - 48) AndAlso (p.Y + Me.Cursor.Size.Height + objToolTip.Height <= frmHost.Height - 48) Then
                 objToolTip.LeftOffset = intLeft + 16
