@@ -96,7 +96,7 @@ Public Class rptRoomCardQRCode
             Dim dvwData As System.Data.DataView = CType(sender.DataSource, DataView)
             Dim intRoomCount As Integer = dvwData.Count
             ' Detail starts a new page after each row, so page N shows row N-1. Pages beyond the
-            ' row count get no new QR image.
+            ' row count get no QR image.
             If PageNumber <= intRoomCount Then
                 Dim room = dvwData(PageNumber - 1)("Room").ToString()
                 Dim desc = dvwData(PageNumber - 1)("RoomDescription").ToString()

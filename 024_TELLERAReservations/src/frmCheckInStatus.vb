@@ -700,8 +700,8 @@ Public Class frmCheckInStatus
             ' give -120, so adding it pulls the end times back toward now.
             Dim intMinutesFromOriginalEndToNow As Integer = DateDiff(DateInterval.Minute, dtmGMTEndTimeOriginal, dtmDateTimeChanged)
             ' This is the gap between event end and booking end. For example, an event end of
-            ' 11:30 and a booking end of 12:00 give 30. It is added back after the booking end has
-            ' been moved.
+            ' 11:30 and a booking end of 12:00 give 30. It is added back to the booking end in the
+            ' collapsed case.
             Dim intMinutesEventToBookingEndTimeOriginal As Integer = DateDiff(DateInterval.Minute, dtmTimeEventEndOriginal, dtmTimeBookingEndOriginal)
 
             'Make adjustments to Event times
