@@ -328,6 +328,8 @@ Public Class frmGroupReassign
 						' the previous group and contacts stay in place.
 						Return
 					End If
+					frmGroup.Dispose()
+					frmGroup = Nothing
 				Else
 					' -9999 is treated here as no group picked, which leaves the group at 0 and
 					' the contact at -1.
@@ -387,6 +389,8 @@ Public Class frmGroupReassign
 					' User chose not to enter a group
 					Return
 				End If
+				frmGroup.Dispose()
+				frmGroup = Nothing
 			End If
 
 			' Now enter the contact information into the contact fields.
