@@ -17,7 +17,7 @@ Imports DevExpress.XtraPrinting
 Imports MenuItem = System.Windows.Forms.MenuItem
 
 Partial Public Class frmBrowse : Inherits GenericForm
-    Private bb As Boolean
+    Private blnFirstActivationDone As Boolean
     Private _Published As Boolean
 #Region "Methods (not including events)"
 #Region "Common Events"
@@ -183,8 +183,8 @@ Partial Public Class frmBrowse : Inherits GenericForm
         RemoveFilter()
     End Sub
     Private Sub mnuBookingStartsOrEnds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBookingStarts.Click, mnuBookingStartsOrEnds.Click
-        Dim minu As MenuItem = CType(sender, MenuItem)
-        minu.Checked = True
+        Dim mnuSender As MenuItem = CType(sender, MenuItem)
+        mnuSender.Checked = True
         ' The two date-range options are mutually exclusive. blnResetBookingStartsOrEnds is raised
         ' only when "starts" is chosen.
         If sender Is mnuBookingStarts Then
@@ -196,19 +196,19 @@ Partial Public Class frmBrowse : Inherits GenericForm
         SetFilterSimple()
     End Sub
     Private Sub mnuNumber_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuUnlimited.Click, mnu1000.Click, mnu500.Click, mnu250.Click, mnu100.Click
-        Dim minu As MenuItem = CType(sender, MenuItem)
-        minu.Checked = True
-        If minu Is mnuUnlimited Then
+        Dim mnuSender As MenuItem = CType(sender, MenuItem)
+        mnuSender.Checked = True
+        If mnuSender Is mnuUnlimited Then
             objFilter.NumberOfRecords = 0
         Else
             ' The menu text must be a plain integer, for example "250" gives 250 records. Any
             ' other text makes CInt throw. A value of 0 means no limit.
-            objFilter.NumberOfRecords = CInt(minu.Text)
+            objFilter.NumberOfRecords = CInt(mnuSender.Text)
         End If
         ' Only one record-limit item stays checked.
-        For Each obj As Object In minu.Parent.MenuItems
+        For Each obj As Object In mnuSender.Parent.MenuItems
             Dim mnu As MenuItem = CType(obj, MenuItem)
-            If Not mnu Is minu Then mnu.Checked = False
+            If Not mnu Is mnuSender Then mnu.Checked = False
         Next
     End Sub
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
@@ -222,10 +222,10 @@ Partial Public Class frmBrowse : Inherits GenericForm
     End Sub
     Private Sub frmBrowse_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Try
-            ' The bb flag makes the grid-clearing and alignment run only on the first activation.
+            ' The blnFirstActivationDone flag makes the grid-clearing and alignment run only on the first activation.
             ' Later activations only move focus.
-            If Not bb Then
-                bb = True
+            If Not blnFirstActivationDone Then
+                blnFirstActivationDone = True
                 Me.dgvFields.ClearSelection()
                 Me.dgvFavorites.ClearSelection()
                 Me.dgvSavedFilters.ClearSelection()
