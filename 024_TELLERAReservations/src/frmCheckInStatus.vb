@@ -24,13 +24,13 @@ Public Class frmCheckInStatus
         FillListBox()
     End Sub
 
-    Private bk As Boolean
+    Private blnFirstActivationDone As Boolean
     Private Sub frmCheckInStatus_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Try
-            ' bk limits the focus move to the first activation, so later returns to the form keep
+            ' blnFirstActivationDone limits the focus move to the first activation, so later returns to the form keep
             ' the user's focus.
-            If Not bk Then
-                bk = True
+            If Not blnFirstActivationDone Then
+                blnFirstActivationDone = True
                 'Useful if your focus is on the list when activating screen
                 txtSearch.Focus()
             End If
