@@ -6,7 +6,7 @@ Imports System.Web
 Partial Public Class Confirmation
     Inherits ReportSetup
 
-    Private ah As List(Of DepartmentHeaderField)
+    Private lstReturnedHeaderFields As List(Of DepartmentHeaderField)
 
     ''' <summary>
     ''' Returns through the ByRef arguments the first header field, in the fixed order below,
@@ -16,123 +16,123 @@ Partial Public Class Confirmation
     ''' </summary>
     Private Sub GetNextHeaderField(ByRef strHeaderFieldName As String, ByRef strHeaderFieldValue As String, drv As DataRowView, ByVal blnReset As Boolean)
 
-        ' ah records which fields have already been returned. It is created on first use and
+        ' lstReturnedHeaderFields records which fields have already been returned. It is created on first use and
         ' kept across calls, so each field appears at most once per record.
-        If (ah Is Nothing) Then
-            ah = New List(Of DepartmentHeaderField)
+        If (lstReturnedHeaderFields Is Nothing) Then
+            lstReturnedHeaderFields = New List(Of DepartmentHeaderField)
         End If
 
         ' Pass blnReset = True on the first call for each record. Otherwise fields returned
         ' for the previous record stay marked and are skipped.
-        If blnReset Then ah.Clear()
+        If blnReset Then lstReturnedHeaderFields.Clear()
 
 
         'Event Name
-        If aintHeaderFields.Contains(DepartmentHeaderField.EventName) AndAlso Not ah.Contains(DepartmentHeaderField.EventName) AndAlso nz(drv("EventName"), String.Empty) <> String.Empty Then
+        If aintHeaderFields.Contains(DepartmentHeaderField.EventName) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.EventName) AndAlso nz(drv("EventName"), String.Empty) <> String.Empty Then
             strHeaderFieldName = "Event Name: "
             strHeaderFieldValue = drv("EventName")
-            ah.Add(DepartmentHeaderField.EventName)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.EventName)
             'Status
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.[Status]) AndAlso Not ah.Contains(DepartmentHeaderField.[Status]) AndAlso nz(drv("StatusDescription"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.[Status]) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.[Status]) AndAlso nz(drv("StatusDescription"), String.Empty) <> String.Empty Then
             strHeaderFieldName = "Status: "
             strHeaderFieldValue = drv("StatusDescription")
-            ah.Add(DepartmentHeaderField.[Status])
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.[Status])
 
             'Phone Number
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Phone) AndAlso Not ah.Contains(DepartmentHeaderField.Phone) AndAlso nz(drv("Phone"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Phone) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.Phone) AndAlso nz(drv("Phone"), String.Empty) <> String.Empty Then
             ' The label text comes from the row itself, and only a trailing space is added
             ' here.
             strHeaderFieldName = drv("PhoneLabel") & " "
             strHeaderFieldValue = drv("Phone")
-            ah.Add(DepartmentHeaderField.Phone)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.Phone)
 
             'Fax Number
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Fax) AndAlso Not ah.Contains(DepartmentHeaderField.Fax) AndAlso nz(drv("Fax"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Fax) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.Fax) AndAlso nz(drv("Fax"), String.Empty) <> String.Empty Then
             strHeaderFieldName = drv("FaxLabel") & " "
             strHeaderFieldValue = drv("Fax")
-            ah.Add(DepartmentHeaderField.Fax)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.Fax)
 
             'Email Address
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.EmailAddress) AndAlso Not ah.Contains(DepartmentHeaderField.EmailAddress) AndAlso nz(drv("EmailAddress"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.EmailAddress) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.EmailAddress) AndAlso nz(drv("EmailAddress"), String.Empty) <> String.Empty Then
             strHeaderFieldName = "Email Address: "
             strHeaderFieldValue = drv("EmailAddress")
-            ah.Add(DepartmentHeaderField.EmailAddress)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.EmailAddress)
 
             'EventType
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.EventType) AndAlso Not ah.Contains(DepartmentHeaderField.EventType) AndAlso nz(drv("EventTypeDescription"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.EventType) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.EventType) AndAlso nz(drv("EventTypeDescription"), String.Empty) <> String.Empty Then
             strHeaderFieldName = "Event Type: "
             strHeaderFieldValue = drv("EventTypeDescription")
-            ah.Add(DepartmentHeaderField.EventType)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.EventType)
 
             'BillingReference
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.BillingReference) AndAlso Not ah.Contains(DepartmentHeaderField.BillingReference) AndAlso nz(drv("BillingReference"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.BillingReference) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.BillingReference) AndAlso nz(drv("BillingReference"), String.Empty) <> String.Empty Then
             ' These titles come from the settings, so the labels follow the configured wording
             ' rather than fixed text.
             strHeaderFieldName = Variables.TELLERASettings.BillingReferenceTitleSingular & ": "
             strHeaderFieldValue = drv("BillingReference")
-            ah.Add(DepartmentHeaderField.BillingReference)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.BillingReference)
 
             'PONumber
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.PONumber) AndAlso Not ah.Contains(DepartmentHeaderField.PONumber) AndAlso nz(drv("PONumber"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.PONumber) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.PONumber) AndAlso nz(drv("PONumber"), String.Empty) <> String.Empty Then
             strHeaderFieldName = Variables.TELLERASettings.PONumberTitle & ": "
             strHeaderFieldValue = drv("PONumber")
-            ah.Add(DepartmentHeaderField.PONumber)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.PONumber)
 
             'SalesCategory
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.SalesCategory) AndAlso Not ah.Contains(DepartmentHeaderField.SalesCategory) AndAlso nz(drv("SalesCategoryDescription"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.SalesCategory) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.SalesCategory) AndAlso nz(drv("SalesCategoryDescription"), String.Empty) <> String.Empty Then
             strHeaderFieldName = Variables.TELLERASettings.SalesCategoryTitleSingular & ": "
             strHeaderFieldValue = drv("SalesCategoryDescription")
-            ah.Add(DepartmentHeaderField.SalesCategory)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.SalesCategory)
 
             'EventCoordinator
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.EventCoordinator) AndAlso Not ah.Contains(DepartmentHeaderField.EventCoordinator) AndAlso nz(drv("EventCoordinator"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.EventCoordinator) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.EventCoordinator) AndAlso nz(drv("EventCoordinator"), String.Empty) <> String.Empty Then
             strHeaderFieldName = Variables.TELLERASettings.EventCoordinatorTitle & ": "
             strHeaderFieldValue = drv("EventCoordinator")
-            ah.Add(DepartmentHeaderField.EventCoordinator)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.EventCoordinator)
 
             'Salesperson
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Salesperson) AndAlso Not ah.Contains(DepartmentHeaderField.Salesperson) AndAlso nz(drv("Salesperson"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Salesperson) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.Salesperson) AndAlso nz(drv("Salesperson"), String.Empty) <> String.Empty Then
             strHeaderFieldName = Variables.TELLERASettings.SalespersonTitle & ": "
             strHeaderFieldValue = drv("Salesperson")
-            ah.Add(DepartmentHeaderField.Salesperson)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.Salesperson)
 
             'AltContact
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltContact) AndAlso Not ah.Contains(DepartmentHeaderField.AltContact) AndAlso nz(drv("AltContact"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltContact) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.AltContact) AndAlso nz(drv("AltContact"), String.Empty) <> String.Empty Then
             strHeaderFieldName = Variables.TELLERASettings.SecondContactTitle & ": "
             strHeaderFieldValue = drv("AltContact")
-            ah.Add(DepartmentHeaderField.AltContact)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.AltContact)
 
             'Alternate Phone Number
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltPhone) AndAlso Not ah.Contains(DepartmentHeaderField.AltPhone) AndAlso nz(drv("AltPhone"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltPhone) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.AltPhone) AndAlso nz(drv("AltPhone"), String.Empty) <> String.Empty Then
             strHeaderFieldName = drv("AltPhoneLabel") & " "
             strHeaderFieldValue = drv("AltPhone")
 
-            ah.Add(DepartmentHeaderField.AltPhone)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.AltPhone)
 
             'Alternate Fax Number
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltFax) AndAlso Not ah.Contains(DepartmentHeaderField.AltFax) AndAlso nz(drv("AltFax"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltFax) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.AltFax) AndAlso nz(drv("AltFax"), String.Empty) <> String.Empty Then
             strHeaderFieldName = drv("AltFaxLabel") & " "
             strHeaderFieldValue = drv("AltFax")
 
-            ah.Add(DepartmentHeaderField.AltFax)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.AltFax)
 
             'Alternate Email Address
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltEmailAddress) AndAlso Not ah.Contains(DepartmentHeaderField.AltEmailAddress) AndAlso nz(drv("AltEmailAddress"), String.Empty) <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.AltEmailAddress) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.AltEmailAddress) AndAlso nz(drv("AltEmailAddress"), String.Empty) <> String.Empty Then
             strHeaderFieldName = "Email Address: "
             strHeaderFieldValue = drv("AltEmailAddress")
-            ah.Add(DepartmentHeaderField.AltEmailAddress)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.AltEmailAddress)
 
             'Estimated Attendance
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Attendance) AndAlso Not ah.Contains(DepartmentHeaderField.Attendance) AndAlso nz(drv("EstimatedCount"), String.Empty).ToString <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.Attendance) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.Attendance) AndAlso nz(drv("EstimatedCount"), String.Empty).ToString <> String.Empty Then
             strHeaderFieldName = "Estimated Attendance: "
             strHeaderFieldValue = drv("EstimatedCount")
-            ah.Add(DepartmentHeaderField.Attendance)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.Attendance)
 
             'Actual Attendance
-        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.ActualAttendance) AndAlso Not ah.Contains(DepartmentHeaderField.ActualAttendance) AndAlso nz(drv("ActualCount"), String.Empty).ToString <> String.Empty Then
+        ElseIf aintHeaderFields.Contains(DepartmentHeaderField.ActualAttendance) AndAlso Not lstReturnedHeaderFields.Contains(DepartmentHeaderField.ActualAttendance) AndAlso nz(drv("ActualCount"), String.Empty).ToString <> String.Empty Then
             strHeaderFieldName = "Actual Attendance: "
             strHeaderFieldValue = drv("ActualCount")
-            ah.Add(DepartmentHeaderField.ActualAttendance)
+            lstReturnedHeaderFields.Add(DepartmentHeaderField.ActualAttendance)
         Else
             ' Nothing selected is left to return, so both outputs are cleared.
             strHeaderFieldName = String.Empty
