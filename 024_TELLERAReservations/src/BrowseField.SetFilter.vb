@@ -484,61 +484,61 @@ Partial Public MustInherit Class BrowseField
             Case TELLERA.Common.Constants.BrowseOperator.Between
                 If blnIsNumeric Then
                     If blnIsMoney Then
-                        Dim o1 As Object = Nothing
-                        Dim o2 As Object = Nothing
+                        Dim objFormattedValue1 As Object = Nothing
+                        Dim objFormattedValue2 As Object = Nothing
                         If Variables.TELLERASettings.SingleCurrency Then
                             If Not IsNumeric(objValue1) Then
                                 If objValue1 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
                                     ' Also sets objValue1 to 0, so the BETWEEN below gets a
                                     ' number.
-                                    o1 = Format(0,
+                                    objFormattedValue1 = Format(0,
                                                 CurrencyFormat(Variables.TELLERASettings.CurrencySymbol,
                                                                CBool(Variables.TELLERASettings.CurrencyTrailingSymbol)))
                                     objValue1 = 0
                                 End If
                             Else
-                                o1 = Format(CDbl(objValue1),
+                                objFormattedValue1 = Format(CDbl(objValue1),
                                             CurrencyFormat(Variables.TELLERASettings.CurrencySymbol,
                                                            CBool(Variables.TELLERASettings.CurrencyTrailingSymbol)))
                             End If
 
                             If Not IsNumeric(objValue2) Then
                                 If objValue2 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
-                                    o2 = Format(0,
+                                    objFormattedValue2 = Format(0,
                                                 CurrencyFormat(Variables.TELLERASettings.CurrencySymbol,
                                                                CBool(Variables.TELLERASettings.CurrencyTrailingSymbol)))
                                     objValue2 = 0
                                 End If
                             Else
-                                o2 = Format(CDbl(objValue2),
+                                objFormattedValue2 = Format(CDbl(objValue2),
                                             CurrencyFormat(Variables.TELLERASettings.CurrencySymbol,
                                                            CBool(Variables.TELLERASettings.CurrencyTrailingSymbol)))
                             End If
                         Else
                             If Not IsNumeric(objValue1) Then
                                 If objValue1 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
-                                    o1 = Format(0, "n2")
+                                    objFormattedValue1 = Format(0, "n2")
                                     objValue1 = 0
                                 End If
                             Else
-                                o1 = Format(CDbl(objValue1), "n2")
+                                objFormattedValue1 = Format(CDbl(objValue1), "n2")
                             End If
 
                             If Not IsNumeric(objValue2) Then
                                 If objValue2 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
-                                    o2 = Format(0, "n2")
+                                    objFormattedValue2 = Format(0, "n2")
                                     objValue2 = 0
                                 End If
                             Else
-                                o2 = Format(CDbl(objValue2), "n2")
+                                objFormattedValue2 = Format(CDbl(objValue2), "n2")
                             End If
                         End If
-                        ' o1 and o2 stay Nothing when a value is neither numeric nor a lone
+                        ' objFormattedValue1 and objFormattedValue2 stay Nothing when a value is neither numeric nor a lone
                         ' separator, and they then add nothing to the description. The
                         ' separator-to-zero step from the description block only covered
                         ' objValue1, so both values are normalised again here before
                         ' ToSqlNumber reads them.
-                        strDescription += " between " & o1 & " and " & o2 & " "
+                        strDescription += " between " & objFormattedValue1 & " and " & objFormattedValue2 & " "
                     ElseIf blnIsPercent Then
                         If Not IsNumeric(objValue2) AndAlso (objValue2 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator OrElse objValue2 = String.Empty) Then
                             objValue2 = 0
@@ -546,24 +546,24 @@ Partial Public MustInherit Class BrowseField
                         ' Values are formatted only when both are numeric. Otherwise the raw
                         ' values go into the description.
                         If IsNumeric(objValue1) AndAlso IsNumeric(objValue2) Then
-                            Dim p1 As Object = Nothing
-                            Dim p2 As Object = Nothing
+                            Dim objFormattedValue1 As Object = Nothing
+                            Dim objFormattedValue2 As Object = Nothing
                             If Not IsNumeric(objValue1) Then
                                 If objValue1 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
-                                    p1 = Format(0, "p4")
+                                    objFormattedValue1 = Format(0, "p4")
                                 End If
                             ElseIf IsNumeric(objValue1) Then
-                                p1 = Format(CDbl(objValue1), "p4")
+                                objFormattedValue1 = Format(CDbl(objValue1), "p4")
                             End If
 
                             If Not IsNumeric(objValue2) Then
                                 If objValue2 = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
-                                    p2 = Format(0, "p4")
+                                    objFormattedValue2 = Format(0, "p4")
                                 End If
                             ElseIf IsNumeric(objValue2) Then
-                                p2 = Format(CDbl(objValue2), "p4")
+                                objFormattedValue2 = Format(CDbl(objValue2), "p4")
                             End If
-                            strDescription += " between " & p1 & " and " & p2 & " "
+                            strDescription += " between " & objFormattedValue1 & " and " & objFormattedValue2 & " "
                         Else
                             strDescription += " between " & objValue1 & " and " & objValue2
                         End If
