@@ -1108,10 +1108,10 @@ Public Class Booking
       ' Monday 09:00 to Tuesday 09:00 does not.
       If Variables.TELLERASettings.AutoAdjustServiceOrderTimes AndAlso (TimeOnly(Me.stcCurrentBooking.TimeEventStart) <> TimeOnly(Me.stcCurrentBooking.OriginalTimeEventStart) OrElse
                                                           TimeOnly(Me.stcCurrentBooking.TimeEventEnd) <> TimeOnly(Me.stcCurrentBooking.OriginalTimeEventEnd)) Then
-        Dim parAny2 As SqlClient.SqlParameterCollection = dac.ParameterCollection
-        parAny2.Add("@BookingID", SqlDbType.Int).Value = MyBase.ID
-        parAny2.Add("@UserID", SqlDbType.Int).Value = Variables.TELLERAUser.ID
-        dsServiceOrders = dac.RetrieveDataset("tellera_RES_AdjustableServiceOrders", parAny2)
+        Dim parServiceOrders As SqlClient.SqlParameterCollection = dac.ParameterCollection
+        parServiceOrders.Add("@BookingID", SqlDbType.Int).Value = MyBase.ID
+        parServiceOrders.Add("@UserID", SqlDbType.Int).Value = Variables.TELLERAUser.ID
+        dsServiceOrders = dac.RetrieveDataset("tellera_RES_AdjustableServiceOrders", parServiceOrders)
 
         If dsServiceOrders.Tables(0).Rows.Count > 0 Then
           ' Any answer other than No accepts. No leaves the service orders as they are and adds
