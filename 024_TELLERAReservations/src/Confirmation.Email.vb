@@ -32,14 +32,14 @@ Partial Public Class Confirmation
     Dim objDataRowView As DataRowView
     Dim strExtraEmailMessage As String = String.Empty
     Dim strLine1 As String
-    Dim txtBody2 As New StringBuilder()
+    Dim strBody As New StringBuilder()
     Dim strEmailSubjectLine As String = Variables.TELLERASettings.EmailSubjectLine
     Dim strContactEmailAddress As String
     Dim strAltContactEmailAddress As String
     Dim strGroupEmailAddress As String
     Dim strWebUserEmailAddress As String
     Dim pdfExport As New PdfExport
-    Dim strTitle2 As String = String.Empty
+    Dim strConfirmationTitle As String = String.Empty
     Try
       If Me.Form IsNot Nothing Then
         ' A setup form, when present, takes precedence over the stored Settings rows.
@@ -67,7 +67,7 @@ Partial Public Class Confirmation
                 ' stored SuppressPricing setting. The overwritten value is also what the body
                 ' builders below receive, so on this path the argument passed in has no effect.
                 blnSuppressPricing = DirectCast(DirectCast(Me.Form, frmReportSetupConfirmation).chkSuppressPricing, CheckBox).Checked
-                strTitle2 = DirectCast(Me.Form, frmReportSetupConfirmation).txtConfirmationTitle.Text
+                strConfirmationTitle = DirectCast(Me.Form, frmReportSetupConfirmation).txtConfirmationTitle.Text
               Else
                 Me.Settings.RowFilter = "FieldName = 'SuppressPricing'"
                 If Settings.Count <> 0 Then
@@ -75,15 +75,15 @@ Partial Public Class Confirmation
                 End If
                 Me.Settings.RowFilter = "FieldName = 'Title'"
                 If Me.Settings.Count = 0 Then
-                  strTitle2 = "Confirmation"
+                  strConfirmationTitle = "Confirmation"
                 Else
-                  strTitle2 = Me.Settings(0)("FieldValue")
+                  strConfirmationTitle = Me.Settings(0)("FieldValue")
                 End If
               End If
               'Setup report for RDL reports
-              Dim objRpt As rptDXConfirmation = GetDXConfirmationReport(intReservationID, dvwHeader, dvwDepartment, dvwDetail, aintHeaderFields, blnSuppressPricing, strTitle2)
+              Dim objRpt As rptDXConfirmation = GetDXConfirmationReport(intReservationID, dvwHeader, dvwDepartment, dvwDetail, aintHeaderFields, blnSuppressPricing, strConfirmationTitle)
               'Create temp path for file
-              Dim strFullPath As String = Variables.TELLERAUser.TempFilePath & RemoveFileNameSpecialCharacters(strTitle2) & IIf(blnAddReservationIdToFileName, "-" & intReservationID.ToString(), String.Empty) & ".pdf"
+              Dim strFullPath As String = Variables.TELLERAUser.TempFilePath & RemoveFileNameSpecialCharacters(strConfirmationTitle) & IIf(blnAddReservationIdToFileName, "-" & intReservationID.ToString(), String.Empty) & ".pdf"
               'Delete File if exists
               If My.Computer.FileSystem.FileExists(strFullPath) Then My.Computer.FileSystem.DeleteFile(strFullPath)
               objRpt.ExportToPdf(strFullPath)
@@ -215,10 +215,10 @@ PreOutlook:
       ' messages. A user EmailFormat of 1 means plain text and 0 means HTML.
       If intEmailFormat = ConfirmationEmailFormat.Detail AndAlso Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
         'Email Format is plain text and send as message body has been selected, so use plain text.
-        GetDetailPlainTextBody(txtBody2, objDataRowView, intEmailHeaderMessage, intEmailFooterMessage, blnSuppressPricing)
+        GetDetailPlainTextBody(strBody, objDataRowView, intEmailHeaderMessage, intEmailFooterMessage, blnSuppressPricing)
       ElseIf intEmailFormat = ConfirmationEmailFormat.Detail AndAlso Variables.TELLERAUser.EmailFormat = EmailFormat.HTML Then
         'Email Format is HTML and send as message body has been selected, so use HTML.
-        GetDetailHTMLBody(txtBody2, objDataRowView, intEmailHeaderMessage, intEmailFooterMessage, blnSuppressPricing, strTitle, blnShowDisplayMessagesAsHTML)
+        GetDetailHTMLBody(strBody, objDataRowView, intEmailHeaderMessage, intEmailFooterMessage, blnSuppressPricing, strTitle, blnShowDisplayMessagesAsHTML)
       ElseIf intEmailFormat = ConfirmationEmailFormat.Summary OrElse intEmailFormat = ConfirmationEmailFormat.MobileFriendly Then
 
         If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
@@ -229,7 +229,7 @@ PreOutlook:
           ' The header message, when present, is followed by a blank line before the reservation
           ' number and group lines.
           strExtraEmailMessage = strExtraEmailMessage & "Reservation No: " & objDataRowView("ReservationID") & vbNewLine & Variables.TELLERASettings.GroupTitleSingular & ": " & objDataRowView("GroupName") & vbNewLine & vbNewLine
-          txtBody2.Append(strExtraEmailMessage)
+          strBody.Append(strExtraEmailMessage)
           strLine1 = "Summary of Bookings" & vbNewLine & vbNewLine
           If intEmailFormat = ConfirmationEmailFormat.Summary Then
             If blnSuppressLocation Then
@@ -265,41 +265,41 @@ PreOutlook:
             strLine1 = strLine1 & vbNewLine
           End If
 
-          txtBody2.Append(strLine1)
+          strBody.Append(strLine1)
         Else
           If intEmailHeaderMessage <> 0 Then
             objMessage.Load(intEmailHeaderMessage)
             If blnShowDisplayMessagesAsHTML AndAlso objMessage.HTMLMessage <> String.Empty Then
-              txtBody2.Append("<DIV>" & objMessage.HTMLMessage & "</DIV><BR>")
+              strBody.Append("<DIV>" & objMessage.HTMLMessage & "</DIV><BR>")
             Else
-              txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV><BR>")
+              strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV><BR>")
             End If
           End If
-          txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Reservation No: " & objDataRowView("ReservationID") & "</DIV>")
-          txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & Variables.TELLERASettings.GroupTitleSingular & ": " & objDataRowView("GroupName") & "</DIV><BR/>")
+          strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Reservation No: " & objDataRowView("ReservationID") & "</DIV>")
+          strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & Variables.TELLERASettings.GroupTitleSingular & ": " & objDataRowView("GroupName") & "</DIV><BR/>")
           strLine1 = "<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Summary of Bookings</DIV><BR/>"
-          txtBody2.Append(strLine1)
+          strBody.Append(strLine1)
           If intEmailFormat = ConfirmationEmailFormat.Summary Then
-            txtBody2.Append("<TABLE style=""width: 100%"">" & vbLf)
-            txtBody2.Append("<TBODY>" & vbLf)
-            txtBody2.Append("<TR>" & vbLf)
-            txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">Date</TD>" & vbLf)
-            txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;BORDER-BOTTOM: black thin solid;"">Start</TD>" & vbLf)
-            txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;BORDER-BOTTOM: black thin solid;"">End</TD>" & vbLf)
+            strBody.Append("<TABLE style=""width: 100%"">" & vbLf)
+            strBody.Append("<TBODY>" & vbLf)
+            strBody.Append("<TR>" & vbLf)
+            strBody.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">Date</TD>" & vbLf)
+            strBody.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;BORDER-BOTTOM: black thin solid;"">Start</TD>" & vbLf)
+            strBody.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;BORDER-BOTTOM: black thin solid;"">End</TD>" & vbLf)
             ' The heading gets a TZ column from the header row's MultipleTimeZones flag, but
             ' each row checks its own flag. The detail rows must carry the same value, or cells
             ' shift under the headings.
             If objDataRowView("MultipleTimeZones") Then
-              txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 4%;BORDER-BOTTOM: black thin solid;"">TZ</TD>" & vbLf)
+              strBody.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 4%;BORDER-BOTTOM: black thin solid;"">TZ</TD>" & vbLf)
             End If
             If Not blnSuppressLocation Then
               If intEmailFormat = ConfirmationEmailFormat.Summary Then
-                txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">" & Variables.TELLERASettings.BuildingTitleSingular & "</TD>" & vbLf)
+                strBody.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">" & Variables.TELLERASettings.BuildingTitleSingular & "</TD>" & vbLf)
               End If
-              txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">" & Variables.TELLERASettings.RoomTitleSingular & "</TD>" & vbLf)
+              strBody.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;BORDER-BOTTOM: black thin solid;"">" & Variables.TELLERASettings.RoomTitleSingular & "</TD>" & vbLf)
             End If
-            txtBody2.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 30%;BORDER-BOTTOM: black thin solid;"">Status</TD>" & vbLf)
-            txtBody2.Append("</TR>" & vbLf)
+            strBody.Append("<TD style=""FONT-WEIGHT: bold; FONT-SIZE: 8pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 30%;BORDER-BOTTOM: black thin solid;"">Status</TD>" & vbLf)
+            strBody.Append("</TR>" & vbLf)
           End If
         End If
 
@@ -342,16 +342,16 @@ PreOutlook:
                   strExtraEmailMessage = Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & Space(15 - Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay).Length) & Space(10 - Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime).Length) & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & Space(10 - Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime).Length) & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & Space(2) & Mid(Trim(strBuildingCode & CStr(" ") & objDataRowView("Room")), 1, intMaxRoomLength) & Space(intMaxRoomLength - Mid(Trim(strBuildingCode & CStr(" ") & objDataRowView("Room")), 1, intMaxRoomLength).Length) & objDataRowView("Status") & vbNewLine
                 End If
               End If
-              txtBody2.Append(strExtraEmailMessage)
+              strBody.Append(strExtraEmailMessage)
             Else
               'MUST ALSO MODIFY FOR OTHER EMAIL BODY AREAS
               'Band One
-              txtBody2.Append("<TR>" & vbLf)
-              txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;"">" & Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & "</TD>" & vbLf)
-              txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;"">" & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & "</TD>" & vbLf)
-              txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;"">" & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & "</TD>" & vbLf)
+              strBody.Append("<TR>" & vbLf)
+              strBody.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;"">" & Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & "</TD>" & vbLf)
+              strBody.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;"">" & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & "</TD>" & vbLf)
+              strBody.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: right;width: 8%;"">" & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & "</TD>" & vbLf)
               If objDataRowView("MultipleTimeZones") Then
-                txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 4%;"">" & Nz(objDataRowView("TimeZone"), String.Empty) & "</TD>" & vbLf)
+                strBody.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 4%;"">" & Nz(objDataRowView("TimeZone"), String.Empty) & "</TD>" & vbLf)
               End If
               If Not blnSuppressLocation Then
                 Dim strBuildingCode As String
@@ -361,19 +361,19 @@ PreOutlook:
                   strBuildingCode = objDataRowView("BuildingDescription")
                 End If
                 'Deal with the Confirmation Summary Columns here.
-                txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;"">" & strBuildingCode & "</TD>" & vbLf)
-                txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;"">" & objDataRowView("Room") & "</TD>" & vbLf)
+                strBody.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;"">" & strBuildingCode & "</TD>" & vbLf)
+                strBody.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 10%;"">" & objDataRowView("Room") & "</TD>" & vbLf)
               End If
-              txtBody2.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 30%;"">" & objDataRowView("Status") & "</TD>" & vbLf)
-              txtBody2.Append("</TR>" & vbLf)
+              strBody.Append("<TD style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;width: 30%;"">" & objDataRowView("Status") & "</TD>" & vbLf)
+              strBody.Append("</TR>" & vbLf)
             End If
           ElseIf intEmailFormat = ConfirmationEmailFormat.MobileFriendly Then
             If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
-              txtBody2.Append("Date: " & Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & vbNewLine)
-              txtBody2.Append("Start: " & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & vbNewLine)
-              txtBody2.Append("End: " & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & vbNewLine)
+              strBody.Append("Date: " & Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & vbNewLine)
+              strBody.Append("Start: " & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & vbNewLine)
+              strBody.Append("End: " & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & vbNewLine)
               If objDataRowView("MultipleTimeZones") Then
-                txtBody2.Append("TZ: " & Nz(objDataRowView("TimeZone"), String.Empty) & vbNewLine)
+                strBody.Append("TZ: " & Nz(objDataRowView("TimeZone"), String.Empty) & vbNewLine)
               End If
               If Not blnSuppressLocation Then
                 Dim strBuildingCode As String
@@ -382,15 +382,15 @@ PreOutlook:
                 Else
                   strBuildingCode = objDataRowView("BuildingDescription")
                 End If
-                txtBody2.Append(Variables.TELLERASettings.RoomTitleSingular & ": " & strBuildingCode & " " & objDataRowView("Room") & vbNewLine)
+                strBody.Append(Variables.TELLERASettings.RoomTitleSingular & ": " & strBuildingCode & " " & objDataRowView("Room") & vbNewLine)
               End If
-              txtBody2.Append("Status: " & objDataRowView("Status") & vbNewLine & vbNewLine)
+              strBody.Append("Status: " & objDataRowView("Status") & vbNewLine & vbNewLine)
             Else
-              txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Date: " & Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & "</DIV>")
-              txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Start: " & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & "</DIV>")
-              txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">End: " & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & "</DIV>")
+              strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Date: " & Format(objDataRowView("BookingDate"), Variables.TELLERAUser.FormatDateShortPlusDay) & "</DIV>")
+              strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Start: " & Format(objDataRowView("TimeEventStart"), Variables.TELLERAUser.FormatTime) & "</DIV>")
+              strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">End: " & Format(objDataRowView("TimeEventEnd"), Variables.TELLERAUser.FormatTime) & "</DIV>")
               If objDataRowView("MultipleTimeZones") Then
-                txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">TZ: " & Nz(objDataRowView("TimeZone"), String.Empty) & "</DIV>")
+                strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">TZ: " & Nz(objDataRowView("TimeZone"), String.Empty) & "</DIV>")
               End If
               If Not blnSuppressLocation Then
                 Dim strBuildingCode As String
@@ -399,9 +399,9 @@ PreOutlook:
                 Else
                   strBuildingCode = objDataRowView("BuildingDescription")
                 End If
-                txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & Variables.TELLERASettings.RoomTitleSingular & ": " & strBuildingCode & " " & objDataRowView("Room") & "</DIV>")
+                strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & Variables.TELLERASettings.RoomTitleSingular & ": " & strBuildingCode & " " & objDataRowView("Room") & "</DIV>")
               End If
-              txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Status: " & objDataRowView("Status") & "</DIV><BR/>")
+              strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">Status: " & objDataRowView("Status") & "</DIV><BR/>")
             End If
           End If
         Next
@@ -412,20 +412,20 @@ PreOutlook:
           If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
             'Do Nothing
           Else
-            txtBody2.Append("</TBODY>" & vbLf)
-            txtBody2.Append("</TABLE>" & vbLf)
+            strBody.Append("</TBODY>" & vbLf)
+            strBody.Append("</TABLE>" & vbLf)
           End If
         End If
 
         If intEmailFooterMessage <> 0 Then
           objMessage.Load(intEmailFooterMessage)
           If Variables.TELLERAUser.EmailFormat = EmailFormat.PlainText Then
-            txtBody2.Append(vbNewLine & objMessage.Message)
+            strBody.Append(vbNewLine & objMessage.Message)
           Else
             If blnShowDisplayMessagesAsHTML AndAlso objMessage.HTMLMessage <> String.Empty Then
-              txtBody2.Append("<BR><DIV>" & objMessage.HTMLMessage & "</DIV>")
+              strBody.Append("<BR><DIV>" & objMessage.HTMLMessage & "</DIV>")
             Else
-              txtBody2.Append("<BR><DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV>")
+              strBody.Append("<BR><DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV>")
             End If
           End If
         End If
@@ -435,30 +435,30 @@ PreOutlook:
 
           If intEmailHeaderMessage <> 0 Then
             objMessage.Load(intEmailHeaderMessage)
-            txtBody2.Append(objMessage.Message & vbNewLine & vbNewLine)
+            strBody.Append(objMessage.Message & vbNewLine & vbNewLine)
           End If
 
           If intEmailFooterMessage <> 0 Then
             objMessage.Load(intEmailFooterMessage)
-            txtBody2.Append(vbNewLine & vbNewLine & objMessage.Message)
+            strBody.Append(vbNewLine & vbNewLine & objMessage.Message)
           End If
         Else
           'Band One
           If intEmailHeaderMessage <> 0 Then
             objMessage.Load(intEmailHeaderMessage)
             If blnShowDisplayMessagesAsHTML AndAlso objMessage.HTMLMessage <> String.Empty Then
-              txtBody2.Append("<DIV>" & objMessage.HTMLMessage & "</DIV><BR>")
+              strBody.Append("<DIV>" & objMessage.HTMLMessage & "</DIV><BR>")
             Else
-              txtBody2.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV><BR>")
+              strBody.Append("<DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV><BR>")
             End If
           End If
 
           If intEmailFooterMessage <> 0 Then
             objMessage.Load(intEmailFooterMessage)
             If blnShowDisplayMessagesAsHTML AndAlso objMessage.HTMLMessage <> String.Empty Then
-              txtBody2.Append("<BR><DIV>" & objMessage.HTMLMessage & "</DIV>")
+              strBody.Append("<BR><DIV>" & objMessage.HTMLMessage & "</DIV>")
             Else
-              txtBody2.Append("<BR><DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV>")
+              strBody.Append("<BR><DIV style=""FONT-SIZE: 10pt; FONT-FAMILY: Arial; TEXT-ALIGN: left;"">" & objMessage.Message.Replace(vbNewLine, "<BR>") & "</DIV>")
             End If
           End If
         End If
@@ -469,7 +469,7 @@ PreOutlook:
       ' sends. The temp attachment files must still exist at that point.
       If Not Variables.TELLERAUser.UseOutlook Then
         If Variables.TELLERAUser.UseLotusNotes OrElse Variables.TELLERAUser.SMTPServer <> String.Empty Then
-          objEmailer.EmailBodyText = txtBody2.ToString
+          objEmailer.EmailBodyText = strBody.ToString
           objEmailer.MdiParent = DataAccessComponent.BaseForm
           objEmailer.Show()
           GoTo PostOutlook
@@ -624,7 +624,7 @@ PreOutlook:
           objOutlookMessage.EmailSignature = Variables.TELLERAUser.UseOutlookEmailSignature
         End If
         objOutlookMessage.Subject = strEmailSubjectLine
-        objOutlookMessage.Body = txtBody2.ToString
+        objOutlookMessage.Body = strBody.ToString
         ' HTML is turned off only for non-zero EmailFormat; otherwise the message's own setting
         ' is left as it is.
         If Variables.TELLERAUser.EmailFormat <> EmailFormat.HTML Then objOutlookMessage.HTML = False
@@ -632,7 +632,7 @@ PreOutlook:
           If blnShowDisplayMessagesAsHTML Then
             If Me.Form IsNot Nothing Then
               blnSuppressPricing = DirectCast(DirectCast(Me.Form, frmReportSetupConfirmation).chkSuppressPricing, CheckBox).Checked
-              strTitle2 = DirectCast(Me.Form, frmReportSetupConfirmation).txtConfirmationTitle.Text
+              strConfirmationTitle = DirectCast(Me.Form, frmReportSetupConfirmation).txtConfirmationTitle.Text
             Else
               Me.Settings.RowFilter = "FieldName = 'SuppressPricing'"
               If Settings.Count <> 0 Then
@@ -640,15 +640,15 @@ PreOutlook:
               End If
               Me.Settings.RowFilter = "FieldName = 'Title'"
               If Me.Settings.Count = 0 Then
-                strTitle2 = "Confirmation"
+                strConfirmationTitle = "Confirmation"
               Else
-                strTitle2 = Me.Settings(0)("FieldValue")
+                strConfirmationTitle = Me.Settings(0)("FieldValue")
               End If
             End If
             'Setup report for RDL reports
-            Dim objRpt As rptDXConfirmation = GetDXConfirmationReport(intReservationID, dvwHeader, dvwDepartment, dvwDetail, aintHeaderFields, blnSuppressPricing, strTitle2)
+            Dim objRpt As rptDXConfirmation = GetDXConfirmationReport(intReservationID, dvwHeader, dvwDepartment, dvwDetail, aintHeaderFields, blnSuppressPricing, strConfirmationTitle)
             'Create temp path for file
-            Dim strFullPath As String = Variables.TELLERAUser.TempFilePath & RemoveFileNameSpecialCharacters(strTitle2) & IIf(blnAddReservationIdToFileName, "-" & intReservationID.ToString(), String.Empty) & ".pdf"
+            Dim strFullPath As String = Variables.TELLERAUser.TempFilePath & RemoveFileNameSpecialCharacters(strConfirmationTitle) & IIf(blnAddReservationIdToFileName, "-" & intReservationID.ToString(), String.Empty) & ".pdf"
             'Delete File if exists
             If My.Computer.FileSystem.FileExists(strFullPath) Then My.Computer.FileSystem.DeleteFile(strFullPath)
             objRpt.ExportToPdf(strFullPath)
