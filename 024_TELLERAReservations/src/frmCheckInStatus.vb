@@ -46,9 +46,9 @@ Public Class frmCheckInStatus
             Variables.TELLERAUser.CheckInStatusBuildingViewType = cboBuilding.BuildingViewType
             ' -9999 means no valid selection, and the saved value is then left as it was. The
             ' building is saved in every case.
-            If cboFloor.CheckValueSelected <> -9999 Then Variables.TELLERAUser.CheckInStatusFloorID = CType(cboFloor.SelectedValue, Integer)
-            If cboGroupType.CheckValueSelected <> -9999 Then Variables.TELLERAUser.CheckInStatusGroupTypeID = CType(cboGroupType.SelectedValue, Integer)
-            If cboRoomType.CheckValueSelected <> -9999 Then Variables.TELLERAUser.CheckInStatusRoomTypeID = CType(cboRoomType.SelectedValue, Integer)
+            If cboFloor.CheckValueSelected <> Constants.EMSIDNothing Then Variables.TELLERAUser.CheckInStatusFloorID = CType(cboFloor.SelectedValue, Integer)
+            If cboGroupType.CheckValueSelected <> Constants.EMSIDNothing Then Variables.TELLERAUser.CheckInStatusGroupTypeID = CType(cboGroupType.SelectedValue, Integer)
+            If cboRoomType.CheckValueSelected <> Constants.EMSIDNothing Then Variables.TELLERAUser.CheckInStatusRoomTypeID = CType(cboRoomType.SelectedValue, Integer)
 
         Catch ex As Exception
             ErrorHandler(ex)
@@ -331,19 +331,19 @@ Public Class frmCheckInStatus
 
             ' CheckValueSelected returns -9999 when nothing valid is chosen. Each missing filter
             ' moves focus to its control and stops before any query runs.
-            If cboFloor.CheckValueSelected = -9999 Then
+            If cboFloor.CheckValueSelected = Constants.EMSIDNothing Then
                 cboFloor.Focus()
                 Throw New Exception("Floor is required.", TELLERAException)
             End If
-            If cboGroupType.CheckValueSelected = -9999 Then
+            If cboGroupType.CheckValueSelected = Constants.EMSIDNothing Then
                 cboGroupType.Focus()
                 Throw New Exception(Variables.TELLERASettings.GroupTitleSingular & " Type is required.", TELLERAException)
             End If
-            If cboEventType.CheckValueSelected = -9999 Then
+            If cboEventType.CheckValueSelected = Constants.EMSIDNothing Then
                 cboEventType.Focus()
                 Throw New Exception("Event Type is required.", TELLERAException)
             End If
-            If cboRoomType.CheckValueSelected = -9999 Then
+            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then
                 cboRoomType.Focus()
                 Throw New Exception(Variables.TELLERASettings.RoomTitleSingular & " Type is required.", TELLERAException)
             End If
@@ -464,7 +464,7 @@ Public Class frmCheckInStatus
             Dim intFloorID As Integer = cboFloor.SelectedValue
             cboFloor.DataSource = List.Floors(False, True, cboBuilding.SelectedValue)
             cboFloor.SelectedValue = intFloorID
-            If cboFloor.CheckValueSelected = -9999 Then
+            If cboFloor.CheckValueSelected = Constants.EMSIDNothing Then
                 cboFloor.SelectedValue = -1
             End If
         Catch ex As Exception

@@ -49,7 +49,7 @@ Public Class frmCheckInStatusOptions
 
             ' Both checks run before any preference is assigned, so a rejected entry leaves the
             ' user's saved settings unchanged.
-            If cboBuilding.CheckValueSelected = -9999 Then Throw New Exception(Variables.TELLERASettings.BuildingTitleSingular & " is required.", Variables.TELLERAException)
+            If cboBuilding.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception(Variables.TELLERASettings.BuildingTitleSingular & " is required.", Variables.TELLERAException)
             If txtHomeCities.Text.Length > 350 Then Throw New Exception("Home Cities must be 350 characters or less.", Variables.TELLERAException)
 
             Variables.TELLERAUser.CheckInCheckOutBuildingID = cboBuilding.SelectedValue
