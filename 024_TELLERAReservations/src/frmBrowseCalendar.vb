@@ -364,11 +364,11 @@ Public Class frmBrowseCalendar
         Try
 
             'set the date
-            If Me.cboMonthQuick.CheckValueSelected = -9999 Then
+            If Me.cboMonthQuick.CheckValueSelected = Constants.EMSIDNothing Then
                 Me.cboMonthQuick.SelectedValue = GetTodayOffSet.Month
             End If
 
-            If Me.cboYearQuick.CheckValueSelected = -9999 Then
+            If Me.cboYearQuick.CheckValueSelected = Constants.EMSIDNothing Then
                 Me.cboYearQuick.SelectedItem = GetTodayOffSet.Year
             End If
 
@@ -640,7 +640,7 @@ Public Class frmBrowseCalendar
 
             ' Clearing the category disables the resource combo. The resource is cleared after any
             ' category change, so a resource from another category cannot stay selected.
-            If Not CType(Me.cboCategoryAdvanced.CheckValueSelected = -9999, Boolean) Then
+            If Not CType(Me.cboCategoryAdvanced.CheckValueSelected = Constants.EMSIDNothing, Boolean) Then
 
                 Me.cboResourceAdvanced.DataSource = Resources(Me.cboCategoryAdvanced.SelectedValue, False, False)
                 Me.cboResourceAdvanced.DisplayMember = "Description"
@@ -666,7 +666,7 @@ Public Class frmBrowseCalendar
         Try
 
             ' The resource calendar can fetch only once a resource is chosen.
-            Me.btnGetData.Enabled = Not CType(Me.cboResourceAdvanced.CheckValueSelected = -9999, Boolean)
+            Me.btnGetData.Enabled = Not CType(Me.cboResourceAdvanced.CheckValueSelected = Constants.EMSIDNothing, Boolean)
             Me.mnuRefresh.Enabled = Me.btnGetData.Enabled
 
             Dim objResourceFilter As BrowseField
@@ -675,7 +675,7 @@ Public Class frmBrowseCalendar
             ' removed when the resource is cleared.
             objResourceFilter = Me.BrowseFilter.FindField(BrowseFieldType.[ItemResource], True)
 
-            If Not CType(Me.cboResourceAdvanced.CheckValueSelected = -9999, Boolean) Then
+            If Not CType(Me.cboResourceAdvanced.CheckValueSelected = Constants.EMSIDNothing, Boolean) Then
 
                 If objResourceFilter Is Nothing Then
                     objResourceFilter = Me.BrowseFilter.AddField(New BrowseFieldReservation(Me.BrowseFilter, BrowseFieldType.[ItemResource], False), False)
@@ -714,7 +714,7 @@ Public Class frmBrowseCalendar
 
         Try
             ' Both "nothing selected" and the -1 entry mean no status filter.
-            If (Not CType(Me.cboResourceBookingStatus.CheckValueSelected = -9999, Boolean) AndAlso Not CType(Me.cboResourceBookingStatus.SelectedValue = -1, Boolean)) Then
+            If (Not CType(Me.cboResourceBookingStatus.CheckValueSelected = Constants.EMSIDNothing, Boolean) AndAlso Not CType(Me.cboResourceBookingStatus.SelectedValue = -1, Boolean)) Then
                 ResourceStatusID = Me.cboResourceBookingStatus.SelectedValue
             Else
                 ResourceStatusID = -1
@@ -729,7 +729,7 @@ Public Class frmBrowseCalendar
 
         Try
 
-            If Not CType(Me.cboCategoryQuick.CheckValueSelected = -9999, Boolean) Then
+            If Not CType(Me.cboCategoryQuick.CheckValueSelected = Constants.EMSIDNothing, Boolean) Then
 
                 Me.cboResourceQuick.DataSource = Resources(Me.cboCategoryQuick.SelectedValue, False, False)
                 Me.cboResourceQuick.DisplayMember = "Description"
@@ -755,14 +755,14 @@ Public Class frmBrowseCalendar
         Try
 
             ' Same rules as the advanced resource combo, for the quick filter controls.
-            Me.btnGetData.Enabled = Not CType(Me.cboResourceQuick.CheckValueSelected = -9999, Boolean)
+            Me.btnGetData.Enabled = Not CType(Me.cboResourceQuick.CheckValueSelected = Constants.EMSIDNothing, Boolean)
             Me.mnuRefresh.Enabled = Me.btnGetData.Enabled
 
             Dim objResourceFilter As BrowseField
 
             objResourceFilter = Me.BrowseFilter.FindField(BrowseFieldType.[ItemResource], True)
 
-            If Not CType(Me.cboResourceQuick.CheckValueSelected = -9999, Boolean) Then
+            If Not CType(Me.cboResourceQuick.CheckValueSelected = Constants.EMSIDNothing, Boolean) Then
 
                 If objResourceFilter Is Nothing Then
                     objResourceFilter = Me.BrowseFilter.AddField(New BrowseFieldReservation(Me.BrowseFilter, BrowseFieldType.[ItemResource], False), False)
@@ -1313,11 +1313,11 @@ Public Class frmBrowseCalendar
     Private Sub SetCalendarDates()
         Try
 
-            If Me.cboMonth.CheckValueSelected = -9999 Then
+            If Me.cboMonth.CheckValueSelected = Constants.EMSIDNothing Then
                 Me.cboMonth.SelectedValue = GetTodayOffSet.Month
             End If
 
-            If Me.cboYear.CheckValueSelected = -9999 Then
+            If Me.cboYear.CheckValueSelected = Constants.EMSIDNothing Then
                 Me.cboYear.SelectedItem = GetTodayOffSet.Year
             End If
 
@@ -1555,11 +1555,11 @@ Public Class frmBrowseCalendar
             'set calendar if called from other locations
             If Me.intCurrentFilterMode = BrowseFilterMode.Standard Then
 
-                If Me.cboMonth.CheckValueSelected = -9999 Then
+                If Me.cboMonth.CheckValueSelected = Constants.EMSIDNothing Then
                     Me.cboMonth.SelectedValue = GetTodayOffSet.Month
                 End If
 
-                If Me.cboYear.CheckValueSelected = -9999 Then
+                If Me.cboYear.CheckValueSelected = Constants.EMSIDNothing Then
                     Me.cboYear.SelectedItem = GetTodayOffSet.Year
                 End If
 
@@ -1567,17 +1567,17 @@ Public Class frmBrowseCalendar
                 If Me.cboMonth.DataSource IsNot Nothing Then Me.calCalendar.SetCalendar(Me.cboMonth.SelectedValue, Me.cboYear.SelectedItem)
 
                 If Me.blnResourceCalendar Then
-                    Me.btnGetData.Enabled = Not CType(Me.cboResourceAdvanced.CheckValueSelected = -9999, Boolean)
+                    Me.btnGetData.Enabled = Not CType(Me.cboResourceAdvanced.CheckValueSelected = Constants.EMSIDNothing, Boolean)
                     Me.mnuRefresh.Enabled = Me.btnGetData.Enabled
                 End If
 
             Else
 
-                If Me.cboMonthQuick.CheckValueSelected = -9999 Then
+                If Me.cboMonthQuick.CheckValueSelected = Constants.EMSIDNothing Then
                     Me.cboMonthQuick.SelectedValue = GetTodayOffSet.Month
                 End If
 
-                If Me.cboYearQuick.CheckValueSelected = -9999 Then
+                If Me.cboYearQuick.CheckValueSelected = Constants.EMSIDNothing Then
                     Me.cboYearQuick.SelectedItem = GetTodayOffSet.Year
                 End If
 
@@ -1585,7 +1585,7 @@ Public Class frmBrowseCalendar
                 If Me.cboMonthQuick.DataSource IsNot Nothing Then Me.calCalendar.SetCalendar(Me.cboMonthQuick.SelectedValue, Me.cboYearQuick.SelectedItem)
 
                 If Me.blnResourceCalendar Then
-                    Me.btnGetData.Enabled = Not CType(Me.cboResourceQuick.CheckValueSelected = -9999, Boolean)
+                    Me.btnGetData.Enabled = Not CType(Me.cboResourceQuick.CheckValueSelected = Constants.EMSIDNothing, Boolean)
                     Me.mnuRefresh.Enabled = Me.btnGetData.Enabled
                 End If
 
