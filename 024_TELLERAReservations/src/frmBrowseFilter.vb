@@ -548,7 +548,7 @@ Partial Public Class frmBrowseFilter
 			' where -9999 means nothing is selected and gives 0.
 			If TELLERASettings.AutoFillGroupFields Then
 				
-				If cboValue1.CheckValueSelected() = -9999 Then
+				If cboValue1.CheckValueSelected() = Constants.EMSIDNothing Then
 					
 					intSearchID = 0
 					
@@ -654,7 +654,7 @@ Partial Public Class frmBrowseFilter
 					
 					Case BrowseField.FieldDataType.List
 						
-						If cboValue1.CheckValueSelected() = -9999 Then
+						If cboValue1.CheckValueSelected() = Constants.EMSIDNothing Then
 							
 							Call SelectControl(cboValue1)
 							' The throw skips setting DialogResult below, so ErrorHandler
@@ -787,7 +787,7 @@ Partial Public Class frmBrowseFilter
 						
 					Case BrowseField.FieldDataType.ParentChildComboBox
 						
-						If cboChildValue.CheckValueSelected() = -9999 Then
+						If cboChildValue.CheckValueSelected() = Constants.EMSIDNothing Then
 							
 							Call SelectControl(cboChildValue)
 							Throw New Exception(Messages.ValueIsRequired, TELLERAException)

@@ -557,7 +557,7 @@ Public Class frmBrowseFilterList
 
 
             ' Has an operator been selected?
-            If cboOperator.CheckValueSelected = -9999 Then
+            If cboOperator.CheckValueSelected = Constants.EMSIDNothing Then
 
                 ' No -- Throw an error
                 Throw New Exception("Operator is required.", TELLERAException)
