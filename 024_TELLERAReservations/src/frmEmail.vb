@@ -1157,7 +1157,7 @@ Public Class frmEmail
                 Dim strBodyHeader As String = String.Empty
 
                 If ShowHeadersFooters Then
-                    If cboEmailHeaderMessage.CheckValueSelected = -9999 Then
+                    If cboEmailHeaderMessage.CheckValueSelected = Constants.EMSIDNothing Then
                         cboEmailHeaderMessage.SelectedValue = 0
                     ElseIf Not cboEmailHeaderMessage.SelectedValue = 0 Then
                         Dim msg As New Message
@@ -1183,7 +1183,7 @@ Public Class frmEmail
                 End Select
 
                 If ShowHeadersFooters Then
-                    If cboEmailFooterMessage.CheckValueSelected = -9999 Then
+                    If cboEmailFooterMessage.CheckValueSelected = Constants.EMSIDNothing Then
                         cboEmailFooterMessage.SelectedValue = 0
                     ElseIf Not cboEmailFooterMessage.SelectedValue = 0 Then
                         Dim msg As New Message

@@ -120,7 +120,7 @@ Partial Class frmEmailBrowse
                 End If
                 request.EmailAddressSearchText = Me.txtToCCBCC.Text
                 request.TimeZoneID = TELLERA.Common.Globals.Variables.TELLERAUser.TimeZoneID
-                If cboSource.CheckValueSelected <> -9999 AndAlso cboSource.SelectedValue <> -1 Then request.EmailSourceID = cboSource.SelectedValue
+                If cboSource.CheckValueSelected <> Constants.EMSIDNothing AndAlso cboSource.SelectedValue <> -1 Then request.EmailSourceID = cboSource.SelectedValue
                 request.FromSearchText = Me.txtFrom.Text
                 request.SubjectSearchText = Me.txtSubject.Text
                 request.BodySearchText = Me.txtBody.Text
@@ -159,7 +159,7 @@ Partial Class frmEmailBrowse
                 'filters
                 Dim sFilter As String = String.Empty
                 'cboSource
-                If Me.cboSource.CheckValueSelected <> -9999 AndAlso cboSource.SelectedValue <> -1 Then
+                If Me.cboSource.CheckValueSelected <> Constants.EMSIDNothing AndAlso cboSource.SelectedValue <> -1 Then
                     ' -1 is the value SetObjects selects first, and it means no source filter.
                     sFilter = "EmailSourceID = " & Me.cboSource.SelectedValue
                 End If
@@ -330,7 +330,7 @@ Partial Class frmEmailBrowse
         If calStartDate.DateSelected = Nothing Then Errors.Add("Date Sent is required.") : calStartDate.Focus()
         ' Focus goes only to the field of the first error found.
         If calEndDate.DateSelected < calStartDate.DateSelected Then Errors.Add("End Date must be later than Start Date.") : If Errors.Errors.Rows.Count = 1 Then calEndDate.Focus()
-        If cboSource.CheckValueSelected = -9999 Then Errors.Add("Source is required.") : If Errors.Errors.Rows.Count = 1 Then cboSource.Focus()
+        If cboSource.CheckValueSelected = Constants.EMSIDNothing Then Errors.Add("Source is required.") : If Errors.Errors.Rows.Count = 1 Then cboSource.Focus()
 
         If Errors.ErrorsExist Then
             Errors.Show()
