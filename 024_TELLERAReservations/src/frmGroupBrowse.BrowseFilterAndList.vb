@@ -26,9 +26,9 @@ Partial Public Class frmGroupBrowse
             ' A combo reporting -9999 is reset to -1 here, before the group type, salesperson and
             ' coordinator checks below. Those checks treat -1 as "no filter", so the reset must
             ' come first or a -9999 value would be sent as an EQUAL filter.
-            If cboGroupType.CheckValueSelected() = -9999 Then cboGroupType.SelectedValue = -1
-            If cboSalesperson.CheckValueSelected() = -9999 Then cboSalesperson.SelectedValue = -1
-            If cboEventCoordinator.CheckValueSelected() = -9999 Then cboEventCoordinator.SelectedValue = -1
+            If cboGroupType.CheckValueSelected() = Constants.EMSIDNothing Then cboGroupType.SelectedValue = -1
+            If cboSalesperson.CheckValueSelected() = Constants.EMSIDNothing Then cboSalesperson.SelectedValue = -1
+            If cboEventCoordinator.CheckValueSelected() = Constants.EMSIDNothing Then cboEventCoordinator.SelectedValue = -1
 
             If txtGroupName.Text <> String.Empty Then
                 Dim filGroupName As BrowseFieldGroup = objFilter.AddField(New BrowseFieldGroup(objFilter, BrowseFieldType.GroupName, False), False)

@@ -186,7 +186,7 @@ Public Class frmGroupReassign
 				Throw New Exception(TELLERASettings.GroupTitleSingular & " is required.", TELLERAException)
 			End If
 			' -9999 always fails; -1 fails only when the group requires a contact.
-			If cboFirstContact.CheckValueSelected = -9999 OrElse (blnContactRequired AndAlso cboFirstContact.SelectedValue = -1) Then
+			If cboFirstContact.CheckValueSelected = Constants.EMSIDNothing OrElse (blnContactRequired AndAlso cboFirstContact.SelectedValue = -1) Then
 				cboFirstContact.Focus()
 				Throw New Exception(TELLERASettings.FirstContactTitle & " is required.", TELLERAException)
 			End If
@@ -217,7 +217,7 @@ Public Class frmGroupReassign
 			End If
 
 			' A second contact of -1 is accepted; only -9999 is rejected.
-			If cboSecondContact.CheckValueSelected = -9999 Then
+			If cboSecondContact.CheckValueSelected = Constants.EMSIDNothing Then
 				cboSecondContact.Focus()
 				Throw New Exception(TELLERASettings.SecondContactTitle & " is required.", TELLERAException)
 			End If
@@ -333,7 +333,7 @@ Public Class frmGroupReassign
 				Else
 					' -9999 is treated here as no group picked, which leaves the group at 0 and
 					' the contact at -1.
-					If cboGroup.CheckValueSelected = -9999 Then
+					If cboGroup.CheckValueSelected = Constants.EMSIDNothing Then
 						intGroupID = 0
 						intContactID = -1
 					Else
@@ -466,7 +466,7 @@ Public Class frmGroupReassign
 			txtFirstContactPhone.Text = String.Empty
 			txtFirstContactFax.Text = String.Empty
 			txtFirstContactEmail.Text = String.Empty
-			If Not cboFirstContact.CheckValueSelected = -9999 Then
+			If Not cboFirstContact.CheckValueSelected = Constants.EMSIDNothing Then
 				Dim drvItems As DataRowView = CType(cboFirstContact.SelectedItem, DataRowView)
 				' A blank or null phone, fax or email on the contact falls back to the group value
 				' stored by GetGroup.
@@ -523,7 +523,7 @@ Public Class frmGroupReassign
 			txtSecondContactFax.Text = String.Empty
 			txtSecondContactEmail.Text = String.Empty
 			' -1 counts as no second contact, so its fields are cleared and the panel is disabled.
-			If (Not cboSecondContact.CheckValueSelected = -9999) AndAlso (Not cboSecondContact.CheckValueSelected = -1) Then
+			If (Not cboSecondContact.CheckValueSelected = Constants.EMSIDNothing) AndAlso (Not cboSecondContact.CheckValueSelected = -1) Then
 				Dim drvItems As DataRowView = CType(cboSecondContact.SelectedItem, DataRowView)
 
 				If Not (Common.Globals.Functions.Nz(drvItems("Phone"), "").Length = 0) Then
