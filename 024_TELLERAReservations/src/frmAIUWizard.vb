@@ -403,7 +403,7 @@ Public Class frmAIUWizard
         'Code to set the enabling of the Next button
 
         Try
-            btnNext.Enabled = Not txtFileName.Text = String.Empty AndAlso Not cboImportFormat.CheckValueSelected = -9999
+            btnNext.Enabled = Not txtFileName.Text = String.Empty AndAlso Not cboImportFormat.CheckValueSelected = Constants.EMSIDNothing
 
         Catch ex As System.Exception
             ErrorHandler(ex)
