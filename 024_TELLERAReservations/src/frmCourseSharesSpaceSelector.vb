@@ -69,7 +69,7 @@ Public Class frmCourseSharesSpaceSelector
         Try
             ' When the domain check returns -9999, the last accepted domain term is selected
             ' again, and the subject and instructor lists are left alone.
-            If cboDomain.CheckValueSelected = -9999 Then
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
                 cboDomain.SelectedValue = intDomainTermID
             Else
                 intDomainTermID = cboDomain.SelectedValue
@@ -164,11 +164,11 @@ Public Class frmCourseSharesSpaceSelector
 
             ' A value of -1 means no filter. An invalid entry is reset to -1 so it drops out of
             ' the filter.
-            If cboSubject.CheckValueSelected = -9999 Then
+            If cboSubject.CheckValueSelected = Constants.EMSIDNothing Then
                 cboSubject.SelectedValue = -1
             End If
 
-            If cboInstructor.CheckValueSelected = -9999 Then
+            If cboInstructor.CheckValueSelected = Constants.EMSIDNothing Then
                 cboInstructor.SelectedValue = -1
             End If
 
