@@ -58,7 +58,7 @@ Partial Public Class frmDataExtractionEdit
         Try
             ' A -9999 result falls back to Employees, so the casts to BrowseMode below always get
             ' a value.
-            If (Me.cboFilterType.CheckValueSelected = -9999) Then
+            If (Me.cboFilterType.CheckValueSelected = Constants.EMSIDNothing) Then
                 Me.cboFilterType.SelectedValue = BrowseMode.Employees
             End If
             ' Changing the record type clears the whole filter before the new mode is set.

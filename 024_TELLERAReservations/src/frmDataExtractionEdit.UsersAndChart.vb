@@ -104,7 +104,7 @@ Partial Public Class frmDataExtractionEdit
         Try
             ' A value of -9999 is replaced with ChartType.None, so the Select below always sees a
             ' known chart type.
-            If cboChartType.CheckValueSelected = -9999 Then
+            If cboChartType.CheckValueSelected = Constants.EMSIDNothing Then
                 cboChartType.SelectedValue = ChartType.None
             End If
             ' Everything is re-enabled before the Select so that moving away from None or a
