@@ -110,7 +110,7 @@ Public Class frmBookingCancel
             Dim drv As Data.DataRowView = CType(cboCancelReason.SelectedItem, Data.DataRowView)
 
             ' A return of -9999 is taken to mean no reason is chosen.
-            If cboCancelReason.CheckValueSelected() = -9999 Then
+            If cboCancelReason.CheckValueSelected() = Constants.EMSIDNothing Then
                 frmErrors.Add("Cancel Reason is required.")
                 cboCancelReason.Focus()
             End If

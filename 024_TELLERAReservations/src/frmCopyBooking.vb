@@ -818,7 +818,7 @@ Public Class frmCopyBooking
 
             ' ----- Status -----
             ' Status
-            If cboStatus.CheckValueSelected = -9999 Then
+            If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 objErrorList.Add("Status is required.")
                 SetSelectedField(objErrorList, "Status")
             End If
@@ -860,12 +860,12 @@ Public Class frmCopyBooking
                 SetSelectedField(objErrorList, "EventName")
             End If
             ' Event Type
-            If cboEventType.CheckValueSelected = -9999 Then
+            If cboEventType.CheckValueSelected = Constants.EMSIDNothing Then
                 objErrorList.Add("Event Type is required.")
                 SetSelectedField(objErrorList, "EventTypeID")
             End If
             ' Setup Type
-            If cboSetupType.CheckValueSelected = -9999 Then
+            If cboSetupType.CheckValueSelected = Constants.EMSIDNothing Then
                 objErrorList.Add("Setup Type is required.")
                 SetSelectedField(objErrorList, "SetupTypeID")
             End If

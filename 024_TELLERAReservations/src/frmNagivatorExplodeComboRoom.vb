@@ -150,7 +150,7 @@ Public Class frmNagivatorExplodeComboRoom
             End If
         ElseIf pnlRooms.Visible Then
             'New Bookings
-            If cboNewBookingStatus.CheckValueSelected = -9999 Then
+            If cboNewBookingStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 blnEnabled = False
             End If
             If calNewBookingReconfirmDate.Visible Then
@@ -161,7 +161,7 @@ Public Class frmNagivatorExplodeComboRoom
                 End If
             End If
             'Old Bookings
-            If cboOldBookingStatus.CheckValueSelected = -9999 Then
+            If cboOldBookingStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 blnEnabled = False
             End If
             If calOldBookingReconfirmDate.Visible Then
@@ -183,13 +183,13 @@ Public Class frmNagivatorExplodeComboRoom
 
 
         ' Make sure they enter status for *BOTH* new and old bookings!
-        If Me.cboNewBookingStatus.CheckValueSelected = -9999 Then
+        If Me.cboNewBookingStatus.CheckValueSelected = Constants.EMSIDNothing Then
 
             ' Repeats the EnableNext checks. These exceptions reach ErrorHandler in MoveNext, and
             ' the form stays open.
             Throw (New Exception("Status for New Bookings is required.", Common.Globals.Variables.TELLERAException))
         End If
-        If Me.cboOldBookingStatus.CheckValueSelected = -9999 Then
+        If Me.cboOldBookingStatus.CheckValueSelected = Constants.EMSIDNothing Then
 
             Throw (New Exception("Status for Old Bookings is required.", Common.Globals.Variables.TELLERAException))
         End If
