@@ -75,7 +75,7 @@ Public Class frmAddRemindersCommentsDetails
       ' Reminder fields are validated and written only when a reminder applies; with several
       ' bookings the hidden date is still required and written back with its loaded value.
       If pnlReminder.Visible Then
-        If cboResponsibleUser.CheckValueSelected = -9999 Then
+        If cboResponsibleUser.CheckValueSelected = Constants.EMSIDNothing Then
           Throw New Exception("Responsible User is required.", TELLERA.Common.Globals.Variables.TELLERAException)
         End If
 
