@@ -187,10 +187,10 @@ Partial Public Class frmAttendanceEntry
             Cursor.Current = Cursors.WaitCursor
 
             ' A result of -9999 resets the selection to -1, the unfiltered value.
-            If cboBuilding.CheckValueSelected() = -9999 Then
+            If cboBuilding.CheckValueSelected() = Constants.EMSIDNothing Then
                 cboBuilding.SelectedValue = CType(-1, Integer)
             End If
-            If cboStatus.CheckValueSelected() = -9999 Then
+            If cboStatus.CheckValueSelected() = Constants.EMSIDNothing Then
                 cboStatus.SelectedValue = CType(-1, Integer)
             End If
 
