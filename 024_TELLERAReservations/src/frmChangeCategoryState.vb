@@ -55,7 +55,7 @@ Public Class frmChangeCategoryState
         Try
             ' -9999 is treated as no state chosen; the error leaves the dialog open because no
             ' result is set.
-            If cboState.CheckValueSelected() = -9999 Then
+            If cboState.CheckValueSelected() = Constants.EMSIDNothing Then
                 Throw New Exception("State is required.", Variables.TELLERAException)
             End If
             intCategoryStateID = CInt(cboState.SelectedValue)
