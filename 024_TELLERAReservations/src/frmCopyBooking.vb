@@ -349,8 +349,7 @@ Public Class frmCopyBooking
         End With
         ' Deleted orders and orders with category type ROM are left out of the grid. The rest are
         ' sorted by category, then start.
-        Dim dvwOrders As DataView = dtaCopy.Retrieve("tellera_RES_Navigator_ServiceOrders", "Category, Start", "Deleted = 0 AND CategoryType <> 'ROM'", colParameters)
-        dgvBookingDetails.DataSource = dvwOrders
+        dgvBookingDetails.DataSource = dtaCopy.Retrieve("tellera_RES_Navigator_ServiceOrders", "Category, Start", "Deleted = 0 AND CategoryType <> 'ROM'", colParameters)
 
         DataAccessComponent.PersistConnection = False
     End Sub
