@@ -252,8 +252,7 @@ Public Class frmCourseRoomAvailability
             params.Add("@TimeZoneID", SqlDbType.Int).Value = cboTimeZone.SelectedValue
             params.Add("@FeatureList", SqlDbType.Xml).Value = GetFeatures()
 
-            Dim dvData As DataView = dac.Retrieve("tellera_CAM_RoomAvailability", "Room", params)
-            dgvRooms.DataSource = dvData
+            dgvRooms.DataSource = dac.Retrieve("tellera_CAM_RoomAvailability", "Room", params)
 
             ' Columns 0 to 2 are renamed by position, so they depend on the procedure's column
             ' order; the header also shows the row count, e.g. "Room Code (12)".
