@@ -136,8 +136,7 @@ Partial Public Class frmGroupBrowse
                 Dim sql As SqlParameterCollection = da.ParameterCollection
                 sql.Add("@GroupList", SqlDbType.NVarChar).Value = GetGroupIDs()
 
-                Dim dvData As DataView = da.Retrieve("tellera_RPT_List_Groups", "GroupName", sql)
-                grdExport.DataSource = dvData
+                grdExport.DataSource = da.Retrieve("tellera_RPT_List_Groups", "GroupName", sql)
 
                 Dim settings As New DXGridSettings
                 settings.ColumnsVisible = 17
