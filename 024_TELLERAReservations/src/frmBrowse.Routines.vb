@@ -512,16 +512,16 @@ Partial Public Class frmBrowse
                 ' The search text is wrapped in wildcards with * mapped to %, e.g. "ab*c" becomes
                 ' "%ab%c%", and at most 100 groups are asked for.
                 cboGroup.SearchFunction = Function(query As String)
-                                              Dim gv As DataView = TELLERA.Common.List.Groups(False, False, "%" & query.Replace("*", "%") & "%", 100)
-                                              Dim r As DataRow = gv.Table.NewRow
+                                              Dim dvwGroups As DataView = TELLERA.Common.List.Groups(False, False, "%" & query.Replace("*", "%") & "%", 100)
+                                              Dim r As DataRow = dvwGroups.Table.NewRow
                                               ' Each search result gets the same "(all)" row with
                                               ' ID -1 as the initial list, so the -1 selection
                                               ' stays valid after a search.
                                               r("ID") = -1
                                               r("Description") = "(all)"
                                               r("Active") = 1
-                                              gv.Table.Rows.Add(r)
-                                              Return gv
+                                              dvwGroups.Table.Rows.Add(r)
+                                              Return dvwGroups
                                           End Function
                 cboGroup.Visible = True
                 txtGroup.Visible = False
