@@ -124,11 +124,11 @@ Partial Class frmEmailBrowse
                 request.FromSearchText = Me.txtFrom.Text
                 request.SubjectSearchText = Me.txtSubject.Text
                 request.BodySearchText = Me.txtBody.Text
-                Dim temp = TELLERA.AppFacadeTranslator.Reservations.EmailHistory.GetEmails(request)
+                Dim dvwEmails = TELLERA.AppFacadeTranslator.Reservations.EmailHistory.GetEmails(request)
                 ' FillList builds the first column header from this name, so it has to be captured
                 ' before returning.
-                DateSent = temp.Table.Columns(0).ColumnName
-                Return temp
+                DateSent = dvwEmails.Table.Columns(0).ColumnName
+                Return dvwEmails
             Else
                 Using dac As New TELLERA.Common.DataAccessComponent
                     Dim oSQLParameterCollection As System.Data.SqlClient.SqlParameterCollection
