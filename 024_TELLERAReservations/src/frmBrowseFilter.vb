@@ -908,15 +908,15 @@ Partial Public Class frmBrowseFilter
 			pnlValues.Enabled = (CType(cboOperator.SelectedValue, BrowseOperator) <> BrowseOperator.IsSet AndAlso _
 				CType(cboOperator.SelectedValue, BrowseOperator) <> BrowseOperator.IsNotSet)
 
-			Dim bln As Boolean
+			Dim blnSecondValueVisible As Boolean
 			Select Case objBrowseField.FieldType
 				Case BrowseField.FieldDataType.Date
 					pnlDateValue2.Visible = (CType(cboOperator.SelectedValue, BrowseOperator) = BrowseOperator.Between)
-					bln = pnlDateValue2.Visible
+					blnSecondValueVisible = pnlDateValue2.Visible
 
 				Case BrowseField.FieldDataType.DateTime
 					pnlDateTimeValue2.Visible = (CType(cboOperator.SelectedValue, BrowseOperator) = BrowseOperator.Between)
-					bln = pnlDateTimeValue2.Visible
+					blnSecondValueVisible = pnlDateTimeValue2.Visible
 
 				Case BrowseField.FieldDataType.Search
 					If objBrowseField.Field = BrowseFieldType.BillingReference Then
@@ -936,20 +936,20 @@ Partial Public Class frmBrowseFilter
 
 				Case BrowseField.FieldDataType.Text
 					pnlTextValue2.Visible = (CType(cboOperator.SelectedValue, BrowseOperator) = BrowseOperator.Between)
-					bln = pnlTextValue2.Visible
+					blnSecondValueVisible = pnlTextValue2.Visible
 
 				Case BrowseField.FieldDataType.Time
 					pnlTimeValue2.Visible = (CType(cboOperator.SelectedValue, BrowseOperator) = BrowseOperator.Between)
-					bln = pnlTimeValue2.Visible
+					blnSecondValueVisible = pnlTimeValue2.Visible
 
 				Case BrowseField.FieldDataType.Numeric, BrowseField.FieldDataType.Money, BrowseField.FieldDataType.Percent
 					pnlNumericValue2.Visible = (CType(cboOperator.SelectedValue, BrowseOperator) = BrowseOperator.Between)
-					bln = pnlNumericValue2.Visible
+					blnSecondValueVisible = pnlNumericValue2.Visible
 			End Select
 
-			' bln stays False for list and parent/child fields, so the "and" label only shows
+			' blnSecondValueVisible stays False for list and parent/child fields, so the "and" label only shows
 			' for a Between range.
-			lblAnd.Visible = bln
+			lblAnd.Visible = blnSecondValueVisible
 
 			SetTimeFields()
 
