@@ -216,8 +216,8 @@ Partial Public Class frmGroupBrowse
             ' AndAlso means the confirmation is asked only after a target group was chosen with
             ' OK.
             If dr = DialogResult.OK AndAlso MessageBox.Show("Is it OK to reassign the " & TELLERASettings.GroupTitleSingular & " on the selected Reservations to '" & frmReassignGroups.GroupName & "'?", "Reassign Reservations", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                Dim obj As New DataAccessComponent
-                Dim cmds As SqlClient.SqlParameterCollection = obj.ParameterCollection
+                Dim dac As New DataAccessComponent
+                Dim cmds As SqlClient.SqlParameterCollection = dac.ParameterCollection
 
                 Dim dsReservations As New DataSet("Reservations")
                 Dim dtReservations As DataTable = dsReservations.Tables.Add("Data")
@@ -254,13 +254,13 @@ Partial Public Class frmGroupBrowse
                 cmds.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
                 cmds.Add("@UserID", SqlDbType.Int).Value = TELLERAUser.ID
 
-                obj.Execute("tellera_RES_Group_Reassign", cmds)
+                dac.Execute("tellera_RES_Group_Reassign", cmds)
                 MessageBox.Show("Reservations successfully reassigned.", "Reassign Reservations", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 FillList()
 
-                obj.Dispose()
+                dac.Dispose()
 
-                obj = Nothing
+                dac = Nothing
                 cmds = Nothing
             End If
 
