@@ -60,7 +60,7 @@ Partial Public Class frmNavigator
 
         'Many of the security options are available to the user via the Booking Detail.  They should not be available
         'here unless they are a managing user.
-        Dim intSeparatorFlag As Boolean
+        Dim blnSeparatorFlag As Boolean
 
         ' Without Reservations access no Edit item is added and all edit and pricing buttons are
         ' off.
@@ -75,7 +75,7 @@ Partial Public Class frmNavigator
                 Me.ctxReservation.MenuItems.Add(mnuCommonEdit.CloneMenu)
                 ' Marks that an item already exists, so the New group below is preceded by a
                 ' separator.
-                intSeparatorFlag = True
+                blnSeparatorFlag = True
 
                 'Set the Top Toolbar as well
                 btnEdit.Enabled = False
@@ -154,27 +154,27 @@ Partial Public Class frmNavigator
         ' SetNewMenu has already filled mnuReservationNew. New is shown to users with either
         ' inquiry or reservation access.
         If (TELLERAUser.SecurityAccess(SecurityProcess.Inquiries) OrElse TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations])) Then
-            If intSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
+            If blnSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
             Me.ctxReservation.MenuItems.Add(mnuReservationNew.CloneMenu)
-            intSeparatorFlag = True
+            blnSeparatorFlag = True
         End If
 
         'Separator
-        If intSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
+        If blnSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
 
         'Tools
         Me.ctxReservation.MenuItems.Add(mnuCommonTools.CloneMenu)
         ' Tools is always added, so from here on every group is separated.
-        intSeparatorFlag = True
+        blnSeparatorFlag = True
         'Now Add the Confirmation in the Context Menu
         'Separator
-        If intSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
+        If blnSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
         'Print Confirmation
         Me.ctxReservation.MenuItems.Add(mnuReservationConfirmation.CloneMenu)
-        intSeparatorFlag = True
+        blnSeparatorFlag = True
 
         'Separator
-        If intSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
+        If blnSeparatorFlag Then Me.ctxReservation.MenuItems.Add(mnuReservationSplitter.CloneMenu)
 
         'Reminders / Comments
         If TELLERAUser.SecurityAccess(SecurityProcess.[WebReservations]) AndAlso _
