@@ -69,64 +69,64 @@ Public Class frmGroupInfo
                 Dim drv As DataRowView = dv(0)
                 dt.Columns.Add("Field", Type.GetType("System.String"))
                 dt.Columns.Add("Value", Type.GetType("System.String"))
-                Dim dr2 As DataRow
+                Dim drProperty As DataRow
                 Dim boolExcludeColumn As Boolean
 
                 ' Turns the single result row into Field/Value pairs, one row per column, in the
                 ' column order the procedure returns. PhoneLabel and FaxLabel are not shown
                 ' themselves; they supply the labels for the Phone and Fax rows.
                 For Each column In dv.Table.Columns
-                    dr2 = dt.NewRow
+                    drProperty = dt.NewRow
                     boolExcludeColumn = False
                     Select Case column.ColumnName
                         Case "GroupName"
                             ' The group name also becomes the window title; a null name leaves the
                             ' title empty.
                             Me.Text = Nz(drv(column.ColumnName), String.Empty)
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.GroupTitleSingular & " Name"
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.GroupTitleSingular & " Name"
                         Case "GroupType"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.GroupTitleSingular & " Type"
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.GroupTitleSingular & " Type"
                         Case "BillingReference"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.BillingReferenceTitleSingular
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.BillingReferenceTitleSingular
                         Case "PONumber"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.PONumberTitle
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.PONumberTitle
                         Case "PaymentType"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.PaymentTypeTitleSingular
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.PaymentTypeTitleSingular
                         Case "Salesperson"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.SalespersonTitle
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.SalespersonTitle
                         Case "EventCoordinator"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.EventCoordinatorTitle
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.EventCoordinatorTitle
                         Case "SalesCategory"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.SalesCategoryTitleSingular
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.SalesCategoryTitleSingular
                         Case "ExternalReference"
-                            dr2(0) = TELLERA.Common.Globals.Variables.TELLERASettings.ExternalReferenceTitle
+                            drProperty(0) = TELLERA.Common.Globals.Variables.TELLERASettings.ExternalReferenceTitle
                         Case "VIP"
-                            dr2(0) = column.ColumnName
+                            drProperty(0) = column.ColumnName
                         Case "Phone"
-                            dr2(0) = drv("PhoneLabel")
+                            drProperty(0) = drv("PhoneLabel")
                         Case "Fax"
-                            dr2(0) = drv("FaxLabel")
+                            drProperty(0) = drv("FaxLabel")
                         Case "PhoneLabel", "FaxLabel"
                             boolExcludeColumn = True
                         Case Else
-                            dr2(0) = column.ColumnName
+                            drProperty(0) = column.ColumnName
                     End Select
                     Select Case column.ColumnName
                         Case "Date Added", "Date Changed"
                             ' Both audit dates use the user's short date-time format; every other
                             ' value is shown as text, with null as empty.
-                            dr2(1) = Format(drv(column.ColumnName), TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateTimeShort)
+                            drProperty(1) = Format(drv(column.ColumnName), TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateTimeShort)
                         Case Else
-                            dr2(1) = Nz(drv(column.ColumnName), String.Empty)
+                            drProperty(1) = Nz(drv(column.ColumnName), String.Empty)
                     End Select
 
                     ' Excluded columns still get a new row, but it is never added to the table.
-                    If boolExcludeColumn = False Then dt.Rows.Add(dr2)
+                    If boolExcludeColumn = False Then dt.Rows.Add(drProperty)
                 Next
             End If
 
-            Dim dv2 As New DataView
-            dv2.Table = dt
+            Dim dvProperties As New DataView
+            dvProperties.Table = dt
 
             da.Dispose()
             da = Nothing
@@ -134,7 +134,7 @@ Public Class frmGroupInfo
             dv.Dispose()
             dv = Nothing
 
-            Return dv2
+            Return dvProperties
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
             ' On failure the error is reported and the properties grid gets no data source.
