@@ -35,7 +35,7 @@ Partial Public Class Book
 
 	Private Sub SetupBook()
 
-		Dim varHold As String
+		Dim strPreviousColumnDivision As String
 		Dim intDateWidthTotal As Integer
 		Dim cntlBook As System.Windows.Forms.Control
 		Dim lblBook, lblCurrent, lblPrevious As BookHeaderLabel
@@ -49,7 +49,7 @@ Partial Public Class Book
 
 		' Captured before InitializeBookVariables so the check further down can tell whether the
 		' column division changed and force a full ResetBook.
-		varHold = CType(BookColumnDivision, String)  'force reload of control array based on time
+		strPreviousColumnDivision = CType(BookColumnDivision, String)  'force reload of control array based on time
 
 		Call InitializeBookVariables()
 		Call ResetHighlightedBookings()
@@ -245,7 +245,7 @@ Partial Public Class Book
 			End If
 		End If
 
-		If blnResetBook OrElse varHold <> CType(BookColumnDivision, String) OrElse blnRedrawRooms Then
+		If blnResetBook OrElse strPreviousColumnDivision <> CType(BookColumnDivision, String) OrElse blnRedrawRooms Then
 			ResetBook()
 		Else
 			Call ClearBook()
