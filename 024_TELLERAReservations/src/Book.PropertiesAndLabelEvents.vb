@@ -279,20 +279,20 @@ Inherits UserControl
         End If
 
 
-        ' This local shadows VB's Now function. It holds UTC because the event times it is
+        ' dateNowGMT holds UTC rather than Now's local time, because the event times it is
         ' compared with are GMT.
-        Dim Now As DateTime
-        Now = DateTime.UtcNow
+        Dim dateNowGMT As DateTime
+        dateNowGMT = DateTime.UtcNow
         ' End Now shows only strictly between start and end, and only for event labels without a
         ' setup/teardown label. Setup/teardown labels never get it.
-        If Now < lblBooking.TimeEventEndGMT AndAlso Now > lblBooking.TimeEventStartGMT AndAlso TypeOf lblBooking Is BookEventLabel AndAlso
+        If dateNowGMT < lblBooking.TimeEventEndGMT AndAlso dateNowGMT > lblBooking.TimeEventStartGMT AndAlso TypeOf lblBooking Is BookEventLabel AndAlso
             DirectCast(lblBooking, BookEventLabel).SetupTeardownLabel Is Nothing Then
             mnuEndNow.Visible = blnEnabled
         Else
             mnuEndNow.Visible = False
         End If
 
-        If lblBooking.RequiresCheckIn AndAlso Not lblBooking.CheckedIn AndAlso lblBooking.TimeEventEndGMT > Now Then
+        If lblBooking.RequiresCheckIn AndAlso Not lblBooking.CheckedIn AndAlso lblBooking.TimeEventEndGMT > dateNowGMT Then
             mnuCheckIn.Visible = blnEnabled
         Else
             mnuCheckIn.Visible = False
