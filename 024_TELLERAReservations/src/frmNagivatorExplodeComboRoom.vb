@@ -194,11 +194,11 @@ Public Class frmNagivatorExplodeComboRoom
             Throw (New Exception("Status for Old Bookings is required.", Common.Globals.Variables.TELLERAException))
         End If
 
-        Dim drvw1 As DataRowView = CType(Me.cboNewBookingStatus.SelectedItem, DataRowView)
-        Dim drvw2 As DataRowView = CType(Me.cboOldBookingStatus.SelectedItem, DataRowView)
+        Dim drvwNewStatus As DataRowView = CType(Me.cboNewBookingStatus.SelectedItem, DataRowView)
+        Dim drvwOldStatus As DataRowView = CType(Me.cboOldBookingStatus.SelectedItem, DataRowView)
 
         ' Verify they are not both booked spaces!
-        If drvw1.Item("StatusTypeID") = Common.Constants.StatusType.Space AndAlso drvw2.Item("StatusTypeID") = Common.Constants.StatusType.Space Then
+        If drvwNewStatus.Item("StatusTypeID") = Common.Constants.StatusType.Space AndAlso drvwOldStatus.Item("StatusTypeID") = Common.Constants.StatusType.Space Then
 
             ' Focus moves to the old status before the throw, so the user lands on the field to
             ' change.
