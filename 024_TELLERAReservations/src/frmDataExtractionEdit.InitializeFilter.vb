@@ -146,10 +146,10 @@ Partial Public Class frmDataExtractionEdit
                     ' pair reaches OrderByFields. The second is skipped.
                     Select Case NewField.Field
                         Case BrowseFieldType.SpaceDescription
-                            Dim Field1 As BrowseField = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceId, False)
-                            If Field1 Is Nothing Then Field1 = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceId)
-                            If Not Field1 Is Nothing Then
-                                If CType(TELLERAObject, BrowseFilter).OrderByFields.Contains(Field1) Then
+                            Dim PairedField As BrowseField = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceId, False)
+                            If PairedField Is Nothing Then PairedField = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceId)
+                            If Not PairedField Is Nothing Then
+                                If CType(TELLERAObject, BrowseFilter).OrderByFields.Contains(PairedField) Then
                                     ' Continue For moves on to the next sort row, not just out of
                                     ' the Select.
                                     Continue For
@@ -160,10 +160,10 @@ Partial Public Class frmDataExtractionEdit
                                 CType(TELLERAObject, BrowseFilter).OrderByFields.Add(NewField)
                             End If
                         Case BrowseFieldType.SpaceId
-                            Dim Field1 As BrowseField = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceDescription, False)
-                            If Field1 Is Nothing Then Field1 = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceDescription)
-                            If Not Field1 Is Nothing Then
-                                If CType(TELLERAObject, BrowseFilter).OrderByFields.Contains(Field1) Then
+                            Dim PairedField As BrowseField = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceDescription, False)
+                            If PairedField Is Nothing Then PairedField = CType(TELLERAObject, BrowseFilter).FindField(BrowseFieldType.SpaceDescription)
+                            If Not PairedField Is Nothing Then
+                                If CType(TELLERAObject, BrowseFilter).OrderByFields.Contains(PairedField) Then
                                     Continue For
                                 Else
                                     CType(TELLERAObject, BrowseFilter).OrderByFields.Add(NewField)
