@@ -267,7 +267,7 @@ Public Class RoomCardFormat
 
             Dim drv As DataRowView
             Dim fnt As Font
-            Dim f1, f2 As Boolean
+            Dim blnField1Filled, blnField2Filled As Boolean
 
             For Each drv In dv
 
@@ -308,16 +308,16 @@ Public Class RoomCardFormat
                         ' Body rows fill Field1, Field2 and Field3 in the order they arrive,
                         ' not by their stored Sequence value. A fourth or later body row
                         ' overwrites the Field3 slot, so the last such row wins.
-                        If Not f1 Then
+                        If Not blnField1Filled Then
 
-                            f1 = True
+                            blnField1Filled = True
                             stcCurrentRoomCardFormat.Field1 = drv("Field")
                             stcCurrentRoomCardFormat.FontField1 = fnt
                             stcCurrentRoomCardFormat.FontField1Color = Color.FromName(drv("ForeColor"))
 
-                        ElseIf Not f2 Then
+                        ElseIf Not blnField2Filled Then
 
-                            f2 = True
+                            blnField2Filled = True
                             stcCurrentRoomCardFormat.Field2 = drv("Field")
                             stcCurrentRoomCardFormat.FontField2 = fnt
                             stcCurrentRoomCardFormat.FontField2Color = Color.FromName(drv("ForeColor"))
