@@ -595,8 +595,8 @@ Public Class WebTemplate
           ' Only translations that have text are flagged. The filter is cleared afterwards so the
           ' object holds all rows again.
           WebText.Translations.RowFilter = "Text Is Not Null"
-          For Each drvView2 As DataRowView In WebText.Translations
-            drvView2("Edited") = 1
+          For Each drvTranslation As DataRowView In WebText.Translations
+            drvTranslation("Edited") = 1
           Next
           WebText.Translations.Table.AcceptChanges()
           WebText.Translations.RowFilter = String.Empty

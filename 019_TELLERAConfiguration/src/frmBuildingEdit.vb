@@ -138,28 +138,28 @@ Public Class frmBuildingEdit
 							End If
 						Next
 
-						Dim dr2 As DataRow = dvwImages.Table.NewRow()
+						Dim drImage As DataRow = dvwImages.Table.NewRow()
 						' New rows get negative IDs (-1, -2, ...) from a counter that FillForm
 						' starts at 1, so they never collide with stored IDs. The description is
 						' the file name without its folder and extension, cut to intMaxSize. For
 						' example, "C:\pics\front.jpg" gives "front".
-						dr2("ID") = -intImageCounter
+						drImage("ID") = -intImageCounter
 						' Trim file name to column size limits
-						dr2("Description") = Microsoft.VisualBasic.Left(IO.Path.GetFileNameWithoutExtension(fileName), intMaxSize)
-						dr2("PreExisting") = 0
-						dr2("Edited") = 1
+						drImage("Description") = Microsoft.VisualBasic.Left(IO.Path.GetFileNameWithoutExtension(fileName), intMaxSize)
+						drImage("PreExisting") = 0
+						drImage("Edited") = 1
 						' The storage form follows the column type found in FillForm: Base64 text
 						' for a string column, raw bytes otherwise.
 						If Me.blnImageColumnIsString Then
-							dr2("Image") = Convert.ToBase64String(My.Computer.FileSystem.ReadAllBytes(fileName))
+							drImage("Image") = Convert.ToBase64String(My.Computer.FileSystem.ReadAllBytes(fileName))
 						Else
-							dr2("Image") = My.Computer.FileSystem.ReadAllBytes(fileName)
+							drImage("Image") = My.Computer.FileSystem.ReadAllBytes(fileName)
 						End If
 						' The stored extension keeps its dot, for example ".svg". DisplayImage
 						' compares it in lower case against ".svg" to choose the decoder.
-						dr2("FileExtension") = Mid(fileName, InStrRev(fileName, "."))
+						drImage("FileExtension") = Mid(fileName, InStrRev(fileName, "."))
 						intImageCounter += 1
-						dvwImages.Table.Rows.Add(dr2)
+						dvwImages.Table.Rows.Add(drImage)
 					End If
 				Next
 

@@ -240,13 +240,13 @@ Public Class frmCalendarFormatEdit
 
             ' Only the rows matching the chosen IDs are visited and updated.
             dvwFields.RowFilter = strFilter
-            Dim row2 As DataRowView
-            For Each row2 In dvwFields
-                row2.BeginEdit()
-                row2("Selected") = intNewListValue
-                row2("Sequence") = intNewSequenceValue
+            Dim drvField As DataRowView
+            For Each drvField In dvwFields
+                drvField.BeginEdit()
+                drvField("Selected") = intNewListValue
+                drvField("Sequence") = intNewSequenceValue
                 intNewSequenceValue += 1
-            Next row2
+            Next drvField
             ' AcceptChanges also ends the pending row edits, so the copies FillFields takes next
             ' carry the new values.
             dvwFields.Table.AcceptChanges()
