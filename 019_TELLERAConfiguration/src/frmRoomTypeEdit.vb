@@ -252,12 +252,12 @@ Partial Public Class frmRoomTypeEdit
 	End Function
 
 	Private Function imageExtensionIsValid(ext As String) As Boolean
-		Dim ext2 As String = ext.ToLower()
-		Return ext2.Equals(".png") OrElse
-		  ext2.Equals(".jpg") OrElse
-		  ext2.Equals(".jpeg") OrElse
-		  ext2.Equals(".jpe") OrElse
-		  ext2.Equals(".svg")
+		Dim lowerExt As String = ext.ToLower()
+		Return lowerExt.Equals(".png") OrElse
+		  lowerExt.Equals(".jpg") OrElse
+		  lowerExt.Equals(".jpeg") OrElse
+		  lowerExt.Equals(".jpe") OrElse
+		  lowerExt.Equals(".svg")
 	End Function
 
 	Private Function imageSizeValid(height As Integer, width As Integer) As Boolean
