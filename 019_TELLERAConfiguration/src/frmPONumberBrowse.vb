@@ -78,10 +78,10 @@ Public Class frmPONumberBrowse
         Dim menuSelected As MenuItem = CType(sender, MenuItem)
         menuSelected.Checked = True
         Variables.TELLERAUser.PONumberNumberOfRecords = CInt(menuSelected.Text)
-        Dim T As MenuItem
-        For Each T In menuSelected.Parent.MenuItems
-            If T IsNot menuSelected Then
-                T.Checked = False
+        Dim mnuItem As MenuItem
+        For Each mnuItem In menuSelected.Parent.MenuItems
+            If mnuItem IsNot menuSelected Then
+                mnuItem.Checked = False
             End If
         Next
     End Sub
