@@ -60,13 +60,13 @@ Public Class frmRateScheduleCopy
 
             'Save the new Rate Schedule.
             Dim dac = New DataAccessComponent
-            Dim c As SqlParameterCollection = dac.ParameterCollection()
-            c.Add("@RateScheduleID", SqlDbType.Int).Value = intRateScheduleID
-            c.Add("@NewDescription", SqlDbType.NVarChar).Value = txtDescription.Text
-            c.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
+            Dim prms As SqlParameterCollection = dac.ParameterCollection()
+            prms.Add("@RateScheduleID", SqlDbType.Int).Value = intRateScheduleID
+            prms.Add("@NewDescription", SqlDbType.NVarChar).Value = txtDescription.Text
+            prms.Add("@User", SqlDbType.NVarChar).Value = TELLERAUser.Name
             ' Runs only after every check above passes; any failure leaves the dialog open with
             ' DialogResult unset.
-            dac.Execute("tellera_CFG_RateSchedule_Copy", c)
+            dac.Execute("tellera_CFG_RateSchedule_Copy", prms)
 
             'Tell the user the rate schedule was copied successfully.
             MessageBox.Show("Rate Schedule copied successfully.", "Copy Rate Schedule", MessageBoxButtons.OK, MessageBoxIcon.Information)
