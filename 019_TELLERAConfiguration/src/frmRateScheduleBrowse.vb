@@ -20,9 +20,9 @@ Public Class frmRateScheduleBrowse
             Dim r As DataGridViewRow = dgvBrowse.RowSelected
             ' The cell at index ColumnsVisible is read as the schedule ID; a value that cannot
             ' convert to Integer throws and goes to ErrorHandler.
-            Dim t As New frmEditPricing(frmEditPricing.PricingType.RateSchedule, CType(r.Cells(dgvBrowse.ColumnsVisible).Value, Integer))
-            t.MdiParent = Me.MdiParent
-            t.Show()
+            Dim frmPricing As New frmEditPricing(frmEditPricing.PricingType.RateSchedule, CType(r.Cells(dgvBrowse.ColumnsVisible).Value, Integer))
+            frmPricing.MdiParent = Me.MdiParent
+            frmPricing.Show()
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
