@@ -395,14 +395,14 @@ Public Class frmGroupNotificationRuleEdit
 
         ' Each legend line lists a subject-line placeholder token. The labels follow the
         ' configured group, building and room titles.
-        Const Q As String = ControlChars.CrLf
+        Const strLineBreak As String = ControlChars.CrLf
 
-        Dim strText As String = "%1% = Reservation ID" & Q
-        strText = strText & "%2% = " & TELLERASettings.GroupTitleSingular & " Name" & Q
-        strText = strText & "%3% = Event Name" & Q
-        strText = strText & "%4% = Date of First Booking" & Q
-        strText = strText & "%5% = " & TELLERASettings.BuildingTitleSingular & " Code" & Q
-        strText = strText & "%6% = " & TELLERASettings.RoomTitleSingular & " Code" & Q
+        Dim strText As String = "%1% = Reservation ID" & strLineBreak
+        strText = strText & "%2% = " & TELLERASettings.GroupTitleSingular & " Name" & strLineBreak
+        strText = strText & "%3% = Event Name" & strLineBreak
+        strText = strText & "%4% = Date of First Booking" & strLineBreak
+        strText = strText & "%5% = " & TELLERASettings.BuildingTitleSingular & " Code" & strLineBreak
+        strText = strText & "%6% = " & TELLERASettings.RoomTitleSingular & " Code" & strLineBreak
         strText = strText & "%7% = Location"
 
         lblLegend.Text = strText
