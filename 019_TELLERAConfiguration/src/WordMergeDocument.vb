@@ -81,7 +81,7 @@ Public Class WordMergeDocument
     End Sub
     Public Overrides Function Save() As Boolean
         Dim cmd As SqlClient.SqlParameterCollection
-        Dim _e As Integer
+        Dim intEditType As Integer
         Dim success As Integer
         Dim dtrSourceprint As DataTableReader
 
@@ -91,9 +91,9 @@ Public Class WordMergeDocument
         If Validated() Then
             ' determine whether insert or update
             If ID = 0 Then
-                _e = 1
+                intEditType = 1
             Else
-                _e = 2
+                intEditType = 2
             End If
 
             ' Check if the sourceprint has a new stored file
@@ -103,7 +103,7 @@ Public Class WordMergeDocument
                 StoredFile = My.Computer.FileSystem.ReadAllBytes(StoredFilePath)
             End If
 
-            cmd.Add("@EditType", SqlDbType.Int).Value = _e
+            cmd.Add("@EditType", SqlDbType.Int).Value = intEditType
             cmd.Add("@ID", SqlDbType.Int).Value = ID
             cmd.Add("@Description", SqlDbType.NVarChar).Value = Description
             cmd.Add("@FileName", SqlDbType.NVarChar).Value = FileName
@@ -116,7 +116,7 @@ Public Class WordMergeDocument
             cmd.Add("@ChangeCounter", SqlDbType.Int).Value = ChangeCounter
             dtrSourceprint = dac.ExecuteReader(StoredProcedure, cmd)
 
-            If _e = 1 Then
+            If intEditType = 1 Then
                 If dtrSourceprint.Read Then
                     ID = CInt(dtrSourceprint!NextCounter)
                     dtrSourceprint.Close()
