@@ -91,9 +91,9 @@ Public Class WordMergeDocument
         If Validated() Then
             ' determine whether insert or update
             If ID = 0 Then
-                intEditType = 1
+                intEditType = Constants.EditType.Add
             Else
-                intEditType = 2
+                intEditType = Constants.EditType.Edit
             End If
 
             ' Check if the sourceprint has a new stored file
@@ -116,7 +116,7 @@ Public Class WordMergeDocument
             cmd.Add("@ChangeCounter", SqlDbType.Int).Value = ChangeCounter
             dtrSourceprint = dac.ExecuteReader(StoredProcedure, cmd)
 
-            If intEditType = 1 Then
+            If intEditType = Constants.EditType.Add Then
                 If dtrSourceprint.Read Then
                     ID = CInt(dtrSourceprint!NextCounter)
                     dtrSourceprint.Close()
