@@ -209,7 +209,7 @@ Public Class frmHolidayBrowse : Inherits TELLERA.Common.BaseObjects.BrowseForm
             ' A single row is deleted without the bulk flag. Several rows get one shared prompt,
             ' with No as the default button.
             If dgvBrowse.SelectedRows.Count = 1 Then
-                If DirectCast(New Holiday(), Holiday).Delete(CInt(dgvBrowse.RowSelected.Cells(3).Value)) Then
+                If New Holiday().Delete(CInt(dgvBrowse.RowSelected.Cells(3).Value)) Then
                     FillList()
                 End If
             Else
