@@ -419,10 +419,10 @@ Public Class frmAutomatedReportEdit
                 If intReportSectionID = 0 Then
                     memorizedReports.RowFilter = String.Empty
                 Else
-                    memorizedReports.RowFilter = "Section = " & CType(intReportSectionID, Integer).ToString
+                    memorizedReports.RowFilter = "Section = " & intReportSectionID.ToString
                 End If
             Else
-                memorizedReports.RowFilter = "ReportID = " & CType(intReportTypeID, Integer).ToString
+                memorizedReports.RowFilter = "ReportID = " & intReportTypeID.ToString
             End If
             cboMemorizedReport.DataSource = memorizedReports
             cboMemorizedReport.SelectNothing()
