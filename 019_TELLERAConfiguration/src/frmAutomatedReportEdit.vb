@@ -222,8 +222,7 @@ Public Class frmAutomatedReportEdit
             txtEmailFrom.Text = CType(TELLERAObject, AutomatedReport).EmailFrom
             txtEmailSubjectLine.Text = CType(TELLERAObject, AutomatedReport).EmailSubjectLine
             ' Lists the placeholder the subject line may contain.
-            Dim strLegend As String = ("%1% = Reporting Period" & vbCrLf)
-            lblLegend.Text = strLegend
+            lblLegend.Text = "%1% = Reporting Period" & vbCrLf
 
         Catch ex As Exception
             ErrorHandler(ex)
