@@ -246,10 +246,10 @@ Public Class SaveChildren
             eParentType = Common.Constants.RoomParentType.Room
             intID = CType(objParent, Room).ID
             dvRooms = CType(objParent, Room).Components
-            ' For a Room whose Classification is not 2, the filter takes every originally
+            ' For a Room whose Classification is not Combo, the filter takes every originally
             ' linked component. The loop below puts all of them in lstDelete whatever Selected
             ' holds, so each one is sent for deletion.
-            If CType(objParent, Room).Classification = 2 Then
+            If CType(objParent, Room).Classification = Common.Constants.RoomClassification.Combo Then
                 strFilter = "OriginalValue <> Selected"
             Else
                 strFilter = "OriginalValue = 1"
@@ -296,7 +296,7 @@ Public Class SaveChildren
         Dim lstDelete As New List(Of Integer)
         For Each roomRow In dvRooms
             If TypeOf objParent Is Room Then
-                If roomRow("Selected") = 1 AndAlso CType(objParent, Room).Classification = 2 Then
+                If roomRow("Selected") = 1 AndAlso CType(objParent, Room).Classification = Common.Constants.RoomClassification.Combo Then
                     lstCreate.Add(roomRow("ID"))
                 Else
                     lstDelete.Add(roomRow("ID"))
