@@ -387,7 +387,7 @@ Partial Public Class frmNotificationRuleWizard : Inherits GenericForm
         Try
             ' When CheckValueSelected returns -9999, the type falls back to ReservationUDF so the
             ' lists below always get a type.
-            If cboUDFType.CheckValueSelected = -9999 Then cboUDFType.SelectedValue = ParentType.ReservationUDF
+            If cboUDFType.CheckValueSelected = Constants.EMSIDNothing Then cboUDFType.SelectedValue = ParentType.ReservationUDF
             cboUDF.SelectNothingFlag = False
             cboUDFValue.SelectNothingFlag = False
             ' The value list is rebuilt for whichever field is selected after the field list
@@ -404,7 +404,7 @@ Partial Public Class frmNotificationRuleWizard : Inherits GenericForm
         Try
             ' When CheckValueSelected returns -9999, the first field is taken so a value list can
             ' still be loaded.
-            If cboUDF.CheckValueSelected = -9999 Then cboUDF.SelectedIndex = 0
+            If cboUDF.CheckValueSelected = Constants.EMSIDNothing Then cboUDF.SelectedIndex = 0
             cboUDFValue.DataSource = List.UDFDefinitionItems(cboUDF.SelectedValue, False)
             EnableNext()
         Catch ex As Exception

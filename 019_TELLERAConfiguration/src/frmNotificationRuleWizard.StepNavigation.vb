@@ -155,17 +155,17 @@ Partial Public Class frmNotificationRuleWizard
                     End If
                 ElseIf rdoServiceOrder.Checked Then
                     'service orders
-                    If chkNewServiceOrders.Checked = False AndAlso chkServiceOrderChanges.Checked = False AndAlso chkServiceOrderDeletionCancellations.Checked = False OrElse cboCategory.CheckValueSelected = -9999 Then
+                    If chkNewServiceOrders.Checked = False AndAlso chkServiceOrderChanges.Checked = False AndAlso chkServiceOrderDeletionCancellations.Checked = False OrElse cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                         enableNextButton = False
                     End If
                 ElseIf rdoAttendees.Checked Then
                     'attendees
-                    If chkVisitorCheckIn.Checked = False OrElse cboCategory.CheckValueSelected = -9999 Then
+                    If chkVisitorCheckIn.Checked = False OrElse cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                         enableNextButton = False
                     End If
                 ElseIf rdoUDF.Checked Then
                     'UDFs
-                    If cboUDF.CheckValueSelected = -9999 OrElse cboUDFValue.CheckValueSelected = -9999 Then enableNextButton = False
+                    If cboUDF.CheckValueSelected = Common.Constants.EMSIDNothing OrElse cboUDFValue.CheckValueSelected = Common.Constants.EMSIDNothing Then enableNextButton = False
                 End If
                 If chkClient.Checked = False AndAlso chkWeb.Checked = False Then enableNextButton = False
             End If
@@ -215,7 +215,7 @@ Partial Public Class frmNotificationRuleWizard
                 If pikEventTypes.Items.Count = 0 Then Exit Sub
 
             ElseIf rdoServiceOrder.Checked OrElse rdoAttendees.Checked Then
-                If cboCategory.CheckValueSelected = -9999 Then Exit Sub
+                If cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then Exit Sub
                 If rdoAttendees.Checked AndAlso chkVisitorCheckIn.Checked = False Then Exit Sub
                 If rdoServiceOrder.Checked AndAlso chkNewServiceOrders.Checked = False AndAlso chkServiceOrderChanges.Checked = False AndAlso chkServiceOrderDeletionCancellations.Checked = False Then Exit Sub
                 If rpRooms.Rooms Is Nothing OrElse rpRooms.Rooms.Count = 0 Then Exit Sub
@@ -224,7 +224,7 @@ Partial Public Class frmNotificationRuleWizard
             ElseIf rdoVIP.Checked = True Then
                 If rpRooms.Rooms Is Nothing OrElse rpRooms.Rooms.Count = 0 Then Exit Sub
             ElseIf rdoUDF.Checked = True Then
-                If cboUDF.CheckValueSelected = -9999 OrElse cboUDFValue.CheckValueSelected = -9999 Then Exit Sub
+                If cboUDF.CheckValueSelected = Common.Constants.EMSIDNothing OrElse cboUDFValue.CheckValueSelected = Common.Constants.EMSIDNothing Then Exit Sub
                 If rpRooms.Rooms Is Nothing OrElse rpRooms.Rooms.Count = 0 Then Exit Sub
                 If pikStatuses.Items.Count = 0 Then Exit Sub
                 If pikEventTypes.Items.Count = 0 Then Exit Sub

@@ -63,7 +63,7 @@ Partial Public Class frmNotificationRuleWizard
             ' did they pick at least one of the extra options on the attendees/visitors page then show the summary info
 
             '   for attendee events
-            If rdoAttendees.Checked AndAlso (chkVisitorCheckIn.Checked = False OrElse CBool(cboCategory.CheckValueSelected = -9999)) Then
+            If rdoAttendees.Checked AndAlso (chkVisitorCheckIn.Checked = False OrElse CBool(cboCategory.CheckValueSelected = Constants.EMSIDNothing)) Then
                 ' An attendee rule needs both the visitor check-in option and a category value
                 ' other than -9999 before any summary is shown.
                 Return
@@ -75,7 +75,7 @@ Partial Public Class frmNotificationRuleWizard
             '               If no extra options were selected then don't show any summary information.
 
             '   for service order event
-            If rdoServiceOrder.Checked AndAlso CBool(cboCategory.CheckValueSelected = -9999) Then
+            If rdoServiceOrder.Checked AndAlso CBool(cboCategory.CheckValueSelected = Constants.EMSIDNothing) Then
                 Return
             End If
 
@@ -89,7 +89,7 @@ Partial Public Class frmNotificationRuleWizard
             '           did they make a selection from the UDF field and the UDF value field
 
             '   for udfs events
-            If rdoUDF.Checked AndAlso (CBool(cboUDF.CheckValueSelected = -9999) OrElse CBool(cboUDFValue.CheckValueSelected = -9999)) Then
+            If rdoUDF.Checked AndAlso (CBool(cboUDF.CheckValueSelected = Constants.EMSIDNothing) OrElse CBool(cboUDFValue.CheckValueSelected = Constants.EMSIDNothing)) Then
                 ' A UDF rule needs both the field and the value dropdowns off -9999.
                 Return
             End If
@@ -336,7 +336,7 @@ Partial Public Class frmNotificationRuleWizard
 
                 '   Service Orders/Attendees/Visitors
 
-                If Not CBool(cboCategory.CheckValueSelected = -9999) Then
+                If Not CBool(cboCategory.CheckValueSelected = Constants.EMSIDNothing) Then
 
 
                     If chkNewServiceOrders.Checked OrElse chkServiceOrderChanges.Checked OrElse chkServiceOrderDeletionCancellations.Checked OrElse chkVisitorCheckIn.Checked Then
@@ -384,7 +384,7 @@ Partial Public Class frmNotificationRuleWizard
             ElseIf rdoUDF.Checked Then
                 '   determine if a valid selection was made in the UDF and UDF value dropdowns
 
-                If Not CBool(cboUDF.CheckValueSelected = -9999) AndAlso Not CBool(cboUDFValue.CheckValueSelected = -9999) Then
+                If Not CBool(cboUDF.CheckValueSelected = Constants.EMSIDNothing) AndAlso Not CBool(cboUDFValue.CheckValueSelected = Constants.EMSIDNothing) Then
                     lblNotifcationType = New LinkLabel
                     lblNotifcationType.AutoSize = True
                     ' Event and Reservation share the "Reservations with " prefix. Any other
