@@ -502,7 +502,7 @@ Partial Public Class frmRoomEdit
 
     Try
       ' A result of -9999 resets the list to its first entry.
-      If cboBuilding.CheckValueSelected = -9999 Then
+      If cboBuilding.CheckValueSelected = Common.Constants.EMSIDNothing Then
         cboBuilding.SelectedIndex = 0
       End If
       ' Both SelectionChangeCommitted and SelectedValueValidated call this handler. This

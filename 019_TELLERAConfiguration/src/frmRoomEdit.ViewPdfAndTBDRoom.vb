@@ -81,7 +81,7 @@ Partial Public Class frmRoomEdit
                 intExisting = objResource.CategoryID
             End If
 
-            If Me.cboBuilding.CheckValueSelected = -9999 Then
+            If Me.cboBuilding.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 intSelectedBuilding = -1
             Else
                 intSelectedBuilding = Me.cboBuilding.SelectedValue
