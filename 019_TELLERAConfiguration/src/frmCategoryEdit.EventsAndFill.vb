@@ -430,7 +430,7 @@ Partial Public Class frmCategoryEdit
 
             ' When CheckValueSelected returns -9999 the first entry is selected, so the
             ' calculation list below is loaded for a listed currency.
-            If cboCurrencySymbol.CheckValueSelected = -9999 Then
+            If cboCurrencySymbol.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboCurrencySymbol.SelectedIndex = 0
             End If
 

@@ -326,7 +326,7 @@ Partial Public Class frmCategoryEdit
          ' -9999 and 0 both count as no provider. The provider's display text is stored, not its
          ' value.
          If (chkExternalService.Checked) AndAlso
-            (cboExternalProvider.CheckValueSelected <> -9999 AndAlso
+            (cboExternalProvider.CheckValueSelected <> Common.Constants.EMSIDNothing AndAlso
             cboExternalProvider.CheckValueSelected <> 0) Then
             .ExternalProvider = cboExternalProvider.Text
          Else
