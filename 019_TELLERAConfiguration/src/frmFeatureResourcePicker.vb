@@ -117,7 +117,7 @@ Public Class frmFeatureResourcePicker
         Try
 
             'If we have added a value to the list - pick the empty line
-            If cboCategory.CheckValueSelected() = -9999 Then
+            If cboCategory.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 cboCategory.SelectedIndex = 0
             End If
 
@@ -176,7 +176,7 @@ Public Class frmFeatureResourcePicker
 
             dgvResources.Clear()
             'If we have added a value to the list - pick the empty line
-            If cboGrouping.CheckValueSelected() = -9999 Then
+            If cboGrouping.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 cboGrouping.SelectedValue = -1
             End If
 

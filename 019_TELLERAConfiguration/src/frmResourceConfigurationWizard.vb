@@ -146,12 +146,12 @@ Public Class frmResourceConfigurationWizard
 				If chkGrouping.Checked = True Then
 					' A value of -9999 from CheckValueSelected keeps Next disabled while the box
 					' is checked.
-					If cboGrouping.CheckValueSelected = -9999 Then blnEnabled = False
+					If cboGrouping.CheckValueSelected = Common.Constants.EMSIDNothing Then blnEnabled = False
 				End If
 
 				'dropdown check account
 				If chkAccount.Checked = True Then
-					If cboAccount.CheckValueSelected = -9999 Then blnEnabled = False
+					If cboAccount.CheckValueSelected = Common.Constants.EMSIDNothing Then blnEnabled = False
 				End If
 			Else
 				'property page is hidden - must have resources selected

@@ -740,7 +740,7 @@ Partial Public Class frmResourceEdit
     Try
       ' A CheckValueSelected result of -9999 is treated as no selection, and -1 stands for all
       ' areas with no filter.
-      If cboProductionArea.CheckValueSelected = -9999 Then cboProductionArea.SelectedValue = -1
+      If cboProductionArea.CheckValueSelected = Common.Constants.EMSIDNothing Then cboProductionArea.SelectedValue = -1
       If cboProductionArea.SelectedValue <> -1 Then
         ' The area ID is concatenated straight into the RowFilter expression.
         dvwProductionItems.RowFilter = "ProductionAreaID = " & cboProductionArea.SelectedValue

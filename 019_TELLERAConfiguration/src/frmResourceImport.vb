@@ -56,7 +56,7 @@ Public Class frmResourceImport
                 Throw New Exception("File is missing or does not exist.", Globals.Variables.TELLERAException)
             End If
 
-            If cboRateSchedule.CheckValueSelected = -9999 Then
+            If cboRateSchedule.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Throw New Exception("Rate Schedule is required.", Globals.Variables.TELLERAException)
             End If
 
