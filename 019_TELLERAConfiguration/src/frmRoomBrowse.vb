@@ -269,10 +269,10 @@ Public Class frmRoomBrowse
     Protected Overrides Function GetListData() As DataView
 
         ' A -9999 result from CheckValueSelected is reset to Classroom before the query runs.
-        If cboClassification.CheckValueSelected = -9999 Then cboClassification.SelectedValue = RoomClassification.Classroom
+        If cboClassification.CheckValueSelected = Common.Constants.EMSIDNothing Then cboClassification.SelectedValue = RoomClassification.Classroom
         'Ensures "All Room Types" is the default selection in the combos. 
         'It can also appear after it has been selected, deselected, and cleared.
-        If cboRoomType.CheckValueSelected = -9999 Then cboRoomType.SelectedValue = -1
+        If cboRoomType.CheckValueSelected = Common.Constants.EMSIDNothing Then cboRoomType.SelectedValue = -1
         ' This must come after the resets above, so the query never receives -9999 for
         ' classification or room type.
         Dim dv As DataView = TELLERA.Common.List.Rooms(cboBuilding.SelectedValue, False, False, chkActive.Checked, chkInactive.Checked, cboClassification.SelectedValue, cboRoomType.SelectedValue, Variables.TELLERAUser.ID, True, False, False, False, 0, DateTime.MinValue, DateTime.MinValue)

@@ -356,13 +356,13 @@ Public Class frmRoomCardFormatEdit
         Try
             ' A -9999 result is replaced with NotSelected, so the CInt reads below always get a
             ' list value.
-            If (cboField1.CheckValueSelected() = -9999) Then
+            If (cboField1.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                 cboField1.SelectedValue = RoomCardField.NotSelected
             End If
-            If (cboField2.CheckValueSelected() = -9999) Then
+            If (cboField2.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                 cboField2.SelectedValue = RoomCardField.NotSelected
             End If
-            If (cboField3.CheckValueSelected() = -9999) Then
+            If (cboField3.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                 cboField3.SelectedValue = RoomCardField.NotSelected
             End If
 

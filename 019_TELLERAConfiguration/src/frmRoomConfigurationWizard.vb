@@ -444,21 +444,21 @@ Public Class frmRoomConfigurationWizard
 
                 ' A CheckValueSelected of -9999 keeps Next disabled while this box is ticked.
                 If chkRoomType.Checked AndAlso _
-                    cboRoomType.CheckValueSelected = -9999 Then
+                    cboRoomType.CheckValueSelected = Common.Constants.EMSIDNothing Then
 
                     booEnable = False
 
                 End If
 
                 If chkFloor.Checked AndAlso _
-                    cboFloor.CheckValueSelected = -9999 Then
+                    cboFloor.CheckValueSelected = Common.Constants.EMSIDNothing Then
 
                     booEnable = False
 
                 End If
 
                 If chkAccount.Checked AndAlso _
-                    cboAccount.CheckValueSelected = -9999 Then
+                    cboAccount.CheckValueSelected = Common.Constants.EMSIDNothing Then
 
                     booEnable = False
 
@@ -466,7 +466,7 @@ Public Class frmRoomConfigurationWizard
 
                 ' Ticking Setup Types also requires a default choice, and "(none)" counts as one.
                 If chkSetupTypes.Checked AndAlso _
-                    cboDefaultSetupType.CheckValueSelected = -9999 Then
+                    cboDefaultSetupType.CheckValueSelected = Common.Constants.EMSIDNothing Then
 
                     booEnable = False
 
