@@ -37,7 +37,7 @@ Public Class frmCalculationAssign
         Try
             ' CheckValueSelected returns -9999 when no target type is chosen, so all filter panels
             ' are hidden.
-            If cboAssignTo.CheckValueSelected = -9999 Then
+            If cboAssignTo.CheckValueSelected = Constants.EMSIDNothing Then
                 pnlGroup.Visible = False
                 pnlBuilding.Visible = False
                 pnlCategory.Visible = False
@@ -132,7 +132,7 @@ Public Class frmCalculationAssign
                         pikCalculations.Items = Calculations(intCalculationID, intParentType, cboBuilding.SelectedValue)
                     Case Constants.CalculationParentType.Group
                         ' When no group type is chosen, -1 is passed in its place.
-                        If cboGroupType.CheckValueSelected = -9999 Then cboGroupType.SelectedValue = -1
+                        If cboGroupType.CheckValueSelected = Constants.EMSIDNothing Then cboGroupType.SelectedValue = -1
                         ' The prefix becomes a LIKE pattern, with "*" turned into "%" and "%"
                         ' appended. For example, "Lab*A" becomes "Lab%A%", and an empty box
                         ' becomes "%", which matches every group.

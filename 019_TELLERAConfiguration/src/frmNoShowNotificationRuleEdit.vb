@@ -227,7 +227,7 @@ Public Class frmNoShowNotificationRuleEdit
         Try
             ' -9999 is the combo's no-selection value; the first item is selected instead so the
             ' SelectedItem cast below has a row to read.
-            If cboStatus.CheckValueSelected = -9999 Then
+            If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 cboStatus.SelectedIndex = 0
             End If
 

@@ -248,19 +248,19 @@ Public Class frmWebUserBrowse
     ''' A CheckValueSelected result of -9999 is treated as no selection.
     ''' </summary>
     Private Sub ValidateFields()
-        If cboSearchBy.CheckValueSelected = -9999 Then
+        If cboSearchBy.CheckValueSelected = Constants.EMSIDNothing Then
             Throw New Exception("Search By is required.", Variables.TELLERAException)
         End If
 
-        If cboStatus.CheckValueSelected = -9999 Then
+        If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
             Throw New Exception("Status is required.", Variables.TELLERAException)
         End If
 
-        If cboWebTemplate.CheckValueSelected = -9999 Then
+        If cboWebTemplate.CheckValueSelected = Constants.EMSIDNothing Then
             Throw New Exception("Web Template is required.", Variables.TELLERAException)
         End If
 
-        If cboGroupType.CheckValueSelected = -9999 Then
+        If cboGroupType.CheckValueSelected = Constants.EMSIDNothing Then
             Throw New Exception(Variables.TELLERASettings.GroupTitleSingular & " Type is required.", Variables.TELLERAException)
         End If
         '   Check for a valid search by search text
