@@ -67,7 +67,7 @@ Public Class frmFloorPlanDiagramBrowse
         TELLERAObject = New FloorPlanDiagram
         ' The building is preset only when CheckValueSelected is neither -9999 nor -1; otherwise
         ' the new diagram opens with no building.
-        If cboBuilding.CheckValueSelected <> -9999 AndAlso _
+        If cboBuilding.CheckValueSelected <> Common.Constants.EMSIDNothing AndAlso _
             cboBuilding.CheckValueSelected <> -1 Then
             CType(TELLERAObject, FloorPlanDiagram).BuildingID = CInt(cboBuilding.SelectedValue)
         End If

@@ -175,7 +175,7 @@ Public Class frmHolidayBrowse : Inherits TELLERA.Common.BaseObjects.BrowseForm
             TELLERAObject = New Holiday
             ' A building is preset on the new Holiday only when the combo holds a real selection
             ' rather than -1.
-            If Not (cboBuilding.CheckValueSelected() = -9999) AndAlso (Not cboBuilding.SelectedValue = -1) Then
+            If Not (cboBuilding.CheckValueSelected() = Common.Constants.EMSIDNothing) AndAlso (Not cboBuilding.SelectedValue = -1) Then
                 CType(TELLERAObject, Holiday).BuildingID = CInt(cboBuilding.SelectedValue)
             End If
             OpenItem(New frmHolidayEdit(CType(TELLERAObject, Holiday)))

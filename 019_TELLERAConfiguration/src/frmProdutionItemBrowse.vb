@@ -76,7 +76,7 @@ Public Class frmProdutionItemBrowse
             ' filter.
             Dim strFilter As String = dvReportDataSource.RowFilter
             'get current selection for production area and set it up in report
-            If cboProductionArea.CheckValueSelected = -9999 Then
+            If cboProductionArea.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboProductionArea.SelectedValue = -1
             End If
             If cboProductionArea.SelectedValue <> -1 Then
@@ -121,7 +121,7 @@ Public Class frmProdutionItemBrowse
     Protected Overrides Sub NewItem()
         Try
             TELLERAObject = New ProductionItem(TELLERAParentID)
-            If cboProductionArea.CheckValueSelected <> -9999 Then
+            If cboProductionArea.CheckValueSelected <> Common.Constants.EMSIDNothing Then
                 ' The new item is given an area only when a real area is selected. -1 leaves it
                 ' unset.
                 If cboProductionArea.SelectedValue > 0 Then
@@ -139,7 +139,7 @@ Public Class frmProdutionItemBrowse
         Dim LookDataView As DataView
         LookDataView = TELLERA.Common.List.ProductionItems(TELLERAParentID, chkActive.Checked, chkInactive.Checked)
 
-        If cboProductionArea.CheckValueSelected = -9999 Then
+        If cboProductionArea.CheckValueSelected = Common.Constants.EMSIDNothing Then
             cboProductionArea.SelectedValue = -1
         End If
         If cboProductionArea.SelectedValue <> -1 Then
@@ -166,7 +166,7 @@ Public Class frmProdutionItemBrowse
         Try
             Dim selectedProductionAreaID As Integer = -9999
             If Not Me.cboProductionArea.DataSource Is Nothing Then
-                If cboProductionArea.CheckValueSelected <> -9999 Then
+                If cboProductionArea.CheckValueSelected <> Common.Constants.EMSIDNothing Then
                     selectedProductionAreaID = cboProductionArea.SelectedValue
                 End If
             End If
@@ -178,7 +178,7 @@ Public Class frmProdutionItemBrowse
                 cboProductionArea.SelectedValue = selectedProductionAreaID
                 ' The saved area is no longer in the list, so the selection falls back to -1 and
                 ' the grid is refilled without the area filter.
-                If cboProductionArea.CheckValueSelected = -9999 Then
+                If cboProductionArea.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     cboProductionArea.SelectedValue = -1
                     FillList()
                 End If

@@ -63,7 +63,7 @@ Public Class frmUDFDefinitionBrowse
     Protected Overrides Function GetReportData() As System.Data.DataView
         'The cboType control has the option of Course Level = -9999, which is invalid
         'for the report.  Clear the value.
-        If cboType.CheckValueSelected = -9999 Then
+        If cboType.CheckValueSelected = Common.Constants.EMSIDNothing Then
             cboType.SelectedValue = -1
         End If
 
@@ -97,7 +97,7 @@ Public Class frmUDFDefinitionBrowse
         Me.TELLERAObject = New UDFDefinition
         ' Only a real type is pre-filled on the new definition; -9999 and -1 leave ParentTypeID
         ' unset.
-        If Not cboType.CheckValueSelected = -9999 AndAlso cboType.SelectedValue <> -1 Then
+        If Not cboType.CheckValueSelected = Common.Constants.EMSIDNothing AndAlso cboType.SelectedValue <> -1 Then
             CType(Me.TELLERAObject, UDFDefinition).ParentTypeID = CType(cboType.SelectedValue, ParentType)
         End If
 

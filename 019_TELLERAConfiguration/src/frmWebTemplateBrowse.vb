@@ -189,7 +189,7 @@ Public Class frmWebTemplateBrowse
 
         ' When CheckValueSelected reports -9999, the mode is reset to SetMode so the comparison
         ' below always has a value.
-        If cboMode.CheckValueSelected() = -9999 Then cboMode.SelectedValue = WebTemplateMode.SetMode
+        If cboMode.CheckValueSelected() = Common.Constants.EMSIDNothing Then cboMode.SelectedValue = WebTemplateMode.SetMode
 
         ' SetMode applies no mode filter and lists every mode.
         If cboMode.SelectedValue <> WebTemplateMode.SetMode Then

@@ -99,7 +99,7 @@ Public Class frmWebTextBrowse
 
         ' When CheckValueSelected reports -9999, the filter falls back to AllTypes so that CInt on
         ' SelectedValue has a value to convert.
-        If cboType.CheckValueSelected = -9999 Then
+        If cboType.CheckValueSelected = Common.Constants.EMSIDNothing Then
             cboType.SelectedValue = Common.Constants.WebTextParentType.AllTypes
         End If
         ' Zero means the form was built with the parameterless constructor, so the list covers
@@ -113,7 +113,7 @@ Public Class frmWebTextBrowse
     End Function
 
     Protected Overrides Function GetReportData() As System.Data.DataView
-        If cboType.CheckValueSelected = -9999 Then
+        If cboType.CheckValueSelected = Common.Constants.EMSIDNothing Then
             cboType.SelectedValue = Common.Constants.WebTextParentType.AllTypes
         End If
         If intParentID = 0 Then
