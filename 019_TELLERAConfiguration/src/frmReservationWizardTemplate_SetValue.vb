@@ -192,7 +192,7 @@ Public Class frmReservationWizardTemplate_SetValue
 				Case Common.Constants.WizardTemplateDataType.CurrentBuilding
 					' A result of -9999 counts as no selection. The exception skips setting
 					' DialogResult and closing, so the dialog stays open.
-					If cboValue.CheckValueSelected() = -9999 Then
+					If cboValue.CheckValueSelected() = Common.Constants.EMSIDNothing Then
 						cboValue.Focus()
 						Throw New Exception("Value is required.", TELLERAException)
 					Else

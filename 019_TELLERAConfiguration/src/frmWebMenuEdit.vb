@@ -130,7 +130,7 @@ Public Class frmWebMenuEdit
         ' When CheckValueSelected returns -9999, ParentID is set from MenuID rather than from the
         ' combo. The first list of IDs goes under -3 and the second under -1; every other entry
         ' goes to 0. -30 is in both lists, so only the first branch applies to it.
-        If cboParentMenu.CheckValueSelected() = -9999 Then
+        If cboParentMenu.CheckValueSelected() = Common.Constants.EMSIDNothing Then
             'Check if it is a user menu from the webapp
             If objWebMenu.MenuID = -48 Or objWebMenu.MenuID = -30 _
                 Or objWebMenu.MenuID = -20 Or objWebMenu.MenuID = -13 _

@@ -108,7 +108,7 @@ Partial Public Class frmWebTemplateEdit
         Try
             ' CheckValueSelected reports -9999 when nothing valid is chosen, so the first mode is
             ' selected instead and later steps always have a value to compare.
-            If cboMode.CheckValueSelected() = -9999 Then
+            If cboMode.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 cboMode.SelectedIndex = 0
             End If
 
