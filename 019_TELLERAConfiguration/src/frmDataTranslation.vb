@@ -99,7 +99,7 @@ Public Class frmDataTranslation
         Dim columns As Integer = 1
         Try
             'The cboParentType combo box should not have a NONE value selected.
-            If cboParentType.CheckValueSelected() = -9999 Then
+            If cboParentType.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 cboParentType.SelectedIndex = 0
             End If
 
@@ -115,7 +115,7 @@ Public Class frmDataTranslation
                     ' The user's default building is preselected. When it is not in the building
                     ' list, -1 is used instead, so the room query still gets a value.
                     cboFilter.SelectedValue = Variables.TELLERAUser.DefaultBuildingID
-                    If cboFilter.CheckValueSelected() = -9999 Then
+                    If cboFilter.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                         cboFilter.SelectedValue = -1
                     End If
 

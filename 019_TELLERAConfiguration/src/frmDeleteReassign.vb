@@ -333,7 +333,7 @@ Public Class frmDeleteReassign
             Me.Cursor = Cursors.WaitCursor
 
             'Check to make sure the "Select Nothing" value is not selected
-            If cboMoveTo.CheckValueSelected = -9999 Then
+            If cboMoveTo.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 ' Exit Sub leaves the dialog open. The Finally block still restores the cursor.
                 MessageBox.Show("Select an item from the drop down list.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub

@@ -405,14 +405,14 @@ Public Class frmEditPricing
         Try
             Cursor = Cursors.WaitCursor
 
-            If Me.cboCategoryRateSchedule.CheckValueSelected = -9999 Then
+            If Me.cboCategoryRateSchedule.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.cboCategoryRateSchedule.Focus()
                 ' The label text minus its trailing colon names the field, so "Category:" gives
                 ' "Category is required."
                 Throw New Exception(Mid(Me.lblCategoryRateSchedule.Text, 1, Me.lblCategoryRateSchedule.Text.Length - 1) & " is required.", Common.Globals.Variables.TELLERAException)
             End If
 
-            If Me.cboGrouping.CheckValueSelected = -9999 Then
+            If Me.cboGrouping.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Dim strMessage As String
 
                 If intPricingType = PricingType.Room Then
@@ -822,7 +822,7 @@ Public Class frmEditPricing
         Try
             Cursor = Cursors.WaitCursor
 
-            If Me.cboCategoryRateSchedule.CheckValueSelected = -9999 Then
+            If Me.cboCategoryRateSchedule.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.cboGrouping.Enabled = False
             Else
                 If intPricingType = PricingType.RateSchedule Then

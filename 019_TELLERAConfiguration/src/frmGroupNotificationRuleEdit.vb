@@ -106,7 +106,7 @@ Public Class frmGroupNotificationRuleEdit
         Try
             ' A result of -9999 means nothing is selected. Falling back to the first row gives the
             ' next line a DataRowView to read.
-            If cboNoShowNewStatus.CheckValueSelected = -9999 Then
+            If cboNoShowNewStatus.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboNoShowNewStatus.SelectedIndex = 0
             End If
             ' A cancel reason only applies when the new status is of the Cancelled type. For any

@@ -29,7 +29,7 @@ Public Class frmGroupTypeEdit
     Private Sub cboFeature_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cboFeature.SelectionChangeCommitted, cboFeature.SelectedValueValidated
         Try
             ' Resetting to 0 means GetFieldValues compares row IDs against 0, not -9999.
-            If cboFeature.CheckValueSelected = -9999 Then
+            If cboFeature.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboFeature.SelectedValue = 0
             End If
         Catch Ex As Exception
@@ -39,7 +39,7 @@ Public Class frmGroupTypeEdit
 
     Private Sub cboRoomType_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cboRoomType.SelectionChangeCommitted, cboRoomType.SelectedValueValidated
         Try
-            If cboRoomType.CheckValueSelected = -9999 Then
+            If cboRoomType.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboRoomType.SelectedValue = 0
             End If
         Catch Ex As Exception

@@ -71,7 +71,7 @@ Public Class frmHolidayWizardAdd
             ElseIf (Me.txtDescription.Text.Length > 50) Then
                 Me.txtDescription.Focus()
                 Throw New Exception("Description must be 50 characters long or less.", TELLERAException)
-            ElseIf (Me.cboCalendarStyle.CheckValueSelected() = -9999) Then
+            ElseIf (Me.cboCalendarStyle.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                 Throw New Exception("Calendar Style is required.", TELLERAException)
             Else
                 ' DialogResult is set before Close so ShowDialog returns OK. Cancel relies on the

@@ -61,7 +61,7 @@ Public Class frmStatusEdit
     Private Sub btnDefaultEventColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefaultEventColor.Click
         Try
             ' Nothing happens when CheckValueSelected returns -9999.
-            If Not cboStatusType.CheckValueSelected = -9999 Then
+            If Not cboStatusType.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 ' There is no Case Else, so any status type not listed leaves the colour
                 ' unchanged.
                 Select Case CType(cboStatusType.SelectedValue, StatusType)
@@ -84,7 +84,7 @@ Public Class frmStatusEdit
 
     Private Sub btnDefaultReservationColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefaultReservationColor.Click
         Try
-            If Not cboStatusType.CheckValueSelected = -9999 Then
+            If Not cboStatusType.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Select Case CType(cboStatusType.SelectedValue, StatusType)
                     Case StatusType.BookedSpaceReservation
                         lblReserationColor.BackColor = DefaultBookedSpaceReservationColor
