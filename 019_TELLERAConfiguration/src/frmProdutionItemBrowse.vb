@@ -22,12 +22,12 @@ Public Class frmProdutionItemBrowse
         ' The first activation is skipped because SetObjects has just loaded the areas. Later
         ' activations reload them, so areas changed in the non-modal area browse window show up
         ' here.
-        Static bolFromActivated As Boolean
+        Static bolFormActivated As Boolean
         Try
-            If bolFromActivated = True Then
+            If bolFormActivated = True Then
                 SetProductionAreas()
             Else
-                bolFromActivated = True
+                bolFormActivated = True
             End If
 
         Catch Ex As Exception
