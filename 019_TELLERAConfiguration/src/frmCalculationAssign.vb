@@ -148,8 +148,8 @@ Public Class frmCalculationAssign
     Private Sub SaveCalculations()
         Try
             If intCalculationID <> -9999 AndAlso intParentType <> -9999 Then
-                Dim ec As DataAccessComponent = New DataAccessComponent(True)
-                Dim sp As SqlClient.SqlParameterCollection = ec.ParameterCollection
+                Dim dac As DataAccessComponent = New DataAccessComponent(True)
+                Dim prms As SqlClient.SqlParameterCollection = dac.ParameterCollection
                 Dim rowView As DataRowView
                 Dim List As DataView = pikCalculations.Items
                 Try
@@ -159,30 +159,30 @@ Public Class frmCalculationAssign
                 For Each rowView In List
                     ' One parameter collection is reused for every row, so it must be emptied
                     ' before each row's parameters are added.
-                    sp.Clear()
+                    prms.Clear()
 
                     ' Selected = 1 adds the assignment. Any other value removes it.
                     If rowView.Item("Selected") = 1 Then
-                        sp.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Add
-                        sp.Add("@ParentType", SqlDbType.Int).Value = intParentType
-                        sp.Add("@ParentID", SqlDbType.Int).Value = rowView.Item("ID")
-                        sp.Add("@CalculationID", SqlDbType.Int).Value = intCalculationID
+                        prms.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Add
+                        prms.Add("@ParentType", SqlDbType.Int).Value = intParentType
+                        prms.Add("@ParentID", SqlDbType.Int).Value = rowView.Item("ID")
+                        prms.Add("@CalculationID", SqlDbType.Int).Value = intCalculationID
                     Else
-                        sp.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
-                        sp.Add("@ParentType", SqlDbType.Int).Value = intParentType
-                        sp.Add("@ParentID", SqlDbType.Int).Value = rowView.Item("ID")
-                        sp.Add("@CalculationID", SqlDbType.Int).Value = intCalculationID
+                        prms.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
+                        prms.Add("@ParentType", SqlDbType.Int).Value = intParentType
+                        prms.Add("@ParentID", SqlDbType.Int).Value = rowView.Item("ID")
+                        prms.Add("@CalculationID", SqlDbType.Int).Value = intCalculationID
                     End If
 
-                    ec.Execute("tellera_CFG_Calculation_Assign", sp)
+                    dac.Execute("tellera_CFG_Calculation_Assign", prms)
 
                 Next
                 Finally
                 DataAccessComponent.PersistConnection = False
-                ec.Dispose()
+                dac.Dispose()
                 End Try
-                ec = Nothing
-                sp = Nothing
+                dac = Nothing
+                prms = Nothing
                 rowView = Nothing
             End If
 
