@@ -393,18 +393,18 @@ Public Class frmResourceBrowse
 
     Private Sub DefineSubItems()
         ' Open the frmResourceGroupBrowse form
-        Dim frmSubIitems As frmResourceGroupBrowse
+        Dim frmSubItems As frmResourceGroupBrowse
         Try
             Cursor = Cursors.WaitCursor
             ' The check sits inside Try so that Finally restores the cursor on early exit.
             If Not ItemSelected() Then Exit Sub
-            frmSubIitems = New frmResourceGroupBrowse
+            frmSubItems = New frmResourceGroupBrowse
             ' Selections belong to the selected resource, so its ID, not the category, becomes the
             ' parent.
-            frmSubIitems.TELLERAParentID = dgvBrowse.RowSelected.Cells("ID").Value
-            frmSubIitems.ReportName = "rptResourceGroups"
-            frmSubIitems.MdiParent = Me.MdiParent
-            frmSubIitems.Show()
+            frmSubItems.TELLERAParentID = dgvBrowse.RowSelected.Cells("ID").Value
+            frmSubItems.ReportName = "rptResourceGroups"
+            frmSubItems.MdiParent = Me.MdiParent
+            frmSubItems.Show()
         Catch ex As Exception
             Functions.ErrorHandler(ex)
         Finally
