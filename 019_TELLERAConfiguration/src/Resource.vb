@@ -725,7 +725,7 @@ Public Class Resource
                     Case "Alert"
                         Globals.Functions.ValidateFieldString(stcResource.Alert, "Alert", Not .Item("AllowDBNull"), CInt(.Item("ColumnSize")), ErrorList)
                     Case "ExternalReference"
-                        Globals.Functions.ValidateFieldString(CStr(Me.ExternalReference), "External Reference", Not .Item("AllowDBNull"), CInt(.Item("ColumnSize")), ErrorList)
+                        Globals.Functions.ValidateFieldString(Me.ExternalReference, "External Reference", Not .Item("AllowDBNull"), CInt(.Item("ColumnSize")), ErrorList)
                 End Select
                 SetSelectedField(.Item("ColumnName").ToString)
             End With
