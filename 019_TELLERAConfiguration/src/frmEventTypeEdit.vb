@@ -111,8 +111,8 @@ Public Class frmEventTypeEdit
         CType(Me.TELLERAObject, EventType).AllowWebRequest = chkAllowWebRequest.Checked
         CType(Me.TELLERAObject, EventType).AvailableToAllWebTemplates = chkAvailableToAllTemplates.Checked
         ' ToArgb keeps the alpha byte, so FillForm restores exactly this colour.
-        CType(Me.TELLERAObject, EventType).ReservationColor = CType(lblReserationColor.BackColor.ToArgb, Integer)
-        CType(Me.TELLERAObject, EventType).EventColor = CType(lblEventColor.BackColor.ToArgb, Integer)
+        CType(Me.TELLERAObject, EventType).ReservationColor = lblReserationColor.BackColor.ToArgb
+        CType(Me.TELLERAObject, EventType).EventColor = lblEventColor.BackColor.ToArgb
         ' The picker's Items, including the user's selections, become the saved list.
         CType(Me.TELLERAObject, EventType).CommentTypes = pikCommentTypes.Items
         CType(Me.TELLERAObject, EventType).ReminderTypes = pikReminderTypes.Items
