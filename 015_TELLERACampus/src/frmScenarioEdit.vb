@@ -390,17 +390,17 @@ Public Class frmScenarioEdit
         MyBase.FormActivated()
         Try
             ' Activated fires every time the form regains focus, and SetWeights adds columns and
-            ' rows, so dd limits it to the first activation. It relies on FillForm having set the
+            ' rows, so blnWeightsSet limits it to the first activation. It relies on FillForm having set the
             ' two views.
-            If Not dd Then
-                dd = True
+            If Not blnWeightsSet Then
+                blnWeightsSet = True
                 SetWeights()
             End If
         Catch ex As Exception
             Functions.ErrorHandler(ex)
         End Try
     End Sub
-    Private dd As Boolean
+    Private blnWeightsSet As Boolean
 #End Region
 
     ''' <summary>
