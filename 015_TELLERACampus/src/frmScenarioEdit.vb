@@ -411,16 +411,16 @@ Public Class frmScenarioEdit
         Try
             'new weights
             'standard weights
-            Dim chk1 As New DataGridViewCheckBoxColumn
+            Dim chkStandardExcludeWeight As New DataGridViewCheckBoxColumn
             ' No Name is set on the trackbar here. GetFieldValues reads Cells("Weight"), which
             ' must resolve to the text column added below.
-            Dim trk1 As New TrackBarColumn
-            chk1.HeaderText = "Exclude Weight"
-            chk1.Name = "ExcludeWeight"
-            trk1.HeaderText = "Weight"
+            Dim trkStandardWeight As New TrackBarColumn
+            chkStandardExcludeWeight.HeaderText = "Exclude Weight"
+            chkStandardExcludeWeight.Name = "ExcludeWeight"
+            trkStandardWeight.HeaderText = "Weight"
             dgvStandardWeights.Columns.Add("Preference", "Factor")
-            dgvStandardWeights.Columns.Add(chk1)
-            dgvStandardWeights.Columns.Add(trk1)
+            dgvStandardWeights.Columns.Add(chkStandardExcludeWeight)
+            dgvStandardWeights.Columns.Add(trkStandardWeight)
             dgvStandardWeights.Columns.Add("Weight", "Weight")
             dgvStandardWeights.Columns.Add("WeightType", "WeightType")
             Dim dr As DataRowView
@@ -438,24 +438,24 @@ Public Class frmScenarioEdit
 
 
             'preference weights
-            Dim chk2 As New DataGridViewCheckBoxColumn
-            Dim chk3 As New DataGridViewCheckBoxColumn
-            Dim trk3 As New TrackBarColumn
-            Dim chk4 As New DataGridViewCheckBoxColumn
-            chk2.HeaderText = "Include"
-            chk2.Name = "Include"
-            chk3.HeaderText = "Exclude Weight"
-            chk3.Name = "ExcludeWeight"
-            trk3.HeaderText = "Weight"
-            chk4.HeaderText = "Ignore Requirements"
-            chk4.Name = "IgnoreRequirements"
+            Dim chkPreferenceInclude As New DataGridViewCheckBoxColumn
+            Dim chkPreferenceExcludeWeight As New DataGridViewCheckBoxColumn
+            Dim trkPreferenceWeight As New TrackBarColumn
+            Dim chkPreferenceIgnoreRequirements As New DataGridViewCheckBoxColumn
+            chkPreferenceInclude.HeaderText = "Include"
+            chkPreferenceInclude.Name = "Include"
+            chkPreferenceExcludeWeight.HeaderText = "Exclude Weight"
+            chkPreferenceExcludeWeight.Name = "ExcludeWeight"
+            trkPreferenceWeight.HeaderText = "Weight"
+            chkPreferenceIgnoreRequirements.HeaderText = "Ignore Requirements"
+            chkPreferenceIgnoreRequirements.Name = "IgnoreRequirements"
 
-            dgvPreferenceWeights.Columns.Add(chk2)
+            dgvPreferenceWeights.Columns.Add(chkPreferenceInclude)
             dgvPreferenceWeights.Columns.Add("Preference", "Preference")
-            dgvPreferenceWeights.Columns.Add(chk3)
-            dgvPreferenceWeights.Columns.Add(trk3)
+            dgvPreferenceWeights.Columns.Add(chkPreferenceExcludeWeight)
+            dgvPreferenceWeights.Columns.Add(trkPreferenceWeight)
             dgvPreferenceWeights.Columns.Add("Weight", "Weight")
-            dgvPreferenceWeights.Columns.Add(chk4)
+            dgvPreferenceWeights.Columns.Add(chkPreferenceIgnoreRequirements)
             dgvPreferenceWeights.Columns.Add("Value", "Value")
             dgvPreferenceWeights.Columns.Add("WeightType", "WeightType")
 
