@@ -301,7 +301,7 @@ Partial Public Class Optimizer
 		Dim params As SqlParameterCollection = data.ParameterCollection
 		Dim scenariosettings As New ScenarioSettings
 		Dim ds As DataSet
-		Dim dt1, dt2, dt3 As DataTable
+		Dim settingsTable, featureWeightTable, roomTypeWeightTable As DataTable
 		Dim dr As DataRow
 		Dim fw As FeatureWeight
 		Dim rw As RoomTypeWeight
@@ -311,14 +311,14 @@ Partial Public Class Optimizer
 		' weights, room type weights.
 		ds = data.RetrieveDataset("tellera_CAM_Optimize_GetScenarioSettings", params)
 
-		dt1 = ds.Tables(0)
-		dt2 = ds.Tables(1)
-		dt3 = ds.Tables(2)
+		settingsTable = ds.Tables(0)
+		featureWeightTable = ds.Tables(1)
+		roomTypeWeightTable = ds.Tables(2)
 
 		' Scalar settings are read only when exactly one row comes back. Otherwise they keep
 		' their defaults.
-		If dt1.Rows.Count = 1 Then
-			dr = dt1.Rows(0)
+		If settingsTable.Rows.Count = 1 Then
+			dr = settingsTable.Rows(0)
 			scenariosettings.InstructorImportanceWeight = dr("InstructorImportanceWeight")
 			scenariosettings.InstructorBackToBackWeight = dr("InstructorBackToBackWeight")
 			scenariosettings.InstructorBackToBackInclude = dr("InstructorBackToBackInclude")
@@ -337,7 +337,7 @@ Partial Public Class Optimizer
 			scenariosettings.BoostRequirementWeights = dr("BoostRequirementWeights")
 			scenariosettings.IncludeEventBookings = dr("IncludeEventBookings")
 		End If
-		For Each dr In dt2.Rows
+		For Each dr In featureWeightTable.Rows
 			fw = New FeatureWeight
 			fw.FeatureID = dr("FeatureID")
 			fw.Include = dr("Include")
@@ -345,7 +345,7 @@ Partial Public Class Optimizer
 			fw.IgnoreRequirements = dr("IgnoreRequirements")
 			scenariosettings.FeatureWeights.Add(fw)
 		Next
-		For Each dr In dt3.Rows
+		For Each dr In roomTypeWeightTable.Rows
 			rw = New RoomTypeWeight
 			rw.RoomTypeID = dr("RoomTypeID")
 			rw.Include = dr("Include")
