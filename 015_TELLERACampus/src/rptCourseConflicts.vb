@@ -147,7 +147,7 @@ Public Class rptCourseConflicts
     ''' <summary>
     ''' Holds the last ReservationID printed and keeps its value from one detail row to the next.
     ''' </summary>
-    Dim cz As Integer
+    Dim intLastReservationID As Integer
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' attempting to prevent labels from printing on each conflict for subsequent records
         Dim PrintLabels As Boolean
@@ -157,8 +157,8 @@ Public Class rptCourseConflicts
             ' the course identity columns, so rows must arrive grouped by that value. The text is
             ' converted to Integer, so non-numeric text throws and the rest of this handler is
             ' skipped for that row.
-            If cz <> txtCourseID.Text Then
-                cz = txtCourseID.Text
+            If intLastReservationID <> txtCourseID.Text Then
+                intLastReservationID = txtCourseID.Text
                 PrintLabels = True
             End If
 
