@@ -9,10 +9,10 @@ Partial Public Class frmCourseNavigator
     Inherits TELLERA.Common.BaseObjects.GenericForm
 
     ''' <summary>
-    ''' dg guards the grids' SelectionChanged against re-entry; dh is set once the user-defined fields are loaded.
+    ''' blnSelectionChanging guards the grids' SelectionChanged against re-entry; blnUDFsLoaded is set once the user-defined fields are loaded.
     ''' </summary>
-    Private dg As Boolean
-    Private dh As Boolean
+    Private blnSelectionChanging As Boolean
+    Private blnUDFsLoaded As Boolean
 
 #Region "Declarations.. Public"
 
@@ -41,11 +41,11 @@ Partial Public Class frmCourseNavigator
     Private Sub dgvCourseDates_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
 
-            ' The dg flag blocks re-entry. ClearSelection on the other grid raises
+            ' The blnSelectionChanging flag blocks re-entry. ClearSelection on the other grid raises
             ' SelectionChanged again, and both grids share this handler, so without the flag each
             ' grid would keep clearing the other.
-            If dg Then Exit Sub
-            dg = True
+            If blnSelectionChanging Then Exit Sub
+            blnSelectionChanging = True
 
             If sender Is dgvCourseDates Then
                 ' Only one of the two date grids may have a selection at a time, so choosing an
@@ -73,7 +73,7 @@ Partial Public Class frmCourseNavigator
             SetCourseDatesItems()
             SetHistory()
 
-            dg = False
+            blnSelectionChanging = False
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
@@ -156,10 +156,10 @@ Partial Public Class frmCourseNavigator
             SetPreferencePanel()
 
             If tabCourseDates.SelectedTab Is tabUDFs Then
-                ' The dh flag loads user-defined fields only on the first visit to this tab. Later
+                ' The blnUDFsLoaded flag loads user-defined fields only on the first visit to this tab. Later
                 ' visits keep the rows already shown.
-                If Not dh Then
-                    dh = True
+                If Not blnUDFsLoaded Then
+                    blnUDFsLoaded = True
                     SetUDFs()
                 End If
             End If
