@@ -192,7 +192,7 @@ Public Class FinalExamSession
         If stcCurrentSession.Rooms IsNot Nothing Then    'No need to do this if there are no exam rooms to associate
             Dim dac As New Common.DataAccessComponent
             Dim sPC As SqlClient.SqlParameterCollection = dac.ParameterCollection
-            Dim add, deleteIDs As New List(Of Integer)
+            Dim addIDs, deleteIDs As New List(Of Integer)
 
             ' Only rows whose selection changed since loading are visited, so unchanged links are
             ' neither re-added nor removed.
@@ -201,7 +201,7 @@ Public Class FinalExamSession
             For Each drv As DataRowView In stcCurrentSession.Rooms
                 ' Selected = 1 means the room was ticked and needs a new link. Any other value
                 ' means an existing link is removed.
-                If drv("Selected") = 1 Then add.Add(drv("ID")) Else deleteIDs.Add(drv("ID"))
+                If drv("Selected") = 1 Then addIDs.Add(drv("ID")) Else deleteIDs.Add(drv("ID"))
             Next
 
             If deleteIDs.Count > 0 Then
@@ -213,14 +213,14 @@ Public Class FinalExamSession
                 dac.Execute("tellera_CFG_Edit_Rooms", sPC)
             End If
 
-            If add.Count > 0 Then
+            If addIDs.Count > 0 Then
                 ' The parameter collection is reused from the delete call, so it must be cleared
                 ' before the add parameters go in.
                 sPC.Clear()
                 sPC.Add("@EditType", SqlDbType.Int).Value = EditType.Add
                 sPC.Add("@ParentID", SqlDbType.Int).Value = ID
                 sPC.Add("@ParentType", SqlDbType.Int).Value = RoomParentType.FinalExamSession
-                sPC.Add("@RoomList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(add, "Rooms")
+                sPC.Add("@RoomList", SqlDbType.Xml).Value = Common.Functions.GetIDsXML(addIDs, "Rooms")
 
                 dac.Execute("tellera_CFG_Edit_Rooms", sPC)
             End If
