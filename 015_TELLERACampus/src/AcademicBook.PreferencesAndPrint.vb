@@ -113,8 +113,8 @@ Partial Public Class AcademicBook
             frmPicker.Instructors = rdoInstructor.Checked
             If frmPicker.ShowDialog(FindForm.ParentForm) = DialogResult.OK Then
 
-                Dim rpt1 As rptAcademicBook = Nothing
-                Dim rpt2 As rptAcademicBook = Nothing
+                Dim rptFirst As rptAcademicBook = Nothing
+                Dim rptMerged As rptAcademicBook = Nothing
                 Dim mergeReports As New List(Of DataDynamics.ActiveReports.ActiveReport)
                 For Each item As Integer In frmPicker.SelectedItems
                     Cursor.Current = Cursors.WaitCursor
@@ -139,55 +139,55 @@ Partial Public Class AcademicBook
 
                     ' The two setup branches are identical apart from the target report. Keep them
                     ' in step when a property is added.
-                    If rpt1 Is Nothing Then
+                    If rptFirst Is Nothing Then
 
-                        rpt1 = New rptAcademicBook
-                        rpt1.DataSource = rooms
-                        rpt1.StartDate = mdtDate.DateSelected
-                        rpt1.StartHour = frmPicker.StartHour
-                        rpt1.Hours = frmPicker.Hours
-                        rpt1.RoomCode = (Variables.TELLERAUser.AcademicBookRoomDisplay = RoomDisplay.RoomCode)
-                        rpt1.DisplayText = Me.strDisplayText
-                        rpt1.Bookings = bookings
-                        rpt1.InstructorBook = Me.rdoInstructor.Checked
+                        rptFirst = New rptAcademicBook
+                        rptFirst.DataSource = rooms
+                        rptFirst.StartDate = mdtDate.DateSelected
+                        rptFirst.StartHour = frmPicker.StartHour
+                        rptFirst.Hours = frmPicker.Hours
+                        rptFirst.RoomCode = (Variables.TELLERAUser.AcademicBookRoomDisplay = RoomDisplay.RoomCode)
+                        rptFirst.DisplayText = Me.strDisplayText
+                        rptFirst.Bookings = bookings
+                        rptFirst.InstructorBook = Me.rdoInstructor.Checked
                         Dim margins As DataDynamics.ActiveReports.Document.Margins
                         ' Metric users get A4; everyone else gets Letter with different margins.
                         If Variables.TELLERAUser.PaperSize = PaperSize.Metric Then
                             margins = New DataDynamics.ActiveReports.Document.Margins(0.25F, 0.25, 0.25F, 0.25F)
-                            rpt1.PageSettings.PaperKind = Drawing.Printing.PaperKind.A4
+                            rptFirst.PageSettings.PaperKind = Drawing.Printing.PaperKind.A4
                         Else
                             margins = New DataDynamics.ActiveReports.Document.Margins(0.5, 0.25F, 0.4F, 0.25F)
-                            rpt1.PageSettings.PaperKind = Drawing.Printing.PaperKind.Letter
+                            rptFirst.PageSettings.PaperKind = Drawing.Printing.PaperKind.Letter
                         End If
-                        rpt1.PageSettings.Margins = margins
+                        rptFirst.PageSettings.Margins = margins
                         ' Published stays at its default when no term is selected or the term's
                         ' Published value is zero.
-                        If dvwTerm IsNot Nothing AndAlso dvwTerm("Published") <> 0 Then rpt1.Published = True
+                        If dvwTerm IsNot Nothing AndAlso dvwTerm("Published") <> 0 Then rptFirst.Published = True
                     Else
-                        rpt2 = New rptAcademicBook
-                        rpt2.DataSource = rooms
-                        rpt2.StartDate = mdtDate.DateSelected
-                        rpt2.StartHour = frmPicker.StartHour
-                        rpt2.Hours = frmPicker.Hours
-                        rpt2.RoomCode = (Variables.TELLERAUser.AcademicBookRoomDisplay = RoomDisplay.RoomCode)
-                        rpt2.DisplayText = Me.strDisplayText
-                        rpt2.Bookings = bookings
-                        rpt2.InstructorBook = Me.rdoInstructor.Checked
+                        rptMerged = New rptAcademicBook
+                        rptMerged.DataSource = rooms
+                        rptMerged.StartDate = mdtDate.DateSelected
+                        rptMerged.StartHour = frmPicker.StartHour
+                        rptMerged.Hours = frmPicker.Hours
+                        rptMerged.RoomCode = (Variables.TELLERAUser.AcademicBookRoomDisplay = RoomDisplay.RoomCode)
+                        rptMerged.DisplayText = Me.strDisplayText
+                        rptMerged.Bookings = bookings
+                        rptMerged.InstructorBook = Me.rdoInstructor.Checked
                         Dim margins As DataDynamics.ActiveReports.Document.Margins
                         If Variables.TELLERAUser.PaperSize = PaperSize.Metric Then
                             margins = New DataDynamics.ActiveReports.Document.Margins(0.25F, 0.25, 0.25F, 0.25F)
-                            rpt2.PageSettings.PaperKind = Drawing.Printing.PaperKind.A4
+                            rptMerged.PageSettings.PaperKind = Drawing.Printing.PaperKind.A4
                         Else
                             margins = New DataDynamics.ActiveReports.Document.Margins(0.5, 0.25F, 0.4F, 0.25F)
-                            rpt2.PageSettings.PaperKind = Drawing.Printing.PaperKind.Letter
+                            rptMerged.PageSettings.PaperKind = Drawing.Printing.PaperKind.Letter
                         End If
-                        rpt2.PageSettings.Margins = margins
-                        If dvwTerm IsNot Nothing AndAlso dvwTerm("Published") <> 0 Then rpt2.Published = True
-                        mergeReports.Add(rpt2)
+                        rptMerged.PageSettings.Margins = margins
+                        If dvwTerm IsNot Nothing AndAlso dvwTerm("Published") <> 0 Then rptMerged.Published = True
+                        mergeReports.Add(rptMerged)
                     End If
                 Next
 
-                Dim viewer As New ReportPreviewForm(rpt1)
+                Dim viewer As New ReportPreviewForm(rptFirst)
                 ' The cast requires the parent to be a GenericForm. Any other parent throws, and
                 ' the error goes to ErrorHandler.
                 viewer.MdiParent = CType(Me.ParentForm, GenericForm).MdiParent
