@@ -91,8 +91,8 @@ Public Class rptUnaddressedPreferencesByUnit
 				lblUnmetPreferences.Top = lblMetPreferences.Top
 				subUnmetPreferences.Top = subMetPreferences.Top
 			Else
-				Dim rpt As New rptUnaddressedPreferences_Detail
-				subMetPreferences.Report = rpt
+				Dim rptMet As New rptUnaddressedPreferences_Detail
+				subMetPreferences.Report = rptMet
 				subMetPreferences.Report.DataSource = dvwPreferences
 				lblMetPreferences.Visible = True
 				subMetPreferences.Visible = True
@@ -102,8 +102,8 @@ Public Class rptUnaddressedPreferencesByUnit
 				subUnmetPreferences.Top = 0.6875!
 			End If
 			dvwPreferencesCopy.RowFilter = "ParentID = " & CStr(intParentID) & " AND Unaddressed <> 0"
-			Dim rpt2 As New rptUnaddressedPreferences_Detail
-			subUnmetPreferences.Report = rpt2
+			Dim rptUnmet As New rptUnaddressedPreferences_Detail
+			subUnmetPreferences.Report = rptUnmet
 			subUnmetPreferences.Report.DataSource = dvwPreferencesCopy
 			subUnmetPreferences.Visible = True
 		Catch exc As Exception
