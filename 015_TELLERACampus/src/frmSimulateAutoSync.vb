@@ -378,7 +378,7 @@ Public Class frmSimulateAutoSync
             cmdCommand.Clear()
 
             'Create Dataset
-            Dim dstInstructors2 As New DataSet("Instructors")
+            Dim dstUpdatedInstructors As New DataSet("Instructors")
 
             'Copy Table to New Dataset
             Dim dtbInstructors As DataTable = dvwInstructors.Table.Copy
@@ -389,10 +389,10 @@ Public Class frmSimulateAutoSync
             Next
             ' The copy is added instead of the original table because DataSet.Tables.Add throws
             ' ArgumentException when a table already belongs to another DataSet.
-            dstInstructors2.Tables.Add(dtbInstructors)
+            dstUpdatedInstructors.Tables.Add(dtbInstructors)
 
             'Update Instructor Settings
-            cmdCommand.Add("@InstructorList", SqlDbType.Xml).Value = dstInstructors2.GetXml
+            cmdCommand.Add("@InstructorList", SqlDbType.Xml).Value = dstUpdatedInstructors.GetXml
             cmdCommand.Add("@User", SqlDbType.NVarChar).Value = strAutoSyncUserName
             dac.Execute("tellera_CAM_UpdateInstructors", cmdCommand)
 
@@ -400,8 +400,8 @@ Public Class frmSimulateAutoSync
             dtbInstructors.Dispose()
             dtbInstructors = Nothing
 
-            dstInstructors2.Dispose()
-            dstInstructors2 = Nothing
+            dstUpdatedInstructors.Dispose()
+            dstUpdatedInstructors = Nothing
 
         End If
 
