@@ -577,16 +577,16 @@ Public Class frmPostPublishSyncCourses
                 End Select
             Next
 
-            For Each a In lstRoomsAssigned
+            For Each roomAssignment In lstRoomsAssigned
                 Params.Clear()
                 blnResult = False
 
-                Params.Add("@CourseDatesID", SqlDbType.Int).Value = a.CourseDatesID
-                Params.Add("@RoomID", SqlDbType.Int).Value = a.RoomID
+                Params.Add("@CourseDatesID", SqlDbType.Int).Value = roomAssignment.CourseDatesID
+                Params.Add("@RoomID", SqlDbType.Int).Value = roomAssignment.RoomID
                 Params.Add("@User", SqlDbType.NVarChar).Value = Common.Globals.Variables.TELLERAUser.Name
                 ' @PublishWithConflicts is passed only when the room is unavailable. Otherwise the
                 ' procedure's own default applies.
-                If a.RoomNotAvailable Then
+                If roomAssignment.RoomNotAvailable Then
                     Params.Add("@PublishWithConflicts", SqlDbType.Bit).Value = True
                 End If
 
@@ -598,20 +598,20 @@ Public Class frmPostPublishSyncCourses
                 ' logged for a manual update.
                 If blnResult Then
                     Assign = New TELLERA.Common.Globals.RoomAssignment
-                    Assign.CourseDatesID = a.CourseDatesID
-                    Assign.RoomID = a.RoomID
+                    Assign.CourseDatesID = roomAssignment.CourseDatesID
+                    Assign.RoomID = roomAssignment.RoomID
                     NewRoomAssignments.Add(Assign)
                 End If
             Next
 
-            For Each a In lstNoRoomsAssigned
+            For Each roomAssignment In lstNoRoomsAssigned
                 Params.Clear()
                 blnResult = False
 
-                Params.Add("@CourseDatesID", SqlDbType.Int).Value = a.CourseDatesID
-                Params.Add("@RoomID", SqlDbType.Int).Value = a.RoomID
+                Params.Add("@CourseDatesID", SqlDbType.Int).Value = roomAssignment.CourseDatesID
+                Params.Add("@RoomID", SqlDbType.Int).Value = roomAssignment.RoomID
                 Params.Add("@User", SqlDbType.NVarChar).Value = Common.Globals.Variables.TELLERAUser.Name
-                If a.RoomNotAvailable Then
+                If roomAssignment.RoomNotAvailable Then
                     Params.Add("@PublishWithConflicts", SqlDbType.Bit).Value = True
                 End If
 
@@ -621,8 +621,8 @@ Public Class frmPostPublishSyncCourses
 
                 If blnResult Then
                     Assign = New TELLERA.Common.Globals.RoomAssignment
-                    Assign.CourseDatesID = a.CourseDatesID
-                    Assign.RoomID = a.RoomID
+                    Assign.CourseDatesID = roomAssignment.CourseDatesID
+                    Assign.RoomID = roomAssignment.RoomID
                     NewRoomAssignments.Add(Assign)
                 End If
             Next
@@ -653,22 +653,22 @@ Public Class frmPostPublishSyncCourses
                 End Try
 
                 Dim blnError As Boolean
-                For Each a In NewRoomAssignments
+                For Each roomAssignment In NewRoomAssignments
                     ' Each course date has its own Try, so one failed web call does not stop the
                     ' rest. The local room update runs only after the web call succeeds.
                     Try
 
-                        ws.UpdateCourseDate(strToken, a.CourseDatesID, a.RoomID)
+                        ws.UpdateCourseDate(strToken, roomAssignment.CourseDatesID, roomAssignment.RoomID)
 
                         Params.Clear()
-                        Params.Add("@CourseDatesID", SqlDbType.Int).Value = a.CourseDatesID
-                        Params.Add("@RoomID", SqlDbType.Int).Value = a.RoomID
+                        Params.Add("@CourseDatesID", SqlDbType.Int).Value = roomAssignment.CourseDatesID
+                        Params.Add("@RoomID", SqlDbType.Int).Value = roomAssignment.RoomID
                         DAC.Execute("tellera_CAM_UpdateCourseDatesRoom", Params)
                     Catch ExWs As Exception
                         ' Only the first failure goes to ErrorHandler, but every failure is logged
                         ' for its course date. One summary message follows the loop.
                         If Not blnError Then TELLERA.Common.Globals.Functions.ErrorHandler(ExWs, False)
-                        TELLERA.Common.Globals.Functions.LogWebServiceError(a.CourseDatesID, True, ExWs.Message)
+                        TELLERA.Common.Globals.Functions.LogWebServiceError(roomAssignment.CourseDatesID, True, ExWs.Message)
                         blnError = True
                     End Try
                 Next
@@ -683,8 +683,8 @@ Public Class frmPostPublishSyncCourses
             Else
                 ' With manual publishing on, the web service is never called. Each processed
                 ' course date is logged as needing a manual update instead.
-                For Each a In NewRoomAssignments
-                    Common.Globals.Functions.LogWebServiceError(a.CourseDatesID, True, "Manual " & Common.Globals.Variables.TELLERASettings.SISTitle & " Update Required.")
+                For Each roomAssignment In NewRoomAssignments
+                    Common.Globals.Functions.LogWebServiceError(roomAssignment.CourseDatesID, True, "Manual " & Common.Globals.Variables.TELLERASettings.SISTitle & " Update Required.")
                 Next
             End If
 
