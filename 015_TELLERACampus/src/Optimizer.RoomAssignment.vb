@@ -43,8 +43,8 @@ Partial Public Class Optimizer
                     bb.RoomId = commonRoomId
                 Next
                 For Each bb In backToBack
-                    Dim tmpCourseDate = (From cd In courseDates Where cd.CourseDatesId = bb.CourseDatesId Select cd).First
-                    If Not RoomIsAvailable(commonRoom.RoomId, bb.InitialRank, tmpCourseDate, compositeCourseDates, rooms, roomAssignments, booked) Then
+                    Dim sessionCourseDate = (From cd In courseDates Where cd.CourseDatesId = bb.CourseDatesId Select cd).First
+                    If Not RoomIsAvailable(commonRoom.RoomId, bb.InitialRank, sessionCourseDate, compositeCourseDates, rooms, roomAssignments, booked) Then
                         courseDateRoomIsUnavailable = True
                         Exit For
                     End If
@@ -65,9 +65,9 @@ Partial Public Class Optimizer
                 If firstPass = False Then
                     firstPass = True
                     For Each bb In backToBack
-                        Dim tmpCourseDate = (From cd In courseDates Where cd.CourseDatesId = bb.CourseDatesId Select cd).First
-                        Dim tmpExistingRooms = (From ra In roomAssignments Where ra.RoomId > 0 Select ra.RoomId).Distinct.ToList
-                        bb.BackToBackRoomCount = GetStandardRooms(tmpCourseDate, rooms, courseTypeRoomTypes, preferences, tmpExistingRooms, New List(Of Integer), lockUnitRooms, unitRooms).Count
+                        Dim sessionCourseDate = (From cd In courseDates Where cd.CourseDatesId = bb.CourseDatesId Select cd).First
+                        Dim assignedRoomIds = (From ra In roomAssignments Where ra.RoomId > 0 Select ra.RoomId).Distinct.ToList
+                        bb.BackToBackRoomCount = GetStandardRooms(sessionCourseDate, rooms, courseTypeRoomTypes, preferences, assignedRoomIds, New List(Of Integer), lockUnitRooms, unitRooms).Count
                     Next
                 End If
 
@@ -116,12 +116,12 @@ Partial Public Class Optimizer
                 backToBackId += 1
             End If
             For Each bb In backToBack
-                Dim tmpAssignment = (From ra In roomAssignments Where ra.CourseDatesId = bb.CourseDatesId Select ra).First
-                tmpAssignment.RoomId = bb.RoomId
-                tmpAssignment.ActualRank = rank
-                tmpAssignment.BackToBack = True
-                tmpAssignment.BackToBackGroupingID = backToBackId
-                tmpAssignment.Completed = True
+                Dim sessionAssignment = (From ra In roomAssignments Where ra.CourseDatesId = bb.CourseDatesId Select ra).First
+                sessionAssignment.RoomId = bb.RoomId
+                sessionAssignment.ActualRank = rank
+                sessionAssignment.BackToBack = True
+                sessionAssignment.BackToBackGroupingID = backToBackId
+                sessionAssignment.Completed = True
             Next
         End If
 
