@@ -272,7 +272,7 @@ Partial Public Class AcademicBook
                 ' 02:30 start is 1230 minutes after 06:00 the day before, giving 20 * 48 plus 2
                 ' quarter ticks.
                 intTotalMinutes = CInt(DateDiff(DateInterval.Minute, dteTwoTimeDay.AddDays(-1).AddHours(intDayStartHour), lblBooking.ActualStartDateTime))
-                intTotalHours = CInt(intTotalMinutes \ 60)
+                intTotalHours = intTotalMinutes \ 60
                 ' Converts the part-hour into quarter-hours: (fraction of an hour) / 25 * 100 is
                 ' the fraction times 4, rounded to the nearest whole quarter. For example, 20h30m
                 ' gives 20 hours and 0.5 * 4 = 2 quarters. Any remainder of 8 or more minutes
@@ -291,7 +291,7 @@ Partial Public Class AcademicBook
                   intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
                   intTotalHours = 0
                 Else
-                  intTotalHours = CInt(intTotalMinutes \ 60)
+                  intTotalHours = intTotalMinutes \ 60
                   intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
                 End If
                 intTop = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -339,7 +339,7 @@ Partial Public Class AcademicBook
             intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
             intTotalHours = 0
           Else
-            intTotalHours = CInt(intTotalMinutes \ 60)
+            intTotalHours = intTotalMinutes \ 60
             intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
           End If
           intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -354,7 +354,7 @@ Partial Public Class AcademicBook
                 intTop = 0
               Else
                 intTotalMinutes = CInt(DateDiff(DateInterval.Minute, dteTwoTimeDay.AddDays(-1).AddHours(intDayStartHour), lblBooking.StartDateTime))
-                intTotalHours = CInt(intTotalMinutes \ 60)
+                intTotalHours = intTotalMinutes \ 60
                 intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
                 intTop = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
               End If
@@ -367,7 +367,7 @@ Partial Public Class AcademicBook
                   intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
                   intTotalHours = 0
                 Else
-                  intTotalHours = CInt(intTotalMinutes \ 60)
+                  intTotalHours = intTotalMinutes \ 60
                   intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
                 End If
                 intTop = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -404,7 +404,7 @@ Partial Public Class AcademicBook
             intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
             intTotalHours = 0
           Else
-            intTotalHours = CInt(intTotalMinutes \ 60)
+            intTotalHours = intTotalMinutes \ 60
             intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
           End If
           intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -489,7 +489,7 @@ Partial Public Class AcademicBook
                   intTop = 0
                 Else
                   intTotalMinutes = CInt(DateDiff(DateInterval.Minute, dteTwoTimeDay.AddDays(-1).AddHours(intDayStartHour), lblSetupTeardown.ActualStartDateTime))
-                  intTotalHours = CInt(intTotalMinutes \ 60)
+                  intTotalHours = intTotalMinutes \ 60
                   intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
                   intTop = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
                 End If
@@ -502,7 +502,7 @@ Partial Public Class AcademicBook
                     intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
                     intTotalHours = 0
                   Else
-                    intTotalHours = CInt(intTotalMinutes \ 60)
+                    intTotalHours = intTotalMinutes \ 60
                     intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
                   End If
                   intTop = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -536,7 +536,7 @@ Partial Public Class AcademicBook
               intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
               intTotalHours = 0
             Else
-              intTotalHours = CInt(intTotalMinutes \ 60)
+              intTotalHours = intTotalMinutes \ 60
               intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
             End If
             intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -551,7 +551,7 @@ Partial Public Class AcademicBook
                   intTop = 0
                 Else
                   intTotalMinutes = CInt(DateDiff(DateInterval.Minute, dteTwoTimeDay.AddDays(-1).AddHours(intDayStartHour), lblSetupTeardown.StartDateTime))
-                  intTotalHours = CInt(intTotalMinutes \ 60)
+                  intTotalHours = intTotalMinutes \ 60
                   intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
                   intTop = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
                 End If
@@ -564,7 +564,7 @@ Partial Public Class AcademicBook
                     intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
                     intTotalHours = 0
                   Else
-                    intTotalHours = CInt(intTotalMinutes \ 60)
+                    intTotalHours = intTotalMinutes \ 60
                     intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
                   End If
                   intTop = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -597,7 +597,7 @@ Partial Public Class AcademicBook
               intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
               intTotalHours = 0
             Else
-              intTotalHours = CInt(intTotalMinutes \ 60)
+              intTotalHours = intTotalMinutes \ 60
               intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
             End If
             intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -784,7 +784,7 @@ CreateNewLabel:
             intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
             intTotalHours = 0
           Else
-            intTotalHours = CInt(intTotalMinutes \ 60)
+            intTotalHours = intTotalMinutes \ 60
             intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
           End If
           intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -801,7 +801,7 @@ CreateNewLabel:
               intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
               intTotalHours = 0
             Else
-              intTotalHours = CInt(intTotalMinutes \ 60)
+              intTotalHours = intTotalMinutes \ 60
               intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
             End If
             intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -876,7 +876,7 @@ CreateNewLabel:
               intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
               intTotalHours = 0
             Else
-              intTotalHours = CInt(intTotalMinutes \ 60)
+              intTotalHours = intTotalMinutes \ 60
               intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
             End If
             intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
@@ -888,7 +888,7 @@ CreateNewLabel:
               intStartMinutes = System.Convert.ToInt32(intTotalMinutes / 60 / 25 * 100)
               intTotalHours = 0
             Else
-              intTotalHours = CInt(intTotalMinutes \ 60)
+              intTotalHours = intTotalMinutes \ 60
               intStartMinutes = System.Convert.ToInt32((intTotalMinutes / 60 - intTotalHours) / 25 * 100)
             End If
             intHeight = intTotalHours * 48 + intStartMinutes * BookFifteenMinuteTicks
