@@ -44,10 +44,10 @@ Public Class PreferencesSummary
     Public Overrides Function GetReport() As DataDynamics.ActiveReports.ActiveReport
         Try
             Dim rpt As New rptPreferencesSummary()
-            ' Form is set only in ShowForm, so ShowForm must run before GetReport or these casts
-            ' fail and Nothing is returned.
-            CType(rpt, rptPreferencesSummary).Term = CType(MyBase.Form, frmReportSetupCourses).cboTerm.Text()
-            CType(rpt, rptPreferencesSummary).ReportComment = MyBase.Form.ReportComment
+            ' Form is set only in ShowForm, so ShowForm must run before GetReport or the Form cast
+            ' fails and Nothing is returned.
+            rpt.Term = CType(MyBase.Form, frmReportSetupCourses).cboTerm.Text()
+            rpt.ReportComment = MyBase.Form.ReportComment
 
             ' FormatID is expected to hold one of the ReportFormats values added in SetFormats.
             rpt.DataSource = LoadReportData(MyBase.FormatID)
