@@ -100,7 +100,7 @@ Public Class rptTimeBlockViolationsByInstructor
             If blnShowUDFs Then
                 ' One query per printed row. It only runs when ShowUDFs was set before the report
                 ' ran.
-                Dim dvUDFs As DataView = LocalList.UserDefinedFields(Constants.ParentType.TimeBlocking, CType(intCourseID, Integer), False)
+                Dim dvUDFs As DataView = LocalList.UserDefinedFields(Constants.ParentType.TimeBlocking, intCourseID, False)
 
                 ' With no fields, the label and the subreport are hidden so no empty "User Defined
                 ' Fields:" line prints.
