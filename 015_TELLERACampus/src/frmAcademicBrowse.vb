@@ -197,14 +197,14 @@ Public Class frmAcademicBrowse
             Dim strTerm As String
 
             If Mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
-                If cboTerm.CheckValueSelected = -9999 Then
+                If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
                     cboTerm.SelectedIndex = 0
                 End If
                 intTermID = CType(cboTerm.SelectedValue, Integer)
                 strTerm = cboTerm.Text
             Else
 
-                If cboTermAdvanced.CheckValueSelected = -9999 Then
+                If cboTermAdvanced.CheckValueSelected = Constants.EMSIDNothing Then
                     cboTermAdvanced.SelectedIndex = 0
                 End If
                 intTermID = CType(cboTermAdvanced.SelectedValue, Integer)
@@ -589,7 +589,7 @@ Public Class frmAcademicBrowse
 
             ' scenario filter
             If sender Is cboScenario Then
-                If cboScenario.CheckValueSelected = -9999 Then
+                If cboScenario.CheckValueSelected = Constants.EMSIDNothing Then
                     cboScenario.SelectedValue = 0
                 End If
                 dvRow = CType(cboScenario.SelectedItem, DataRowView)
@@ -604,7 +604,7 @@ Public Class frmAcademicBrowse
                 Scenario = cboScenario.Text
 
             ElseIf sender Is cboScenarioAdvanced Then
-                If cboScenarioAdvanced.CheckValueSelected = -9999 Then
+                If cboScenarioAdvanced.CheckValueSelected = Constants.EMSIDNothing Then
                     cboScenarioAdvanced.SelectedValue = 0
                 End If
                 dvRow = CType(cboScenarioAdvanced.SelectedItem, DataRowView)
@@ -780,13 +780,13 @@ Public Class frmAcademicBrowse
             Dim strDomain As String
 
             If mode = Reservations.frmBrowse.BrowseFilterMode.QuickMode Then
-                If cboDomain.CheckValueSelected = -9999 Then
+                If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
                     cboDomain.SelectedIndex = 0
                 End If
                 intDomainID = CInt(cboDomain.SelectedValue)
                 strDomain = cboDomain.Text
             Else
-                If cboDomainAdvanced.CheckValueSelected = -9999 Then
+                If cboDomainAdvanced.CheckValueSelected = Constants.EMSIDNothing Then
                     cboDomainAdvanced.SelectedIndex = 0
                 End If
                 intDomainID = CInt(cboDomainAdvanced.SelectedValue)
@@ -820,7 +820,7 @@ Public Class frmAcademicBrowse
                 cboTerm.SelectedValue = Variables.TELLERAUser.DefaultDomainTermID
             End If
 
-            If cboTerm.CheckValueSelected = -9999 Then
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
                 cboTerm.SelectedValue = -1
             End If
 
@@ -834,7 +834,7 @@ Public Class frmAcademicBrowse
             cboInstructor.DataSource = List.CampusInstructors(intTerm, True, True)
             cboInstructor.SelectedValue = intSelectedInstructor
 
-            If cboInstructor.CheckValueSelected = -9999 Then
+            If cboInstructor.CheckValueSelected = Constants.EMSIDNothing Then
                 cboInstructor.SelectedValue = -1
             End If
 
@@ -847,7 +847,7 @@ Public Class frmAcademicBrowse
                 cboTermAdvanced.SelectedValue = Variables.TELLERAUser.DefaultDomainTermID
             End If
 
-            If cboTermAdvanced.CheckValueSelected = -9999 Then
+            If cboTermAdvanced.CheckValueSelected = Constants.EMSIDNothing Then
                 cboTermAdvanced.SelectedValue = -1
             End If
 
@@ -1019,7 +1019,7 @@ Public Class frmAcademicBrowse
             cboUnit.DataSource = List.CampusUnits(intDomainID, False, True)
             cboUnit.SelectedValue = intUnit
 
-            If cboUnit.CheckValueSelected = -9999 Then
+            If cboUnit.CheckValueSelected = Constants.EMSIDNothing Then
                 cboUnit.SelectedIndex = 0
             End If
 
