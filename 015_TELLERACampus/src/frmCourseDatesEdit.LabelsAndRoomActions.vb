@@ -180,10 +180,10 @@ Partial Public Class frmCourseDatesEdit
                 End If
             Else
                 ' A -9999 selection is stored as 0, the same as no preference.
-                If (cboRoom2.CheckValueSelected = -9999) Then
+                If (cboRoom2.CheckValueSelected = Constants.EMSIDNothing) Then
                     cboRoom2.SelectedValue = 0
                 End If
-                If (cboRoom3.CheckValueSelected = -9999) Then
+                If (cboRoom3.CheckValueSelected = Constants.EMSIDNothing) Then
                     cboRoom3.SelectedValue = 0
                 End If
 
