@@ -227,7 +227,7 @@ Public Class frmReportSetupCourses
         Try
 
             'Test for Dummy record
-            If cboDomain.CheckValueSelected = -9999 Then cboDomain.SelectedIndex = 0
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
 
             'If there is no primary domain, use the selected domain.
             If TELLERAUser.DefaultDomainID = 0 Then
@@ -253,7 +253,7 @@ Public Class frmReportSetupCourses
             cboTerm.Text = strCurrentValue
 
             'Test for Dummy record
-            If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
 
             'Fille Scenarios
             cboScenario.DataSource = TELLERA.Common.List.CampusScenarios(CInt(cboTerm.SelectedValue), blnShowSISScenario)
@@ -290,7 +290,7 @@ Public Class frmReportSetupCourses
         Try
 
             'test for dummy record.
-            If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
 
             ' A DefaultDomainTermID of -1 means no default term yet, so the first committed term
             ' becomes the default.
@@ -424,7 +424,7 @@ Public Class frmReportSetupCourses
             End If
 
             'Test for Dummy record
-            If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
 
             'Setup Scenarios.
             cboScenario.DataSource = TELLERA.Common.List.CampusScenarios(CInt(cboTerm.SelectedValue), blnShowSISScenario)
@@ -576,14 +576,14 @@ Public Class frmReportSetupCourses
         Try
 
             'Check for filled in fields
-            If cboDomain.CheckValueSelected = -9999 Then
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
                 objError.Add(TELLERASettings.DomainTitleSingular & " is required.")
                 SetSelectedField(tabDateRange, cboDomain)
             End If
 
             ' Scenario is required only while UseScenario leaves it visible.
             If cboScenario.Visible Then
-                If cboScenario.CheckValueSelected = -9999 Then
+                If cboScenario.CheckValueSelected = Constants.EMSIDNothing Then
                     objError.Add("Scenario is required.")
                     SetSelectedField(tabDateRange, cboScenario)
                 End If
@@ -623,7 +623,7 @@ Public Class frmReportSetupCourses
             End If
 
             If cboShowChanges.Visible Then
-                If cboShowChanges.CheckValueSelected = -9999 Then
+                If cboShowChanges.CheckValueSelected = Constants.EMSIDNothing Then
                     objError.Add("Show Changes Mode is required.")
                     SetSelectedField(tabDateRange, cboShowChanges)
                 End If

@@ -106,7 +106,7 @@ Public Class frmReportSetupStatistics
         Try
             ' -9999 means nothing is selected, the same value validation reports as missing. Here
             ' it falls back to the first item.
-            If cboDomain.CheckValueSelected = -9999 Then cboDomain.SelectedIndex = 0
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
             ' The user's default domain is recorded only while it is unset (0).
             If TELLERAUser.DefaultDomainID = 0 Then
                 TELLERAUser.DefaultDomainID = cboDomain.SelectedValue
@@ -124,7 +124,7 @@ Public Class frmReportSetupStatistics
 
             cboTerm.DataSource = List.CampusTerms(CInt(cboDomain.SelectedValue), False, True, TELLERAUser.Type, TELLERAUser.AcademicType)
             cboTerm.Text = objTerm
-            If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
 
             cboScenario.Enabled = True
             ' Scenarios depend on the term, so they are reloaded only after the term list is
@@ -157,7 +157,7 @@ Public Class frmReportSetupStatistics
     End Sub
     Private Sub cboTerm_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cboTerm.SelectionChangeCommitted, cboTerm.SelectedValueValidated
         Try
-            If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
             ' The default term is recorded only while it is unset (-1).
             If TELLERAUser.DefaultDomainTermID = -1 Then
                 TELLERAUser.DefaultDomainTermID = CInt(cboTerm.SelectedValue)
@@ -239,7 +239,7 @@ Public Class frmReportSetupStatistics
             Else
                 cboTerm.SelectedValue = TELLERAUser.DefaultDomainTermID
             End If
-            If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
 
             cboScenario.Enabled = True
             cboScenario.DataSource = List.CampusScenarios(CInt(cboTerm.SelectedValue), True)
@@ -367,13 +367,13 @@ Public Class frmReportSetupStatistics
     Protected Overrides Function ValidateFields(ByRef objError As ErrorList) As Boolean
         Try
 
-            If cboDomain.CheckValueSelected = -9999 Then
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
                 objError.Add(TELLERASettings.DomainTitleSingular & " is required.")
                 SetSelectedField(Me.tabDateRange, cboDomain)
             End If
             ' Scenario is only required when the combo is visible, so UseScenario = False also
             ' turns this check off.
-            If cboScenario.Visible AndAlso cboScenario.CheckValueSelected = -9999 Then
+            If cboScenario.Visible AndAlso cboScenario.CheckValueSelected = Constants.EMSIDNothing Then
                 objError.Add("Scenario is required.")
                 SetSelectedField(Me.tabDateRange, cboScenario)
             End If
