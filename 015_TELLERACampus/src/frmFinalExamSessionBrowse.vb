@@ -86,7 +86,7 @@ Public Class frmFinalExamSessionBrowse
             cboDomain.SelectedValue = TELLERAUser.DomainID
         End If
         ' -9999 means nothing is selected, so fall back to the first domain.
-        If cboDomain.CheckValueSelected = -9999 Then cboDomain.SelectedIndex = 0
+        If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
 
         cboTerm.DataSource = TELLERA.Common.List.CampusTerms(cboDomain.SelectedValue, False, True, TELLERAUser.Type, TELLERAUser.AcademicType)
 
@@ -97,7 +97,7 @@ Public Class frmFinalExamSessionBrowse
                 Exit For
             End If
         Next
-        If cboTerm.CheckValueSelected = -9999 Then cboTerm.SelectedIndex = 0
+        If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
 
         ' Only staff have the domain selector gated by security; students keep the designer
         ' defaults.
@@ -122,8 +122,8 @@ Public Class frmFinalExamSessionBrowse
             Dim objTerm As DataRowView
 
             ' The message uses the configured domain title so it matches the label.
-            If cboDomain.CheckValueSelected = -9999 Then Throw New System.Exception(TELLERASettings.DomainTitleSingular & " is required.", TELLERAException)
-            If cboTerm.CheckValueSelected = -9999 Then Throw New System.Exception("Term is required.", TELLERAException)
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then Throw New System.Exception(TELLERASettings.DomainTitleSingular & " is required.", TELLERAException)
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then Throw New System.Exception("Term is required.", TELLERAException)
 
             objTerm = cboTerm.SelectedItem
             TELLERAObject = New FinalExamSession(objTerm("DomainTermID"))

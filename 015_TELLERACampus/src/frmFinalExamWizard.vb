@@ -265,7 +265,7 @@ Public Class frmFinalExamWizard
         Try
             ' When CheckValueSelected returns -9999, the selection is set to 0 before the template
             ' is loaded.
-            If cboTemplate.CheckValueSelected = -9999 Then
+            If cboTemplate.CheckValueSelected = Constants.EMSIDNothing Then
                 cboTemplate.SelectedValue = 0
             End If
 
