@@ -56,7 +56,7 @@ Public Class frmDomainPicker
 
     Try
 
-      If cboDomain.CheckValueSelected = -9999 Then
+      If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
         ' Thrown so ErrorHandler shows the message while the dialog stays open.
         Throw New Exception("Select a " & Common.Globals.Variables.TELLERASettings.DomainTitleSingular & " from the list.", Common.Globals.Variables.TELLERAException)
       End If
