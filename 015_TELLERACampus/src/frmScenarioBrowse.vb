@@ -135,7 +135,7 @@ Public Class frmScenarioBrowse
 
         ' Select first value in the case where the user's
         ' last selected domain has been made inactive.
-        If Me.cboDomain.CheckValueSelected = -9999 Then
+        If Me.cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
             Me.cboDomain.SelectedIndex = 0
         End If
 
@@ -153,7 +153,7 @@ Public Class frmScenarioBrowse
         Next
 
         ' This is the same -9999 check as for the domain. It falls back to the first term.
-        If Me.cboTerm.CheckValueSelected = -9999 Then
+        If Me.cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
             Me.cboTerm.SelectedIndex = 0
         End If
 

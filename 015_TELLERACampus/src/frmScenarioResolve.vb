@@ -265,7 +265,7 @@ Public Class frmScenarioResolve
 	''' </summary>
 	Private Sub SetUnitSubjects()
 		Try
-			If cboUnit.CheckValueSelected = -9999 Then
+			If cboUnit.CheckValueSelected = Constants.EMSIDNothing Then
 				cboUnit.SelectedValue = -1
 			End If
 			cboSubject.DataSource = List.CampusSubjects(intDomainID, CInt(cboUnit.SelectedValue), False, True)
@@ -283,8 +283,8 @@ Public Class frmScenarioResolve
 			' The current sort is carried across refreshes. On the first load there is no data
 			' source yet, so "Rank" is used.
 			If Not dgvCourseDates.DataSource Is Nothing Then strSort = CType(dgvCourseDates.DataSource, DataView).Sort
-			If cboUnit.CheckValueSelected = -9999 Then cboUnit.SelectedValue = -1
-			If cboSubject.CheckValueSelected = -9999 Then cboSubject.SelectedValue = -1
+			If cboUnit.CheckValueSelected = Constants.EMSIDNothing Then cboUnit.SelectedValue = -1
+			If cboSubject.CheckValueSelected = Constants.EMSIDNothing Then cboSubject.SelectedValue = -1
 
 			Dim dacDates As New DataAccessComponent
 			Dim pcParameters As SqlClient.SqlParameterCollection = dacDates.ParameterCollection
