@@ -120,7 +120,7 @@ Partial Public Class frmMatchCourseTypesRoomTypes
             SaveMatches()
 
             ' First check if the combobox selection is nothing - if so, set it to 0
-            If cboMatchType.CheckValueSelected = -9999 Then cboMatchType.SelectedIndex = 0
+            If cboMatchType.CheckValueSelected = Constants.EMSIDNothing Then cboMatchType.SelectedIndex = 0
 
             ' Get the selected item id
             intMatchID = cboMatchType.CheckValueSelected
@@ -165,7 +165,7 @@ Partial Public Class frmMatchCourseTypesRoomTypes
         Try
 
             ' Check to see if the matchid has been set to something
-            If intMatchID = -9999 Then Exit Sub
+            If intMatchID = Constants.EMSIDNothing Then Exit Sub
 
             ' Set the dataset, first table, and first column which is the resource, step off setting datatype
             Dim dsItems As New DataSet("Items")

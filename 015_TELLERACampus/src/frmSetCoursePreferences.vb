@@ -452,7 +452,7 @@ Public Class frmSetCoursePreferences
                 ' Keeps the room type the user had if the new building's list still contains it;
                 ' otherwise it falls back to 0.
                 cboRoomType.SelectedValue = intSelectedRoomTypeID
-                If cboRoomType.CheckValueSelected = -9999 Then cboRoomType.SelectedValue = 0
+                If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
 
 
                 'fill features .. put the set item into the array list
@@ -603,7 +603,7 @@ Public Class frmSetCoursePreferences
 
         Try
             'make sure the selected value is not -9999
-            If cboRoom.CheckValueSelected = -9999 Then cboRoom.SelectedValue = 0
+            If cboRoom.CheckValueSelected = Constants.EMSIDNothing Then cboRoom.SelectedValue = 0
 
             'if changed or initailize then set
             If intRoomID <> cboRoom.SelectedValue OrElse blnInitialize Then
@@ -650,7 +650,7 @@ Public Class frmSetCoursePreferences
 
         Try
             'make sure the selected value is not -9999   
-            If cboRoomType.CheckValueSelected = -9999 Then cboRoomType.SelectedValue = 0
+            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
 
             'if changed or initialize then set
             If intRoomTypeID <> cboRoomType.SelectedValue OrElse blnInitialize Then
@@ -969,8 +969,8 @@ Public Class frmSetCoursePreferences
             Else
 
                 'variables
-                If cboRoom2.CheckValueSelected = -9999 Then cboRoom2.SelectedValue = 0
-                If cboRoom3.CheckValueSelected = -9999 Then cboRoom3.SelectedValue = 0
+                If cboRoom2.CheckValueSelected = Constants.EMSIDNothing Then cboRoom2.SelectedValue = 0
+                If cboRoom3.CheckValueSelected = Constants.EMSIDNothing Then cboRoom3.SelectedValue = 0
 
                 'room 1 must be set for room 2 and 3 to work
                 If cboRoom.CheckValueSelected <= 0 Then
