@@ -18,7 +18,7 @@ Public Class frmSubjectBrowse
   ''' </summary>
   Private Sub cboDomain_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDomain.SelectionChangeCommitted, cboDomain.SelectedValueValidated
     Try
-      If cboDomain.CheckValueSelected = -9999 Then
+      If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
         cboDomain.SelectedIndex = 0
       End If
       Call FillList()

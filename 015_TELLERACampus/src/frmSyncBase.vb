@@ -135,7 +135,7 @@ Public Class frmSyncBase
 
     Private Sub cboStatus_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles cboStatus.SelectionChangeCommitted, cboStatus.SelectedValueValidated
         ' Falls back to All so SetItems never runs without a status filter.
-        If cboStatus.CheckValueSelected = -9999 Then
+        If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
             cboStatus.SelectedValue = CampusStatus.All
         End If
         SetItems()

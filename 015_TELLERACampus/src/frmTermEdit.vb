@@ -71,7 +71,7 @@ Public Class frmTermEdit
     Private Sub cboPostPublishEnrollment_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPostPublishEnrollment.SelectionChangeCommitted, cboPostPublishEnrollment.SelectedValueValidated
         Try
             ' A CheckValueSelected of -9999 also falls back to "Estimated".
-            If Me.cboPostPublishEnrollment.CheckValueSelected = -9999 Then Me.cboPostPublishEnrollment.Text = "Estimated"
+            If Me.cboPostPublishEnrollment.CheckValueSelected = Constants.EMSIDNothing Then Me.cboPostPublishEnrollment.Text = "Estimated"
         Catch objException As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(objException)
         End Try
