@@ -280,13 +280,13 @@ Partial Public Class AcademicBook
 
     End Sub
 
-    Private Sub Book_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub AcademicBook_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         GetAutoScrollPosition() ' save autoscroll position
         SavePreferences()
         splBook.Enabled = False
     End Sub
 
-    Private Sub Book_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AcademicBook_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The tooltip is created only when a user is loaded. The booking handlers use objToolTip
         ' without checking it for Nothing.
         If Not TELLERAUser Is Nothing Then

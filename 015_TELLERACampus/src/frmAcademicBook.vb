@@ -27,7 +27,7 @@ Public Class frmAcademicBook
 #Region "Form Events"
 
 	' Load Form
-	Private Sub frmBook_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub frmAcademicBook_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		' Initialized once on load, so the book opens on today's offset.
 		bkBook.InitializeBook(GetTodayOffSet)
@@ -35,7 +35,7 @@ Public Class frmAcademicBook
 	End Sub
 
 	' Activate Form
-	Private Sub frmBook_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+	Private Sub frmAcademicBook_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 		Try
 			If blnRefreshBook Then
 				blnRefreshBook = False

@@ -85,7 +85,7 @@ Public Class frmAcademicRoomPicker
 
 #Region " Event Handlers "
 
-    Private Sub frmRoomPicker_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAcademicRoomPicker_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FillForm()
 

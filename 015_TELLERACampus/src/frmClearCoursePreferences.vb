@@ -25,9 +25,9 @@ Public Class frmClearCoursePreferences
 #End Region 'Constructor
 
 #Region " Base Form Events "
-    Private Sub frmSetCoursePreferences_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmClearCoursePreferences_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         FillForm()
-    End Sub 'frmSetCoursePreferences_Load
+    End Sub 'frmClearCoursePreferences_Load
 
 #End Region 'Base Form Events
 

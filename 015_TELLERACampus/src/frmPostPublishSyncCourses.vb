@@ -82,7 +82,7 @@ Public Class frmPostPublishSyncCourses
 
 #Region " _Form "
 
-    Private Sub frmImportCourses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPostPublishSyncCourses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         FillForm()
     End Sub
 

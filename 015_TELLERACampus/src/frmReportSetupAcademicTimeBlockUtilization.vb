@@ -19,7 +19,7 @@ Public Class frmReportSetupAcademicTimeBlockUtilization
 
     End Sub
 
-    Private Sub frmReportSetupNoOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReportSetupAcademicTimeBlockUtilization_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 

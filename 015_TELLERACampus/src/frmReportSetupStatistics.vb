@@ -98,7 +98,7 @@ Public Class frmReportSetupStatistics
             chkIncludeInactiveCampusRooms.Visible = value
         End Set
     End Property
-    Private Sub frmReportSetupCourses_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReportSetupStatistics_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

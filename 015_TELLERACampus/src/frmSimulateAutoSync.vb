@@ -63,7 +63,7 @@ Public Class frmSimulateAutoSync
 
     End Sub
 
-    Private Sub frmOptimizeProgress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSimulateAutoSync_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' This overrides the designer's client size when the form loads.
             Me.Size = New Size(394, 89)

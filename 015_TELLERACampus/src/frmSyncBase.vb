@@ -49,7 +49,7 @@ Public Class frmSyncBase
         SyncCheck()
     End Sub
 
-    Private Sub frmCampusImport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSyncBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 
