@@ -114,7 +114,7 @@ Public Class rptCourseChanges
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCourseChanges_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             'Set the company name and system name into the header and footer
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName

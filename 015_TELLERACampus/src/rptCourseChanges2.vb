@@ -1169,7 +1169,7 @@ Public Class rptCourseChanges2
         End Try
     End Sub
 
-    Private Sub rptCourseChanges_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptCourseChanges2_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' The IDs are cached per fetched row so the Format handlers can look up history and
             ' custom fields for the row being printed.
@@ -1180,7 +1180,7 @@ Public Class rptCourseChanges2
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCourseChanges2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
 

@@ -6,7 +6,7 @@ Imports DataDynamics.ActiveReports.Document
 Public Class rptCourseChanges_History
 
 
-    Private Sub rptCourseChanges_Detail_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCourseChanges_History_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             ' Set at report start so every Date cell uses the user's short date-time format.
             txtDate.OutputFormat = TELLERAUser.FormatDateTimeShort

@@ -4,7 +4,7 @@ Public Class rptCourseConflictEvents
         InitializeComponent()
     End Sub
 
-    Private Sub rptEvents_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCourseConflictEvents_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         ' On any failure, the remaining captions and formats keep their designer defaults.
         Try

@@ -73,7 +73,7 @@ Public Class rptCourseConflicts
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCourseConflicts_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         ' sets the font used for 'flagging' conflicting events
 
         Try
@@ -96,7 +96,7 @@ Public Class rptCourseConflicts
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub rptCourseConflicts_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         ' releases the fonts created in ReportStart
         Try
             If fntNormal IsNot Nothing Then

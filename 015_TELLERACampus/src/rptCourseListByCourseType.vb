@@ -68,7 +68,7 @@ Public Class rptCourseListByCourseType
 
 #Region " Report Events "
 
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptCourseListByCourseType_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
             ' Saved for Detail_Format, which uses it to load the current course's user-defined
             ' fields.
@@ -78,7 +78,7 @@ Public Class rptCourseListByCourseType
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCourseListByCourseType_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName
             lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct

@@ -133,7 +133,7 @@ Public Class rptCourseListByDays
     ''' current detail row shows. If CourseID cannot be converted, the handler runs and the previous
     ''' course's ID stays in place.
     ''' </summary>
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptCourseListByDays_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
             'Save the current CourseID.
             intCourseID = CInt(Fields("CourseID").Value)
@@ -144,7 +144,7 @@ Public Class rptCourseListByDays
     ''' <summary>
     ''' Runs once before any record, so the time and date formats apply to every row.
     ''' </summary>
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCourseListByDays_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct

@@ -802,7 +802,7 @@ Public Class rptCourseListByEstimatedEnrollment
 #Region " Report Events "
 
 	' Assign Values to Variables
-	Private Sub rptCourseList_FetchData(ByVal sender As System.Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+	Private Sub rptCourseListByEstimatedEnrollment_FetchData(ByVal sender As System.Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
 		Try
 			' Detail_Format reads this ID to load the record's user defined fields, so it has to
 			' be set here first. If CourseID cannot be converted, the error is logged and the
@@ -814,7 +814,7 @@ Public Class rptCourseListByEstimatedEnrollment
 	End Sub
 
 	' Assign Report Values to Labels and Textboxes
-	Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+	Private Sub rptCourseListByEstimatedEnrollment_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 		Try
 			Me.lblCompanyName.Text = TELLERA.Common.Globals.Variables.TELLERASettings.CompanyName
 			Me.lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct

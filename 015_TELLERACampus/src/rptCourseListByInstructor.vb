@@ -82,7 +82,7 @@ Public Class rptCourseListByInstructor
   ''' Runs for each record before its Detail Format, so intCourseID holds the current row's CourseID
   ''' when the custom fields are looked up.
   ''' </summary>
-  Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+  Private Sub rptCourseListByInstructor_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
 
     Try
       intCourseID = CType(Fields("CourseID").Value, Integer)
@@ -99,7 +99,7 @@ Public Class rptCourseListByInstructor
   ''' <summary>
   ''' Formats are set here, before any record is laid out.
   ''' </summary>
-  Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+  Private Sub rptCourseListByInstructor_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
     Try
       lblCompanyName.Text = Variables.TELLERASettings.CompanyName

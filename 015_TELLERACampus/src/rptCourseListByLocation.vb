@@ -62,7 +62,7 @@ Public Class rptCourseListByLocation
         End Try
     End Sub
 
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptCourseListByLocation_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' Detail_Format reads this to load the user defined fields of the row being printed.
             intCourseID = Fields("CourseID").Value
@@ -71,7 +71,7 @@ Public Class rptCourseListByLocation
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCourseListByLocation_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct

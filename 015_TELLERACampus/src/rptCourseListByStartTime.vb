@@ -58,7 +58,7 @@ Public Class rptCourseListByStartTime
     ''' Saves this record's CourseID for Detail_Format, which runs after this for the same row and
     ''' loads that course's user-defined fields.
     ''' </summary>
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptCourseListByStartTime_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
             intCourseID = CType(Me.Fields("CourseID").Value, Integer)
         Catch ex As Exception
@@ -69,7 +69,7 @@ Public Class rptCourseListByStartTime
     ''' <summary>
     ''' Applies the user's time and date formats before any row is formatted.
     ''' </summary>
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCourseListByStartTime_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             Me.lblCompanyName.Text = Globals.Variables.TELLERASettings.CompanyName
             Me.lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct

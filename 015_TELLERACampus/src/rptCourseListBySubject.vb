@@ -56,7 +56,7 @@ Public Class rptCourseListBySubject
 
 #Region "Do not Loop"
 
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptCourseListBySubject_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' Detail_Format reads intCourseID to load this course's user-defined fields, so it
             ' must be stored for each row before the detail section formats.
@@ -68,7 +68,7 @@ Public Class rptCourseListBySubject
 
 #End Region
 #Region "Report Events"
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+    Private Sub rptCourseListBySubject_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
         Try
 
             Me.lblCompanyName.Text = TELLERA.Common.Globals.Variables.TELLERASettings.CompanyName

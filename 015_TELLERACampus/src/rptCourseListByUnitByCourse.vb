@@ -108,12 +108,12 @@ Partial Public Class rptCourseListByUnitByCourse
 
     '********************************************************************************
     '*
-    '* Procedure:   rptCourseList_FetchData
+    '* Procedure:   rptCourseListByUnitByCourse_FetchData
     '*
     '* Description: Gets the course ID of the current row.
     '*
     '********************************************************************************
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptCourseListByUnitByCourse_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
 
         Try
             ' Detail_Format reads this course ID to load the user defined fields, so it must be
@@ -127,12 +127,12 @@ Partial Public Class rptCourseListByUnitByCourse
 
     '********************************************************************************
     '*
-    '* Procedure:   rptCourseList_ReportStart
+    '* Procedure:   rptCourseListByUnitByCourse_ReportStart
     '*
     '* Description: Set company name, product name and date and time formats.
     '*
     '********************************************************************************
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCourseListByUnitByCourse_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
             Me.lblCompanyName.Text = TELLERA.Common.Globals.Variables.TELLERASettings.CompanyName

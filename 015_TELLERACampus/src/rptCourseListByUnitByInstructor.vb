@@ -61,7 +61,7 @@ Public Class rptCourseListByUnitByInstructor
     ''' A null or non-numeric CourseID throws in CInt, and intCourseID keeps the previous row's
     ''' value.
     ''' </summary>
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptCourseListByUnitByInstructor_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
             intCourseID = CInt(Fields("CourseID").Value)
         Catch ex As Exception
@@ -72,7 +72,7 @@ Public Class rptCourseListByUnitByInstructor
     ''' <summary>
     ''' Formats come from the current user's settings once per run.
     ''' </summary>
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCourseListByUnitByInstructor_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct
