@@ -753,7 +753,7 @@ Public Class rptCoursePreferencesReport
         End Try
     End Sub
 
-    Private Sub rptCourseChanges_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptCoursePreferencesReport_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' If ID is null or not numeric, CInt throws and intID keeps the previous record's
             ' value, so the next detail filters on that earlier ID.
@@ -762,7 +762,7 @@ Public Class rptCoursePreferencesReport
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCoursePreferencesReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
             lblTELLERA.Text = TELLERAProduct

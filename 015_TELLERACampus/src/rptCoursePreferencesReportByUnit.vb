@@ -765,7 +765,7 @@ Public Class rptCoursePreferencesReportByUnit
 
     End Sub
 
-    Private Sub rptCourseChanges_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptCoursePreferencesReportByUnit_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
 
         Try
             ' FetchData runs for each record before its Detail section is formatted, so intID
@@ -778,7 +778,7 @@ Public Class rptCoursePreferencesReportByUnit
     End Sub
 
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCoursePreferencesReportByUnit_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName

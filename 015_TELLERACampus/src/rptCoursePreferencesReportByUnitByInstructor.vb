@@ -794,7 +794,7 @@ Public Class rptCoursePreferencesReportByUnitByInstructor
     ''' <param name="sender"></param>
     ''' <param name="eArgs"></param>
     ''' <remarks></remarks>
-    Private Sub rptCourseChanges_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptCoursePreferencesReportByUnitByInstructor_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' If ID is null or not numeric, CInt throws and intID keeps the previous row's value.
             ' That row would then show the previous section's preferences.
@@ -804,7 +804,7 @@ Public Class rptCoursePreferencesReportByUnitByInstructor
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCoursePreferencesReportByUnitByInstructor_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
 
             lblCompanyName.Text = TELLERASettings.CompanyName

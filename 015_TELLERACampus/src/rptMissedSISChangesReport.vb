@@ -756,7 +756,7 @@ Public Class rptMissedSISChangesReport
     ''' Stores the key and state fields of the current row for Detail_Format. The data source must
     ''' supply ID, CourseID, RecordState and CourseRecordState.
     ''' </summary>
-    Private Sub rptCourseChanges_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptMissedSISChangesReport_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
 
         Try
 
@@ -779,7 +779,7 @@ Public Class rptMissedSISChangesReport
     ''' Fills the company name and product label, and applies the user's time format to both time
     ''' columns before any row is printed.
     ''' </summary>
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptMissedSISChangesReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
 

@@ -58,11 +58,11 @@ Public Class rptUnaddressedPreferencesByUnit
 		End Try
 	End Sub
 
-	Private Sub rptUnaddressedPreferences_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+	Private Sub rptUnaddressedPreferencesByUnit_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
 		intParentID = CType(Fields("ID").Value, Integer)
 	End Sub
 
-	Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+	Private Sub rptUnaddressedPreferencesByUnit_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 		Try
 			lblCompanyName.Text = TELLERASettings.CompanyName
 			lblTELLERA.Text = DataAccessComponent.TELLERAProduct

@@ -68,14 +68,14 @@ Public Class rptUnaddressedPreferencesByUnitByInstructor
         End Try
     End Sub
 
-    Private Sub rptUnaddressedPreferences_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptUnaddressedPreferencesByUnitByInstructor_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
 
         ' Saves the current row's ID for the preference filters in Detail_Format.
         intParentID = CInt(Me.Fields.Item("ID").Value)
 
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptUnaddressedPreferencesByUnitByInstructor_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         'sets the report properties
 
         Try
