@@ -365,7 +365,7 @@ Public Class rptTimeBlockTemplates
         End Try
     End Sub
 
-    Private Sub rptFinalExamSessions_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptTimeBlockTemplates_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' FetchData runs before Detail formats, so the ID saved here is the one Detail_Format
             ' uses to filter the days. With Option Strict Off the field value is converted to

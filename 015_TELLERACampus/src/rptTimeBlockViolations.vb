@@ -76,7 +76,7 @@ Public Class rptTimeBlockViolations
         End Try
     End Sub
 
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptTimeBlockViolations_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
 
         Try
             ' Keeps the current record's course ID so Detail_Format can look up that section's
@@ -89,7 +89,7 @@ Public Class rptTimeBlockViolations
 
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptTimeBlockViolations_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
             Me.lblCompanyName.Text = TELLERASettings.CompanyName

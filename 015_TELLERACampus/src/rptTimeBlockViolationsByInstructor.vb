@@ -66,7 +66,7 @@ Public Class rptTimeBlockViolationsByInstructor
         End Try
     End Sub
 
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptTimeBlockViolationsByInstructor_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' Runs before Detail_Format for each row, so the UDF lookup there uses this row's
             ' course. If CourseID is null the cast throws, the error is handled, and intCourseID
@@ -78,7 +78,7 @@ Public Class rptTimeBlockViolationsByInstructor
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptTimeBlockViolationsByInstructor_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             Me.lblTELLERA.Text = DataAccessComponent.TELLERAProduct

@@ -60,7 +60,7 @@ Public Class rptTimeBlockViolationsByUnitByCourse
         End Try
     End Sub
 
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptTimeBlockViolationsByUnitByCourse_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             Me.intCourseID = CType(Me.Fields("CourseID").Value, Integer)
         Catch ex As Exception
@@ -68,7 +68,7 @@ Public Class rptTimeBlockViolationsByUnitByCourse
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptTimeBlockViolationsByUnitByCourse_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.lblCompanyName.Text = TELLERA.Common.Globals.Variables.TELLERASettings.CompanyName
             Me.lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct

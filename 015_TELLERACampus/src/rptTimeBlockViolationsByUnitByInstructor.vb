@@ -882,7 +882,7 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
         End Try
     End Sub
 
-    Private Sub rptCourseList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptTimeBlockViolationsByUnitByInstructor_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
 
         Try
             ' FetchData runs before the Detail section formats the same record, so this CourseID
@@ -900,7 +900,7 @@ Public Class rptTimeBlockViolationsByUnitByInstructor
     ''' Time and date formats come from the current user's settings and are applied once, before any
     ''' record is formatted.
     ''' </summary>
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptTimeBlockViolationsByUnitByInstructor_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
             'Fill the report header information
