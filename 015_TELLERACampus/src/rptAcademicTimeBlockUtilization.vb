@@ -734,7 +734,7 @@ Public Class rptAcademicTimeBlockUtilization
         End Try
     End Sub
 
-    Private Sub rptRoomFeatures_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptAcademicTimeBlockUtilization_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         Try
             Me.lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct
             ' The data field is expected to hold a fraction, so 0.75 prints as 75.00 %.

@@ -42,7 +42,7 @@ Partial Public Class rptAcademicUnitStatistics_ByTimeBlock
 		End Try
 	End Sub
 
-	Private Sub rptAcademicUnitStatistics_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+	Private Sub rptAcademicUnitStatistics_ByTimeBlock_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 		Try
 
 			lblCompanyName.Text = Variables.TELLERASettings.CompanyName

@@ -73,7 +73,7 @@ Public Class rptDomainRooms
 
     End Sub
 
-    Private Sub rptBuildingCategories_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptDomainRooms_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
 

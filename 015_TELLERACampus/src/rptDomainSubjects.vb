@@ -516,7 +516,7 @@ Public Class rptDomainSubjects
     ''' <summary>
     ''' Runs once per report run, before any section is formatted.
     ''' </summary>
-    Private Sub rptBuildingCategories_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptDomainSubjects_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCampusDomain.Text = Variables.TELLERASettings.DomainTitleSingular
             lblTELLERA.Text = TELLERAProduct

@@ -63,7 +63,7 @@ Public Class rptDomains
         End Try
     End Sub
 
-    Private Sub rptBuildingCategories_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptDomains_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             ' ReportStart runs once, before any page header is formatted.
             lblCampusDomain.Text = TELLERA.Common.Globals.Variables.TELLERASettings.DomainTitleSingular

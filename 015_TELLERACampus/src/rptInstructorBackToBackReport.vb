@@ -53,7 +53,7 @@ Public Class rptInstructorBackToBackReport
         End Try
     End Sub
 
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptInstructorBackToBackReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             'Setup Header and Footer Information
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName

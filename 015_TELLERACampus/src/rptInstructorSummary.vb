@@ -559,7 +559,7 @@ Public Class rptInstructorSummary
     ''' ReportStart fires once before any section renders, so both labels replace their designer
     ''' text before the first page.
     ''' </summary>
-    Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptInstructorSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             Me.lblTELLERA.Text = DataAccessComponent.TELLERAProduct

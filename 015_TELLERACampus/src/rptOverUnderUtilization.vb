@@ -74,7 +74,7 @@ Public Class rptOverUnderUtilization
 
 #Region " Code Provided: Report Object, conditional page modes "
 
-  Private Sub rptCourseList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+  Private Sub rptOverUnderUtilization_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
     Try
 

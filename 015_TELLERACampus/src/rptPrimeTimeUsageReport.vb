@@ -29,7 +29,7 @@ Public Class rptPrimeTimeUsageReport
             Globals.Functions.ErrorHandler(exc)
         End Try
     End Sub
-    Private Sub rptCourseTypeAnalysis_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptPrimeTimeUsageReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = Globals.Variables.TELLERASettings.CompanyName
             lblAcademicUnit.Text = Globals.Variables.TELLERASettings.AcademicUnitTitleSingular

@@ -73,7 +73,7 @@ Public Class rptRoomStatistics
         End Try
     End Sub
 
-    Private Sub rptClassroomUtilization_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomStatistics_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = TELLERA.Common.Globals.Variables.TELLERASettings.CompanyName
             lblBuilding.Text = TELLERA.Common.Globals.Variables.TELLERASettings.BuildingTitleSingular

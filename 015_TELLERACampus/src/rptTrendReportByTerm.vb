@@ -63,7 +63,7 @@ Public Class rptTrendReportByTerm
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptTrendSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptTrendReportByTerm_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct
         Catch ex As Exception

@@ -84,7 +84,7 @@ Public Class rptTrendReportByTermByAcademicUnit
     ''' Done once at report start, replacing designer text in the footer and the unit column
     ''' heading.
     ''' </summary>
-    Private Sub rptTrendSummary_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+    Private Sub rptTrendReportByTermByAcademicUnit_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct
             lblUnit.Text = Variables.TELLERASettings.AcademicUnitTitleSingular

@@ -60,7 +60,7 @@ Partial Public Class rptUnitRooms
         Me.txtUnitDescription.Visible = False
     End Sub
 
-    Private Sub rptBuildingCategories_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptUnitRooms_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.lblUnit.Text = TELLERA.Common.Globals.Variables.TELLERASettings.AcademicUnitTitleSingular
             Me.lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct

@@ -63,7 +63,7 @@ Public Class rptUnitSubjects
 
     End Sub
 
-    Private Sub rptBuildingCategories_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptUnitSubjects_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         'PURPOSE: Format page footer part of report
 
         Try

@@ -79,7 +79,7 @@ Public Class rptUnits
         End If
     End Sub
 
-    Private Sub rptBuildingCategories_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptUnits_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             Me.lblUnit.Text = "Campus " & Variables.TELLERASettings.AcademicUnitTitleSingular
             Me.lblTELLERA.Text = DataAccessComponent.TELLERAProduct
