@@ -418,7 +418,7 @@ Public Class frmOptimizeProgress
 
             Select Case intMode
                 Case ProgressMode.Optimize, ProgressMode.Publish
-                    'E4395 Perform instructor sync first in its own transaction. If courses are changed in the
+                    'Perform instructor sync first in its own transaction. If courses are changed in the
                     'course sync, we want the instructor sync changes persisted even we abort the overall course sync transaction.
                     Functions.SyncInstructors()
                     Return Functions.LoadCourses(intDomainTermID, strSISTermID, False)
