@@ -289,7 +289,7 @@ Public Class frmSyncBuildings
         Dim dac As DataAccessComponent
         Dim prmCollection As SqlParameterCollection
         Dim dtrReader As DataTableReader
-        Dim intBool As Boolean
+        Dim blnUnsync As Boolean
 
         Try
 
@@ -328,9 +328,9 @@ Public Class frmSyncBuildings
 
             '---can we unsync it (i.e. we still have an active room that is synced)?
             dtrReader = dac.ExecuteReader("tellera_CAM_UnsyncBuildingsCheck", prmCollection)
-            ' If the check returns no row, intBool stays False and the unsync is refused.
+            ' If the check returns no row, blnUnsync stays False and the unsync is refused.
             If dtrReader.Read Then
-                intBool = dtrReader.Item("Unsync")
+                blnUnsync = dtrReader.Item("Unsync")
             End If
             dtrReader.Close()
             dtrReader = Nothing
@@ -345,7 +345,7 @@ Public Class frmSyncBuildings
             dsBuildings = Nothing
 
             '---start if false one error
-            If intBool = False Then
+            If blnUnsync = False Then
                 Throw New Exception("Cannot Unsync. One or more selected " & Variables.TELLERASettings.BuildingTitlePlural & " have " & Variables.TELLERASettings.RoomTitlePlural & " that are still Synchronized.", Variables.TELLERAException)
             End If
 
