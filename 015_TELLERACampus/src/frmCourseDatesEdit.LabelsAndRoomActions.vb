@@ -117,24 +117,24 @@ Partial Public Class frmCourseDatesEdit
 
             If (frm.ShowDialog(Me) = DialogResult.OK) Then
 
-                Dim bln As Boolean
+                Dim blnSuccess As Boolean
                 Dim dac As New DataAccessComponent
                 Dim cmd As Data.SqlClient.SqlParameterCollection = dac.ParameterCollection
                 cmd.Add("@ScenarioID", SqlDbType.Int).Value = intScenarioID
                 cmd.Add("@RoomID", SqlDbType.Int).Value = frm.RoomID
                 cmd.Add("@CourseDatesID", SqlDbType.Int).Value = DirectCast(TELLERAObject, CourseDates).ID
                 ' The room is only assigned if the procedure returns a row with Success true. No
-                ' row leaves bln False, so an empty result counts as a failed assignment.
+                ' row leaves blnSuccess False, so an empty result counts as a failed assignment.
                 Dim dtr As DataTableReader = dac.ExecuteReader("tellera_CAM_ResolveRoom", cmd)
                 If (dtr.Read) Then
-                    bln = CBool(dtr("Success"))
+                    blnSuccess = CBool(dtr("Success"))
                 End If
                 dtr.Close()
 
                 ' The throw skips the Dispose at the end of the Try, so the dialog is released
                 ' here first. The message reaches the user through ErrorHandler, and txtRoom keeps
                 ' its old text.
-                If (Not bln) Then
+                If (Not blnSuccess) Then
                     frm.Dispose()
                     frm = Nothing
                     Throw New Exception(TELLERASettings.RoomTitleSingular & " could not be Assigned due to a conflict and/or Capacity issue.", TELLERAException)
