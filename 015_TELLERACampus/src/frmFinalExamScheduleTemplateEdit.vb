@@ -511,45 +511,45 @@ Public Class frmFinalExamScheduleTemplateEdit
 
                             Case 0, 1, 2, 3, 4, 5, 6
 
-                                Dim blnBoolean As Boolean
+                                Dim blnDaySet As Boolean
 
                                 ' Only "true" in any case, or "1", sets a day. Blank or any other
                                 ' text leaves it off.
                                 If strData.Length <> 0 AndAlso (strData.ToLower = "true" OrElse strData = "1") Then
-                                    blnBoolean = True
+                                    blnDaySet = True
                                 Else
-                                    blnBoolean = False
+                                    blnDaySet = False
                                 End If
 
                                 Select Case intColumn
 
                                     Case 0
 
-                                        objRow("Sunday") = blnBoolean
+                                        objRow("Sunday") = blnDaySet
 
                                     Case 1
 
-                                        objRow("Monday") = blnBoolean
+                                        objRow("Monday") = blnDaySet
 
                                     Case 2
 
-                                        objRow("Tuesday") = blnBoolean
+                                        objRow("Tuesday") = blnDaySet
 
                                     Case 3
 
-                                        objRow("Wednesday") = blnBoolean
+                                        objRow("Wednesday") = blnDaySet
 
                                     Case 4
 
-                                        objRow("Thursday") = blnBoolean
+                                        objRow("Thursday") = blnDaySet
 
                                     Case 5
 
-                                        objRow("Friday") = blnBoolean
+                                        objRow("Friday") = blnDaySet
 
                                     Case 6
 
-                                        objRow("Saturday") = blnBoolean
+                                        objRow("Saturday") = blnDaySet
 
                                 End Select
 
