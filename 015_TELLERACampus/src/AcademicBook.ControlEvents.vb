@@ -402,7 +402,7 @@ Partial Public Class AcademicBook
         Dim intBuildings As Integer
         Try
             tmrInitialLoad.Enabled = False
-            SendMessage(Handle, 11, 1, 0)
+            SendMessage(Handle, WM_SETREDRAW, 1, 0)
             ' Invalidate(True) repaints child controls as well as this one.
             Invalidate(True)
             intBuildings = mcbBuilding.DataSource.Count
@@ -537,7 +537,7 @@ Partial Public Class AcademicBook
                     FillRooms()
                     pnlRoomsBody.Height = 0
                     mcbBuilding.DroppedDown = True
-                    SendMessage(Handle, 11, 1, 0)
+                    SendMessage(Handle, WM_SETREDRAW, 1, 0)
                     Invalidate(True)
                 Else
                     GetAutoScrollPosition() ' save autoscroll position

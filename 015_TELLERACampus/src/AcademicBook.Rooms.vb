@@ -170,9 +170,8 @@ Partial Public Class AcademicBook
             lblCapacity.Visible = Variables.TELLERAUser.AcademicBookShowCapacity AndAlso Not rdoInstructor.Checked
             Cursor = Cursors.WaitCursor
 
-            '11 = WM_SETREDRAW
             'freeze window redrawing
-            SendMessage(Handle, 11, 0, 0)
+            SendMessage(Handle, WM_SETREDRAW, 0, 0)
 
             'make sure panel is visible in case we turned it off using FocusOnInstructor (need this if user changes settings)
             Me.pnlBookingsBody.Visible = True
@@ -224,7 +223,7 @@ Partial Public Class AcademicBook
             If mcbBuilding.SelectedValue = -1 AndAlso Not Variables.TELLERAUser.AcademicBookViewAllBuildings Then
                 mcbBuilding.SelectedIndex = -1
                 'unfreeze window redrawing
-                SendMessage(Handle, 11, 1, 0)
+                SendMessage(Handle, WM_SETREDRAW, 1, 0)
                 Invalidate(True)
                 Exit Sub
             End If
@@ -572,9 +571,8 @@ Partial Public Class AcademicBook
             pnlHeader.Enabled = True
             blnFillingBook = False
 
-            '11 = WM_SETREDRAW
             'unfreeze window redrawing
-            SendMessage(Handle, 11, 1, 0)
+            SendMessage(Handle, WM_SETREDRAW, 1, 0)
 
             ' Children are invalidated because painting was suppressed while redraw was frozen.
             Invalidate(True)

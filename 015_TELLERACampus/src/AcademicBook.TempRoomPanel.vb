@@ -112,7 +112,7 @@ Partial Public Class AcademicBook
         Application.DoEvents()
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-        SendMessage(Me.Handle, 11, 0, 0)
+        SendMessage(Me.Handle, Constants.WM_SETREDRAW, 0, 0)
 
         Dim ctlControl As Windows.Forms.Control
         Dim lngControl As Integer
