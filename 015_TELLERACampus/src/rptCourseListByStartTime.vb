@@ -93,9 +93,9 @@ Public Class rptCourseListByStartTime
                 If dvUDFs.Count > 0 Then
                     ' A new subreport is built for each row because each course has its own field
                     ' list.
-                    Dim rptX As New rptUDFs
-                    rptX.DataSource = dvUDFs
-                    Me.subUDFs.Report = rptX
+                    Dim rptCourseUDFs As New rptUDFs
+                    rptCourseUDFs.DataSource = dvUDFs
+                    Me.subUDFs.Report = rptCourseUDFs
                     Me.subUDFs.Visible = True
                     Me.lblUDFs.Visible = True
                 Else
