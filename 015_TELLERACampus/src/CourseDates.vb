@@ -1034,9 +1034,9 @@ Public Class CourseDates
                 Dim intEditType As Integer
                 ' An ID of 0 marks a record that has not been stored yet.
                 If ID = 0 Then
-                    intEditType = 1 'ADD
+                    intEditType = Constants.EditType.Add
                 Else
-                    intEditType = 2 'EDIT
+                    intEditType = Constants.EditType.Edit
                 End If
 
                 .Add("@EditType", SqlDbType.Int).Value = intEditType
@@ -1109,7 +1109,7 @@ Public Class CourseDates
                 ' On an add, the procedure returns the new ID as NextCounter, and a value of 0
                 ' or less counts as failure. On an edit, it returns Success. If no row comes
                 ' back at all, intReturn stays 0 and the save is treated as failed.
-                If intEditType = 1 Then ' ADD
+                If intEditType = Constants.EditType.Add Then
                     If dtr.Read Then
                         ID = dtr.Item("NextCounter")
                         dtr.Close()
