@@ -150,7 +150,7 @@ Public Class frmTermBrowse
         End If
         ' Unless the user type is 1 or the user holds CampusAllowDomainSelection, the domain stays
         ' locked to the value chosen above.
-        If Variables.TELLERAUser.Type <> 1 AndAlso Not Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection]) Then
+        If Variables.TELLERAUser.Type <> UserType.Administrator AndAlso Not Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection]) Then
             lblDomain.Enabled = False
             cboDomain.Enabled = False
         End If
