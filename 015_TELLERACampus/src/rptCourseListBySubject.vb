@@ -88,13 +88,13 @@ Public Class rptCourseListBySubject
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         Try
             If blnShowUDFs = True Then
-                Dim uv As DataView
-                uv = TELLERA.Common.LocalList.UserDefinedFields(Common.Constants.ParentType.Course, intCourseID, False)
+                Dim dvUDFs As DataView
+                dvUDFs = TELLERA.Common.LocalList.UserDefinedFields(Common.Constants.ParentType.Course, intCourseID, False)
 
-                If uv.Count > 0 Then
+                If dvUDFs.Count > 0 Then
                     ' A new subreport for each row binds only this course's fields.
                     Dim rUDFs As New rptUDFs
-                    rUDFs.DataSource = uv
+                    rUDFs.DataSource = dvUDFs
 
                     Me.subUDFs.Report = rUDFs
                     ' The same controls are reused for every row and the other branches hide them,
