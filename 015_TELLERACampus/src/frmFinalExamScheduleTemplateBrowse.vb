@@ -269,7 +269,7 @@ Public Class FinalExamScheduleTemplateDay
     Public Function Validate() As Boolean
         Try
             Dim objErrorList As New ErrorList
-            Dim dvwTest As DataView
+            Dim dvwDuplicates As DataView
             ' Cleared on each run so ControlTag names only a field from this run.
             strControlTag = String.Empty
             ' In multi-edit the required-field checks are skipped, but the duplicate check below
@@ -290,22 +290,22 @@ Public Class FinalExamScheduleTemplateDay
 
             ' The filter is set on a copy, so the caller's view and its table are left as they
             ' were.
-            dvwTest = New DataView(dvwDays.Table.Copy)
+            dvwDuplicates = New DataView(dvwDays.Table.Copy)
             ' The search runs only when a day flag or a class time differs from its original. An
             ' unchanged row would otherwise match itself and be reported as a duplicate. Final
             ' exam times and SecondWeek are not part of the key.
             If Me.OriginalSunday <> Me.Sunday OrElse Me.OriginalMonday <> Me.Monday OrElse Me.OriginalTuesday <> Me.Tuesday OrElse Me.OriginalWednesday <> Me.Wednesday OrElse Me.OriginalThursday <> Me.Thursday OrElse Me.OriginalFriday <> Me.Friday OrElse Me.OriginalSaturday <> Me.Saturday OrElse Me.dteStartTime <> Me.OriginalStartTime OrElse Me.dteEndTime <> Me.OriginalEndTime Then
                 ' Rows flagged Deleted are ignored, so a deleted day does not block reuse of its
                 ' day and time pair.
-                dvwTest.RowFilter = "Deleted = 0 AND Sunday = " & IIf(Me.Sunday, 1, 0) & " AND Monday = " & IIf(Me.Monday, 1, 0) & "AND Tuesday = " & IIf(Me.Tuesday, 1, 0) & " AND Wednesday = " & IIf(Me.Wednesday, 1, 0) & " AND Thursday = " & IIf(Me.Thursday, 1, 0) & " AND Friday = " & IIf(Me.Friday, 1, 0) & " AND Saturday = " & IIf(Me.Saturday, 1, 0) & " AND [Start Time] = '" & Me.dteStartTime & "' AND [End Time] = '" & Me.dteEndTime & "'"
-                If dvwTest.Count > 0 Then
+                dvwDuplicates.RowFilter = "Deleted = 0 AND Sunday = " & IIf(Me.Sunday, 1, 0) & " AND Monday = " & IIf(Me.Monday, 1, 0) & "AND Tuesday = " & IIf(Me.Tuesday, 1, 0) & " AND Wednesday = " & IIf(Me.Wednesday, 1, 0) & " AND Thursday = " & IIf(Me.Thursday, 1, 0) & " AND Friday = " & IIf(Me.Friday, 1, 0) & " AND Saturday = " & IIf(Me.Saturday, 1, 0) & " AND [Start Time] = '" & Me.dteStartTime & "' AND [End Time] = '" & Me.dteEndTime & "'"
+                If dvwDuplicates.Count > 0 Then
                     ' The times in the message use the user's own time format.
                     objErrorList.Add("Day/Time combination '" & GetCampusDaysOfWeek(Me.Sunday, Me.Monday, Me.Tuesday, Me.Wednesday, Me.Thursday, Me.Friday, Me.Saturday) & " " & Format(Me.dteStartTime, TELLERAUser.FormatTime) & " - " & Format(Me.dteEndTime, TELLERAUser.FormatTime) & "' is already in use.")
                     SetControlTag(objErrorList, "Days")
                 End If
             End If
-            dvwTest.Dispose()
-            dvwTest = Nothing
+            dvwDuplicates.Dispose()
+            dvwDuplicates = Nothing
 
             If objErrorList.ErrorsExist Then
                 objErrorList.Show()
