@@ -389,8 +389,8 @@ Public Class frmAcademicBrowse
 
                 Dim dvTerm As DataRowView
 
-                Dim eTemp As Constants.BrowseType = CInt(mcbBrowse.SelectedValue)
-                If eTemp <> Constants.BrowseType.CourseDateOnly AndAlso eTemp <> Constants.BrowseType.CourseSpaceOnly Then
+                Dim eBrowseType As Constants.BrowseType = CInt(mcbBrowse.SelectedValue)
+                If eBrowseType <> Constants.BrowseType.CourseDateOnly AndAlso eBrowseType <> Constants.BrowseType.CourseSpaceOnly Then
                     Select Case BrowseFilter.OpenInNavigator
                         Case Reservations.BrowseFilter.OpenNavigatorMode.Course
                             Dim objCurrent As New frmCourseNavigator(CInt(r.Item("Course ID")), ScenarioID, Scenario)
