@@ -23,17 +23,17 @@ Public Class frmSyncSubjects
     End Sub
 
     Private Function Subjects() As DataView
-        Dim axTELLERACampus As New TelleraCampusService
+        Dim wsCampus As New TelleraCampusService
         Dim dac As Common.DataAccessComponent = Nothing
         Try
-        axTELLERACampus.Url = Common.Globals.Variables.TELLERASettings.CampusWebServiceURL
+        wsCampus.Url = Common.Globals.Variables.TELLERASettings.CampusWebServiceURL
         Dim wsToken As String
         If Common.Globals.Variables.TELLERAUser.IALoggedIn Then
-            wsToken = Common.Globals.Functions.GetPublicToken(axTELLERACampus.AuthenticateNetworkUser(Common.Globals.Variables.TELLERAUser.NetworkID))
+            wsToken = Common.Globals.Functions.GetPublicToken(wsCampus.AuthenticateNetworkUser(Common.Globals.Variables.TELLERAUser.NetworkID))
         Else
-            wsToken = Common.Globals.Functions.GetPublicToken(axTELLERACampus.AuthenticateUser(Common.Globals.Variables.TELLERAUser.UserName, Common.Functions.Decrypt(Common.Globals.Variables.TELLERAUser.Password)))
+            wsToken = Common.Globals.Functions.GetPublicToken(wsCampus.AuthenticateUser(Common.Globals.Variables.TELLERAUser.UserName, Common.Functions.Decrypt(Common.Globals.Variables.TELLERAUser.Password)))
         End If
-        Dim ds As DataSet = axTELLERACampus.GetSubjects(wsToken)
+        Dim ds As DataSet = wsCampus.GetSubjects(wsToken)
         For Each dc As DataColumn In ds.Tables(0).Columns
             ' With attribute mapping, GetXml writes each column as an attribute of its row element
             ' instead of as a child element.
@@ -48,7 +48,7 @@ Public Class frmSyncSubjects
         Return dv
         Finally
             If dac IsNot Nothing Then dac.Dispose()
-            axTELLERACampus.Dispose()
+            wsCampus.Dispose()
         End Try
     End Function
 
