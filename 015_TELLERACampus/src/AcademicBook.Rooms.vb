@@ -151,7 +151,7 @@ Partial Public Class AcademicBook
         Dim i As Integer = 0
         Dim dr As DataRowView
         Dim strCurrentBuilding As String = String.Empty
-        Dim r As Integer
+        Dim intBuildingRoomCount As Integer
         Dim intRoomY As Integer
         Dim intPanelRoomWidth As Integer
         Dim intWidth As Single
@@ -249,10 +249,10 @@ Partial Public Class AcademicBook
                             strCurrentBuilding = dr("Building")
 
                             If lblCurrentBuilding IsNot Nothing Then
-                                lblCurrentBuilding.RoomCount = r
+                                lblCurrentBuilding.RoomCount = intBuildingRoomCount
                             End If
 
-                            r = 0
+                            intBuildingRoomCount = 0
 
                             lblRoom = NewRoomLabel(True)
 
@@ -394,7 +394,7 @@ Partial Public Class AcademicBook
                         newrow(0) = String.Empty
                         dt.Rows.Add(newrow)
 
-                        r += 1
+                        intBuildingRoomCount += 1
 
                         'get the room label width
                         textSize = g.MeasureString(lblRoom.Text & "xx", lblRoom.Font, 500)
@@ -467,7 +467,7 @@ Partial Public Class AcademicBook
                         ' building's RoomCount and adds the blank border row.
                         If i = dvwRooms.Count Then
                             If lblCurrentBuilding IsNot Nothing Then
-                                lblCurrentBuilding.RoomCount = r
+                                lblCurrentBuilding.RoomCount = intBuildingRoomCount
                             End If
 
                             intRoomY += intRoomLabelHeight
