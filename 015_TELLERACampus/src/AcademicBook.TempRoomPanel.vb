@@ -115,7 +115,7 @@ Partial Public Class AcademicBook
         SendMessage(Me.Handle, Constants.WM_SETREDRAW, 0, 0)
 
         Dim ctlControl As Windows.Forms.Control
-        Dim lngControl As Integer
+        Dim intControl As Integer
         Dim alblTemp As List(Of Windows.Forms.Label)
 
         alblTemp = New List(Of Windows.Forms.Label)
@@ -145,8 +145,8 @@ Partial Public Class AcademicBook
         If alblTemp.Count > 0 Then
             ' Labels are disposed from last to first, each one leaving pnlBookingsBody as it is
             ' disposed.
-            For lngControl = alblTemp.Count - 1 To 0 Step -1
-                ctlControl = alblTemp.Item(lngControl)
+            For intControl = alblTemp.Count - 1 To 0 Step -1
+                ctlControl = alblTemp.Item(intControl)
                 ctlControl.Dispose()
                 ctlControl = Nothing
             Next
