@@ -154,7 +154,7 @@ Partial Public Class AcademicBook
         Dim intBuildingRoomCount As Integer
         Dim intRoomY As Integer
         Dim intPanelRoomWidth As Integer
-        Dim intWidth As Single
+        Dim sngWidth As Single
         Dim blnRedrawRoomsTemp As Boolean
         Dim blnResizeBookTemp As Boolean
         Dim lblSetups As New List(Of BookRoomLabel)
@@ -292,17 +292,17 @@ Partial Public Class AcademicBook
 
                             'get the room label width
                             textSize = g.MeasureString(lblRoom.Text & "xx", lblRoom.Font, 500)
-                            intWidth = textSize.Width
+                            sngWidth = textSize.Width
 
                             ' The width is padded by "xx" and has a floor of 130 px. For example,
                             ' a 110 px text becomes 130, and adding a capacity column of 60 gives
                             ' 190. intPanelRoomWidth keeps the widest row.
-                            If intWidth < 130 Then intWidth = 130
+                            If sngWidth < 130 Then sngWidth = 130
 
                             If rdoInstructor.Checked Then
-                                If intWidth > intPanelRoomWidth Then intPanelRoomWidth = intWidth
+                                If sngWidth > intPanelRoomWidth Then intPanelRoomWidth = sngWidth
                             Else
-                                If intWidth + lblCapacity.Width > intPanelRoomWidth Then intPanelRoomWidth = intWidth + lblCapacity.Width
+                                If sngWidth + lblCapacity.Width > intPanelRoomWidth Then intPanelRoomWidth = sngWidth + lblCapacity.Width
                             End If
 
                             intRoomY += intRoomLabelHeight
@@ -398,14 +398,14 @@ Partial Public Class AcademicBook
 
                         'get the room label width
                         textSize = g.MeasureString(lblRoom.Text & "xx", lblRoom.Font, 500)
-                        intWidth = textSize.Width
+                        sngWidth = textSize.Width
 
-                        If intWidth < 130 Then intWidth = 130
+                        If sngWidth < 130 Then sngWidth = 130
 
                         If rdoInstructor.Checked Then
-                            If intWidth > intPanelRoomWidth Then intPanelRoomWidth = intWidth
+                            If sngWidth > intPanelRoomWidth Then intPanelRoomWidth = sngWidth
                         Else
-                            If intWidth + lblCapacity.Width > intPanelRoomWidth Then intPanelRoomWidth = intWidth + lblCapacity.Width
+                            If sngWidth + lblCapacity.Width > intPanelRoomWidth Then intPanelRoomWidth = sngWidth + lblCapacity.Width
                         End If
                         'end new building
                     Else
