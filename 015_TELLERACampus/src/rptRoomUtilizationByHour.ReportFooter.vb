@@ -64,25 +64,25 @@ Partial Public Class rptRoomUtilizationByHour
             txtReportTotal.Value /= intResultsCount
 
             'Now use that information to determine bar chart length
-            Dim intMaxWidth As Single = shpChart.Width
+            Dim sngMaxWidth As Single = shpChart.Width
 
             ' Bar width is the chart width scaled by the fraction: 25 percent of a width of 6
             ' gives 1.5. Values above 100 make a bar wider than the chart.
-            lblHour0Bar.Width = CSng(intMaxWidth * (txtTotalColumn0.Value / 100))
-            lblHour1Bar.Width = CSng(intMaxWidth * (txtTotalColumn1.Value / 100))
-            lblHour2Bar.Width = (intMaxWidth * (txtTotalColumn2.Value / 100))
-            lblHour3Bar.Width = CSng(intMaxWidth * (txtTotalColumn3.Value / 100))
-            lblHour4Bar.Width = CSng(intMaxWidth * (txtTotalColumn4.Value / 100))
-            lblHour5Bar.Width = CSng(intMaxWidth * (txtTotalColumn5.Value / 100))
-            lblHour6Bar.Width = CSng(intMaxWidth * (txtTotalColumn6.Value / 100))
-            lblHour7Bar.Width = CSng(intMaxWidth * (txtTotalColumn7.Value / 100))
-            lblHour8Bar.Width = CSng(intMaxWidth * (txtTotalColumn8.Value / 100))
-            lblHour9Bar.Width = CSng(intMaxWidth * (txtTotalColumn9.Value / 100))
-            lblHour10Bar.Width = CSng(intMaxWidth * (txtTotalColumn10.Value / 100))
-            lblHour11Bar.Width = (intMaxWidth * (txtTotalColumn11.Value / 100))
-            lblHour12Bar.Width = (intMaxWidth * (txtTotalColumn12.Value / 100))
-            lblHour13Bar.Width = (intMaxWidth * (txtTotalColumn13.Value / 100))
-            lblHour14Bar.Width = (intMaxWidth * (txtTotalColumn14.Value / 100))
+            lblHour0Bar.Width = CSng(sngMaxWidth * (txtTotalColumn0.Value / 100))
+            lblHour1Bar.Width = CSng(sngMaxWidth * (txtTotalColumn1.Value / 100))
+            lblHour2Bar.Width = (sngMaxWidth * (txtTotalColumn2.Value / 100))
+            lblHour3Bar.Width = CSng(sngMaxWidth * (txtTotalColumn3.Value / 100))
+            lblHour4Bar.Width = CSng(sngMaxWidth * (txtTotalColumn4.Value / 100))
+            lblHour5Bar.Width = CSng(sngMaxWidth * (txtTotalColumn5.Value / 100))
+            lblHour6Bar.Width = CSng(sngMaxWidth * (txtTotalColumn6.Value / 100))
+            lblHour7Bar.Width = CSng(sngMaxWidth * (txtTotalColumn7.Value / 100))
+            lblHour8Bar.Width = CSng(sngMaxWidth * (txtTotalColumn8.Value / 100))
+            lblHour9Bar.Width = CSng(sngMaxWidth * (txtTotalColumn9.Value / 100))
+            lblHour10Bar.Width = CSng(sngMaxWidth * (txtTotalColumn10.Value / 100))
+            lblHour11Bar.Width = (sngMaxWidth * (txtTotalColumn11.Value / 100))
+            lblHour12Bar.Width = (sngMaxWidth * (txtTotalColumn12.Value / 100))
+            lblHour13Bar.Width = (sngMaxWidth * (txtTotalColumn13.Value / 100))
+            lblHour14Bar.Width = (sngMaxWidth * (txtTotalColumn14.Value / 100))
 
             'Once bar length has been established, put correct text in
             Const strFormat As String = "p2"
