@@ -130,8 +130,8 @@ Partial Public Class Optimizer
             Dim inspected As New List(Of Integer)
             Dim baseMatching As List(Of OptimizeCourseDate) = GetBackToBackMatching(courseDate, rank, courseDates, roomAssignments, preferences)
             Dim bBreak As Boolean
-            Dim idPrevious As Integer
-            Dim idTemp As Integer
+            Dim idFollowing As Integer
+            Dim idPreceding As Integer
             Dim currentCourseDate As OptimizeCourseDate = courseDate
 
             ' The group grows in two phases. Forward: each member, starting with courseDate, is
@@ -143,16 +143,16 @@ Partial Public Class Optimizer
                 If Not inspected.Contains(currentCourseDate.CourseDatesId) Then inspected.Add(currentCourseDate.CourseDatesId)
                 ' After each hit the same member is searched again, because the session just found
                 ' is now skipped and further sessions may still follow.
-                idPrevious = GetBackToBackAdjacent(currentCourseDate, baseMatching, backToBack, timeGap, False)
+                idFollowing = GetBackToBackAdjacent(currentCourseDate, baseMatching, backToBack, timeGap, False)
                 ' Nothing compared with an Integer is 0, which is the "none found" result.
-                If idPrevious = Nothing Then
+                If idFollowing = Nothing Then
                     currentCourseDate = (From cd In courseDates Where backToBack.Contains(cd.CourseDatesId) AndAlso Not inspected.Contains(cd.CourseDatesId) Select cd).FirstOrDefault
                     If currentCourseDate Is Nothing Then
                         bBreak = False
                         currentCourseDate = courseDate
                         Do Until bBreak
-                            idTemp = GetBackToBackAdjacent(currentCourseDate, baseMatching, backToBack, timeGap, True)
-                            If idTemp = Nothing Then
+                            idPreceding = GetBackToBackAdjacent(currentCourseDate, baseMatching, backToBack, timeGap, True)
+                            If idPreceding = Nothing Then
                                 currentCourseDate = (From cd In courseDates Where backToBack.Contains(cd.CourseDatesId) AndAlso Not inspected.Contains(cd.CourseDatesId) Select cd).FirstOrDefault
                                 If currentCourseDate Is Nothing Then
                                     bBreak = True
@@ -160,7 +160,7 @@ Partial Public Class Optimizer
                                     If Not inspected.Contains(currentCourseDate.CourseDatesId) Then inspected.Add(currentCourseDate.CourseDatesId)
                                 End If
                             Else
-                                If Not backToBack.Contains(idTemp) Then backToBack.Add(idTemp)
+                                If Not backToBack.Contains(idPreceding) Then backToBack.Add(idPreceding)
                             End If
 
                         Loop
@@ -170,7 +170,7 @@ Partial Public Class Optimizer
                         If Not inspected.Contains(currentCourseDate.CourseDatesId) Then inspected.Add(currentCourseDate.CourseDatesId)
                     End If
                 Else
-                    If Not backToBack.Contains(idPrevious) Then backToBack.Add(idPrevious)
+                    If Not backToBack.Contains(idFollowing) Then backToBack.Add(idFollowing)
                 End If
             Loop
             If backToBack.Contains(courseDate.CourseDatesId) AndAlso backToBack.Count > 1 Then
