@@ -38,11 +38,10 @@ Partial Public Class Optimizer
         Dim exclusions As List(Of Integer) = GetBackToBackExclusions(courseDate, list, preferences)
         Dim daysOfWeek As List(Of DayOfWeek) = GetBackToBackDaysOfWeek(courseDate, list)
 
-        Dim any = (From cd In list
+        Return (From cd In list
                    Where Not exclusions.Contains(cd.CourseDatesId) AndAlso ((cd.Sunday AndAlso daysOfWeek.Contains(DayOfWeek.Sunday)) OrElse (cd.Monday AndAlso daysOfWeek.Contains(DayOfWeek.Monday)) OrElse (cd.Tuesday AndAlso daysOfWeek.Contains(DayOfWeek.Tuesday)) OrElse (cd.Wednesday AndAlso daysOfWeek.Contains(DayOfWeek.Wednesday)) OrElse (cd.Thursday AndAlso daysOfWeek.Contains(DayOfWeek.Thursday)) OrElse (cd.Friday AndAlso daysOfWeek.Contains(DayOfWeek.Friday)) OrElse (cd.Saturday AndAlso daysOfWeek.Contains(DayOfWeek.Saturday)))
                    Order By cd.EndTime
                    Select cd).ToList()
-        Return any
 
     End Function
 
