@@ -1214,7 +1214,7 @@ Public Class rptTimeBlockRoomUsage
     ''' visible row controls. It relies on ghRoomType_Format having already set the totals for the
     ''' current room type.
     ''' </summary>
-    Private Sub ghStartTime_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghEndTime.Format
+    Private Sub ghEndTime_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghEndTime.Format
         Try
             Dim strViolation As String = "Time Block Violations"
             ' A row with no Days value is shown as a violation line. Its cells are always grey,
