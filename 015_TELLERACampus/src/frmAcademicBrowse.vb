@@ -476,7 +476,7 @@ Public Class frmAcademicBrowse
         MyBase.SetFilterSimple()
     End Sub
 
-    Private Sub dgvResults_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvData.SelectionChanged
+    Private Sub gvData_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvData.SelectionChanged
         ' Once user or admin user selects a row, enable SetPreferences and ClearPreferences
         ' buttons if term is not published and department has CanSetPreferences permission.
 

@@ -257,7 +257,7 @@ Partial Public Class frmCourseNavigator
         DeleteUserDefinedFields()
     End Sub
 
-    Private Sub btnReservation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNavigator.Click
+    Private Sub btnNavigator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNavigator.Click
         DirectCast(MdiParent, BaseForm).NewNavigator(objCourse.ReservationID)
     End Sub
 

@@ -68,7 +68,7 @@ Public Class frmFinalExamWizard
         SetFinalExamDate()
     End Sub
 
-    Private Sub btnFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         MoveNext()
     End Sub
 

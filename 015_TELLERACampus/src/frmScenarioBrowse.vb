@@ -65,7 +65,7 @@ Public Class frmScenarioBrowse
         End Try
     End Sub
 
-    Private Sub btnRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptimize.Click
+    Private Sub btnOptimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptimize.Click
         Optimize()
     End Sub
     Private Sub mnuScenario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuScenario.Click

@@ -44,7 +44,7 @@ Public Class frmScenarioEdit
     ''' Columns 2 and 3 of the old-weight grid hold the same weight, so a change to one is copied to
     ''' the other. Values outside 0 to 1000 are reset to 0 in both before the message.
     ''' </summary>
-    Private Sub dgvWeights_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgvOldWeights.CellValueChanged
+    Private Sub dgvOldWeights_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgvOldWeights.CellValueChanged
         Try
             If e.RowIndex < 0 Then
                 Exit Sub
@@ -81,7 +81,7 @@ Public Class frmScenarioEdit
     ''' Raised when typed text cannot be converted for the cell. The throw only passes a fixed
     ''' message to Functions.ErrorHandler.
     ''' </summary>
-    Private Sub dgvWeights_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles dgvOldWeights.DataError
+    Private Sub dgvOldWeights_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles dgvOldWeights.DataError
         Try
             Throw New Exception("Value must be numeric.", Variables.TELLERAException)
         Catch ex As Exception

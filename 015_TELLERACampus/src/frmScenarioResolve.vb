@@ -80,7 +80,7 @@ Public Class frmScenarioResolve
 	''' Keeps the action buttons in step with the selection. Later checks override earlier ones, so
 	''' the publish check at the end has the final say.
 	''' </summary>
-	Private Sub dgvCourseDates_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvData.SelectionChanged
+	Private Sub gvData_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvData.SelectionChanged
 		Try
 			Dim intRows() As Integer = gvData.GetSelectedRows()
 
@@ -198,7 +198,7 @@ Public Class frmScenarioResolve
 		SwapCourses()
 	End Sub
 
-	Private Sub btnLock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLockIn.Click
+	Private Sub btnLockIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLockIn.Click
 		LockRoomAssignment()
 	End Sub
 

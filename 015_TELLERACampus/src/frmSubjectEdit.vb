@@ -13,7 +13,7 @@ Public Class frmSubjectEdit
 
   End Sub
 
-  Private Sub txtDescription_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSubjectDescription.TextChanged
+  Private Sub txtSubjectDescription_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSubjectDescription.TextChanged
     Try
       Me.Text = Me.txtSubjectDescription.Text
     Catch ex As Exception

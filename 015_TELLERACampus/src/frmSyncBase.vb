@@ -53,7 +53,7 @@ Public Class frmSyncBase
         FillForm()
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
@@ -69,7 +69,7 @@ Public Class frmSyncBase
         DoNotImportItems()
     End Sub
 
-    Private Sub btnBuildNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCreate.Click
+    Private Sub btnCreate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCreate.Click
         BuildNewItems()
     End Sub
 
