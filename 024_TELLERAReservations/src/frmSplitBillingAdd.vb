@@ -143,21 +143,21 @@ Public Class frmSplitBillingAdd
 
         Try
 
-            Dim frmT_1 As New frmBillingReferenceBrowse(intGroupID)
-            If frmT_1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            Dim frmReferenceBrowse As New frmBillingReferenceBrowse(intGroupID)
+            If frmReferenceBrowse.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
                 ' Text must be set before the description. Setting it raises TextChanged, which
                 ' clears SplitBillingDescription, so reversing these lines would lose the
                 ' description.
-                txtSplitBillingValue.Text = frmT_1.BillingReference
-                SplitBillingValue = frmT_1.BillingReference
-                SplitBillingDescription = frmT_1.BillingReferenceDescription
+                txtSplitBillingValue.Text = frmReferenceBrowse.BillingReference
+                SplitBillingValue = frmReferenceBrowse.BillingReference
+                SplitBillingDescription = frmReferenceBrowse.BillingReferenceDescription
 
             End If
             ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here
             ' once its values have been read.
-            frmT_1.Dispose()
-            frmT_1 = Nothing
+            frmReferenceBrowse.Dispose()
+            frmReferenceBrowse = Nothing
 
         Catch ex As System.Exception
 
@@ -171,16 +171,16 @@ Public Class frmSplitBillingAdd
 
         Try
 
-            Dim frmT_1 as New frmPONumberBrowse(intGroupID)
-            If frmT_1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            Dim frmPOBrowse as New frmPONumberBrowse(intGroupID)
+            If frmPOBrowse.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
-                txtSplitBillingValue.Text = frmT_1.PONumber
-                SplitBillingValue = frmT_1.PONumber
-                SplitBillingDescription = frmT_1.PONumberDescription
+                txtSplitBillingValue.Text = frmPOBrowse.PONumber
+                SplitBillingValue = frmPOBrowse.PONumber
+                SplitBillingDescription = frmPOBrowse.PONumberDescription
 
             End If
-            frmT_1.Dispose()
-            frmT_1 = Nothing
+            frmPOBrowse.Dispose()
+            frmPOBrowse = Nothing
 
         Catch ex As System.Exception
 
