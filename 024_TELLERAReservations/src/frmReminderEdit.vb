@@ -175,21 +175,21 @@ Public Class frmReminderEdit
 
     Private Sub ViewHistory()
         Try
-            Dim dgy As DataGridViewRow = dgvHistory.RowSelected
+            Dim dgr As DataGridViewRow = dgvHistory.RowSelected
             ' With no row selected, this leaves through ErrorHandler before any history form is
             ' created.
-            If dgy Is Nothing Then Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
+            If dgr Is Nothing Then Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
 
             Dim frm As frmHistoryView
             Cursor = Cursors.WaitCursor
 
             frm = New frmHistoryView
             With frm
-                .DateChanged = dgy.Cells("Date").Value
-                .ChangedBy = dgy.Cells("Changed By").Value
-                .Field = dgy.Cells("Field").Value
-                .OldValue = Nz(dgy.Cells("Old Value").Value, String.Empty)
-                .NewValue = Nz(dgy.Cells("New Value").Value, String.Empty)
+                .DateChanged = dgr.Cells("Date").Value
+                .ChangedBy = dgr.Cells("Changed By").Value
+                .Field = dgr.Cells("Field").Value
+                .OldValue = Nz(dgr.Cells("Old Value").Value, String.Empty)
+                .NewValue = Nz(dgr.Cells("New Value").Value, String.Empty)
             End With
 
             frm.ShowDialog(Me)
