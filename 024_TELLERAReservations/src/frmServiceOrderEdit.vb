@@ -137,15 +137,15 @@ Public Class frmServiceOrderEdit
     ''' <summary>
     ''' Set on the first activation so later reactivations do not restart the timer.
     ''' </summary>
-    Dim cp As Boolean
+    Dim blnFirstActivationDone As Boolean
     Protected Overrides Sub FormActivated()
         MyBase.FormActivated()
         Try
             ' The timer interval is 1 ms, so this only moves enabling the combo to a later tick of
             ' the message loop.
-            If Not cp Then Me.tmrEnableService.Enabled = True
+            If Not blnFirstActivationDone Then Me.tmrEnableService.Enabled = True
 
-            cp = True
+            blnFirstActivationDone = True
 
         Catch ex As Exception
             Functions.ErrorHandler(ex)
