@@ -371,7 +371,7 @@ Public Class frmUserDefinedFieldEdit
             ' no dependents on screen.
             DependentUDFs.Clear()
 
-            Dim ardt As New List(Of Integer)
+            Dim gintSelectedItems As New List(Of Integer)
 
             ' Needs an item selected in cboField. Without one the cast fails and ErrorHandler
             ' reports it.
@@ -381,13 +381,13 @@ Public Class frmUserDefinedFieldEdit
                     ' EditedFormattedValue is read so that a checkbox still being edited counts as
                     ' it appears on screen.
                     If CBool(Row.Cells("Checked").EditedFormattedValue) Then
-                        ardt.Add(CInt(Row.Cells("ID").Value))
+                        gintSelectedItems.Add(CInt(Row.Cells("ID").Value))
                     End If
                 Next
 
                 ' With nothing checked there is nothing to look up, and the form keeps no
                 ' dependent fields.
-                If ardt.Count = 0 Then
+                If gintSelectedItems.Count = 0 Then
                     pnlMultiSelect.Dock = DockStyle.Fill
                     Exit Sub
                 End If
@@ -395,7 +395,7 @@ Public Class frmUserDefinedFieldEdit
                 If cboFieldValue.CheckValueSelected = -9999 Then
                     Exit Sub
                 Else
-                    ardt.Add(CInt(cboFieldValue.CheckValueSelected))
+                    gintSelectedItems.Add(CInt(cboFieldValue.CheckValueSelected))
                 End If
             End If
 
@@ -410,7 +410,7 @@ Public Class frmUserDefinedFieldEdit
                 pc.Add("@ParentTypeID", SqlDbType.Int).Value = .ParentTypeID
                 ' Selected item IDs are sent as one XML parameter built with the element name
                 ' "UDFItems".
-                pc.Add("@UDFItemsList", SqlDbType.Xml).Value = TELLERA.Common.Functions.GetIDsXML(ardt, "UDFItems")
+                pc.Add("@UDFItemsList", SqlDbType.Xml).Value = TELLERA.Common.Functions.GetIDsXML(gintSelectedItems, "UDFItems")
 
                 ' Rows come back sorted by Sequence then Description, which is also the order the
                 ' controls are stacked.
@@ -433,15 +433,15 @@ Public Class frmUserDefinedFieldEdit
                     dependentUDF.UDFTypeID = CInt(drv("ID"))
                     dependentUDF.Description = CStr(drv("Description"))
                     Dim query = From d In gDependentUDFs Where d.UDFTypeID = dependentUDF.UDFTypeID
-                    Dim gou = (From d In query).FirstOrDefault
+                    Dim previousDependentUDF = (From d In query).FirstOrDefault
                     ' A value kept from the previous controls wins over the stored one, unless it
                     ' is missing or equals the string of -9999; in that case the database value is
                     ' used, or empty when that is null.
-                    If gou Is Nothing OrElse gou.FieldValue.ToString = (-9999).ToString Then
+                    If previousDependentUDF Is Nothing OrElse previousDependentUDF.FieldValue.ToString = (-9999).ToString Then
                         dependentUDF.FieldValue = Nz(drv("FieldValue"), String.Empty)
                     Else
-                        If gou.FieldValue <> Nothing AndAlso gou.FieldValue.ToString <> (-9999).ToString Then
-                            dependentUDF.FieldValue = gou.FieldValue
+                        If previousDependentUDF.FieldValue <> Nothing AndAlso previousDependentUDF.FieldValue.ToString <> (-9999).ToString Then
+                            dependentUDF.FieldValue = previousDependentUDF.FieldValue
                         Else
                             dependentUDF.FieldValue = String.Empty
                         End If
