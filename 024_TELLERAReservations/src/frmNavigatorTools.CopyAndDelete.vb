@@ -38,14 +38,14 @@ Partial Public Class frmNavigatorTools
             Bookings.Tables("Data").Columns.Add("ID", Type.GetType("System.String")).ColumnMapping = MappingType.Attribute
             If blnAddERSOccurrences Then dsBookingRooms = GetBookingRoomsDataSet()
 
-            For Each Row2 As DataGridViewRow In dgvChangeRoomBookings.SelectedRows
+            For Each BookingRow As DataGridViewRow In dgvChangeRoomBookings.SelectedRows
                 Row = Bookings.Tables("Data").NewRow
-                Row("ID") = Row2.Cells("ID").Value
+                Row("ID") = BookingRow.Cells("ID").Value
                 Bookings.Tables("Data").Rows.Add(Row)
                 If blnAddERSOccurrences Then
                     Row = dsBookingRooms.Tables(0).NewRow
-                    Row("BookingID") = Row2.Cells("ID").Value
-                    Row("OriginalRoomID") = Row2.Cells("RoomID").Value
+                    Row("BookingID") = BookingRow.Cells("ID").Value
+                    Row("OriginalRoomID") = BookingRow.Cells("RoomID").Value
                     dsBookingRooms.Tables(0).Rows.Add(Row)
                 End If
             Next
@@ -112,10 +112,10 @@ Partial Public Class frmNavigatorTools
                 dvwResults = Cmd.Retrieve("tellera_RES_NavigatorTools_ChangeRooms", "Date, Start, Room", Parameters)
             Else
                 Dim View As DataView = Cmd.Retrieve("tellera_RES_NavigatorTools_ChangeRooms", "Date, Start, Room", Parameters)
-                For Each Row2 As DataRowView In View
+                For Each ViewRow As DataRowView In View
                     Row = dvwResults.Table.NewRow
                     For Each Column As DataColumn In dvwResults.Table.Columns
-                        Row(Column.ColumnName) = Row2(Column.ColumnName)
+                        Row(Column.ColumnName) = ViewRow(Column.ColumnName)
                     Next
                     dvwResults.Table.Rows.Add(Row)
                 Next
@@ -201,33 +201,33 @@ Partial Public Class frmNavigatorTools
             If blnPAMID Then
                 ' Call Web Service
                 Dim objWU As Configuration.WebUser = Nothing
-                For Each Row2 As DataGridViewRow In dgvChangeRoomBookings.SelectedRows
+                For Each BookingRow As DataGridViewRow In dgvChangeRoomBookings.SelectedRows
                     ' The booking ID is read by index 3 here but by name "ID" above, so the grid's
                     ' column order must keep ID at index 3. Rows with Changed = 0 or StatusTypeID
                     ' -12 get no calendar update.
-                    dvwResults.RowFilter = "ID = " & Row2.Cells(3).Value & " AND Changed <> 0 AND StatusTypeID <> -12"
+                    dvwResults.RowFilter = "ID = " & BookingRow.Cells(3).Value & " AND Changed <> 0 AND StatusTypeID <> -12"
                     If dvwResults.Count <> 0 Then
-                        Dim Row3 As DataRowView = dvwResults.Item(0)
+                        Dim ResultRow As DataRowView = dvwResults.Item(0)
                         ' The web user is loaded from the first matching row and reused for every
                         ' later booking.
                         If objWU Is Nothing Then
                             objWU = New Configuration.WebUser
-                            objWU.Load(CType(Row3("WebUserID"), Integer))
+                            objWU.Load(CType(ResultRow("WebUserID"), Integer))
                         End If
                         Dim Update As New PAMUpdate
                         Update.EmailAddress = objWU.EmailAddress
                         Update.CustomPAMPath = objWU.CustomPAMPath
-                        Update.PAMID = CType(Row3("PAMID"), String)
-                        Update.CalendarUID = CType(Row3("CalendarUID"), String)
-                        Update.ReservationID = CType(Row3("ReservationID"), Integer)
-                        Update.Room = PAMRoom(CType(Row3("Building"), String), CType(Row3("BuildingCode"), String), CType(Row3("RoomCode"), String), CType(Row3("RoomDescription"), String))
-                        Update.StartDateTime = CType(Row3("TimeEventStart"), Date)
-                        Update.EndDateTime = CType(Row3("TimeEventEnd"), Date)
-                        Update.OriginalGMTStartDateTime = CType(Row3("TimeEventStartGMT"), Date)
+                        Update.PAMID = CType(ResultRow("PAMID"), String)
+                        Update.CalendarUID = CType(ResultRow("CalendarUID"), String)
+                        Update.ReservationID = CType(ResultRow("ReservationID"), Integer)
+                        Update.Room = PAMRoom(CType(ResultRow("Building"), String), CType(ResultRow("BuildingCode"), String), CType(ResultRow("RoomCode"), String), CType(ResultRow("RoomDescription"), String))
+                        Update.StartDateTime = CType(ResultRow("TimeEventStart"), Date)
+                        Update.EndDateTime = CType(ResultRow("TimeEventEnd"), Date)
+                        Update.OriginalGMTStartDateTime = CType(ResultRow("TimeEventStartGMT"), Date)
                         ' Both GMT start values come from the same column because only the room
                         ' changes here.
-                        Update.GMTStartDateTime = CType(Row3("TimeEventStartGMT"), Date)
-                        Update.GMTEndDateTime = CType(Row3("TimeEventEndGMT"), Date)
+                        Update.GMTStartDateTime = CType(ResultRow("TimeEventStartGMT"), Date)
+                        Update.GMTEndDateTime = CType(ResultRow("TimeEventEndGMT"), Date)
                         Update.Update()
                     End If
                 Next
