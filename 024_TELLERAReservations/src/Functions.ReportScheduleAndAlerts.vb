@@ -429,9 +429,9 @@ Partial Public Class Functions
         ' The form is never shown. It only hosts the grid while exporting and is disposed
         ' afterwards.
         Dim frm As New Form
-        Dim dv2 As DataView = (New TELLERA.Common.DataAccessComponent).Retrieve(cnn, queryFilter.GetSQL(userID), CType(Nothing, List(Of SqlClient.SqlParameter)))
+        Dim dvReport As DataView = (New TELLERA.Common.DataAccessComponent).Retrieve(cnn, queryFilter.GetSQL(userID), CType(Nothing, List(Of SqlClient.SqlParameter)))
 
-        If dv2.Count = 0 Then
+        If dvReport.Count = 0 Then
             Return String.Empty
         Else
             Dim gcReport As GridControl = New GridControl
@@ -455,7 +455,7 @@ Partial Public Class Functions
             gcReport.BeginUpdate()
             gvReport.Columns.Clear()
             gcReport.DataSource = Nothing
-            gcReport.DataSource = dv2
+            gcReport.DataSource = dvReport
             gcReport.EndUpdate()
 
             SetGridView(gvReport, ds)

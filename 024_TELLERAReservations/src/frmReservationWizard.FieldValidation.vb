@@ -340,11 +340,11 @@ Partial Public Class frmReservationWizard
             ' The UDF table is copied so the filter below does not change the rows shown through
             ' dvwUDFs. A dvwUDFs of Nothing throws here, and the catch turns that into a False
             ' result.
-            Dim dv2 As New DataView(dvwUDFs.Table.Copy)
+            Dim dvwRequiredUDFs As New DataView(dvwUDFs.Table.Copy)
             ' Matches visible required fields whose value is null or empty. Any number of matches
             ' gives a single message.
-            dv2.RowFilter = "RequiredType = " & UserFieldRequired.Required & " AND (ActualValue Is Null OR ActualValue = '') AND Hidden = 0"
-            If dv2.Count > 0 Then
+            dvwRequiredUDFs.RowFilter = "RequiredType = " & UserFieldRequired.Required & " AND (ActualValue Is Null OR ActualValue = '') AND Hidden = 0"
+            If dvwRequiredUDFs.Count > 0 Then
                 ErrorList.Add("One or more User Defined Fields are required.")
                 SetSelectedField(ErrorList, "UDFs")
             End If
