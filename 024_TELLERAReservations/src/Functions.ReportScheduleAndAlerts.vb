@@ -56,8 +56,8 @@ Partial Public Class Functions
     Public Shared Function AutomatedReportReadyToSend(ByVal intAutomatedReportID As Integer, ByVal strServer As String, ByVal strDatabase As String, ByVal intConnectionMode As DatabaseConnectionMode)
         Dim blnReadyToSend As Boolean
         Dim dteLastRan As Date
-        Dim cmn As New TELLERA.Common.DataAccessComponent
-        Dim prmCollection As SqlClient.SqlParameterCollection = cmn.ParameterCollection
+        Dim dac As New TELLERA.Common.DataAccessComponent
+        Dim prmCollection As SqlClient.SqlParameterCollection = dac.ParameterCollection
         Dim readyToSend = New ReadyToSendAndToday()
         Dim cnn As SqlClient.SqlConnection
 
@@ -70,7 +70,7 @@ Partial Public Class Functions
 
         prmCollection.Add("@AutomatedReportID", SqlDbType.Int).Value = intAutomatedReportID
 
-        Dim reportSettings = cmn.Retrieve(cnn, "tellera_RES_GetAutomatedReportSettings", prmCollection)
+        Dim reportSettings = dac.Retrieve(cnn, "tellera_RES_GetAutomatedReportSettings", prmCollection)
 
         ' Every time comparison below uses this Today value from the settings row rather than the
         ' local clock. The one exception is the month-end date in the monthly branch.
@@ -182,7 +182,7 @@ Partial Public Class Functions
         readyToSend.DteToday = dteToday
         readyToSend.BlnReadyToSend = blnReadyToSend
 
-        cmn.Dispose()
+        dac.Dispose()
         prmCollection.Clear()
         cnn.Dispose()
 

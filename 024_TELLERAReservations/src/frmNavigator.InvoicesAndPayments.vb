@@ -522,12 +522,12 @@ Partial Public Class frmNavigator
 
 		Try
 
-			Dim work As New Common.DataAccessComponent
-			Dim cmdParameters As SqlParameterCollection = work.ParameterCollection
+			Dim dac As New Common.DataAccessComponent
+			Dim cmdParameters As SqlParameterCollection = dac.ParameterCollection
 
 			cmdParameters.Add("@ReservationID", SqlDbType.Int).Value = intReservationID
 
-			Dim oSqlDataReader As DataTableReader = work.ExecuteReader("tellera_RES_Navigator_ReservationCourseInfo", cmdParameters)
+			Dim oSqlDataReader As DataTableReader = dac.ExecuteReader("tellera_RES_Navigator_ReservationCourseInfo", cmdParameters)
 
 
 			' With no course row the labels keep their previous text.
@@ -545,10 +545,10 @@ Partial Public Class frmNavigator
 
 			' The same parameter collection, holding @ReservationID, is reused for the course
 			' dates query.
-			lvwCourseDates.DataSource = work.Retrieve("tellera_RES_Navigator_ReservationCourseDates", "[Start Date], [Start Time], Location", cmdParameters)
+			lvwCourseDates.DataSource = dac.Retrieve("tellera_RES_Navigator_ReservationCourseDates", "[Start Date], [Start Time], Location", cmdParameters)
 
-			work.Dispose()
-			work = Nothing
+			dac.Dispose()
+			dac = Nothing
 
 			cmdParameters = Nothing
 

@@ -530,7 +530,7 @@ Public Class frmNavigatorEditCharges
 
     Private Sub FillListCharges(ByVal blnRefreshCalculationsOnly As Boolean)
 
-        Dim obj As TELLERA.Common.DataAccessComponent
+        Dim dac As TELLERA.Common.DataAccessComponent
         Dim col As System.Data.SqlClient.SqlParameterCollection
         Dim dst As DataSet
         Dim dvw As DataView
@@ -543,9 +543,9 @@ Public Class frmNavigatorEditCharges
         Try
 
             ' Instantiate the data access component.
-            obj = New TELLERA.Common.DataAccessComponent(True)
+            dac = New TELLERA.Common.DataAccessComponent(True)
 
-            col = obj.ParameterCollection
+            col = dac.ParameterCollection
             ' Pending edits are saved before the query runs, so the new data includes them. A
             ' category change passes True, so SaveCharges leaves the filter and current cell
             ' alone. Recalculate passes False, so they are restored on the grid, which stays
@@ -566,7 +566,7 @@ Public Class frmNavigatorEditCharges
             col.Add("@UserID", SqlDbType.Int).Value = TELLERA.Common.Globals.Variables.TELLERAUser.ID
 
             ' Call the dataset and assemble the temporary view.
-            dst = obj.RetrieveDataset("tellera_RES_Navigator_EditCharges", col)
+            dst = dac.RetrieveDataset("tellera_RES_Navigator_EditCharges", col)
             dvw = New DataView(dst.Tables(0))
             dvw.Sort = "TimeBookingStart, Room, Category, SeqNo"
             dvw.AllowNew = False
@@ -630,7 +630,7 @@ Public Class frmNavigatorEditCharges
         Catch ex As Exception
             Call TELLERA.Common.Globals.Functions.ErrorHandler(ex)
         Finally
-            If Not (obj Is Nothing) Then obj.Dispose()
+            If Not (dac Is Nothing) Then dac.Dispose()
             Cursor = Cursors.Default
         End Try
 
@@ -826,16 +826,16 @@ Public Class frmNavigatorEditCharges
     ''' </summary>
     Private Function ReservationCategories() As DataView
 
-        Dim obj As TELLERA.Common.DataAccessComponent
+        Dim dac As TELLERA.Common.DataAccessComponent
         Dim col As System.Data.SqlClient.SqlParameterCollection
         Dim dvw As DataView
         Dim tbl As DataTable
         Dim drw As DataRow
 
         ' Instantiate the data access component.
-        obj = New TELLERA.Common.DataAccessComponent()
+        dac = New TELLERA.Common.DataAccessComponent()
 
-        col = obj.ParameterCollection
+        col = dac.ParameterCollection
 
         ' Load the parameters.
         col.Add("@ReservationID", SqlDbType.Int).Value = intReservationID
@@ -844,7 +844,7 @@ Public Class frmNavigatorEditCharges
         col.Add("@EditChargesMode", SqlDbType.Int).Value = 1
 
         ' Call the retrieve method.
-        dvw = obj.Retrieve("tellera_RES_Reservation_Categories_Used", "Description", col)
+        dvw = dac.Retrieve("tellera_RES_Reservation_Categories_Used", "Description", col)
 
         ' Add in the (all) value myself.
         ' Assign the new row record to the all Description.
@@ -857,7 +857,7 @@ Public Class frmNavigatorEditCharges
         dvw.RowFilter = "ResourceCategoryTypeCode In ('CAT', 'RSO', 'RES', 'ROM')"
 
         ' Dispose of the objects.
-        obj.Dispose()
+        dac.Dispose()
         col = Nothing
 
         ' Return the dataview.

@@ -577,8 +577,8 @@ Public Class frmResourcePicker
                             Not dgvRow.Cells("MaintainInventory").Value = 0 AndAlso
                             numQuantity.Value > 0.0 Then 'If 0 quantity is selected, then there is NO conflict (and SPROC blows up)
 
-                        Dim eCon As New Common.DataAccessComponent
-                        Dim objParameters As SqlParameterCollection = eCon.ParameterCollection
+                        Dim dac As New Common.DataAccessComponent
+                        Dim objParameters As SqlParameterCollection = dac.ParameterCollection
                         objParameters.Add("@ResourceID", SqlDbType.Int).Value = dgvRow.Cells("ID").Value
                         If Not objServiceOrder Is Nothing Then
                             objParameters.Add("@BookingID", SqlDbType.Int).Value = objServiceOrder.BookingID
@@ -587,7 +587,7 @@ Public Class frmResourcePicker
                             objParameters.Add("@BookingID", SqlDbType.Int).Value = treServiceOrderNode.BookingID
                             objParameters.Add("@ServiceOrderID", SqlDbType.Int).Value = treServiceOrderNode.ID
                         End If
-                        Dim drr As DataTableReader = eCon.ExecuteReader("tellera_RES_ResourceInventory_Used",
+                        Dim drr As DataTableReader = dac.ExecuteReader("tellera_RES_ResourceInventory_Used",
                             objParameters)
                         If drr.Read Then
                             ' A conflict means the quantity already used plus this request exceeds
@@ -614,7 +614,7 @@ Public Class frmResourcePicker
                                 blnCancel = True
                             End If
                         End If
-                        eCon.Dispose()
+                        dac.Dispose()
                         objParameters = Nothing
                     End If
 
