@@ -259,10 +259,10 @@ Partial Public Class frmReservationEdit
 			NewDtRw("ID") = vcHostLoc.ID
 			DtTb.Rows.Add(NewDtRw)
 		Next
-		Dim v As New DataView(DtTb)
+		Dim dvwHosts As New DataView(DtTb)
 		' Sorting by description orders hosts by building code, then room.
-		v.Sort = "Description"
-		Return v
+		dvwHosts.Sort = "Description"
+		Return dvwHosts
 	End Function
 
 	Private Structure HostLocation
