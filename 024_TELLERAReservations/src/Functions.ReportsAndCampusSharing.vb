@@ -184,13 +184,13 @@ Partial Public Class Functions
         doc.Form = "Memo"
 
         ' Set the variable to an array though we are not using an array
-        Dim var(objMessage.To.Count - 1) As Object
+        Dim vto(objMessage.To.Count - 1) As Object
         Dim vcc(objMessage.CC.Count - 1) As Object
         Dim vbcc(objMessage.Bcc.Count - 1) As Object
         Dim intCount As Integer
 
         For Each ma As MailAddress In objMessage.To
-            var(intCount) = ma.Address
+            vto(intCount) = ma.Address
             intCount += 1
         Next
         ' One counter serves all three loops, so it must be reset before each one.
@@ -208,7 +208,7 @@ Partial Public Class Functions
         ' The full name versus the actual email address is 
         ' just about equal for performance
 
-        doc.SendTo = var
+        doc.SendTo = vto
         doc.CopyTo = vcc
         doc.BlindCopyTo = vbcc
 
