@@ -276,7 +276,7 @@ Partial Public Class frmReservationWizard
                     ' Adds the days after the picked one, so NumberOfDays 3 gives the picked day
                     ' plus the next two. A value of 0 or 1 gives only the picked day.
                     For intCount As Integer = 1 To CInt(objWizardTemplate.NumberOfDays) - 1
-                        objDates.Add(CType(dteDate, Date).AddDays(intCount))
+                        objDates.Add(dteDate.AddDays(intCount))
                     Next
                     calCalendar.AddDates(objDates)
                     calCalendar.GoToDate(dteDate)
