@@ -418,12 +418,12 @@ Partial Public Class frmReservationWizard
             Else
                 intBuildingID = drwRow.Cells("BuildingID").Value
             End If
-            Dim rm As New frmBuildingHours
-            rm.BuildingID = intBuildingID
+            Dim frmHours As New frmBuildingHours
+            frmHours.BuildingID = intBuildingID
             ' All dates picked on the calendar are passed, not only one.
-            rm.Dates = calCalendar.DatesSelected
-            rm.ShowDialog(Me.MdiParent)
-            rm.Dispose()
+            frmHours.Dates = calCalendar.DatesSelected
+            frmHours.ShowDialog(Me.MdiParent)
+            frmHours.Dispose()
         Catch ex As Exception
             ErrorHandler(ex)
         End Try
