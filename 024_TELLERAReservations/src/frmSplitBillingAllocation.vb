@@ -164,7 +164,7 @@ Public Class frmSplitBillingAllocation
     Private Sub SaveSplitBilling()
 
         Try
-            Dim dtm As Decimal
+            Dim decTotalPercent As Decimal
 
             For Each dvr As DataRowView In dvwAllocations
                 ' A zero share blocks the save. New rows start at zero, so every added entry must
@@ -174,9 +174,9 @@ Public Class frmSplitBillingAllocation
                 End If
                 ' The sum is kept in Decimal so the exact check below holds for entries like 33.33
                 ' + 33.33 + 33.34 = 100.
-                dtm += CDec(dvr("Percent"))
+                decTotalPercent += CDec(dvr("Percent"))
             Next
-            If dtm <> 100 Then
+            If decTotalPercent <> 100 Then
                 Throw New Exception("Percentages must equal 100%.", TELLERAException)
             End If
 
