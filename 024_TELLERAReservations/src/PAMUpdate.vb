@@ -204,8 +204,8 @@ Public Class PAMUpdate
 
                                          'make collection of email addresses for whom we are syncing
                                          Dim emailArray(dtsEvents.Tables(1).Rows.Count - 1) As String
-                                         For Each row2 As DataRow In dtsEvents.Tables(1).Rows
-                                             emailArray(rowCounter) = row2.Item("Email")
+                                         For Each emailRow As DataRow In dtsEvents.Tables(1).Rows
+                                             emailArray(rowCounter) = emailRow.Item("Email")
                                              rowCounter += 1
                                          Next
 
