@@ -42,10 +42,7 @@ Partial Public Class Functions
     End Function
 
     Public Shared Function GetUSDateSQL(ByVal dte As DateTime) As String
-        Dim strDate As String
-
-        strDate = dte.Month.ToString & "/" & dte.Day.ToString & "/" & dte.Year.ToString
-        Return strDate
+        Return dte.Month.ToString & "/" & dte.Day.ToString & "/" & dte.Year.ToString
     End Function
 
     ''' <summary>
