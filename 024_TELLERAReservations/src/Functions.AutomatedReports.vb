@@ -254,8 +254,7 @@ Partial Public Class Functions
 
         Select Case intSMTPMode
             Case SMTPMode.ltSendMailMode_Credentials
-                Dim m_netCredential As NetworkCredential = New NetworkCredential(strSMTPUserName, strSMTPPassword)
-                SMTPClient.Credentials = m_netCredential
+                SMTPClient.Credentials = New NetworkCredential(strSMTPUserName, strSMTPPassword)
             Case SMTPMode.ltSendMailMode_UseDefaultCredentials
                 SMTPClient.UseDefaultCredentials = True
         End Select
