@@ -465,7 +465,7 @@ Partial Public Class frmNavigatorTools
                 End If
                 ' A -9999 value filters to CategoryID -9999 instead of clearing the filter. In
                 ' that case rows show only if a category actually has that ID.
-                If Me.cboCopyBookingDetailsCategory.CheckValueSelected() = -9999 Then
+                If Me.cboCopyBookingDetailsCategory.CheckValueSelected() = Constants.EMSIDNothing Then
                     dvwCopyBookingDetails.RowFilter = "CategoryID = " & -9999
                 ElseIf Not Me.cboCopyBookingDetailsCategory.SelectedValue = -1 Then
                     dvwCopyBookingDetails.RowFilter = "CategoryID = " & Me.cboCopyBookingDetailsCategory.SelectedValue

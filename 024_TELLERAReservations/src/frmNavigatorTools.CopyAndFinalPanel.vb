@@ -64,7 +64,7 @@ Partial Public Class frmNavigatorTools
 
         Try
             'add logic for enabling only the new reconfirm date based on the status chosen in the new status combo
-            If Not (Me.cboCopyReservationNewStatus.CheckValueSelected = -9999) Then
+            If Not (Me.cboCopyReservationNewStatus.CheckValueSelected = Constants.EMSIDNothing) Then
                 'we want to look at the "new" status combo to see if the ReconfirmDate column of the combo for the selected row is > 0 - if so enable the calendar dropdown for the reconfirm date
                 Dim vSelectedStatusID As DataRowView = CType(cboCopyReservationNewStatus.SelectedItem, DataRowView)
 
@@ -113,7 +113,7 @@ Partial Public Class frmNavigatorTools
 
     Private Sub SetCopyReservationConflictStatus()
         Try
-            If (Not Me.cboCopyReservationConflictStatus.CheckValueSelected = -9999) Then
+            If (Not Me.cboCopyReservationConflictStatus.CheckValueSelected = Constants.EMSIDNothing) Then
                 'we want to look at the "conflict" status combo to see if the ReconfirmDate column of the combo for the selected row is > 0 - if so enable the calendar dropdown for the reconfirm date
                 Dim vSelectedConflictID As DataRowView = CType(Me.cboCopyReservationConflictStatus.SelectedItem, DataRowView)
                 Dim booEnableDate As Boolean
@@ -167,7 +167,7 @@ Partial Public Class frmNavigatorTools
                         pnlDeleteItemResources.Visible = True
                         ' -9999 here means no category. The group list and grid are emptied and
                         ' disabled.
-                        If Me.cboDeleteItemCategory.CheckValueSelected = -9999 Then
+                        If Me.cboDeleteItemCategory.CheckValueSelected = Constants.EMSIDNothing Then
                             Me.cboDeleteItemCategoryGroup.SelectNothing()
                             Me.cboDeleteItemCategoryGroup.DataSource = Nothing
                             Me.dgvDeleteItemResources.Clear()
@@ -216,7 +216,7 @@ Partial Public Class frmNavigatorTools
                             '-1 is the value for both "apply to future bookings" and "ungrouped". If the filter is set to those, we don't want to select any rows (do nothing here)
                             If Not Me.cboDeleteItemCategoryGroup.SelectedValue = -1 Then
                                 '-9999 is the value that represents "no grouping". If the filter is set to that we have other logic for selecting rows
-                                If Me.cboDeleteItemCategoryGroup.CheckValueSelected = -9999 Then
+                                If Me.cboDeleteItemCategoryGroup.CheckValueSelected = Constants.EMSIDNothing Then
                                     vwResources.RowFilter = vwResources.RowFilter & " AND CategoryGroupID = " & -9999
 
                                 Else
@@ -545,7 +545,7 @@ Partial Public Class frmNavigatorTools
 
             ' Every branch keeps only rows with Invoiced = 0. For example, category 4 gives
             ' "CategoryID = 4 AND Invoiced = 0".
-            If Me.cboReservationDiscountCategory.CheckValueSelected = -9999 Then
+            If Me.cboReservationDiscountCategory.CheckValueSelected = Constants.EMSIDNothing Then
                 'set filter on the data view
                 dvwReservationDiscountBookingDetails.RowFilter = "CategoryID" & " = " & -9999 & " AND Invoiced" & "" _
                                & " = " & "0"

@@ -47,7 +47,7 @@ Partial Public Class frmNavigatorTools
                                 Case "NOT"
                                     If txtNotesNote.Text = String.Empty Then blnEnable = False
                                 Case "ROM"
-                                    If cboPricingMethodRoom.CheckValueSelected = -9999 Then blnEnable = False
+                                    If cboPricingMethodRoom.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
                             End Select
                         End If
                     Case Tool.AddBookingDetails
@@ -57,11 +57,11 @@ Partial Public Class frmNavigatorTools
                             Dim dgvrChecking As DataGridViewRow = dgvAddBookingDetailCategories.RowSelected
                             Select Case dgvrChecking.Cells("ResourceCategoryTypeCode").Value.ToString
                                 Case "CAT", "RSO"
-                                    If cboAddBookingDetailService.CheckValueSelected = -9999 Then blnEnable = False
+                                    If cboAddBookingDetailService.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
                                     If timAddBookingDetailStartTime.TimeSelected = DateTime.MinValue OrElse timAddBookingDetailStartTime.TimeSelected = #1/2/1900# Then blnEnable = False
                             End Select
                             If CType(dgvrChecking.Cells("UseStates").Value, Boolean) = True Then
-                                If cboState.CheckValueSelected = -9999 Then blnEnable = False
+                                If cboState.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
                             End If
                         Else
                             Dim dgvrChecking As DataGridViewRow = dgvAddBookingDetailCategories.RowSelected
@@ -81,13 +81,13 @@ Partial Public Class frmNavigatorTools
                                 Case "NOT"
                                     If txtNotesNote.Text = String.Empty Then blnEnable = False
                                 Case "ROM"
-                                    If cboPricingMethodRoom.CheckValueSelected = -9999 Then blnEnable = False
+                                    If cboPricingMethodRoom.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
                             End Select
                         End If
                     Case Tool.ChangeBookingDateTime
                         ' Both combos must be set, and at least one of them must have a nonzero
                         ' SelectedValue.
-                        If cboChangeBookingDate.CheckValueSelected = -9999 OrElse cboChangeBookingTime.CheckValueSelected = -9999 _
+                        If cboChangeBookingDate.CheckValueSelected = Constants.EMSIDNothing OrElse cboChangeBookingTime.CheckValueSelected = Constants.EMSIDNothing _
                                 OrElse (CInt(cboChangeBookingDate.SelectedValue) = 0 AndAlso CInt(cboChangeBookingTime.SelectedValue) = 0) Then
                             blnEnable = False
                         Else
@@ -102,29 +102,29 @@ Partial Public Class frmNavigatorTools
                             Select Case CType(cboChangeBookingTime.SelectedValue, TimeChangeType)
                                 Case TimeChangeType.MoveAllForward, TimeChangeType.MoveAllBackward, TimeChangeType.MoveStartTimeForward,
                                         TimeChangeType.MoveStartTimeBackward, TimeChangeType.MoveEndTimeForward, TimeChangeType.MoveEndTimeBackward
-                                    blnEnable = blnEnable AndAlso (txtNumberOfHoursMinutes.ProposedValue <> 0) AndAlso Not (cboHoursMinutes.CheckValueSelected = -9999)
+                                    blnEnable = blnEnable AndAlso (txtNumberOfHoursMinutes.ProposedValue <> 0) AndAlso Not (cboHoursMinutes.CheckValueSelected = Constants.EMSIDNothing)
                                 Case TimeChangeType.MoveSpecific
                                     If timReservedStart.TimeSelected = DateTime.MinValue OrElse timReservedStart.TimeSelected = #1/2/1900# Then blnEnable = False
                                     If timEventStart.TimeSelected = DateTime.MinValue OrElse timEventStart.TimeSelected = #1/2/1900# Then blnEnable = False
                                     If timEventEnd.TimeSelected = DateTime.MinValue OrElse timEventEnd.TimeSelected = #1/2/1900# Then blnEnable = False
                                     If timReservedEnd.TimeSelected = DateTime.MinValue OrElse timReservedEnd.TimeSelected = #1/2/1900# Then blnEnable = False
-                                    If cboTimeZone.CheckValueSelected = -9999 Then blnEnable = False
+                                    If cboTimeZone.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
                                 Case TimeChangeType.SetSetupTeardown
                                     If Not chkSetup.Checked AndAlso Not chkTeardown.Checked Then blnEnable = False
                                     ' A setup or teardown duration is required only while its
                                     ' combo is enabled.
-                                    If cboSetupHoursMinutes.Enabled AndAlso cboSetupHoursMinutes.CheckValueSelected = -9999 Then blnEnable = False
-                                    If cboTeardownHoursMinutes.Enabled AndAlso cboTeardownHoursMinutes.CheckValueSelected = -9999 Then blnEnable = False
+                                    If cboSetupHoursMinutes.Enabled AndAlso cboSetupHoursMinutes.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
+                                    If cboTeardownHoursMinutes.Enabled AndAlso cboTeardownHoursMinutes.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
                             End Select
                         End If
                     Case Tool.ChangeBookingStatus
                         ' A status whose ReconfirmDate column is nonzero also needs a reconfirm
                         ' date.
-                        If cboChangeBookingStatus.CheckValueSelected = -9999 OrElse ( _
+                        If cboChangeBookingStatus.CheckValueSelected = Constants.EMSIDNothing OrElse ( _
                                 Not CType(cboChangeBookingStatus.SelectedItem, DataRowView)("ReconfirmDate") = 0 AndAlso _
                                 calChangeBookingReconfirmDate.DateSelected = DateTime.MinValue) Then blnEnable = False
                         If pnlStatusCancel.Visible Then
-                            If cboCancelReason.CheckValueSelected = -9999 OrElse txtCanceledBy.Text = String.Empty Then
+                            If cboCancelReason.CheckValueSelected = Constants.EMSIDNothing OrElse txtCanceledBy.Text = String.Empty Then
                                 blnEnable = False
                             ElseIf CType(cboCancelReason.SelectedItem, DataRowView)("RequireNotes") <> 0 AndAlso txtCancelReason.Text = String.Empty Then
                                 blnEnable = False
@@ -139,8 +139,8 @@ Partial Public Class frmNavigatorTools
                             blnEnable = False
                         End If
                         If chkChangeBookingEventName.Checked AndAlso txtChangeBookingEventName.Text = String.Empty Then blnEnable = False
-                        If chkChangeBookingEventType.Checked AndAlso cboChangeBookingEventType.CheckValueSelected = -9999 Then blnEnable = False
-                        If chkChangeBookingSetupType.Checked AndAlso cboChangeBookingSetupType.CheckValueSelected = -9999 Then blnEnable = False
+                        If chkChangeBookingEventType.Checked AndAlso cboChangeBookingEventType.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
+                        If chkChangeBookingSetupType.Checked AndAlso cboChangeBookingSetupType.CheckValueSelected = Constants.EMSIDNothing Then blnEnable = False
                     Case Tool.ChangeRoom
                         If pnlChangeRoomOptions.Visible AndAlso rdoSpecificRoom.Checked Then
                             If intRoomID = 0 OrElse (txtTempRoomDescription.Enabled AndAlso txtTempRoomDescription.Text = String.Empty) Then
@@ -156,16 +156,16 @@ Partial Public Class frmNavigatorTools
                             If dgvChangeRoomBookings.SelectedRows.Count = 0 Then
                                 blnEnable = False
                             End If
-                            If cboRoomType.CheckValueSelected = -9999 Then
+                            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then
                                 blnEnable = False
                             End If
-                            If cboFloor.CheckValueSelected = -9999 Then
+                            If cboFloor.CheckValueSelected = Constants.EMSIDNothing Then
                                 blnEnable = False
                             End If
-                            If cboSetupType.CheckValueSelected = -9999 Then
+                            If cboSetupType.CheckValueSelected = Constants.EMSIDNothing Then
                                 blnEnable = False
                             End If
-                            If cboStatus.CheckValueSelected = -9999 Then
+                            If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                                 blnEnable = False
                             ElseIf calReconfirmDate.Enabled AndAlso calReconfirmDate.DateSelected = DateTime.MinValue Then
                                 blnEnable = False
@@ -185,7 +185,7 @@ Partial Public Class frmNavigatorTools
                     Case Tool.CopyReservation, Tool.CopyBookings
                         If calCopyReservationDate.DateSelected = DateTime.MinValue Then blnEnable = False
                         ' new status
-                        If cboCopyReservationNewStatus.CheckValueSelected = -9999 Then
+                        If cboCopyReservationNewStatus.CheckValueSelected = Constants.EMSIDNothing Then
                             blnEnable = False
                         Else
                             Dim drw As DataRowView = CType(cboCopyReservationNewStatus.SelectedItem, DataRowView)
@@ -194,7 +194,7 @@ Partial Public Class frmNavigatorTools
                             End If
                             ' only check conflict status if status is tentative
                             If drw("StatusTypeID") = StatusType.Tentative Then
-                                If cboCopyReservationConflictStatus.CheckValueSelected = -9999 Then
+                                If cboCopyReservationConflictStatus.CheckValueSelected = Constants.EMSIDNothing Then
                                     blnEnable = False
                                 ElseIf CType(cboCopyReservationConflictStatus.SelectedItem, DataRowView)("ReconfirmDate") <> 0 AndAlso _
                                         calCopyReservationConflictStatusReconfirmDate.DateSelected = DateTime.MinValue Then
@@ -205,7 +205,7 @@ Partial Public Class frmNavigatorTools
                     Case Tool.DeleteBookingDetails
                         If dgvDeleteBookingDetailCategories.SelectedRows.Count = 0 Then blnEnable = False
                     Case Tool.DeleteItem
-                        If cboDeleteItemCategory.CheckValueSelected = -9999 Then
+                        If cboDeleteItemCategory.CheckValueSelected = Constants.EMSIDNothing Then
                             blnEnable = False
                         ElseIf pnlDeleteItemResources.Visible AndAlso dgvDeleteItemResources.SelectedRows.Count = 0 Then
                             blnEnable = False

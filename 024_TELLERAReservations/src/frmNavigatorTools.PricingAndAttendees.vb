@@ -502,7 +502,7 @@ Partial Public Class frmNavigatorTools
 
        cboFloor.SelectedValue = intFloorID
        ' If the previous floor can't be selected, the selection falls back to -1.
-       If cboFloor.CheckValueSelected() = -9999 Then cboFloor.SelectedValue = -1
+       If cboFloor.CheckValueSelected() = Constants.EMSIDNothing Then cboFloor.SelectedValue = -1
      Catch ex As Exception
        ErrorHandler(ex)
      End Try
@@ -512,7 +512,7 @@ Partial Public Class frmNavigatorTools
      Dim drvStatus As DataRowView
 
      Try
-       If Not cboChangeBookingStatus.CheckValueSelected = -9999 Then
+       If Not cboChangeBookingStatus.CheckValueSelected = Constants.EMSIDNothing Then
          drvStatus = cboChangeBookingStatus.SelectedItem
 
          If drvStatus IsNot Nothing Then
@@ -557,7 +557,7 @@ Partial Public Class frmNavigatorTools
 
        ' Capacity and update options need a real setup type. Both "no value selected" and -1
        ' disable them.
-       If cboSetupType.CheckValueSelected() = -9999 OrElse cboSetupType.SelectedValue = -1 Then
+       If cboSetupType.CheckValueSelected() = Constants.EMSIDNothing OrElse cboSetupType.SelectedValue = -1 Then
          lblCapacity.Enabled = False
          txtCapacity.Enabled = False
          chkUpdateBookingsSetupType.Enabled = False

@@ -616,7 +616,7 @@ Partial Public Class frmNavigatorTools
 
             ' Keeps the status held when the combo is entered, before a new choice is
             ' committed. intStatusID is left unchanged when CheckValueSelected returns -9999.
-            If Not cboChangeBookingStatus.CheckValueSelected() = -9999 Then intStatusID = cboChangeBookingStatus.SelectedValue
+            If Not cboChangeBookingStatus.CheckValueSelected() = Constants.EMSIDNothing Then intStatusID = cboChangeBookingStatus.SelectedValue
 
         Catch ex As Exception
 
@@ -739,7 +739,7 @@ Partial Public Class frmNavigatorTools
             ' Both panels stay hidden when CheckValueSelected returns -9999 or when No Change
             ' is chosen. Moving forward or backward needs a number of days, and a specific
             ' move needs a date.
-            If cboChangeBookingDate.CheckValueSelected() = -9999 OrElse cboChangeBookingDate.SelectedValue = DateChangeType.NoChange Then
+            If cboChangeBookingDate.CheckValueSelected() = Constants.EMSIDNothing OrElse cboChangeBookingDate.SelectedValue = DateChangeType.NoChange Then
                 pnlNumberOfDays.Visible = False
                 pnlSpecificDate.Visible = False
             Else
@@ -766,7 +766,7 @@ Partial Public Class frmNavigatorTools
 
         Try
 
-            If cboChangeBookingTime.CheckValueSelected() = -9999 OrElse cboChangeBookingTime.SelectedValue = TimeChangeType.NoChange Then
+            If cboChangeBookingTime.CheckValueSelected() = Constants.EMSIDNothing OrElse cboChangeBookingTime.SelectedValue = TimeChangeType.NoChange Then
                 pnlSpecificTimes.Visible = False
                 pnlSetSetupTeardown.Visible = False
                 pnlNumberOfHoursMinutes.Visible = False
@@ -888,7 +888,7 @@ Partial Public Class frmNavigatorTools
 
         Try
 
-            If cboStatus.CheckValueSelected() = -9999 Then
+            If cboStatus.CheckValueSelected() = Constants.EMSIDNothing Then
                 lblReconfirmDate.Enabled = False
                 calReconfirmDate.Enabled = False
             ElseIf CType(cboStatus.SelectedItem, DataRowView).Item("ReconfirmDate") <> 0 Then

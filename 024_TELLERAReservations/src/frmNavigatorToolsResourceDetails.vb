@@ -162,8 +162,8 @@ Public Class frmNavigatorToolsResourceDetails
 
             ' Both required choices are checked before any cell is written, so a failed check
             ' leaves the row unchanged and the dialog open.
-            If cboResourceBlock.CheckValueSelected = -9999 Then Throw New Exception("Time In Use is required.", TELLERAException)
-            If cboPricingMethod.CheckValueSelected = -9999 Then Throw New Exception("Pricing Method is required.", TELLERAException)
+            If cboResourceBlock.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Time In Use is required.", TELLERAException)
+            If cboPricingMethod.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Pricing Method is required.", TELLERAException)
 
             rResource.Cells("Quantity").Value = Me.numQuantity.Value
             rResource.Cells("ResourceBlockID").Value = Me.cboResourceBlock.SelectedValue
