@@ -175,7 +175,7 @@ Public Class frmNavigatorOptions
         Try
             ' The check runs before any assignment, so a missing footer leaves every setting
             ' untouched. The exception is reported by ErrorHandler and the dialog stays open.
-            If cboServiceOrdersFooter.CheckValueSelected = -9999 Then
+            If cboServiceOrdersFooter.CheckValueSelected = Constants.EMSIDNothing Then
                 Throw New Exception("Footer Message is required.", TELLERAException)
             End If
 

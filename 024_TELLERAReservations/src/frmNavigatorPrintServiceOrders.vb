@@ -174,7 +174,7 @@ Public Class frmNavigatorPrintServiceOrders
 
             ' A -9999 result from CheckValueSelected is reset to -1, so the list below falls back
             ' to all categories.
-            If cboCategory.CheckValueSelected() = -9999 Then
+            If cboCategory.CheckValueSelected() = Constants.EMSIDNothing Then
                 cboCategory.SelectedValue = -1
             End If
 
