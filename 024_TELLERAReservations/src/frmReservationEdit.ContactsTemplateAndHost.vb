@@ -16,7 +16,7 @@ Partial Public Class frmReservationEdit
 			txtFirstContactPhone.Text = String.Empty
 			txtFirstContactFax.Text = String.Empty
 			txtFirstContactEmail.Text = String.Empty
-			If Not cboFirstContact.CheckValueSelected = -9999 Then
+			If Not cboFirstContact.CheckValueSelected = Constants.EMSIDNothing Then
 				Dim drv As DataRowView = cboFirstContact.SelectedItem
 				' The group labels are cached from the combo only while the cache is empty, so a
 				' contact's own label is never kept as the group default. In VB, an empty string
@@ -109,7 +109,7 @@ Partial Public Class frmReservationEdit
 			txtSecondContactFax.Text = String.Empty
 			txtSecondContactEmail.Text = String.Empty
 			' For the second contact, -1 also counts as no selection, along with -9999.
-			If Not cboSecondContact.CheckValueSelected = -9999 AndAlso Not cboSecondContact.CheckValueSelected = -1 Then
+			If Not cboSecondContact.CheckValueSelected = Constants.EMSIDNothing AndAlso Not cboSecondContact.CheckValueSelected = -1 Then
 				Dim drv As DataRowView = cboSecondContact.SelectedItem
 
 				' Labels come from the contact row even when its phone or fax is empty, so the

@@ -367,7 +367,7 @@ Partial Public Class frmReservationEdit
 				Else
 
 					' No group selected?
-					If cboGroup.CheckValueSelected = -9999 Then
+					If cboGroup.CheckValueSelected = Constants.EMSIDNothing Then
 
 						' Throw an error
 						Throw New Exception(String.Format("{0} is required.", Variables.TELLERASettings.GroupTitleSingular), Variables.TELLERAException)
@@ -689,7 +689,7 @@ Partial Public Class frmReservationEdit
 					End If
 				Else
 					'Are we resetting it back to nothing?
-					If cboBillToGroup.CheckValueSelected = -9999 Then
+					If cboBillToGroup.CheckValueSelected = Constants.EMSIDNothing Then
 						' A -9999 value clears the bill-to group. The contact list below is
 						' then loaded for group 0 and its controls are disabled.
 						intBillToGroupID = 0

@@ -86,7 +86,7 @@ Partial Public Class frmReservationEdit
                 Else
                     ' -9999 means nothing is selected. The group data is cleared, the contact goes
                     ' to -1 and the labels fall back to the default phone and fax labels.
-                    If cboGroup.CheckValueSelected() = -9999 Then
+                    If cboGroup.CheckValueSelected() = Constants.EMSIDNothing Then
                         intGroupID = 0
                         NewContactID = -1
                         strGroupPhone = String.Empty

@@ -37,7 +37,7 @@ Public Class frmReservationOpen
     End Sub
     Private Sub dgvOpen_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvOpen.DoubleClick
         Try
-            If cboType.CheckValueSelected = -9999 Then
+            If cboType.CheckValueSelected = Constants.EMSIDNothing Then
                 Throw New Exception("Open value is required.", Variables.TELLERAException)
             End If
             ' A grid double-click opens by the selected type, like the matching OK button.
@@ -81,7 +81,7 @@ Public Class frmReservationOpen
 
     Private Sub Browse()
         Try
-            If cboType.CheckValueSelected = -9999 Then
+            If cboType.CheckValueSelected = Constants.EMSIDNothing Then
                 ' With no type chosen, the general reservation browse opens.
                 CType(Me.MdiParent, BaseForm).NewReservationBrowse()
             Else
@@ -108,7 +108,7 @@ Public Class frmReservationOpen
                 cboDomain.Enabled = Variables.TELLERAUser.SecurityAccess(Constants.SecurityProcess.[CampusAllowDomainSelection])
             End If
             ' If the chosen domain is not in the list, the first domain is used.
-            If cboDomain.CheckValueSelected = -9999 Then
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
                 cboDomain.SelectedIndex = 0
             End If
 
@@ -128,7 +128,7 @@ Public Class frmReservationOpen
             ' uses it.
             SetTerms()
             cboTerm.SelectedValue = Variables.TELLERAUser.DefaultDomainTermID
-            If cboTerm.CheckValueSelected = -9999 Then
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
                 cboTerm.SelectedIndex = 0
             End If
             SetType()
@@ -155,7 +155,7 @@ Public Class frmReservationOpen
     Private Sub SetType()
         Try
             ' With no type selected, Reservation is forced so the code below always has a type.
-            If cboType.CheckValueSelected = -9999 Then
+            If cboType.CheckValueSelected = Constants.EMSIDNothing Then
                 cboType.SelectedValue = Constants.NavigatorOpenType.Reservation
             End If
             If CInt(cboType.SelectedValue) = Constants.NavigatorOpenType.Course Then
@@ -223,9 +223,9 @@ Public Class frmReservationOpen
     End Sub
     Private Sub OpenCourse()
         Try
-            If cboType.CheckValueSelected = -9999 Then Throw New Exception("Open value is required.", Variables.TELLERAException)
-            If cboDomain.CheckValueSelected = -9999 Then Throw New Exception(Variables.TELLERASettings.DomainTitleSingular & " is required.", Variables.TELLERAException)
-            If cboTerm.CheckValueSelected = -9999 Then Throw New Exception("Term is required.", Variables.TELLERAException)
+            If cboType.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Open value is required.", Variables.TELLERAException)
+            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception(Variables.TELLERASettings.DomainTitleSingular & " is required.", Variables.TELLERAException)
+            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Term is required.", Variables.TELLERAException)
             ' Moving focus to OK first lets the edited control's validation events run before its
             ' value is read.
             Me.ActiveControl = Me.btnCourseOK
@@ -250,7 +250,7 @@ Public Class frmReservationOpen
             Dim srvOrder As ServiceOrder
             Dim bkgChild As Booking
 
-            If cboType.CheckValueSelected = -9999 Then Throw New Exception("Open value is required.", Variables.TELLERAException)
+            If cboType.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Open value is required.", Variables.TELLERAException)
             Me.ActiveControl = btnOK
             Me.Cursor = Cursors.WaitCursor
             btnOK.Focus()

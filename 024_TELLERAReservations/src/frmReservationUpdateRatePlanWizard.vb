@@ -154,7 +154,7 @@ Public Class frmReservationUpdateRatePlanWizard
                 ' Only one panel is visible at a time, so only one of these two assignments
                 ' applies.
                 btnNext.Enabled = (Not dgvCategories.RowSelected Is Nothing AndAlso _
-                                    Not (cboRatePlan.CheckValueSelected() = -9999))
+                                    Not (cboRatePlan.CheckValueSelected() = Constants.EMSIDNothing))
             End If
 
             If pnlBookings.Visible Then
