@@ -312,7 +312,7 @@ Partial Public Class frmServiceOrderDetailEdit
                 ' The resource ID is copied even for -9999. The row fields below, and
                 ' blnSubItemsExist, are then skipped and keep their earlier values.
                 CType(TELLERAObject, ServiceOrderDetail).ResourceID = CInt(cboResource.CheckValueSelected)
-                If Not (cboResource.CheckValueSelected = -9999) Then
+                If Not (cboResource.CheckValueSelected = Constants.EMSIDNothing) Then
                     Dim drvItem As DataRowView = cboResource.SelectedItem
                     ' Inventory is maintained only when both the item row and
                     ' blnCheckInventory call for it.

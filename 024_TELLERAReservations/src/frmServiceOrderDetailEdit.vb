@@ -344,7 +344,7 @@ Partial Public Class frmServiceOrderDetailEdit
 
                 ' For these values the pricing and block controls stay disabled, and only -3
                 ' enables the description box. The stored prices are still loaded below.
-                If cboResource.SelectedValue = -3 OrElse cboResource.CheckValueSelected = -9999 Then
+                If cboResource.SelectedValue = -3 OrElse cboResource.CheckValueSelected = Constants.EMSIDNothing Then
 
                     If cboResource.SelectedValue = -3 Then
                         lblResourceDescription.Enabled = True
@@ -367,7 +367,7 @@ Partial Public Class frmServiceOrderDetailEdit
 
                     Dim drvResource As DataRowView = DirectCast(cboResource.SelectedItem, DataRowView)
 
-                    If Not cboResource.CheckValueSelected = -9999 Then
+                    If Not cboResource.CheckValueSelected = Constants.EMSIDNothing Then
 
                         If drvResource("OverrideDescription") <> 0 Then
                             lblResourceDescription.Enabled = True
@@ -381,7 +381,7 @@ Partial Public Class frmServiceOrderDetailEdit
 
                     End If
 
-                    If Not cboResource.CheckValueSelected = -9999 Then
+                    If Not cboResource.CheckValueSelected = Constants.EMSIDNothing Then
 
                         ' intResourceID is seeded here so that a later SetResource call for
                         ' the same resource sees no change and keeps intSelectionsResourceID.
