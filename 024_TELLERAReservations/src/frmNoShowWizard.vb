@@ -272,7 +272,7 @@ Public Class frmNoShowWizard
             prgEmail.Visible = True
 
             ' check to see if the No Message record is selected
-            If cboEmailHeaderMessage.CheckValueSelected = -9999 Then
+            If cboEmailHeaderMessage.CheckValueSelected = Constants.EMSIDNothing Then
                 cboEmailHeaderMessage.SelectedValue = 0
             ElseIf cboEmailHeaderMessage.SelectedValue <> 0 Then
                 'load header message
@@ -293,7 +293,7 @@ Public Class frmNoShowWizard
             End If
 
             ' check to see if the No Message record is selected
-            If cboEmailFooterMessage.CheckValueSelected = -9999 Then
+            If cboEmailFooterMessage.CheckValueSelected = Constants.EMSIDNothing Then
                 cboEmailFooterMessage.SelectedValue = 0
             ElseIf cboEmailFooterMessage.SelectedValue <> 0 Then
                 'load footer message
@@ -466,7 +466,7 @@ Public Class frmNoShowWizard
                 If Not chkEmail.Checked AndAlso Not chkChangeStatus.Checked Then
                     blnEnable = False
                 ElseIf chkChangeStatus.Checked Then
-                    If cboStatus.CheckValueSelected = -9999 Then
+                    If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                         blnEnable = False
                     End If
                 End If

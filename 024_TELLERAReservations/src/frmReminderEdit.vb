@@ -129,7 +129,7 @@ Public Class frmReminderEdit
         Try
             txtDescription.Text = String.Empty
             ' In the -9999 branch both panels stay disabled, so only the type can be edited.
-            If cboReminderType.CheckValueSelected() = -9999 Then
+            If cboReminderType.CheckValueSelected() = Constants.EMSIDNothing Then
                 pnlTempDescription.Enabled = False
                 pnlReminder.Enabled = False
             Else

@@ -581,18 +581,18 @@ Public Class frmReportSetupConfirmation
         Try
             ' A CheckValueSelected result of -9999 is treated as no selection. The same test is
             ' used for the header and footer combos.
-            If cboDepartment.CheckValueSelected = -9999 Then
+            If cboDepartment.CheckValueSelected = Constants.EMSIDNothing Then
                 objError.Add("Department is required.")
                 SetSelectedField(tabDateRange, cboDepartment)
             End If
 
             ValidateBaseFields(objError)
 
-            If cboHeaderMessage.CheckValueSelected = -9999 Then
+            If cboHeaderMessage.CheckValueSelected = Constants.EMSIDNothing Then
                 objError.Add("Header Message is required.")
                 SetSelectedField(tabOptions, cboHeaderMessage)
             End If
-            If cboFooterMessage.CheckValueSelected = -9999 Then
+            If cboFooterMessage.CheckValueSelected = Constants.EMSIDNothing Then
                 objError.Add("Footer Message is required.")
                 SetSelectedField(tabOptions, cboFooterMessage)
             End If
