@@ -38,7 +38,7 @@ Public Class frmUserDefinedFieldEdit
 
     Private Sub cboFieldValue_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFieldValue.Leave
         Try
-            If cboFieldValue.CheckValueSelected = -9999 Then
+            If cboFieldValue.CheckValueSelected = Constants.EMSIDNothing Then
                 ' Leaving the combo with nothing selected reruns SetDependencies, which removes
                 ' any dependent controls.
                 pnlMultiSelect.Dock = DockStyle.Fill
@@ -194,7 +194,7 @@ Public Class frmUserDefinedFieldEdit
 
             ' No field is chosen: the value area is disabled and shows the text panel as a
             ' placeholder.
-            If cboField.CheckValueSelected = -9999 Then
+            If cboField.CheckValueSelected = Constants.EMSIDNothing Then
                 pnlBase.Enabled = False
                 pnlText.Visible = True
                 pnlNonList.Visible = True
@@ -274,7 +274,7 @@ Public Class frmUserDefinedFieldEdit
                         If CInt(drv("AllowMultiSelect")) = 0 Then
                             ' When CheckValueSelected returns -9999, nothing is added to the
                             ' snapshot.
-                            If cboFieldValue.CheckValueSelected <> -9999 Then gintSelected.Add(CInt(cboFieldValue.SelectedValue))
+                            If cboFieldValue.CheckValueSelected <> Constants.EMSIDNothing Then gintSelected.Add(CInt(cboFieldValue.SelectedValue))
                         Else
                             For Each Row As DataGridViewRow In dgvPicker.Rows
                                 If Nz(Row.Cells("Checked").Value, False) Then
@@ -392,7 +392,7 @@ Public Class frmUserDefinedFieldEdit
                     Exit Sub
                 End If
             Else
-                If cboFieldValue.CheckValueSelected = -9999 Then
+                If cboFieldValue.CheckValueSelected = Constants.EMSIDNothing Then
                     Exit Sub
                 Else
                     gintSelectedItems.Add(CInt(cboFieldValue.CheckValueSelected))

@@ -134,7 +134,7 @@ Public Class frmVisitors_NewVisitor
 
 
         'Validate controls here.
-        If Me.cboBuilding.CheckValueSelected() = -9999 Then
+        If Me.cboBuilding.CheckValueSelected() = Constants.EMSIDNothing Then
             ' Throwing skips the remaining checks. btnOK_Click catches the exception, so the
             ' dialog stays open with this control focused.
             Me.cboBuilding.Focus()

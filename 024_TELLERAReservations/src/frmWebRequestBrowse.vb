@@ -102,7 +102,7 @@ Public Class frmWebRequestBrowse
     End Sub
 
     Protected Overrides Function GetReportData() As System.Data.DataView
-        If cboStatus.CheckValueSelected = -9999 Then
+        If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
             cboStatus.SelectedValue = -1
         End If
         Return ReportData.WebRequests(CType(cboStatus.SelectedValue, Constants.WebRequestStatus))
@@ -164,10 +164,10 @@ Public Class frmWebRequestBrowse
     End Sub
     Protected Overrides Function GetListData() As DataView
 
-        If cboStatus.CheckValueSelected = -9999 Then
+        If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
             cboStatus.SelectedValue = -1
         End If
-        If cboBuilding.CheckValueSelected = -9999 Then
+        If cboBuilding.CheckValueSelected = Constants.EMSIDNothing Then
             cboBuilding.SelectedValue = -1
         End If
 

@@ -181,7 +181,7 @@ Public Class frmWebUserPicker
     Private Sub FillList(ByVal blnInitialLoad As Boolean)
 
         Try
-            If Me.cboSearchBy.CheckValueSelected = -9999 Then Throw New Exception("Search Method is required.", Variables.TELLERAException)
+            If Me.cboSearchBy.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Search Method is required.", Variables.TELLERAException)
             Dim strActualSearchValue As String
             Dim dvWebUsers As DataView = Nothing
             If blnInitialLoad Then

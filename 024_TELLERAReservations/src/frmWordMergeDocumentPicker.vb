@@ -60,7 +60,7 @@ Public Class frmWordMergeDocumentPicker
             ' Both checks throw before any property is set, so a failed check leaves the form open
             ' and the properties unchanged.
             If dgvDocuments.RowSelected Is Nothing Then Throw New Exception("Select (highlight) an item from the list.", Variables.TELLERAException)
-            If chkAttachToReservation.Checked AndAlso cboAttachmentType.CheckValueSelected = -9999 Then Throw New Exception("Attachment Type is required.", Variables.TELLERAException)
+            If chkAttachToReservation.Checked AndAlso cboAttachmentType.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Attachment Type is required.", Variables.TELLERAException)
 
             Me.WordMergeDocumentID = dgvDocuments.RowSelected.Cells("ID").Value
             Me.SaveAsAttachment = chkAttachToReservation.Checked
