@@ -16,14 +16,14 @@ Partial Public Class Functions
 
     Public Shared Function GetBrowseTableJoins(ByVal aobjJoins As ArrayList, Optional ByVal userID As Integer = 0) As String
         Dim strSql As New System.Text.StringBuilder
-        Dim strTmp As String
+        Dim strJoinSql As String
 
         aobjJoins.Sort(New BrowseTableComparer)
         For Each objsBrowseTableJoin As BrowseTableJoin In aobjJoins
             'Prevent duplication of joins.  Duplicate joining tables can cause the ESR Parameter Page to be slow.
-            strTmp = objsBrowseTableJoin.GetSql(userID)
-            If InStr(strSql.ToString, strTmp) = 0 Then
-                strSql.Append(strTmp)
+            strJoinSql = objsBrowseTableJoin.GetSql(userID)
+            If InStr(strSql.ToString, strJoinSql) = 0 Then
+                strSql.Append(strJoinSql)
             End If
         Next
 
