@@ -69,10 +69,10 @@ Partial Public Class frmReservationWizard
         Dim dtRooms As New DataTable("Data")
         dtRooms.Columns.Add("Description", Type.GetType("System.String"))
         dtRooms.Columns.Add("ID", Type.GetType("System.Int32"))
-        Dim intRow As DataRow = dtRooms.NewRow
-        intRow("Description") = "(none)"
-        intRow("ID") = 0
-        dtRooms.Rows.Add(intRow)
+        Dim hostRow As DataRow = dtRooms.NewRow
+        hostRow("Description") = "(none)"
+        hostRow("ID") = 0
+        dtRooms.Rows.Add(hostRow)
 
         If rdoStandard.Checked Then
             For Each dgvrSelectedRow As DataGridViewRow In dgvSelected.Rows
@@ -112,19 +112,19 @@ Partial Public Class frmReservationWizard
                     End If
                 Next
             End If
-            intRow = dtRooms.NewRow
-            intRow("Description") = host.Description
-            intRow("ID") = host.ID
-            dtRooms.Rows.Add(intRow)
+            hostRow = dtRooms.NewRow
+            hostRow("Description") = host.Description
+            hostRow("ID") = host.ID
+            dtRooms.Rows.Add(hostRow)
         Next
 
         'add the VC rooms to the host dropdown so users can edit them for this booking
         If addToExisting AndAlso vcAddBookingSettings IsNot Nothing AndAlso vcAddBookingSettings.VCRooms.Count > 0 Then
             For Each vcr In vcAddBookingSettings.VCRooms
-                intRow = dtRooms.NewRow
-                intRow("Description") = vcr.Description
-                intRow("ID") = vcr.RoomID
-                dtRooms.Rows.Add(intRow)
+                hostRow = dtRooms.NewRow
+                hostRow("Description") = vcr.Description
+                hostRow("ID") = vcr.RoomID
+                dtRooms.Rows.Add(hostRow)
             Next
         End If
 
