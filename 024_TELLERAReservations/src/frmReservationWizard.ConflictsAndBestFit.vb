@@ -203,7 +203,7 @@ Partial Public Class frmReservationWizard
             Dim al As New ArrayList
             Dim alRooms As New ArrayList
             Dim dv As DataRowView, dvNew As DataRowView
-            Dim intProcessed As New List(Of Integer)
+            Dim gintProcessed As New List(Of Integer)
 
             ' This is a separate view over the same table, so filtering it leaves the shared views
             ' alone.
@@ -216,10 +216,10 @@ Partial Public Class frmReservationWizard
                     Dim dgvr As DataGridViewRow = dgvAvailable.RowSelected
                     dvwRoomDatesDates.RowFilter = "ID = " & dgvr.Cells("ID").Value
                     For Each dv In dvwRoomDatesDates
-                        ' intProcessed limits each room's alert to one message per call, even
+                        ' gintProcessed limits each room's alert to one message per call, even
                         ' though the room has a row for every date.
-                        If Nz(dv("Alert"), String.Empty) <> String.Empty AndAlso Not intProcessed.Contains(CType(dgvr.Cells("ID").Value, Integer)) Then
-                            intProcessed.Add(CType(dgvr.Cells("ID").Value, Integer))
+                        If Nz(dv("Alert"), String.Empty) <> String.Empty AndAlso Not gintProcessed.Contains(CType(dgvr.Cells("ID").Value, Integer)) Then
+                            gintProcessed.Add(CType(dgvr.Cells("ID").Value, Integer))
                             MessageBox.Show(CType(dv("Alert"), String), Variables.TELLERASettings.RoomTitleSingular & " Alert", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                         dt = CDate(dv("Date"))
