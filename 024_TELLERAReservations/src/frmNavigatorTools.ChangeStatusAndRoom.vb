@@ -80,13 +80,13 @@ Partial Public Class frmNavigatorTools
                 ' this loop uses that user's email address and PAM path.
                 Dim thisUser As WebUser = Nothing
                 Dim lstUpdatedBookings As New List(Of Date)
-                For Each drvItem As DataGridViewRow In dgvItems.SelectedRows
+                For Each dgvrItem As DataGridViewRow In dgvItems.SelectedRows
                     ' Each row has its own handler, so one failed PAM update is reported and the
                     ' remaining bookings still get processed.
                     Try
                         ' Cell 9 holds the booking ID matched against the result's ID column. Rows
                         ' the procedure did not change are filtered out.
-                        dvwResults.RowFilter = "ID = " & drvItem.Cells(9).Value & " AND Changed <> 0"
+                        dvwResults.RowFilter = "ID = " & dgvrItem.Cells(9).Value & " AND Changed <> 0"
                         If dvwResults.Count <> 0 Then
                             Dim drvBooking As DataRowView = dvwResults.Item(0)
                             If thisUser Is Nothing Then
@@ -369,10 +369,10 @@ Partial Public Class frmNavigatorTools
             End If
             If blnPAMID Then
                 Dim thisUser As WebUser = Nothing
-                For Each drvRow As DataGridViewRow In dgvItems.SelectedRows
+                For Each dgvrItem As DataGridViewRow In dgvItems.SelectedRows
                     ' Unchanged rows and rows with StatusTypeID -12 are skipped. Unlike the cancel
                     ' path, this calls Update with no arguments.
-                    dvwResults.RowFilter = "ID = " & drvRow.Cells(9).Value & " AND Changed <> 0 AND StatusTypeID <> -12" ' Common.Constants.StatusType.Cancelled
+                    dvwResults.RowFilter = "ID = " & dgvrItem.Cells(9).Value & " AND Changed <> 0 AND StatusTypeID <> -12" ' Common.Constants.StatusType.Cancelled
                     If dvwResults.Count <> 0 Then
                         Dim drvBooking As DataRowView = dvwResults.Item(0)
                         If thisUser Is Nothing Then
