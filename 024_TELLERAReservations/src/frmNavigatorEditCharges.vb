@@ -20,7 +20,7 @@ Public Class frmNavigatorEditCharges
     Private intCategoryID As Integer            ' Supplied by the calling form, and may be 0.
     Private blnDataChanged As Boolean = False   ' Private variable indicating when data has changed.
     Private blnSaveCharges As Boolean           ' Indicates pending charges that need to be saved.
-    Private intPercent As Single                ' Valid percent as entered by the user.
+    Private sngPercent As Single                ' Valid percent as entered by the user.
     Private blnUsePercent As Boolean            ' Flag indicating pending conversion to percent.
     Private intPricingColumn As Integer         ' Last accessed column before clicking on a new row.
 
@@ -149,7 +149,7 @@ Public Class frmNavigatorEditCharges
                 blnUsePercent = False
 
                 ' Place the value back into the incorrect cell.
-                dgvPricing.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = intPercent
+                dgvPricing.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = sngPercent
 
                 ' Ignore the error.
                 e.Cancel = False
@@ -381,7 +381,7 @@ Public Class frmNavigatorEditCharges
         Try
             ' Part of a two-step process sets the discount to a percent as necessary.
             If dgvPricing.PercentColumns.Contains(e.ColumnIndex) AndAlso e.Value.ToString.Contains("%") AndAlso IsNumeric(e.Value.ToString.Replace("%", String.Empty)) Then
-                intPercent = e.Value.ToString.Replace("%", String.Empty)
+                sngPercent = e.Value.ToString.Replace("%", String.Empty)
                 blnUsePercent = True
             End If
         Catch ex As Exception
