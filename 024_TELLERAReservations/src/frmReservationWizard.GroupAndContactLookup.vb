@@ -149,7 +149,7 @@ Partial Public Class frmReservationWizard
                                 ' follow the SelectedValue assignment because cboGroup.Text is
                                 ' read.
                                 If intWizardTemplateID <> 0 AndAlso strWizardTemplateEventName <> String.Empty AndAlso strWizardTemplateEventName.Contains("%1%")
-                                    txtEventName.Text = strWizardTemplateEventName.ToString.Replace("%1%", cboGroup.Text)
+                                    txtEventName.Text = strWizardTemplateEventName.Replace("%1%", cboGroup.Text)
                                 End If
 						End If
 
@@ -168,7 +168,7 @@ Partial Public Class frmReservationWizard
 						cboGroup.ValueMember = "ID"
 						cboGroup.SelectedValue = intGroupID
                             If intWizardTemplateID <> 0 AndAlso strWizardTemplateEventName <> String.Empty AndAlso strWizardTemplateEventName.Contains("%1%")
-                                txtEventName.Text = strWizardTemplateEventName.ToString.Replace("%1%", cboGroup.Text)
+                                txtEventName.Text = strWizardTemplateEventName.Replace("%1%", cboGroup.Text)
                             End If
 
 					End If
@@ -265,7 +265,7 @@ Partial Public Class frmReservationWizard
                             End If
 
                         If intWizardTemplateID <> 0 AndAlso strWizardTemplateEventName <> String.Empty AndAlso strWizardTemplateEventName.Contains("%1%")
-                            txtEventName.Text = strWizardTemplateEventName.ToString.Replace("%1%", cboGroup.Text)
+                            txtEventName.Text = strWizardTemplateEventName.Replace("%1%", cboGroup.Text)
                         End If
 
 					End If
@@ -316,7 +316,7 @@ Partial Public Class frmReservationWizard
 					blnContactRequired = frmTemp.ContactRequired
 					txtGroup.Text = frmTemp.GroupName
                         If intWizardTemplateID <> 0 AndAlso strWizardTemplateEventName <> String.Empty AndAlso strWizardTemplateEventName.Contains("%1%")
-                            txtEventName.Text = strWizardTemplateEventName.ToString.Replace("%1%", txtGroup.Text)
+                            txtEventName.Text = strWizardTemplateEventName.Replace("%1%", txtGroup.Text)
                         End If
 					cboRatePlan.SelectNothingFlag = False
 					cboRatePlan.SelectedValue = frmTemp.RatePlanID
