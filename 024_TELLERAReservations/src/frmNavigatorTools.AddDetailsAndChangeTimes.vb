@@ -68,7 +68,7 @@ Partial Public Class frmNavigatorTools
         Try
             dac = New Common.DataAccessComponent
             Dim prm As SqlClient.SqlParameterCollection = dac.ParameterCollection
-            Dim rowCategory As DataGridViewRow = CType(Me.dgvAddBookingDetailCategories.RowSelected, DataGridViewRow)
+            Dim rowCategory As DataGridViewRow = Me.dgvAddBookingDetailCategories.RowSelected
             Dim strResourceCategoryTypeCode As String = rowCategory.Cells("ResourceCategoryTypeCode").Value.ToString
             ' Only these category types carry resources, so only they are checked for exclusions.
             ' Cancelling here stops before anything is sent.
