@@ -164,21 +164,21 @@ Partial Public Class frmReservationWizard
             End If
             prmMain.Add("@EventName", SqlDbType.NVarChar).Value = txtEventName.Text
             prmMain.Add("@GroupID", SqlDbType.Int).Value = intGroupID
-            prmMain.Add("@ContactID", SqlDbType.Int).Value = CType(cboFirstContact.CheckValueSelected, Object)
+            prmMain.Add("@ContactID", SqlDbType.Int).Value = cboFirstContact.CheckValueSelected
             prmMain.Add("@TempContact", SqlDbType.NVarChar).Value = txtFirstContactTemp.Text
-            prmMain.Add("@AltContactID", SqlDbType.Int).Value = CType(cboSecondContact.CheckValueSelected, Object)
+            prmMain.Add("@AltContactID", SqlDbType.Int).Value = cboSecondContact.CheckValueSelected
             prmMain.Add("@AltTempContact", SqlDbType.NVarChar).Value = txtSecondContactTemp.Text
             prmMain.Add("@Phone", SqlDbType.NVarChar).Value = txtFirstContactPhone.Text
             prmMain.Add("@Fax", SqlDbType.NVarChar).Value = txtFirstContactFax.Text
             prmMain.Add("@EmailAddress", SqlDbType.NVarChar).Value = txtFirstContactEmail.Text
-            prmMain.Add("@EventTypeID", SqlDbType.Int).Value = CType(cboEventType.CheckValueSelected, Object)
-            prmMain.Add("@EventCoordID", SqlDbType.Int).Value = CType(cboEventCoordinator.CheckValueSelected, Object)
-            prmMain.Add("@RatePlanID", SqlDbType.Int).Value = CType(cboRatePlan.CheckValueSelected, Object)
+            prmMain.Add("@EventTypeID", SqlDbType.Int).Value = cboEventType.CheckValueSelected
+            prmMain.Add("@EventCoordID", SqlDbType.Int).Value = cboEventCoordinator.CheckValueSelected
+            prmMain.Add("@RatePlanID", SqlDbType.Int).Value = cboRatePlan.CheckValueSelected
 
-            prmMain.Add("@PayTypeID", SqlDbType.Int).Value = CType(cboPaymentType.CheckValueSelected, Object)
+            prmMain.Add("@PayTypeID", SqlDbType.Int).Value = cboPaymentType.CheckValueSelected
             prmMain.Add("@BillingReference", SqlDbType.NVarChar).Value = txtBillingReference.Text
             prmMain.Add("@PONumber", SqlDbType.NVarChar).Value = txtPONumber.Text
-            prmMain.Add("@SalesRepID", SqlDbType.Int).Value = CType(cboSalesPerson.CheckValueSelected, Object)
+            prmMain.Add("@SalesRepID", SqlDbType.Int).Value = cboSalesPerson.CheckValueSelected
             prmMain.Add("@AltPhone", SqlDbType.NVarChar).Value = txtSecondContactPhone.Text
             prmMain.Add("@AltFax", SqlDbType.NVarChar).Value = txtSecondContactFax.Text
             prmMain.Add("@AltEmailAddress", SqlDbType.NVarChar).Value = txtSecondContactEmail.Text
@@ -187,9 +187,9 @@ Partial Public Class frmReservationWizard
             prmMain.Add("@HostLocationID", SqlDbType.Int).Value = cboHostLocation.SelectedValue
             prmMain.Add("@ProximityCode", SqlDbType.NVarChar).Value = txtProximityCode.Text
             prmMain.Add("@ReservationSource", SqlDbType.Int).Value = 1
-            prmMain.Add("@ReservationSourceID", SqlDbType.Int).Value = CType(cboReservationSource.CheckValueSelected, Object)
-            prmMain.Add("@SalesCategoryID", SqlDbType.Int).Value = CType(cboSalesCategory.CheckValueSelected, Object)
-            prmMain.Add("@TimeZoneID", SqlDbType.Int).Value = CType(cboTimeZone.CheckValueSelected, Object)
+            prmMain.Add("@ReservationSourceID", SqlDbType.Int).Value = cboReservationSource.CheckValueSelected
+            prmMain.Add("@SalesCategoryID", SqlDbType.Int).Value = cboSalesCategory.CheckValueSelected
+            prmMain.Add("@TimeZoneID", SqlDbType.Int).Value = cboTimeZone.CheckValueSelected
             If chkDefaultSetupTeardown.Checked = False Then
                 If cboSetupTeardown.Text = "Hours" Then
                     ' In hours mode the setup and teardown values are turned into minutes before
@@ -208,19 +208,19 @@ Partial Public Class frmReservationWizard
             End If
             prmMain.Add("@TimeEventStart", SqlDbType.DateTime).Value = datStartTime
             prmMain.Add("@TimeEventEnd", SqlDbType.DateTime).Value = datEndTime
-            prmMain.Add("@StatusID", SqlDbType.Int).Value = CType(cboStatus.CheckValueSelected, Object)
+            prmMain.Add("@StatusID", SqlDbType.Int).Value = cboStatus.CheckValueSelected
             prmMain.Add("@TempRoomDescription", SqlDbType.NVarChar).Value = txtTempRoomDescription.Text
             ' The reconfirm parameter is left out when the picker holds DateTime.MinValue or
             ' #1/2/1900#.
             If (calReconfirmDate.DateSelected <> CDate(DateTime.MinValue)) AndAlso (calReconfirmDate.DateSelected <> #1/2/1900#) Then
                 prmMain.Add("@ReconfirmDate", SqlDbType.DateTime).Value = calReconfirmDate.DateSelected
             End If
-            prmMain.Add("@SetupTypeID", SqlDbType.Int).Value = CType(cboRoomSetupType.CheckValueSelected, Object)
+            prmMain.Add("@SetupTypeID", SqlDbType.Int).Value = cboRoomSetupType.CheckValueSelected
             prmMain.Add("@SetupCount", SqlDbType.Int).Value = txtSetupCount.Value
             ' CInt(True) is -1 in Visual Basic, and any nonzero value is stored as bit 1.
             prmMain.Add("@UseRoomSetupTeardown", SqlDbType.Bit).Value = CInt(chkDefaultSetupTeardown.Checked)
             If Variables.TELLERASettings.UseCalendarStyles Then
-                prmMain.Add("@CalendarStyleID", SqlDbType.Int).Value = CType(cboCalendarStyle.CheckValueSelected, Object)
+                prmMain.Add("@CalendarStyleID", SqlDbType.Int).Value = cboCalendarStyle.CheckValueSelected
             End If
             prmMain.Add("@URL", SqlDbType.NVarChar).Value = txtURL.Text
             prmMain.Add("@WebUserID", SqlDbType.Int).Value = intWebUserID
