@@ -275,7 +275,7 @@ Partial Public Class frmReservationWizard
                     calCalendar.AddDate(dteDate)
                     ' Adds the days after the picked one, so NumberOfDays 3 gives the picked day
                     ' plus the next two. A value of 0 or 1 gives only the picked day.
-                    For intCount As Integer = 1 To CInt(objWizardTemplate.NumberOfDays) - 1
+                    For intCount As Integer = 1 To objWizardTemplate.NumberOfDays - 1
                         objDates.Add(dteDate.AddDays(intCount))
                     Next
                     calCalendar.AddDates(objDates)
