@@ -169,7 +169,7 @@ Partial Public Class frmReservationEdit
                     strGroupFaxLabel = frmGroupBrowse.FaxLabel
 
                     'get contacts
-                    NewContactID = CType(frmGroupBrowse.ContactID, Integer)
+                    NewContactID = frmGroupBrowse.ContactID
                     blnContactRequired = frmGroupBrowse.ContactRequired
 
 
