@@ -75,7 +75,7 @@ Public Class rptTransactionReport
             Me.ghCurrency.Visible = Not TELLERASettings.SingleCurrency
             If TELLERASettings.SingleCurrency Then
                 CurrencySymbol = TELLERASettings.CurrencySymbol
-                TrailingSymbol = CBool(TELLERASettings.CurrencyTrailingSymbol)
+                TrailingSymbol = TELLERASettings.CurrencyTrailingSymbol
                 txtAmount.OutputFormat = CurrencyFormat(CurrencySymbol, TrailingSymbol)
                 txtTotal.OutputFormat = CurrencyFormat(CurrencySymbol, TrailingSymbol)
                 txtGrandTotal.OutputFormat = CurrencyFormat(CurrencySymbol, TrailingSymbol)
