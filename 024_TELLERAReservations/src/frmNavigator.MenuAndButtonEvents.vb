@@ -199,7 +199,7 @@ Partial Public Class frmNavigator : Inherits GenericForm
                         ' Paste is offered only when something is already copied (aintCopy is not
                         ' empty) and the copied type matches what the target accepts.
                         If aintCopy.Count Then
-                            If intCopyType = 0 Then
+                            If intCopyType = CopyType.ServiceOrder Then
                                 menuSplit = mnuCommonSplitter1
                                 menuPaste = mnuCommonPaste.CloneMenu
                                 menuPaste.Text = "Paste Into Selected Bookings"
@@ -234,7 +234,7 @@ Partial Public Class frmNavigator : Inherits GenericForm
 
                     If TypeOf treSelectedNode Is BookingNode Then
                         If aintCopy.Count Then
-                            If intCopyType = 0 Then
+                            If intCopyType = CopyType.ServiceOrder Then
                                 menuSplit = mnuCommonSplitter1
                                 menuPaste = mnuCommonPaste.CloneMenu
                             End If
