@@ -183,9 +183,9 @@ Public Class Reminder
 
             ' An ID of 0 marks a record not yet saved, so it is inserted; any other ID is updated.
             If MyBase.ID = 0 Then
-                intEditType = 1
+                intEditType = EditType.Insert
             Else
-                intEditType = 2
+                intEditType = EditType.Update
             End If
 
             prmReminder.Add("@EditType", SqlDbType.Int).Value = intEditType
@@ -204,7 +204,7 @@ Public Class Reminder
 
             dtrReminder = dac.ExecuteReader(StoredProcedure, prmReminder)
 
-            If intEditType = 1 Then
+            If intEditType = EditType.Insert Then
                 If dtrReminder.Read Then
                     ' An insert returns the new ID as NextCounter.
                     MyBase.ID = dtrReminder("NextCounter")
