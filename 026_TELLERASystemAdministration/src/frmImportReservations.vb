@@ -91,7 +91,7 @@ Public Class frmImportReservations
                 If MessageBox.Show(strMessage, "Assign " & TELLERASettings.RoomTitlePlural, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     ' -99 marks the selected rows as Do Not Import, the value the DoNotImport view
                     ' filters on.
-                    AssignRooms(-99)
+                    AssignRooms(Constants.ImportDataDoNotImport)
                 End If
             End If
 
@@ -109,7 +109,7 @@ Public Class frmImportReservations
                 strMessage = "Are you sure you want to Unassign the selected " & TELLERASettings.RoomTitlePlural & "?"
                 If MessageBox.Show(strMessage, "Assign " & TELLERASettings.RoomTitlePlural, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     ' -100 returns the selected rows to unassigned.
-                    AssignRooms(-100)
+                    AssignRooms(Constants.ImportDataUnassigned)
                 End If
             End If
 
@@ -130,7 +130,7 @@ Public Class frmImportReservations
                 strMessage = "Are you sure you want to set the selected " & TELLERASettings.GroupTitlePlural & " to 'Do Not Import'?"
                 If MessageBox.Show(strMessage, "Assign " & TELLERASettings.GroupTitlePlural, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     ' -99 marks the selected groups as Do Not Import.
-                    AssignGroups(-99)
+                    AssignGroups(Constants.ImportDataDoNotImport)
                 End If
             End If
 
@@ -148,7 +148,7 @@ Public Class frmImportReservations
                 strMessage = "Are you sure you want to Unassign the selected " & TELLERASettings.GroupTitlePlural & "?"
                 If MessageBox.Show(strMessage, "Assign " & TELLERASettings.GroupTitlePlural, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     ' -100 returns the selected groups to unassigned.
-                    AssignGroups(-100)
+                    AssignGroups(Constants.ImportDataUnassigned)
                 End If
             End If
 
@@ -290,12 +290,12 @@ Public Class frmImportReservations
             strFilter = dvwGroups.RowFilter
             ' The current view filter is saved and restored around each count so the grid keeps
             ' the user's view. -100 is the unassigned value that the Unassigned view filters on.
-            dvwGroups.RowFilter = "GroupID = " & -100
+            dvwGroups.RowFilter = "GroupID = " & Constants.ImportDataUnassigned
             intCount1 = dvwGroups.Count
 
             dvwGroups.RowFilter = strFilter
             strFilter = dvwRooms.RowFilter
-            dvwRooms.RowFilter = "RoomID = " & -100
+            dvwRooms.RowFilter = "RoomID = " & Constants.ImportDataUnassigned
             intCount2 = dvwRooms.Count
 
             dvwRooms.RowFilter = strFilter
@@ -640,11 +640,11 @@ Public Class frmImportReservations
                     ' -100 means unassigned and -99 means Do Not Import. These are the same values
                     ' the buttons pass to AssignGroups, so the views and the buttons must agree on
                     ' them.
-                    strFilter = "GroupID NOT IN (" & -100 & "," & -99 & ")"
+                    strFilter = "GroupID NOT IN (" & Constants.ImportDataUnassigned & "," & Constants.ImportDataDoNotImport & ")"
                 Case Constants.ImportDataCrossReferenceView.DoNotImport
-                    strFilter = "GroupID = " & -99
+                    strFilter = "GroupID = " & Constants.ImportDataDoNotImport
                 Case Constants.ImportDataCrossReferenceView.Unassigned
-                    strFilter = "GroupID = " & -100
+                    strFilter = "GroupID = " & Constants.ImportDataUnassigned
             End Select
 
 
@@ -674,11 +674,11 @@ Public Class frmImportReservations
                 Case Constants.ImportDataCrossReferenceView.All
                     strFilter = String.Empty
                 Case Constants.ImportDataCrossReferenceView.Assigned
-                    strFilter = "RoomID NOT IN (" & -100 & "," & -99 & ")"
+                    strFilter = "RoomID NOT IN (" & Constants.ImportDataUnassigned & "," & Constants.ImportDataDoNotImport & ")"
                 Case Constants.ImportDataCrossReferenceView.DoNotImport
-                    strFilter = "RoomID = " & -99
+                    strFilter = "RoomID = " & Constants.ImportDataDoNotImport
                 Case Constants.ImportDataCrossReferenceView.Unassigned
-                    strFilter = "RoomID = " & -100
+                    strFilter = "RoomID = " & Constants.ImportDataUnassigned
             End Select
 
             ' The building filter compares the displayed building text, escaped for apostrophes,
