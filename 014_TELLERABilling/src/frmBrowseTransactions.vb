@@ -38,7 +38,7 @@ Public Class frmBrowseTransactions
 
             ' A -9999 check result is reset to -1, so the branch below treats it as no selection
             ' and drops the department filter.
-            If cboDepartment.CheckValueSelected = -9999 Then cboDepartment.SelectedValue = -1
+            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then cboDepartment.SelectedValue = -1
 
             ' -1 stands for all departments: the filter field is removed, not set.
             If Not cboDepartment.CheckValueSelected = -1 Then
@@ -68,7 +68,7 @@ Public Class frmBrowseTransactions
 
             objField = BrowseFilter.FindField(BrowseFieldType.TransactionType, True)
 
-            If cboTransactionType.CheckValueSelected = -9999 Then cboTransactionType.SelectedValue = -1
+            If cboTransactionType.CheckValueSelected = Common.Constants.EMSIDNothing Then cboTransactionType.SelectedValue = -1
 
             If Not cboTransactionType.CheckValueSelected = -1 Then
                 ' Make changes

@@ -142,7 +142,7 @@ Public Class frmPaymentEntryInvoices
             calInvoiceDate.DateFormat = TELLERAUser.FormatDateShort
             lblGroup.Text = TELLERASettings.GroupTitleSingular & ":"
             ' This value is sent as @GroupID until a group is chosen.
-            intGroupID = -9999
+            intGroupID = Common.Constants.EMSIDNothing
             ' With auto-fill on, the combo replaces the text box and browse button; otherwise
             ' groups come from the browse dialog.
             If TELLERASettings.AutoFillGroupFields Then

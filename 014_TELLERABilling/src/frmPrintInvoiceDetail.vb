@@ -28,7 +28,7 @@ Public Class frmPrintInvoiceDetail
         Try
             ' Fall back to the saved layout when nothing valid is selected, so the stored setting
             ' is kept.
-            If Me.cboFormat.CheckValueSelected() = -9999 Then
+            If Me.cboFormat.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 Me.cboFormat.SelectedValue = InvoiceDetailReportFormat
             End If
 

@@ -284,7 +284,7 @@ Public Class frmReportSetupBilling
     Protected Overrides Function ValidateFields(ByRef objError As ErrorList) As Boolean
         Try
             ' -9999 is what CheckValueSelected gives when nothing is selected.
-            If cboDepartment.CheckValueSelected = -9999 Then
+            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Department is required.")
                 SetSelectedField(tabDateRange, cboDepartment)
             End If
@@ -303,12 +303,12 @@ Public Class frmReportSetupBilling
 
                 ' Currency and header message are required only when their panel is shown on a
                 ' visible Options tab.
-                If pnlShowCurrency.Visible AndAlso cboCurrency.CheckValueSelected = -9999 Then
+                If pnlShowCurrency.Visible AndAlso cboCurrency.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     objError.Add("Currency is required.")
                     SetSelectedField(tabOptions, cboCurrency)
                 End If
 
-                If pnlStatementOptions.Visible AndAlso cboHeaderMessage.CheckValueSelected = -9999 Then
+                If pnlStatementOptions.Visible AndAlso cboHeaderMessage.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     objError.Add("Header Message is required.")
                     SetSelectedField(tabOptions, cboHeaderMessage)
                 End If
@@ -364,7 +364,7 @@ Public Class frmReportSetupBilling
                     End If
                 Else
                     ' Nothing selected falls back to the "(all)" row.
-                    If cboGroup.CheckValueSelected = -9999 Then cboGroup.SelectedValue = -1
+                    If cboGroup.CheckValueSelected = Common.Constants.EMSIDNothing Then cboGroup.SelectedValue = -1
                     Dim drwGroupDataRow As DataRowView = cboGroup.SelectedItem
                     Dim blnUse As Boolean = True
 

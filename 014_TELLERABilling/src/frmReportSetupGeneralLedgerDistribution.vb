@@ -209,7 +209,7 @@ Public Class frmReportSetupGeneralLedgerDistribution
     Protected Overrides Function ValidateFields(ByRef objError As ErrorList) As Boolean
         Try
             ' -9999 is the value this form treats as nothing selected.
-            If cboDepartment.CheckValueSelected() = -9999 Then
+            If cboDepartment.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 objError.Add("Department is required.")
                 SetSelectedField(tabDateRange, cboDepartment)
             End If
@@ -217,7 +217,7 @@ Public Class frmReportSetupGeneralLedgerDistribution
             ' Errors are listed in this order: department, base fields, then currency.
             ValidateBaseFields(objError)
 
-            If cboCurrency.CheckValueSelected() = -9999 Then
+            If cboCurrency.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 objError.Add("Currency is required.")
                 SetSelectedField(tabOptions, cboCurrency)
             End If
@@ -270,7 +270,7 @@ Public Class frmReportSetupGeneralLedgerDistribution
                 Else
                     ' With nothing selected, the "(all)" row is chosen so SelectedItem is not
                     ' empty when read below.
-                    If cboGroup.CheckValueSelected() = -9999 Then cboGroup.SelectedValue = -1
+                    If cboGroup.CheckValueSelected() = Common.Constants.EMSIDNothing Then cboGroup.SelectedValue = -1
 
                     Dim objDataRowView As DataRowView = CType(cboGroup.SelectedItem, DataRowView)
 

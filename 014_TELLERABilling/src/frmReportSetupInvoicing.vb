@@ -74,7 +74,7 @@ Public Class frmReportSetupInvoicing
         Try
             ' -9999 means no department is chosen; falling back to the first row lets
             ' TransactionLockDays be read.
-            If cboDepartment.CheckValueSelected = -9999 Then
+            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboDepartment.SelectedIndex = 0
             End If
             Dim drcRow As DataRowView = CType(cboDepartment.SelectedItem, DataRowView)
@@ -225,7 +225,7 @@ Public Class frmReportSetupInvoicing
     Protected Overrides Function ValidateFields(ByRef objError As ErrorList) As Boolean
         Try
 
-            If cboDepartment.CheckValueSelected = -9999 Then
+            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Department is required.")
                 SetSelectedField(tabDateRange, cboDepartment)
             End If
@@ -248,15 +248,15 @@ Public Class frmReportSetupInvoicing
             End If
             ' The message and currency checks apply only while the Options tab is present.
             If tabReportSetup.TabPages.Contains(tabOptions) Then
-                If cboHeaderMessage.CheckValueSelected = -9999 Then
+                If cboHeaderMessage.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     objError.Add("Header Message is required.")
                     SetSelectedField(tabOptions, cboHeaderMessage)
                 End If
-                If cboFooterMessage.CheckValueSelected = -9999 Then
+                If cboFooterMessage.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     objError.Add("Footer Message is required.")
                     SetSelectedField(tabOptions, cboFooterMessage)
                 End If
-                If cboCurrency.CheckValueSelected = -9999 Then
+                If cboCurrency.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     objError.Add("Currency is required.")
                     SetSelectedField(tabOptions, cboCurrency)
                 End If

@@ -112,7 +112,7 @@ Public Class frmReprintInvoices
         Try
             ' A -9999 result from CheckValueSelected falls back to InvoiceFormat, so the cast
             ' below always has a selected value to convert.
-            If cboFormat.CheckValueSelected() = -9999 Then
+            If cboFormat.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 cboFormat.SelectedValue = InvoiceReprintFormat.InvoiceFormat
             End If
             ' Runs on both a committed selection and validation, so the property follows either

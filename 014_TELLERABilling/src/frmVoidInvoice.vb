@@ -160,7 +160,7 @@ Public Class frmVoidInvoice
                     If intInvoiceMode = InvoicingMode.Voided Then
 
                         'If no Department is selected then select the first one in the list
-                        If cboDepartment.CheckValueSelected = -9999 Then
+                        If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
                             ' Assumes the department list holds at least one entry.
                             cboDepartment.SelectedIndex = 0
                         End If
@@ -344,7 +344,7 @@ Public Class frmVoidInvoice
             End If
 
             'Make sure there is a Department selected
-            If cboDepartment.CheckValueSelected = -9999 Then
+            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Throw New Exception("Department is required.", TELLERAException)
             End If
 
@@ -456,7 +456,7 @@ Public Class frmVoidInvoice
             End If
 
             'Make sure there is a Department selected
-            If cboDepartment.CheckValueSelected = -9999 Then
+            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Throw New Exception("Department is required.", TELLERAException)
             End If
 
@@ -1365,7 +1365,7 @@ Public Class frmVoidInvoice
             Me.Cursor = Cursors.WaitCursor
 
             'Ensure Controls have been filled
-            If cboDepartment.CheckValueSelected = -9999 OrElse calStartDate.DateSelected = Nothing OrElse calEndDate.DateSelected = Nothing OrElse (intInvoiceMode = InvoicingMode.Voided AndAlso TELLERA.Common.Globals.Functions.DateIsLocked(calStartDate.DateSelected) = True) Then
+            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing OrElse calStartDate.DateSelected = Nothing OrElse calEndDate.DateSelected = Nothing OrElse (intInvoiceMode = InvoicingMode.Voided AndAlso TELLERA.Common.Globals.Functions.DateIsLocked(calStartDate.DateSelected) = True) Then
 
                 'If after the lock reset the date and show error message
                 If intInvoiceMode = InvoicingMode.Voided AndAlso TELLERA.Common.Globals.Functions.DateIsLocked(calStartDate.DateSelected) = True Then
