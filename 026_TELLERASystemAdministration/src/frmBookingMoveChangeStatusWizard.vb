@@ -192,11 +192,11 @@ Public Class frmBookingMoveChangeStatusWizard
             End If
 
             ' -9999 from CheckValueSelected is treated as no selection.
-            If cboStatus.CheckValueSelected() = -9999 Then
+            If cboStatus.CheckValueSelected() = Constants.EMSIDNothing Then
                 Throw New Exception("Status is required.", TELLERAException)
             End If
 
-            If cboEventType.CheckValueSelected() = -9999 Then
+            If cboEventType.CheckValueSelected() = Constants.EMSIDNothing Then
                 Throw New Exception("Event Type is required.", TELLERAException)
             End If
 

@@ -114,8 +114,8 @@ Public Class frmBumpUtility
         Try
             calDateStart.DateFormat = Variables.TELLERAUser.FormatDateShort
             calDateEnd.DateFormat = Variables.TELLERAUser.FormatDateShort
-            cboStatus.DataSource = List.Statuses(False, True, False, True, False, False, False, -9999, Variables.TELLERAUser.ID, False, True)
-            cboOverrideConflictStatus.DataSource = List.Statuses(False, True, False, False, True, True, True, -9999, Variables.TELLERAUser.ID, False, True)
+            cboStatus.DataSource = List.Statuses(False, True, False, True, False, False, False, Constants.EMSIDNothing, Variables.TELLERAUser.ID, False, True)
+            cboOverrideConflictStatus.DataSource = List.Statuses(False, True, False, False, True, True, True, Constants.EMSIDNothing, Variables.TELLERAUser.ID, False, True)
             cboEventType.DataSource = List.EventTypes(True)
 
             lcbPhoneLabel.DataSource = LocalList.PhoneFaxLabels()
@@ -132,7 +132,7 @@ Public Class frmBumpUtility
 
             ' With AutoFillGroupFields on, cboGroup takes the place of the read-only txtGroup.
             If Variables.TELLERASettings.AutoFillGroupFields = True Then
-                cboGroup.DataSource = List.Groups(False, False, -9999)
+                cboGroup.DataSource = List.Groups(False, False, Constants.EMSIDNothing)
                 cboGroup.Visible = True
                 txtGroup.Visible = False
             End If
@@ -150,7 +150,7 @@ Public Class frmBumpUtility
 
             ' -9999 from CheckValueSelected means nothing is selected. This test is used the same
             ' way for every combo on the form.
-            If Not cboFirstContact.CheckValueSelected = -9999 Then
+            If Not cboFirstContact.CheckValueSelected = Constants.EMSIDNothing Then
                 Dim dr As DataRowView
                 dr = cboFirstContact.SelectedItem
                 'get the labels for the phones
@@ -218,7 +218,7 @@ Public Class frmBumpUtility
 
             ' -1 is also excluded here because it is the "no second contact" value set in
             ' GetGroup.
-            If Not cboSecondContact.CheckValueSelected = -9999 AndAlso Not cboSecondContact.CheckValueSelected = -1 Then
+            If Not cboSecondContact.CheckValueSelected = Constants.EMSIDNothing AndAlso Not cboSecondContact.CheckValueSelected = -1 Then
                 Dim dr As DataRowView
                 dr = cboSecondContact.SelectedItem
                 'get the labels for the phones
@@ -307,7 +307,7 @@ Public Class frmBumpUtility
                     End If
                     frmGroupBrowse.Dispose()
                     frmGroupBrowse = Nothing
-                ElseIf cboGroup.CheckValueSelected = -9999 Then
+                ElseIf cboGroup.CheckValueSelected = Constants.EMSIDNothing Then
                     intGroupID = 0
                     ' -1 as contact ID clears the contact selection when no group is chosen.
                     intContactID = -1
@@ -481,7 +481,7 @@ Public Class frmBumpUtility
             ElseIf calDateEnd.DateSelected < calDateStart.DateSelected Then
                 calDateEnd.Focus()
                 Throw New Exception("End Date must be later than Start Date.", Variables.TELLERAException)
-            ElseIf cboEventType.CheckValueSelected = -9999 Then
+            ElseIf cboEventType.CheckValueSelected = Constants.EMSIDNothing Then
                 cboEventType.Focus()
                 Throw New Exception("Event Type is required.", Variables.TELLERAException)
             ElseIf pikRooms.Rooms.Count = 0 Then
@@ -493,10 +493,10 @@ Public Class frmBumpUtility
             ElseIf txtEventName.Text.Length > 255 Then
                 txtEventName.Focus()
                 Throw New Exception("Event Name must be 255 characters or less.", Variables.TELLERAException)
-            ElseIf cboStatus.CheckValueSelected = -9999 Then
+            ElseIf cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 cboStatus.Focus()
                 Throw New Exception("Status is required.", Variables.TELLERAException)
-            ElseIf cboOverrideConflictStatus.CheckValueSelected = -9999 Then
+            ElseIf cboOverrideConflictStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 cboOverrideConflictStatus.Focus()
                 Throw New Exception("Conflict Status is required.", Variables.TELLERAException)
             ElseIf txtFirstContactPhone.Text.Length > 50 Then
@@ -524,7 +524,7 @@ Public Class frmBumpUtility
                     btnGroupSearch.Focus()
                 End If
                 Throw New Exception(Variables.TELLERASettings.GroupTitleSingular & " is required.", Variables.TELLERAException)
-            ElseIf cboFirstContact.CheckValueSelected = -9999 Then
+            ElseIf cboFirstContact.CheckValueSelected = Constants.EMSIDNothing Then
                 cboFirstContact.Focus()
                 Throw New Exception(Variables.TELLERASettings.FirstContactTitle & " is required.", Variables.TELLERAException)
             ElseIf blnContactRequired AndAlso cboFirstContact.SelectedValue = -1 Then
@@ -542,7 +542,7 @@ Public Class frmBumpUtility
 
             ' The second-contact checks run only after all earlier checks have passed. -9999 is
             ' rejected and -1 is allowed.
-            If cboSecondContact.CheckValueSelected = -9999 Then
+            If cboSecondContact.CheckValueSelected = Constants.EMSIDNothing Then
                 cboSecondContact.Focus()
                 Throw New Exception(Variables.TELLERASettings.SecondContactTitle & " is required.", Variables.TELLERAException)
             ElseIf cboSecondContact.SelectedValue = 0 Then

@@ -141,7 +141,7 @@ Public Class frmCurrencyConfigurationWizard
 
             ' CheckValueSelected returning -9999 means no currency is chosen, so Next stays
             ' disabled on every page until one is picked.
-            If cboCurrency.CheckValueSelected() = -9999 Then
+            If cboCurrency.CheckValueSelected() = Constants.EMSIDNothing Then
                 value = False
             End If
 

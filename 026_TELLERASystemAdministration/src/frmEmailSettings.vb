@@ -109,7 +109,7 @@ Public Class frmEmailSettings
             ' dialog stays open with focus on the missing field.
             If pnlSMTP.Enabled Then
                 ' A result of -9999 counts as no mode chosen.
-                If cboSMTPMode.CheckValueSelected = -9999 Then
+                If cboSMTPMode.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     cboSMTPMode.Focus()
                     Throw New Exception("SMTP Mode is required.", TELLERAException)
                 End If

@@ -103,14 +103,14 @@ Public Class frmGroupChangeWizard
             If pnlOldValue.Visible = True Then
                 ' CheckValueSelected returns -9999 when nothing is chosen. The panels are checked
                 ' in this order and only the visible one decides Next.
-                btnNext.Enabled = Not (cboOldValue.CheckValueSelected = -9999)
+                btnNext.Enabled = Not (cboOldValue.CheckValueSelected = Constants.EMSIDNothing)
             ElseIf pnlProperties.Visible = True Then
-                btnNext.Enabled = Not (cboProperty.CheckValueSelected = -9999)
+                btnNext.Enabled = Not (cboProperty.CheckValueSelected = Constants.EMSIDNothing)
                 ' The count is cleared on the first page so that a count for an earlier property
                 ' is not left showing.
                 lblOldCount.Text = String.Empty
             ElseIf pnlNewValue.Visible = True Then
-                btnNext.Enabled = Not (cboNewValue.CheckValueSelected = -9999)
+                btnNext.Enabled = Not (cboNewValue.CheckValueSelected = Constants.EMSIDNothing)
             End If
 
         Catch ex As Exception
@@ -183,17 +183,17 @@ Public Class frmGroupChangeWizard
 
                         Case PropertyType.PaymentType
                             strDescription = "Select a "
-                            cboNewValue.DataSource = TELLERA.Common.List.PaymentTypes(True, -9999, CType(cboOldValue.SelectedValue, Integer))
+                            cboNewValue.DataSource = TELLERA.Common.List.PaymentTypes(True, Constants.EMSIDNothing, CType(cboOldValue.SelectedValue, Integer))
 
                         Case PropertyType.RatePlan
                             strDescription = "Select a "
                             ' The first argument is the inverse of the RatePlanRequired setting,
                             ' so this list changes with that setting.
-                            cboNewValue.DataSource = TELLERA.Common.List.RatePlans(Not (TELLERASettings.RatePlanRequired), -9999, CType(cboOldValue.SelectedValue, Integer))
+                            cboNewValue.DataSource = TELLERA.Common.List.RatePlans(Not (TELLERASettings.RatePlanRequired), Constants.EMSIDNothing, CType(cboOldValue.SelectedValue, Integer))
 
                         Case PropertyType.SalesCategory
                             strDescription = "Select a "
-                            cboNewValue.DataSource = TELLERA.Common.List.SalesCategories(True, -9999, CType(cboOldValue.SelectedValue, Integer))
+                            cboNewValue.DataSource = TELLERA.Common.List.SalesCategories(True, Constants.EMSIDNothing, CType(cboOldValue.SelectedValue, Integer))
 
                         Case PropertyType.Salesperson
                             strDescription = "Select a "
@@ -201,7 +201,7 @@ Public Class frmGroupChangeWizard
 
                         Case PropertyType.GroupType
                             strDescription = "Select a "
-                            cboNewValue.DataSource = TELLERA.Common.List.GroupTypes(True, False, -9999, CType(cboOldValue.SelectedValue, Integer))
+                            cboNewValue.DataSource = TELLERA.Common.List.GroupTypes(True, False, Constants.EMSIDNothing, CType(cboOldValue.SelectedValue, Integer))
 
                     End Select
                     cboNewValue.DisplayMember = "Description"
@@ -243,7 +243,7 @@ Public Class frmGroupChangeWizard
     Private Sub OldValueSelected()
         Try
             'Check if something has been selected
-            If cboOldValue.CheckValueSelected = -9999 Then
+            If cboOldValue.CheckValueSelected = Constants.EMSIDNothing Then
                 'Hide the count label
                 lblOldCount.Text = Nothing
 

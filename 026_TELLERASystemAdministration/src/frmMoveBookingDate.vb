@@ -28,7 +28,7 @@ Public Class frmMoveBookingDate
     Private Sub cboChangeBookingDate_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cboChangeBookingDate.SelectionChangeCommitted, cboChangeBookingDate.SelectedValueValidated
         Try
             ' A value of -9999 is taken as no change type chosen, so both inputs are hidden.
-            If cboChangeBookingDate.CheckValueSelected = -9999 Then
+            If cboChangeBookingDate.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 pnlNumberOfDays.Visible = False
                 pnlSpecificDate.Visible = False
             Else
@@ -52,7 +52,7 @@ Public Class frmMoveBookingDate
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         Try
-            If cboChangeBookingDate.CheckValueSelected = -9999 Then
+            If cboChangeBookingDate.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 ' Throwing skips the Close below, so the dialog stays open after ErrorHandler
                 ' reports the message.
                 Throw New Exception("Change Type is required.", TELLERAException)

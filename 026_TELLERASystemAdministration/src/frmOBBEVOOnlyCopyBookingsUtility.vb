@@ -56,7 +56,7 @@ Public Class frmOBBEVOOnlyCopyBookingsUtility
             ValidateDate("New Bookings Start Date", calTargetStartDate)
 
             ' A result of -9999 is treated as no selection.
-            If cboBuilding.CheckValueSelected = -9999 Then
+            If cboBuilding.CheckValueSelected = Constants.EMSIDNothing Then
                 Throw New Exception("Building is required.", Variables.TELLERAException)
             End If
 
@@ -65,7 +65,7 @@ Public Class frmOBBEVOOnlyCopyBookingsUtility
                 Throw New Exception("Invalid Date Range.", Variables.TELLERAException)
             End If
 
-            If cboConflictStatus.CheckValueSelected = -9999 Then
+            If cboConflictStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 Throw New Exception("Conflict Status is required.", Variables.TELLERAException)
             End If
 

@@ -189,14 +189,14 @@ Public Class frmReservationChangeWizard
                 Else
                     ' A result of -9999 means nothing is selected, the same test NextPage uses to
                     ' demand a value.
-                    btnNext.Enabled = (Not cboOldValue.CheckValueSelected = -9999)
+                    btnNext.Enabled = (Not cboOldValue.CheckValueSelected = Constants.EMSIDNothing)
                 End If
             ElseIf pnlProperties.Visible Then
                 If rdoChangeAll.Checked Then
-                    btnNext.Enabled = (Not cboProperty.CheckValueSelected = -9999)
+                    btnNext.Enabled = (Not cboProperty.CheckValueSelected = Constants.EMSIDNothing)
                 Else
                     ' With the date option chosen, Next also needs a date.
-                    btnNext.Enabled = ((Not cboProperty.CheckValueSelected = -9999) AndAlso calEffectiveDate.DateSelected <> Nothing)
+                    btnNext.Enabled = ((Not cboProperty.CheckValueSelected = Constants.EMSIDNothing) AndAlso calEffectiveDate.DateSelected <> Nothing)
                 End If
                 ' Clears the count so that a stale figure is not shown after going back to the
                 ' first page.
@@ -206,7 +206,7 @@ Public Class frmReservationChangeWizard
                     ' A new web user of 0 is accepted only after Set To None.
                     btnNext.Enabled = (intNewValue <> 0 OrElse blnSetToNone)
                 Else
-                    btnNext.Enabled = (Not cboNewValue.CheckValueSelected = -9999)
+                    btnNext.Enabled = (Not cboNewValue.CheckValueSelected = Constants.EMSIDNothing)
                 End If
             End If
         Catch ex As Exception
@@ -265,7 +265,7 @@ Public Class frmReservationChangeWizard
         Try
             ' Web users are picked through the search button, so cboOldValue never has a selection
             ' for them and the empty check must not stop the count.
-            If cboOldValue.CheckValueSelected = -9999 AndAlso CInt(cboProperty.SelectedValue) <> PropertyType.WebUser Then
+            If cboOldValue.CheckValueSelected = Constants.EMSIDNothing AndAlso CInt(cboProperty.SelectedValue) <> PropertyType.WebUser Then
                 lblOldCount.Text = String.Empty
             Else
                 Dim drv As DataRowView = Nothing
@@ -327,7 +327,7 @@ Public Class frmReservationChangeWizard
             Dim strLabel As String = String.Empty
             Select Case intPage
                 Case Page.Properties
-                    If cboProperty.CheckValueSelected = -9999 Then
+                    If cboProperty.CheckValueSelected = Constants.EMSIDNothing Then
                         SelectControl(cboProperty)
                         Throw New Exception("Property is required.", TELLERAException)
                     End If
@@ -379,7 +379,7 @@ Public Class frmReservationChangeWizard
                 Case Page.OldValue
                     Select Case CType(cboProperty.SelectedValue, PropertyType)
                         Case PropertyType.EventCoordinator, PropertyType.Salesperson, PropertyType.EventType, PropertyType.CalendarStyle, PropertyType.Source, PropertyType.SalesCategory
-                            If cboOldValue.CheckValueSelected = -9999 Then
+                            If cboOldValue.CheckValueSelected = Constants.EMSIDNothing Then
                                 SelectControl(cboOldValue)
                                 Throw New Exception("Value is required.", TELLERAException)
                             End If
@@ -388,7 +388,7 @@ Public Class frmReservationChangeWizard
                                 SelectControl(btnSearchOldValue)
                                 Throw New Exception("Value is required.", TELLERAException)
                             End If
-                            If cboOldWebTemplate.CheckValueSelected = -9999 Then
+                            If cboOldWebTemplate.CheckValueSelected = Constants.EMSIDNothing Then
                                 cboOldWebTemplate.Focus()
                                 Throw New Exception("Web Template is required.", TELLERAException)
                             End If
@@ -440,7 +440,7 @@ Public Class frmReservationChangeWizard
                 Case Page.NewValue
                     Select Case CType(cboProperty.SelectedValue, PropertyType)
                         Case PropertyType.EventCoordinator, PropertyType.Salesperson, PropertyType.EventType, PropertyType.CalendarStyle, PropertyType.Source, PropertyType.SalesCategory
-                            If cboNewValue.CheckValueSelected = -9999 Then
+                            If cboNewValue.CheckValueSelected = Constants.EMSIDNothing Then
                                 SelectControl(cboNewValue)
                                 Throw New Exception("Value is required.", TELLERAException)
                             End If
@@ -450,7 +450,7 @@ Public Class frmReservationChangeWizard
                                 SelectControl(btnSearchNewValue)
                                 Throw New Exception("Value is required.", TELLERAException)
                             End If
-                            If cboNewWebTemplate.CheckValueSelected = -9999 Then
+                            If cboNewWebTemplate.CheckValueSelected = Constants.EMSIDNothing Then
                                 cboNewWebTemplate.Focus()
                                 Throw New Exception("Web Template is required.", TELLERAException)
                             End If

@@ -198,8 +198,8 @@ Partial Public Class frmRoomAdministrationWizard
 
             ' Puts defaults into the filter combos before querying, so the casts passed to
             ' List.Rooms always get a value.
-            If cboClassification.CheckValueSelected = -9999 Then cboClassification.SelectedValue = RoomClassification.All
-            If cboRoomType.CheckValueSelected = -9999 Then cboRoomType.SelectedValue = -1
+            If cboClassification.CheckValueSelected = Constants.EMSIDNothing Then cboClassification.SelectedValue = RoomClassification.All
+            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = -1
 
             Dim dv As DataView
 

@@ -152,7 +152,7 @@ Public Class frmUserBrowse
     Protected Overrides Function GetListData() As System.Data.DataView
         dgvBrowse.ColumnsVisible = 5
         If cboDisplayProperties.Text = "Event Properties" Then
-            Return List.Users(Nothing, chkActive.Checked, chkInactive.Checked, -9999, Nothing, Nothing, True)
+            Return List.Users(Nothing, chkActive.Checked, chkInactive.Checked, Constants.EMSIDNothing, Nothing, Nothing, True)
         ElseIf cboDisplayProperties.Text = "Academic Properties" Then
             dgvBrowse.ColumnsVisible = 7
             Dim dvUsers As DataView

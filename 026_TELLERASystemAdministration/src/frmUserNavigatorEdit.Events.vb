@@ -48,7 +48,7 @@ Partial Public Class frmUserNavigatorEdit
     Private Sub cboAcademicTemplate_SelectionChangeCommitted(sender As Object, e As System.EventArgs) Handles cboAcademicTemplate.SelectionChangeCommitted, cboAcademicTemplate.SelectedValueValidated
         Try
             ' A -9999 result is reset to 0 before the user type is recalculated.
-            If cboAcademicTemplate.CheckValueSelected() = -9999 Then cboAcademicTemplate.SelectedValue = 0
+            If cboAcademicTemplate.CheckValueSelected() = Constants.EMSIDNothing Then cboAcademicTemplate.SelectedValue = 0
             SetAcademicUserType()
         Catch ex As Exception
             Call Functions.ErrorHandler(ex)
@@ -71,7 +71,7 @@ Partial Public Class frmUserNavigatorEdit
         Try
             ' A -9999 result from CheckValueSelected is reset to 0 before the row is read, so
             ' DomainID comes from the item with value 0.
-            If cboAcademicUnit.CheckValueSelected() = -9999 Then cboAcademicUnit.SelectedValue = 0
+            If cboAcademicUnit.CheckValueSelected() = Constants.EMSIDNothing Then cboAcademicUnit.SelectedValue = 0
             ' Nothing is selected when drv is Nothing, and the domain is then left unchanged.
             Dim drv As DataRowView = CType(cboAcademicUnit.SelectedItem, DataRowView)
             If drv IsNot Nothing Then
@@ -89,7 +89,7 @@ Partial Public Class frmUserNavigatorEdit
             If chkAdministrator.Checked = False Then
                 ' Only when Administrator is cleared is a -9999 unit reset to 0, before
                 ' SetUserType runs.
-                If cboAcademicUnit.CheckValueSelected() = -9999 Then cboAcademicUnit.SelectedValue = 0
+                If cboAcademicUnit.CheckValueSelected() = Constants.EMSIDNothing Then cboAcademicUnit.SelectedValue = 0
             End If
             SetUserType()
         Catch ex As Exception

@@ -35,11 +35,11 @@ Partial Public Class frmUserNavigatorEdit
         Try
             ' Unselected combos fall back to Department and template 0 before the Select Case
             ' reads them.
-            If (cboAcademicType.CheckValueSelected = -9999) Then
+            If (cboAcademicType.CheckValueSelected = Constants.EMSIDNothing) Then
                 cboAcademicType.SelectedValue = AcademicType.Department
             End If
 
-            If (cboAcademicTemplate.CheckValueSelected = -9999) Then
+            If (cboAcademicTemplate.CheckValueSelected = Constants.EMSIDNothing) Then
                 cboAcademicTemplate.SelectedValue = 0
             End If
 
@@ -126,7 +126,7 @@ Partial Public Class frmUserNavigatorEdit
             DirectCast(TELLERAObject, User).Type = intUserType
 
             'Set academic user type
-            If (cboAcademicType.CheckValueSelected = -9999) Then
+            If (cboAcademicType.CheckValueSelected = Constants.EMSIDNothing) Then
                 ' When nothing is selected (-9999), Department is forced before the value is
                 ' copied, so AcademicType is never left as -9999.
                 cboAcademicType.SelectedValue = AcademicType.Department
@@ -181,7 +181,7 @@ Partial Public Class frmUserNavigatorEdit
             ' If the combo is flagged to select nothing, -9999 is stored instead of whatever value
             ' the combo reports.
             If (cboTimeZone.SelectNothingFlag) Then
-                DirectCast(TELLERAObject, User).TimeZoneID = -9999
+                DirectCast(TELLERAObject, User).TimeZoneID = Constants.EMSIDNothing
             Else
                 DirectCast(TELLERAObject, User).TimeZoneID = cboTimeZone.CheckValueSelected
             End If
@@ -219,19 +219,19 @@ Partial Public Class frmUserNavigatorEdit
         DirectCast(TELLERAObject, User).SecurityProcesses = dvwProcesses
 
         'Set navigator tree node to appropriate node based on mandatory fields for each usertype
-        If (cboDomain.CheckValueSelected = -9999) OrElse
-           (cboAcademicUnit.CheckValueSelected = -9999) OrElse
-           (cboAcademicTemplate.CheckValueSelected = -9999) Then
+        If (cboDomain.CheckValueSelected = Constants.EMSIDNothing) OrElse
+           (cboAcademicUnit.CheckValueSelected = Constants.EMSIDNothing) OrElse
+           (cboAcademicTemplate.CheckValueSelected = Constants.EMSIDNothing) Then
 
             ' The domain, unit and template combos are checked whatever intUserType is.
             treNavigator.SelectedNode = treAcademicProperties
         End If
 
-        If (cboDepartment.CheckValueSelected = -9999) OrElse
-           (cboTimeZone.CheckValueSelected = -9999) OrElse
-           (cboDefaultEventType.CheckValueSelected = -9999) OrElse
-           (cboDefaultReservationSourceID.CheckValueSelected = -9999) OrElse
-           (cboDefaultStatus.CheckValueSelected = -9999) Then
+        If (cboDepartment.CheckValueSelected = Constants.EMSIDNothing) OrElse
+           (cboTimeZone.CheckValueSelected = Constants.EMSIDNothing) OrElse
+           (cboDefaultEventType.CheckValueSelected = Constants.EMSIDNothing) OrElse
+           (cboDefaultReservationSourceID.CheckValueSelected = Constants.EMSIDNothing) OrElse
+           (cboDefaultStatus.CheckValueSelected = Constants.EMSIDNothing) Then
 
             ' This runs after the academic check, so when both pages have missing entries the
             ' event properties page is the one left selected.
@@ -241,7 +241,7 @@ Partial Public Class frmUserNavigatorEdit
         ' The first save with a time zone chosen, while the site allows one zone and none is
         ' recorded yet, makes that zone the site-wide SingleTimeZoneID. Later saves leave it
         ' unchanged because it is no longer 0.
-        If (Variables.TELLERASettings.TimeZoneLimit = 1 AndAlso Variables.TELLERASettings.SingleTimeZoneID = 0 AndAlso cboTimeZone.CheckValueSelected <> -9999) Then
+        If (Variables.TELLERASettings.TimeZoneLimit = 1 AndAlso Variables.TELLERASettings.SingleTimeZoneID = 0 AndAlso cboTimeZone.CheckValueSelected <> Constants.EMSIDNothing) Then
             intSingleTimeZoneID = cboTimeZone.SelectedValue
             Variables.TELLERASettings.SingleTimeZoneID = intSingleTimeZoneID
         End If
@@ -306,7 +306,7 @@ Partial Public Class frmUserNavigatorEdit
 
         'Fill other controls
         cboDomain.DataSource = List.CampusDomains(True)
-        cboAcademicTemplate.DataSource = List.AcademicUserTemplates(DirectCast(TELLERAObject, User).AcademicTemplateID, -9999)
+        cboAcademicTemplate.DataSource = List.AcademicUserTemplates(DirectCast(TELLERAObject, User).AcademicTemplateID, Constants.EMSIDNothing)
         cboAcademicType.DataSource = LocalList.AcademicTypes(False)
         cboDefaultReservationSourceID.DataSource = List.ReservationSources(True, DirectCast(TELLERAObject, User).DefaultReservationSourceID)
     End Sub
