@@ -314,7 +314,7 @@ Public Class EditForm
 
                 ' Records with ID 0 or -9999 start out marked as changed, so OK saves them even if
                 ' nothing was edited.
-                If objCurrentTELLERAObject.ID = 0 OrElse objCurrentTELLERAObject.ID = -9999 Then
+                If objCurrentTELLERAObject.ID = 0 OrElse objCurrentTELLERAObject.ID = Common.Constants.EMSIDNothing Then
                     DataChanged = True
                 End If
 

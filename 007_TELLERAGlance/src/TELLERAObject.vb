@@ -209,7 +209,7 @@ Public MustInherit Class TELLERAObject
                 pc.Add("@EditType", SqlDbType.Int).Value = EditType.Load
                 ' The Load call is used only for the shape of its result, and any rows it returns
                 ' are never read.
-                pc.Add("@ID", SqlDbType.Int).Value = -9999
+                pc.Add("@ID", SqlDbType.Int).Value = Common.Constants.EMSIDNothing
                 dr = da.ExecuteReader(strEditStoredProcedure, pc)
 
                 ' GetSchemaTable gives one row per result column with its name, type and size, not

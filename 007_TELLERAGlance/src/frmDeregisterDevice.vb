@@ -95,7 +95,7 @@ Public Class frmDeregisterDevice
 
         Try
             ' Check if a profile is selected
-            If cboProfile.CheckValueSelected() = -9999 Then
+            If cboProfile.CheckValueSelected() = CheckValue.SelectNothing Then
                 ' With no profile picked, clear the grid so an earlier profile's devices do not
                 ' stay on screen.
                 dgvRooms.DataSource = Nothing
