@@ -82,7 +82,7 @@ Public Class VideoDisplayInterface
 		Dim dac As New TELLERA.Common.DataAccessComponent
 		Dim coll As SqlParameterCollection = dac.ParameterCollection
 		coll.Add("@Mode", SqlDbType.Int).Value = ReportSetup.SettingsMode.Load
-		coll.Add("@UserID", SqlDbType.Int).Value = -99
+		coll.Add("@UserID", SqlDbType.Int).Value = Common.Constants.TELLERASystemUserID
 		coll.Add("@ReportID", SqlDbType.Int).Value = Me.ReportType
 		Dim dr As DataTableReader
 		dr = dac.ExecuteReader("tellera_RPT_ReportSetupID", coll)
@@ -100,7 +100,7 @@ Public Class VideoDisplayInterface
 		Dim dac As New TELLERA.Common.DataAccessComponent
 		Dim coll As SqlParameterCollection = dac.ParameterCollection
 		coll.Add("@Mode", SqlDbType.Int).Value = ReportSetup.SettingsMode.Save
-		coll.Add("@UserID", SqlDbType.Int).Value = -99
+		coll.Add("@UserID", SqlDbType.Int).Value = Common.Constants.TELLERASystemUserID
 		coll.Add("@ReportID", SqlDbType.Int).Value = Me.ReportType
 		coll.Add("@Description", SqlDbType.NVarChar).Value = Me.Description
 		coll.Add("@PublicRecord", SqlDbType.Int).Value = True

@@ -132,7 +132,7 @@ Public Class frmReportSetupVDI
         MemorizedSetups = objData.Retrieve("tellera_RPT_MemorizedSetups", sqlParams)
         ' The ID 0 row is always kept. Other setups are kept only if they have UserID -99 and this
         ' report type.
-        MemorizedSetups.RowFilter = "ID = 0 OR (UserID = " & CStr(-99) & " AND ReportID = " & CStr(Me.ReportSetup.ReportType) & ")"
+        MemorizedSetups.RowFilter = "ID = 0 OR (UserID = " & CStr(Common.Constants.TELLERASystemUserID) & " AND ReportID = " & CStr(Me.ReportSetup.ReportType) & ")"
 
         objData.Dispose()
         objData = Nothing
@@ -141,7 +141,7 @@ Public Class frmReportSetupVDI
 
     Protected Overrides Sub EditSetups()
         ' Same rule as MemorizedSetups, but without the ID 0 row.
-        MyBase.EditSetups("ID <> 0 AND UserID = " & CStr(-99) & " AND ReportID = " & CStr(Me.ReportSetup.ReportType))
+        MyBase.EditSetups("ID <> 0 AND UserID = " & CStr(Common.Constants.TELLERASystemUserID) & " AND ReportID = " & CStr(Me.ReportSetup.ReportType))
     End Sub
 
     Public Sub ExportData()
