@@ -311,9 +311,9 @@ Public Class frmReportSetupVDI
                     TELLERA.Common.BaseObjects.Functions.OutputToExcel(lvsExcel, sFileName, txtExportFilePath.Text, False)
             End Select
 
-            ' For every format value except 7, sData is written to the path, replacing any
+            ' For every format except Excel, sData is written to the path, replacing any
             ' existing file.
-            If CInt(cboFormat.SelectedValue) <> 7 Then
+            If CInt(cboFormat.SelectedValue) <> VideoDisplayInterface.ExportFormat.Excel Then
                 Dim osw As New StreamWriter(txtExportFilePath.Text)
                 osw.Write(sData.ToString)
                 osw.Close()
