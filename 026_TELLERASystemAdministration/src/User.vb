@@ -897,9 +897,9 @@ Public Class User
 
         Dim prm As SqlClient.SqlParameterCollection
         Dim drv As DataRowView
-        Dim lstSelectedIDs As New List(Of Integer)
-        Dim intSelected As New List(Of Integer)
-        Dim intViewOnly As New List(Of Integer)
+        Dim lstRemovedIDs As New List(Of Integer)
+        Dim lstFullAccessIDs As New List(Of Integer)
+        Dim lstViewOnlyIDs As New List(Of Integer)
 
         prm = dac.ParameterCollection
 
@@ -913,44 +913,44 @@ Public Class User
 
             If drv("Selected") <> 0 Then
                 If drv("Selected") = 1 Then
-                    intSelected.Add(CType(drv("ID"), Integer))
+                    lstFullAccessIDs.Add(CType(drv("ID"), Integer))
                 Else
-                    intViewOnly.Add(CType(drv("ID"), Integer))
+                    lstViewOnlyIDs.Add(CType(drv("ID"), Integer))
                 End If
             Else
-                ' lstSelectedIDs collects the rows whose Selected is now 0; these are the ones
+                ' lstRemovedIDs collects the rows whose Selected is now 0; these are the ones
                 ' deleted below.
-                lstSelectedIDs.Add(CType(drv("ID"), Integer))
+                lstRemovedIDs.Add(CType(drv("ID"), Integer))
             End If
 
         Next
 
         ' Delete Rooms Not In List
-        If lstSelectedIDs.Count > 0 Then
+        If lstRemovedIDs.Count > 0 Then
             prm.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Delete
             prm.Add("@ParentID", SqlDbType.Int).Value = ID
             prm.Add("@ParentType", SqlDbType.Int).Value = Constants.RoomParentType.User
-            prm.Add("@RoomList", SqlDbType.Xml).Value = GetIDsXML(lstSelectedIDs, "Rooms")
+            prm.Add("@RoomList", SqlDbType.Xml).Value = GetIDsXML(lstRemovedIDs, "Rooms")
             dac.Execute("tellera_CFG_Edit_Rooms", prm)
         End If
 
-        If intSelected.Count > 0 Then
+        If lstFullAccessIDs.Count > 0 Then
             prm.Clear()
             prm.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Add
             prm.Add("@ParentID", SqlDbType.Int).Value = ID
             prm.Add("@ParentType", SqlDbType.Int).Value = Constants.RoomParentType.User
             prm.Add("@ViewOnly", SqlDbType.Bit).Value = False
-            prm.Add("@RoomList", SqlDbType.Xml).Value = GetIDsXML(intSelected, "Rooms")
+            prm.Add("@RoomList", SqlDbType.Xml).Value = GetIDsXML(lstFullAccessIDs, "Rooms")
             dac.Execute("tellera_CFG_Edit_Rooms", prm)
         End If
 
-        If intViewOnly.Count > 0 Then
+        If lstViewOnlyIDs.Count > 0 Then
             prm.Clear()
             prm.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Add
             prm.Add("@ParentID", SqlDbType.Int).Value = ID
             prm.Add("@ParentType", SqlDbType.Int).Value = Constants.RoomParentType.User
             prm.Add("@ViewOnly", SqlDbType.Bit).Value = True
-            prm.Add("@RoomList", SqlDbType.Xml).Value = GetIDsXML(intViewOnly, "Rooms")
+            prm.Add("@RoomList", SqlDbType.Xml).Value = GetIDsXML(lstViewOnlyIDs, "Rooms")
             dac.Execute("tellera_CFG_Edit_Rooms", prm)
         End If
 
