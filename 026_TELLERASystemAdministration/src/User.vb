@@ -516,7 +516,7 @@ Public Class User
 
         Dim prm As SqlClient.SqlParameterCollection
         Dim strVerify As String = String.Empty
-        Dim bnlReturnValue As Boolean
+        Dim blnReturnValue As Boolean
 
         dac = New DataAccessComponent(True)
 
@@ -557,9 +557,9 @@ Public Class User
         dac.Dispose()
         dac = Nothing
         prm = Nothing
-        bnlReturnValue = True
+        blnReturnValue = True
 
-        Return bnlReturnValue
+        Return blnReturnValue
 
     End Function
 
@@ -670,7 +670,7 @@ Public Class User
         Dim intEditType As Integer
         Dim dtr As DataTableReader
         Dim drv As DataRowView
-        Dim bnlReturnValue As Boolean
+        Dim blnReturnValue As Boolean
 
         dac = New DataAccessComponent(True)
         prm = dac.ParameterCollection
@@ -855,9 +855,9 @@ Public Class User
         dac = Nothing
         prm = Nothing
         dtr = Nothing
-        bnlReturnValue = True
+        blnReturnValue = True
 
-        Return bnlReturnValue
+        Return blnReturnValue
 
     End Function
 
@@ -1236,7 +1236,7 @@ Public Class User
     Public Overrides Function Validated() As Boolean
 
         Dim drRow As DataRow
-        Dim bnlFound As Boolean
+        Dim blnFound As Boolean
 
         ' The base result is not used; only ErrorList decides what this returns.
         MyBase.Validated()
@@ -1249,24 +1249,24 @@ Public Class User
             Select Case drRow("ColumnName").ToString
                 Case "UserNameInternal"
                     ValidateFieldString(stcCurrentUser.UserNameInternal, "User ID", Not drRow("AllowDBNull"), drRow("ColumnSize"), ErrorList)
-                    ' bnlFound is shared across columns. Once a duplicate is found on one name,
+                    ' blnFound is shared across columns. Once a duplicate is found on one name,
                     ' the duplicate check on the other is skipped, so at most one duplicate
                     ' message is added. The check is also skipped for empty values and inactive
                     ' users, and the "Type <> 2" filter leaves template records out of the
                     ' comparison.
-                    If bnlFound Then
+                    If blnFound Then
                     ElseIf stcCurrentUser.UserNameInternal = String.Empty Then
                     ElseIf Not Active Then
                     Else
-                        bnlFound = CheckForDuplicates("tblUser", drRow("ColumnName").ToString, stcCurrentUser.UserNameInternal, "ID", ID.ToString, ErrorList, "Type <> 2")
+                        blnFound = CheckForDuplicates("tblUser", drRow("ColumnName").ToString, stcCurrentUser.UserNameInternal, "ID", ID.ToString, ErrorList, "Type <> 2")
                     End If
                 Case "UserName"
                     ValidateFieldString(stcCurrentUser.UserName, "Name", Not drRow("AllowDBNull"), drRow("ColumnSize"), ErrorList)
-                    If bnlFound Then
+                    If blnFound Then
                     ElseIf stcCurrentUser.UserName = String.Empty Then
                     ElseIf Not Active Then
                     Else
-                        bnlFound = CheckForDuplicates("tblUser", CType(drRow("ColumnName"), String), stcCurrentUser.UserName, "ID", ID.ToString, ErrorList, "Type <> 2")
+                        blnFound = CheckForDuplicates("tblUser", CType(drRow("ColumnName"), String), stcCurrentUser.UserName, "ID", ID.ToString, ErrorList, "Type <> 2")
                     End If
                 Case "ReportFooterInitials"
                     ValidateFieldString(stcCurrentUser.ReportFooterInitials, "Initials", Not drRow("AllowDBNull"), drRow("ColumnSize"), ErrorList)
