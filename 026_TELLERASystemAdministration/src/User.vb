@@ -1043,18 +1043,18 @@ Public Class User
 
         Dim prm As SqlClient.SqlParameterCollection
         Dim dv As DataView
-        Dim d As DataAccessComponent
+        Dim objDAC As DataAccessComponent
 
         ' A separate DataAccessComponent is used, so dac and its parameters are left alone, and
         ' the constructor can call this before dac exists.
-        d = New DataAccessComponent
-        prm = d.ParameterCollection
+        objDAC = New DataAccessComponent
+        prm = objDAC.ParameterCollection
 
         prm.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Load
         prm.Add("@UserID", SqlDbType.Int).Value = ID
-        dv = d.Retrieve("tellera_ADM_User_Edit_Statuses", "Description", prm)
+        dv = objDAC.Retrieve("tellera_ADM_User_Edit_Statuses", "Description", prm)
 
-        d.Dispose()
+        objDAC.Dispose()
 
         prm = Nothing
 
@@ -1071,16 +1071,16 @@ Public Class User
 
         Dim prm As SqlClient.SqlParameterCollection
         Dim dv As DataView
-        Dim d As DataAccessComponent
+        Dim objDAC As DataAccessComponent
 
-        d = New DataAccessComponent
-        prm = d.ParameterCollection
+        objDAC = New DataAccessComponent
+        prm = objDAC.ParameterCollection
 
         prm.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Load
         prm.Add("@UserID", SqlDbType.Int).Value = ID
-        dv = d.Retrieve("tellera_ADM_User_Edit_Queries", "Description", prm)
+        dv = objDAC.Retrieve("tellera_ADM_User_Edit_Queries", "Description", prm)
 
-        d.Dispose()
+        objDAC.Dispose()
 
         prm = Nothing
 
@@ -1100,17 +1100,17 @@ Public Class User
         Dim Temp As New DataTable("Data")
         Dim NewRow As DataRow
         Dim dtr As DataTableReader
-        Dim d As DataAccessComponent
+        Dim objDAC As DataAccessComponent
         Dim tmpArrayList As ArrayList
         Dim blnDisabled As Boolean
         Dim blnSelected As Boolean
 
-        d = New DataAccessComponent
+        objDAC = New DataAccessComponent
         tmpArrayList = New ArrayList
 
-        System.Diagnostics.Debug.Assert(Not d Is Nothing)
+        System.Diagnostics.Debug.Assert(Not objDAC Is Nothing)
 
-        dtr = d.ExecuteReader("SELECT ProcessID FROM tblUserProcess WHERE UserID = " & ID)
+        dtr = objDAC.ExecuteReader("SELECT ProcessID FROM tblUserProcess WHERE UserID = " & ID)
 
         Do While dtr.Read
             ' Items are boxed as SecurityProcess, and ArrayList.Contains compares with Equals, so
@@ -1120,8 +1120,8 @@ Public Class User
         Loop
 
         dtr.Close()
-        d.Dispose()
-        d = Nothing
+        objDAC.Dispose()
+        objDAC = Nothing
         dtr = Nothing
 
         Temp.Columns.Add("Description", System.Type.GetType("System.String"))
@@ -1216,16 +1216,16 @@ Public Class User
 
         Dim prm As SqlClient.SqlParameterCollection
         Dim dv As DataView
-        Dim d As DataAccessComponent
+        Dim objDAC As DataAccessComponent
 
-        d = New DataAccessComponent
-        prm = d.ParameterCollection
+        objDAC = New DataAccessComponent
+        prm = objDAC.ParameterCollection
 
         prm.Add("@EditType", SqlDbType.Int).Value = Constants.EditType.Load
         prm.Add("@UserID", SqlDbType.Int).Value = ID
-        dv = d.Retrieve("tellera_ADM_User_Edit_Buildings", "Description", prm)
+        dv = objDAC.Retrieve("tellera_ADM_User_Edit_Buildings", "Description", prm)
 
-        d.Dispose()
+        objDAC.Dispose()
 
         prm = Nothing
 
