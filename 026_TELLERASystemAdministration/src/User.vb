@@ -1097,16 +1097,16 @@ Public Class User
         Dim intIndex As Integer
         Dim intProcessesEnabled As Integer
         Dim dv As New DataView
-        Dim Temp As New DataTable("Data")
+        Dim dtbData As New DataTable("Data")
         Dim NewRow As DataRow
         Dim dtr As DataTableReader
         Dim objDAC As DataAccessComponent
-        Dim tmpArrayList As ArrayList
+        Dim arlProcessIDs As ArrayList
         Dim blnDisabled As Boolean
         Dim blnSelected As Boolean
 
         objDAC = New DataAccessComponent
-        tmpArrayList = New ArrayList
+        arlProcessIDs = New ArrayList
 
         System.Diagnostics.Debug.Assert(Not objDAC Is Nothing)
 
@@ -1116,7 +1116,7 @@ Public Class User
             ' Items are boxed as SecurityProcess, and ArrayList.Contains compares with Equals, so
             ' the lookups below match only when given SecurityProcess values. A plain Integer with
             ' the same value would not match.
-            tmpArrayList.Add(CType(dtr("ProcessID"), Constants.SecurityProcess))
+            arlProcessIDs.Add(CType(dtr("ProcessID"), Constants.SecurityProcess))
         Loop
 
         dtr.Close()
@@ -1124,10 +1124,10 @@ Public Class User
         objDAC = Nothing
         dtr = Nothing
 
-        Temp.Columns.Add("Description", System.Type.GetType("System.String"))
-        Temp.Columns.Add("ID", System.Type.GetType("System.Int32"))
-        Temp.Columns.Add("OriginalValue", System.Type.GetType("System.Int32"))
-        Temp.Columns.Add("Selected", System.Type.GetType("System.Int32"))
+        dtbData.Columns.Add("Description", System.Type.GetType("System.String"))
+        dtbData.Columns.Add("ID", System.Type.GetType("System.Int32"))
+        dtbData.Columns.Add("OriginalValue", System.Type.GetType("System.Int32"))
+        dtbData.Columns.Add("Selected", System.Type.GetType("System.Int32"))
 
         For Each intProcessesEnabled In [Enum].GetValues(GetType(Constants.SecurityProcessPro))
 
@@ -1147,7 +1147,7 @@ Public Class User
 
             If blnDisabled Then Continue For
 
-            NewRow = Temp.NewRow
+            NewRow = dtbData.NewRow
 
             NewRow(0) = GetSecurityProcessPro(CType(intProcessesEnabled, Constants.SecurityProcessPro))
             NewRow(1) = intProcessesEnabled
@@ -1158,33 +1158,33 @@ Public Class User
             ' unselected.
             Select Case intProcessesEnabled
                 Case Constants.SecurityProcessPro.DefineRecurringMeeting
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.DefineRecurringMeeting)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.DefineRecurringMeeting)
                 Case Constants.SecurityProcessPro.AffiliationCompany
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.AffiliationCompany)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.AffiliationCompany)
                 Case Constants.SecurityProcessPro.AffiliationPerson
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.AffiliationPerson)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.AffiliationPerson)
                 Case Constants.SecurityProcessPro.AffiliationUniversity
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.AffiliationUniversity)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.AffiliationUniversity)
                 Case Constants.SecurityProcessPro.DefineConversionRules
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.ConversionRulesPro)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.ConversionRulesPro)
                 Case Constants.SecurityProcessPro.CustomFields
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.CustomFields)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.CustomFields)
                 Case Constants.SecurityProcessPro.DefineLockoutPeriod
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.DefineLockoutPeriod)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.DefineLockoutPeriod)
                 Case Constants.SecurityProcessPro.LockRoomResourceSetup
                     blnSelected = stcCurrentUser.DefineEditResourcesPro
                 Case Constants.SecurityProcessPro.DefineBookingCodes
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.DefineBookingCodes)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.DefineBookingCodes)
                 Case Constants.SecurityProcessPro.DefineSpace
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.DefineSpace)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.DefineSpace)
                 Case Constants.SecurityProcessPro.DefineResearchLaboratories
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.DefineResearchLaboratories)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.DefineResearchLaboratories)
                 Case Constants.SecurityProcessPro.RecurrenceSkipDatePermission
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.RecurrenceSkipDatePermission)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.RecurrenceSkipDatePermission)
                 Case Constants.SecurityProcessPro.SurveySetupPermission
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.SurveySetupPermission)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.SurveySetupPermission)
                 Case Constants.SecurityProcessPro.RecurringMeeting
-                    blnSelected = tmpArrayList.Contains(Constants.SecurityProcess.RecurringMeeting)
+                    blnSelected = arlProcessIDs.Contains(Constants.SecurityProcess.RecurringMeeting)
             End Select
 
             If blnSelected Then
@@ -1198,11 +1198,11 @@ Public Class User
             NewRow(2) = intIndex
             NewRow(3) = intIndex
 
-            Temp.Rows.Add(NewRow)
+            dtbData.Rows.Add(NewRow)
 
         Next
 
-        dv.Table = Temp
+        dv.Table = dtbData
         dv.Sort = "Description"
 
         Return dv
