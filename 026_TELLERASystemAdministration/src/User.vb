@@ -765,7 +765,7 @@ Public Class User
                 ' IIf returns a Boolean, and CType(True, Integer) is -1 in VB, so a successful add
                 ' leaves lngSuccess at -1 rather than 1. Only the test against zero below depends
                 ' on it.
-                lngSuccess = CType(CType(IIf(ID > 0, True, False), Integer), Integer)
+                lngSuccess = CType(IIf(ID > 0, True, False), Integer)
             End If
         Else
             If dtr.Read Then
