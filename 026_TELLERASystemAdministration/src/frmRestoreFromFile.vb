@@ -36,46 +36,46 @@ Public Class frmRestoreFromFile
             Else
                 tempSQLConnection = New SqlClient.SqlConnection(TempConnectionString_Old(tempDAC.Server, "master", True))
             End If
-            Dim tempList As New List(Of Integer)
-            Dim tempDictionary As SqlClient.SqlParameterCollection = tempDAC.ParameterCollection
-            Dim tempSQLCon2 As SqlClient.SqlConnection = Nothing
+            Dim tempSessionIDs As New List(Of Integer)
+            Dim tempParameters As SqlClient.SqlParameterCollection = tempDAC.ParameterCollection
+            Dim tempBackupSQLConnection As SqlClient.SqlConnection = Nothing
             If SQLExpressUseOBBEVOSaUser Then
-                tempSQLCon2 = New SqlClient.SqlConnection(TempConnectionString(tempDAC.Server, "TELLERAData", True))
+                tempBackupSQLConnection = New SqlClient.SqlConnection(TempConnectionString(tempDAC.Server, "TELLERAData", True))
             Else
-                tempSQLCon2 = New SqlClient.SqlConnection(TempConnectionString_Old(tempDAC.Server, "TELLERAData", True))
+                tempBackupSQLConnection = New SqlClient.SqlConnection(TempConnectionString_Old(tempDAC.Server, "TELLERAData", True))
             End If
             ' This backup always targets TELLERAData, whichever database is selected for the
             ' restore.
-            tempDictionary.Add("@DatabaseName", SqlDbType.VarChar).Value = "TELLERAData"
-            tempDAC.Execute(tempSQLCon2, "tellera_SYS_BackupDatabases", tempDictionary)
-            tempSQLCon2.Close()
-            tempSQLCon2.Dispose()
-            tempSQLCon2 = Nothing
-            tempDictionary.Clear()
-            tempDictionary = Nothing
+            tempParameters.Add("@DatabaseName", SqlDbType.VarChar).Value = "TELLERAData"
+            tempDAC.Execute(tempBackupSQLConnection, "tellera_SYS_BackupDatabases", tempParameters)
+            tempBackupSQLConnection.Close()
+            tempBackupSQLConnection.Dispose()
+            tempBackupSQLConnection = Nothing
+            tempParameters.Clear()
+            tempParameters = Nothing
             ' This runs over the master connection, and the session ids are all collected before
             ' any KILL is sent.
             Dim tempDataTableReader As DataTableReader = tempDAC.ExecuteReader(tempSQLConnection, "SELECT sys.dm_tran_locks.request_session_id AS spid FROM sys.dm_tran_locks INNER JOIN sys.databases ON sys.dm_tran_locks.resource_database_id = sys.databases.database_id WHERE sys.databases.name = '" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "'")
             While tempDataTableReader.Read = True
-                If Not tempList.Contains(CType(tempDataTableReader("spid"), Integer)) Then tempList.Add(CType(tempDataTableReader("spid"), Integer))
+                If Not tempSessionIDs.Contains(CType(tempDataTableReader("spid"), Integer)) Then tempSessionIDs.Add(CType(tempDataTableReader("spid"), Integer))
             End While
             tempDataTableReader.Close()
-            For Each tempInt As Integer In tempList
-                tempDAC.Execute(tempSQLConnection, "KILL " + tempInt.ToString)
+            For Each tempSessionID As Integer In tempSessionIDs
+                tempDAC.Execute(tempSQLConnection, "KILL " + tempSessionID.ToString)
             Next
             ' Single quotes are doubled so that paths containing apostrophes stay inside the
             ' N'...' literals. The backup's logical files must be named after the database and
             ' database_log. REPLACE overwrites the existing database, and STATS = 10 reports
             ' progress every 10 percent.
-            Dim tempString As String = "RESTORE DATABASE [" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "] FROM DISK = N'" + txtBAKFileLocation.Text.Replace("'", "''") + "' WITH FILE = 1, Move N'" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "' TO N'" + txtMDFFileLocation.Text.Replace("'", "''") + "', Move N'" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "_log' TO N'" + txtLDFFileLocation.Text.Replace("'", "''") + "', NOUNLOAD, Replace, STATS = 10"
-            tempDAC.Execute(tempSQLConnection, tempString)
+            Dim tempRestoreSQL As String = "RESTORE DATABASE [" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "] FROM DISK = N'" + txtBAKFileLocation.Text.Replace("'", "''") + "' WITH FILE = 1, Move N'" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "' TO N'" + txtMDFFileLocation.Text.Replace("'", "''") + "', Move N'" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "_log' TO N'" + txtLDFFileLocation.Text.Replace("'", "''") + "', NOUNLOAD, Replace, STATS = 10"
+            tempDAC.Execute(tempSQLConnection, tempRestoreSQL)
             tempSQLConnection.Close()
             If SQLExpressUseOBBEVOSaUser Then
                 tempSQLConnection = New SqlClient.SqlConnection(TempConnectionString(tempDAC.Server, IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master"), True))
             Else
                 tempSQLConnection = New SqlClient.SqlConnection(TempConnectionString_Old(tempDAC.Server, IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master"), True))
             End If
-            Dim test As Boolean
+            Dim tempDatabaseOnline As Boolean
             ' This loops until a lock query against the restored database returns a row. A
             ' SqlException while the database is still unavailable is ignored and the query is
             ' retried, with no delay or retry limit. Any other exception goes to the outer
@@ -84,7 +84,7 @@ Public Class frmRestoreFromFile
                 Try
                     tempDataTableReader = tempDAC.ExecuteReader(tempSQLConnection, "SELECT sys.dm_tran_locks.request_session_id AS spid FROM sys.dm_tran_locks INNER JOIN sys.databases ON sys.dm_tran_locks.resource_database_id = sys.databases.database_id WHERE sys.databases.name = '" + IIf(rdoTELLERAData.Checked, "TELLERAData", "TELLERA_Master") + "'")
                     If tempDataTableReader.Read = True Then
-                        test = True
+                        tempDatabaseOnline = True
                     End If
                     tempDataTableReader.Close()
                 Catch ex As SqlClient.SqlException
@@ -92,7 +92,7 @@ Public Class frmRestoreFromFile
                 Catch ex As Exception
                     Throw ex
                 End Try
-                If test = True Then
+                If tempDatabaseOnline = True Then
                     Exit While
                 End If
             End While
