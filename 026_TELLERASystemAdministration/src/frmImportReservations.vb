@@ -279,7 +279,7 @@ Public Class frmImportReservations
         End Try
     End Sub
     Private Sub CreateReservations()
-        Dim intCount1, intCount2 As Integer
+        Dim intUnassignedGroups, intUnassignedRooms As Integer
         Dim strErrors As String
         Dim strFilter As String
         Dim daData As DataAccessComponent
@@ -291,22 +291,22 @@ Public Class frmImportReservations
             ' The current view filter is saved and restored around each count so the grid keeps
             ' the user's view. -100 is the unassigned value that the Unassigned view filters on.
             dvwGroups.RowFilter = "GroupID = " & Constants.ImportDataUnassigned
-            intCount1 = dvwGroups.Count
+            intUnassignedGroups = dvwGroups.Count
 
             dvwGroups.RowFilter = strFilter
             strFilter = dvwRooms.RowFilter
             dvwRooms.RowFilter = "RoomID = " & Constants.ImportDataUnassigned
-            intCount2 = dvwRooms.Count
+            intUnassignedRooms = dvwRooms.Count
 
             dvwRooms.RowFilter = strFilter
             strErrors = String.Empty
 
-            If intCount1 > 0 Then strErrors = intCount1 & " unassigned " & TELLERASettings.GroupTitlePlural
-            If intCount2 > 0 Then
+            If intUnassignedGroups > 0 Then strErrors = intUnassignedGroups & " unassigned " & TELLERASettings.GroupTitlePlural
+            If intUnassignedRooms > 0 Then
                 If strErrors = String.Empty Then
-                    strErrors = intCount2 & " unassigned " & TELLERASettings.RoomTitlePlural
+                    strErrors = intUnassignedRooms & " unassigned " & TELLERASettings.RoomTitlePlural
                 Else
-                    strErrors = strErrors & " and " & intCount2 & " unassigned " & TELLERASettings.RoomTitlePlural
+                    strErrors = strErrors & " and " & intUnassignedRooms & " unassigned " & TELLERASettings.RoomTitlePlural
                 End If
             End If
 
