@@ -266,10 +266,10 @@ Public Class frmBrowseTransactions
             lst = New List(Of ReprintInvoice)
             Dim lstIDs As New List(Of Integer)
 
-            Dim r() As Integer
-            r = gvData.GetSelectedRows
-            For i = 0 To r.Length - 1
-                intRow = r(i)
+            Dim intSelectedRows() As Integer
+            intSelectedRows = gvData.GetSelectedRows
+            For i = 0 To intSelectedRows.Length - 1
+                intRow = intSelectedRows(i)
 
                 ' Group rows are skipped; only rows whose Type shows "Invoice" count.
                 If gvData.IsGroupRow(intRow) Then
@@ -369,9 +369,9 @@ Public Class frmBrowseTransactions
             tblData.Columns.Add("DepartmentID", System.Type.GetType("System.Int32"))
             tblData.Columns.Add("ReservationID", System.Type.GetType("System.Int32"))
 
-            Dim r() As Integer
-            r = gvData.GetSelectedRows
-            For Each intRow In r
+            Dim intSelectedRows() As Integer
+            intSelectedRows = gvData.GetSelectedRows
+            For Each intRow In intSelectedRows
                 ' Invalid row handles are skipped along with group rows.
                 If Not gvData.IsGroupRow(intRow) AndAlso gvData.IsValidRowHandle(intRow) Then
                     If gvData.GetRowCellDisplayText(intRow, "Type") = "Invoice" Then
