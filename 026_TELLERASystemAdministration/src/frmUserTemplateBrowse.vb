@@ -52,10 +52,10 @@ Public Class frmUserTemplateBrowse
 
             If ItemSelected() = False Then Exit Sub
 
-            Dim u As New User
+            Dim oUser As New User
             drv = dgvBrowse.RowSelected
 
-            If u.Delete(CType(drv.Cells(dgvBrowse.ColumnsVisible).Value, Integer), "User Template") Then
+            If oUser.Delete(CType(drv.Cells(dgvBrowse.ColumnsVisible).Value, Integer), "User Template") Then
                 FillList()
             End If
 
