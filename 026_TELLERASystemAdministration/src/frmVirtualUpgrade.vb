@@ -52,7 +52,7 @@ Public Class frmVirtualUpgrade
     Private Sub InstallVirtualUpgrade()
 
         Dim VirtualUpgrade As [Assembly]
-        Dim MyErrorForm As Form
+        Dim VirtualUpgradeForm As Form
         Dim VirtualUpgradeServerVersion As Integer
         Dim VirtualUpgradeVirtualSQLInterface As Integer
 
@@ -78,11 +78,11 @@ Public Class frmVirtualUpgrade
                 End If
 
                 If VirtualUpgradeVirtualSQLInterface > Common.DataAccessComponent.VirtualSQLInterface Then
-                    MyErrorForm = CType(Activator.CreateInstance(VirtualUpgrade.GetType("TELLERA.VirtualUpgrade.frmVirtualUpgrade")), Form)
-                    CObj(MyErrorForm).Server = TELLERA.Common.DataAccessComponent.Server
-                    MyErrorForm.ShowDialog(MdiParent)
-                    MyErrorForm.Dispose()
-                    MyErrorForm = Nothing
+                    VirtualUpgradeForm = CType(Activator.CreateInstance(VirtualUpgrade.GetType("TELLERA.VirtualUpgrade.frmVirtualUpgrade")), Form)
+                    CObj(VirtualUpgradeForm).Server = TELLERA.Common.DataAccessComponent.Server
+                    VirtualUpgradeForm.ShowDialog(MdiParent)
+                    VirtualUpgradeForm.Dispose()
+                    VirtualUpgradeForm = Nothing
 
                     TELLERA.Common.DataAccessComponent.VirtualSQLInterface = VirtualUpgradeVirtualSQLInterface
 
