@@ -185,13 +185,13 @@ Public Class EditForm
     Private Sub EditForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Activated fires every time the window regains focus. The static flag limits this setup
         ' to the first activation of each instance.
-        Static FirstTime As Boolean
+        Static blnActivated As Boolean
 
         Try
 
-            If Not FirstTime Then
+            If Not blnActivated Then
 
-                FirstTime = True
+                blnActivated = True
 
                 ' The keyword is kept before any tab switch, because switching to Audit clears it
                 ' and the saved copy is what restores it.
@@ -304,13 +304,13 @@ Public Class EditForm
     End Sub
 
     Protected Overridable Sub FormActivated()
-        Static FirstTime As Boolean
+        Static blnFormActivated As Boolean
 
         Try
 
-            If Not FirstTime Then
+            If Not blnFormActivated Then
 
-                FirstTime = True
+                blnFormActivated = True
 
                 ' Records with ID 0 or -9999 start out marked as changed, so OK saves them even if
                 ' nothing was edited.
