@@ -6,12 +6,12 @@ Public Class Functions
 
   Public Shared Sub SetDisplayValues(dgv As Common.Controls.DataGridView)
     Try
-      For Each drv As DataGridViewRow In dgv.Rows
-        Dim valueType As Globals.SettingValueType = drv.Cells("ValueType").Value
+      For Each dgvRow As DataGridViewRow In dgv.Rows
+        Dim valueType As Globals.SettingValueType = dgvRow.Cells("ValueType").Value
         If valueType = Globals.SettingValueType.Color Then
-          If drv.Cells("Value").Value <> String.Empty Then
-            drv.Cells("Value").Style.BackColor = Color.FromArgb(drv.Cells("Value").Value)
-            drv.Cells("Value").Value = String.Empty
+          If dgvRow.Cells("Value").Value <> String.Empty Then
+            dgvRow.Cells("Value").Style.BackColor = Color.FromArgb(dgvRow.Cells("Value").Value)
+            dgvRow.Cells("Value").Value = String.Empty
           End If
         End If
       Next
