@@ -53,8 +53,8 @@ Public Class frmCustomMain
     Private Function Processes() As DataView
         ' ** Datatable of available CustomProcesses.
         Dim dtb As New DataTable("Data")
-        Dim dtr As DataRow
-        Dim dtw As DataView = New DataView
+        Dim drw As DataRow
+        Dim dvw As DataView = New DataView
 
         dtb.Columns.Add("Description", System.Type.GetType("System.String"))
         dtb.Columns.Add("ID", System.Type.GetType("System.Int32"))
@@ -62,21 +62,21 @@ Public Class frmCustomMain
         ' Every CustomProcess member gets a row. A new member appears in the list
         ' automatically but does nothing on Open until RunProcess has a matching Case.
         For Each intEnum As Globals.CustomProcess In System.Enum.GetValues(GetType(Globals.CustomProcess))
-            dtr = dtb.NewRow
-            dtr.Item(0) = GetCustomProcess(intEnum)
+            drw = dtb.NewRow
+            drw.Item(0) = GetCustomProcess(intEnum)
             ' The ID column holds the enum's integer, and RunProcess reads it back from
             ' SubItems(1), so the column order must stay Description, ID.
-            dtr.Item(1) = intEnum
-            dtb.Rows.Add(dtr)
+            drw.Item(1) = intEnum
+            dtb.Rows.Add(drw)
         Next
 
-        dtw.Table = dtb
+        dvw.Table = dtb
         ' Rows appear alphabetically, not in enum order, so the ID column identifies the
         ' process and the row position does not.
-        dtw.Sort = "Description"
-        dtw.AllowNew() = False
-        dtw.AllowDelete() = False
-        Return dtw
+        dvw.Sort = "Description"
+        dvw.AllowNew() = False
+        dvw.AllowDelete() = False
+        Return dvw
 
     End Function
     Private Sub RunProcess()
