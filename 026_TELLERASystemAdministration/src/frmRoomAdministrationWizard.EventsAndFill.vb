@@ -157,8 +157,7 @@ Partial Public Class frmRoomAdministrationWizard
             ' A second view over the same table, with the same filter and sort. Filtering or
             ' sorting the combo's own view leaves dvAllowedBuildings, which is passed to
             ' Buildings, as it was.
-            Dim tbl As DataTable = dvAllowedBuildings.Table
-            Dim dv As New DataView(tbl)
+            Dim dv As New DataView(dvAllowedBuildings.Table)
             dv.RowFilter = dvAllowedBuildings.RowFilter
             dv.Sort = dvAllowedBuildings.Sort
             cboBuilding.DataSource = dv
