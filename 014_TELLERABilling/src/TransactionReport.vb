@@ -21,7 +21,7 @@ Public Class TransactionReport
 
     ''' <summary>
     ''' Standard and ByTransactionDate share the value 1, so ByVoidDate takes 2. Code elsewhere
-    ''' tests FormatID = 2 for the void date format.
+    ''' tests FormatID = ByVoidDate for the void date format.
     ''' </summary>
     Public Enum ReportFormats
         Standard = 1
@@ -123,7 +123,7 @@ Public Class TransactionReport
                 CType(rptTransaction, rptVoidedTransactionReport).ReportComment = BuildReportComment("")
                 CType(rptTransaction, rptVoidedTransactionReport).CurrencySymbol = strCurrencySymbol
                 CType(rptTransaction, rptVoidedTransactionReport).TrailingSymbol = blnTrailingSymbol
-                If Me.FormatID = 2 Then
+                If Me.FormatID = ReportFormats.ByVoidDate Then
                     CType(rptTransaction, rptVoidedTransactionReport).ByVoidDate = True
                 End If
             Else
@@ -247,7 +247,7 @@ Public Class TransactionReport
             prmCollection.Add("@DepartmentID", SqlDbType.Int).Value = DirectCast(Me.Form, frmReportSetupBilling).cboDepartment.SelectedValue
             ' In VB, True converts to -1, and the bit parameter stores any nonzero value as 1.
             ' Format 2 gives -1, which is stored as 1, and format 1 gives 0.
-            prmCollection.Add("@ByVoidDate", SqlDbType.Bit).Value = CInt(intFormatID = 2)
+            prmCollection.Add("@ByVoidDate", SqlDbType.Bit).Value = CInt(intFormatID = ReportFormats.ByVoidDate)
             prmCollection.Add("@CurrencySymbolID", SqlDbType.Int).Value = DirectCast(Me.Form, frmReportSetupBilling).cboCurrency.SelectedValue
 
             Reports.Functions.SetReportingDatabase(Me.ReportType)
