@@ -160,7 +160,7 @@ Public Class frmReportSetupGeneralLedgerDistribution
                 objRow("Description") = "(all)"
                 objRow("ID") = -1
                 objRow("Active") = 1
-                objRow("GroupStatusID") = CType(-23, Common.Constants.GroupStatus)
+                objRow("GroupStatusID") = Common.Constants.GroupStatus.OK
                 objGroups.Table.Rows.Add(objRow)
 
                 cboGroup.DataSource = objGroups
@@ -259,7 +259,7 @@ Public Class frmReportSetupGeneralLedgerDistribution
                         objRow("Description") = "(all)"
                         objRow("ID") = -1
                         objRow("Active") = 1
-                        objRow("GroupStatusID") = CType(-23, Common.Constants.GroupStatus)
+                        objRow("GroupStatusID") = Common.Constants.GroupStatus.OK
                         objGroups.Table.Rows.Add(objRow)
 
                         cboGroup.DataSource = objGroups
