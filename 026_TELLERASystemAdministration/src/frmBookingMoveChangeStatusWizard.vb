@@ -147,7 +147,7 @@ Public Class frmBookingMoveChangeStatusWizard
             CopyView.RowFilter = BuildingsView.RowFilter
             CopyView.Sort = BuildingsView.Sort
 
-            cboBuilding.BuildingViewType = 0
+            cboBuilding.BuildingViewType = Constants.BuildingViewType.BuildingList
             cboBuilding.DataSource = CopyView
             cboBuilding.Buildings = BuildingsView
             cboBuilding.Areas = AreasView
