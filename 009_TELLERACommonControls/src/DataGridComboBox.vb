@@ -33,14 +33,14 @@ Public Class DataGridComboBox
     ''' </summary>
     Private ReadOnly Property DataGridTableGridLineWidth() As Integer
         Get
-            Dim integer1 As Integer
+            Dim intLineWidth As Integer
             If DataGridTableStyle.GridLineStyle = DataGridLineStyle.Solid Then
-                integer1 = 1
+                intLineWidth = 1
             Else
-                integer1 = 0
+                intLineWidth = 0
             End If
 
-            Return integer1
+            Return intLineWidth
         End Get
     End Property
 
