@@ -303,66 +303,66 @@ Public Class rptListViewReport
         End If
 
         ' Create the label textbox
-        Dim this As New DataDynamics.ActiveReports.TextBox
+        Dim txtColumnLabel As New DataDynamics.ActiveReports.TextBox
         ' The labels sit below the title and comment in the page header.
-        this.Top = 0.625F
-        this.Left = intLabelsToPage
-        this.Height = 0.188F
-        this.Font = New Drawing.Font("Arial", 8, FontStyle.Bold)
+        txtColumnLabel.Top = 0.625F
+        txtColumnLabel.Left = intLabelsToPage
+        txtColumnLabel.Height = 0.188F
+        txtColumnLabel.Font = New Drawing.Font("Arial", 8, FontStyle.Bold)
 
         ' Match the column names
         If gvReportData IsNot Nothing Then
           For Each gridCol As DevExpress.XtraGrid.Columns.GridColumn In CType(gvReportData, DevExpress.XtraGrid.Views.Base.ColumnView).Columns
             If gridCol.VisibleIndex = intVisibleColumnsIndex Then
-              this.Text = gridCol.FieldName
+              txtColumnLabel.Text = gridCol.FieldName
               Exit For
             End If
           Next
         ElseIf dgvReportData IsNot Nothing Then
           For Each dataGridCol As DataGridViewColumn In dgvReportData.Columns
             If Not TypeOf dataGridCol Is DataGridViewImageColumn AndAlso dataGridCol.DisplayIndex - hiddenColumnCounter = intVisibleColumnsIndex Then
-              this.Text = dataGridCol.HeaderText
+              txtColumnLabel.Text = dataGridCol.HeaderText
               Exit For
             End If
           Next
         Else
-          this.Text = lvwReportData.Columns(intVisibleColumnsIndex).Text
+          txtColumnLabel.Text = lvwReportData.Columns(intVisibleColumnsIndex).Text
         End If
 
         ' Validate the textbox values
-        If this.Text = String.Empty OrElse ((dgvReportData IsNot Nothing AndAlso dgvReportData.HiddenColumns.Contains(intVisibleColumnsIndex)) OrElse (lvwReportData IsNot Nothing AndAlso lvwReportData.ColumnsZeroWidth.Contains(intVisibleColumnsIndex))) Then
-          this.Width = 0
+        If txtColumnLabel.Text = String.Empty OrElse ((dgvReportData IsNot Nothing AndAlso dgvReportData.HiddenColumns.Contains(intVisibleColumnsIndex)) OrElse (lvwReportData IsNot Nothing AndAlso lvwReportData.ColumnsZeroWidth.Contains(intVisibleColumnsIndex))) Then
+          txtColumnLabel.Width = 0
         Else
           If IsPDFForced = True Then
-            this.Width = PDFPageWidth
+            txtColumnLabel.Width = PDFPageWidth
           Else
             If gvReportData IsNot Nothing Then
               For Each gridCol As DevExpress.XtraGrid.Columns.GridColumn In CType(gvReportData, DevExpress.XtraGrid.Views.Base.ColumnView).Columns
                 If gridCol.VisibleIndex = intVisibleColumnsIndex Then
-                  this.Width = gridCol.Width / dpiY
+                  txtColumnLabel.Width = gridCol.Width / dpiY
                 End If
               Next
             ElseIf dgvReportData IsNot Nothing Then
               For Each dataGridCol As DataGridViewColumn In dgvReportData.Columns
                 If Not TypeOf dataGridCol Is DataGridViewImageColumn AndAlso dataGridCol.DisplayIndex - hiddenColumnCounter = intVisibleColumnsIndex Then
-                  this.Width = dataGridCol.Width / dpiY
+                  txtColumnLabel.Width = dataGridCol.Width / dpiY
                   Exit For
                 End If
               Next
             Else
-              this.Width = lvwReportData.Columns(intVisibleColumnsIndex).Width / dpiY
+              txtColumnLabel.Width = lvwReportData.Columns(intVisibleColumnsIndex).Width / dpiY
             End If
           End If
         End If
 
-        PageHeader.Controls.Add(this)
+        PageHeader.Controls.Add(txtColumnLabel)
 
         ' Create a textbox for the datafield
         Dim TextBox1 As New DataDynamics.ActiveReports.TextBox
         TextBox1.Top = 0F
         ' The data box shares its label's left edge, and it takes the label's width once that is
         ' known, so each value sits under its heading.
-        TextBox1.Left = this.Left
+        TextBox1.Left = txtColumnLabel.Left
         TextBox1.Height = 0.166F
         TextBox1.Font = New Drawing.Font("Arial", 8)
 
@@ -381,7 +381,7 @@ Public Class rptListViewReport
           Next
         End If
 
-        TextBox1.Width = this.Width
+        TextBox1.Width = txtColumnLabel.Width
 
         ' Assign formats to the data
         If gvReportData IsNot Nothing Then
@@ -505,7 +505,7 @@ Public Class rptListViewReport
         Detail.Controls.Add(TextBox1)
 
         ' The next column starts after this one plus the same 0.06 gap used in the width total.
-        intLabelsToPage += this.Width + 0.06
+        intLabelsToPage += txtColumnLabel.Width + 0.06
         intVisibleColumnsIndex += 1
       Next
 
