@@ -988,14 +988,14 @@ Public Class ReservationNode
 
     'Load the Reservation
     Public Sub LoadReservation(ByVal intReservationID As Integer)
-        Dim cdo As New DataAccessComponent
-        Dim spc As SqlClient.SqlParameterCollection = cdo.ParameterCollection
+        Dim dac As New DataAccessComponent
+        Dim spc As SqlClient.SqlParameterCollection = dac.ParameterCollection
         Dim dtr As DataTableReader
 
         spc.Add("@ReservationID", SqlDbType.Int).Value = intReservationID
         spc.Add("@UserID", SqlDbType.Int).Value = TELLERAUser.ID
 
-        dtr = cdo.ExecuteReader("tellera_RES_Navigator_Reservation", spc)
+        dtr = dac.ExecuteReader("tellera_RES_Navigator_Reservation", spc)
 
         ' With no row returned, nothing is assigned and every field keeps its earlier value.
         If dtr.Read Then
@@ -1080,7 +1080,7 @@ Public Class ReservationNode
         End If
 
         dtr.Close()
-        cdo.Dispose()
+        dac.Dispose()
         spc = Nothing
 
         ' With no bookings, children are cleared unless a shown reservation child kind has
@@ -1237,13 +1237,13 @@ Public Class ReservationNode
         Dim strNewFilter As String = String.Empty
         Dim dr As DataRowView
         Dim dteFirst, dteLast As Date
-        Dim cmo As DataAccessComponent
+        Dim dac As DataAccessComponent
         Dim spc As SqlClient.SqlParameterCollection
 
         If dvwBookings Is Nothing OrElse Refresh = True Then
 
-            cmo = New DataAccessComponent
-            spc = cmo.ParameterCollection
+            dac = New DataAccessComponent
+            spc = dac.ParameterCollection
 
             spc.Add("@ReservationID", SqlDbType.Int).Value = intID
             ' Highlighted categories are sent as an XML list under the name "Categories".
@@ -1254,7 +1254,7 @@ Public Class ReservationNode
 
             ' Sorted by Deleted, so rows with Deleted = 0 come first, then by Date, Start and
             ' Room.
-            dvwBookings = cmo.Retrieve("tellera_RES_Navigator_Bookings", "Deleted, Date, [Start], Room", spc)
+            dvwBookings = dac.Retrieve("tellera_RES_Navigator_Bookings", "Deleted, Date, [Start], Room", spc)
 
             ' First and last dates come from non-deleted rows only, date part only, before any
             ' display filter. Non-deleted rows on days 3 and 10 plus a deleted one on day 1
@@ -1279,8 +1279,8 @@ Public Class ReservationNode
             ' blnRebuildChildNodes becomes True.
             UpdateBookings()
 
-            cmo.Dispose()
-            cmo = Nothing
+            dac.Dispose()
+            dac = Nothing
             spc = Nothing
 
             ' Cleared here. BuildChildNodes has already read Refresh before calling this.
