@@ -125,9 +125,9 @@ Partial Public Class frmBase
 
     Private Function HasDBConnectionsDefined(ByVal userId As Integer) As Boolean
 
-        Dim alResult As DataView = TELLERA.Common.List.DatabaseConnections(Common.Globals.Variables.TELLERAUser.ID, Common.Globals.Variables.TELLERAUser.Type)
+        Dim dvwConnections As DataView = TELLERA.Common.List.DatabaseConnections(Common.Globals.Variables.TELLERAUser.ID, Common.Globals.Variables.TELLERAUser.Type)
 
-        If alResult.Count = 0 Then
+        If dvwConnections.Count = 0 Then
             Return False
         Else
             Return True
