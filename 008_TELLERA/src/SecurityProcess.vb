@@ -205,12 +205,12 @@ Public Class SecurityProcessMenu
             ' The parentheses matter here. Either the BookingGrid license or a WebUserLimit above
             ' 0 is enough, but the permission is required in both cases.
             Dim dashboardExceptions As Boolean = (Common.Globals.Variables.TELLERASettings.LicenseKeys.Contains(Common.LicenseEnums.LicenseKey.LicensedModule_BookingGrid) OrElse Common.Globals.Variables.TELLERASettings.WebUserLimit > 0) AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.DashboardExceptions)
-            Dim dashboardInterimSatus As Boolean = Common.Globals.Variables.TELLERAUser.WaitListStatusesExist AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.WaitListStatusBrowse)
+            Dim dashboardInterimStatus As Boolean = Common.Globals.Variables.TELLERAUser.WaitListStatusesExist AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.WaitListStatusBrowse)
             Dim dashboardTentativeStatus As Boolean = Common.Globals.Variables.TELLERAUser.ReconfirmStatusesExist AndAlso Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.ReconfirmStatusBrowse)
             Dim dashboardServices As Boolean = Common.Globals.Variables.TELLERAUser.SecurityAccess(Common.Constants.SecurityProcess.DashboardServices)
             ' The dashboard entry appears when any one of the seven flags is True. With all seven
             ' False, Reservations > Other starts at Email History.
-            If dashboardNotificationsExist OrElse dashboardReservationSecurity OrElse unconfirmedBookings OrElse dashboardExceptions OrElse dashboardInterimSatus OrElse dashboardTentativeStatus OrElse dashboardServices Then
+            If dashboardNotificationsExist OrElse dashboardReservationSecurity OrElse unconfirmedBookings OrElse dashboardExceptions OrElse dashboardInterimStatus OrElse dashboardTentativeStatus OrElse dashboardServices Then
                 ' intID:=Nothing stores 0, so this entry's visibility is decided by the flags
                 ' above, not by a SecurityProcess value. strReport:=String.Empty leaves Report
                 ' DBNull.
