@@ -669,7 +669,7 @@ Partial Public Class User
                     Case "WaitListDisplayType"
                         stcUser.WaitListDisplayType = dtrUser("OptionValue")
                     Case "ReconfirmDatesDisplayType"
-                        stcUser.ReconfimDatesDisplayType = dtrUser("OptionValue")
+                        stcUser.ReconfirmDatesDisplayType = dtrUser("OptionValue")
                     Case "BuildingHoursExceptionsDisplayType"
                         stcUser.BuildingHoursExceptionsDisplayType = dtrUser("OptionValue")
                     Case "WebReservationsStatus"

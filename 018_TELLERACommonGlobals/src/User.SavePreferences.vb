@@ -341,7 +341,7 @@ Partial Public Class User
 		AddPreference(objTable, "CourseUpdatesDisplayType", CInt(Me.CourseUpdatesDisplayType))
 		AddPreference(objTable, "RemindersDisplayType", CInt(stcUser.RemindersDisplayType))
 		AddPreference(objTable, "WaitListDisplayType", CInt(stcUser.WaitListDisplayType))
-		AddPreference(objTable, "ReconfirmDatesDisplayType", CInt(stcUser.ReconfimDatesDisplayType))
+		AddPreference(objTable, "ReconfirmDatesDisplayType", CInt(stcUser.ReconfirmDatesDisplayType))
 		AddPreference(objTable, "BuildingHoursExceptionsDisplayType", CInt(stcUser.BuildingHoursExceptionsDisplayType))
 		AddPreference(objTable, "ShowSmallIconsOnToolbar", stcUser.ShowSmallIconsOnToolbar)
 		AddPreference(objTable, "NoShowEmailToContact", stcUser.NoShowEmailToContact)

@@ -1389,13 +1389,10 @@ Public Partial Class User
 
     Public Property ReconfirmDatesDisplayType() As Constants.DashboardDisplayType
         Get
-            ' This property is backed by stcUser.ReconfimDatesDisplayType, whose name is
-            ' spelled differently from this property. A search for the property name will not
-            ' find the stcUser member.
-            Return stcUser.ReconfimDatesDisplayType
+            Return stcUser.ReconfirmDatesDisplayType
         End Get
         Set(ByVal Value As Constants.DashboardDisplayType)
-            stcUser.ReconfimDatesDisplayType = Value
+            stcUser.ReconfirmDatesDisplayType = Value
         End Set
     End Property
 

@@ -277,7 +277,7 @@ Partial Public Class User
         Dim WebReservationsDisplayType As Constants.DashboardDisplayType
         Dim WebRequestsDisplayType As Constants.DashboardDisplayType
         Dim WaitListDisplayType As Constants.DashboardDisplayType
-        Dim ReconfimDatesDisplayType As Constants.DashboardDisplayType
+        Dim ReconfirmDatesDisplayType As Constants.DashboardDisplayType
         Dim BuildingHoursExceptionsDisplayType As Constants.DashboardDisplayType
         Dim WebReservationsStatuses As List(Of Integer)
         Dim WebReservationsBuildings As List(Of Integer)
