@@ -327,7 +327,7 @@ Public Class GenericForm
 			Globals.Functions.ErrorHandler(ex)
 		Finally
 			Cursor.Current = Cursors.Default
-			CType(Me, Form).Cursor = Cursors.Default
+			Me.Cursor = Cursors.Default
 		End Try
 
 	End Sub
