@@ -122,7 +122,7 @@ Imports TELLERA.Common.Globals
         End Get
         Set(ByVal Value As Integer)
             cboBuilding.SelectedIndex = Value
-            If Not cboBuilding.CheckValueSelected = -9999 Then
+            If Not cboBuilding.CheckValueSelected = Constants.EMSIDNothing Then
                 intID = cboBuilding.SelectedValue
             End If
             If Not (Me.DesignMode) Then

@@ -518,7 +518,7 @@ Partial Public Class ComboBox
         ' Nothing. Callers of SelectedValue must test for -9999, even when an item is still
         ' highlighted but the flag is set.
         If Me.Text = String.Empty OrElse Me.Text.Length = 0 OrElse Me.SelectedIndex = -1 OrElse SelectNothingFlag OrElse Me.SelectedItem Is Nothing Then
-            Return -9999
+            Return Constants.EMSIDNothing
         Else
             Return MyBase.SelectedValue
         End If

@@ -161,7 +161,7 @@ Public Class MenuComboBox
             End If
 
             ' When CheckValueSelected returns -9999, intID keeps its previous value.
-            If Not (cboMenu.CheckValueSelected = -9999) Then
+            If Not (cboMenu.CheckValueSelected = Constants.EMSIDNothing) Then
                 intID = CType(cboMenu.SelectedValue, Integer)
             End If
 

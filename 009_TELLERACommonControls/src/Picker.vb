@@ -459,7 +459,7 @@ Public Class Picker
             If Sender Is cboParent Then
                 Select Case intParentType
                     Case ParentType.Category
-                        If cboParent.CheckValueSelected = -9999 Then Throw New Exception("Category is required.", TELLERA.Common.Globals.Variables.TELLERAException)
+                        If cboParent.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception("Category is required.", TELLERA.Common.Globals.Variables.TELLERAException)
                 End Select
             End If
             FillItems()
@@ -648,12 +648,12 @@ Public Class Picker
                 Case ParentType.Category
                     ' Only the -1 value shows every category. With no category chosen, the filter
                     ' uses -9999.
-                    If cboParent.CheckValueSelected = -9999 OrElse Not cboParent.SelectedValue = -1 Then
+                    If cboParent.CheckValueSelected = Constants.EMSIDNothing OrElse Not cboParent.SelectedValue = -1 Then
                         dv.RowFilter &= " AND CategoryID = " & cboParent.CheckValueSelected
                     End If
                     'TELLERA1-60
                 Case Else
-                    If cboParent.CheckValueSelected = -9999 Then cboParent.SelectedValue = -1
+                    If cboParent.CheckValueSelected = Constants.EMSIDNothing Then cboParent.SelectedValue = -1
             End Select
 
             dgvAvailable.DataSource = dv
