@@ -430,19 +430,19 @@ Public Class BookSetupTeardownLabel
                 End If
 
                 'Validate Resource Exclusions
-                Dim objData2 As DataAccessComponent
-                Dim objParams2 As SqlParameterCollection
+                Dim objResourceExclusionsData As DataAccessComponent
+                Dim objResourceExclusionsParams As SqlParameterCollection
                 Dim dtrReader As DataTableReader
                 Dim blnResourceExclusions As Boolean = False
-                objData2 = New DataAccessComponent
-                objParams2 = objData2.ParameterCollection
-                objParams2.Add("@BookingID", SqlDbType.Int).Value = BookingID
-                objParams2.Add("@RoomID", SqlDbType.Int).Value = RoomID
+                objResourceExclusionsData = New DataAccessComponent
+                objResourceExclusionsParams = objResourceExclusionsData.ParameterCollection
+                objResourceExclusionsParams.Add("@BookingID", SqlDbType.Int).Value = BookingID
+                objResourceExclusionsParams.Add("@RoomID", SqlDbType.Int).Value = RoomID
 
                 ' This checks the target RoomID. No returned row counts as no exclusions. It runs
                 ' after the confirmation and service-order prompts, so answering No here drops
                 ' those answers before anything is saved.
-                dtrReader = objData2.ExecuteReader("tellera_RES_Booking_CheckResourceExclusions", objParams2)
+                dtrReader = objResourceExclusionsData.ExecuteReader("tellera_RES_Booking_CheckResourceExclusions", objResourceExclusionsParams)
                 If dtrReader.Read Then
                     blnResourceExclusions = CBool(dtrReader("ResourceExclusions"))
                 End If
@@ -453,18 +453,18 @@ Public Class BookSetupTeardownLabel
                         HighlightOff()
                         lblBooking.HighlightOff()
                         FireAfterChangeEvent()
-                        objData2.Dispose()
-                        objData2 = Nothing
-                        objParams2 = Nothing
+                        objResourceExclusionsData.Dispose()
+                        objResourceExclusionsData = Nothing
+                        objResourceExclusionsParams = Nothing
                         dtrReader = Nothing
                         objData.Dispose()
                         objData = Nothing
                         Return False
                     End If
                 End If
-                objData2.Dispose()
-                objData2 = Nothing
-                objParams2 = Nothing
+                objResourceExclusionsData.Dispose()
+                objResourceExclusionsData = Nothing
+                objResourceExclusionsParams = Nothing
                 dtrReader = Nothing
                 'Move the booking
                 dtvBuildingHoursExceeded = objData.Retrieve("tellera_RES_Book_UpdateBooking", objParams)
