@@ -444,8 +444,8 @@ Public Class frmSetUDFValue
                 If Not editedUDF Is Nothing Then
                     AddDependentUDF(editedUDF)
                 Else
-                    Dim dependentUDF2 As New DependentUDF
-                    With dependentUDF2
+                    Dim newDependentUDF As New DependentUDF
+                    With newDependentUDF
                         .UDFTypeID = rowView.Item("ID")
                         .Description = rowView.Item("Description")
                         Dim savedDependentUDF As DependentUDF = (From d As DependentUDF In Me.gDependentUDFs _
@@ -473,7 +473,7 @@ Public Class frmSetUDFValue
                         .AllowMultiSelect = rowView.Item("AllowMultiSelect")
                         .RequiredType = rowView.Item("RequiredType")
                     End With
-                    AddDependentUDF(dependentUDF2)
+                    AddDependentUDF(newDependentUDF)
                 End If
             Next
         Catch ex As Exception
