@@ -49,7 +49,7 @@ Public Class frmSetUDFValue
                         ' -9999 is the "nothing selected" value, the same one the combo box and
                         ' the required check use.
                         If Not blnChecked Then
-                            objValue = -9999
+                            objValue = Constants.EMSIDNothing
                         Else
                             ' For example, checked IDs 3, 7 and 12 produce "3,7,12".
                             objValue = String.Join(",", intValues.ToArray)
@@ -170,7 +170,7 @@ Public Class frmSetUDFValue
             For Each udf As DependentUDF In GetDependentUDFs()
                 If udf.RequiredType = Constants.UDFRequiredType.Required Then
                     ' A dependent field counts as missing when it is empty or holds -9999.
-                    If udf.FieldValue.ToString = String.Empty OrElse udf.FieldValue.ToString = (-9999).ToString Then
+                    If udf.FieldValue.ToString = String.Empty OrElse udf.FieldValue.ToString = Constants.EMSIDNothing.ToString Then
                         Throw New Exception(udf.Description & " is required.", Globals.Variables.TELLERAException)
                     End If
                 End If
@@ -216,7 +216,7 @@ Public Class frmSetUDFValue
         Try
             ' When the combo ends up with no selection, rebuilding removes the dependents of the
             ' previous item.
-            If cboValue.CheckValueSelected = -9999 Then
+            If cboValue.CheckValueSelected = Constants.EMSIDNothing Then
                 'SET DEPENDENCIES TO HIDDEN
                 SetDependencies()
             End If
@@ -418,7 +418,7 @@ Public Class frmSetUDFValue
                 ' dependents are shown.
                 If intSelected.Count = 0 Then Exit Sub
             Else
-                If Me.cboValue.CheckValueSelected = -9999 Then Exit Sub
+                If Me.cboValue.CheckValueSelected = Constants.EMSIDNothing Then Exit Sub
                 intSelected.Add(Me.cboValue.CheckValueSelected)
             End If
 
@@ -459,7 +459,7 @@ Public Class frmSetUDFValue
                             If savedDependentUDF.FieldValue <> Nothing Then
                                 ' A saved value of -9999, or a saved value of Nothing, comes back
                                 ' as an empty string.
-                                If savedDependentUDF.FieldValue.ToString <> (-9999).ToString Then
+                                If savedDependentUDF.FieldValue.ToString <> Constants.EMSIDNothing.ToString Then
                                     .FieldValue = savedDependentUDF.FieldValue
                                 Else
                                     .FieldValue = String.Empty
