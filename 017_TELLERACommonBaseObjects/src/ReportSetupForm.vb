@@ -417,7 +417,7 @@ Public Class ReportSetupForm
         Else
             objReportSetup.EndDate = objReportSetup.EndDate.AddMinutes(1439)
         End If
-        If cboFormat.CheckValueSelected <> -9999 Then objReportSetup.FormatID = CInt(cboFormat.SelectedValue)
+        If cboFormat.CheckValueSelected <> Constants.EMSIDNothing Then objReportSetup.FormatID = CInt(cboFormat.SelectedValue)
     End Sub
 
     ''' <summary>
@@ -673,7 +673,7 @@ Public Class ReportSetupForm
                 SetSelectedField(tabDateRange, timEndingTime)
             End If
         End If
-        If cboFormat.Visible AndAlso cboFormat.CheckValueSelected = -9999 Then
+        If cboFormat.Visible AndAlso cboFormat.CheckValueSelected = Constants.EMSIDNothing Then
             objError.Add("Format is required.")
             SetSelectedField(tabDateRange, cboFormat)
         End If

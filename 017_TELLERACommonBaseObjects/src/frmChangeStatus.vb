@@ -257,7 +257,7 @@ Public Class frmChangeStatus
     Private Sub SetStatus()
         Try
             ' -9999 from CheckValueSelected is treated as "nothing selected" throughout this form.
-            If Not cboStatus.CheckValueSelected = -9999 Then
+            If Not cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                 Dim drvStatus As DataRowView = CType(cboStatus.SelectedItem, DataRowView)
                 If Not drvStatus Is Nothing Then
                     blnReconfirmDate = CBool(drvStatus.Item("ReconfirmDate"))
@@ -346,7 +346,7 @@ Public Class frmChangeStatus
             If pnlBookings.Visible OrElse (pnlChangeStatus.Visible AndAlso Not chkMultipleBookings.Checked) Then
 
                 ' Verify Data
-                If cboStatus.CheckValueSelected = -9999 Then
+                If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                     cboStatus.Focus()
                     Throw New Exception("Status is required.", Variables.TELLERAException)
                 End If
@@ -401,7 +401,7 @@ Public Class frmChangeStatus
         Try
             Dim blnEnable As Boolean = True
             If pnlChangeStatus.Visible Then
-                If cboStatus.CheckValueSelected = -9999 Then
+                If cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
                     blnEnable = False
                 ElseIf Not CType(cboStatus.SelectedItem, DataRowView).Item("ReconfirmDate") = 0 AndAlso calReconfirmDate.DateSelected = Nothing Then
 
@@ -409,7 +409,7 @@ Public Class frmChangeStatus
                     blnEnable = False
                 End If
                 If pnlStatusCancel.Visible Then
-                    If cboCancelReason.CheckValueSelected = -9999 OrElse txtCanceledBy.Text = String.Empty Then
+                    If cboCancelReason.CheckValueSelected = Constants.EMSIDNothing OrElse txtCanceledBy.Text = String.Empty Then
                         blnEnable = False
                     ElseIf CType(cboCancelReason.SelectedItem, DataRowView).Item("RequireNotes") <> 0 AndAlso txtCancelReason.Text = String.Empty Then
                         blnEnable = False

@@ -327,7 +327,7 @@ Public Class frmDatePattern
 
     Try
       ' A CheckValueSelected of -9999 resets the box to its first entry on leaving.
-      If cboMonthDay.CheckValueSelected = -9999 Then
+      If cboMonthDay.CheckValueSelected = Constants.EMSIDNothing Then
         cboMonthDay.SelectedIndex = 0
       End If
 
@@ -341,7 +341,7 @@ Public Class frmDatePattern
   Private Sub cboMonthDayNumber_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMonthDayNumber.Leave
 
     Try
-      If cboMonthDayNumber.CheckValueSelected = -9999 Then
+      If cboMonthDayNumber.CheckValueSelected = Constants.EMSIDNothing Then
         cboMonthDayNumber.SelectedIndex = 0
       End If
 

@@ -288,7 +288,7 @@ Public Class frmRegistryBrowse
 
             ' -9999 from CheckValueSelected means no area is selected, so the first entry is
             ' chosen before filtering.
-            If cboArea.CheckValueSelected() = -9999 Then
+            If cboArea.CheckValueSelected() = Constants.EMSIDNothing Then
                 cboArea.SelectedIndex = 0
             End If
 

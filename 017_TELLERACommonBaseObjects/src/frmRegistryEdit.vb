@@ -187,7 +187,7 @@ Public Class frmRegistryEdit : Inherits EditForm
                             ' -9999 is what CheckValueSelected returns when nothing matches. The
                             ' combo is then explicitly emptied so the required-value check in
                             ' SaveAndClose catches it.
-                            If cboComboBox.CheckValueSelected = -9999 Then cboComboBox.SelectNothing()
+                            If cboComboBox.CheckValueSelected = Constants.EMSIDNothing Then cboComboBox.SelectNothing()
 
                             Select Case DirectCast(TELLERAObject, Registry).KeyValue
                                 Case "SMTPMode"
@@ -417,7 +417,7 @@ Public Class frmRegistryEdit : Inherits EditForm
                     Case Registry.RegistryType.AIUDaysOfWeek
                         ' The AIU case reports a missing value with a message box and Return,
                         ' where other types throw. Both paths keep the form open.
-                        If cboRepresentation.CheckValueSelected = -9999 Then
+                        If cboRepresentation.CheckValueSelected = Constants.EMSIDNothing Then
                             cboRepresentation.Focus()
                             MessageBox.Show(Messages.ValueIsRequired, "Error",
                                             MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -459,7 +459,7 @@ Public Class frmRegistryEdit : Inherits EditForm
                         End Select
 
                     Case Registry.RegistryType.YesNo, Registry.RegistryType.ComboBox, Registry.RegistryType.ComboBoxFromString
-                        If cboComboBox.CheckValueSelected = -9999 Then
+                        If cboComboBox.CheckValueSelected = Constants.EMSIDNothing Then
                             cboComboBox.Focus()
                             Throw New Exception(Messages.ValueIsRequired, Variables.TELLERAException)
                         Else
@@ -601,7 +601,7 @@ Public Class frmRegistryEdit : Inherits EditForm
 
                     Case Registry.RegistryType.GroupSearch
                         If Variables.TELLERASettings.AutoFillGroupFields Then
-                            If cboGroup.CheckValueSelected = -9999 Then
+                            If cboGroup.CheckValueSelected = Constants.EMSIDNothing Then
                                 Throw New Exception(Variables.TELLERASettings.GroupTitleSingular & " is required.", Variables.TELLERAException)
                             End If
                             DirectCast(TELLERAObject, Registry).DisplayValue = cboGroup.Text

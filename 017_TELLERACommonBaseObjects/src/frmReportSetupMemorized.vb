@@ -97,7 +97,7 @@ Public Class frmReportSetupMemorized
         '         procedure.
         Try
             'New processes - If the user clicked <ADD NEW> from the dropdown list, change the selection to <BROWSE>.
-            If cboReportType.CheckValueSelected = -9999 Then
+            If cboReportType.CheckValueSelected = Constants.EMSIDNothing Then
                 ' Turn the add-new choice back into a plain selection, so nothing is created from
                 ' this screen.
                 cboReportType.SelectedValue = 0
