@@ -100,7 +100,7 @@ Partial Public Class frmGMTConversion
     Private Sub AssignTimeZone()
         Try
             ' A CheckValueSelected result of -9999 is treated as no selection.
-            If cboTimeZone.CheckValueSelected() = -9999 Then
+            If cboTimeZone.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 cboTimeZone.Focus()
                 Throw New Exception("Time Zone is required.", Variables.TELLERAException)
             End If
@@ -224,7 +224,7 @@ Partial Public Class frmGMTConversion
                     Throw New Exception("All Buildings must be assigned to a Time Zone.", Variables.TELLERAException)
                 End If
             Else
-                If cboTimeZoneSingle.CheckValueSelected() = -9999 Then
+                If cboTimeZoneSingle.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                     cboTimeZoneSingle.Focus()
                     Throw New Exception("Time Zone is required.", Variables.TELLERAException)
                 End If

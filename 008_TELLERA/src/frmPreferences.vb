@@ -86,7 +86,7 @@ Public Class frmPreferences
             ' -9999 is what CheckValueSelected returns with nothing selected; an empty format
             ' becomes HTML. The Outlook signature is allowed only with Outlook and HTML together,
             ' and is unchecked otherwise so it cannot be saved.
-            If cboEmailFormat.CheckValueSelected = -9999 Then cboEmailFormat.SelectedValue = EmailFormat.HTML
+            If cboEmailFormat.CheckValueSelected = Common.Constants.EMSIDNothing Then cboEmailFormat.SelectedValue = EmailFormat.HTML
             chkUseOutlookSignature.Enabled = (chkUseOutlook.Checked AndAlso cboEmailFormat.SelectedValue = EmailFormat.HTML)
             If Not chkUseOutlookSignature.Enabled Then chkUseOutlookSignature.Checked = False
         Catch ex As Exception
@@ -354,28 +354,28 @@ Public Class frmPreferences
             ' Every check runs before anything is assigned, so a failure saves nothing. Each one
             ' switches to the tab holding the field and focuses it before throwing, and
             ' ErrorHandler then reports the message.
-            If cboPaperSize.CheckValueSelected = -9999 Then
+            If cboPaperSize.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabPreferences
                 cboPaperSize.Focus()
                 Throw New Exception("Paper Size is required.", TELLERAException)
             End If
-            If cboEmailFormat.CheckValueSelected = -9999 Then
+            If cboEmailFormat.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabPreferences
                 cboEmailFormat.Focus()
                 Throw New Exception("Email Format is required.", TELLERAException)
             End If
-            If cboTimeInterval.CheckValueSelected = -9999 Then
+            If cboTimeInterval.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabPreferences
                 cboTimeInterval.Focus()
                 Throw New Exception("Time Drop Down Interval is required.", TELLERAException)
             End If
 
-            If cboDefaultStatus.CheckValueSelected = -9999 Then
+            If cboDefaultStatus.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabDefaults
                 cboDefaultStatus.Focus()
                 Throw New Exception("Status is required.", TELLERAException)
             End If
-            If cboDefaultEventType.CheckValueSelected = -9999 Then
+            If cboDefaultEventType.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabDefaults
                 cboDefaultEventType.Focus()
                 Throw New Exception("Event Type is required.", TELLERAException)
@@ -386,17 +386,17 @@ Public Class frmPreferences
                 Me.txtDefaultEventName.Focus()
                 Throw New Exception("Event Name must be 255 characters or less.", TELLERAException)
             End If
-            If cboDefaultReservationSourceID.CheckValueSelected = -9999 Then
+            If cboDefaultReservationSourceID.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabDefaults
                 cboDefaultReservationSourceID.Focus()
                 Throw New Exception("Reservation Source is required.", TELLERAException)
             End If
-            If cboTimeZone.CheckValueSelected = -9999 Then
+            If cboTimeZone.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabDefaults
                 cboTimeZone.Focus()
                 Throw New Exception("Time Zone is required.", TELLERAException)
             End If
-            If cboCurrency.CheckValueSelected = -9999 Then
+            If cboCurrency.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.tabUser.SelectedTab = tabDefaults
                 cboCurrency.Focus()
                 Throw New Exception("Payments Currency is required.", TELLERAException)
@@ -454,7 +454,7 @@ Public Class frmPreferences
             Else
                 ' SMTP fields are required only in this branch. The server is always required,
                 ' while the user name and password are required only with authentication.
-                If cboSMTPMode.CheckValueSelected = -9999 Then
+                If cboSMTPMode.CheckValueSelected = Common.Constants.EMSIDNothing Then
                     Me.tabUser.SelectedTab = tabPreferences
                     cboSMTPMode.Focus()
                     Throw New Exception("SMTP Mode is required.", TELLERAException)
