@@ -73,7 +73,7 @@ Public Class DataGridComboBox
             Try
                 ' If CheckValueSelected returns -9999, the text is empty, or no item is selected,
                 ' Exit Try skips the write and the edit still ends with True.
-                If cboCombo.CheckValueSelected = -9999 OrElse (cboCombo.Text = String.Empty) OrElse (cboCombo.SelectedIndex = -1) Then
+                If cboCombo.CheckValueSelected = Constants.EMSIDNothing OrElse (cboCombo.Text = String.Empty) OrElse (cboCombo.SelectedIndex = -1) Then
                     Exit Try
                 End If
                 ' the try...catch is around the following set of code

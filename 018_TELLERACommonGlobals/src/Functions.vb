@@ -1339,7 +1339,7 @@ Public Class Functions
         Dim strError As String = String.Empty
 
         ' -9999 is the value meaning nothing was selected.
-        If intValue = -9999 Then strError = strName & " is required."
+        If intValue = Constants.EMSIDNothing Then strError = strName & " is required."
 
         If strError <> String.Empty Then
             If objErrorList Is Nothing Then
