@@ -43,8 +43,7 @@ Partial Public Class frmBase
                 Dim assembly As System.Reflection.Assembly
                 assembly = System.Reflection.Assembly.Load("TELLERA.Glance")
                 Dim t As Type = assembly.GetType("TELLERA.Glance.frmCustomMain")
-                Dim frmGlance As Form = DirectCast(Activator.CreateInstance(t), Form)
-                _glanceInstance = frmGlance
+                _glanceInstance = DirectCast(Activator.CreateInstance(t), Form)
             End If
             Return _glanceInstance
         End Get
