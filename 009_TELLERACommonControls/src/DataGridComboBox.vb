@@ -164,8 +164,7 @@ Public Class DataGridComboBox
             If (InstantText Is Nothing) Then
                 cboCombo.SelectAll()
             Else
-                Dim len As Integer = cboCombo.Text.Length
-                cboCombo.Select(len, 0)
+                cboCombo.Select(cboCombo.Text.Length, 0)
             End If
             If cboCombo.Visible Then
                 ' RectCombo is the cell rectangle without the inset, so the whole cell is
