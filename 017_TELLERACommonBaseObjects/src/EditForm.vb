@@ -349,9 +349,9 @@ Public Class EditForm
                     blnControlSet = True
                 End If
                 If Not blnControlSet AndAlso TypeOf ctlItem Is RadioButton Then
-                    Dim chk As RadioButton
-                    chk = CType(ctlItem, RadioButton)
-                    AddHandler chk.CheckedChanged, AddressOf ChangesMade
+                    Dim rdo As RadioButton
+                    rdo = CType(ctlItem, RadioButton)
+                    AddHandler rdo.CheckedChanged, AddressOf ChangesMade
                     blnControlSet = True
                 End If
                 ' The cast requires Controls.ComboBox to derive from ComboBox. Otherwise it
@@ -400,9 +400,9 @@ Public Class EditForm
                     blnControlSet = True
                 End If
                 If Not blnControlSet AndAlso TypeOf ctlItem Is TELLERA.Common.Controls.RadioButton Then
-                    Dim chkBox As TELLERA.Common.Controls.RadioButton
-                    chkBox = CType(ctlItem, TELLERA.Common.Controls.RadioButton)
-                    AddHandler chkBox.CheckedChanged, AddressOf ChangesMade
+                    Dim rdo As TELLERA.Common.Controls.RadioButton
+                    rdo = CType(ctlItem, TELLERA.Common.Controls.RadioButton)
+                    AddHandler rdo.CheckedChanged, AddressOf ChangesMade
                     blnControlSet = True
                 End If
                 If Not blnControlSet AndAlso TypeOf ctlItem Is TELLERA.Common.Controls.DataGrid Then
