@@ -680,24 +680,24 @@ Public Class GenericForm
 	End Sub
 
 	Public Sub SetComboBoxes(ByVal ctl As Control)
-		Dim ctl1 As Control
+		Dim ctlChild As Control
 
-		For Each ctl1 In ctl.Controls
-			If TypeOf ctl1 Is System.Windows.Forms.ComboBox Then
-				If Not ctl1.Focused Then
-					CType(ctl1, System.Windows.Forms.ComboBox).Select(0, 0)
+		For Each ctlChild In ctl.Controls
+			If TypeOf ctlChild Is System.Windows.Forms.ComboBox Then
+				If Not ctlChild.Focused Then
+					CType(ctlChild, System.Windows.Forms.ComboBox).Select(0, 0)
 				End If
 			End If
-			If TypeOf ctl1 Is Panel OrElse TypeOf ctl1 Is TabPage OrElse TypeOf ctl1 Is TabControl OrElse TypeOf ctl1 Is GroupBox Then
-				SetComboBoxes(ctl1)
+			If TypeOf ctlChild Is Panel OrElse TypeOf ctlChild Is TabPage OrElse TypeOf ctlChild Is TabControl OrElse TypeOf ctlChild Is GroupBox Then
+				SetComboBoxes(ctlChild)
 			End If
 			If Not Me.DesignMode Then
-				If Not TypeOf ctl1 Is Label Then
-					RemoveHandler ctl1.Enter, AddressOf Me.ctl_Enter
-					AddHandler ctl1.Enter, AddressOf Me.ctl_Enter
-					If TypeOf ctl1 Is TextBox OrElse TypeOf ctl1 Is RichTextBox Then
-						RemoveHandler ctl1.Leave, AddressOf Me.ctl_Leave
-						AddHandler ctl1.Leave, AddressOf Me.ctl_Leave
+				If Not TypeOf ctlChild Is Label Then
+					RemoveHandler ctlChild.Enter, AddressOf Me.ctl_Enter
+					AddHandler ctlChild.Enter, AddressOf Me.ctl_Enter
+					If TypeOf ctlChild Is TextBox OrElse TypeOf ctlChild Is RichTextBox Then
+						RemoveHandler ctlChild.Leave, AddressOf Me.ctl_Leave
+						AddHandler ctlChild.Leave, AddressOf Me.ctl_Leave
 					End If
 				End If
 			End If
