@@ -131,10 +131,10 @@ Public Class frmLogin
 
                 Try
                     If (TELLERASettings.LDAPUseAdvancedCommOptions = True) Then
-                        Dim ldapDistinguisedName As String = Me.getLdapProtocolLoginDistinguisedName(strUserName)
+                        Dim ldapDistinguishedName As String = Me.getLdapProtocolLoginDistinguishedName(strUserName)
                         ' An empty password is refused before binding, because an LDAP bind with a
                         ' DN and no password can be accepted as an unauthenticated bind.
-                        If ldapDistinguisedName = String.Empty OrElse txtPassword.Text = String.Empty OrElse Me.ldapProtocolLoginIsAuthenticated(ldapDistinguisedName, txtPassword.Text) = False Then
+                        If ldapDistinguishedName = String.Empty OrElse txtPassword.Text = String.Empty OrElse Me.ldapProtocolLoginIsAuthenticated(ldapDistinguishedName, txtPassword.Text) = False Then
                             Throw New Exception("Login Failed.")
                         End If
                     Else 'LDAPUseAdvancedCommOptions is false
@@ -207,7 +207,7 @@ Public Class frmLogin
 
     End Sub
 
-    Private Function getLdapProtocolLoginDistinguisedName(ByVal strUserName As String) As String
+    Private Function getLdapProtocolLoginDistinguishedName(ByVal strUserName As String) As String
         Using ldapConnection As LdapConnection = GetLdapConnection()
         Dim loginName As String = strUserName.Remove(0, strUserName.LastIndexOf("\") + 1)
         ' The name is escaped before it goes into the filter, so characters such as * or ( cannot
@@ -226,8 +226,8 @@ Public Class frmLogin
         End Using
     End Function
 
-    Private Function ldapProtocolLoginIsAuthenticated(ByVal strDistinguisedName As String, ByVal strPassword As String) As Boolean
-        Using ldapConnection As LdapConnection = GetLdapConnection(strDistinguisedName, strPassword)
+    Private Function ldapProtocolLoginIsAuthenticated(ByVal strDistinguishedName As String, ByVal strPassword As String) As Boolean
+        Using ldapConnection As LdapConnection = GetLdapConnection(strDistinguishedName, strPassword)
         Try
             ' Any bind error counts as a failed password.
             ldapConnection.Bind() 'Authenticates the current credentials against the server based on authentication type.
