@@ -706,8 +706,8 @@ Public Class frmAttendeePicker
                 dvwAttendeesSelected.RowFilter = strFilterSelected
                 If blnSearchLDAPGroups Then
                     If dvwAttendeesSelected.Count > 0 Then
-                        For Each cvwAttendee As DataRowView In dvwAttendeesSelected
-                            dvwAttendeesAvailable.RowFilter = "LDAPID = '" & cvwAttendee("LDAPID").ToString.Replace("'", "''") & "'"
+                        For Each drvAttendee As DataRowView In dvwAttendeesSelected
+                            dvwAttendeesAvailable.RowFilter = "LDAPID = '" & drvAttendee("LDAPID").ToString.Replace("'", "''") & "'"
                             If dvwAttendeesAvailable.Count > 0 Then
                                 dvwAttendeesAvailable.Item(0).Item("Selected") = 1
                             End If
@@ -715,8 +715,8 @@ Public Class frmAttendeePicker
                     End If
                 Else
                     If dvwAttendeesSelected.Count > 0 Then
-                        For Each cvwAttendee As DataRowView In dvwAttendeesSelected
-                            dvwAttendeesAvailable.RowFilter = "[Email Address] = '" & cvwAttendee("Email Address").ToString.Replace("'", "''") & "'"
+                        For Each drvAttendee As DataRowView In dvwAttendeesSelected
+                            dvwAttendeesAvailable.RowFilter = "[Email Address] = '" & drvAttendee("Email Address").ToString.Replace("'", "''") & "'"
                             If dvwAttendeesAvailable.Count > 0 Then
                                 dvwAttendeesAvailable.Item(0).Item("Selected") = 1
                             End If
