@@ -50,7 +50,7 @@ Partial Public Class List
                                        ByVal intUserID As Integer)
 
         ' -9999 means no extra entry is kept. The filter builders check for this exact value.
-        Return CampusViews(intDomainID, intUserID, -9999)
+        Return CampusViews(intDomainID, intUserID, Constants.EMSIDNothing)
 
     End Function
 
@@ -132,7 +132,7 @@ Partial Public Class List
                                False, _
                                False, _
                                False, _
-                               -9999)
+                               Constants.EMSIDNothing)
 
     End Function
 
@@ -170,7 +170,7 @@ Partial Public Class List
                                blnDomainConfiguration, _
                                blnUnitConfiguration, _
                                False, _
-                               -9999)
+                               Constants.EMSIDNothing)
 
     End Function
 
@@ -210,7 +210,7 @@ Partial Public Class List
         ' Example: with blnShowAll and blnShowNoPreference both False and intIncludeID 5, the
         ' filter is "(ID <> -1 AND ID <> 0) OR ID = 5". This is skipped when nothing is excluded,
         ' because every row already shows.
-        If intIncludeID <> -9999 AndAlso strFilter <> String.Empty Then
+        If intIncludeID <> Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & CStr(intIncludeID)
         End If
 
@@ -249,7 +249,7 @@ Partial Public Class List
                                              ByVal blnShowAll As Boolean) As DataView
 
         ' -9999 means no kept entry.
-        Return CampusInstructors(intDomainTermID, blnShowNone, blnShowAll, -9999)
+        Return CampusInstructors(intDomainTermID, blnShowNone, blnShowAll, Constants.EMSIDNothing)
 
     End Function
 
@@ -313,7 +313,7 @@ Partial Public Class List
                 strFilter &= " AND ID <> " & CStr(-1)
             End If
         End If
-        If intIncludeID <> -9999 AndAlso strFilter <> String.Empty Then
+        If intIncludeID <> Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & CStr(intIncludeID)
         End If
 
@@ -386,7 +386,7 @@ Partial Public Class List
 
         ' The defaults are active only and no kept entry. The unit becomes -1 through the
         ' six-argument overload.
-        Return CampusSubjects(intDomainID, blnShowNone, blnShowAll, True, False, -9999)
+        Return CampusSubjects(intDomainID, blnShowNone, blnShowAll, True, False, Constants.EMSIDNothing)
 
     End Function
 
@@ -396,7 +396,7 @@ Partial Public Class List
                                           ByVal blnShowAll As Boolean) As DataView
 
         ' The defaults are active only and no kept entry.
-        Return CampusSubjects(intDomainID, intUnitID, blnShowNone, blnShowAll, True, False, -9999)
+        Return CampusSubjects(intDomainID, intUnitID, blnShowNone, blnShowAll, True, False, Constants.EMSIDNothing)
 
     End Function
 
@@ -468,7 +468,7 @@ Partial Public Class List
                 strFilter &= " AND ID <> " & CStr(-1)
             End If
         End If
-        If intIncludeID <> -9999 AndAlso strFilter <> String.Empty Then
+        If intIncludeID <> Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & CStr(intIncludeID)
         End If
 
@@ -759,7 +759,7 @@ Partial Public Class List
                                        ByVal intType As AcademicType) As DataView
 
         ' The defaults are active only and no kept entry.
-        Return CampusTerms(intDomainID, blnShowAll, blnShowPublished, True, False, -9999, intUserType, intType)
+        Return CampusTerms(intDomainID, blnShowAll, blnShowPublished, True, False, Constants.EMSIDNothing, intUserType, intType)
 
     End Function
 
@@ -840,7 +840,7 @@ Partial Public Class List
 
         ' As in buildings, the kept term is ORed in only when some condition exists to override.
         ' Example: "(ID <> -1 AND Published = 0) OR ID = 12".
-        If intIncludeID <> -9999 AndAlso strFilter <> String.Empty Then
+        If intIncludeID <> Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & CStr(intIncludeID)
         End If
 

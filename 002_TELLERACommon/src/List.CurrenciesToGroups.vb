@@ -65,12 +65,12 @@ Partial Public Class List
 	Public Shared Function CommentTypes(ByVal blnShowAll As Boolean, ByVal blnShowUserSpecified As Boolean) As DataView
 		' The short overloads pass -9999 as the include ID. It is still appended as "OR ID =
 		' -9999", which matches only a row with that ID.
-		Return CommentTypes(blnShowAll, blnShowUserSpecified, True, False, -9999)
+		Return CommentTypes(blnShowAll, blnShowUserSpecified, True, False, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function CommentTypes(ByVal blnShowAll As Boolean, ByVal blnShowUserSpecified As Boolean, _
 					ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-		Return CommentTypes(blnShowAll, blnShowUserSpecified, blnShowActive, blnShowInactive, -9999)
+		Return CommentTypes(blnShowAll, blnShowUserSpecified, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function CommentTypes(ByVal blnShowAll As Boolean, ByVal blnShowUserSpecified As Boolean, _
@@ -177,7 +177,7 @@ Partial Public Class List
 	''' kept whether or not it is active.
 	''' </summary>
 	Public Shared Function Contacts(ByVal intGroupID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowTemporary As Boolean) As DataView
-		Return Contacts(intGroupID, blnShowNone, blnShowTemporary, True, False, -9999)
+		Return Contacts(intGroupID, blnShowNone, blnShowTemporary, True, False, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function Contacts(ByVal intGroupID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowTemporary As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -190,7 +190,7 @@ Partial Public Class List
 
 	Public Shared Function Contacts(ByVal intGroupID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowTemporary As Boolean, _
 			ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-		Return Contacts(intGroupID, blnShowNone, blnShowTemporary, blnShowActive, blnShowInactive, -9999, False)
+		Return Contacts(intGroupID, blnShowNone, blnShowTemporary, blnShowActive, blnShowInactive, Constants.EMSIDNothing, False)
 	End Function
 
 	Public Shared Function Contacts(ByVal intGroupID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowTemporary As Boolean, _
@@ -512,7 +512,7 @@ Partial Public Class List
 #Region "Functions - Departments"
 
 	Public Shared Function Departments() As DataView
-		Return Departments(False, True, False, -9999)
+		Return Departments(False, True, False, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function Departments(ByVal intIncludeID As Integer) As DataView
@@ -524,7 +524,7 @@ Partial Public Class List
 	''' Integer picks the include-ID overload above.
 	''' </summary>
 	Public Shared Function Departments(ByVal blnShowAll As Boolean) As DataView
-		Return Departments(False, True, False, -9999, blnShowAll)
+		Return Departments(False, True, False, Constants.EMSIDNothing, blnShowAll)
 	End Function
 
 	''' <summary>
@@ -533,7 +533,7 @@ Partial Public Class List
 	''' </summary>
 	Public Shared Function Departments(ByVal blnShowActive As Boolean, _
 					ByVal blnShowInactive As Boolean) As DataView
-		Return Departments(False, blnShowActive, blnShowInactive, -9999)
+		Return Departments(False, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function Departments(ByVal blnShowActive As Boolean, _
@@ -689,11 +689,11 @@ Partial Public Class List
 
 	Public Shared Function EventCoordinators() As DataView
 		' With no arguments, -9999 is sent for both exclude and include, so nothing is excluded.
-		Return EventCoordinators(True, False, -9999, -9999)
+		Return EventCoordinators(True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function EventCoordinators(ByVal blnShowAll As Boolean) As DataView
-		Return EventCoordinators(blnShowAll, True, False, -9999, -9999)
+		Return EventCoordinators(blnShowAll, True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 	End Function
 
 	''' <summary>
@@ -701,7 +701,7 @@ Partial Public Class List
 	''' above.
 	''' </summary>
 	Public Shared Function EventCoordinators(ByVal intExcludeID As Integer) As DataView
-		Return EventCoordinators(True, False, intExcludeID, -9999)
+		Return EventCoordinators(True, False, intExcludeID, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function EventCoordinators(ByVal intIncludeID As Integer, ByVal intExcludeID As Integer) As DataView
@@ -726,7 +726,7 @@ Partial Public Class List
 
 		' -9999 is read here as no exclusion, and the shorter overloads pass it when nothing is to
 		' be left out.
-		If intExcludeID <> -9999 Then
+		If intExcludeID <> Constants.EMSIDNothing Then
 			strFilter = "ID <> " & intExcludeID
 		End If
 		If blnShowAll = False Then
@@ -825,7 +825,7 @@ Partial Public Class List
 	End Function
 
 	Public Shared Function EventTypes(ByVal blnShowNone As Boolean) As DataView
-		Return EventTypes(blnShowNone, True, False, -9999, False)
+		Return EventTypes(blnShowNone, True, False, Constants.EMSIDNothing, False)
 	End Function
 
 	''' <summary>
@@ -834,7 +834,7 @@ Partial Public Class List
 	''' third.
 	''' </summary>
 	Public Shared Function EventTypes(ByVal blnShowNone As Boolean, ByVal blnAllowWebRequestOnly As Boolean) As DataView
-		Return EventTypes(blnShowNone, True, False, -9999, blnAllowWebRequestOnly)
+		Return EventTypes(blnShowNone, True, False, Constants.EMSIDNothing, blnAllowWebRequestOnly)
 	End Function
 
 	''' <summary>
@@ -845,11 +845,11 @@ Partial Public Class List
 	End Function
 	Public Shared Function EventTypes(ByVal blnShowNone As Boolean, _
 					ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-		Return EventTypes(blnShowNone, blnShowActive, blnShowInactive, -9999, False)
+		Return EventTypes(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, False)
 	End Function
 	Public Shared Function EventTypes(ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, _
 			 ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-		Return EventTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, -9999, False)
+		Return EventTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, Constants.EMSIDNothing, False)
 	End Function
 	Public Shared Function EventTypes(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, _
 					ByVal intIncludeID As Integer) As DataView
@@ -933,12 +933,12 @@ Partial Public Class List
 #Region "Functions - Features"
 
 	Public Shared Function Features() As DataView
-		Return Features(False, True, False, -9999)
+		Return Features(False, True, False, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function Features(ByVal blnShowActive As Boolean, _
 					ByVal blnShowInactive As Boolean) As DataView
-		Return Features(False, blnShowActive, blnShowInactive, -9999)
+		Return Features(False, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function Features(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, _
@@ -1104,7 +1104,7 @@ Partial Public Class List
 #Region "Functions - Floors"
 
 	Public Shared Function Floors(ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal intBuildingID As Integer) As DataView
-		Return Floors(blnShowNone, blnShowAll, intBuildingID, True, False, -9999)
+		Return Floors(blnShowNone, blnShowAll, intBuildingID, True, False, Constants.EMSIDNothing)
 	End Function
 
 	Public Shared Function Floors(ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal intBuildingID As Integer, _
@@ -1116,7 +1116,7 @@ Partial Public Class List
 			ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
 		' -9999 is passed as the include ID when no current floor is given.
-		Return Floors(blnShowNone, blnShowAll, intBuildingID, blnShowActive, blnShowInactive, -9999)
+		Return Floors(blnShowNone, blnShowAll, intBuildingID, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 
 	End Function
 

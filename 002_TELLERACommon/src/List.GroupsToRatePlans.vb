@@ -33,12 +33,12 @@ Partial Public Class List
 
         ' Bad groups are shown and no include ID (-9999) is passed, so only intGroupTypeID narrows
         ' the result.
-        Return Groups(intSearchType, strGroupName, strContactName, strEmailAddress, strExternalReference, blnShowNone, blnShowActive, blnShowInactive, True, intNumberOfRecords, (-9999), intGroupTypeID)
+        Return Groups(intSearchType, strGroupName, strContactName, strEmailAddress, strExternalReference, blnShowNone, blnShowActive, blnShowInactive, True, intNumberOfRecords, Constants.EMSIDNothing, intGroupTypeID)
 
     End Function
     Public Shared Function Groups(ByVal intSearchType As GroupSearchMethod, ByVal strGroupName As String, ByVal strContactName As String, ByVal strEmailAddress As String, ByVal strExternalReference As String, ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, ByVal blnShowBad As Boolean, ByVal intNumberOfRecords As Integer) As DataView
 
-        Return Groups(intSearchType, strGroupName, strContactName, strEmailAddress, strExternalReference, blnShowNone, blnShowActive, blnShowInactive, blnShowBad, intNumberOfRecords, (-9999))
+        Return Groups(intSearchType, strGroupName, strContactName, strEmailAddress, strExternalReference, blnShowNone, blnShowActive, blnShowInactive, blnShowBad, intNumberOfRecords, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function Groups(ByVal intSearchType As GroupSearchMethod, ByVal strGroupName As String, ByVal strContactName As String, ByVal strEmailAddress As String, ByVal strExternalReference As String, ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, ByVal blnShowBad As Boolean, ByVal intNumberOfRecords As Integer, ByVal intIncludeID As Integer) As DataView
@@ -80,7 +80,7 @@ Partial Public Class List
     End Function
     Public Shared Function WebUserGroups(ByVal intWebUserID As Integer, ByVal intGroupTypeID As Integer, ByVal strGroupSearchText As String, ByVal intNumberOfRecords As Integer) As DataView
 
-        Return WebUserGroups(intWebUserID, intGroupTypeID, strGroupSearchText, intNumberOfRecords, (-9999))
+        Return WebUserGroups(intWebUserID, intGroupTypeID, strGroupSearchText, intNumberOfRecords, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function WebUserGroups(ByVal intWebUserID As Integer, ByVal intGroupTypeID As Integer, ByVal strGroupSearchText As String, ByVal intNumberOfRecords As Integer, ByVal intIncludeGroupID As Integer) As DataView
@@ -188,13 +188,13 @@ Partial Public Class List
     Public Shared Function GroupTypes(ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean) As DataView
 
         ' Defaults to active rows only, with no include or exclude ID.
-        Return GroupTypes(blnShowNone, blnShowAll, True, False, (-9999), (-9999))
+        Return GroupTypes(blnShowNone, blnShowAll, True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function GroupTypes(ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal intIncludeID As Integer) As DataView
 
         ' Passes only the include ID; exclusion is off (-9999).
-        Return GroupTypes(blnShowNone, blnShowAll, intIncludeID, (-9999))
+        Return GroupTypes(blnShowNone, blnShowAll, intIncludeID, Constants.EMSIDNothing)
 
     End Function
 
@@ -240,7 +240,7 @@ Partial Public Class List
 
         ' -9999 means nothing is excluded. Any other value removes that ID, unless the same ID is
         ' also passed as intIncludeID.
-        If intExcludeID <> (-9999) Then
+        If intExcludeID <> Constants.EMSIDNothing Then
             If strBaseFilter = String.Empty Then
                 strBaseFilter = "ID <> " & intExcludeID
             Else
@@ -391,7 +391,7 @@ Partial Public Class List
     Public Shared Function KioskProfiles() As DataView
 
         ' Defaults to active profiles with no forced row (-9999).
-        Return KioskProfiles(True, False, (-9999))
+        Return KioskProfiles(True, False, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function KioskProfiles(ByVal intIncludeID As Integer) As DataView
@@ -402,7 +402,7 @@ Partial Public Class List
 
     Public Shared Function KioskProfiles(ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
-        Return KioskProfiles(blnShowActive, blnShowInactive, (-9999))
+        Return KioskProfiles(blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 
     End Function
     ''' <summary>
@@ -579,7 +579,7 @@ Partial Public Class List
 
         ' -9999 leaves @UserID out of the call entirely. The default overload passes 0, which is
         ' sent as a real value.
-        If intUserID <> (-9999) Then
+        If intUserID <> Constants.EMSIDNothing Then
             prmParameters.Add("@UserID", SqlDbType.Int).Value = intUserID
         End If
         NotificationRules = dacCommon.Retrieve("tellera_COM_List_NotificationRules", "Description", strBaseFilter, prmParameters)
@@ -681,12 +681,12 @@ Partial Public Class List
     ''' </summary>
     Public Shared Function PaymentTypes(ByVal blnShowNone As Boolean, ByVal intIncludeID As Integer) As DataView
 
-        Return PaymentTypes(blnShowNone, True, False, intIncludeID, (-9999))
+        Return PaymentTypes(blnShowNone, True, False, intIncludeID, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function PaymentTypes(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
-        Return PaymentTypes(blnShowNone, blnShowActive, blnShowInactive, (-9999), (-9999))
+        Return PaymentTypes(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function PaymentTypes(ByVal blnShowNone As Boolean, ByVal intIncludeID As Integer, ByVal intExcludeID As Integer) As DataView
@@ -720,7 +720,7 @@ Partial Public Class List
 
         ' -9999 means nothing is excluded. An excluded ID still comes back if it equals
         ' intIncludeID.
-        If intExcludeID <> (-9999) Then
+        If intExcludeID <> Constants.EMSIDNothing Then
             If strBaseFilter = String.Empty Then
                 strBaseFilter = "ID <> " & intExcludeID
             Else
@@ -787,12 +787,12 @@ Partial Public Class List
     ''' </summary>
     Public Shared Function RatePlans(ByVal blnShowNone As Boolean, ByVal intIncludeID As Integer) As DataView
 
-        Return RatePlans(blnShowNone, True, False, intIncludeID, (-9999))
+        Return RatePlans(blnShowNone, True, False, intIncludeID, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function RatePlans(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
-        Return RatePlans(blnShowNone, blnShowActive, blnShowInactive, (-9999), (-9999))
+        Return RatePlans(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function RatePlans(ByVal blnShowNone As Boolean, ByVal intIncludeID As Integer, ByVal intExcludeID As Integer) As DataView
@@ -826,7 +826,7 @@ Partial Public Class List
 
         ' -9999 means nothing is excluded. An excluded ID still comes back if it equals
         ' intIncludeID.
-        If intExcludeID <> (-9999) Then
+        If intExcludeID <> Constants.EMSIDNothing Then
             If strBaseFilter = String.Empty Then
                 strBaseFilter = "ID <> " & intExcludeID
             Else
@@ -849,7 +849,7 @@ Partial Public Class List
     ''' </summary>
     Public Shared Function ProductionAreas(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean) As DataView
 
-        Return ProductionAreas(intCategoryID, blnShowNone, blnShowAll, True, False, (-9999))
+        Return ProductionAreas(intCategoryID, blnShowNone, blnShowAll, True, False, Constants.EMSIDNothing)
 
     End Function
     Public Shared Function ProductionAreas(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -862,7 +862,7 @@ Partial Public Class List
     ''' </summary>
     Public Shared Function ProductionAreas(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
-        Return ProductionAreas(intCategoryID, blnShowNone, blnShowAll, blnShowActive, blnShowInactive, (-9999))
+        Return ProductionAreas(intCategoryID, blnShowNone, blnShowAll, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 
     End Function
 

@@ -19,7 +19,7 @@ Partial Public Class List
         If blnShowInactive = False Then lstFilter.Add("Active <> 0")
 
         Dim strBaseFilter As String = String.Join(" AND ", lstFilter)
-        If strBaseFilter <> String.Empty AndAlso intIncludeID <> (-9999) Then strBaseFilter = "(" & strBaseFilter & ") OR ID = " & intIncludeID
+        If strBaseFilter <> String.Empty AndAlso intIncludeID <> Constants.EMSIDNothing Then strBaseFilter = "(" & strBaseFilter & ") OR ID = " & intIncludeID
 
         prmParameters.Add("@CategoryID", SqlDbType.Int).Value = intCategoryID
 

@@ -53,7 +53,7 @@ Partial Public Class List
     Public Shared Function ResourceGroups(ByVal intResourceID As Integer) As DataView
         ' The shorter overloads default to active groups only. -9999 marks "no extra ID to
         ' include".
-        Return ResourceGroups(intResourceID, True, False, -9999)
+        Return ResourceGroups(intResourceID, True, False, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function ResourceGroups(ByVal intResourceID As Integer, ByVal intIncludeID As Integer) As DataView
@@ -61,7 +61,7 @@ Partial Public Class List
     End Function
 
     Public Shared Function ResourceGroups(ByVal intResourceID As Integer, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return ResourceGroups(intResourceID, blnShowActive, blnShowInactive, -9999)
+        Return ResourceGroups(intResourceID, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function ResourceGroups(ByVal intResourceID As Integer, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -93,7 +93,7 @@ Partial Public Class List
         ' Active filters hide it. Example: active only with ID 5 gives "(Active <> 0) OR ID = 5".
         ' With an empty filter every row already shows, so nothing is added. The value -9999 means
         ' no extra row.
-        If intIncludeID <> -9999 AndAlso strRowFilter <> String.Empty Then
+        If intIncludeID <> Constants.EMSIDNothing AndAlso strRowFilter <> String.Empty Then
             strRowFilter = "(" & strRowFilter & ")" & " OR ID = " & intIncludeID
         End If
 

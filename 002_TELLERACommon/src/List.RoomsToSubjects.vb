@@ -253,7 +253,7 @@ Partial Public Class List
             dteGMTStartTime, _
             dteGMTEndTime, _
             dteDateAdded, _
-            -9999, _
+            Constants.EMSIDNothing, _
             False)
 
     End Function
@@ -654,7 +654,7 @@ Partial Public Class List
         ' blnShowAll False, blnShowUserSpecified False, active only and intIncludeID 42 give "(ID
         ' <> -1 AND ID <> -10 AND Active <> 0) OR ID = 42". When the filter is empty every row is
         ' already visible, so nothing is added. -9999 means no room is to be included.
-        If sqlFilter <> String.Empty AndAlso Not intIncludeID = -9999 Then
+        If sqlFilter <> String.Empty AndAlso Not intIncludeID = Constants.EMSIDNothing Then
             sqlFilter = "(" & sqlFilter & ") OR ID = " & intIncludeID
         End If
 
@@ -763,7 +763,7 @@ Partial Public Class List
 
         ' The defaults are active only, no "(all)" row, every level and no excluded ID. In this
         ' overload a Boolean second argument selects the blnShowAll overload instead of this one.
-        Return RoomTypes(blnShowNone, False, True, False, False, -9999, intIncludeID)
+        Return RoomTypes(blnShowNone, False, True, False, False, Constants.EMSIDNothing, intIncludeID)
 
     End Function
 
@@ -785,7 +785,7 @@ Partial Public Class List
             ByVal blnShowAll As Boolean) As DataView
 
         ' The defaults are active items only, with no exclude and no include ID.
-        Return RoomTypes(blnShowNone, blnShowAll, True, False, False, -9999, -9999)
+        Return RoomTypes(blnShowNone, blnShowAll, True, False, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -812,7 +812,7 @@ Partial Public Class List
             ByVal blnShowActive As Boolean, _
             ByVal blnShowInactive As Boolean) As DataView
 
-        Return RoomTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, False, -9999, -9999)
+        Return RoomTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -842,7 +842,7 @@ Partial Public Class List
             ByVal blnShowInactive As Boolean, _
             ByVal blnShowParentsOnly As Boolean) As DataView
 
-        Return RoomTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, blnShowParentsOnly, -9999, -9999)
+        Return RoomTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, blnShowParentsOnly, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -868,7 +868,7 @@ Partial Public Class List
 
         ' This three-argument overload is told apart from the intExcludeID one only by whether the
         ' third argument is a Boolean or an Integer.
-        Return RoomTypes(blnShowNone, blnShowAll, True, False, blnShowParentsOnly, -9999, -9999)
+        Return RoomTypes(blnShowNone, blnShowAll, True, False, blnShowParentsOnly, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -892,7 +892,7 @@ Partial Public Class List
             ByVal intExcludeID As Integer) As DataView
 
         ' Active items only, every level, nothing forced in.
-        Return RoomTypes(blnShowNone, blnShowAll, True, False, False, intExcludeID, -9999)
+        Return RoomTypes(blnShowNone, blnShowAll, True, False, False, intExcludeID, Constants.EMSIDNothing)
 
     End Function
 
@@ -924,7 +924,7 @@ Partial Public Class List
             ByVal blnShowParentsOnly As Boolean, _
             ByVal intExcludeID As Integer) As DataView
 
-        Return RoomTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, blnShowParentsOnly, intExcludeID, -9999)
+        Return RoomTypes(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, blnShowParentsOnly, intExcludeID, Constants.EMSIDNothing)
 
     End Function
 
@@ -999,7 +999,7 @@ Partial Public Class List
         ' and "(all)" rows are governed only by blnShowNone and blnShowAll. Example: intExcludeID
         ' 5 and intIncludeID 7, with defaults, give "(ID <> 0 AND ID <> -1 AND Active <> 0 AND ID
         ' <> 5) OR ID = 7".
-        If Not intExcludeID = -9999 AndAlso intExcludeID > 0 Then
+        If Not intExcludeID = Constants.EMSIDNothing AndAlso intExcludeID > 0 Then
             If sqlFilter = String.Empty Then
                 sqlFilter = "ID <> " & intExcludeID
             Else
@@ -1009,7 +1009,7 @@ Partial Public Class List
 
         ' The include ID overrides every condition above, including blnShowParentsOnly and
         ' intExcludeID.
-        If sqlFilter <> String.Empty AndAlso Not intIncludeID = -9999 Then
+        If sqlFilter <> String.Empty AndAlso Not intIncludeID = Constants.EMSIDNothing Then
             sqlFilter = "(" & sqlFilter & ") OR ID = " & intIncludeID
         End If
 
@@ -1107,7 +1107,7 @@ Partial Public Class List
     Public Shared Function SalesCategories(ByVal blnShowNone As Boolean) As DataView
 
         ' The defaults are active only, nothing excluded, and -9999 as include ID.
-        Return SalesCategories(blnShowNone, True, False, -9999, -9999)
+        Return SalesCategories(blnShowNone, True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -1125,7 +1125,7 @@ Partial Public Class List
     Public Shared Function SalesCategories(ByVal blnShowNone As Boolean, _
             ByVal intIncludeID As Integer) As DataView
 
-        Return SalesCategories(blnShowNone, True, False, intIncludeID, -9999)
+        Return SalesCategories(blnShowNone, True, False, intIncludeID, Constants.EMSIDNothing)
 
     End Function
 
@@ -1147,7 +1147,7 @@ Partial Public Class List
             ByVal blnShowActive As Boolean, _
             ByVal blnShowInactive As Boolean) As DataView
 
-        Return SalesCategories(blnShowNone, blnShowActive, blnShowInactive, -9999, -9999)
+        Return SalesCategories(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -1215,7 +1215,7 @@ Partial Public Class List
             End If
         End If
         ' Unlike RoomTypes, this accepts any exclude ID other than -9999, including 0.
-        If Not intExcludeID = -9999 Then
+        If Not intExcludeID = Constants.EMSIDNothing Then
             If sqlFilter = String.Empty Then
                 sqlFilter = "ID <> " & intExcludeID
             Else
@@ -1250,7 +1250,7 @@ Partial Public Class List
 
         ' Resolves to the four-argument overload, which passes False for blnShowAll, so the
         ' "(all)" entry is hidden.
-        Return SalesPersons(True, False, -9999, -9999)
+        Return SalesPersons(True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -1267,7 +1267,7 @@ Partial Public Class List
     Public Shared Function SalesPersons(ByVal blnShowAll As Boolean) As DataView
 
         ' The only overload that can show the "(all)" salesperson.
-        Return SalesPersons(blnShowAll, True, False, -9999, -9999)
+        Return SalesPersons(blnShowAll, True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -1283,7 +1283,7 @@ Partial Public Class List
     Public Shared Function SalesPersons(ByVal intExcludeID As Integer) As DataView
 
         ' An Integer argument picks this overload, a Boolean picks the blnShowAll one.
-        Return SalesPersons(True, False, intExcludeID, -9999)
+        Return SalesPersons(True, False, intExcludeID, Constants.EMSIDNothing)
 
     End Function
 
@@ -1360,7 +1360,7 @@ Partial Public Class List
         Dim sqlFilter As String = String.Empty
 
         ' The exclude is applied first, so with no exclude the "(all)" check starts the filter.
-        If Not intExcludeID = -9999 Then sqlFilter = "ID <> " & intExcludeID
+        If Not intExcludeID = Constants.EMSIDNothing Then sqlFilter = "ID <> " & intExcludeID
         If Not blnShowAll Then
             If sqlFilter = String.Empty Then
                 sqlFilter = "ID <> " & Constants.All
@@ -1417,7 +1417,7 @@ Partial Public Class List
             ByVal blnShowDefault As Boolean) As DataView
 
         ' The defaults are active only and -9999 as include ID.
-        Return SetupTypes(blnShowNone, blnShowAll, blnShowDefault, True, False, -9999)
+        Return SetupTypes(blnShowNone, blnShowAll, blnShowDefault, True, False, Constants.EMSIDNothing)
 
     End Function
 
@@ -1445,7 +1445,7 @@ Partial Public Class List
             ByVal blnShowActive As Boolean, _
             ByVal blnShowInactive As Boolean) As DataView
 
-        Return SetupTypes(blnShowNone, blnShowAll, blnShowDefault, blnShowActive, blnShowInactive, -9999)
+        Return SetupTypes(blnShowNone, blnShowAll, blnShowDefault, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 
     End Function
 
@@ -1594,7 +1594,7 @@ Partial Public Class List
             ByVal intParentID As Integer) As DataView
 
         ' Domain 0 is passed and no subject is forced in.
-        Return Subjects(intParentType, 0, intParentID, -9999)
+        Return Subjects(intParentType, 0, intParentID, Constants.EMSIDNothing)
 
     End Function
 
@@ -1654,7 +1654,7 @@ Partial Public Class List
         If intParentID <> 0 Then sqlFilter = "Selected <> 0"
         ' The include ID is only added when a Selected filter exists. With an empty filter every
         ' row is visible already.
-        If Not intIncludeID = -9999 AndAlso sqlFilter <> String.Empty Then sqlFilter = "(" & sqlFilter & ") OR ID = " & intIncludeID
+        If Not intIncludeID = Constants.EMSIDNothing AndAlso sqlFilter <> String.Empty Then sqlFilter = "(" & sqlFilter & ") OR ID = " & intIncludeID
 
         sqlParameters.Add("@EditType", SqlDbType.Int).Value = 0
         ' Only Domain and Unit parents are handled. For any other parent type no procedure is
@@ -1742,7 +1742,7 @@ Partial Public Class List
 
         ' The defaults are active only, every status group, no include ID (-9999), the given user,
         ' and False for blnShowAll and the last flag.
-        Return Statuses(True, True, False, True, True, True, True, -9999, intUserID, False, False)
+        Return Statuses(True, True, False, True, True, True, True, Constants.EMSIDNothing, intUserID, False, False)
 
     End Function
 
@@ -1762,7 +1762,7 @@ Partial Public Class List
 
         ' A (Boolean, Integer) call lands here and treats the Integer as the user ID, not as an
         ' include ID.
-        Return Statuses(blnShowNone, True, False, True, True, True, True, -9999, intUserID, False, False)
+        Return Statuses(blnShowNone, True, False, True, True, True, True, Constants.EMSIDNothing, intUserID, False, False)
 
     End Function
 
@@ -1781,7 +1781,7 @@ Partial Public Class List
     Public Shared Function Statuses(ByVal blnShowNone As Boolean, ByVal intUserID As Integer, ByVal blnShowAll As Boolean) As DataView
         ' Told apart from the (blnShowNone, intIncludeID, intUserID) overload only by the Boolean
         ' third argument.
-        Return Statuses(blnShowNone, True, False, True, True, True, True, -9999, intUserID, blnShowAll, False)
+        Return Statuses(blnShowNone, True, False, True, True, True, True, Constants.EMSIDNothing, intUserID, blnShowAll, False)
     End Function
 
     ''' -----------------------------------------------------------------------------
@@ -1825,7 +1825,7 @@ Partial Public Class List
             ByVal blnShowInactive As Boolean) As DataView
 
         ' User 0 is passed, so no user is given for the shared-record selection.
-        Return Statuses(blnShowNone, blnShowActive, blnShowInactive, True, True, True, True, -9999, 0, False, False)
+        Return Statuses(blnShowNone, blnShowActive, blnShowInactive, True, True, True, True, Constants.EMSIDNothing, 0, False, False)
 
     End Function
 
@@ -1855,7 +1855,7 @@ Partial Public Class List
             ByVal blnShowCancel As Boolean) As DataView
 
         ' Active only, user 0 and no include ID.
-        Return Statuses(blnShowNone, True, False, blnShowBookedSpace, blnShowInfoOnly, blnShowWait, blnShowCancel, -9999, 0, False, False)
+        Return Statuses(blnShowNone, True, False, blnShowBookedSpace, blnShowInfoOnly, blnShowWait, blnShowCancel, Constants.EMSIDNothing, 0, False, False)
 
     End Function
 

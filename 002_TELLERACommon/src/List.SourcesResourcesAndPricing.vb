@@ -13,14 +13,14 @@ Partial Public Class List
         If blnShowActive = False Then lstFilter.Add("Active <> 1")
         If blnShowInactive = False Then lstFilter.Add("Active <> 0")
         Dim strFilter As String = String.Join(" AND ", lstFilter)
-        If strFilter <> String.Empty AndAlso intIncludeID <> (-9999) Then strFilter = "(" & strFilter & ") OR ID = " & intIncludeID
+        If strFilter <> String.Empty AndAlso intIncludeID <> Constants.EMSIDNothing Then strFilter = "(" & strFilter & ") OR ID = " & intIncludeID
         Return strFilter
     End Function
 
 #Region "ReservationSources"
 
     Public Shared Function ReservationSources(ByVal blnShowNone As Boolean) As DataView
-        Return ReservationSources(blnShowNone, True, False, (-9999))
+        Return ReservationSources(blnShowNone, True, False, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function ReservationSources(ByVal blnShowNone As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -28,7 +28,7 @@ Partial Public Class List
     End Function
 
     Public Shared Function ReservationSources(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return ReservationSources(blnShowNone, blnShowActive, blnShowInactive, (-9999))
+        Return ReservationSources(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function ReservationSources(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -43,27 +43,27 @@ Partial Public Class List
 #Region "Resources"
 
     Public Shared Function Resources() As DataView
-        Return Resources(Constants.All, 0, False, False, True, False, 0, (-9999))
+        Return Resources(Constants.All, 0, False, False, True, False, 0, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function Resources(ByVal intCategoryID As Integer) As DataView
-        Return Resources(intCategoryID, 0, False, False, True, False, 0, (-9999))
+        Return Resources(intCategoryID, 0, False, False, True, False, 0, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function Resources(ByVal intCategoryID As Integer, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return Resources(intCategoryID, 0, False, False, blnShowActive, blnShowInactive, 0, (-9999))
+        Return Resources(intCategoryID, 0, False, False, blnShowActive, blnShowInactive, 0, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function Resources(ByVal intCategoryID As Integer, ByVal intRatePlanID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean) As DataView
-        Return Resources(intCategoryID, intRatePlanID, blnShowNone, blnShowAll, True, False, 0, (-9999))
+        Return Resources(intCategoryID, intRatePlanID, blnShowNone, blnShowAll, True, False, 0, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function Resources(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return Resources(intCategoryID, 0, blnShowNone, blnShowAll, blnShowActive, blnShowInactive, 0, (-9999))
+        Return Resources(intCategoryID, 0, blnShowNone, blnShowAll, blnShowActive, blnShowInactive, 0, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function Resources(ByVal intCategoryID As Integer, ByVal intRatePlanID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal intRoomID As Integer) As DataView
-        Return Resources(intCategoryID, intRatePlanID, blnShowNone, blnShowAll, True, False, intRoomID, (-9999))
+        Return Resources(intCategoryID, intRatePlanID, blnShowNone, blnShowAll, True, False, intRoomID, Constants.EMSIDNothing)
     End Function
 
     Public Shared Function Resources(ByVal intCategoryID As Integer, ByVal intRatePlanID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal intRoomID As Integer, ByVal intIncludeID As Integer) As DataView
@@ -71,7 +71,7 @@ Partial Public Class List
     End Function
 
     Public Shared Function Resources(ByVal intCategoryID As Integer, ByVal intRatePlanID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return Resources(intCategoryID, intRatePlanID, blnShowNone, blnShowAll, blnShowActive, blnShowInactive, 0, (-9999))
+        Return Resources(intCategoryID, intRatePlanID, blnShowNone, blnShowAll, blnShowActive, blnShowInactive, 0, Constants.EMSIDNothing)
     End Function
 
     ''' <summary>
@@ -95,7 +95,7 @@ Partial Public Class List
 
     Public Shared Function RateSchedules(ByVal blnShowNone As Boolean) As DataView
         Dim dac As New DataAccessComponent
-        Dim dvw As DataView = dac.Retrieve("tellera_COM_List_RateSchedules", "Description", StandardFilter(blnShowNone, False, True, True, (-9999)))
+        Dim dvw As DataView = dac.Retrieve("tellera_COM_List_RateSchedules", "Description", StandardFilter(blnShowNone, False, True, True, Constants.EMSIDNothing))
         dac.Dispose()
         Return dvw
     End Function
@@ -126,7 +126,7 @@ Partial Public Class List
 
     Public Shared Function ReminderTypes(ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
         Dim dac As New DataAccessComponent
-        Dim dvw As DataView = dac.Retrieve("tellera_COM_List_ReminderTypes", "Description", StandardFilter(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, (-9999)))
+        Dim dvw As DataView = dac.Retrieve("tellera_COM_List_ReminderTypes", "Description", StandardFilter(blnShowNone, blnShowAll, blnShowActive, blnShowInactive, Constants.EMSIDNothing))
         dac.Dispose()
         Return dvw
     End Function

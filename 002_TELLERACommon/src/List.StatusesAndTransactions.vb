@@ -272,7 +272,7 @@ Partial Public Class List
         ByVal blnShowNone As Boolean,
         ByVal blnShowNoPreference As Boolean,
         ByVal intUserID As Integer, ByVal blnIncludeViewOnly As Boolean) As DataView
-        Return TimeZones(blnShowAll, intBuildingID, blnIncludeLocal, blnShowNone, blnShowNoPreference, intUserID, blnIncludeViewOnly, -9999)
+        Return TimeZones(blnShowAll, intBuildingID, blnIncludeLocal, blnShowNone, blnShowNoPreference, intUserID, blnIncludeViewOnly, Constants.EMSIDNothing)
     End Function
 
     Public Overloads Shared Function TimeZones(
@@ -463,7 +463,7 @@ Partial Public Class List
     ''' "(none)" row.
     ''' </summary>
     Public Overloads Shared Function UDFDefinitions(ByVal intParentType As Constants.ParentType) As DataView
-        Return UDFDefinitions(intParentType, True, False, -9999, False)
+        Return UDFDefinitions(intParentType, True, False, Constants.EMSIDNothing, False)
     End Function
 
 
@@ -471,7 +471,7 @@ Partial Public Class List
     ''' With blnListTypeOnly set, only FieldType List definitions are returned.
     ''' </summary>
     Public Overloads Shared Function UDFDefinitions(ByVal intParentType As Constants.ParentType, ByVal blnListTypeOnly As Boolean) As DataView
-        Return UDFDefinitions(intParentType, True, False, -9999, blnListTypeOnly, -9999, -9999, False)
+        Return UDFDefinitions(intParentType, True, False, Constants.EMSIDNothing, blnListTypeOnly, Constants.EMSIDNothing, Constants.EMSIDNothing, False)
     End Function
 
     Public Overloads Shared Function UDFDefinitions(
@@ -481,7 +481,7 @@ Partial Public Class List
         ByVal parentID As Integer) As DataView
         ' parentsOnly and allowUsed are both True here, so used definitions that are not
         ' parents can also appear once the patch number reaches 201802070.
-        Return UDFDefinitions(intParentType, True, False, intCategoryID, False, -9999, includeID, False, True, parentID, True)
+        Return UDFDefinitions(intParentType, True, False, intCategoryID, False, Constants.EMSIDNothing, includeID, False, True, parentID, True)
     End Function
 
     Public Overloads Shared Function UDFDefinitions(
@@ -489,7 +489,7 @@ Partial Public Class List
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean) As DataView
 
-        Return UDFDefinitions(intParentType, blnShowActive, blnShowInactive, -9999, False)
+        Return UDFDefinitions(intParentType, blnShowActive, blnShowInactive, Constants.EMSIDNothing, False)
 
     End Function
 
@@ -500,7 +500,7 @@ Partial Public Class List
         ByVal intCategoryID As Integer,
     Optional ByVal parentsOnly As Boolean = False) As DataView
 
-        Return UDFDefinitions(intParentType, blnShowActive, blnShowInactive, intCategoryID, False, -9999, -9999, False, parentsOnly, 0, False)
+        Return UDFDefinitions(intParentType, blnShowActive, blnShowInactive, intCategoryID, False, Constants.EMSIDNothing, Constants.EMSIDNothing, False, parentsOnly, 0, False)
 
     End Function
 
@@ -515,7 +515,7 @@ Partial Public Class List
         ByVal intIncludeID As Integer,
         ByVal blnShowNone As Boolean) As DataView
 
-        Return UDFDefinitions(intParentType, True, False, -9999, blnListTypeOnly, intExcludeID, intIncludeID, blnShowNone, True)
+        Return UDFDefinitions(intParentType, True, False, Constants.EMSIDNothing, blnListTypeOnly, intExcludeID, intIncludeID, blnShowNone, True)
 
     End Function
 
@@ -558,7 +558,7 @@ Partial Public Class List
                 strFilter &= " AND Active <> 0"
             End If
         End If
-        If intCategoryID <> -9999 Then
+        If intCategoryID <> Constants.EMSIDNothing Then
             If strFilter = String.Empty Then
                 strFilter = "CategoryID = " & intCategoryID
             Else
@@ -572,7 +572,7 @@ Partial Public Class List
                 strFilter &= " AND FieldType = " & Constants.UDFFieldType.List
             End If
         End If
-        If intExcludeID <> 0 And intExcludeID <> -9999 Then
+        If intExcludeID <> 0 And intExcludeID <> Constants.EMSIDNothing Then
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & intExcludeID
             Else
@@ -597,7 +597,7 @@ Partial Public Class List
                 End If
             End If
         End If
-        If intIncludeID <> -9999 Then
+        If intIncludeID <> Constants.EMSIDNothing Then
             If strFilter <> String.Empty Then
                 ' The whole filter is wrapped before the OR, so the include ID bypasses every
                 ' clause. With an empty filter no include term is added, since every row
@@ -628,7 +628,7 @@ Partial Public Class List
 
             ' CategoryID is set only when a category filter applies, so the row also passes
             ' "CategoryID = n".
-            If intCategoryID <> -9999 Then
+            If intCategoryID <> Constants.EMSIDNothing Then
                 dtrNew.Item("CategoryID") = intCategoryID
             End If
 
@@ -648,13 +648,13 @@ Partial Public Class List
     ''' templates shown, and academic templates and their users shown.
     ''' </summary>
     Public Overloads Shared Function Users(ByVal blnShowNone As Boolean) As DataView
-        Return Users(blnShowNone, True, False, -9999, False, False, True)
+        Return Users(blnShowNone, True, False, Constants.EMSIDNothing, False, False, True)
     End Function
 
     Public Overloads Shared Function Users(
         ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean) As DataView
 
-        Return Users(blnShowNone, True, False, -9999, blnShowAll, False, True)
+        Return Users(blnShowNone, True, False, Constants.EMSIDNothing, blnShowAll, False, True)
 
     End Function
 
@@ -668,7 +668,7 @@ Partial Public Class List
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean) As DataView
 
-        Return Users(blnShowNone, blnShowActive, blnShowInactive, -9999, False, False, True)
+        Return Users(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, False, False, True)
 
     End Function
 
@@ -677,7 +677,7 @@ Partial Public Class List
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean, ByVal blnAcademicProperties As Boolean) As DataView
 
-        Return Users(blnShowNone, blnShowActive, blnShowInactive, -9999, False, False, True, blnAcademicProperties)
+        Return Users(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, False, False, True, blnAcademicProperties)
 
     End Function
 
@@ -888,11 +888,11 @@ Partial Public Class List
     ''' Defaults are "(none)" shown, active templates only, and nothing excluded or forced in.
     ''' </summary>
     Public Overloads Shared Function UserTemplates() As DataView
-        Return UserTemplates(True, True, False, -9999, -9999)
+        Return UserTemplates(True, True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
     End Function
 
     Public Overloads Shared Function UserTemplates(ByVal intExcludeID As Integer) As DataView
-        Return UserTemplates(True, True, False, intExcludeID, -9999)
+        Return UserTemplates(True, True, False, intExcludeID, Constants.EMSIDNothing)
     End Function
 
     ''' <summary>
@@ -916,7 +916,7 @@ Partial Public Class List
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean) As DataView
 
-        Return UserTemplates(blnShowNone, blnShowActive, blnShowInactive, -9999, -9999)
+        Return UserTemplates(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -939,7 +939,7 @@ Partial Public Class List
 
         ' When the same ID is both excluded and included, the include wins because it is ORed
         ' after the exclusions.
-        If intExcludeID <> -9999 Then
+        If intExcludeID <> Constants.EMSIDNothing Then
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & intExcludeID
             Else
@@ -982,11 +982,11 @@ Partial Public Class List
     ''' template procedure.
     ''' </summary>
     Public Overloads Shared Function AcademicUserTemplates() As DataView
-        Return AcademicUserTemplates(True, True, False, -9999, -9999)
+        Return AcademicUserTemplates(True, True, False, Constants.EMSIDNothing, Constants.EMSIDNothing)
     End Function
 
     Public Overloads Shared Function AcademicUserTemplates(ByVal intExcludeID As Integer) As DataView
-        Return AcademicUserTemplates(True, True, False, intExcludeID, -9999)
+        Return AcademicUserTemplates(True, True, False, intExcludeID, Constants.EMSIDNothing)
     End Function
 
     Public Overloads Shared Function AcademicUserTemplates(ByVal intIncludeID As Integer, ByVal intExcludeID As Integer) As DataView
@@ -1006,7 +1006,7 @@ Partial Public Class List
         ByVal blnShowActive As Boolean,
         ByVal blnShowInactive As Boolean) As DataView
 
-        Return AcademicUserTemplates(blnShowNone, blnShowActive, blnShowInactive, -9999, -9999)
+        Return AcademicUserTemplates(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing, Constants.EMSIDNothing)
 
     End Function
 
@@ -1028,7 +1028,7 @@ Partial Public Class List
         End If
 
         ' -9999 means no exclusion; any other value, including 0, is excluded.
-        If intExcludeID <> -9999 Then
+        If intExcludeID <> Constants.EMSIDNothing Then
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & intExcludeID
             Else

@@ -80,7 +80,7 @@ Partial Public Class List
       strFilter = "ID <> -1"
     End If
 
-    If intUserID = -9999 OrElse intUserID = 0 Then ' Add ID 0 to handle calls from SchedulerControl.ascx.vb, which specify ViewID 0
+    If intUserID = Constants.EMSIDNothing OrElse intUserID = 0 Then ' Add ID 0 to handle calls from SchedulerControl.ascx.vb, which specify ViewID 0
       If strFilter = String.Empty Then
         strFilter = "PublicRecord <> 0"
       Else
@@ -484,7 +484,7 @@ Partial Public Class List
   Public Shared Function WebTemplates(ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, ByVal blnShowUnauthenticatedUser As Boolean) As DataView
 
     ' -9999 means "exclude nothing".
-    Return WebTemplates(blnShowActive, blnShowInactive, blnShowUnauthenticatedUser, -9999)
+    Return WebTemplates(blnShowActive, blnShowInactive, blnShowUnauthenticatedUser, Constants.EMSIDNothing)
 
   End Function
 
@@ -504,7 +504,7 @@ Partial Public Class List
     Dim strFilter As String = String.Empty
 
     ' Only positive IDs can be excluded this way. -9999, zero and negative IDs add no filter.
-    If intExcludeID <> -9999 AndAlso intExcludeID > 0 Then
+    If intExcludeID <> Constants.EMSIDNothing AndAlso intExcludeID > 0 Then
 
       strFilter = "ID <> " & intExcludeID
 
@@ -731,7 +731,7 @@ Partial Public Class List
 
   Public Shared Function WebSecurityTemplates(ByVal blnShowUnauthenticatedUser As Boolean, ByVal blnRequestReserve As Boolean) As DataView
 
-    Return WebSecurityTemplates(blnShowUnauthenticatedUser, -9999, blnRequestReserve)
+    Return WebSecurityTemplates(blnShowUnauthenticatedUser, Constants.EMSIDNothing, blnRequestReserve)
 
   End Function
 
@@ -741,7 +741,7 @@ Partial Public Class List
     Dim strFilter As String = String.Empty
 
     ' -9999 and non-positive IDs exclude nothing, as in WebTemplates.
-    If intExcludeID <> -9999 AndAlso intExcludeID > 0 Then
+    If intExcludeID <> Constants.EMSIDNothing AndAlso intExcludeID > 0 Then
 
       strFilter = "ID <> " & intExcludeID
 

@@ -13,13 +13,13 @@ Partial Public Class List
     Public Shared Function Accounts(ByVal blnShowNone As Boolean) As DataView
 
         ' Active accounts only, and -9999 excludes no ID.
-        Return Accounts(blnShowNone, True, False, -9999)
+        Return Accounts(blnShowNone, True, False, Constants.EMSIDNothing)
 
     End Function
 
     Public Shared Function Accounts(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
-        Return Accounts(blnShowNone, blnShowActive, blnShowInactive, -9999)
+        Return Accounts(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 
     End Function
 
@@ -64,7 +64,7 @@ Partial Public Class List
         ' -9999 means nothing is excluded. Any other value, 0 included, removes that one ID.
         ' With blnShowNone False, the default active-only flags and intExcludeID 42, the
         ' filter is "ID <> 0 AND Active <> 0 AND ID <> 42".
-        If intExcludeID <> -9999 Then
+        If intExcludeID <> Constants.EMSIDNothing Then
 
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & CStr(intExcludeID)
@@ -246,7 +246,7 @@ Partial Public Class List
 
     Public Shared Function AttachmentTypes(ByVal blnShowNone As Boolean) As DataView
 
-        Return AttachmentTypes(blnShowNone, True, False, -9999)
+        Return AttachmentTypes(blnShowNone, True, False, Constants.EMSIDNothing)
 
     End Function
 
@@ -261,7 +261,7 @@ Partial Public Class List
 
     Public Shared Function AttachmentTypes(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
-        Return AttachmentTypes(blnShowNone, blnShowActive, blnShowInactive, -9999)
+        Return AttachmentTypes(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 
     End Function
 
@@ -973,13 +973,13 @@ Partial Public Class List
     ''' </summary>
     Public Shared Function Calculations(ByVal intCalculationID As Integer, ByVal intParentType As Constants.CalculationParentType, ByVal strGroup As String) As DataView
 
-        Return Calculations(intCalculationID, intParentType, -9999, strGroup, -1)
+        Return Calculations(intCalculationID, intParentType, Constants.EMSIDNothing, strGroup, -1)
 
     End Function
 
     Public Shared Function Calculations(ByVal intCalculationID As Integer, ByVal intParentType As Constants.CalculationParentType, ByVal strGroup As String, ByVal intGroupTypeID As Integer) As DataView
 
-        Return Calculations(intCalculationID, intParentType, -9999, strGroup, intGroupTypeID)
+        Return Calculations(intCalculationID, intParentType, Constants.EMSIDNothing, strGroup, intGroupTypeID)
 
     End Function
 
@@ -996,7 +996,7 @@ Partial Public Class List
         ' -9999 means no parent ID, so neither @BuildingID nor @CategoryID is sent. A real ID
         ' is only sent for Building and Category parents. For any other parent type the ID is
         ' dropped and only @ParentType reaches the procedure.
-        If intParentID <> -9999 Then
+        If intParentID <> Constants.EMSIDNothing Then
             Select Case intParentType
                 Case Constants.CalculationParentType.Building
                     objParams.Add("@BuildingID", SqlDbType.Int).Value = intParentID
@@ -1058,13 +1058,13 @@ Partial Public Class List
     Public Shared Function CalendarStyles() As DataView
 
         ' Standard row shown, active styles only, and -9999 includes no extra ID.
-        Return CalendarStyles(True, True, False, -9999)
+        Return CalendarStyles(True, True, False, Constants.EMSIDNothing)
 
     End Function
 
     Public Shared Function CalendarStyles(ByVal blnShowStandard As Boolean) As DataView
 
-        Return CalendarStyles(blnShowStandard, True, False, -9999)
+        Return CalendarStyles(blnShowStandard, True, False, Constants.EMSIDNothing)
 
     End Function
 
@@ -1076,7 +1076,7 @@ Partial Public Class List
 
     Public Shared Function CalendarStyles(ByVal blnShowStandard As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
 
-        Return CalendarStyles(blnShowStandard, blnShowActive, blnShowInactive, -9999)
+        Return CalendarStyles(blnShowStandard, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
 
     End Function
 
