@@ -153,16 +153,16 @@ Public Class frmMain
 
                 dst.ReadXml(strFile)
                 If dst.Tables.Count > 0 AndAlso dst.Tables(0).TableName = "EmailNotification" Then
-                    Dim o As DataRow = dst.Tables(0).Rows(0)
-                    Dim strServer As String = CStr(o("Server"))
-                    Dim strDatabase As String = CStr(o("Database"))
-                    Dim strSMTPServer As String = CStr(o("SMTPServer"))
-                    Dim strEmailFrom As String = CStr(o("EmailFrom"))
-                    Dim strEmailFromInternal As String = CStr(o("EmailFromInternal"))
-                    Dim strSOFormPaper As String = CStr(o("SOFormPaper"))
-                    Dim strInterval As String = CStr(o("Interval"))
-                    Dim strHighlightDays As String = CStr(o("HighlightDays"))
-                    Dim strShowPricing As String = CStr(o("ShowPricing"))
+                    Dim rowOldSettings As DataRow = dst.Tables(0).Rows(0)
+                    Dim strServer As String = CStr(rowOldSettings("Server"))
+                    Dim strDatabase As String = CStr(rowOldSettings("Database"))
+                    Dim strSMTPServer As String = CStr(rowOldSettings("SMTPServer"))
+                    Dim strEmailFrom As String = CStr(rowOldSettings("EmailFrom"))
+                    Dim strEmailFromInternal As String = CStr(rowOldSettings("EmailFromInternal"))
+                    Dim strSOFormPaper As String = CStr(rowOldSettings("SOFormPaper"))
+                    Dim strInterval As String = CStr(rowOldSettings("Interval"))
+                    Dim strHighlightDays As String = CStr(rowOldSettings("HighlightDays"))
+                    Dim strShowPricing As String = CStr(rowOldSettings("ShowPricing"))
                     dst.Dispose()
                     dst = New DataSet("EmailNotification")
 
@@ -191,32 +191,32 @@ Public Class frmMain
                     dtb.Columns.Add("ShowSpecialInstructions")
                     dtb.Columns.Add("IgnoreNoShowNotificationsOnWeekends")
 
-                    Dim row1 As DataRow = dst.Tables(0).NewRow
-                    row1.Item("SMTPMode") = 0
-                    row1.Item("SMTPServer") = strSMTPServer
-                    row1.Item("SMTPUserName") = String.Empty
-                    row1.Item("SMTPPassword") = String.Empty
-                    row1.Item("SMTPPort") = 25
-                    row1.Item("EmailInterval") = strInterval
-                    dst.Tables(0).Rows.Add(row1)
+                    Dim rowSMTPSettings As DataRow = dst.Tables(0).NewRow
+                    rowSMTPSettings.Item("SMTPMode") = 0
+                    rowSMTPSettings.Item("SMTPServer") = strSMTPServer
+                    rowSMTPSettings.Item("SMTPUserName") = String.Empty
+                    rowSMTPSettings.Item("SMTPPassword") = String.Empty
+                    rowSMTPSettings.Item("SMTPPort") = 25
+                    rowSMTPSettings.Item("EmailInterval") = strInterval
+                    dst.Tables(0).Rows.Add(rowSMTPSettings)
 
-                    Dim row2 As DataRow = dst.Tables(1).NewRow
-                    row2.Item("Server") = strServer
-                    row2.Item("Database") = strDatabase
-                    row2.Item("ConnectionMode") = "0"
-                    row2.Item("EnableEmailNotifications") = -1
-                    row2.Item("EnableGroupNotifications") = 0
-                    row2.Item("EnableNoShowNotifications") = 0
-                    row2.Item("EnableServiceEventLogging") = -1
-                    row2.Item("EmailFrom") = strEmailFrom
-                    row2.Item("EmailFromInternal") = strEmailFromInternal
-                    row2.Item("PaperSize") = strSOFormPaper
-                    row2.Item("HighlightDays") = strHighlightDays
-                    row2.Item("ShowPricing") = strShowPricing
-                    row2.Item("ShowNotes") = 0
-                    row2.Item("ShowSpecialInstructions") = 0
-                    row2.Item("IgnoreNoShowNotificationsOnWeekends") = 0
-                    dst.Tables(1).Rows.Add(row2)
+                    Dim rowDatabase As DataRow = dst.Tables(1).NewRow
+                    rowDatabase.Item("Server") = strServer
+                    rowDatabase.Item("Database") = strDatabase
+                    rowDatabase.Item("ConnectionMode") = "0"
+                    rowDatabase.Item("EnableEmailNotifications") = -1
+                    rowDatabase.Item("EnableGroupNotifications") = 0
+                    rowDatabase.Item("EnableNoShowNotifications") = 0
+                    rowDatabase.Item("EnableServiceEventLogging") = -1
+                    rowDatabase.Item("EmailFrom") = strEmailFrom
+                    rowDatabase.Item("EmailFromInternal") = strEmailFromInternal
+                    rowDatabase.Item("PaperSize") = strSOFormPaper
+                    rowDatabase.Item("HighlightDays") = strHighlightDays
+                    rowDatabase.Item("ShowPricing") = strShowPricing
+                    rowDatabase.Item("ShowNotes") = 0
+                    rowDatabase.Item("ShowSpecialInstructions") = 0
+                    rowDatabase.Item("IgnoreNoShowNotificationsOnWeekends") = 0
+                    dst.Tables(1).Rows.Add(rowDatabase)
 
                     dst.AcceptChanges()
                     dst.WriteXml(strFile)
@@ -315,33 +315,33 @@ Public Class frmMain
                 dtb.Columns.Add("ShowSpecialInstructions")
                 dtb.Columns.Add("IgnoreNoShowNotificationsOnWeekends")
 
-                Dim row1 As DataRow = dst.Tables(0).NewRow
-                row1.Item("SMTPMode") = 0
-                row1.Item("SMTPServer") = String.Empty
-                row1.Item("SMTPUserName") = String.Empty
-                row1.Item("SMTPPassword") = String.Empty
-                row1.Item("SMTPPort") = 25
-                row1.Item("SMTPUseSSL") = 0
-                row1.Item("EmailInterval") = 0
-                dst.Tables(0).Rows.Add(row1)
+                Dim rowSMTPSettings As DataRow = dst.Tables(0).NewRow
+                rowSMTPSettings.Item("SMTPMode") = 0
+                rowSMTPSettings.Item("SMTPServer") = String.Empty
+                rowSMTPSettings.Item("SMTPUserName") = String.Empty
+                rowSMTPSettings.Item("SMTPPassword") = String.Empty
+                rowSMTPSettings.Item("SMTPPort") = 25
+                rowSMTPSettings.Item("SMTPUseSSL") = 0
+                rowSMTPSettings.Item("EmailInterval") = 0
+                dst.Tables(0).Rows.Add(rowSMTPSettings)
 
-                Dim row2 As DataRow = dst.Tables(1).NewRow
-                row2.Item("Server") = "server"
-                row2.Item("Database") = "database"
-                row2.Item("ConnectionMode") = "0"
-                row2.Item("EnableEmailNotifications") = -1
-                row2.Item("EnableGroupNotifications") = 0
-                row2.Item("EnableNoShowNotifications") = 0
-                row2.Item("EnableServiceEventLogging") = -1
-                row2.Item("EmailFrom") = String.Empty
-                row2.Item("EmailFromInternal") = String.Empty
-                row2.Item("PaperSize") = "Letter"
-                row2.Item("HighlightDays") = 0
-                row2.Item("ShowPricing") = 0
-                row2.Item("ShowNotes") = 0
-                row2.Item("ShowSpecialInstructions") = 0
-                row2.Item("IgnoreNoShowNotificationsOnWeekends") = 0
-                dst.Tables(1).Rows.Add(row2)
+                Dim rowDatabase As DataRow = dst.Tables(1).NewRow
+                rowDatabase.Item("Server") = "server"
+                rowDatabase.Item("Database") = "database"
+                rowDatabase.Item("ConnectionMode") = "0"
+                rowDatabase.Item("EnableEmailNotifications") = -1
+                rowDatabase.Item("EnableGroupNotifications") = 0
+                rowDatabase.Item("EnableNoShowNotifications") = 0
+                rowDatabase.Item("EnableServiceEventLogging") = -1
+                rowDatabase.Item("EmailFrom") = String.Empty
+                rowDatabase.Item("EmailFromInternal") = String.Empty
+                rowDatabase.Item("PaperSize") = "Letter"
+                rowDatabase.Item("HighlightDays") = 0
+                rowDatabase.Item("ShowPricing") = 0
+                rowDatabase.Item("ShowNotes") = 0
+                rowDatabase.Item("ShowSpecialInstructions") = 0
+                rowDatabase.Item("IgnoreNoShowNotificationsOnWeekends") = 0
+                dst.Tables(1).Rows.Add(rowDatabase)
 
                 dst.AcceptChanges()
                 dst.WriteXml(strFile)
