@@ -513,7 +513,7 @@ Public Class CampusAutoSync
                     'first sync the instructors, then sync the courses
                     SyncInstructors(cnn, drv("ID"))
                     ' Instructors are synced before courses for each term.
-                    SyncCourses(cnn, drv("ID"), drv("SISTermID"))    'TELLERA UserProcess 3172
+                    SyncCourses(cnn, drv("ID"), drv("SISTermID"))
 
                     ' Course updates are applied automatically only for terms flagged both
                     ' AutoProcess and Published.
