@@ -527,10 +527,10 @@ Public Class CampusAutoSync
                         Else
                             Try
                                 AutoProcessCourseUpdates(cnn, drv("ID"))
-                            Catch ex4 As Exception
+                            Catch exAutoProcess As Exception
                                 'Log Error and proceed with UpdateAutoSyncFlag Function
                                 blnError = True
-                                LogError(ex4)
+                                LogError(exAutoProcess)
                             End Try
                         End If
                     End If
