@@ -196,7 +196,7 @@ Partial Public Class List
         colParameters = dacData.ParameterCollection
 
         'build filter 
-        If blnShowAll = False Then strFilter = "ID <> " & CStr(-1)
+        If blnShowAll = False Then strFilter = "ID <> " & CStr(Constants.All)
         ' ID 0 is the no-preference entry and ID -1 is the all entry. Each condition is added only
         ' when its flag is False, and later conditions are joined with AND.
         If blnShowNoPreference = False Then
@@ -308,7 +308,7 @@ Partial Public Class List
         ' The all entry is ID -1 in every list built here.
         If blnShowAll = False Then
             If strFilter = String.Empty Then
-                strFilter = "ID <> " & CStr(-1)
+                strFilter = "ID <> " & CStr(Constants.All)
             Else
                 strFilter &= " AND ID <> " & CStr(-1)
             End If
@@ -456,14 +456,14 @@ Partial Public Class List
         ' For subjects the none entry is ID 0. Instructors use SISID '0' instead.
         If blnShowNone = False Then
             If strFilter = String.Empty Then
-                strFilter = "ID <> " & CStr(0)
+                strFilter = "ID <> " & CStr(Constants.None)
             Else
                 strFilter &= " AND ID <> " & CStr(0)
             End If
         End If
         If blnShowAll = False Then
             If strFilter = String.Empty Then
-                strFilter = "ID <> " & CStr(-1)
+                strFilter = "ID <> " & CStr(Constants.All)
             Else
                 strFilter &= " AND ID <> " & CStr(-1)
             End If
@@ -507,7 +507,7 @@ Partial Public Class List
         ' Units exclude none (0) and all (-1) but have no kept-entry argument.
         If blnShowAll = False Then
             If strFilter = String.Empty Then
-                strFilter = "ID <> " & CStr(-1)
+                strFilter = "ID <> " & CStr(Constants.All)
             Else
                 strFilter &= " AND ID <> " & CStr(-1)
             End If
@@ -578,7 +578,7 @@ Partial Public Class List
         dacData = New DataAccessComponent()
 
         'build filter 
-        If blnShowNone = False Then strFilter = "ID <> " & CStr(0)
+        If blnShowNone = False Then strFilter = "ID <> " & CStr(Constants.None)
 
         'retrieve datatable (sorted by description)
         dv = dacData.Retrieve("tellera_CAM_List_Domains", "Description", strFilter)
@@ -662,7 +662,7 @@ Partial Public Class List
 
         'build filter 
         strFilter = String.Empty
-        If blnShowNone = False Then strFilter = "ID <> " & CStr(0)
+        If blnShowNone = False Then strFilter = "ID <> " & CStr(Constants.None)
 
         'add input parameter values to parameter list
         colParameters.Add("@DomainTermID", SqlDbType.Int).Value = intDomainTermID
@@ -716,7 +716,7 @@ Partial Public Class List
         dacData = New DataAccessComponent()
 
         ' Build filter
-        If blnShowNone = False Then strFilter = "ID <> " & CStr(0)
+        If blnShowNone = False Then strFilter = "ID <> " & CStr(Constants.None)
 
         'retrieve datatable
         dv = dacData.Retrieve("tellera_CAM_List_FinalExamScheduleTemplates", "Description", strFilter)
@@ -739,7 +739,7 @@ Partial Public Class List
         dacData = New DataAccessComponent()
 
         ' Build filter
-        If blnShowNone = False Then strFilter = "ID <> " & CStr(0)
+        If blnShowNone = False Then strFilter = "ID <> " & CStr(Constants.None)
 
         'retrieve datatable
         dv = dacData.Retrieve("tellera_CAM_List_TimeBlockTemplates", "Description", strFilter)
@@ -796,7 +796,7 @@ Partial Public Class List
         colParameters = dacData.ParameterCollection
 
         'build filter for all & published
-        If blnShowAll = False Then strFilter = "ID <> " & CStr(-1)
+        If blnShowAll = False Then strFilter = "ID <> " & CStr(Constants.All)
 
         ' Published = 0 keeps only unpublished terms when published ones are hidden.
         If blnShowPublished = False Then

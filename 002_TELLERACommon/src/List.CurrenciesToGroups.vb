@@ -90,7 +90,7 @@ Partial Public Class List
 		strFilter = String.Empty
 		' IDs -1 and -38 are fixed entries hidden by these two flags. The include clause below can
 		' still bring either back when intIncludeID names it.
-		If blnShowAll = False Then strFilter = "ID <> " & -1
+		If blnShowAll = False Then strFilter = "ID <> " & Constants.All
 		If blnShowUserSpecified = False Then
 			If strFilter = String.Empty Then
 				strFilter = "ID <> -38"
@@ -731,9 +731,9 @@ Partial Public Class List
 		End If
 		If blnShowAll = False Then
 			If strFilter = String.Empty Then
-				strFilter = "ID <> " & -1
+				strFilter = "ID <> " & Constants.All
 			Else
-				strFilter &= " AND " & "ID <> " & -1
+				strFilter &= " AND " & "ID <> " & Constants.All
 			End If
 		End If
 		If blnShowActive = False Then
@@ -883,9 +883,9 @@ Partial Public Class List
 		End If
 		If blnShowAll = False Then
 			If strFilter = String.Empty Then
-				strFilter = "ID <> " & -1
+				strFilter = "ID <> " & Constants.All
 			Else
-				strFilter &= " AND " & "ID <> " & -1
+				strFilter &= " AND " & "ID <> " & Constants.All
 			End If
 		End If
 		If blnShowActive = False Then

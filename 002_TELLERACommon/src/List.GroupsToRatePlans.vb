@@ -214,9 +214,9 @@ Partial Public Class List
             If strBaseFilter = String.Empty Then
                 ' The row with ID -1 is the "all" entry and ID 0 is the "none" entry. Each is kept
                 ' out unless its flag is True.
-                strBaseFilter = "ID <> " & CType(-1, String)
+                strBaseFilter = "ID <> " & CType(Constants.All, String)
             Else
-                strBaseFilter = strBaseFilter & " AND ID <> " & CType(-1, String)
+                strBaseFilter = strBaseFilter & " AND ID <> " & CType(Constants.All, String)
             End If
         End If
 

@@ -934,7 +934,7 @@ Partial Public Class List
         Dim dtvList As DataView
 
         If Not blnShowNone Then
-            strFilter = "ID <> " & 0
+            strFilter = "ID <> " & Constants.None
         End If
 
         ' When the same ID is both excluded and included, the include wins because it is ORed
@@ -1024,7 +1024,7 @@ Partial Public Class List
         Dim dtvList As DataView
 
         If Not blnShowNone Then
-            strFilter = "ID <> " & 0
+            strFilter = "ID <> " & Constants.None
         End If
 
         ' -9999 means no exclusion; any other value, including 0, is excluded.
