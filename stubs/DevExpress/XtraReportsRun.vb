@@ -297,9 +297,9 @@ Namespace DevExpress.XtraReports.UI
                 Dim ct As New ControlText With {.Control = c}
                 If c.Visible AndAlso Not c.RaiseBeforePrint() AndAlso c.Visible Then
                     ct.Printed = True
-                    Dim sub1 As XRSubreport = TryCast(c, XRSubreport)
-                    If sub1 IsNot Nothing Then
-                        If sub1.ReportSource IsNot Nothing Then ct.Subreport = sub1.ReportSource.RunAsSubreport()
+                    Dim subreport As XRSubreport = TryCast(c, XRSubreport)
+                    If subreport IsNot Nothing Then
+                        If subreport.ReportSource IsNot Nothing Then ct.Subreport = subreport.ReportSource.RunAsSubreport()
                         ct.Lines = New String() {}
                     Else
                         Dim text As String = c.PrintedText(Me)
