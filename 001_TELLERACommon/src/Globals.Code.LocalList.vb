@@ -1361,7 +1361,7 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
 		If blnShowAll Then
-			AddLocalRow(dtbTable, "(all)", -1)
+			AddLocalRow(dtbTable, "(all)", Constants.All)
 		End If
 
 		AddLocalRow(dtbTable, "Pending", Constants.WebRequestStatus.Pending)
@@ -1531,7 +1531,7 @@ Partial Public Class LocalList
 		dtbTable.Columns.Add("Description", Type.GetType("System.String"))
 		dtbTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-		AddLocalRow(dtbTable, "(all)", -1)
+		AddLocalRow(dtbTable, "(all)", Constants.All)
 
 		AddLocalRow(dtbTable, "Yes", 1)
 
@@ -1656,7 +1656,7 @@ Partial Public Class LocalList
 		End If
 
 		If blnShowAll Then
-			AddLocalRow(dtbTable, "(all)", -1)
+			AddLocalRow(dtbTable, "(all)", Constants.All)
 		End If
 
 		dvwData.Table = dtbTable
