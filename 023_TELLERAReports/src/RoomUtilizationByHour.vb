@@ -276,9 +276,9 @@ Public Class RoomUtilizationByHour
             Dim bSaturday As Boolean = False
             Dim bSunday As Boolean = False
             ' These hold hour numbers from 0 to 23, not dates.
-            Dim datStartDate As Integer
-            Dim datEndDate As Integer
-            Dim datTimeframe As Integer
+            Dim intStartHour As Integer
+            Dim intEndHour As Integer
+            Dim intTimeframeStartHour As Integer
 
             If Me.Form IsNot Nothing Then
                 bIncludeInactiveRooms = Me.Form.IncludeInactiveRooms
@@ -291,9 +291,9 @@ Public Class RoomUtilizationByHour
                 bSunday = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).chkSunday.Checked
                 ' Only the hour is sent as the slot, so minutes are dropped. For example, 8:45 AM
                 ' goes out as @StartSlot 8.
-                datStartDate = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timStart.TimeSelected).Hour
-                datEndDate = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timEnd.TimeSelected).Hour
-                datTimeframe = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timTimeframeStart.TimeSelected).Hour
+                intStartHour = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timStart.TimeSelected).Hour
+                intEndHour = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timEnd.TimeSelected).Hour
+                intTimeframeStartHour = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timTimeframeStart.TimeSelected).Hour
             Else
                 bIncludeInactiveRooms = CBool(Me.GetSetting("IncludeInactiveRooms", False))
                 bMonday = CBool(Me.GetSetting("IncludeMonday", False))
@@ -303,14 +303,14 @@ Public Class RoomUtilizationByHour
                 bFriday = CBool(Me.GetSetting("IncludeFriday", False))
                 bSaturday = CBool(Me.GetSetting("IncludeSaturday", False))
                 bSunday = CBool(Me.GetSetting("IncludeSunday", False))
-                datStartDate = CDate(Me.GetSetting("StartingTime", #12:00:00 AM#)).Hour
-                datEndDate = CDate(Me.GetSetting("EndingTime", #12:00:00 AM#)).Hour
-                datTimeframe = CDate(Me.GetSetting("TimeframeStart", #12:00:00 AM#)).Hour
+                intStartHour = CDate(Me.GetSetting("StartingTime", #12:00:00 AM#)).Hour
+                intEndHour = CDate(Me.GetSetting("EndingTime", #12:00:00 AM#)).Hour
+                intTimeframeStartHour = CDate(Me.GetSetting("TimeframeStart", #12:00:00 AM#)).Hour
             End If
 
             colParameters.Add("@IncludeInactiveRooms", SqlDbType.Bit).Value = bIncludeInactiveRooms
-            colParameters.Add("@StartSlot", SqlDbType.Int).Value = datStartDate
-            colParameters.Add("@EndSlot", SqlDbType.Int).Value = datEndDate
+            colParameters.Add("@StartSlot", SqlDbType.Int).Value = intStartHour
+            colParameters.Add("@EndSlot", SqlDbType.Int).Value = intEndHour
             colParameters.Add("@Sunday", SqlDbType.Int).Value = bSunday
             colParameters.Add("@Monday", SqlDbType.Int).Value = bMonday
             colParameters.Add("@Tuesday", SqlDbType.Int).Value = bTuesday
@@ -318,7 +318,7 @@ Public Class RoomUtilizationByHour
             colParameters.Add("@Thursday", SqlDbType.Int).Value = bThursday
             colParameters.Add("@Friday", SqlDbType.Int).Value = bFriday
             colParameters.Add("@Saturday", SqlDbType.Int).Value = bSaturday
-            colParameters.Add("@TimeframeStart", SqlDbType.Int).Value = datTimeframe
+            colParameters.Add("@TimeframeStart", SqlDbType.Int).Value = intTimeframeStartHour
 
             ' A connection passed to the constructor bypasses SetReportingDatabase. The shared
             ' ReportingDatabaseConnection is then left as it was, and the branch below reads
