@@ -240,18 +240,18 @@ Public Class frmReportSetupCalendar
 
             Dim blnAllFieldsValid As Boolean = True
             ' This flag makes sure focus goes to the first invalid field only.
-            Dim intInvalidFieldFound As Boolean
+            Dim blnInvalidFieldFound As Boolean
 
             If cboStartMonth.CheckValueSelected = -9999 Then
                 objError.Add("Start Month is required.")
                 SetSelectedField(tabDateRange, cboStartMonth)
-                intInvalidFieldFound = True
+                blnInvalidFieldFound = True
                 blnAllFieldsValid = False
             End If
 
             If cboEndMonth.CheckValueSelected = -9999 Then
                 objError.Add("End Month is required.")
-                If intInvalidFieldFound = False Then SetSelectedField(tabDateRange, cboEndMonth)
+                If blnInvalidFieldFound = False Then SetSelectedField(tabDateRange, cboEndMonth)
                 blnAllFieldsValid = False
             End If
 
