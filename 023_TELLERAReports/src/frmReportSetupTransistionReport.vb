@@ -19,9 +19,9 @@ Public Class frmReportSetupTransistionReport
 
     Public Property HighlightDays() As Integer
         Get
-            Dim intDefaultValue As Double = CheckValueNumeric(txtDays)
+            Dim dblDays As Double = CheckValueNumeric(txtDays)
             ' A result of -9999 gives 0 rather than converting the text.
-            If intDefaultValue = -9999 Then
+            If dblDays = -9999 Then
                 Return 0
             Else
                 Return CInt(txtDays.Text)
