@@ -118,7 +118,7 @@ Public Class frmReportSetupCalendar
             ' -9999 marks an empty selection. A saved format, meaning a nonzero ReportSetupID,
             ' always reloads. A format with ID 0 reloads only while blnResetForm is set, which
             ' happens after a saved format has been applied.
-            If Not cboFormat.CheckValueSelected = -9999 AndAlso (blnResetForm OrElse CType(cboFormat.SelectedItem, DataRowView)("ReportSetupID") <> 0) Then
+            If Not cboFormat.CheckValueSelected = Common.Constants.EMSIDNothing AndAlso (blnResetForm OrElse CType(cboFormat.SelectedItem, DataRowView)("ReportSetupID") <> 0) Then
                 SetFormat()
             End If
         Catch ex As Exception
@@ -164,13 +164,13 @@ Public Class frmReportSetupCalendar
             ' One Calendar object serves both ends, so the start date must be read before the
             ' second SetCalendar call. The range runs from the first day of the start month's
             ' calendar to the last day of the end month's calendar.
-            If cboStartMonth.CheckValueSelected = -9999 Then
+            If cboStartMonth.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 calDateStart.DateSelected = Date.MinValue
             Else
                 objCalendar.SetCalendar(CInt(cboStartMonth.SelectedValue), CInt(txtStartYear.Value))
                 calDateStart.DateSelected = objCalendar.StartDate
             End If
-            If cboEndMonth.CheckValueSelected = -9999 Then
+            If cboEndMonth.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 calDateEnd.DateSelected = Date.MinValue
             Else
                 objCalendar.SetCalendar(CInt(cboEndMonth.SelectedValue), CInt(txtEndYear.Value))
@@ -242,14 +242,14 @@ Public Class frmReportSetupCalendar
             ' This flag makes sure focus goes to the first invalid field only.
             Dim blnInvalidFieldFound As Boolean
 
-            If cboStartMonth.CheckValueSelected = -9999 Then
+            If cboStartMonth.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Start Month is required.")
                 SetSelectedField(tabDateRange, cboStartMonth)
                 blnInvalidFieldFound = True
                 blnAllFieldsValid = False
             End If
 
-            If cboEndMonth.CheckValueSelected = -9999 Then
+            If cboEndMonth.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("End Month is required.")
                 If blnInvalidFieldFound = False Then SetSelectedField(tabDateRange, cboEndMonth)
                 blnAllFieldsValid = False

@@ -486,17 +486,17 @@ Partial Public Class frmReportSetupDaily
 
             ' A -9999 result from CheckValueSelected is treated as no selection and reported as a
             ' missing value.
-            If pnlFooterMessage.Visible AndAlso cboFooterMessage.CheckValueSelected = -9999 Then
+            If pnlFooterMessage.Visible AndAlso cboFooterMessage.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Footer Message is required.")
                 SetSelectedField(tabOptions, cboFooterMessage)
             End If
 
-            If pnlShowVideoConference.Visible AndAlso cboVideoConferenceHostLocation.Enabled AndAlso cboVideoConferenceHostLocation.CheckValueSelected = -9999 Then
+            If pnlShowVideoConference.Visible AndAlso cboVideoConferenceHostLocation.Enabled AndAlso cboVideoConferenceHostLocation.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("End Point is required.")
                 SetSelectedField(tabOptions, cboVideoConferenceHostLocation)
             End If
 
-            If pnlBuildingHoursValidation.Visible AndAlso cboBuildingHoursValidation.CheckValueSelected = -9999 Then
+            If pnlBuildingHoursValidation.Visible AndAlso cboBuildingHoursValidation.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Validation of " & TELLERASettings.BuildingTitleSingular & " Hours is required.")
                 SetSelectedField(tabOptions, cboBuildingHoursValidation)
             End If

@@ -143,7 +143,7 @@ Public Class frmReportSetupProductionAreaReport
 
         Try
             ' -9999 is the SelectNothingFlag value.
-            If cboCategory.CheckValueSelected = -9999 Then
+            If cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboCategory.SelectedIndex = 0
             End If
             cboProductionArea.DataSource = Common.List.ProductionAreas(CInt(cboCategory.SelectedValue), False, True)
@@ -243,12 +243,12 @@ Public Class frmReportSetupProductionAreaReport
     Protected Overrides Function ValidateFields(ByRef objError As ErrorList) As Boolean
 
         Try
-            If cboCategory.CheckValueSelected = -9999 Then
+            If cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Category is required.")
                 SetSelectedField(tabDateRange, cboCategory)
             End If
 
-            If cboProductionArea.CheckValueSelected = -9999 Then
+            If cboProductionArea.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Production Area is required.")
                 SetSelectedField(tabDateRange, cboProductionArea)
             End If

@@ -132,7 +132,7 @@ Public Class frmReportSetupSales
     Protected Overrides Function ValidateFields(ByRef objError As Globals.ErrorList) As Boolean
         Try
             Me.ValidateBaseFields(objError)
-            If Me.cboDisplayAmount.CheckValueSelected = -9999 Then
+            If Me.cboDisplayAmount.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 objError.Add("Display Amount is required.")
                 Me.SetSelectedField(Me.tabOptions, Me.cboDisplayAmount)
             End If
@@ -181,7 +181,7 @@ Public Class frmReportSetupSales
                 Else
                     ' -9999 means nothing is selected. Falling back to the "(all)" row keeps
                     ' SelectedItem from being Nothing on the next line.
-                    If Me.cboGroup.CheckValueSelected = -9999 Then
+                    If Me.cboGroup.CheckValueSelected = Common.Constants.EMSIDNothing Then
                         Me.cboGroup.SelectedValue = -1
                     End If
 
