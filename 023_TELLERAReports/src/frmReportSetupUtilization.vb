@@ -76,10 +76,10 @@ Public Class frmReportSetupUtilization
     Private Sub frmReportSetupUtilization_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
-            Dim dtmCurrentDow As Integer
-            Dim objCurrentRaw As Date
+            Dim intMonthStartDow As Integer
+            Dim dtmMonthStart As Date
             Dim dtmSunday As Date
-            Dim blnSU As Boolean
+            Dim blnWeekStartsMonday As Boolean
 
             rbBuilding.Text = Variables.TELLERASettings.BuildingTitleSingular & " Hours"
 
@@ -90,21 +90,21 @@ Public Class frmReportSetupUtilization
 
             'we need Days of Week to be based on Sunday through Saturday
             'regardless of the Windows region setting
-            blnSU = (Weekday(#1/1/1900#, FirstDayOfWeek.System) = vbSunday)
+            blnWeekStartsMonday = (Weekday(#1/1/1900#, FirstDayOfWeek.System) = vbSunday)
 
             'get today's day of week
             'If Mo is the 1st day of the week, add one
-            objCurrentRaw = DateSerial(Year(GetTodayOffSet()), Month(GetTodayOffSet()), 1)
-            dtmCurrentDow = Weekday(objCurrentRaw, FirstDayOfWeek.System)
-            ' blnSU is true when the system week starts on Monday, because 1/1/1900 was a Monday.
+            dtmMonthStart = DateSerial(Year(GetTodayOffSet()), Month(GetTodayOffSet()), 1)
+            intMonthStartDow = Weekday(dtmMonthStart, FirstDayOfWeek.System)
+            ' blnWeekStartsMonday is true when the system week starts on Monday, because 1/1/1900 was a Monday.
             ' Adding one gives Sunday-based numbering: a month starting on Wednesday gives 3, then
             ' 4.
-            If blnSU Then dtmCurrentDow = dtmCurrentDow + 1
+            If blnWeekStartsMonday Then intMonthStartDow = intMonthStartDow + 1
 
             ' A month starting on Sunday gives 1. Mapping it to 8 steps back a full week instead
             ' of 0 days. Either way dtmSunday is a Sunday, and only its day names are used.
-            If dtmCurrentDow = 1 Then dtmCurrentDow = 8
-            dtmSunday = DateAdd(DateInterval.Day, (dtmCurrentDow - 1) * -1, objCurrentRaw)
+            If intMonthStartDow = 1 Then intMonthStartDow = 8
+            dtmSunday = DateAdd(DateInterval.Day, (intMonthStartDow - 1) * -1, dtmMonthStart)
 
             'set checkboxes for days of week based on Windows region settings
             chkSunday.Text = "Include " & Format(dtmSunday, "dddd") & "?"
