@@ -92,10 +92,10 @@ Partial Public Class rptResourceUtilizationByHour
 
             'Set report labels and totals fields
             Dim BaseDateTime As Date = #1/1/1900#
-            Dim tempDateTime As Date
+            Dim dtmCurrentHour As Date
             ' Only the hour of this value is used. The 1900 date just gives AddHours a day to
             ' carry into, so counting past 23 wraps and .Hour starts again at 0.
-            tempDateTime = BaseDateTime.AddHours(intTimeframeStartHour)
+            dtmCurrentHour = BaseDateTime.AddHours(intTimeframeStartHour)
 
             Dim objHourLabel As DataDynamics.ActiveReports.Label = Nothing
             Dim txtStartColumn As DataDynamics.ActiveReports.TextBox = Nothing
@@ -156,21 +156,21 @@ Partial Public Class rptResourceUtilizationByHour
 
                 ' 12-hour labels: 0 gives 12a, 1 to 11 give 1a to 11a, 12 gives 12p, and 13 to 23
                 ' give 1p to 11p (e.g. 15 gives 3p).
-                If tempDateTime.Hour < 12 Then
-                    If tempDateTime.Hour = 0 Then
+                If dtmCurrentHour.Hour < 12 Then
+                    If dtmCurrentHour.Hour = 0 Then
                         objHourLabel.Text = "12a"
                     Else
-                        objHourLabel.Text = tempDateTime.Hour & "a"
+                        objHourLabel.Text = dtmCurrentHour.Hour & "a"
                     End If
-                ElseIf tempDateTime.Hour > 12 Then
-                    objHourLabel.Text = tempDateTime.Hour - 12 & "p"
+                ElseIf dtmCurrentHour.Hour > 12 Then
+                    objHourLabel.Text = dtmCurrentHour.Hour - 12 & "p"
                 Else
-                    objHourLabel.Text = tempDateTime.Hour & "p"
+                    objHourLabel.Text = dtmCurrentHour.Hour & "p"
                 End If
 
                 ' The start column is the first column whose hour equals the start hour. It is set
                 ' before the shading test, so that column itself stays clear.
-                If txtStartColumn Is Nothing AndAlso tempDateTime.Hour = intStartHour Then
+                If txtStartColumn Is Nothing AndAlso dtmCurrentHour.Hour = intStartHour Then
                     txtStartColumn = txtColumn
                 End If
 
@@ -181,14 +181,14 @@ Partial Public Class rptResourceUtilizationByHour
                 ' start hour outside the window shades every column. So does an end+1 column that
                 ' comes before the start column. Only the detail boxes are shaded, not labels or
                 ' totals.
-                If txtEndColumn Is Nothing AndAlso tempDateTime.Hour = intEndHour + 1 Then
+                If txtEndColumn Is Nothing AndAlso dtmCurrentHour.Hour = intEndHour + 1 Then
                     txtEndColumn = txtColumn
                 End If
 
                 'Shade columns not being used.
                 If txtStartColumn Is Nothing OrElse Not txtEndColumn Is Nothing Then txtColumn.BackColor = Color.LightGray
 
-                tempDateTime = tempDateTime.AddHours(1)
+                dtmCurrentHour = dtmCurrentHour.AddHours(1)
 
             Next
 

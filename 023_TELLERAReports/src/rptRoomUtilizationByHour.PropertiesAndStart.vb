@@ -187,7 +187,7 @@ Partial Public Class rptRoomUtilizationByHour
 
             ' The first column's hour comes from TimeframeStartHour, not StartHour. StartHour
             ' and EndHour only decide shading.
-            Dim intCurrentHour As DateTime = #1/1/1900#.AddHours(intTimeframeStartHour)
+            Dim dtmCurrentHour As DateTime = #1/1/1900#.AddHours(intTimeframeStartHour)
             Dim txtHourLabel As DataDynamics.ActiveReports.Label = Nothing
             Dim txtHourStartMarker As DataDynamics.ActiveReports.TextBox = Nothing
             Dim txtHourEndMarker As DataDynamics.ActiveReports.TextBox = Nothing
@@ -198,7 +198,7 @@ Partial Public Class rptRoomUtilizationByHour
             ' Working on a DateTime rather than a plain hour lets the columns run past
             ' midnight. For example, with TimeframeStartHour 18 the last value is hour 8 of
             ' the next day, and .Hour reads 18, 19, ..., 23, 0, 1, ..., 8.
-            Do While intCurrentHour <= #1/1/1900#.AddHours(intTimeframeStartHour).AddHours(14)
+            Do While dtmCurrentHour <= #1/1/1900#.AddHours(intTimeframeStartHour).AddHours(14)
                 ' i starts at 0 because VB initialises a local Integer to zero. It picks which
                 ' header label and detail text box this pass formats.
                 Select Case i
@@ -251,18 +251,18 @@ Partial Public Class rptRoomUtilizationByHour
 
                 ' Converts to 12-hour labels: 0 becomes "12a", 1 to 11 become "1a" to "11a",
                 ' 12 becomes "12p", and 13 to 23 become "1p" to "11p".
-                If intCurrentHour.Hour < 12 Then
-                    If intCurrentHour.Hour = 0 Then
+                If dtmCurrentHour.Hour < 12 Then
+                    If dtmCurrentHour.Hour = 0 Then
                         txtHourLabel.Text = "12a"
                     Else
-                        txtHourLabel.Text = intCurrentHour.Hour & "a"
+                        txtHourLabel.Text = dtmCurrentHour.Hour & "a"
                     End If
-                ElseIf intCurrentHour.Hour > 12 Then
+                ElseIf dtmCurrentHour.Hour > 12 Then
                     ' In VB, & binds more loosely than -, so the subtraction happens first.
                     ' For example, 15 - 12 & "p" gives "3p".
-                    txtHourLabel.Text = intCurrentHour.Hour - 12 & "p"
+                    txtHourLabel.Text = dtmCurrentHour.Hour - 12 & "p"
                 Else
-                    txtHourLabel.Text = intCurrentHour.Hour & "p"
+                    txtHourLabel.Text = dtmCurrentHour.Hour & "p"
                 End If
 
                 ' The start marker is only taken while it is still Nothing. Fifteen
@@ -270,7 +270,7 @@ Partial Public Class rptRoomUtilizationByHour
                 ' most once. If StartHour is not among the fifteen columns, every column stays
                 ' shaded.
                 If txtHourStartMarker Is Nothing Then
-                    If intCurrentHour.Hour = intStartHour Then
+                    If dtmCurrentHour.Hour = intStartHour Then
                         txtHourStartMarker = txtHourTextBox
                     End If
                 End If
@@ -279,7 +279,7 @@ Partial Public Class rptRoomUtilizationByHour
                     ' The end marker is the column one hour after EndHour, so EndHour itself
                     ' stays unshaded. If EndHour is 23, then 24 never equals a .Hour value (0
                     ' to 23), no end marker is found, and nothing after the start is shaded.
-                    If intCurrentHour.Hour = intEndHour + 1 Then
+                    If dtmCurrentHour.Hour = intEndHour + 1 Then
                         txtHourEndMarker = txtHourTextBox
                     End If
                 End If
@@ -293,7 +293,7 @@ Partial Public Class rptRoomUtilizationByHour
                     txtHourTextBox.BackColor = Color.LightGray
                 End If
 
-                intCurrentHour = intCurrentHour.AddHours(1)
+                dtmCurrentHour = dtmCurrentHour.AddHours(1)
                 i += 1
             Loop
 
