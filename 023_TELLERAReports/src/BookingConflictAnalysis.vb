@@ -57,7 +57,7 @@ Public Class BookingConflictAnalysis
                 Case BookingConflictFormats.Standard
                     rptResult = New rptBookingConflictAnalysis()
                     ' The format is fixed to 1 (Standard), the only value defined.
-                    rptResult.DataSource = LoadReportData(1)
+                    rptResult.DataSource = LoadReportData(BookingConflictFormats.Standard)
                     ' An empty date type adds no suffix after the reporting period.
                     CType(rptResult, rptBookingConflictAnalysis).ReportComment = BuildReportComment("")
 

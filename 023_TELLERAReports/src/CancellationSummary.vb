@@ -69,7 +69,7 @@ Public Class CancellationSummary
 			Select Case CType(Me.FormatID, ReportFormats)
 				Case ReportFormats.Standard
 					rptTemp = New rptCancellationSummary
-					rptTemp.DataSource = LoadReportData(1)
+					rptTemp.DataSource = LoadReportData(ReportFormats.Standard)
 					' An empty date type ends the header right after the period.
 					CType(rptTemp, rptCancellationSummary).ReportComment = BuildReportComment("")
 			End Select

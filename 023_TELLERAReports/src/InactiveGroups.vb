@@ -86,7 +86,7 @@ Public Class InactiveGroups
             Select Case CType(MyBase.FormatID, InactiveGroupsFormat)
                 Case InactiveGroupsFormat.Standard
 					rptReport = New rptInactiveGroups()
-                    rptReport.DataSource = LoadReportData(1)
+                    rptReport.DataSource = LoadReportData(InactiveGroupsFormat.Standard)
                     CType(rptReport, rptInactiveGroups).ReportComment = BuildReportComment("")
 
             End Select

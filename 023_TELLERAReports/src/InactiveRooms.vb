@@ -82,7 +82,7 @@ Public Class InactiveRooms
             Select Case CType(MyBase.FormatID, InactiveRoomsFormat)
                 Case InactiveRoomsFormat.Standard
                     rptReport = New rptInactiveRooms()
-                    rptReport.DataSource = LoadReportData(1)
+                    rptReport.DataSource = LoadReportData(InactiveRoomsFormat.Standard)
                     CType(rptReport, rptInactiveRooms).ReportComment = BuildReportComment("")
 
             End Select

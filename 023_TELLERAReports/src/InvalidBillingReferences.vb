@@ -69,7 +69,7 @@ Public Class InvalidBillingReferences
             Select Case CType(MyBase.FormatID, InvalidBillingReferencesFormats)
                 Case InvalidBillingReferencesFormats.Standard
 					rptReport = New rptInvalidBillingReferences()
-                    rptReport.DataSource = LoadReportData(1)
+                    rptReport.DataSource = LoadReportData(InvalidBillingReferencesFormats.Standard)
                     CType(rptReport, rptInvalidBillingReferences).ReportComment = BuildReportComment("")
 
             End Select

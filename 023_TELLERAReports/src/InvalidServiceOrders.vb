@@ -72,7 +72,7 @@ Public Class InvalidServiceOrders
       Select Case CType(MyBase.FormatID, ReportFormats)
         Case ReportFormats.Standard
           rptReport = New rptInvalidServiceOrders
-          rptReport.DataSource = Me.LoadReportData(1)
+          rptReport.DataSource = Me.LoadReportData(ReportFormats.Standard)
           CType(rptReport, rptInvalidServiceOrders).ReportComment = Me.BuildReportComment("")
 
       End Select

@@ -344,7 +344,7 @@ Public Class InactiveWebTemplates
          Select Case CType(Me.FormatID, InactiveWebTemplatesFormat)
             Case InactiveWebTemplatesFormat.Standard
                rptEvnt = New rptInactiveWebTemplates
-               rptEvnt.DataSource = LoadReportData(1)
+               rptEvnt.DataSource = LoadReportData(InactiveWebTemplatesFormat.Standard)
                CType(rptEvnt, rptInactiveWebTemplates).ReportComment = BuildReportComment("")
          End Select
          Return rptEvnt

@@ -140,7 +140,7 @@ Public Class UndefinedSetups
 			Select Case CType(FormatID, UndefinedSetupsFormat)
 				Case UndefinedSetupsFormat.Standard
 					rpt = New rptUndefinedSetups
-					rpt.DataSource = LoadReportData(1)
+					rpt.DataSource = LoadReportData(UndefinedSetupsFormat.Standard)
 					CType(rpt, rptUndefinedSetups).ReportComment = BuildReportComment("")
 			End Select
 

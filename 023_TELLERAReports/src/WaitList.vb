@@ -81,7 +81,7 @@ Public Class WaitList
                     rptSpecific = New rptWaitList
                     ' The value 1 is WaitListFormats.Standard, passed directly instead of
                     ' FormatID.
-                    rptSpecific.DataSource = LoadReportData(1)
+                    rptSpecific.DataSource = LoadReportData(WaitListFormats.Standard)
                     ' An empty date type adds no suffix to the period.
                     DirectCast(rptSpecific, rptWaitList).ReportComment = BuildReportComment("")
             End Select
