@@ -155,7 +155,7 @@ Select Case nFormat
 	Case SalesbyBookingFormat.Standard
 		oReport = New rptSalesByBooking()
 		' Format 1 is Standard, and currency symbol ID 0 is passed.
-		oReport.DataSource = Me.LoadReportData(1, 0)
+		oReport.DataSource = Me.LoadReportData(SalesbyBookingFormat.Standard, 0)
 		CType(oReport, rptSalesByBooking).ReportComment = Me.BuildReportComment(String.Empty)
 		CType(oReport, rptSalesByBooking).DisplayAmount = strDisplayAmount
 		oReport.Sections("Detail").Visible = bShowDetail

@@ -202,10 +202,10 @@ Public Class SalesbyGroup
                 Case TELLERA.Reports.SalesbyGroup.SalesbyGroupFormat.ByBookingDate
                     ' Format 1 maps to ByBookingDate, and 0 is passed as the currency symbol
                     ' ID.
-                    rpt.DataSource = LoadReportData(1, 0)
+                    rpt.DataSource = LoadReportData(SalesbyGroupFormat.ByBookingDate, 0)
                     CType(rpt, rptSalesByGroup).ReportComment = BuildReportComment("(Booking Dates)")
                 Case TELLERA.Reports.SalesbyGroup.SalesbyGroupFormat.ByDateAdded
-                    rpt.DataSource = LoadReportData(2, 0)
+                    rpt.DataSource = LoadReportData(SalesbyGroupFormat.ByDateAdded, 0)
                     CType(rpt, rptSalesByGroup).ReportComment = BuildReportComment("(Date Added)")
             End Select
 

@@ -129,10 +129,10 @@ Public Class SalesbyResource
             ' A FormatID other than 1 or 2 leaves dvwData as Nothing and sets no comment.
             Select Case CType(Me.FormatID, SalesbyResourceFormat)
                 Case SalesbyResourceFormat.ByBookingDate
-                    dvwData = LoadReportData(1, 0)
+                    dvwData = LoadReportData(SalesbyResourceFormat.ByBookingDate, 0)
                     CType(rpt, rptSalesByResource).ReportComment = BuildReportComment("(Booking Dates)")
                 Case SalesbyResourceFormat.ByDateAdded
-                    dvwData = LoadReportData(2, 0)
+                    dvwData = LoadReportData(SalesbyResourceFormat.ByDateAdded, 0)
                     CType(rpt, rptSalesByResource).ReportComment = BuildReportComment("(Date Added)")
             End Select
 
