@@ -78,14 +78,14 @@ Public Class CancellationReport
 			Select Case CType(Me.FormatID, CancellationReportFormat)
 				Case CancellationReportFormat.ByBookingDate
 					rptTemp = New rptCancellationReport
-					rptTemp.DataSource = LoadReportData(1)
+					rptTemp.DataSource = LoadReportData(CancellationReportFormat.ByBookingDate)
 					CType(rptTemp, rptCancellationReport).ReportComment = BuildReportComment("(Booking Dates)")
 					' Must equal the value passed to LoadReportData so that the layout and the
 					' data agree on which date SortDate holds.
 					CType(rptTemp, rptCancellationReport).SortDate = 1
 				Case CancellationReportFormat.ByCancelDate
 					rptTemp = New rptCancellationReport
-					rptTemp.DataSource = LoadReportData(2)
+					rptTemp.DataSource = LoadReportData(CancellationReportFormat.ByCancelDate)
 					CType(rptTemp, rptCancellationReport).ReportComment = BuildReportComment("(Cancel Dates)")
 					CType(rptTemp, rptCancellationReport).SortDate = 2
 			End Select

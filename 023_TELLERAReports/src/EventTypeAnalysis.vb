@@ -121,7 +121,7 @@ Public Class EventTypeAnalysis
 				Case EventTypeAnalysis.EventTypeAnalysisFormat.ByEventType
 
 					Dim rpt As New rptEventTypeAnalysis
-					rpt.DataSource = LoadReportData(1)
+					rpt.DataSource = LoadReportData(EventTypeAnalysisFormat.ByEventType)
 					rpt.ReportComment = BuildReportComment()
 
 					Dim chartReport As rptEventTypeAnalysisChart
@@ -132,7 +132,7 @@ Public Class EventTypeAnalysis
 
 					If displayChart Then
 						chartReport = New rptEventTypeAnalysisChart
-						chartReport.DataSource = LoadReportData(1)
+						chartReport.DataSource = LoadReportData(EventTypeAnalysisFormat.ByEventType)
 						chartReport.ReportComment = BuildReportComment()
 
 						' With a form open the chart is merged by the base class. Without one,
@@ -163,7 +163,7 @@ Public Class EventTypeAnalysis
 				Case EventTypeAnalysis.EventTypeAnalysisFormat.ByBuildingByEventType
 
 					Dim rpt As New rptEventTypeAnalysis
-					rpt.DataSource = LoadReportData(2)
+					rpt.DataSource = LoadReportData(EventTypeAnalysisFormat.ByBuildingByEventType)
 					rpt.ReportComment = BuildReportComment()
 
 					If displayChart Then
@@ -177,7 +177,7 @@ Public Class EventTypeAnalysis
 							If Not chartReportList.Contains(CInt(rowView("BuildingID"))) Then
 								chartReportList.Add(CInt(rowView("BuildingID")))
 								chartReport = New rptEventTypeAnalysisChart
-								chartReport.DataSource = LoadReportData(2, CInt(rowView("BuildingID")))
+								chartReport.DataSource = LoadReportData(EventTypeAnalysisFormat.ByBuildingByEventType, CInt(rowView("BuildingID")))
 								' Each chart caption starts with its building description, for
 								' example "North Hall - Reporting Period: ...".
 								chartReport.ReportComment = CStr(rowView("BuildingDescription") & " - " & BuildReportComment())

@@ -149,11 +149,11 @@ End Enum
 					rpt = New rptStatusRemindersByBookingDate
 					' Passes the literal 1 rather than FormatID, so it must stay equal to
 					' StatusRemindersFormat.ByBookingDate.
-					rpt.DataSource = LoadReportData(1)
+					rpt.DataSource = LoadReportData(StatusRemindersFormat.ByBookingDate)
 					CType(rpt, rptStatusRemindersByBookingDate).ReportComment = BuildReportComment("")
 				Case StatusRemindersFormat.ByStatusDate
 					rpt = New rptStatusRemindersByStatusDate
-					rpt.DataSource = LoadReportData(2)
+					rpt.DataSource = LoadReportData(StatusRemindersFormat.ByStatusDate)
 					CType(rpt, rptStatusRemindersByStatusDate).ReportComment = BuildReportComment("")
 			End Select
 
