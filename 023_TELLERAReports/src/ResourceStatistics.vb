@@ -220,7 +220,7 @@ Public Class ResourceStatistics
                 Case ResourceStatisticsFormat.Detail
                     rpt = New rptResourceStatistics
                     ' The 1 is ResourceStatisticsFormat.Detail.
-                    rpt.DataSource = LoadReportData(1)
+                    rpt.DataSource = LoadReportData(ResourceStatisticsFormat.Detail)
                     CType(rpt, rptResourceStatistics).ReportComment = BuildReportComment()
             End Select
 

@@ -131,7 +131,7 @@ Public Class RoomStatistics
                     rpt = New rptRoomStatistics
                     ' The literal IDs 1 to 4 in these cases equal the matching
                     ' RoomStatisticsFormat values.
-                    rpt.DataSource = LoadReportData(1)
+                    rpt.DataSource = LoadReportData(RoomStatisticsFormat.DetailByBuilding)
 
                     ' Set the report comment
                     Dim rptBase As rptRoomStatistics
@@ -141,7 +141,7 @@ Public Class RoomStatistics
 
                 Case Reports.RoomStatistics.RoomStatisticsFormat.SummaryByBuilding
                     rpt = New rptRoomStatisticsSummaryByBuilding
-                    rpt.DataSource = LoadReportData(2)
+                    rpt.DataSource = LoadReportData(RoomStatisticsFormat.SummaryByBuilding)
 
                     ' Set the report comment
                     Dim rptBase As rptRoomStatisticsSummaryByBuilding
@@ -151,7 +151,7 @@ Public Class RoomStatistics
 
                 Case Reports.RoomStatistics.RoomStatisticsFormat.SummaryByBuildingByRoomType
                     rpt = New rptRoomStatisticsSummaryByBuildingByRoomType
-                    rpt.DataSource = LoadReportData(3)
+                    rpt.DataSource = LoadReportData(RoomStatisticsFormat.SummaryByBuildingByRoomType)
 
                     ' Set the report comment
                     Dim rptBase As rptRoomStatisticsSummaryByBuildingByRoomType
@@ -161,7 +161,7 @@ Public Class RoomStatistics
 
                 Case Reports.RoomStatistics.RoomStatisticsFormat.SummaryByRoomType
                     rpt = New rptRoomStatisticsSummaryByRoomType
-                    rpt.DataSource = LoadReportData(4)
+                    rpt.DataSource = LoadReportData(RoomStatisticsFormat.SummaryByRoomType)
 
                     ' Set the report comment
                     Dim rptBase As rptRoomStatisticsSummaryByRoomType
