@@ -159,7 +159,7 @@ Public Class RoomUtilization
                     ' Formats 2 and 4 share rptRoomUtilizationByRoomType. Only format 2
                     ' (SummaryByBuildingByRoomType) sets ByBuilding, so format 4 keeps the
                     ' report's own default grouping.
-                    If FormatID = 2 Then
+                    If FormatID = RoomUtilizationFormat.SummaryByBuildingByRoomType Then
                         DirectCast(rpt, rptRoomUtilizationByRoomType).ByBuilding = True
                     End If
 

@@ -25,8 +25,8 @@ Public Class SetupWorksheet
 #Region "Public Enumerations"
 
   ''' <summary>
-  ''' These values are stored as FormatID and checked as numbers. GetReport uses the literal 3 for
-  ''' ByReservation, so existing values must not be renumbered.
+  ''' These values are stored as FormatID and checked as numbers, so existing values must not be
+  ''' renumbered.
   ''' </summary>
   Public Enum SetupWorksheetFormat As Integer
     ByDatebyReservedTime = 1
@@ -113,7 +113,7 @@ Public Class SetupWorksheet
       ' by-reservation layout. Forcing 3 pins the layout choice only; the LoadReportData calls
       ' below still sort by FormatID.
       If intReservationID <> 0 Then
-        intFormatID = 3 'By Reservation
+        intFormatID = SetupWorksheetFormat.ByReservation
       End If
 
       ' With a form open, options come from its controls; otherwise they come from stored
