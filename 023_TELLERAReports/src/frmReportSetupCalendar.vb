@@ -51,7 +51,7 @@ Public Class frmReportSetupCalendar
 
 #Region " Form Events and Methods "
 
-    Private Sub frmReportSetupNoOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReportSetupCalendar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             'SET BY ROOM LABEL

@@ -120,7 +120,7 @@ Public Class frmReportSetupProductionAreaReport
     ''' ShowOptions is read only here, so it must be set before the form loads. After that,
     ''' SetCategoriesTab can add the Options tab again when "(multiple)" is chosen.
     ''' </summary>
-    Private Sub frmReportSetupDaily_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmReportSetupProductionAreaReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Try
             If Not blnShowOptions AndAlso tabReportSetup.TabPages.Contains(tabOptions) Then
