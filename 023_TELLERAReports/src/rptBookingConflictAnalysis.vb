@@ -48,7 +48,7 @@ Public Class rptBookingConflictAnalysis
             ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptSetupWorksheet_ReportStart(sender As Object, e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptBookingConflictAnalysis_ReportStart(sender As Object, e As System.EventArgs) Handles MyBase.ReportStart
         Try
             ' Formats are set at report start, before any row is formatted, so every time and date
             ' uses the current user's settings.

@@ -59,7 +59,7 @@ Public Class rptBuildingHoursExceptions
     ''' Runs once before any rows are formatted, so the user's time and date formats apply to every
     ''' row.
     ''' </summary>
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptBuildingHoursExceptions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             txtTimeBookingStart.OutputFormat = Globals.Variables.TELLERAUser.FormatTime
             txtTimeBookingEnd.OutputFormat = Globals.Variables.TELLERAUser.FormatTime

@@ -44,7 +44,7 @@ Public Class rptCancellationReport
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCancellationReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             txtTimeBookingStart.OutputFormat = Variables.TELLERAUser.FormatTime
             txtTimeBookingEnd.OutputFormat = Variables.TELLERAUser.FormatTime

@@ -45,7 +45,7 @@ Public Class rptCancellationSummary
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCancellationSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             txtFirstBooking.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatDateShort
             txtLastBooking.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatDateShort

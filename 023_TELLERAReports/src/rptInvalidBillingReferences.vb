@@ -45,7 +45,7 @@ Public Class rptInvalidBillingReferences
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptInvalidBillingReferences_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             ' Set at report start so every detail row uses the current user's short date format.
             txtFirstBooking.OutputFormat = Variables.TELLERAUser.FormatDateShort

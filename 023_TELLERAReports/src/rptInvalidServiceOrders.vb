@@ -58,7 +58,7 @@ Public Class rptInvalidServiceOrders
     End Sub
 
 
-    Private Sub rptSetupWorksheet_ReportStart(sender As Object, e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptInvalidServiceOrders_ReportStart(sender As Object, e As System.EventArgs) Handles Me.ReportStart
         Try
             txtBookingDate.OutputFormat = Variables.TELLERAUser.FormatDateShort
 

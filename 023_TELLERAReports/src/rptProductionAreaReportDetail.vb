@@ -68,7 +68,7 @@ Public Class rptProductionAreaReportDetail
 
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptProductionAreaReportDetail_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         Try
 

@@ -50,7 +50,7 @@ Public Class rptProductionAreaReportDetail_ByDate
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptProductionAreaReportDetail_ByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblGroup.Text = Variables.TELLERASettings.GroupTitleSingular & "/Event"
             lblRoom.Text = Variables.TELLERASettings.RoomTitleSingular & "/Status"

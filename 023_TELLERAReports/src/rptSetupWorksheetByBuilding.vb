@@ -92,7 +92,7 @@ Public Class rptSetupWorksheetByBuilding
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptSetupWorksheetByBuilding_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             txtTimeBookingStart.OutputFormat = TELLERAUser.FormatTime
             txtTimeBookingEnd.OutputFormat = TELLERAUser.FormatTime

@@ -102,7 +102,7 @@ Public Class rptSetupWorksheetByBuildingByRoom
 
 #Region "Report Events"
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptSetupWorksheetByBuildingByRoom_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             Me.txtTimeBookingStart.OutputFormat = Variables.TELLERAUser.FormatTime
             Me.txtTimeBookingEnd.OutputFormat = Variables.TELLERAUser.FormatTime

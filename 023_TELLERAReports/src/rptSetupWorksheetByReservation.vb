@@ -133,7 +133,7 @@ Public Class rptSetupWorksheetByReservation
 		End Try
 	End Sub
 
-	Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+	Private Sub rptSetupWorksheetByReservation_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
 		Try
             ' The header captions take their wording from the configured titles instead of the

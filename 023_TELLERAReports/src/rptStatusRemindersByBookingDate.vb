@@ -78,7 +78,7 @@ Public Class rptStatusRemindersByBookingDate
     ''' Formats come from the current user's preferences and must be set before any detail or group
     ''' section renders.
     ''' </summary>
-    Private Sub rptSetupWorksheet_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+    Private Sub rptStatusRemindersByBookingDate_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Try
             txtTimeBookingStart.OutputFormat = Variables.TELLERAUser.FormatTime
             txtTimeBookingEnd.OutputFormat = Variables.TELLERAUser.FormatTime

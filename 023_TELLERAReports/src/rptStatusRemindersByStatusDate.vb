@@ -58,7 +58,7 @@ Public Class rptStatusRemindersByStatusDate
     ''' <summary>
     ''' Runs before any section formats, so every row uses the user's time and date formats.
     ''' </summary>
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptStatusRemindersByStatusDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             txtTimeBookingStart.OutputFormat = TELLERAUser.FormatTime
             txtTimeBookingEnd.OutputFormat = TELLERAUser.FormatTime

@@ -54,7 +54,7 @@ Public Class rptUndefinedSetups
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptUndefinedSetups_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             ' Formats are set once, at report start, before any row is formatted.
             txtTimeBookingStart.OutputFormat = Variables.TELLERAUser.FormatTime

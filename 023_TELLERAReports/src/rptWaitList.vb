@@ -54,7 +54,7 @@ Public Class rptWaitList
     ''' Formats are set here, before any row is laid out, so every date and time row uses the user's
     ''' format.
     ''' </summary>
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptWaitList_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.txtTimeBookingStart.OutputFormat = Variables.TELLERAUser.FormatTime
             Me.txtTimeBookingEnd.OutputFormat = Variables.TELLERAUser.FormatTime
