@@ -1442,7 +1442,7 @@ Public Class rptEventTypeAnalysis
         End Try
     End Sub
 
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptEventTypeAnalysis_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             ' This replaces the design-time company name and footer product label before any
             ' section is formatted, so every page shows the configured values.

@@ -36,7 +36,7 @@ Partial Public Class rptGroupStatistics : Inherits DataDynamics.ActiveReports.Ac
         End Try
     End Sub
 
-    Private Sub rptFacilityUsebyGroupType_ReportStart(sender As Object, e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptGroupStatistics_ReportStart(sender As Object, e As System.EventArgs) Handles MyBase.ReportStart
         Try
 
             lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct

@@ -39,7 +39,7 @@ Public Class rptRoomStatistics
     ''' <summary>
     ''' Replaces designer text with the configured names before any page is drawn.
     ''' </summary>
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomStatistics_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             lblBuilding.Text = Variables.TELLERASettings.BuildingTitleSingular

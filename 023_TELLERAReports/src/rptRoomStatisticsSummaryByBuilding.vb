@@ -48,7 +48,7 @@ Partial Public Class rptRoomStatisticsSummaryByBuilding
         End Try
     End Sub
 
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptRoomStatisticsSummaryByBuilding_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
 
             ' Replaces the designer placeholder texts with configured values each time the report

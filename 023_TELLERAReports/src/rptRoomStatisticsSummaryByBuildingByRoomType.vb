@@ -60,7 +60,7 @@ Public Class rptRoomStatisticsSummaryByBuildingByRoomType
 
     End Sub
 
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomStatisticsSummaryByBuildingByRoomType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
 

@@ -42,7 +42,7 @@ Public Class rptRoomStatisticsSummaryByRoomType
     ''' Bound by Handles, so the name does not matter. Runs before any section formats, so the
     ''' header and footer labels take the current settings.
     ''' </summary>
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptRoomStatisticsSummaryByRoomType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName
             lblRoomType.Text = Common.Globals.Variables.TELLERASettings.RoomTitleSingular & " Type"

@@ -49,7 +49,7 @@ Public Class rptSeatOccupancyReport
 
 #Region " ReportStart "
 
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptSeatOccupancyReport_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
             lblRoomDescription.Text = TELLERASettings.RoomTitleSingular

@@ -55,7 +55,7 @@ Public Class rptSeatOccupancyReportSummaryByBuilding
 
 #Region "Event Handlers"
 
-    Private Sub rptFacilityUsebyGroupType_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptSeatOccupancyReportSummaryByBuilding_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
 
         Try
 

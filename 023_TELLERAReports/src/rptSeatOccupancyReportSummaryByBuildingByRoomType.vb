@@ -1000,7 +1000,7 @@ Public Class rptSeatOccupancyReportSummaryByBuildingByRoomType
     ''' label texts set in the designer are overwritten here from settings before any section is
     ''' formatted.
     ''' </summary>
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptSeatOccupancyReportSummaryByBuildingByRoomType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             Me.lblCompanyName.Text = TELLERASettings.CompanyName
             Me.lblRoomType.Text = TELLERASettings.RoomTitleSingular & " Type"

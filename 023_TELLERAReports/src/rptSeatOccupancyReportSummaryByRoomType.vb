@@ -49,7 +49,7 @@ Public Class rptSeatOccupancyReportSummaryByRoomType
 
     End Sub
 
-    Private Sub rptFacilityUsebyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptSeatOccupancyReportSummaryByRoomType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             'Set Labels
             lblCompanyName.Text = TELLERASettings.CompanyName
