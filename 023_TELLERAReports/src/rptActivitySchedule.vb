@@ -60,7 +60,7 @@ Public Class rptActivitySchedule
         End Try
     End Sub
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptActivitySchedule_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             txtStart.OutputFormat = Variables.TELLERAUser.FormatTime
             txtEnd.OutputFormat = Variables.TELLERAUser.FormatTime

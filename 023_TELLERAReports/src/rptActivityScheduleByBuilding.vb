@@ -61,7 +61,7 @@ Public Class rptActivityScheduleByBuilding
     End Try
   End Sub
 
-  Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+  Private Sub rptActivityScheduleByBuilding_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
     Try
       txtStart.OutputFormat = Variables.TELLERAUser.FormatTime
       txtEnd.OutputFormat = Variables.TELLERAUser.FormatTime

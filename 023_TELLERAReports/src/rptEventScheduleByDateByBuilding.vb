@@ -67,7 +67,7 @@ Public Class rptEventScheduleByDateByBuilding
         End Try
     End Sub
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptEventScheduleByDateByBuilding_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         Try
             'Format the start and end times and the booking date according to the user's locale.
             Me.txtStart.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime

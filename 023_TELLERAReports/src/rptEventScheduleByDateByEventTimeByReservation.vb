@@ -72,7 +72,7 @@ Public Class rptEventScheduleByDateByEventTimeByReservation
         End Try
     End Sub
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptEventScheduleByDateByEventTimeByReservation_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         Try
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct
 

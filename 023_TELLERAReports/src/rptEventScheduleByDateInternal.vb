@@ -86,7 +86,7 @@ Public Class rptEventScheduleByDateInternal
 
 #Region " Report Events "
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptEventScheduleByDateInternal_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct
             ' These formats come from the current user's settings and are set once, before any row

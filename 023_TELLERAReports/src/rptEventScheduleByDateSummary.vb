@@ -65,7 +65,7 @@ Public Class rptEventScheduleByDateSummary
         End Try
     End Sub
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptEventScheduleByDateSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             'set the product name for the footer
             lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct

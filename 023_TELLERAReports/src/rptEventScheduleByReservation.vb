@@ -66,7 +66,7 @@ Public Class rptEventScheduleByReservation
         End Try
     End Sub
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptEventScheduleByReservation_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct
             ' Formats are set at ReportStart, before any section is formatted. The day bookmark

@@ -66,7 +66,7 @@ Public Class rptEventScheduleByReservationInternal
         End Try
     End Sub
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptEventScheduleByReservationInternal_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.lblTELLERA.Text = DataAccessComponent.TELLERAProduct
             Me.txtStart.OutputFormat = Variables.TELLERAUser.FormatTime

@@ -48,7 +48,7 @@ Public Class rptRoomOccupancySummary
       ErrorHandler(ex)
     End Try
   End Sub
-  Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+  Private Sub rptRoomOccupancySummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
     Try
       lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct
       lblReportTitle.Text = strReportName
