@@ -58,7 +58,7 @@ Public Class rptSalesByBillingReference
 		End Try
 	End Sub
 
-	Private Sub rptSalesbyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+	Private Sub rptSalesByBillingReference_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 		Try
 			lblCompanyName.Text = Variables.TELLERASettings.CompanyName
 			lblGroup.Text = Variables.TELLERASettings.GroupTitleSingular

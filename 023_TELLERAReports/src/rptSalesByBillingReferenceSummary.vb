@@ -62,7 +62,7 @@ Public Class rptSalesByBillingReferenceSummary
 #End Region
 
 #Region "Report Events"
-    Private Sub rptSalesbyBillingReference_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptSalesByBillingReferenceSummary_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         Try
             Me.lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName
             Me.lblBillingReference.Text = Common.Globals.Variables.TELLERASettings.BillingReferenceTitleSingular

@@ -64,7 +64,7 @@ Public Class rptSalesByBillingReference_ResourceDetail
         End Try
     End Sub
 
-    Private Sub rptSalesbyBillingReference_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptSalesByBillingReference_ResourceDetail_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         'set report Headings, etc.        
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName

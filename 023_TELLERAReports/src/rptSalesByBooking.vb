@@ -62,7 +62,7 @@ Public Class rptSalesByBooking
     ''' Runs before any section prints, so the setting-based labels and date and time formats apply
     ''' from the first page.
     ''' </summary>
-    Private Sub rptSalesbyCategory_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptSalesByBooking_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             lblReportTitle.Text = "Sales by Booking"

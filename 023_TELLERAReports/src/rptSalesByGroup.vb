@@ -59,7 +59,7 @@ Partial Public Class rptSalesByGroup
     End Sub
 
 
-    Private Sub rptSalesbyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptSalesByGroup_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
 

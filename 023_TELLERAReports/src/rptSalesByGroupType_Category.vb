@@ -45,7 +45,7 @@ Public Class rptSalesByGroupType_Category
     End Sub
 
 #Region "Report Events"
-    Private Sub rptSalesbyGroupType_ReportStart(sender As Object, e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptSalesByGroupType_Category_ReportStart(sender As Object, e As System.EventArgs) Handles MyBase.ReportStart
         Try
 
             lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName

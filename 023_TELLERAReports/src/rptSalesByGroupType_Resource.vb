@@ -63,7 +63,7 @@ Public Class rptSalesByGroupType_Resource
         End Try
     End Sub
 
-    Private Sub rptSalesbyGroupType_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+    Private Sub rptSalesByGroupType_Resource_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = TELLERA.Common.Globals.Variables.TELLERASettings.CompanyName
 

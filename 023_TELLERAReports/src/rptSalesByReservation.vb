@@ -79,7 +79,7 @@ Public Class rptSalesByReservation
     ''' Runs once before any data. It fills labels from settings and, for a single currency, sets
     ''' the formats that the group header would otherwise set.
     ''' </summary>
-    Private Sub rptSalesbyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptSalesByReservation_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
 
             'Grab Company from settings and populate on report.

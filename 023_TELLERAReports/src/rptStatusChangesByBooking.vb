@@ -53,7 +53,7 @@ Public Class rptStatusChangesByBooking
     ''' <summary>
     ''' Runs once before any data is read, so labels and formats set here apply to the whole report.
     ''' </summary>
-    Private Sub rptSalesbyCategory_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptStatusChangesByBooking_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
             lblReportTitle.Text = strReportName

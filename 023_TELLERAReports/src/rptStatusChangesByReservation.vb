@@ -51,7 +51,7 @@ Public Class rptStatusChangesByReservation
 
     End Sub
 
-    Private Sub rptSalesbyGroupType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptStatusChangesByReservation_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             lblGroup.Text = Variables.TELLERASettings.GroupTitleSingular
