@@ -66,7 +66,7 @@ Public Class rptBookingNoticeStatistics
 
     End Sub
 
-    Private Sub rptEarlyCheckoutReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptBookingNoticeStatistics_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
 
             lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct

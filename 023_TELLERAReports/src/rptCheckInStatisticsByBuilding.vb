@@ -38,7 +38,7 @@ Public Class rptCheckInStatisticsByBuilding
             Functions.ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptRoomUtilization_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptCheckInStatisticsByBuilding_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             'Set the strings for the labels
             lblCompanyName.Text = TELLERASettings.CompanyName

@@ -36,7 +36,7 @@ Public Class rptCheckInStatisticsByBuildingByRoomType
         End Try
     End Sub
 
-    Private Sub rptRoomUtilization_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCheckInStatisticsByBuildingByRoomType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             ' The column header follows the configured singular room term.

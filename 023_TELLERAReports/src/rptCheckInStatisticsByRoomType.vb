@@ -33,7 +33,7 @@ Public Class rptCheckInStatisticsByRoomType
 		End Try
 	End Sub
 
-	Private Sub rptRoomUtilization_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+	Private Sub rptCheckInStatisticsByRoomType_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
 		Try
 			lblCompanyName.Text = Variables.TELLERASettings.CompanyName
 			' The column caption follows the configured room title.

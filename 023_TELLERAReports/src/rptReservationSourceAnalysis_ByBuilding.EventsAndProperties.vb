@@ -47,7 +47,7 @@ Partial Public Class rptReservationSourceAnalysis_ByBuilding
             Functions.ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptReservationSourceAnalysis_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+    Private Sub rptReservationSourceAnalysis_ByBuilding_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Try
             Me.lblCompanyName.Text = Variables.TELLERASettings.CompanyName
 

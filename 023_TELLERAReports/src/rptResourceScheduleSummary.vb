@@ -46,7 +46,7 @@ Partial Public Class rptResourceScheduleSummary
             ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptResourceSchedule_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptResourceScheduleSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             txtBookingDate.OutputFormat = TELLERAUser.FormatDateLong
             lblCompanyName.Text = TELLERASettings.CompanyName

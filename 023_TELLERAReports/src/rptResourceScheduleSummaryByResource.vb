@@ -54,7 +54,7 @@ Public Class rptResourceScheduleSummaryByResource
         End Try
     End Sub
 
-    Private Sub rptResourceSchedule_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptResourceScheduleSummaryByResource_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             ' This is set at report start so every detail row uses the user's date format.
             txtBookingDate.OutputFormat = Variables.TELLERAUser.FormatDateShortPlusDay

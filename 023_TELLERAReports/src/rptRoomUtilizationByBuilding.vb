@@ -104,7 +104,7 @@ Public Class rptRoomUtilizationByBuilding
         End Try
     End Sub
 
-    Private Sub rptRoomUtilization_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomUtilizationByBuilding_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             lblBuilding.Text = Variables.TELLERASettings.BuildingTitleSingular

@@ -144,7 +144,7 @@ Public Class rptRoomUtilizationByRoomType
         End Try
     End Sub
 
-    Private Sub rptRoomUtilization_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptRoomUtilizationByRoomType_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
             lblRoomType.Text = TELLERASettings.RoomTitleSingular & " Type"

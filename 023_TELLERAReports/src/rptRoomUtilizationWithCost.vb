@@ -89,7 +89,7 @@ Public Class rptRoomUtilizationWithCost
             ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptRoomUtilization_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptRoomUtilizationWithCost_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = Variables.TELLERASettings.CompanyName
             lblRoomDescription.Text = Variables.TELLERASettings.RoomTitleSingular

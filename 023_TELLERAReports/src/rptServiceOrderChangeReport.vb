@@ -35,7 +35,7 @@ Public Class rptServiceOrderChangeReport
         End Try
     End Sub
 
-    Private Sub rptChangeLogReport_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptServiceOrderChangeReport_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             Me.lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName
             Me.lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct

@@ -7,7 +7,7 @@ Public Class rptServiceOrderForm_Activity
     ''' Both activity times use the user's time format, the same one the main form applies to its
     ''' time fields.
     ''' </summary>
-    Private Sub rptServiceOrderForm_Activities_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+    Private Sub rptServiceOrderForm_Activity_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Try
             Me.txtTimeStart.OutputFormat = TELLERAUser.FormatTime
             Me.txtTimeEnd.OutputFormat = TELLERAUser.FormatTime

@@ -103,7 +103,7 @@ Public Class rptServiceOrderScheduleDetail
                ErrorHandler(ex)
            End Try
        End Sub
-       Private Sub rptServiceOrderSchedule_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+       Private Sub rptServiceOrderScheduleDetail_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
            Try
                txtSOStartTime.OutputFormat = TELLERAUser.FormatTime
                txtSOEndTime.OutputFormat = TELLERAUser.FormatTime

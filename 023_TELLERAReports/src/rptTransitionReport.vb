@@ -62,7 +62,7 @@ Public Class rptTransitionReport
         End Try
     End Sub
 
-    Private Sub rptGroupsWithMultipleBookings_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptTransitionReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct
             ' Set once at report start, so every row's date uses the user's short format.
