@@ -50,7 +50,7 @@ Public Class rptRoomCardQRCode
         End Set
     End Property
 
-    Private Sub rptRoomCard_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomCardQRCode_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
             ' The logo settings are read only at report start, so set them before running.
@@ -88,7 +88,7 @@ Public Class rptRoomCardQRCode
 
     End Sub
 
-    Private Sub rptRoomCard_PageStart(sender As Object, e As EventArgs) Handles Me.PageStart
+    Private Sub rptRoomCardQRCode_PageStart(sender As Object, e As EventArgs) Handles Me.PageStart
 
         Try
             picQRCode.Image = Nothing

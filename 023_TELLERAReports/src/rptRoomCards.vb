@@ -415,7 +415,7 @@ Public Class rptRoomCards
     ''' The Show* properties only change control visibility, and this handler reads those flags, so
     ''' they must be set before the report runs.
     ''' </summary>
-    Private Sub rptRoomCard_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptRoomCards_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             'Match the time displays to the system settings
             txtStart.OutputFormat = TELLERAUser.FormatTime

@@ -176,7 +176,7 @@ Public Class rptRoomCardsByEvent
     ''' Reads the write-only settings, so they must all be set before the report runs; setting them
     ''' later has no effect on layout or logo.
     ''' </summary>
-    Private Sub rptRoomCard_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomCardsByEvent_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
 
 

@@ -180,7 +180,7 @@ Public Class rptRoomCardsByRoom
     ''' </summary>
     Public Property TempConnection As SqlClient.SqlConnection
 #Region "Event Procedures"
-    Private Sub rptRoomCard_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptRoomCardsByRoom_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
 
         Try
             txtDate.OutputFormat = TELLERAUser.FormatDateLong

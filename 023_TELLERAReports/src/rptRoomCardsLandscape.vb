@@ -157,7 +157,7 @@ Partial Public Class rptRoomCardsLandscape
         End Try
     End Sub
 
-    Private Sub rptRoomCard_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptRoomCardsLandscape_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         Try
             txtStart.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
             txtEnd.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
@@ -250,7 +250,7 @@ Partial Public Class rptRoomCardsLandscape
         End Try
     End Sub
 
-    Private Sub rptRoomCardsLanscape_FetchData(sender As Object, eArgs As ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptRoomCardsLandscape_FetchData(sender As Object, eArgs As ActiveReport.FetchEventArgs) Handles MyBase.FetchData
 
         Try
             If txtStart.Visible = True Then
