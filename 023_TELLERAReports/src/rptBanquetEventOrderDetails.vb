@@ -448,7 +448,7 @@ Public Class rptBanquetEventOrderDetails
 
     End Sub
 
-    Private Sub rptBanquetEventOrder_Details_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptBanquetEventOrderDetails_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             txtSOStartTime.OutputFormat = TELLERAUser.FormatTime
             txtSOEndTime.OutputFormat = TELLERAUser.FormatTime
@@ -469,7 +469,7 @@ Public Class rptBanquetEventOrderDetails
     End Sub
 
 
-    Private Sub rptBanquetEventOrder_Details_NoData(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.NoData
+    Private Sub rptBanquetEventOrderDetails_NoData(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.NoData
         ' An empty data source cancels this report, so no detail output is produced.
         Me.Cancel()
     End Sub

@@ -36,7 +36,7 @@ Public Class rptBanquetEventOrderDetails_Columns
 #End Region
 
 #Region " Events "
-    Private Sub rptBanquetEventOrderDetails_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
+    Private Sub rptBanquetEventOrderDetails_Columns_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Try
             ' FetchData runs before the sections of a row are formatted, so ghSOID_Format loads
             ' the custom fields for the order being printed.
@@ -45,7 +45,7 @@ Public Class rptBanquetEventOrderDetails_Columns
             ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub rptBanquetEventOrder_Details_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptBanquetEventOrderDetails_Columns_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Try
             txtSOStartTime.OutputFormat = Variables.TELLERAUser.FormatTime
@@ -65,7 +65,7 @@ Public Class rptBanquetEventOrderDetails_Columns
 
 
     End Sub
-    Private Sub rptBanquetEventOrder_Details_NoData(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.NoData
+    Private Sub rptBanquetEventOrderDetails_Columns_NoData(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.NoData
         ' Cancels this report when there are no rows, so nothing prints for it.
         Me.Cancel()
     End Sub

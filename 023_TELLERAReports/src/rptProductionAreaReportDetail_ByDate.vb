@@ -42,7 +42,7 @@ Public Class rptProductionAreaReportDetail_ByDate
     ''' <summary>
     ''' Keeps this row's ServiceOrderID so Detail_Format can look up its user-defined fields.
     ''' </summary>
-    Private Sub rptProductionAreaReportDetail_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptProductionAreaReportDetail_ByDate_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
             intServiceOrderID = CInt(Fields("ServiceOrderID").Value)
         Catch ex As Exception
