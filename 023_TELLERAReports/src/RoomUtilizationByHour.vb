@@ -162,9 +162,9 @@ Public Class RoomUtilizationByHour
             Dim bDisplayChart As Boolean
 
             If Me.Form IsNot Nothing Then
-                datStartDate = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timStart.TimeSelected)
-                datEndDate = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timEnd.TimeSelected)
-                datTimeframe = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timTimeframeStart.TimeSelected)
+                datStartDate = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timStart.TimeSelected
+                datEndDate = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timEnd.TimeSelected
+                datTimeframe = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timTimeframeStart.TimeSelected
                 bDisplayChart = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).chkDisplayChart.Checked
             Else
                 ' A missing setting falls back to midnight, which becomes hour 0 where the hour is
@@ -291,9 +291,9 @@ Public Class RoomUtilizationByHour
                 bSunday = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).chkSunday.Checked
                 ' Only the hour is sent as the slot, so minutes are dropped. For example, 8:45 AM
                 ' goes out as @StartSlot 8.
-                intStartHour = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timStart.TimeSelected).Hour
-                intEndHour = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timEnd.TimeSelected).Hour
-                intTimeframeStartHour = CDate(DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timTimeframeStart.TimeSelected).Hour
+                intStartHour = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timStart.TimeSelected.Hour
+                intEndHour = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timEnd.TimeSelected.Hour
+                intTimeframeStartHour = DirectCast(Me.Form, frmReportSetupRoomUtilizationByHour).timTimeframeStart.TimeSelected.Hour
             Else
                 bIncludeInactiveRooms = CBool(Me.GetSetting("IncludeInactiveRooms", False))
                 bMonday = CBool(Me.GetSetting("IncludeMonday", False))
