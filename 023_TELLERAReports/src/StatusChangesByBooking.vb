@@ -114,20 +114,20 @@ Public Class StatusChangesByBooking
 
         Dim strReportComment As String = String.Empty
         Dim strGroupName As String = String.Empty
-        Dim intTmpGroupID As Integer
+        Dim intGroupID As Integer
         If Not Form Is Nothing Then
             strReportComment = CType(Form, frmReportSetupSales).ReportComment
-            intTmpGroupID = CType(Form, frmReportSetupSales).GroupID
+            intGroupID = CType(Form, frmReportSetupSales).GroupID
             strGroupName = CType(Form, frmReportSetupSales).GroupName
         Else
             strReportComment = CStr(GetSetting("ReportComment", String.Empty))
-            intTmpGroupID = CInt(GetSetting("GroupID", 0))
+            intGroupID = CInt(GetSetting("GroupID", 0))
 
-            If intTmpGroupID > 0 Then
+            If intGroupID > 0 Then
                 Dim dac As DataAccessComponent = New DataAccessComponent
                 ' The group name is looked up only when there is no form. The form path already
                 ' supplies the name.
-                Dim dtrGroupName As DataTableReader = dac.ExecuteReader(TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & CStr(intTmpGroupID))
+                Dim dtrGroupName As DataTableReader = dac.ExecuteReader(TempConnection, "SELECT GroupName FROM dbo.tblGroup WHERE ID = " & CStr(intGroupID))
 
                 If dtrGroupName.Read Then
                     strGroupName = CStr(dtrGroupName("GroupName"))
@@ -143,7 +143,7 @@ Public Class StatusChangesByBooking
 
 
         ' The name is appended only for a selected group (ID above 0).
-        If intTmpGroupID > 0 Then
+        If intGroupID > 0 Then
             strComment = strComment & " - " & strGroupName
         End If
 
@@ -165,16 +165,16 @@ Public Class StatusChangesByBooking
             'Create formats data table and object.
             '
             '***************************************************************************
-            Dim dtInquiryDateStartDateType As New DataTable("Data")
-            dtInquiryDateStartDateType.Columns.Add("Description", Type.GetType("System.String"))
-            dtInquiryDateStartDateType.Columns.Add("ID", Type.GetType("System.Int32"))
+            Dim dtFormats As New DataTable("Data")
+            dtFormats.Columns.Add("Description", Type.GetType("System.String"))
+            dtFormats.Columns.Add("ID", Type.GetType("System.Int32"))
 
             ' The format IDs are the enum values, so GetReport can cast FormatID back to
             ' StatusChangesByBookingFormat.
-            AddFormat(dtInquiryDateStartDateType, GetFormat(StatusChangesByBookingFormat.ByBookingDate), StatusChangesByBookingFormat.ByBookingDate)
-            AddFormat(dtInquiryDateStartDateType, GetFormat(StatusChangesByBookingFormat.ByStatusChangedDate), StatusChangesByBookingFormat.ByStatusChangedDate)
+            AddFormat(dtFormats, GetFormat(StatusChangesByBookingFormat.ByBookingDate), StatusChangesByBookingFormat.ByBookingDate)
+            AddFormat(dtFormats, GetFormat(StatusChangesByBookingFormat.ByStatusChangedDate), StatusChangesByBookingFormat.ByStatusChangedDate)
 
-            Formats = New DataView(dtInquiryDateStartDateType)
+            Formats = New DataView(dtFormats)
 
         Catch ex As Exception
             ErrorHandler(ex)
