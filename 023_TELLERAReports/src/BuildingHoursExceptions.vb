@@ -30,24 +30,24 @@ Public Class BuildingHoursExceptions
 #Region " Private Functions "
 
   Private Function BuildReportComment(ByVal strDateType As String) As String
-    Dim strTemp As String
+    Dim strComment As String
 
     ' Dates are compared as formatted short dates, so a range that starts and ends on the same day
     ' shows one date even if the times differ.
     If Format(me.StartDate, Variables.TELLERAUser.FormatDateShort) = Format(me.EndDate, Variables.TELLERAUser.FormatDateShort) Then
-      strTemp = "Reporting Period: " & Format(me.StartDate, Variables.TELLERAUser.FormatDateShort)
+      strComment = "Reporting Period: " & Format(me.StartDate, Variables.TELLERAUser.FormatDateShort)
     Else
-      strTemp = "Reporting Period: " & Format(me.StartDate, Variables.TELLERAUser.FormatDateShort) & " thru " & Format(me.EndDate, Variables.TELLERAUser.FormatDateShort)
+      strComment = "Reporting Period: " & Format(me.StartDate, Variables.TELLERAUser.FormatDateShort) & " thru " & Format(me.EndDate, Variables.TELLERAUser.FormatDateShort)
     End If
 
-    If Not strDateType = String.Empty Then strTemp = strTemp & " " & strDateType
+    If Not strDateType = String.Empty Then strComment = strComment & " " & strDateType
 
     ' The cast requires ShowForm to have created a frmReportSetupDaily; any other form type throws
     ' InvalidCastException.
     If Not DirectCast(Me.Form, frmReportSetupDaily).ReportComment = String.Empty Then _
-        strTemp = strTemp & vbCrLf & vbCrLf & DirectCast(Me.Form, frmReportSetupDaily).ReportComment
+        strComment = strComment & vbCrLf & vbCrLf & DirectCast(Me.Form, frmReportSetupDaily).ReportComment
 
-    Return strTemp
+    Return strComment
   End Function
 
 #End Region
