@@ -340,14 +340,14 @@ Public Class InactiveWebTemplates
 
    Public Overrides Function GetReport() As DataDynamics.ActiveReports.ActiveReport
       Try
-         Dim rptEvnt As DataDynamics.ActiveReports.ActiveReport = Nothing
+         Dim rptReport As DataDynamics.ActiveReports.ActiveReport = Nothing
          Select Case CType(Me.FormatID, InactiveWebTemplatesFormat)
             Case InactiveWebTemplatesFormat.Standard
-               rptEvnt = New rptInactiveWebTemplates
-               rptEvnt.DataSource = LoadReportData(InactiveWebTemplatesFormat.Standard)
-               CType(rptEvnt, rptInactiveWebTemplates).ReportComment = BuildReportComment("")
+               rptReport = New rptInactiveWebTemplates
+               rptReport.DataSource = LoadReportData(InactiveWebTemplatesFormat.Standard)
+               CType(rptReport, rptInactiveWebTemplates).ReportComment = BuildReportComment("")
          End Select
-         Return rptEvnt
+         Return rptReport
       Catch ex As Exception
          ErrorHandler(ex)
          Return Nothing
