@@ -71,7 +71,7 @@ Public Class ArrivalsDepartures
 			dtTemp.Columns.Add("Description", Type.GetType("System.String"))
 			dtTemp.Columns.Add("ID", Type.GetType("System.Int32"))
 
-			AddFormat(dtTemp, "Standard", 1)
+			AddFormat(dtTemp, "Standard", ArrivalsDeparturesFormat.Standard)
 			
 			Formats = New DataView(dtTemp)
 		Catch ex As Exception

@@ -104,8 +104,8 @@ Public Class CancellationReport
 			dtTemp.Columns.Add("Description", Type.GetType("System.String"))
 			dtTemp.Columns.Add("ID", Type.GetType("System.Int32"))
 			
-			AddFormat(dtTemp, "By Booking Date", 1)
-			AddFormat(dtTemp, "By Cancel Date ", 2)
+			AddFormat(dtTemp, "By Booking Date", CancellationReportFormat.ByBookingDate)
+			AddFormat(dtTemp, "By Cancel Date ", CancellationReportFormat.ByCancelDate)
 			
 			Formats = New DataView(dtTemp)
 		Catch ex As Exception

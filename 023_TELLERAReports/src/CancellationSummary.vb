@@ -88,7 +88,7 @@ Public Class CancellationSummary
 			dtTemp.Columns.Add("Description", Type.GetType("System.String"))
 			dtTemp.Columns.Add("ID", Type.GetType("System.Int32"))
 			
-			AddFormat(dtTemp, "Standard", 1)
+			AddFormat(dtTemp, "Standard", ReportFormats.Standard)
 			
 			Formats = New DataView(dtTemp)
 		Catch ex As Exception

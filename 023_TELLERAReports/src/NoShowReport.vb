@@ -71,8 +71,8 @@ Public Class NoShowReport
 			myTable.Columns.Add("Description", Type.GetType("System.String"))
 			myTable.Columns.Add("ID", Type.GetType("System.Int32"))
 
-			AddFormat(myTable, "By Time", 1)
-			AddFormat(myTable, "By " & TELLERASettings.RoomTitleSingular, 2)
+			AddFormat(myTable, "By Time", ReportFormat.Time)
+			AddFormat(myTable, "By " & TELLERASettings.RoomTitleSingular, ReportFormat.Room)
 
 			Formats = New DataView(myTable)
 		Catch ex As Exception

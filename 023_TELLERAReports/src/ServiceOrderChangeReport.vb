@@ -133,8 +133,8 @@ Public Class ServiceOrderChangeReport
             table.Columns.Add("Description", Type.GetType("System.String"))
             table.Columns.Add("ID", Type.GetType("System.Int32"))
 
-            AddFormat(table, "By Booking Date", 1)
-            AddFormat(table, "By Change Date", 2)
+            AddFormat(table, "By Booking Date", ChangeLogReportFormat.ByBookingDate)
+            AddFormat(table, "By Change Date", ChangeLogReportFormat.ByChangeDate)
 
             Formats = New DataView(table)
 

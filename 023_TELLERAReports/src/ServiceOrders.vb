@@ -104,8 +104,8 @@ Public Class ServiceOrders
             dt.Columns.Add("Description", Type.GetType("System.String"))
             dt.Columns.Add("ID", Type.GetType("System.Int32"))
             ' The two formats differ only in the sort order of the main data.
-            Me.AddFormat(dt, "By Category, By Date, By Service Time", 1)
-            Me.AddFormat(dt, "By Date, By Service Time", 2)
+            Me.AddFormat(dt, "By Category, By Date, By Service Time", ServiceOrderFormFormat.Standard)
+            Me.AddFormat(dt, "By Date, By Service Time", ServiceOrderFormFormat.DateTime)
             Me.Formats = New DataView(dt)
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
