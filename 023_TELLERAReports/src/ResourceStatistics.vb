@@ -241,7 +241,7 @@ Public Class ResourceStatistics
 
             ' The ID 1 must stay equal to ResourceStatisticsFormat.Detail, which GetReport and
             ' LoadReportData switch on.
-            AddFormat(tbl, "Detail", 1)
+            AddFormat(tbl, "Detail", ResourceStatisticsFormat.Detail)
 
             Formats = New DataView(tbl)
         Catch ex As Exception

@@ -89,7 +89,7 @@ Public Class RoomOccupancySummary
             tbl.Columns.Add("ID", Type.GetType("System.Int32"))
 
             ' Add the formats to the format dataview
-            AddFormat(tbl, "By Date", 1)
+            AddFormat(tbl, "By Date", ReportFormat.Standard)
 
             Me.Formats = New DataView(tbl)
 

@@ -194,10 +194,10 @@ Public Class RoomStatistics
             tbl.Columns.Add("ID", Type.GetType("System.Int32"))
 
             ' Add the formats to the format dataview
-            AddFormat(tbl, "Detail By " + Variables.TELLERASettings.BuildingTitleSingular, 1)
-            AddFormat(tbl, "Summary By " + Variables.TELLERASettings.BuildingTitleSingular, 2)
-            AddFormat(tbl, "Summary By " + Variables.TELLERASettings.BuildingTitleSingular + " By " + Variables.TELLERASettings.RoomTitleSingular + " Type", 3)
-            AddFormat(tbl, "Summary By " + Variables.TELLERASettings.RoomTitleSingular + " Type", 4)
+            AddFormat(tbl, "Detail By " + Variables.TELLERASettings.BuildingTitleSingular, RoomStatisticsFormat.DetailByBuilding)
+            AddFormat(tbl, "Summary By " + Variables.TELLERASettings.BuildingTitleSingular, RoomStatisticsFormat.SummaryByBuilding)
+            AddFormat(tbl, "Summary By " + Variables.TELLERASettings.BuildingTitleSingular + " By " + Variables.TELLERASettings.RoomTitleSingular + " Type", RoomStatisticsFormat.SummaryByBuildingByRoomType)
+            AddFormat(tbl, "Summary By " + Variables.TELLERASettings.RoomTitleSingular + " Type", RoomStatisticsFormat.SummaryByRoomType)
 
             Me.Formats = New DataView(tbl)
 

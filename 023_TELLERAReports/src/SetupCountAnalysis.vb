@@ -125,9 +125,9 @@ Public Class SetupCountAnalysis
          dtbData.Columns.Add("ID", Type.GetType("System.Int32"))
 
          ' IDs here must match SetupCountAnalysisFormat values for GetReport to pick a layout.
-         AddFormat(dtbData, "By " & TELLERASettings.BuildingTitleSingular, 1)
-         AddFormat(dtbData, "By " & TELLERASettings.BuildingTitleSingular & ", By " & TELLERASettings.RoomTitleSingular & " Type", 2)
-         AddFormat(dtbData, "By " & TELLERASettings.RoomTitleSingular & " Type", 3)
+         AddFormat(dtbData, "By " & TELLERASettings.BuildingTitleSingular, SetupCountAnalysisFormat.ByBuilding)
+         AddFormat(dtbData, "By " & TELLERASettings.BuildingTitleSingular & ", By " & TELLERASettings.RoomTitleSingular & " Type", SetupCountAnalysisFormat.ByBuildingByRoomType)
+         AddFormat(dtbData, "By " & TELLERASettings.RoomTitleSingular & " Type", SetupCountAnalysisFormat.ByRoomType)
 
          Formats = New DataView(dtbData)
       Catch ex As Exception
@@ -364,7 +364,7 @@ Public Class InactiveWebTemplates
          dtbData.Columns.Add("Description", Type.GetType("System.String"))
          dtbData.Columns.Add("ID", Type.GetType("System.Int32"))
 
-         AddFormat(dtbData, "Standard", 1)
+         AddFormat(dtbData, "Standard", InactiveWebTemplatesFormat.Standard)
 
          Formats = New DataView(dtbData)
       Catch ex As Exception
