@@ -240,10 +240,10 @@ Public Class ReservationSourceAnalysis
 
             ' Descriptions come from GetFormat, so the format list and the criteria page show
             ' identical names.
-            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.BySourceBookingDate), 1)
-            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.ByBuildingBySourceBookingDate), 2)
-            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.BySourceDateAdded), 3)
-            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.ByBuildingBySourceDateAdded), 4)
+            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.BySourceBookingDate), ReservationSourceAnalysisFormat.BySourceBookingDate)
+            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.ByBuildingBySourceBookingDate), ReservationSourceAnalysisFormat.ByBuildingBySourceBookingDate)
+            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.BySourceDateAdded), ReservationSourceAnalysisFormat.BySourceDateAdded)
+            AddFormat(myTable, GetFormat(ReservationSourceAnalysisFormat.ByBuildingBySourceDateAdded), ReservationSourceAnalysisFormat.ByBuildingBySourceDateAdded)
 
             Formats = New DataView(myTable)
         Catch ex As Exception

@@ -189,7 +189,7 @@ dt.Columns.Add("ID", Type.GetType("System.Int32"))
 
 ' ID 1 must equal SalesbyBookingFormat.Standard so that FormatID casts back to it
 ' in GetReport.
-Me.AddFormat(dt, GetFormat(SalesbyBookingFormat.Standard), 1)
+Me.AddFormat(dt, GetFormat(SalesbyBookingFormat.Standard), SalesbyBookingFormat.Standard)
 Me.Formats = New DataView(dt)
 
 Catch ex As Exception
@@ -218,9 +218,9 @@ dt.Columns.Add("ID", Type.GetType("System.Int32"))
 
 ' IDs 1 to 3 match the DisplayAmount values, and the selected ID is sent as
 ' @DisplayAmount.
-Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.NetSales), 1)
-Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.GrossSales), 2)
-Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.Discount), 3)
+Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.NetSales), DisplayAmount.NetSales)
+Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.GrossSales), DisplayAmount.GrossSales)
+Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.Discount), DisplayAmount.Discount)
 Dim dv As New DataView(dt)
 
 CType(Me.Form, frmReportSetupSales).cboDisplayAmount.DataSource = dv

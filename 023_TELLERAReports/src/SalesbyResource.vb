@@ -166,8 +166,8 @@ Public Class SalesbyResource
             Dim dt As New DataTable("Data")
             dt.Columns.Add("Description", Type.GetType("System.String"))
             dt.Columns.Add("ID", Type.GetType("System.Int32"))
-            Me.AddFormat(dt, GetFormat(SalesbyResourceFormat.ByBookingDate), 1)
-            Me.AddFormat(dt, GetFormat(SalesbyResourceFormat.ByDateAdded), 2)
+            Me.AddFormat(dt, GetFormat(SalesbyResourceFormat.ByBookingDate), SalesbyResourceFormat.ByBookingDate)
+            Me.AddFormat(dt, GetFormat(SalesbyResourceFormat.ByDateAdded), SalesbyResourceFormat.ByDateAdded)
             Me.Formats = New DataView(dt)
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
@@ -190,9 +190,9 @@ Public Class SalesbyResource
             Dim dt As New DataTable("Data")
             dt.Columns.Add("Description", Type.GetType("System.String"))
             dt.Columns.Add("ID", Type.GetType("System.Int32"))
-            Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.NetSales), 1)
-            Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.GrossSales), 2)
-            Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.Discount), 3)
+            Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.NetSales), DisplayAmount.NetSales)
+            Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.GrossSales), DisplayAmount.GrossSales)
+            Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.Discount), DisplayAmount.Discount)
             Dim dvw As New DataView(dt)
             CType(Me.Form, frmReportSetupSales).cboDisplayAmount.DataSource = dvw
             CType(Me.Form, frmReportSetupSales).cboDisplayAmount.DisplayMember = "Description"
