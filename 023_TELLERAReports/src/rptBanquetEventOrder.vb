@@ -174,7 +174,7 @@ Public Class rptBanquetEventOrder
             Else
 
                 Dim r As New rptBanquetEventOrderDetails_Columns
-                Dim r1 As New rptBanquetEventOrderDetails_Columns
+                Dim r2 As New rptBanquetEventOrderDetails_Columns
                 ' Each column gets its own view over the same table, so its RowFilter changes
                 ' neither dvwDetails nor the other column. The sort is copied to keep the item
                 ' order.
@@ -182,7 +182,7 @@ Public Class rptBanquetEventOrder
                 Dim CopyView2 As New DataView(dvwDetails.Table)
 
                 r.TempConnection = TempConnection
-                r1.TempConnection = TempConnection
+                r2.TempConnection = TempConnection
                 CopyView.Sort = dvwDetails.Sort
                 CopyView2.Sort = dvwDetails.Sort
                 'identify details that will display in first column
@@ -190,8 +190,8 @@ Public Class rptBanquetEventOrder
                 r.ShowUDFs = blnShowUDFs
 
                 'identify details that will display in second column
-                r1.DisplayPricing = blnDisplayPricing
-                r1.ShowUDFs = blnShowUDFs
+                r2.DisplayPricing = blnDisplayPricing
+                r2.ShowUDFs = blnShowUDFs
 
                 CopyView.RowFilter = "BookingID = " & intBookingID.ToString & " AND BEOColumn = 1"
 
@@ -208,14 +208,14 @@ Public Class rptBanquetEventOrder
 
                 CopyView2.RowFilter = "BookingID = " & intBookingID.ToString & " AND BEOColumn = 2"
                 If CopyView2.Count > 0 Then
-                    r1.MultipleCurrencies = CBool(CopyView2(0)("MultipleCurrencies"))
+                    r2.MultipleCurrencies = CBool(CopyView2(0)("MultipleCurrencies"))
                     If CopyView2(0)("MultipleCurrencies") = 0 Then
-                        r1.CurrencySymbol = CStr(CopyView2(0)("Symbol"))
-                        r1.TrailingSymbol = CBool(CopyView2(0)("TrailingSymbol"))
+                        r2.CurrencySymbol = CStr(CopyView2(0)("Symbol"))
+                        r2.TrailingSymbol = CBool(CopyView2(0)("TrailingSymbol"))
                     End If
                 End If
 
-                subDetailsColumn2.Report = r1
+                subDetailsColumn2.Report = r2
                 subDetailsColumn2.Report.DataSource = CopyView2
 
             End If
