@@ -181,7 +181,7 @@ Public Class frmReportSetupBookings
         Try
             If dgvBookings.RowSelected Is Nothing Then Throw New Exception("Select (highlight) an item from the list.", TELLERAException)
             ' The flag is set when the procedure reports any selected booking as not changed.
-            Dim strLockedBookings As Boolean, objChangeStatus As New frmChangeStatus
+            Dim blnLockedBookings As Boolean, objChangeStatus As New frmChangeStatus
             objChangeStatus.HideMultiple = True
             objChangeStatus.DefaultUpdateReservationStatus = True
             ' Nothing is written unless the dialog returns OK.
@@ -234,7 +234,7 @@ Public Class frmReportSetupBookings
                     ' Rows with Changed = 0 were left unchanged by the procedure, and any such row
                     ' gives the conflict message.
                     dtvBookings.RowFilter = "Changed = 0"
-                    If dtvBookings.Count > 0 Then strLockedBookings = True
+                    If dtvBookings.Count > 0 Then blnLockedBookings = True
                     If objChangeStatus.StatusType = BookingStatusType.Cancelled Then
                         ' This filter replaces the previous one, so every returned row with a
                         ' PAMID goes to UpdatePAM, changed or not.
@@ -245,7 +245,7 @@ Public Class frmReportSetupBookings
                 ' The data is reloaded from the database so the list drops or updates changed
                 ' items before the message appears.
                 FillBookings(True)
-                If Not strLockedBookings Then
+                If Not blnLockedBookings Then
                     MessageBox.Show("Changes made successfully.", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("One or more Bookings could not be changed due to a conflict.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
