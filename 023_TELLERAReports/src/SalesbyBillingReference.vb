@@ -122,7 +122,7 @@ Public Class SalesbyBillingReference
     Public Overrides Function GetReport() As DataDynamics.ActiveReports.ActiveReport
         Dim curReport As DataDynamics.ActiveReports.ActiveReport = Nothing
         Dim strDisplayAmount As String
-        Dim chkIncludeReportCriteria As Boolean   'Boolean indicating of the report Criteria should be included.
+        Dim blnIncludeReportCriteria As Boolean   'Boolean indicating of the report Criteria should be included.
         Try
             ' Generate report
             If MyBase.Form IsNot Nothing Then
@@ -134,7 +134,7 @@ Public Class SalesbyBillingReference
                 strDisplayAmount = GetDisplayAmount(intDisplayAmount)
                 ' IncludeReportCriteria is read only on this settings branch, so it stays False
                 ' while a form is open.
-                chkIncludeReportCriteria = CType(MyBase.GetSetting("IncludeReportCriteria", False), Boolean)
+                blnIncludeReportCriteria = CType(MyBase.GetSetting("IncludeReportCriteria", False), Boolean)
             End If
 
             ' Each format pairs its own report class with the matching LoadReportData format, and
@@ -161,7 +161,7 @@ Public Class SalesbyBillingReference
             End Select
             ' Both reports must be run before their pages exist, so the criteria pages are
             ' appended only after each Run.
-            If chkIncludeReportCriteria = True Then
+            If blnIncludeReportCriteria = True Then
                 ' The criteria pages are added to a report that uses these margins.
                 curReport.PageSettings.Margins = New DataDynamics.ActiveReports.Document.Margins(0.5F, 0.25F, 0.4F, 0.25F)
                 curReport.Run()
