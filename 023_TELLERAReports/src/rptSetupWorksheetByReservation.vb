@@ -198,7 +198,7 @@ Public Class rptSetupWorksheetByReservation
 
 	Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
 
-		Dim dvwSubDetails As rptSetupWorksheet_Details
+		Dim rptSubDetails As rptSetupWorksheet_Details
 
 		Try
 
@@ -234,8 +234,8 @@ Public Class rptSetupWorksheetByReservation
                 Me.SubReport.Top = Me.subBookingUDFs.Top
             End If
 
-			dvwSubDetails = New rptSetupWorksheet_Details
-			Me.SubReport.Report = dvwSubDetails
+			rptSubDetails = New rptSetupWorksheet_Details
+			Me.SubReport.Report = rptSubDetails
 			' The same view is filtered again for each booking and handed to the detail subreport.
 			' SubReportData must be set before the run, or this throws and ErrorHandler is called.
 			dvwDetails.RowFilter = "BookingID = " & intBookingID.ToString
