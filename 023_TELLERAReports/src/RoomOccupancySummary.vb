@@ -149,12 +149,12 @@ Public Class RoomOccupancySummary
 
     Private Function ReportData(ByVal intFormatID As Integer) As DataView
 
-        Dim datData As TELLERA.Common.DataAccessComponent = Nothing
+        Dim dac As TELLERA.Common.DataAccessComponent = Nothing
 
         Try
 
-            datData = New TELLERA.Common.DataAccessComponent
-            Dim paramCollection As SqlClient.SqlParameterCollection = datData.ParameterCollection()
+            dac = New TELLERA.Common.DataAccessComponent
+            Dim paramCollection As SqlClient.SqlParameterCollection = dac.ParameterCollection()
             Dim strOrderBy As String = String.Empty
             Dim viewData As DataView
 
@@ -175,16 +175,16 @@ Public Class RoomOccupancySummary
             Functions.SetReportingDatabase(Me.ReportType)
 
             If TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing Then
-                viewData = datData.Retrieve("tellera_RPT_RoomOccupancySummary", strOrderBy, paramCollection)
+                viewData = dac.Retrieve("tellera_RPT_RoomOccupancySummary", strOrderBy, paramCollection)
             Else
                 ' Add an addition parameter for the xml filter
                 paramCollection.Add("@BuildingList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[Building])
-                viewData = datData.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomOccupancySummary", strOrderBy, paramCollection)
+                viewData = dac.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, "tellera_RPT_RoomOccupancySummary", strOrderBy, paramCollection)
             End If
 
             'Free up resources
-            datData.Dispose()
-            datData = Nothing
+            dac.Dispose()
+            dac = Nothing
 
             paramCollection = Nothing
 
@@ -197,7 +197,7 @@ Public Class RoomOccupancySummary
 
         Finally
 
-            If datData IsNot Nothing Then datData.Dispose()
+            If dac IsNot Nothing Then dac.Dispose()
 
         End Try
 

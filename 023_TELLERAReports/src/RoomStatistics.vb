@@ -230,12 +230,12 @@ Public Class RoomStatistics
 
     Private Function LoadReportData(ByVal intFormatID As Integer) As DataView
 
-        Dim datData As TELLERA.Common.DataAccessComponent = Nothing
+        Dim dac As TELLERA.Common.DataAccessComponent = Nothing
 
         Try
 
-            datData = New TELLERA.Common.DataAccessComponent
-            Dim paramCollection As SqlClient.SqlParameterCollection = datData.ParameterCollection()
+            dac = New TELLERA.Common.DataAccessComponent
+            Dim paramCollection As SqlClient.SqlParameterCollection = dac.ParameterCollection()
             Dim viewData As DataView = Nothing
 
             paramCollection.Add("@ReportStartDate", SqlDbType.DateTime).Value = Me.StartDate
@@ -304,9 +304,9 @@ Public Class RoomStatistics
             If TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection Is Nothing OrElse Me.TempConnection IsNot Nothing Then
 
                 If Me.TempConnection Is Nothing Then
-                    viewData = datData.Retrieve(strStoredProc, strOrderBy, paramCollection)
+                    viewData = dac.Retrieve(strStoredProc, strOrderBy, paramCollection)
                 Else
-                    viewData = datData.Retrieve(Me.TempConnection, strStoredProc, strOrderBy, paramCollection)
+                    viewData = dac.Retrieve(Me.TempConnection, strStoredProc, strOrderBy, paramCollection)
                 End If
 
             Else
@@ -316,12 +316,12 @@ Public Class RoomStatistics
                 paramCollection.Add("@EventTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[EventType])
                 paramCollection.Add("@GroupTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[GroupType])
                 paramCollection.Add("@RoomTypeList", SqlDbType.Xml).Value = Me.GetFilterXML(ReportConstraintType.[RoomType])
-                viewData = datData.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, strStoredProc, strOrderBy, paramCollection)
+                viewData = dac.Retrieve(TELLERA.Common.DataAccessComponent.ReportingDatabaseConnection, strStoredProc, strOrderBy, paramCollection)
             End If
 
             ' Free up resources
-            datData.Dispose()
-            datData = Nothing
+            dac.Dispose()
+            dac = Nothing
 
             paramCollection = Nothing
 
@@ -330,7 +330,7 @@ Public Class RoomStatistics
         Catch ex As Exception
 
             ErrorHandler(ex)
-            If datData IsNot Nothing Then datData.Dispose()
+            If dac IsNot Nothing Then dac.Dispose()
             Return Nothing
 
         End Try
