@@ -159,9 +159,7 @@ Public Class EarlyCheckoutReport
             PC.Add("@UserID", SqlDbType.Int).Value = TELLERAUser.ID
             PC.Add("@BookingStartsOnly", SqlDbType.Bit).Value = Me.Form.BookingStartsOnly
 
-            Dim intReportType As ReportFormat = CType(intFormatID, ReportFormat)
-
-            Select Case intReportType
+            Select Case CType(intFormatID, ReportFormat)
 
                 Case ReportFormat.Standard
                     strSortExpression = "BookingDate, TimeEventStart, GroupName, RoomDescription"
