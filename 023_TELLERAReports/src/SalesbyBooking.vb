@@ -150,8 +150,7 @@ Else
 End If
 
 ' Any FormatID other than Standard leaves oReport as Nothing.
-Dim nFormat As SalesbyBookingFormat = CType(Me.FormatID, SalesbyBookingFormat)
-Select Case nFormat
+Select Case CType(Me.FormatID, SalesbyBookingFormat)
 	Case SalesbyBookingFormat.Standard
 		oReport = New rptSalesByBooking()
 		' Format 1 is Standard, and currency symbol ID 0 is passed.
