@@ -135,20 +135,20 @@ Public Class rptRoomCardQRCode
         Dim qrCode = qrEncoder.Encode(json)
         ' The bitmap has one pixel per module, and picQRCode's Zoom mode scales it up to the
         ' 4-inch box.
-        Dim rlt = New System.Drawing.Bitmap(qrCode.Matrix.Width, qrCode.Matrix.Height)
+        Dim bmpQRCode = New System.Drawing.Bitmap(qrCode.Matrix.Width, qrCode.Matrix.Height)
 
         For x As Integer = 0 To (qrCode.Matrix.Width - 1)
             For y As Integer = 0 To (qrCode.Matrix.Height - 1)
                 ' A True cell is a dark module.
                 If qrCode.Matrix.InternalArray(x, y) = True Then
-                    rlt.SetPixel(x, y, Drawing.Color.Black)
+                    bmpQRCode.SetPixel(x, y, Drawing.Color.Black)
                 Else
-                    rlt.SetPixel(x, y, Drawing.Color.White)
+                    bmpQRCode.SetPixel(x, y, Drawing.Color.White)
                 End If
             Next
         Next
 
-        Return rlt
+        Return bmpQRCode
 
     End Function
 
