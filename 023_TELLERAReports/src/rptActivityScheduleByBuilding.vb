@@ -129,7 +129,7 @@ Public Class rptActivityScheduleByBuilding
 #End Region
 #Region "Building Group"
 
-  Private Sub ghBuildingDescription_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ghBuildingID.Format
+  Private Sub ghBuildingID_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ghBuildingID.Format
     Try
       ghBuildingID.AddBookmark(txtBuildingDescription.Text)
     Catch ex As Exception

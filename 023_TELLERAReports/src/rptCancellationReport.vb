@@ -72,7 +72,7 @@ Public Class rptCancellationReport
         End Try
     End Sub
 
-    Private Sub DateHeading_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghDate.Format
+    Private Sub ghDate_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghDate.Format
         Try
             ' Adds one bookmark per date group, using the date text as formatted by the user's
             ' long date format.

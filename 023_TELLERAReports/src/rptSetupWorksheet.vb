@@ -129,7 +129,7 @@ Public Class rptSetupWorksheet
 
     End Sub
 
-    Private Sub DateHeading_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghDate.Format
+    Private Sub ghDate_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghDate.Format
 
         Try
 

@@ -108,7 +108,7 @@ Public Class rptSetupWorksheetByBuilding
         End Try
     End Sub
 
-    Private Sub DateHeading_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghBuildingID.Format
+    Private Sub ghBuildingID_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghBuildingID.Format
         Try
             ' Adds one bookmark per building group, under the building description.
             Me.ghBuildingID.AddBookmark(txtBuilding.Text)

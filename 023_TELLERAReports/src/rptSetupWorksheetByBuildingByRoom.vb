@@ -117,7 +117,7 @@ Public Class rptSetupWorksheetByBuildingByRoom
         End Try
     End Sub
 
-    Private Sub DateHeading_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghRoomDescription.Format
+    Private Sub ghRoomDescription_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghRoomDescription.Format
         Try
             ' Adds one bookmark per room for navigation.
             Me.ghRoomDescription.AddBookmark(Me.txtRoom.Text)

@@ -161,7 +161,7 @@ Public Class rptSetupWorksheetByReservation
 
 	End Sub
 
-	Private Sub DateHeading_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghDate.Format
+	Private Sub ghDate_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghDate.Format
         Try
 
             ' This adds one bookmark per booking date for report navigation.

@@ -69,7 +69,7 @@ Public Class rptUndefinedSetups
         End Try
     End Sub
 
-    Private Sub DateHeading_Format(ByVal sender As Object, ByVal e As EventArgs) Handles ghDate.Format
+    Private Sub ghDate_Format(ByVal sender As Object, ByVal e As EventArgs) Handles ghDate.Format
         Try
             ' Adds one bookmark per date group, using the date as formatted by FormatDateLong.
             ghDate.AddBookmark(txtBookingDate.Text)
