@@ -104,7 +104,7 @@ Public Class rptAgeingReportByGroup
         End Try
     End Sub
 
-    Private Sub rptAgeingReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptAgeingReportByGroup_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         Try
 

@@ -811,7 +811,7 @@ Public Class rptBillingWorksheet
 
         End Try
     End Sub
-    Private Sub rptConfirmation_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptBillingWorksheet_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         'Configure Report Items
         Try
             lblGroup.Text = Common.Globals.Variables.TELLERASettings.GroupTitleSingular & ":"
@@ -889,7 +889,7 @@ Public Class rptBillingWorksheet
     ''' The header fields copied in ghReservationID_Format therefore belong to the current
     ''' reservation. Null values become empty strings through Nz.
     ''' </summary>
-    Private Sub rptConfirmation_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptBillingWorksheet_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
             strEventName = CType(Fields("EventName").Value, String)
             strPhone = CType(Common.Globals.Functions.Nz(Fields("Phone").Value, String.Empty), String)

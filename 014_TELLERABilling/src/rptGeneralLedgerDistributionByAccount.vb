@@ -76,7 +76,7 @@ Public Class rptGeneralLedgerDistributionByAccount
         End Try
     End Sub
 
-    Private Sub rptStatementDetails_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptGeneralLedgerDistributionByAccount_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblGroup.Text = TELLERASettings.GroupTitleSingular
 

@@ -116,7 +116,7 @@ Public Class rptInvoiceDetail
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub rptConfirmation_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptInvoiceDetail_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblCompanyName.Text = TELLERASettings.CompanyName
             lblGroup.Text = TELLERASettings.GroupTitleSingular
@@ -201,7 +201,7 @@ Public Class rptInvoiceDetail
     ''' <param name="sender"></param>
     ''' <param name="eArgs"></param>
     ''' <remarks></remarks>
-    Private Sub rptConfirmation_FetchData(ByVal sender As Object, ByVal eArgs As ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+    Private Sub rptInvoiceDetail_FetchData(ByVal sender As Object, ByVal eArgs As ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Try
             ' Each field goes through Nz, so a null reads as an empty string and the
             ' fields after it are still read for that record.

@@ -170,7 +170,7 @@ Public Class rptStatementSummary
   ''' Caches the current row's contact and address fields for the group heading subreport built in
   ''' ghGroupID_Format.
   ''' </summary>
-  Private Sub rptConfirmation_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
+  Private Sub rptStatementSummary_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
     Try
       strPhone = CStr(Common.Globals.Functions.Nz(Me.Fields.Item("Phone").Value, String.Empty))
       strFax = CStr(Common.Globals.Functions.Nz(Me.Fields.Item("Fax").Value, String.Empty))

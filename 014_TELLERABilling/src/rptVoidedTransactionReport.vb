@@ -74,7 +74,7 @@ Public Class rptVoidedTransactionReport
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+    Private Sub rptVoidedTransactionReport_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
         Try
             txtFirstDate.OutputFormat = Variables.TELLERAUser.FormatDateShort
             txtSecondDate.OutputFormat = Variables.TELLERAUser.FormatDateShort

@@ -90,7 +90,7 @@ Public Class rptListViewReport
 
   End Sub
 
-  Private Sub rptLiteViewReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+  Private Sub rptListViewReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
     ' The columns are built at report start, before any section is formatted.
     SetListView()
   End Sub

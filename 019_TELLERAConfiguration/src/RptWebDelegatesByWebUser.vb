@@ -433,7 +433,7 @@ Public Class rptWebDelegatesByWebUser
 		End Try
 	End Sub
 
-	Private Sub rptWebDelegatesReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+	Private Sub rptWebDelegatesByWebUser_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 		Try
 
 			lblTELLERA.Text = DataAccessComponent.TELLERAProduct

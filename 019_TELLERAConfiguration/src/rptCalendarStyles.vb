@@ -43,7 +43,7 @@ Public Class rptCalendarStyles
     ''' <summary>
     ''' Set once at report start, since the product name is the same in every page footer.
     ''' </summary>
-    Private Sub rptEventTypes_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCalendarStyles_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct
         Catch ex As Exception

@@ -38,7 +38,7 @@ Public Class rptCategoryWebSettings
         End Try
     End Sub
 
-    Private Sub rptCategories_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptCategoryWebSettings_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = TELLERA.Common.DataAccessComponent.TELLERAProduct
             ' Replaces the stored cutoff time format with the user's, set here so every detail row

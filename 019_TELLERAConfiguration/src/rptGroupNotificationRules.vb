@@ -187,7 +187,7 @@ Public Class rptGroupNotificationRules
     ''' Sets the titles, headings and time formats from settings before any section is
     ''' formatted.
     ''' </summary>
-    Private Sub rptNotificationRules_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptGroupNotificationRules_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         Try
             lblReportTitle.Text = strReportName
             ' The line break splits the heading over two lines to fit the narrow column.

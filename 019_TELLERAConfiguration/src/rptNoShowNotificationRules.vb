@@ -203,7 +203,7 @@ Public Class rptNoShowNotificationRules
         End Try
     End Sub
 
-    Private Sub rptNotificationRules_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptNoShowNotificationRules_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
 
             Me.lblReportTitle.Text = strReportName

@@ -63,7 +63,7 @@ Public Class rptPackages
     ''' <summary>
     ''' ReportStart fires once per run, so the product name is set before any footer prints.
     ''' </summary>
-    Private Sub rptAttachmentTypes_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+    Private Sub rptPackages_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = TELLERAProduct
         Catch ex As Exception

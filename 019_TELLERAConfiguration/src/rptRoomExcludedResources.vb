@@ -96,7 +96,7 @@ Partial Public Class rptRoomExcludedResources
 
     End Sub
 
-    Private Sub rptRoomFeatures_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptRoomExcludedResources_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct
         Catch ex As Exception

@@ -64,7 +64,7 @@ Public Class rptWebSecurityTemplatesRoles
     End Sub
 
 
-    Private Sub rptWebTemplatesCategories_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
+    Private Sub rptWebSecurityTemplatesRoles_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         Try
             lblTELLERA.Text = TELLERAProduct
         Catch ex As Exception

@@ -41,7 +41,7 @@ Public Class rptWebTemplatesBookingRules
         End Try
     End Sub
 
-    Private Sub rptWebTemplates_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptWebTemplatesBookingRules_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblTELLERA.Text = DataAccessComponent.TELLERAProduct
             ' Replaces the designer's "0" format with the user's time format.

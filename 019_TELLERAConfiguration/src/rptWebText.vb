@@ -39,7 +39,7 @@ Public Class rptWebText
         End Try
     End Sub
 
-    Private Sub rptWebTexts_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptWebText_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             ' This is set once per run, so every page footer shows the same product name.
             lblTELLERA.Text = Common.DataAccessComponent.TELLERAProduct

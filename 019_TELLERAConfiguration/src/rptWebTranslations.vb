@@ -61,7 +61,7 @@ Public Class rptWebTranslations
 
     End Sub
 
-    Private Sub rptFeatures_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptWebTranslations_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         Try
 

@@ -35,7 +35,7 @@ Public Class rptWordMergeFormat
         End Try
     End Sub
 
-    Private Sub rptEventTypes_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptWordMergeFormat_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             ' Runs once before any section formats, so every page header shows this name.
             lblReportName.Text = strReportName

@@ -101,7 +101,7 @@ Partial Public Class rptBookWeekly
     ''' The start date, time format and date format are read here when the report runs. Set the
     ''' properties before running; if StartDate is never set, the dates start at DateTime.MinValue.
     ''' </summary>
-    Private Sub rptBook_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptBookWeekly_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.CompanyName
             lblRooms.Text = Common.Globals.Variables.TELLERASettings.RoomTitlePlural

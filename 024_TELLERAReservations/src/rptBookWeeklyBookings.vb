@@ -429,7 +429,7 @@ Partial Public Class rptBookWeeklyBookings
     ''' Sizes the label pools before any row is formatted. Bookings and StartDate must already be
     ''' set, and DataSource must yield DataRowView rows.
     ''' </summary>
-    Private Sub rptBookBookings_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptBookWeeklyBookings_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Dim intMax As Integer
         Dim lblEventLabel As DataDynamics.ActiveReports.Label
         Dim lblSetupTeardownLabel As DataDynamics.ActiveReports.Label

@@ -2,7 +2,7 @@ Public Class rptConfirmationTransactions
     Property CurrencySymbol As String
     Property TrailingSymbol As Boolean
 
-    Private Sub rptTransactionReport_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+    Private Sub rptConfirmationTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Try
             ' Set CurrencySymbol and TrailingSymbol before running; the amount and both totals
             ' share this format.

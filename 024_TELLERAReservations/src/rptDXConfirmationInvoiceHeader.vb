@@ -32,7 +32,7 @@ Public Class rptDXConfirmationInvoiceHeader
         End Set
     End Property
 
-    Private Sub rptDXConfirmationHeader_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
+    Private Sub rptDXConfirmationInvoiceHeader_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         '---Rename top labels with institution-specific names---------
         lblBillingReference.Text = Variables.TELLERASettings.BillingReferenceTitleSingular & ":"
         lblPONumber.Text = Variables.TELLERASettings.PONumberTitle & ":"

@@ -18,7 +18,7 @@ Public Class rptDXEmailMessage
 
 #Region " Private Methods "
 
-  Private Sub rptDXConfirmation_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+  Private Sub rptDXEmailMessage_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
     Me.lblTELLERA.Text = DataAccessComponent.TELLERAProduct
     Me.lblCompanyName.Text = TELLERASettings.CompanyName
 

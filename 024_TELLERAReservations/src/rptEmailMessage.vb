@@ -39,7 +39,7 @@ Public Class rptEmailMessage
         End Try
     End Sub
 
-    Private Sub rptEventScheduleByDate_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptEmailMessage_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             ' Set at report start so the format applies before the first email is formatted.
             txtDateSent.OutputFormat = TELLERAUser.FormatDateTimeFull

@@ -48,7 +48,7 @@ Public Class rptGroupsStatusExceptions
         End Try
     End Sub
 
-    Private Sub rptGroups_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+    Private Sub rptGroupsStatusExceptions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         Try
             ' Headings take the site's own terms from settings, replacing the designer text, so a
             ' singular title of "Group" yields "Group Status Exceptions".

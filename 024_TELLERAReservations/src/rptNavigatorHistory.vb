@@ -70,7 +70,7 @@ Handles PageHeader.Format
     End Sub
 #End Region
 
-    Private Sub rptGroups_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptNavigatorHistory_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             ' Set at report start so every row's date uses the user's short date-time format.
             txtDate.OutputFormat = Variables.TELLERAUser.FormatDateTimeShort

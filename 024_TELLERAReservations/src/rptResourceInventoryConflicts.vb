@@ -49,7 +49,7 @@ Partial Public Class rptResourceInventoryConflicts
 
 #Region "Private Methods"
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub rptResourceInventoryConflicts_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Try
             ' Set in ReportStart so every row uses the user's formats. If any step throws, the
             ' remaining fields keep the designer's Nothing format and print unformatted.

@@ -37,7 +37,7 @@ Public Class rptServiceOrderManagement
         End Try
     End Sub
 
-    Private Sub rptSetupWorksheet_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub rptServiceOrderManagement_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Try
             lblGroup.Text = TELLERASettings.GroupTitleSingular
             lblBuildingRoom.Text = TELLERASettings.BuildingTitleSingular & "/" & TELLERASettings.RoomTitleSingular
