@@ -178,7 +178,7 @@ Public Class BrowseForm
         End Try
     End Sub
 
-    Private Sub lvwBrowse_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvBrowse.KeyUp
+    Private Sub dgvBrowse_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvBrowse.KeyUp
         Try
             If e.KeyCode = Keys.Delete Then
                 If btnDelete.Enabled AndAlso btnDelete.Visible Then

@@ -367,7 +367,7 @@ Public Class LabelComboBox
 
 #Region " SelectText Change "
 
-    Private Sub MenuComboBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lblText.KeyUp
+    Private Sub lblText_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lblText.KeyUp
         If Me.DesignMode = False Then
 
             Dim strSelectText As String

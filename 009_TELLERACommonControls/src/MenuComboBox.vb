@@ -423,7 +423,7 @@ Public Class MenuComboBox
         SetTextSize()
     End Sub
 
-    Private Sub MenuComboBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lblText.KeyUp
+    Private Sub lblText_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lblText.KeyUp
         ' The text is read before the focus changes below.
         Dim strName As String = cboMenu.Text
         Select Case e.KeyCode

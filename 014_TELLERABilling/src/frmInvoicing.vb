@@ -71,7 +71,7 @@ Public Class frmInvoicing
 #End Region ' Form Events
 
 
-    Private Sub chkShowZeroBalances_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHideZeroBalances.CheckedChanged
+    Private Sub chkHideZeroBalances_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHideZeroBalances.CheckedChanged
         SetListBox()
     End Sub
     

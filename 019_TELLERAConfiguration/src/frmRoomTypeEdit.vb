@@ -94,7 +94,7 @@ Partial Public Class frmRoomTypeEdit
 		drawSvgImg(currBytes)
 	End Sub
 
-	Private Sub UploadImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUploadImage.Click
+	Private Sub btnUploadImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUploadImage.Click
 		If (opnImage.ShowDialog() = DialogResult.OK) Then
 			Try
 				Dim imgExtension As String = System.IO.Path.GetExtension(opnImage.FileName)

@@ -57,7 +57,7 @@ Public Class frmAnalyze
         OpenItem()
     End Sub
 
-    Private Sub mnuOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuColumns.Click
+    Private Sub mnuColumns_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuColumns.Click
         SetColumns()
     End Sub
 

@@ -21,7 +21,7 @@ Partial Public Class frmDataExtractionEdit
         RemoveFilter()
     End Sub
 
-    Private Sub btnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnResetFilter.Click
+    Private Sub btnResetFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnResetFilter.Click
         ' Passing True resets the filter instead of removing only the selection.
         RemoveFilter(True)
     End Sub

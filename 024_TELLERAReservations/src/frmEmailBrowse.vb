@@ -4,7 +4,7 @@ Partial Class frmEmailBrowse
         InitializeComponent()
     End Sub
 
-    Private Sub mnuView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnView.Click
+    Private Sub btnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnView.Click
         EditItem()
     End Sub
 

@@ -57,7 +57,7 @@ Partial Public Class frmGroupAssignWebUsers
     ''' <summary>
     ''' Assign GroupWebUsers Data To Database
     ''' </summary>
-    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFinish.Click
+    Private Sub btnFinish_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFinish.Click
         AssignGroup()
     End Sub
 

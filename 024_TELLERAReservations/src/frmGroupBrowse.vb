@@ -864,7 +864,7 @@ Partial Public Class frmGroupBrowse
 
 	End Sub
 
-	Private Sub btnGroupMore_Click(sender As System.Object, e As System.EventArgs) Handles btnGroupTools.Click
+	Private Sub btnGroupTools_Click(sender As System.Object, e As System.EventArgs) Handles btnGroupTools.Click
 
 		ctxGroupMore.Show(pnlGroupControl, New Drawing.Point((CType((btnGroupTools.Left), Integer)), (CType((btnGroupTools.Top + btnGroupTools.Height), Integer))))
 

@@ -292,7 +292,7 @@ Partial Public Class frmReservationWizard
     End Sub
 
     '************************* Panel 2 Functions **************************
-    Private Sub AddAll_Click(sender As Object, e As EventArgs) Handles btnAddAll.Click
+    Private Sub btnAddAll_Click(sender As Object, e As EventArgs) Handles btnAddAll.Click
         ' Add All always moves dates, whichever search method is checked.
         MoveDatesSpecificRoom(ListAction.AddAll)
     End Sub
@@ -318,7 +318,7 @@ Partial Public Class frmReservationWizard
             MoveDatesSpecificRoom(ListAction.Remove)
         End If
     End Sub
-    Private Sub RemoveAll_Click(sender As Object, e As EventArgs) Handles btnRemoveAll.Click
+    Private Sub btnRemoveAll_Click(sender As Object, e As EventArgs) Handles btnRemoveAll.Click
         If rdoStandard.Checked Then
             MoveRoomsStandard(ListAction.RemoveAll)
         ElseIf rdoBestFit.Checked Then
