@@ -33,7 +33,7 @@ Public Class frmTELLERADatabaseEdit
         Me.Close()
     End Sub
 
-    Private Sub frmNotificationDatabaseEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTELLERADatabaseEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

@@ -138,7 +138,7 @@ Public Class CalendarDropDown
 
     End Sub
 
-    Private Sub TELLERACalendarDropDown_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CalendarDropDown_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 

@@ -77,7 +77,7 @@ Public Class ReportPreviewForm
         Export = 301
     End Enum
 
-    Private Sub frmReportPreview_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ReportPreviewForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' wParam 0 stops the viewer repainting and 1 resumes it; Finally always resumes it so a
         ' failed load does not leave the viewer frozen.

@@ -120,7 +120,7 @@ Public Class frmChangeStatus
 
 #Region "Form Events"
 
-    Private Sub frmBookChangeStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmChangeStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

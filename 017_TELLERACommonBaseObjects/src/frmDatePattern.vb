@@ -194,7 +194,7 @@ Public Class frmDatePattern
 
   End Sub
 
-  Private Sub frmReservationDatePattern_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+  Private Sub frmDatePattern_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
     FillForm()
 

@@ -134,7 +134,7 @@ Public Class frmSetUDFValue
 
     End Sub
 
-    Private Sub frmReservationWizardUDFValue_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSetUDFValue_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FillForm()
 

@@ -41,7 +41,7 @@ Public Class frmBuildingHours
     Me.Close()
   End Sub
 
-  Private Sub frmReservationDatePattern_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub frmBuildingHours_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     FillForm()
   End Sub
 

@@ -25,7 +25,7 @@ Public Class frmCalculationAssign
 
 #End Region
 
-    Private Sub frmCalculationManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCalculationAssign_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

@@ -50,7 +50,7 @@ Public Class frmFeatureResourcePicker
         SelectResource()
     End Sub
 
-    Private Sub frmResourcePicker_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmFeatureResourcePicker_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         FillForm()
 

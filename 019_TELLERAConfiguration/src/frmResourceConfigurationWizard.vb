@@ -4,7 +4,7 @@ Imports TELLERA.Common.Globals
 Public Class frmResourceConfigurationWizard
 	Private intCategoryID As Integer
 
-	Private Sub frmRoomConfigurationWizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+	Private Sub frmResourceConfigurationWizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 		FillForm()
 	End Sub
 

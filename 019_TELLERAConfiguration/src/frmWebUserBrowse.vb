@@ -14,7 +14,7 @@ Public Class frmWebUserBrowse
 
 #Region " Form Events "
 
-    Private Sub frmWebUserBrowseNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWebUserBrowse_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

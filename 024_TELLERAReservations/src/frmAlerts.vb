@@ -73,7 +73,7 @@ Public Class frmAlerts
         End Try
     End Sub
 
-    Private Sub frmGroupAlerts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAlerts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

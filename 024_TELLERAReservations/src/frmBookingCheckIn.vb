@@ -1,7 +1,7 @@
 Public Class frmBookingCheckIn
 #Region "Event Methods"
 #Region "Close Button"
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCloseBookings.Click
+    Private Sub btnCloseBookings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCloseBookings.Click
         Me.Close()
     End Sub
 #End Region
@@ -12,7 +12,7 @@ Public Class frmBookingCheckIn
 #End Region
 #Region "Form"
     Private _activated As Boolean
-    Private Sub frmCheckInStatus_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmBookingCheckIn_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Try
             ' Focus moves to the start date only on the first activation, not each time the form
             ' is reactivated.
@@ -25,7 +25,7 @@ Public Class frmBookingCheckIn
             Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub frmCheckInStatus_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmBookingCheckIn_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             ' The building is always saved. The other filters are saved only when a valid entry is
             ' selected, so an invalid choice does not overwrite the stored default.
@@ -38,7 +38,7 @@ Public Class frmBookingCheckIn
             Common.Globals.Functions.ErrorHandler(ex)
         End Try
     End Sub
-    Private Sub frmCheckInStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBookingCheckIn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 #End Region

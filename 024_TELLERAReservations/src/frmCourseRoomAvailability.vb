@@ -54,7 +54,7 @@ Public Class frmCourseRoomAvailability
 #End Region
 
 #Region "Form Events"
-    Private Sub frmRoomAvailability_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCourseRoomAvailability_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FillForm()
 

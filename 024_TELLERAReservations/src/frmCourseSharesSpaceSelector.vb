@@ -50,7 +50,7 @@ Public Class frmCourseSharesSpaceSelector
         End Set
     End Property
 
-    Private Sub frmSharesSpaceSelector_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCourseSharesSpaceSelector_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

@@ -570,7 +570,7 @@ Partial Public Class frmDashboard
         End Try
     End Sub
 
-    Private Sub frmReminderBrowse_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+    Private Sub frmDashboard_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         blnClosing = True
     End Sub
 

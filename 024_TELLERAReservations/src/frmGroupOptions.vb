@@ -4,7 +4,7 @@ Public Class frmGroupOptions
 
 #Region " Form Events "
 
-  Private Sub frmBookOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+  Private Sub frmGroupOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     FillForm()
   End Sub
 

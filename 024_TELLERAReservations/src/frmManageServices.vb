@@ -17,14 +17,14 @@ Public Class frmManageServices
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
-    Private Sub frmServiceManagementMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmManageServices_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         blnClosing = True
         Me.SaveSOSettings()
         If blnSaveGridView = True Then
             Common.Controls.Variables.TELLERAGridSettings.Save(Me, Me.gvData, String.Empty, 0, Nothing)
         End If
     End Sub
-    Private Sub frmCustomMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub frmManageServices_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Me.FillForm()
     End Sub
     Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles dgvResults.DoubleClick, btnOpen.Click

@@ -56,7 +56,7 @@ Public Class frmManageServicesOptions
 
 #Region "Control Events"
 
-    Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmManageServicesOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

@@ -36,7 +36,7 @@ Public Class frmNavigatorCourseDatesRooms
 
 #Region " Event Handlers "
 
-    Private Sub frmNavigator_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNavigatorCourseDatesRooms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
 

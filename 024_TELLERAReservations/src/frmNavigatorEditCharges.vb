@@ -76,7 +76,7 @@ Public Class frmNavigatorEditCharges
 
     End Sub
 
-    Private Sub frmEditCharges_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmNavigatorEditCharges_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Fill the form with appropriate data.
         Call FillForm()
@@ -87,7 +87,7 @@ Public Class frmNavigatorEditCharges
     ''' Pending edits are saved on close. The hold open flag is then cleared whatever its value was
     ''' when the form opened.
     ''' </summary>
-    Private Sub frmEditCharges_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNavigatorEditCharges_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         ' Focus moves off the grid first so that a cell still being edited is committed, and its
         ' change flagged, before SaveCharges runs.

@@ -23,7 +23,7 @@ Public Class frmNavigatorToolsResourceDetails
         End Set
     End Property
 
-    Private Sub frmNavigatorToolsPriceNotes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmNavigatorToolsResourceDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         FillForm()
     End Sub
 

@@ -47,7 +47,7 @@ Public Class frmReservationOpen
         End Try
     End Sub
 
-    Private Sub frmOpenReservation_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReservationOpen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillForm()
     End Sub
     Private Sub txtID_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtID.DoubleClick

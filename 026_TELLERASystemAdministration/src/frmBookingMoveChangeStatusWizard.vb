@@ -14,7 +14,7 @@ Public Class frmBookingMoveChangeStatusWizard
 
 #Region "Load"
 
-    Private Sub frmMoveCancelBookingWizard_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmBookingMoveChangeStatusWizard_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         FillForm()
 

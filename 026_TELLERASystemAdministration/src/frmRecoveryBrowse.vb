@@ -33,7 +33,7 @@ Public Class frmRecoveryBrowse
 
     End Sub
 
-    Private Sub frmRecovery_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRecoveryBrowse_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.FillForm()
 
     End Sub

@@ -81,7 +81,7 @@ Public Class frmReservationChangeWizard
     ''' Binds the property list and applies the user's short date format before the first
     ''' EnableNext.
     ''' </summary>
-    Private Sub frmGroupChangeWizard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmReservationChangeWizard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Text = "Change Reservation Wizard"
 

@@ -13,7 +13,7 @@ Public Class frmSQLQuery
         InitializeComponent()
     End Sub
 
-    Private Sub frmDatabaseManagement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSQLQuery_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The database list is filled before the first query window opens, so the selector has a
         ' value before anything can be executed.
         SetDatabases()
