@@ -71,7 +71,7 @@ Public Class frmScenarioImport
       ' When the check returns -9999, the first domain is selected so the term list below is built
       ' for a listed domain. An empty list makes SelectedIndex = 0 throw, which goes to
       ' ErrorHandler.
-      If cboDomain.CheckValueSelected() = -9999 Then
+      If cboDomain.CheckValueSelected() = Constants.EMSIDNothing Then
         cboDomain.SelectedIndex = 0
       End If
 
@@ -82,7 +82,7 @@ Public Class frmScenarioImport
           Exit For
         End If
       Next
-      If cboTerm.CheckValueSelected() = -9999 Then
+      If cboTerm.CheckValueSelected() = Constants.EMSIDNothing Then
         cboTerm.SelectedIndex = 0
       End If
 
@@ -118,7 +118,7 @@ Public Class frmScenarioImport
   Private Sub FillList()
     Try
       Me.Cursor = Cursors.WaitCursor
-      If cboTerm.CheckValueSelected() = -9999 Then
+      If cboTerm.CheckValueSelected() = Constants.EMSIDNothing Then
         cboTerm.SelectedIndex = 0
       End If
 

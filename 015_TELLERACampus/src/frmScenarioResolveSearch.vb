@@ -407,7 +407,7 @@ Public Class frmScenarioResolveSearch
 
             ' A return of -9999 means nothing is selected. It is replaced by 0 here, while
             ' MoveNext instead rejects -9999 as a missing room type.
-            If Me.cboRoomType.CheckValueSelected() = -9999 Then
+            If Me.cboRoomType.CheckValueSelected() = Constants.EMSIDNothing Then
 
                 Me.cboRoomType.SelectedValue = 0
 
@@ -469,7 +469,7 @@ Public Class frmScenarioResolveSearch
             If Me.pnlSearch.Visible = True Then
 
                 '## Check for some required fields
-                If Me.cboRoomType.CheckValueSelected() = -9999 Then
+                If Me.cboRoomType.CheckValueSelected() = Constants.EMSIDNothing Then
 
                     Throw New Exception(Variables.TELLERASettings.RoomTitleSingular & " Type is required.", Variables.TELLERAException)
 

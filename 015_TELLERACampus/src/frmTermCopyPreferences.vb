@@ -22,7 +22,7 @@ Public Class frmTermCopyPreferences
         Try
 
             ' -9999 means the click left nothing selected, so the first domain is used instead.
-            If cboCopyDomain.CheckValueSelected() = -9999 Then ' if nothing is selected after clicking in the combo 
+            If cboCopyDomain.CheckValueSelected() = Constants.EMSIDNothing Then ' if nothing is selected after clicking in the combo 
                 cboCopyDomain.SelectedIndex = 0
             End If
 
