@@ -498,7 +498,6 @@ Public Class Picker
     ''' </summary>
     Private Sub Picker_VisibleChanged(ByVal Sender As Object, ByVal EventArgs As System.EventArgs) Handles Me.VisibleChanged
         Try
-            'TELLERA1-63
             If TypeOf Me.Parent Is TabPage Then
                 dgvAvailable.SetLastColumnWidth()
                 dgvSelected.SetLastColumnWidth()
@@ -591,7 +590,7 @@ Public Class Picker
         ''--If the sequencing buttons are active, set them according to selected items.
         If blnSequenceSelectedItems Then EnableSequenceButtons()
 
-        ''-- TELLERA1-76 show the text box so the user can manually enter the sequence number.
+        ''-- Show the text box so the user can manually enter the sequence number.
         If blnSequenceSelectedItemsTextBox Then
             lblSequenceTextBox.Visible = True
             txtSequenceTextBox.Visible = True
@@ -601,7 +600,7 @@ Public Class Picker
         ' handlers are attached after the first fill, so the category setup above does not go
         ' through them.
         AddHandler cboParent.SelectionChangeCommitted, AddressOf chkShowInactive_CheckedChanged
-        AddHandler cboParent.SelectedValueValidated, AddressOf chkShowInactive_CheckedChanged  'TELLERA1-60
+        AddHandler cboParent.SelectedValueValidated, AddressOf chkShowInactive_CheckedChanged
     End Sub
 
     Private Sub SetCategories()
@@ -615,7 +614,7 @@ Public Class Picker
                     cboParent.DataSource = List.BuildingCategories(intCategoryBuildingID, True)
                 End If
 
-                ' TELLERA1-85 - default display is "Select Section" instead of "All Sections"
+                ' Default display is "Select Section" instead of "All Sections"
                 cboParent.SelectNothing()
         End Select
     End Sub
@@ -651,7 +650,6 @@ Public Class Picker
                     If cboParent.CheckValueSelected = Constants.EMSIDNothing OrElse Not cboParent.SelectedValue = -1 Then
                         dv.RowFilter &= " AND CategoryID = " & cboParent.CheckValueSelected
                     End If
-                    'TELLERA1-60
                 Case Else
                     If cboParent.CheckValueSelected = Constants.EMSIDNothing Then cboParent.SelectedValue = -1
             End Select
@@ -766,7 +764,6 @@ Public Class Picker
                     strItems = Mid(strItems, 1, strItems.Length - 1)
 
 
-                    ' TELLERA1-45
                     If strFilterAvailable <> String.Empty Then
                         ' Combining the IN list with the available filter means a row only moves
                         ' if the available grid's own rules still place it there.
@@ -815,7 +812,6 @@ Public Class Picker
                     If strItems = String.Empty Then Exit Sub
                     strItems = Mid(strItems, 1, strItems.Length - 1)
 
-                    ' TELLERA1-45
                     If strFilterSelected <> String.Empty Then
                         ' Likewise, only rows the selected filter still matches are moved back.
                         strItems = strFilterSelected & " AND ID In (" & strItems & ")"
@@ -1091,7 +1087,6 @@ Public Class Picker
             dvwItems.Sort = strOldSort
 
 
-            ' TELLERA1-45
             For Each stcSeq In lstSequence
                 ' New sequences are written only after the enumeration, because each write
                 ' re-filters dvwItems to a single ID.
