@@ -609,7 +609,7 @@ Public Class Picker
                 lblParent.Text = "Category:"
                 If intCategoryBuildingID = 0 Then
                     ' Building ID 0 means no building was set, so the full category list is used.
-                    cboParent.DataSource = List.Categories(-9999, True, True, True, False, False, False, False, True, False)
+                    cboParent.DataSource = List.Categories(Constants.EMSIDNothing, True, True, True, False, False, False, False, True, False)
                 Else
                     cboParent.DataSource = List.BuildingCategories(intCategoryBuildingID, True)
                 End If
