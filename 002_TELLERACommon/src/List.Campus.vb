@@ -310,7 +310,7 @@ Partial Public Class List
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & CStr(Constants.All)
             Else
-                strFilter &= " AND ID <> " & CStr(-1)
+                strFilter &= " AND ID <> " & CStr(Constants.All)
             End If
         End If
         If intIncludeID <> Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
@@ -344,7 +344,7 @@ Partial Public Class List
         colParameters = dacData.ParameterCollection
 
         'build filter 
-        strFilter = "SISID <> '" & CStr(0) & "' AND ID <> " & CStr(-1)
+        strFilter = "SISID <> '" & CStr(0) & "' AND ID <> " & CStr(Constants.All)
         ' Search results never include the none (SISID '0') or all (ID -1) entries, whatever the
         ' flags say. With both flags False the list is empty.
         If blnShowActive = False Then strFilter &= " AND Active = 0"
@@ -458,14 +458,14 @@ Partial Public Class List
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & CStr(Constants.None)
             Else
-                strFilter &= " AND ID <> " & CStr(0)
+                strFilter &= " AND ID <> " & CStr(Constants.None)
             End If
         End If
         If blnShowAll = False Then
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & CStr(Constants.All)
             Else
-                strFilter &= " AND ID <> " & CStr(-1)
+                strFilter &= " AND ID <> " & CStr(Constants.All)
             End If
         End If
         If intIncludeID <> Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
@@ -509,7 +509,7 @@ Partial Public Class List
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & CStr(Constants.All)
             Else
-                strFilter &= " AND ID <> " & CStr(-1)
+                strFilter &= " AND ID <> " & CStr(Constants.All)
             End If
         End If
 
