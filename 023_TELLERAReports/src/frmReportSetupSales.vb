@@ -18,7 +18,7 @@ Public Class frmReportSetupSales
     ''' -1 means no single group ("(all)"). It matches the ID of the "(all)" row added to the group
     ''' list and the lowest value numGroupID accepts.
     ''' </summary>
-    Private intGroupID As Integer = Common.Constants.EMSIDAll
+    Private intGroupID As Integer = Common.Constants.All
 #End Region
 
     Public WriteOnly Property EnableNoCharges() As Boolean
@@ -61,7 +61,7 @@ Public Class frmReportSetupSales
                 Dim dvwInactive As DataView = List.Groups(False, False)
                 Dim drwInactive As DataRow = dvwInactive.Table.NewRow
                 drwInactive("Description") = "(all)"
-                drwInactive("ID") = Common.Constants.EMSIDAll
+                drwInactive("ID") = Common.Constants.All
                 drwInactive("Active") = 1
                 drwInactive("GroupStatusID") = GroupStatus.All
                 dvwInactive.Table.Rows.Add(drwInactive)
@@ -73,7 +73,7 @@ Public Class frmReportSetupSales
                 Me.txtGroup.Visible = False
                 Me.btnResetGroup.Visible = False
             Else
-                If Me.intGroupID = Common.Constants.EMSIDAll Then
+                If Me.intGroupID = Common.Constants.All Then
                     Me.txtGroup.Text = "(all)"
                 End If
             End If
@@ -100,7 +100,7 @@ Public Class frmReportSetupSales
 
     Private Sub btnResetGroup_Click(sender As System.Object, e As System.EventArgs) Handles btnResetGroup.Click
         Try
-            intGroupID = Common.Constants.EMSIDAll
+            intGroupID = Common.Constants.All
             Me.txtGroup.Text = "(all)"
         Catch eError As Exception
             Functions.ErrorHandler(eError)
@@ -167,7 +167,7 @@ Public Class frmReportSetupSales
                         Dim dvwInactive As DataView = List.Groups(False, False)
                         Dim drwInactive As DataRow = dvwInactive.Table.NewRow
                         drwInactive("Description") = "(all)"
-                        drwInactive("ID") = Common.Constants.EMSIDAll
+                        drwInactive("ID") = Common.Constants.All
                         drwInactive("Active") = 1
                         drwInactive("GroupStatusID") = GroupStatus.All
                         dvwInactive.Table.Rows.Add(drwInactive)
@@ -182,7 +182,7 @@ Public Class frmReportSetupSales
                     ' -9999 means nothing is selected. Falling back to the "(all)" row keeps
                     ' SelectedItem from being Nothing on the next line.
                     If Me.cboGroup.CheckValueSelected = Common.Constants.EMSIDNothing Then
-                        Me.cboGroup.SelectedValue = Common.Constants.EMSIDAll
+                        Me.cboGroup.SelectedValue = Common.Constants.All
                     End If
 
                     Dim drvGroup As DataRowView = CType(Me.cboGroup.SelectedItem, DataRowView)
