@@ -219,7 +219,6 @@ Public Class ResourceStatistics
             Select Case CType(FormatID, ResourceStatisticsFormat)
                 Case ResourceStatisticsFormat.Detail
                     rpt = New rptResourceStatistics
-                    ' The 1 is ResourceStatisticsFormat.Detail.
                     rpt.DataSource = LoadReportData(ResourceStatisticsFormat.Detail)
                     CType(rpt, rptResourceStatistics).ReportComment = BuildReportComment()
             End Select
@@ -239,8 +238,7 @@ Public Class ResourceStatistics
             tbl.Columns.Add("Description", Type.GetType("System.String"))
             tbl.Columns.Add("ID", Type.GetType("System.Int32"))
 
-            ' The ID 1 must stay equal to ResourceStatisticsFormat.Detail, which GetReport and
-            ' LoadReportData switch on.
+            ' The ID is ResourceStatisticsFormat.Detail, which GetReport and LoadReportData switch on.
             AddFormat(tbl, "Detail", ResourceStatisticsFormat.Detail)
 
             Formats = New DataView(tbl)

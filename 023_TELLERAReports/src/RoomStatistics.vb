@@ -129,8 +129,6 @@ Public Class RoomStatistics
             Select Case CType(Me.FormatID, RoomStatistics.RoomStatisticsFormat)
                 Case Reports.RoomStatistics.RoomStatisticsFormat.DetailByBuilding
                     rpt = New rptRoomStatistics
-                    ' The literal IDs 1 to 4 in these cases equal the matching
-                    ' RoomStatisticsFormat values.
                     rpt.DataSource = LoadReportData(RoomStatisticsFormat.DetailByBuilding)
 
                     ' Set the report comment

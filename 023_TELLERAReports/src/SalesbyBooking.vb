@@ -153,7 +153,7 @@ End If
 Select Case CType(Me.FormatID, SalesbyBookingFormat)
 	Case SalesbyBookingFormat.Standard
 		oReport = New rptSalesByBooking()
-		' Format 1 is Standard, and currency symbol ID 0 is passed.
+		' Currency symbol ID 0 is passed.
 		oReport.DataSource = Me.LoadReportData(SalesbyBookingFormat.Standard, 0)
 		CType(oReport, rptSalesByBooking).ReportComment = Me.BuildReportComment(String.Empty)
 		CType(oReport, rptSalesByBooking).DisplayAmount = strDisplayAmount
@@ -186,8 +186,7 @@ Dim dt As New DataTable("Data")
 dt.Columns.Add("Description", Type.GetType("System.String"))
 dt.Columns.Add("ID", Type.GetType("System.Int32"))
 
-' ID 1 must equal SalesbyBookingFormat.Standard so that FormatID casts back to it
-' in GetReport.
+' The ID is the enum value, so FormatID casts back to SalesbyBookingFormat in GetReport.
 Me.AddFormat(dt, GetFormat(SalesbyBookingFormat.Standard), SalesbyBookingFormat.Standard)
 Me.Formats = New DataView(dt)
 
@@ -215,7 +214,7 @@ Dim dt As New DataTable("Data")
 dt.Columns.Add("Description", Type.GetType("System.String"))
 dt.Columns.Add("ID", Type.GetType("System.Int32"))
 
-' IDs 1 to 3 match the DisplayAmount values, and the selected ID is sent as
+' The IDs are the DisplayAmount values, and the selected ID is sent as
 ' @DisplayAmount.
 Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.NetSales), DisplayAmount.NetSales)
 Me.AddFormat(dt, GetDisplayAmount(DisplayAmount.GrossSales), DisplayAmount.GrossSales)

@@ -200,8 +200,7 @@ Public Class SalesbyGroup
             ' unset.
             Select Case CType(Me.FormatID, SalesbyGroup.SalesbyGroupFormat)
                 Case TELLERA.Reports.SalesbyGroup.SalesbyGroupFormat.ByBookingDate
-                    ' Format 1 maps to ByBookingDate, and 0 is passed as the currency symbol
-                    ' ID.
+                    ' 0 is passed as the currency symbol ID.
                     rpt.DataSource = LoadReportData(SalesbyGroupFormat.ByBookingDate, 0)
                     CType(rpt, rptSalesByGroup).ReportComment = BuildReportComment("(Booking Dates)")
                 Case TELLERA.Reports.SalesbyGroup.SalesbyGroupFormat.ByDateAdded

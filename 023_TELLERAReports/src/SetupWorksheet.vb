@@ -110,8 +110,8 @@ Public Class SetupWorksheet
       DataAccessComponent.PersistConnection = True
 
       ' With a reservation, SetFormats offers only formats 3 and 8, and both use the
-      ' by-reservation layout. Forcing 3 pins the layout choice only; the LoadReportData calls
-      ' below still sort by FormatID.
+      ' by-reservation layout. Forcing ByReservation (3) pins the layout choice only; the
+      ' LoadReportData calls below still sort by FormatID.
       If intReservationID <> 0 Then
         intFormatID = SetupWorksheetFormat.ByReservation
       End If

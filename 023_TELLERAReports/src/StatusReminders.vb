@@ -147,8 +147,7 @@ End Enum
 			Select Case CType(FormatID, StatusRemindersFormat)
 				Case StatusRemindersFormat.ByBookingDate
 					rpt = New rptStatusRemindersByBookingDate
-					' Passes the literal 1 rather than FormatID, so it must stay equal to
-					' StatusRemindersFormat.ByBookingDate.
+					' Passes the format member rather than FormatID.
 					rpt.DataSource = LoadReportData(StatusRemindersFormat.ByBookingDate)
 					CType(rpt, rptStatusRemindersByBookingDate).ReportComment = BuildReportComment("")
 				Case StatusRemindersFormat.ByStatusDate

@@ -79,8 +79,7 @@ Public Class WaitList
             Select Case CType(FormatID, WaitListFormats)
                 Case WaitListFormats.Standard
                     rptSpecific = New rptWaitList
-                    ' The value 1 is WaitListFormats.Standard, passed directly instead of
-                    ' FormatID.
+                    ' WaitListFormats.Standard is passed directly instead of FormatID.
                     rptSpecific.DataSource = LoadReportData(WaitListFormats.Standard)
                     ' An empty date type adds no suffix to the period.
                     DirectCast(rptSpecific, rptWaitList).ReportComment = BuildReportComment("")

@@ -142,7 +142,6 @@ Public Class frmReportSetupProductionAreaReport
     Private Sub cboCategory_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCategory.SelectionChangeCommitted, cboCategory.SelectedValueValidated
 
         Try
-            ' -9999 is the SelectNothingFlag value.
             If cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboCategory.SelectedIndex = 0
             End If

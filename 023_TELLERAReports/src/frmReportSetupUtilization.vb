@@ -92,7 +92,7 @@ Public Class frmReportSetupUtilization
             'regardless of the Windows region setting
             blnWeekStartsMonday = (Weekday(#1/1/1900#, FirstDayOfWeek.System) = vbSunday)
 
-            'get today's day of week
+            'get the day of week of this month's first day
             'If Mo is the 1st day of the week, add one
             dtmMonthStart = DateSerial(Year(GetTodayOffSet()), Month(GetTodayOffSet()), 1)
             intMonthStartDow = Weekday(dtmMonthStart, FirstDayOfWeek.System)
