@@ -675,7 +675,7 @@ Public Class frmEditPricing
 
                 ' Sent with wParam 0 before the per-row pass. The Finally block sends the same
                 ' message with 1, so it is undone even if loading fails.
-                SendMessage(Me.dgvPricing.Handle, Constants.WM_SETREDRAW, 0, 0)
+                SendMessage(Me.dgvPricing.Handle, WM_SETREDRAW, 0, 0)
 
                 If Me.dgvPricing.Rows.Count <= 250 Then
                     For Each row As DataGridViewRow In Me.dgvPricing.Rows
@@ -691,7 +691,7 @@ Public Class frmEditPricing
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
-            SendMessage(Me.dgvPricing.Handle, Constants.WM_SETREDRAW, 1, 0)
+            SendMessage(Me.dgvPricing.Handle, WM_SETREDRAW, 1, 0)
             Invalidate(True)
             Cursor = Cursors.Default
         End Try

@@ -264,9 +264,9 @@ Partial Public Class Book
         Dim objLabel As Control
         Dim intIdx As Integer
 
-        ' &HB is WM_SETREDRAW; wParam 0 stops this control painting while labels are removed.
+        ' WM_SETREDRAW with wParam 0 stops this control painting while labels are removed.
         ' Painting stays off after this method returns until it is sent again with 1.
-        SendMessage(Me.Handle, &HB, 0, 0)
+        SendMessage(Me.Handle, WM_SETREDRAW, 0, 0)
 
         Dim alblTempBookings As New ArrayList
 

@@ -26,7 +26,7 @@ Partial Public Class Book
             SetupBook()
             ' Repainting the control and all its children comes after SetupBook so the finished
             ' layout is drawn in one pass.
-            SendMessage(Me.Handle, &HB, 1, 0)
+            SendMessage(Me.Handle, WM_SETREDRAW, 1, 0)
             Me.Invalidate(True)
             Dim intBuildingCount As Integer = mcbBuilding.DataSource.Count
             ' AndAlso binds tighter than OrElse. The book loads without prompting when prompting
@@ -323,7 +323,7 @@ Partial Public Class Book
                         pnlBookingsBody.Height = 0
                         pnlRoomsBody.Height = 0
                         mcbBuilding.DroppedDown = True
-                        SendMessage(Me.Handle, &HB, 1, 0)
+                        SendMessage(Me.Handle, WM_SETREDRAW, 1, 0)
                         Me.Invalidate(True)
                     Else
                         mcbBuilding.SelectedValue = intOldBuildingID

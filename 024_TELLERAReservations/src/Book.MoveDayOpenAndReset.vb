@@ -297,7 +297,7 @@ Partial Public Class Book
             System.Windows.Forms.Application.DoEvents()
             Me.Cursor = Cursors.WaitCursor
             'Prevent screen flicker
-            SendMessage(Me.Handle, Constants.WM_SETREDRAW, 0, 0)
+            SendMessage(Me.Handle, WM_SETREDRAW, 0, 0)
 
             'Some colors
             Dim clrFore As System.Drawing.Color

@@ -1132,10 +1132,10 @@ Public Class frmBrowseCalendar
 
                 Me.Cursor = Cursors.WaitCursor
 
-                ' Message 11 is WM_SETREDRAW. wParam 0 stops the results tab repainting while the
+                ' wParam 0 of WM_SETREDRAW stops the results tab repainting while the
                 ' calendar and grid are rebuilt. Both exits below send the matching call with
                 ' wParam 1, and a new exit must do the same or the tab stays frozen.
-                SendMessage(tabResults.Handle, Constants.WM_SETREDRAW, 0, 0)
+                SendMessage(tabResults.Handle, WM_SETREDRAW, 0, 0)
 
                 ' A zero month or year means SetCalendarDates has run since the last load, so the
                 ' month is taken again from the combos even when the caller passed False.
@@ -1150,7 +1150,7 @@ Public Class frmBrowseCalendar
                     Me.calCalendar.UnlockNavigation()
                     Me.mcbBrowse.Enabled = True
                     Me.lblBrowseFor.Enabled = True
-                    SendMessage(tabResults.Handle, Constants.WM_SETREDRAW, 1, 0)
+                    SendMessage(tabResults.Handle, WM_SETREDRAW, 1, 0)
                     Me.Invalidate(True)
                     Me.blnSettingCalendar = False
                     Exit Sub
@@ -1291,7 +1291,7 @@ Public Class frmBrowseCalendar
                         Me.calCalendar.LockHeaderSelectors = False
                 End Select
 
-                SendMessage(tabResults.Handle, Constants.WM_SETREDRAW, 1, 0)
+                SendMessage(tabResults.Handle, WM_SETREDRAW, 1, 0)
                 Me.Invalidate(True)
 
                 Me.blnSettingCalendar = False

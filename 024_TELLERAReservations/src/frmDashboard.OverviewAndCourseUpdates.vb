@@ -222,7 +222,7 @@ Partial Public Class frmDashboard
 			Cursor = Cursors.WaitCursor
 			' Turns panel redrawing off while the bars are rebuilt. The matching call with 1 is in
 			' the Finally block, so redrawing comes back even after an exception.
-			SendMessage(pnlExecutiveOverviewDetails.Handle, Constants.WM_SETREDRAW, 0, 0)
+			SendMessage(pnlExecutiveOverviewDetails.Handle, WM_SETREDRAW, 0, 0)
 
 			If intMaxRecordCount > 0 Then
 				For Each dvr As DataRowView In objDataView
@@ -240,7 +240,7 @@ Partial Public Class frmDashboard
 
 			If pnlExecutiveOverviewDetails Is Nothing = False Then
 				pnlExecutiveOverviewDetails.Visible = True
-				SendMessage(pnlExecutiveOverviewDetails.Handle, Constants.WM_SETREDRAW, 1, 0)
+				SendMessage(pnlExecutiveOverviewDetails.Handle, WM_SETREDRAW, 1, 0)
 				Invalidate(True)
 				Cursor = Cursors.Default
 				System.Windows.Forms.Application.DoEvents()

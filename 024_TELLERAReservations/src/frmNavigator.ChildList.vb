@@ -48,7 +48,7 @@ Partial Public Class frmNavigator
                 ' Message 11 goes out with wParam 0 here and with wParam 1 in the Finally block
                 ' under the same condition, followed by Invalidate(True). Keep both conditions
                 ' identical or the form is left in the state set here.
-                SendMessage(Me.Handle, Constants.WM_SETREDRAW, 0, 0)
+                SendMessage(Me.Handle, WM_SETREDRAW, 0, 0)
             End If
 
             Dim dvwSource As DataView = Nothing
@@ -293,7 +293,7 @@ Partial Public Class frmNavigator
             ' Must match the condition before the Try so that every redraw switched off is
             ' switched back on. DoEvents lets the repaint run before returning.
             If blnInitialFormLoad = False AndAlso TypeOf treNode Is ReservationNode Then
-                SendMessage(Me.Handle, Constants.WM_SETREDRAW, 1, 0)
+                SendMessage(Me.Handle, WM_SETREDRAW, 1, 0)
                 Me.Invalidate(True)
                 System.Windows.Forms.Cursor.Current = Cursors.Default
                 Application.DoEvents()

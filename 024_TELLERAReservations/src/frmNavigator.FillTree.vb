@@ -27,9 +27,9 @@ Partial Public Class frmNavigator
 
 		Try
 
-			' 0x0B is WM_SETREDRAW, and wParam 0 stops the form repainting. The Finally block
+			' WM_SETREDRAW with wParam 0 stops the form repainting. The Finally block
 			' always sends 1 again, so every exit path, including an error, turns drawing back on.
-			SendMessage(Me.Handle, &HB, 0, 0) 'Disables screen redrawing
+			SendMessage(Me.Handle, WM_SETREDRAW, 0, 0) 'Disables screen redrawing
 
 			tpgTabPage = tabNavigator.SelectedTab
 			treSavedTreeNode = Nothing
@@ -327,7 +327,7 @@ Partial Public Class frmNavigator
 		Finally
 			Common.DataAccessComponent.PersistConnection = False
 			treNavigator.Visible = True
-			SendMessage(Me.Handle, &HB, 1, 0) 'Enables screen redrawing
+			SendMessage(Me.Handle, WM_SETREDRAW, 1, 0) 'Enables screen redrawing
 			' Child controls are invalidated too, since nothing was painted while redraw was off.
 			Me.Invalidate(True)
 			System.Windows.Forms.Cursor.Current = Cursors.Default

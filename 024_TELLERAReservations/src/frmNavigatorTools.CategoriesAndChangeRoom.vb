@@ -485,7 +485,7 @@ Partial Public Class frmNavigatorTools
         Catch ex As Exception
             ErrorHandler(ex)
         Finally
-            SendMessage(Me.pnlCopyBookingDetails.Handle, 11, 1, 0)
+            SendMessage(Me.pnlCopyBookingDetails.Handle, WM_SETREDRAW, 1, 0)
             Me.Invalidate(True)
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             ' Lets pending messages run, so the invalidated controls repaint before the method

@@ -222,7 +222,7 @@ Partial Public Class frmReservationWizard
 			If blnMoveNext = True Then
 				' The same message is sent again in Finally with 1 in place of 0. The two calls
 				' must stay paired.
-				SendMessage(pnlWizardBase.Handle, 11, 0, 0)
+				SendMessage(pnlWizardBase.Handle, WM_SETREDRAW, 0, 0)
 
 			End If
 
@@ -410,7 +410,7 @@ Partial Public Class frmReservationWizard
 		Finally
 			System.Windows.Forms.Cursor.Current = Cursors.Default
 			If blnMoveNext = True Then
-				SendMessage(pnlWizardBase.Handle, 11, 1, 0)
+				SendMessage(pnlWizardBase.Handle, WM_SETREDRAW, 1, 0)
 				pnlWizardBase.Invalidate(True)
 			End If
 		End Try
