@@ -63,7 +63,7 @@ Partial Public Class List
 
 
     Public Shared Function CampusCourseTypes(ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean) As DataView
-        Return CampusCourseTypes(blnShowNone, blnShowAll, Constants.EMSIDNothing)
+        Return CampusCourseTypes(blnShowNone, blnShowAll, Common.Constants.EMSIDNothing)
     End Function
 
     ''' <summary>
@@ -91,7 +91,7 @@ Partial Public Class List
         End If
 
         ' -9999 is the sentinel the two-argument overload passes for "no extra ID".
-        If intIncludeID <> Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
+        If intIncludeID <> Common.Constants.EMSIDNothing AndAlso strFilter <> String.Empty Then
             strFilter = "(" & strFilter & ") OR ID = " & intIncludeID
         End If
 
@@ -137,7 +137,7 @@ Partial Public Class List
 
     Public Shared Function CancelReasons(ByVal blnShowNone As Boolean) As DataView
         ' By default only active reasons are shown, and no extra ID is included.
-        Return CancelReasons(blnShowNone, True, False, Constants.EMSIDNothing)
+        Return CancelReasons(blnShowNone, True, False, Common.Constants.EMSIDNothing)
     End Function
 
     Public Shared Function CancelReasons(ByVal blnShowNone As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -145,7 +145,7 @@ Partial Public Class List
     End Function
 
     Public Shared Function CancelReasons(ByVal blnShowNone As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return CancelReasons(blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
+        Return CancelReasons(blnShowNone, blnShowActive, blnShowInactive, Common.Constants.EMSIDNothing)
     End Function
 
     ''' <summary>
@@ -230,23 +230,23 @@ Partial Public Class List
     Public Shared Function Categories() As DataView
         ' By default the user-specified row (-3) is hidden, room charge categories are shown, only
         ' active rows are shown, and no user (0) is sent.
-        Return Categories(False, True, True, False, Constants.EMSIDNothing, 0)
+        Return Categories(False, True, True, False, Common.Constants.EMSIDNothing, 0)
     End Function
 
     Public Shared Function Categories(ByVal blnShowUserSpecified As Boolean) As DataView
-        Return Categories(blnShowUserSpecified, True, True, False, Constants.EMSIDNothing, 0)
+        Return Categories(blnShowUserSpecified, True, True, False, Common.Constants.EMSIDNothing, 0)
     End Function
 
     Public Shared Function Categories(ByVal blnShowUserSpecified As Boolean, ByVal blnShowRoomCharge As Boolean) As DataView
-        Return Categories(blnShowUserSpecified, blnShowRoomCharge, True, False, Constants.EMSIDNothing, 0)
+        Return Categories(blnShowUserSpecified, blnShowRoomCharge, True, False, Common.Constants.EMSIDNothing, 0)
     End Function
 
     Public Shared Function Categories(ByVal intUserID As Integer) As DataView
-        Return Categories(False, False, True, False, Constants.EMSIDNothing, intUserID)
+        Return Categories(False, False, True, False, Common.Constants.EMSIDNothing, intUserID)
     End Function
 
     Public Shared Function Categories(ByVal intUserID As Integer, ByVal blnShowRoomCharge As Boolean) As DataView
-        Return Categories(False, blnShowRoomCharge, True, False, Constants.EMSIDNothing, intUserID)
+        Return Categories(False, blnShowRoomCharge, True, False, Common.Constants.EMSIDNothing, intUserID)
     End Function
 
 
@@ -259,11 +259,11 @@ Partial Public Class List
     End Function
 
     Public Shared Function Categories(ByVal blnShowUserSpecified As Boolean, ByVal blnShowRoomCharge As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return Categories(blnShowUserSpecified, blnShowRoomCharge, blnShowActive, blnShowInactive, Constants.EMSIDNothing, 0)
+        Return Categories(blnShowUserSpecified, blnShowRoomCharge, blnShowActive, blnShowInactive, Common.Constants.EMSIDNothing, 0)
     End Function
 
     Public Shared Function Categories(ByVal blnShowUserSpecified As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return Categories(blnShowUserSpecified, True, blnShowActive, blnShowInactive, Constants.EMSIDNothing, 0)
+        Return Categories(blnShowUserSpecified, True, blnShowActive, blnShowInactive, Common.Constants.EMSIDNothing, 0)
     End Function
 
     Public Shared Function Categories(ByVal blnShowUserSpecified As Boolean, ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -344,34 +344,34 @@ Partial Public Class List
                                     ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                     ByVal blnShowNOT As Boolean) As DataView
         ' Overloads without a user pass -9999, so the user parameters are not sent at all.
-        Return Categories(Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False, _
-                        False, Constants.EMSIDNothing, False)
+        Return Categories(Common.Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False, _
+                        False, Common.Constants.EMSIDNothing, False)
     End Function
     Public Shared Function Categories(ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean,
                                     ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean,
                                    ByVal blnShowNOT As Boolean, ByVal blnShowNotificationRulesExist As Boolean) As DataView
-        Return Categories(Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False,
-                        False, Constants.EMSIDNothing, False, blnShowNotificationRulesExist)
+        Return Categories(Common.Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False,
+                        False, Common.Constants.EMSIDNothing, False, blnShowNotificationRulesExist)
     End Function
 
     Public Shared Function Categories(ByVal intUserID As Integer, ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
                                     ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                     ByVal blnShowNOT As Boolean) As DataView
         Return Categories(intUserID, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False, _
-                        False, Constants.EMSIDNothing, False)
+                        False, Common.Constants.EMSIDNothing, False)
     End Function
 
     Public Shared Function Categories(ByVal intUserID As Integer, ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
                                     ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                    ByVal blnShowNOT As Boolean, ByVal blnUseCategoryProcess As Boolean) As DataView
         Return Categories(intUserID, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False,
-                        False, Constants.EMSIDNothing, blnUseCategoryProcess)
+                        False, Common.Constants.EMSIDNothing, blnUseCategoryProcess)
     End Function
 
     Public Shared Function Categories(ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
                                     ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                     ByVal blnShowNOT As Boolean, ByVal intIncludeID As Integer) As DataView
-        Return Categories(Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False, _
+        Return Categories(Common.Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, False, _
                         False, intIncludeID, False)
     End Function
 
@@ -385,22 +385,22 @@ Partial Public Class List
     Public Shared Function Categories(ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
                                    ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                    ByVal blnShowNOT As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowNone As Boolean) As DataView
-        Return Categories(Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll, _
-                       blnShowNone, Constants.EMSIDNothing, False)
+        Return Categories(Common.Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll, _
+                       blnShowNone, Common.Constants.EMSIDNothing, False)
     End Function
 
     Public Shared Function Categories(ByVal intUserID As Integer, ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
                                    ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                    ByVal blnShowNOT As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowNone As Boolean) As DataView
         Return Categories(intUserID, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll, _
-                       blnShowNone, Constants.EMSIDNothing, False)
+                       blnShowNone, Common.Constants.EMSIDNothing, False)
     End Function
 
     Public Shared Function Categories(ByVal blnShowCAT As Boolean, ByVal blnShowRSO As Boolean, ByVal blnShowRES As Boolean, _
                                    ByVal blnShowACT As Boolean, ByVal blnShowATT As Boolean, ByVal blnShowROM As Boolean, _
                                    ByVal blnShowNOT As Boolean, ByVal blnShowAll As Boolean, ByVal blnShowNone As Boolean, _
                                    ByVal intIncludeID As Integer) As DataView
-        Return Categories(Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll, _
+        Return Categories(Common.Constants.EMSIDNothing, blnShowCAT, blnShowRSO, blnShowRES, blnShowACT, blnShowATT, blnShowROM, blnShowNOT, blnShowAll, _
                       blnShowNone, intIncludeID, False)
     End Function
 
@@ -436,7 +436,7 @@ Partial Public Class List
         ' With -9999 the procedure receives neither @UserID nor @UseCategoryProcess, so
         ' blnUseCategoryProcess has no effect without a user. @ShowNotificationRulesExist is
         ' always sent.
-        If intUserID <> Constants.EMSIDNothing Then
+        If intUserID <> Common.Constants.EMSIDNothing Then
             dbp.Add("@UserID", SqlDbType.Int).Value = intUserID
             dbp.Add("@UseCategoryProcess", SqlDbType.Bit).Value = blnUseCategoryProcess
         End If
@@ -683,7 +683,7 @@ Partial Public Class List
 
     Public Shared Function CategoryGroups(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean) As DataView
         ' By default only active groups are shown, and -9999 excludes nothing.
-        Return CategoryGroups(intCategoryID, blnShowNone, blnShowAll, True, False, Constants.EMSIDNothing)
+        Return CategoryGroups(intCategoryID, blnShowNone, blnShowAll, True, False, Common.Constants.EMSIDNothing)
     End Function
 
     Public Shared Function CategoryGroups(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, ByVal blnShowAll As Boolean, ByVal intExcludeID As Integer) As DataView
@@ -734,7 +734,7 @@ Partial Public Class List
         End If
 
         'Exclude group if necessary
-        If intExcludeID <> Constants.EMSIDNothing AndAlso _
+        If intExcludeID <> Common.Constants.EMSIDNothing AndAlso _
            intExcludeID > 0 Then
             If strFilter = String.Empty Then
                 strFilter = "ID <> " & intExcludeID
@@ -756,7 +756,7 @@ Partial Public Class List
 
     Public Shared Function CategoryServices(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean) As DataView
         ' By default only active services are shown, and -9999 is appended as the include ID.
-        Return CategoryServices(intCategoryID, blnShowNone, True, False, Constants.EMSIDNothing)
+        Return CategoryServices(intCategoryID, blnShowNone, True, False, Common.Constants.EMSIDNothing)
     End Function
 
     Public Shared Function CategoryServices(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, ByVal intIncludeID As Integer) As DataView
@@ -765,7 +765,7 @@ Partial Public Class List
 
     Public Shared Function CategoryServices(ByVal intCategoryID As Integer, ByVal blnShowNone As Boolean, _
                                         ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return CategoryServices(intCategoryID, blnShowNone, blnShowActive, blnShowInactive, Constants.EMSIDNothing)
+        Return CategoryServices(intCategoryID, blnShowNone, blnShowActive, blnShowInactive, Common.Constants.EMSIDNothing)
     End Function
 
     ''' <summary>
@@ -909,7 +909,7 @@ Partial Public Class List
     End Function
 
     Public Shared Function Currencies(ByVal blnShowActive As Boolean, ByVal blnShowInactive As Boolean) As DataView
-        Return Currencies(blnShowActive, blnShowInactive, Constants.EMSIDNothing)
+        Return Currencies(blnShowActive, blnShowInactive, Common.Constants.EMSIDNothing)
     End Function
 
     Public Shared Function Currencies(ByVal intIncludeID As Integer) As DataView

@@ -50,7 +50,7 @@ Partial Public Class frmPaymentEntryBrowse
         If TELLERA.Common.Globals.Variables.TELLERAUser.Type = TELLERA.Common.Constants.UserType.Employee OrElse TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.FullProcessAccess) Then
             ' -9999 is treated as no department selected. Users who can pick a department get the
             ' first one when their own is not in the list.
-            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing AndAlso cboDepartment.DataSource.Count > 0 Then
+            If cboDepartment.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing AndAlso cboDepartment.DataSource.Count > 0 Then
                 cboDepartment.SelectedIndex = 0
             End If
         End If
@@ -99,7 +99,7 @@ Partial Public Class frmPaymentEntryBrowse
                 Throw New Exception("Transaction Date is required.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
-            If Me.cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
+            If Me.cboDepartment.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 cboDepartment.Focus()
                 Throw New Exception("Department is required.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If
@@ -133,7 +133,7 @@ Partial Public Class frmPaymentEntryBrowse
                 Throw New Exception("Transaction Date is required.", TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
-            If Me.cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing Then
+            If Me.cboDepartment.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 ' A department is required only from users who can see the combo.
                 If TELLERA.Common.Globals.Variables.TELLERAUser.Type = TELLERA.Common.Constants.UserType.Employee OrElse TELLERA.Common.Globals.Variables.TELLERAUser.SecurityAccess(TELLERA.Common.Constants.SecurityProcess.FullProcessAccess) Then
                     cboDepartment.Focus()

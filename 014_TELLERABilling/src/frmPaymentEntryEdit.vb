@@ -183,7 +183,7 @@ Partial Public Class frmPaymentEntryEdit
         Try
             ' -9999 means nothing is selected. The first department is used so its
             ' TransactionLockDays can be read.
-            If cboDepartment.CheckValueSelected = Common.Constants.EMSIDNothing AndAlso cboDepartment.DataSource.Count > 0 Then
+            If cboDepartment.CheckValueSelected = Constants.EMSIDNothing AndAlso cboDepartment.DataSource.Count > 0 Then
                 cboDepartment.SelectedIndex = 0
             End If
 
@@ -223,7 +223,7 @@ Partial Public Class frmPaymentEntryEdit
         Try
             ' Falls back to the first currency, so the Symbol and TrailingSymbol reads below have
             ' a row.
-            If cboCurrency.CheckValueSelected = Common.Constants.EMSIDNothing Then
+            If cboCurrency.CheckValueSelected = Constants.EMSIDNothing Then
                 cboCurrency.SelectedIndex = 0
             End If
 
@@ -838,7 +838,7 @@ Partial Public Class frmPaymentEntryEdit
                 btnOK.Focus()
 
                 ' -9999 means no transaction type was chosen.
-                If cboTransactionType.CheckValueSelected = Common.Constants.EMSIDNothing Then
+                If cboTransactionType.CheckValueSelected = Constants.EMSIDNothing Then
                     cboTransactionType.Focus()
                     Throw New Exception("Transaction Type is required.", Variables.TELLERAException)
                 End If

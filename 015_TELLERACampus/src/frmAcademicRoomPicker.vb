@@ -170,7 +170,7 @@ Public Class frmAcademicRoomPicker
             dvwNew.RowFilter = dvwBuildings.RowFilter
             dvwNew.Sort = dvwBuildings.Sort
 
-            cboBuilding.BuildingViewType = Constants.BuildingViewType.Buildings
+            cboBuilding.BuildingViewType = TELLERA.Common.Constants.BuildingViewType.Buildings
             cboBuilding.DataSource = dvwNew
             cboBuilding.Buildings = dvwBuildings
             cboBuilding.Areas = dvwAreas

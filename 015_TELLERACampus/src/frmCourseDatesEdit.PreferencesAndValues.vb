@@ -83,7 +83,7 @@ Partial Public Class frmCourseDatesEdit
                 End If
                 ' Reapplies the room type chosen before the list was rebound.
                 cboRoomType.SelectedValue = intRoomType
-                If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
+                If cboRoomType.CheckValueSelected = Common.Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
                 Dim dvFeatures As DataView = DirectCast(dgvFeatures.DataSource, DataView)
                 ' Saves the current feature selections before the grid is rebound for the new
                 ' building. Only rows with Selection above 0 are kept, flagged required when
@@ -193,7 +193,7 @@ Partial Public Class frmCourseDatesEdit
     End Sub
     Private Sub SetRoom(ByVal blnInitialize As Boolean)
         Try
-            If cboRoom.CheckValueSelected = Constants.EMSIDNothing Then cboRoom.SelectedValue = 0
+            If cboRoom.CheckValueSelected = Common.Constants.EMSIDNothing Then cboRoom.SelectedValue = 0
             If intRoomID <> cboRoom.SelectedValue OrElse blnInitialize Then
                 intRoomID = cboRoom.SelectedValue
                 Dim drv As DataRowView = DirectCast(cboRoom.SelectedItem, DataRowView)
@@ -222,7 +222,7 @@ Partial Public Class frmCourseDatesEdit
     End Sub
     Private Sub SetRoomType(ByVal blnInitialize As Boolean)
         Try
-            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
+            If cboRoomType.CheckValueSelected = Common.Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
             If intRoomTypeID <> cboRoomType.SelectedValue OrElse blnInitialize Then
                 intRoomTypeID = cboRoomType.SelectedValue
                 If cboRoomType.SelectedValue = 0 Then
@@ -243,8 +243,8 @@ Partial Public Class frmCourseDatesEdit
     ''' </summary>
     Private Sub SetPanels()
         Try
-            If cboRoom.CheckValueSelected = Constants.EMSIDNothing Then cboRoom.SelectedValue = 0
-            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
+            If cboRoom.CheckValueSelected = Common.Constants.EMSIDNothing Then cboRoom.SelectedValue = 0
+            If cboRoomType.CheckValueSelected = Common.Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
             If cboBuilding1.SelectedValue = 0 Then
                 cboRoom.SelectedValue = 0
                 cboRoomType.SelectedValue = 0

@@ -71,7 +71,7 @@ Public Class frmReportSetupRoomUtilizationByHour
         Try
             Dim strTemp As String
             ' -9999 means no valid item is selected, so the first domain is used instead.
-            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboDomain.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 cboDomain.SelectedIndex = 0
             End If
             ' A DefaultDomainID of 0 means the user has no default yet, so the first domain
@@ -87,7 +87,7 @@ Public Class frmReportSetupRoomUtilizationByHour
             strTemp = cboTerm.Text
             cboTerm.DataSource = List.CampusTerms(CInt(cboDomain.SelectedValue), False, True, TELLERA.Common.Globals.Variables.TELLERAUser.Type, TELLERA.Common.Globals.Variables.TELLERAUser.AcademicType)
             cboTerm.Text = strTemp
-            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 cboTerm.SelectedIndex = 0
             End If
             cboScenario.Enabled = True
@@ -118,7 +118,7 @@ Public Class frmReportSetupRoomUtilizationByHour
 
     Private Sub cboTerm_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTerm.SelectionChangeCommitted, cboTerm.SelectedValueValidated
         Try
-            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 cboTerm.SelectedIndex = 0
             End If
             ' A DefaultDomainTermID of -1 means no default term, so the first term confirmed here
@@ -217,7 +217,7 @@ Public Class frmReportSetupRoomUtilizationByHour
             Else
                 cboTerm.SelectedValue = TELLERA.Common.Globals.Variables.TELLERAUser.DefaultDomainTermID
             End If
-            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 cboTerm.SelectedIndex = 0
             End If
             cboScenario.Enabled = True
@@ -334,12 +334,12 @@ Public Class frmReportSetupRoomUtilizationByHour
         Dim blnValid As Boolean
         Dim blnFirstError As Boolean
         Try
-            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboDomain.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 objError.Add(Variables.TELLERASettings.DomainTitleSingular & " is required.")
                 SetSelectedField(tabDateRange, CType(cboDomain, Control))
             End If
             ' The scenario is only required while the combo is visible.
-            If cboScenario.Visible AndAlso cboScenario.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboScenario.Visible AndAlso cboScenario.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 objError.Add("Scenario is required.")
                 SetSelectedField(tabDateRange, CType(cboScenario, Control))
             End If

@@ -90,7 +90,7 @@ Public Class frmRoomSearch
 
         Try
             ' With no term chosen, the first term is selected, and its dates are loaded.
-            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
             SetTermDates()
         Catch ex As Exception
             ErrorHandler(ex)
@@ -146,7 +146,7 @@ Public Class frmRoomSearch
 
         Try
             ' With no room type chosen, the search falls back to room type 0.
-            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
+            If cboRoomType.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
             SetRoomType()
         Catch ex As Exception
             ErrorHandler(ex)
@@ -230,7 +230,7 @@ Public Class frmRoomSearch
 
         Try
 
-            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
+            If cboDomain.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
 
             ' The term is kept by its display text, not by its value, so a term with the same name
             ' stays selected after the domain changes. If no item matches, the check below falls
@@ -249,7 +249,7 @@ Public Class frmRoomSearch
 
             ' CheckValueSelected returns -9999 when nothing is selected. This form treats it as
             ' "no choice" throughout.
-            If cboTerm.CheckValueSelected = Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
+            If cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then cboTerm.SelectedIndex = 0
 
             SetTermDates()
             SetBuildings()
@@ -385,7 +385,7 @@ Public Class frmRoomSearch
 
         Try
 
-            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
+            If cboRoomType.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then cboRoomType.SelectedValue = 0
 
             If intRoomTypeID <> cboRoomType.SelectedValue OrElse blnInitialize Then
                 intRoomTypeID = cboRoomType.SelectedValue
@@ -560,10 +560,10 @@ Public Class frmRoomSearch
 
             If pnlWizard1.Visible Then
 
-                If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
+                If cboDomain.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                     cboDomain.Focus()
                     Throw New Exception(Variables.TELLERASettings.DomainTitleSingular & " is required.", Variables.TELLERAException)
-                ElseIf cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
+                ElseIf cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                     cboTerm.Focus()
                     Throw New Exception("Term is required.", Variables.TELLERAException)
                 ElseIf calStartDate.DateSelected = #12:00:00 AM# Then

@@ -39,7 +39,7 @@ Public Class frmTermBrowse
         Try
             ' When CheckValueSelected returns -9999, the first domain is selected so the list is
             ' never filled without a domain.
-            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
+            If cboDomain.CheckValueSelected = Common.Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
             FillList()
         Catch ex As Exception
             ErrorHandler(ex)
@@ -177,7 +177,7 @@ Public Class frmTermBrowse
 
     Protected Overrides Function GetReportData() As DataView
         ' Uses the same fallback as the domain combo, so the report always has a domain ID.
-        If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
+        If cboDomain.CheckValueSelected = Common.Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
         Return Common.ReportData.CampusTerms(CInt(cboDomain.SelectedValue), chkActive.Checked, chkInactive.Checked)
     End Function
 
@@ -409,7 +409,7 @@ Public Class frmTermBrowse
     Private Sub EmailUnits()
         Try
             ' A domain is required because the recipient list is built per domain.
-            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then Throw New Exception(Variables.TELLERASettings.DomainTitleSingular & " is required.", Variables.TELLERAException)
+            If cboDomain.CheckValueSelected = Common.Constants.EMSIDNothing Then Throw New Exception(Variables.TELLERASettings.DomainTitleSingular & " is required.", Variables.TELLERAException)
             Dim dac As New Common.DataAccessComponent
             Dim params As SqlClient.SqlParameterCollection = dac.ParameterCollection
             params.Add("@DomainID", SqlDbType.Int).Value = cboDomain.SelectedValue

@@ -81,7 +81,7 @@ Public Class frmTermPicker
 
       ' When CheckValueSelected returns -9999, the first domain is selected so the CInt below has
       ' a value.
-      If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
+      If cboDomain.CheckValueSelected = Common.Constants.EMSIDNothing Then cboDomain.SelectedIndex = 0
 
       ' fill data grid
       dgvTerms.DataSource = Common.List.CampusTerms(CInt(cboDomain.SelectedValue), False, True, Common.Globals.Variables.TELLERAUser.Type, Common.Globals.Variables.TELLERAUser.AcademicType)

@@ -71,7 +71,7 @@ Public Class frmUnitBrowse
     Private Sub cboDomain_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDomain.SelectionChangeCommitted, cboDomain.SelectedValueValidated
         Try
             ' Add special "code" to handle the selecting of all domains
-            If cboDomain.CheckValueSelected() = Constants.EMSIDNothing Then
+            If cboDomain.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
                 cboDomain.SelectedIndex = 0
             End If
 
@@ -155,7 +155,7 @@ Public Class frmUnitBrowse
     Protected Overrides Sub NewItem()
         ' Same reset as the combo handler, so the new unit is created for a real domain entry
         ' rather than -9999.
-        If cboDomain.CheckValueSelected() = Constants.EMSIDNothing Then
+        If cboDomain.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
             cboDomain.SelectedIndex = 0
         End If
 

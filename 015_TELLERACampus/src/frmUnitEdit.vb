@@ -50,7 +50,7 @@ Public Class frmUnitEdit
         Try
             'this is needed in case someone select "None" from the combobox - shouldn't be able to
             'set the domain to -9999
-            If cboDomain.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboDomain.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 cboDomain.SelectedIndex = 0
             End If
 

@@ -271,7 +271,7 @@ Partial Public Class frmRoomEdit
 
             ' CategoryBuildingID gets -1 when CheckValueSelected returns -9999. Otherwise it takes
             ' the selected building.
-            If cboBuilding.CheckValueSelected = Common.Constants.EMSIDNothing Then
+            If cboBuilding.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 pikExcludedResources.CategoryBuildingID = -1
             Else
                 pikExcludedResources.CategoryBuildingID = CInt(cboBuilding.SelectedValue)

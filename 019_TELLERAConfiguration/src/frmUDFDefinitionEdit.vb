@@ -29,7 +29,7 @@ Public Class frmUDFDefinitionEdit
             If Not blnSkipItemsCheck Then
                 ' -9999 is what this form treats as no selection. An empty field type falls back
                 ' to IENumber, so the later steps always have a type.
-                If cboFieldType.CheckValueSelected = Common.Constants.EMSIDNothing Then
+                If cboFieldType.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                     cboFieldType.SelectedValue = UDFFieldType.IENumber
                 End If
 

@@ -215,7 +215,7 @@ Public Class frmAIUSessionEdit
     Private Sub SetStatus()
         Try
             ' -9999 means no status is selected. In that case the conflict status is disabled.
-            If Not Me.cboStatus.CheckValueSelected = Constants.EMSIDNothing Then
+            If Not Me.cboStatus.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
                 If CType(Me.cboStatus.SelectedItem, DataRowView)("StatusTypeID") = TELLERA.Common.Constants.StatusType.Tentative Then
                     Me.cboConflictStatus.Enabled = True
                     Me.lblConflictStatus.Enabled = True

@@ -226,7 +226,7 @@ Public Class frmBookOptions
 
             ' When CheckValueSelected returns -9999, the refresh time falls back to
             ' BookRefreshTime.none before SelectedValue is read below.
-            If cboRefreshBook.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboRefreshBook.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboRefreshBook.SelectedValue = Common.Constants.BookRefreshTime.none
             End If
 

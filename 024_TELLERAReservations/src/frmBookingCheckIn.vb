@@ -31,9 +31,9 @@ Public Class frmBookingCheckIn
             ' selected, so an invalid choice does not overwrite the stored default.
             Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusBuildingID = CInt(cboBuilding.SelectedValue)
 			Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusBuildingViewType = cboBuilding.BuildingViewType
-            If cboFloor.CheckValueSelected <> Constants.EMSIDNothing Then Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusFloorID = CInt(cboFloor.SelectedValue)
-            If cboGroupType.CheckValueSelected <> Constants.EMSIDNothing Then Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusGroupTypeID = CInt(cboGroupType.SelectedValue)
-            If cboRoomType.CheckValueSelected <> Constants.EMSIDNothing Then Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusRoomTypeID = CInt(cboRoomType.SelectedValue)
+            If cboFloor.CheckValueSelected <> Common.Constants.EMSIDNothing Then Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusFloorID = CInt(cboFloor.SelectedValue)
+            If cboGroupType.CheckValueSelected <> Common.Constants.EMSIDNothing Then Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusGroupTypeID = CInt(cboGroupType.SelectedValue)
+            If cboRoomType.CheckValueSelected <> Common.Constants.EMSIDNothing Then Global.TELLERA.Common.Globals.Variables.TELLERAUser.CheckInStatusRoomTypeID = CInt(cboRoomType.SelectedValue)
         Catch ex As Exception
             Common.Globals.Functions.ErrorHandler(ex)
         End Try
@@ -212,27 +212,27 @@ Public Class frmBookingCheckIn
     Private Sub FillBookings()
 
         Try
-            If cboFloor.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboFloor.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboFloor.Focus()
                 Throw New Exception("Floor is required.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
-            If cboRoom.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboRoom.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboRoom.Focus()
                 Throw New Exception(Global.TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitleSingular & " is required.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
-            If cboGroupType.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboGroupType.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboGroupType.Focus()
                 Throw New Exception(Global.TELLERA.Common.Globals.Variables.TELLERASettings.GroupTitleSingular & " Type is required.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
-            If cboEventType.CheckValueSelected() = Constants.EMSIDNothing Then
+            If cboEventType.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 cboEventType.Focus()
                 Throw New Exception("Event Type is required.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
             End If
 
-            If cboRoomType.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboRoomType.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboRoomType.Focus()
                 Throw New Exception(Global.TELLERA.Common.Globals.Variables.TELLERASettings.RoomTitleSingular & " Type is required.", Global.TELLERA.Common.Globals.Variables.TELLERAException)
             End If
@@ -323,7 +323,7 @@ Public Class frmBookingCheckIn
             floorID = cboFloor.SelectedValue
             cboFloor.DataSource = Common.List.Floors(False, True, CInt(cboBuilding.SelectedValue))
             cboFloor.SelectedValue = floorID
-            If cboFloor.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboFloor.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboFloor.SelectedValue = -1
             End If
         Catch ex As Exception

@@ -153,7 +153,7 @@ Partial Public Class frmBrowse
         Try
             ' The type code is read only when the value is not -9999, so SelectedItem is never
             ' cast to a DataRowView in that case.
-            If Not cboCategory.CheckValueSelected = Constants.EMSIDNothing Then
+            If Not cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Select Case DirectCast(cboCategory.SelectedItem, DataRowView)("ResourceCategoryTypeCode").ToString()
                     ' Only the CAT, RSO and RES type codes enable the resource list.
                     Case "CAT", "RSO", "RES"
@@ -164,7 +164,7 @@ Partial Public Class frmBrowse
             End If
             ' blnShowResource stays False when the type code was not read, so the -9999 case also
             ' clears and disables the resources.
-            If cboCategory.CheckValueSelected = -1 OrElse cboCategory.CheckValueSelected = Constants.EMSIDNothing OrElse blnShowResource = False Then
+            If cboCategory.CheckValueSelected = -1 OrElse cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing OrElse blnShowResource = False Then
                 cboResource.DataSource = Nothing
                 cboResource.Enabled = False
                 lblResource.Enabled = False

@@ -198,7 +198,7 @@ Partial Public Class frmBrowse
             ' AndAlso binds tighter than OrElse. So any text in txtGroup enables this field on its
             ' own, whatever the auto-fill setting. The combo counts only when auto-fill is on and
             ' its value is neither -9999 nor -1.
-            If TELLERASettings.AutoFillGroupFields AndAlso Not cboGroup.CheckValueSelected() = Constants.EMSIDNothing AndAlso Not cboGroup.SelectedValue = -1 OrElse txtGroup.Text <> String.Empty Then
+            If TELLERASettings.AutoFillGroupFields AndAlso Not cboGroup.CheckValueSelected() = Common.Constants.EMSIDNothing AndAlso Not cboGroup.SelectedValue = -1 OrElse txtGroup.Text <> String.Empty Then
                 If objField Is Nothing Then
                     If blnBillingMode Then
                         objField = objFilter.AddField(New BrowseFieldBilling(objFilter, Common.Constants.BrowseFieldType.GroupName, False), False)
@@ -258,7 +258,7 @@ Partial Public Class frmBrowse
                 Case Common.Constants.BuildingViewType.ByBuildingSelected
                     ' In this view a chosen room takes precedence. The building filter is applied
                     ' only when no room is chosen.
-                    If Not cboRoom.CheckValueSelected() = Constants.EMSIDNothing AndAlso Not cboRoom.SelectedValue = -1 Then
+                    If Not cboRoom.CheckValueSelected() = Common.Constants.EMSIDNothing AndAlso Not cboRoom.SelectedValue = -1 Then
                         If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.RoomWithBuildingAbbreviation, False), False)
                         objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboRoom.SelectedValue, Nothing, cboRoom.Text)
                     Else
@@ -266,7 +266,7 @@ Partial Public Class frmBrowse
                         objField = objFilter.FindField(Common.Constants.BrowseFieldType.[Building], False) ' 191
                         ' A building filters only when it is chosen and the room value is -1 or
                         ' -9999. A room and a building are never both written here.
-                        If Not cboBuilding.SelectedValue = -9999 AndAlso Not cboBuilding.SelectedValue = -1 AndAlso (cboRoom.CheckValueSelected() = -1 OrElse cboRoom.CheckValueSelected() = Constants.EMSIDNothing) Then
+                        If Not cboBuilding.SelectedValue = -9999 AndAlso Not cboBuilding.SelectedValue = -1 AndAlso (cboRoom.CheckValueSelected() = -1 OrElse cboRoom.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                             If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.[Building], False), False)
                             objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboBuilding.SelectedValue, Nothing, cboBuilding.Text)
                         Else
@@ -275,7 +275,7 @@ Partial Public Class frmBrowse
                     End If
 
                 Case Common.Constants.BuildingViewType.AllBuildings
-                    If Not cboBuilding.SelectedValue = -9999 AndAlso Not cboBuilding.SelectedValue = -1 AndAlso (cboRoom.CheckValueSelected() = -1 OrElse cboRoom.CheckValueSelected() = Constants.EMSIDNothing) Then
+                    If Not cboBuilding.SelectedValue = -9999 AndAlso Not cboBuilding.SelectedValue = -1 AndAlso (cboRoom.CheckValueSelected() = -1 OrElse cboRoom.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                         If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.RoomWithBuildingAbbreviation, False), False)
                         objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboBuilding.SelectedValue, Nothing, cboBuilding.Text)
                     Else
@@ -291,7 +291,7 @@ Partial Public Class frmBrowse
                         objField = objFilter.FindField(Common.Constants.BrowseFieldType.BuildingAbbreviation, False)
                     End If
 
-                    If Not cboBuilding.SelectedValue = -9999 AndAlso Not cboBuilding.SelectedValue = -1 AndAlso (cboRoom.CheckValueSelected() = -1 OrElse cboRoom.CheckValueSelected() = Constants.EMSIDNothing) Then
+                    If Not cboBuilding.SelectedValue = -9999 AndAlso Not cboBuilding.SelectedValue = -1 AndAlso (cboRoom.CheckValueSelected() = -1 OrElse cboRoom.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                         If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.BuildingAbbreviation, False), False)
                         objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboBuilding.SelectedValue, Nothing, cboBuilding.Text)
                     Else
@@ -302,7 +302,7 @@ Partial Public Class frmBrowse
             objField = objFilter.FindField(Common.Constants.BrowseFieldType.RoomName, False) ' 26 Room Name
             ' The plain room-name field applies to every view except ByBuildingSelected, which
             ' carries the room in the room-with-building field above.
-            If cboBuilding.BuildingViewType <> Common.Constants.BuildingViewType.ByBuildingSelected AndAlso Not cboRoom.CheckValueSelected() = Constants.EMSIDNothing AndAlso Not cboRoom.SelectedValue = -1 Then
+            If cboBuilding.BuildingViewType <> Common.Constants.BuildingViewType.ByBuildingSelected AndAlso Not cboRoom.CheckValueSelected() = Common.Constants.EMSIDNothing AndAlso Not cboRoom.SelectedValue = -1 Then
                 If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.RoomName, False), False)
                 objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboRoom.SelectedValue, Nothing, cboRoom.Text)
             Else
@@ -312,7 +312,7 @@ Partial Public Class frmBrowse
             objField = objFilter.FindField(Common.Constants.BrowseFieldType.CategoryName, False)
             ' A category filters only while no resource is chosen. Once a resource is selected,
             ' the category field is reset and the resource field alone narrows the results.
-            If Not cboCategory.CheckValueSelected() = Constants.EMSIDNothing AndAlso Not cboCategory.SelectedValue = -1 AndAlso (cboResource.CheckValueSelected() = -1 OrElse cboResource.CheckValueSelected() = Constants.EMSIDNothing) Then
+            If Not cboCategory.CheckValueSelected() = Common.Constants.EMSIDNothing AndAlso Not cboCategory.SelectedValue = -1 AndAlso (cboResource.CheckValueSelected() = -1 OrElse cboResource.CheckValueSelected() = Common.Constants.EMSIDNothing) Then
                 If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.CategoryName, False), False)
                 objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboCategory.SelectedValue, Nothing, cboCategory.Text)
             Else
@@ -323,7 +323,7 @@ Partial Public Class frmBrowse
             objField = objFilter.FindField(Common.Constants.BrowseFieldType.ResourceName, False)
             ' The resource and booking status values -9999 and -1 both count as no selection and
             ' reset the field.
-            If Not cboResource.CheckValueSelected() = Constants.EMSIDNothing AndAlso Not cboResource.SelectedValue = -1 Then
+            If Not cboResource.CheckValueSelected() = Common.Constants.EMSIDNothing AndAlso Not cboResource.SelectedValue = -1 Then
                 If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.ResourceName, False), False)
                 objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboResource.SelectedValue, Nothing, cboResource.Text)
             Else
@@ -332,7 +332,7 @@ Partial Public Class frmBrowse
 
 
             objField = objFilter.FindField(Common.Constants.BrowseFieldType.[BookingStatus], False)
-            If Not cboBookingStatus.CheckValueSelected() = Constants.EMSIDNothing AndAlso Not cboBookingStatus.SelectedValue = -1 Then
+            If Not cboBookingStatus.CheckValueSelected() = Common.Constants.EMSIDNothing AndAlso Not cboBookingStatus.SelectedValue = -1 Then
                 If objField Is Nothing Then objField = objFilter.AddField(New BrowseFieldReservation(objFilter, Common.Constants.BrowseFieldType.[BookingStatus], False), False)
                 objField.SetFilter(Common.Constants.BrowseOperator.Equals, cboBookingStatus.SelectedValue, Nothing, cboBookingStatus.Text)
             Else

@@ -132,7 +132,7 @@ Public Class frmCommentEdit
             End If
             ' A -9999 result leaves both panels disabled, so neither text box can be edited until
             ' a type is chosen.
-            If Me.cboCommentType.CheckValueSelected = Constants.EMSIDNothing Then
+            If Me.cboCommentType.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
 
                 Me.pnlTempDescription.Enabled = False
                 Me.pnlComment.Enabled = False

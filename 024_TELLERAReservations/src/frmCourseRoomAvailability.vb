@@ -224,12 +224,12 @@ Public Class frmCourseRoomAvailability
 
         ' These checks sit outside the Try, so a missing value propagates to MoveNext, whose
         ' handler reports it and leaves the search panel showing.
-        If cboRoomType.CheckValueSelected() = Constants.EMSIDNothing Then
+        If cboRoomType.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
             cboRoomType.Focus()
             Throw New Exception(TELLERASettings.RoomTitleSingular & " Type is required.", TELLERAException)
         End If
 
-        If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
+        If cboTimeZone.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
             cboTimeZone.Focus()
             Throw New Exception("Time Zone is required.", TELLERAException)
         End If
@@ -319,10 +319,10 @@ Public Class frmCourseRoomAvailability
                 ' user's default, then the first item.
                 If intTimeZone <> 0 Then
                     cboTimeZone.SelectedValue = intTimeZone
-                    If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
+                    If cboTimeZone.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
                         cboTimeZone.SelectedValue = TELLERAUser.TimeZoneID
 
-                        If cboTimeZone.CheckValueSelected() = Constants.EMSIDNothing Then
+                        If cboTimeZone.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
                             cboTimeZone.SelectedIndex = 0
                         End If
                     End If

@@ -174,7 +174,7 @@ Public Class frmDataExtractionView
     Try
       ' A -9999 from CheckValueSelected is treated as no usable term and falls back to the first
       ' row.
-      If Me.cboTerm.CheckValueSelected = Constants.EMSIDNothing Then Me.cboTerm.SelectedIndex = 0
+      If Me.cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then Me.cboTerm.SelectedIndex = 0
       Dim intTermID As Integer = CInt(Me.cboTerm.SelectedValue)
       Dim strTermDescription As String = Me.cboTerm.Text
       ' Must run before SetFilterSimple, because the visibility it sets decides whether
@@ -264,7 +264,7 @@ Public Class frmDataExtractionView
       ' from switching to Specific.
       Me.blnSettingDates = True
       ' A -9999 from CheckValueSelected is treated as no usable choice and falls back to Monthly.
-      If Me.cboDates.CheckValueSelected = Constants.EMSIDNothing Then Me.cboDates.SelectedValue = TELLERA.Common.Constants.DatesType.Monthly
+      If Me.cboDates.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then Me.cboDates.SelectedValue = TELLERA.Common.Constants.DatesType.Monthly
       ' Any preset value other than 0 turns off specific times.
       If CInt(Me.cboDates.SelectedValue) <> 0 Then Me.chkUseSpecificTimes.Checked = False
       Select Case CInt(Me.cboDates.SelectedValue)
@@ -719,7 +719,7 @@ Public Class frmDataExtractionView
   End Sub
   Private Sub SetDomain()
     Try
-      If Me.cboDomain.CheckValueSelected = Constants.EMSIDNothing Then Me.cboDomain.SelectedIndex = 0
+      If Me.cboDomain.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then Me.cboDomain.SelectedIndex = 0
       Dim intDomainID As Integer = CInt(Me.cboDomain.SelectedValue)
       Dim strDomainDescription As String = Me.cboDomain.Text
 
@@ -739,7 +739,7 @@ Public Class frmDataExtractionView
       Else
         Me.cboTerm.SelectedValue = TELLERAUser.DefaultDomainTermID
       End If
-      If Me.cboTerm.CheckValueSelected = Constants.EMSIDNothing Then
+      If Me.cboTerm.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
         Me.cboTerm.SelectedValue = -1
       End If
 

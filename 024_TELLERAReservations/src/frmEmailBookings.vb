@@ -223,7 +223,7 @@ Public Class frmEmailBookings
             lblMsg.Visible = True
             prgEmail.Visible = True
 
-            If cboEmailHeaderMessage.CheckValueSelected() = Constants.EMSIDNothing Then
+            If cboEmailHeaderMessage.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
                 cboEmailHeaderMessage.SelectedValue = 0
             ElseIf cboEmailHeaderMessage.SelectedValue <> 0 Then
                 objMessage = New Configuration.Message
@@ -252,7 +252,7 @@ Public Class frmEmailBookings
                 strBody = strBodyHeader & txtBody.Text
             End If
 
-            If cboEmailFooterMessage.CheckValueSelected() = Constants.EMSIDNothing Then
+            If cboEmailFooterMessage.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
                 cboEmailFooterMessage.SelectedValue = 0
             ElseIf cboEmailFooterMessage.SelectedValue <> 0 Then
                 objMessage = New Configuration.Message

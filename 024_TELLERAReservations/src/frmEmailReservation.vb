@@ -73,11 +73,11 @@ Public Class frmEmailReservation
             Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             Dim err As New TELLERA.Common.Globals.ErrorList
 
-            If cboEmailHeaderMessage.CheckValueSelected = Constants.EMSIDNothing Then 'added to handle message categories without any messages
+            If cboEmailHeaderMessage.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then 'added to handle message categories without any messages
                 cboEmailHeaderMessage.SelectedValue = 0
             End If
 
-            If cboEmailFooterMessage.CheckValueSelected = Constants.EMSIDNothing Then 'added to handle message categories without any messages
+            If cboEmailFooterMessage.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then 'added to handle message categories without any messages
                 cboEmailFooterMessage.SelectedValue = 0
             End If
 

@@ -27,7 +27,7 @@ Partial Public Class frmGroupEdit
             Dim intContactID As Integer
 
             ' -9999 means nothing is selected; intContactID then stays 0.
-            If Not (cboContact.CheckValueSelected = Constants.EMSIDNothing) Then
+            If Not (cboContact.CheckValueSelected = Common.Constants.EMSIDNothing) Then
                 intContactID = CType(cboContact.SelectedValue, Integer)
             End If
 
@@ -105,7 +105,7 @@ Partial Public Class frmGroupEdit
 
             ' The type's default pricing plan replaces the rate plan only when none is chosen
             ' (-9999 or 0).
-            If cboGroupType.CheckValueSelected <> Constants.EMSIDNothing AndAlso (cboRatePlan.CheckValueSelected = Constants.EMSIDNothing OrElse cboRatePlan.CheckValueSelected = 0) Then
+            If cboGroupType.CheckValueSelected <> Common.Constants.EMSIDNothing AndAlso (cboRatePlan.CheckValueSelected = Common.Constants.EMSIDNothing OrElse cboRatePlan.CheckValueSelected = 0) Then
                 cboRatePlan.SelectedValue = objGroupType.DefaultPricingPlanID
             End If
 

@@ -248,7 +248,7 @@ Public Class frmManageServices
 
         ' On a building change, a multi-selection or a category missing from the new building
         ' falls back to -1. That is the same value the picker's "none or -1" result maps to.
-        If blnReset AndAlso (intCurrentCategoryID = MultipleSelections OrElse Me.cboCategory.CheckValueSelected = Constants.EMSIDNothing) Then
+        If blnReset AndAlso (intCurrentCategoryID = MultipleSelections OrElse Me.cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing) Then
             Me.cboCategory.SelectedValue = -1
             Variables.TELLERAUser.ManageServicesCategories.Clear()
             Me.SetStates()
@@ -377,7 +377,7 @@ Public Class frmManageServices
             Variables.TELLERAUser.ManageServicesBuildingViewType = Me.cboBuilding.BuildingViewType
             Variables.TELLERAUser.ManageServicesBuildingID = CType(Me.cboBuilding.SelectedValue, Integer)
             ' -9999 (nothing selected) is stored as -1.
-            If cboCategory.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Variables.TELLERAUser.ManageServicesCategoryID = -1
             Else
                 Variables.TELLERAUser.ManageServicesCategoryID = CType(Me.cboCategory.SelectedValue, Integer)
@@ -615,7 +615,7 @@ Public Class frmManageServices
                 Me.calEndDate.Focus()
                 Throw New Exception("End Date must be later than Start Date.", Variables.TELLERAException)
             End If
-            If cboCategory.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboCategory.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 Me.cboCategory.Focus()
                 Throw New Exception("Category is required.", Variables.TELLERAException)
             End If

@@ -701,7 +701,7 @@ Public Class frmResourcePicker
         Try
             dgvResources.Clear()
             ' A -9999 result is reset to -1, the all-groups value set in FillForm.
-            If cboGrouping.CheckValueSelected = Constants.EMSIDNothing Then
+            If cboGrouping.CheckValueSelected = Common.Constants.EMSIDNothing Then
                 cboGrouping.SelectedValue = -1
             End If
             ' -1 applies only the list's own filter, with no grouping clause.

@@ -134,7 +134,7 @@ Public Class frmVisitors_NewVisitor
 
 
         'Validate controls here.
-        If Me.cboBuilding.CheckValueSelected() = Constants.EMSIDNothing Then
+        If Me.cboBuilding.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
             ' Throwing skips the remaining checks. btnOK_Click catches the exception, so the
             ' dialog stays open with this control focused.
             Me.cboBuilding.Focus()

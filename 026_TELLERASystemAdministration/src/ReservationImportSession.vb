@@ -99,8 +99,8 @@ Public Class ReservationImportSession
 	Public Sub New()
 		MyBase.New("Session", "tellera_RES_ReservationImportSession_Edit")
 		' Both status IDs start at -9999 rather than 0 until loaded or set.
-		stcCurrentReservationImportSession.StatusID = Constants.EMSIDNothing
-		stcCurrentReservationImportSession.ConflictStatusID = Constants.EMSIDNothing
+		stcCurrentReservationImportSession.StatusID = TELLERA.Common.Constants.EMSIDNothing
+		stcCurrentReservationImportSession.ConflictStatusID = TELLERA.Common.Constants.EMSIDNothing
 	End Sub
 	Public Overrides Sub Load(ByVal intSessionID As Integer)
 		Dim prmParameters As SqlParameterCollection
@@ -244,7 +244,7 @@ Public Class ReservationImportSession
 		If Columns Is Nothing Then
 			prmParameters = dac.ParameterCollection
 			prmParameters.Add("@EditType", SqlDbType.Int).Value = TELLERA.Common.Constants.EditType.Read
-			prmParameters.Add("@ID", SqlDbType.Int).Value = Constants.EMSIDNothing
+			prmParameters.Add("@ID", SqlDbType.Int).Value = TELLERA.Common.Constants.EMSIDNothing
 			drReader = dac.ExecuteReader(StoredProcedure, prmParameters)
 			Me.Columns = dac.GetSchemaTable(StoredProcedure, prmParameters)
 			drReader.Close()

@@ -147,7 +147,7 @@ Public Class frmBookingMoveChangeStatusWizard
             CopyView.RowFilter = BuildingsView.RowFilter
             CopyView.Sort = BuildingsView.Sort
 
-            cboBuilding.BuildingViewType = Constants.BuildingViewType.BuildingList
+            cboBuilding.BuildingViewType = Common.Constants.BuildingViewType.BuildingList
             cboBuilding.DataSource = CopyView
             cboBuilding.Buildings = BuildingsView
             cboBuilding.Areas = AreasView
@@ -192,11 +192,11 @@ Public Class frmBookingMoveChangeStatusWizard
             End If
 
             ' -9999 from CheckValueSelected is treated as no selection.
-            If cboStatus.CheckValueSelected() = Constants.EMSIDNothing Then
+            If cboStatus.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 Throw New Exception("Status is required.", TELLERAException)
             End If
 
-            If cboEventType.CheckValueSelected() = Constants.EMSIDNothing Then
+            If cboEventType.CheckValueSelected() = Common.Constants.EMSIDNothing Then
                 Throw New Exception("Event Type is required.", TELLERAException)
             End If
 

@@ -72,7 +72,7 @@ Public Class frmReservationImportSessionEdit
                 End If
                 ' SetStatus checks for -9999 too. Clearing the box and running SetStatus again
                 ' leaves conflict status disabled and empty.
-                If CType(TELLERAObject, ReservationImportSession).StatusID = Common.Constants.EMSIDNothing Then
+                If CType(TELLERAObject, ReservationImportSession).StatusID = TELLERA.Common.Constants.EMSIDNothing Then
                     cboStatus.SelectNothing()
                     SetStatus()
                 End If
@@ -91,7 +91,7 @@ Public Class frmReservationImportSessionEdit
     Private Sub SetStatus()
         Dim pbDisableConflictStatus As Boolean
         Try
-            If Not cboStatus.CheckValueSelected() = Common.Constants.EMSIDNothing Then
+            If Not cboStatus.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
                 ' This expects the cboStatus rows to be DataRowView items with a StatusTypeID
                 ' column. Any other item type throws, and the handler below catches it.
                 If CType(cboStatus.SelectedItem, Data.DataRowView)("StatusTypeID") = TELLERA.Common.Constants.StatusType.Proposed Then

@@ -549,7 +549,7 @@ Partial Public Class frmUserNavigatorEdit
         Try
             ' A CheckValueSelected of -9999 is reset to 0 before the type logic below reads
             ' cboTemplate.
-            If cboTemplate.CheckValueSelected() = Constants.EMSIDNothing Then
+            If cboTemplate.CheckValueSelected() = TELLERA.Common.Constants.EMSIDNothing Then
                 cboTemplate.SelectedValue = 0
             End If
 

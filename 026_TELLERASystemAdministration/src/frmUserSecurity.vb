@@ -470,7 +470,7 @@ Public Class frmUserSecurity
 
         Try
 
-            If dvwUsers Is Nothing OrElse cboValue.CheckValueSelected = Constants.EMSIDNothing Then
+            If dvwUsers Is Nothing OrElse cboValue.CheckValueSelected = TELLERA.Common.Constants.EMSIDNothing Then
 
                 SetEmptyColumns()
                 Exit Sub
