@@ -8,8 +8,8 @@ Public Class frmCalculationAssign
     ''' -9999 means nothing is chosen. While either field holds it, SaveCalculations and
     ''' GetCalculations do nothing and the picker keeps its current items.
     ''' </summary>
-    Private intCalculationID As Integer = -9999
-    Private intParentType As Common.Constants.CalculationParentType = -9999
+    Private intCalculationID As Integer = Constants.EMSIDNothing
+    Private intParentType As Common.Constants.CalculationParentType = Constants.EMSIDNothing
 
 #Region " Windows Form Designer generated code "
 
@@ -122,7 +122,7 @@ Public Class frmCalculationAssign
     End Sub
     Private Sub GetCalculations()
         Try
-            If intCalculationID <> -9999 AndAlso intParentType <> -9999 Then
+            If intCalculationID <> Constants.EMSIDNothing AndAlso intParentType <> Constants.EMSIDNothing Then
                 intCalculationID = cboCalculation.SelectedValue
                 intParentType = cboAssignTo.SelectedValue
                 Select Case intParentType
@@ -147,7 +147,7 @@ Public Class frmCalculationAssign
     End Sub
     Private Sub SaveCalculations()
         Try
-            If intCalculationID <> -9999 AndAlso intParentType <> -9999 Then
+            If intCalculationID <> Constants.EMSIDNothing AndAlso intParentType <> Constants.EMSIDNothing Then
                 Dim dac As DataAccessComponent = New DataAccessComponent(True)
                 Dim prms As SqlClient.SqlParameterCollection = dac.ParameterCollection
                 Dim rowView As DataRowView

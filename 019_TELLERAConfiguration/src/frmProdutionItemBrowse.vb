@@ -164,7 +164,7 @@ Public Class frmProdutionItemBrowse
 #Region " Helper Routines "
     Private Sub SetProductionAreas()
         Try
-            Dim selectedProductionAreaID As Integer = -9999
+            Dim selectedProductionAreaID As Integer = Common.Constants.EMSIDNothing
             If Not Me.cboProductionArea.DataSource Is Nothing Then
                 If cboProductionArea.CheckValueSelected <> Common.Constants.EMSIDNothing Then
                     selectedProductionAreaID = cboProductionArea.SelectedValue
@@ -174,7 +174,7 @@ Public Class frmProdutionItemBrowse
             ' Rebinding drops the selection, so the ID is saved first and restored afterwards.
             Me.cboProductionArea.DataSource = TELLERA.Common.List.ProductionAreas(TELLERAParentID, True, True)
 
-            If selectedProductionAreaID <> -9999 Then
+            If selectedProductionAreaID <> Common.Constants.EMSIDNothing Then
                 cboProductionArea.SelectedValue = selectedProductionAreaID
                 ' The saved area is no longer in the list, so the selection falls back to -1 and
                 ' the grid is refilled without the area filter.
