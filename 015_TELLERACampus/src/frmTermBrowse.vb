@@ -148,7 +148,7 @@ Public Class frmTermBrowse
         Else
             cboDomain.SelectedIndex = 0
         End If
-        ' Unless the user type is 1 or the user holds CampusAllowDomainSelection, the domain stays
+        ' Unless the user is an Administrator or holds CampusAllowDomainSelection, the domain stays
         ' locked to the value chosen above.
         If Variables.TELLERAUser.Type <> UserType.Administrator AndAlso Not Variables.TELLERAUser.SecurityAccess(SecurityProcess.[CampusAllowDomainSelection]) Then
             lblDomain.Enabled = False
