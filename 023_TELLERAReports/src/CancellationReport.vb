@@ -82,12 +82,12 @@ Public Class CancellationReport
 					CType(rptTemp, rptCancellationReport).ReportComment = BuildReportComment("(Booking Dates)")
 					' Must equal the value passed to LoadReportData so that the layout and the
 					' data agree on which date SortDate holds.
-					CType(rptTemp, rptCancellationReport).SortDate = 1
+					CType(rptTemp, rptCancellationReport).SortDate = CancellationReportFormat.ByBookingDate
 				Case CancellationReportFormat.ByCancelDate
 					rptTemp = New rptCancellationReport
 					rptTemp.DataSource = LoadReportData(CancellationReportFormat.ByCancelDate)
 					CType(rptTemp, rptCancellationReport).ReportComment = BuildReportComment("(Cancel Dates)")
-					CType(rptTemp, rptCancellationReport).SortDate = 2
+					CType(rptTemp, rptCancellationReport).SortDate = CancellationReportFormat.ByCancelDate
 			End Select
 			
 			Return rptTemp
