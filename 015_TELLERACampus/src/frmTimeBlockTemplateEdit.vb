@@ -244,7 +244,7 @@ Public Class frmTimeBlockTemplateEdit
                 dvImportPatterns.Dispose() : dvImportPatterns = Nothing
                 spcImportPatterns = Nothing
                 Finally
-                    If objDAC IsNot Nothing Then objDAC.Dispose()
+                    objDAC.Dispose()
                 End Try
             End If
 
