@@ -192,7 +192,8 @@ Public Class frmSQLQuery
                 sr.Close()
 
                 ' strBatch always holds at least the USE line, so a final batch is sent even when
-                ' the script ends with GO. Only the first-line check applies here.
+                ' the script ends with GO. Only the first-line check decides execute or retrieve here;
+                ' a procedure, trigger or function still has its first line commented out.
                 If Not strBatch.ToString = String.Empty Then
                     If (InStr(strBatch.ToString, "CREATE ") <> 0 OrElse _
                         InStr(strBatch.ToString, "ALTER ") <> 0) AndAlso _
