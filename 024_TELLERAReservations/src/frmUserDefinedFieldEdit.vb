@@ -371,7 +371,7 @@ Public Class frmUserDefinedFieldEdit
             ' no dependents on screen.
             DependentUDFs.Clear()
 
-            Dim gintSelectedItems As New List(Of Integer)
+            Dim lstChosenIDs As New List(Of Integer)
 
             ' Needs an item selected in cboField. Without one the cast fails and ErrorHandler
             ' reports it.
@@ -381,13 +381,13 @@ Public Class frmUserDefinedFieldEdit
                     ' EditedFormattedValue is read so that a checkbox still being edited counts as
                     ' it appears on screen.
                     If CBool(Row.Cells("Checked").EditedFormattedValue) Then
-                        gintSelectedItems.Add(CInt(Row.Cells("ID").Value))
+                        lstChosenIDs.Add(CInt(Row.Cells("ID").Value))
                     End If
                 Next
 
                 ' With nothing checked there is nothing to look up, and the form keeps no
                 ' dependent fields.
-                If gintSelectedItems.Count = 0 Then
+                If lstChosenIDs.Count = 0 Then
                     pnlMultiSelect.Dock = DockStyle.Fill
                     Exit Sub
                 End If
@@ -395,7 +395,7 @@ Public Class frmUserDefinedFieldEdit
                 If cboFieldValue.CheckValueSelected = Constants.EMSIDNothing Then
                     Exit Sub
                 Else
-                    gintSelectedItems.Add(CInt(cboFieldValue.CheckValueSelected))
+                    lstChosenIDs.Add(CInt(cboFieldValue.CheckValueSelected))
                 End If
             End If
 
@@ -410,7 +410,7 @@ Public Class frmUserDefinedFieldEdit
                 pc.Add("@ParentTypeID", SqlDbType.Int).Value = .ParentTypeID
                 ' Selected item IDs are sent as one XML parameter built with the element name
                 ' "UDFItems".
-                pc.Add("@UDFItemsList", SqlDbType.Xml).Value = TELLERA.Common.Functions.GetIDsXML(gintSelectedItems, "UDFItems")
+                pc.Add("@UDFItemsList", SqlDbType.Xml).Value = TELLERA.Common.Functions.GetIDsXML(lstChosenIDs, "UDFItems")
 
                 ' Rows come back sorted by Sequence then Description, which is also the order the
                 ' controls are stacked.
