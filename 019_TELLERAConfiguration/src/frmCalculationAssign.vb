@@ -151,12 +151,12 @@ Public Class frmCalculationAssign
                 Dim dac As DataAccessComponent = New DataAccessComponent(True)
                 Dim prms As SqlClient.SqlParameterCollection = dac.ParameterCollection
                 Dim rowView As DataRowView
-                Dim List As DataView = pikCalculations.Items
+                Dim dvwCalculations As DataView = pikCalculations.Items
                 Try
                 ' Only rows whose selection differs from the loaded value are written, so
                 ' unchanged rows cost no database call.
-                List.RowFilter = "Selected <> OriginalValue"
-                For Each rowView In List
+                dvwCalculations.RowFilter = "Selected <> OriginalValue"
+                For Each rowView In dvwCalculations
                     ' One parameter collection is reused for every row, so it must be emptied
                     ' before each row's parameters are added.
                     prms.Clear()
