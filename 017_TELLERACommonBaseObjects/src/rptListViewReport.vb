@@ -358,30 +358,30 @@ Public Class rptListViewReport
         PageHeader.Controls.Add(txtColumnLabel)
 
         ' Create a textbox for the datafield
-        Dim TextBox1 As New DataDynamics.ActiveReports.TextBox
-        TextBox1.Top = 0F
+        Dim txtColumnData As New DataDynamics.ActiveReports.TextBox
+        txtColumnData.Top = 0F
         ' The data box shares its label's left edge, and it takes the label's width once that is
         ' known, so each value sits under its heading.
-        TextBox1.Left = txtColumnLabel.Left
-        TextBox1.Height = 0.166F
-        TextBox1.Font = New Drawing.Font("Arial", 8)
+        txtColumnData.Left = txtColumnLabel.Left
+        txtColumnData.Height = 0.166F
+        txtColumnData.Font = New Drawing.Font("Arial", 8)
 
         If gvReportData IsNot Nothing Then
           For Each gridCol As DevExpress.XtraGrid.Columns.GridColumn In gvReportData.Columns
             If gridCol.VisibleIndex = intVisibleColumnsIndex Then
-              TextBox1.DataField = gridCol.FieldName
+              txtColumnData.DataField = gridCol.FieldName
             End If
           Next
         ElseIf dgvReportData IsNot Nothing Then
           For Each dataGridCol As DataGridViewColumn In dgvReportData.Columns
             If Not TypeOf dataGridCol Is DataGridViewImageColumn AndAlso dataGridCol.DisplayIndex - hiddenColumnCounter = intVisibleColumnsIndex Then
-              TextBox1.DataField = dataGridCol.Name
+              txtColumnData.DataField = dataGridCol.Name
               Exit For
             End If
           Next
         End If
 
-        TextBox1.Width = txtColumnLabel.Width
+        txtColumnData.Width = txtColumnLabel.Width
 
         ' Assign formats to the data
         If gvReportData IsNot Nothing Then
@@ -389,11 +389,11 @@ Public Class rptListViewReport
           ' index. Otherwise every column is searched for the matching visible index.
           If intVisibleColumnsIndex = (CType(gvReportData, DevExpress.XtraGrid.Views.Base.ColumnView)).Columns(intVisibleColumnsIndex).VisibleIndex Then
             If (CType(gvReportData, DevExpress.XtraGrid.Views.Base.ColumnView)).Columns(intVisibleColumnsIndex).DisplayFormat.FormatString <> String.Empty Then
-              TextBox1.OutputFormat = (CType(gvReportData, DevExpress.XtraGrid.Views.Base.ColumnView)).Columns(intVisibleColumnsIndex).DisplayFormat.FormatString
-              If TextBox1.OutputFormat = "c2" Then
+              txtColumnData.OutputFormat = (CType(gvReportData, DevExpress.XtraGrid.Views.Base.ColumnView)).Columns(intVisibleColumnsIndex).DisplayFormat.FormatString
+              If txtColumnData.OutputFormat = "c2" Then
                 ' Only a c2 grid column is tagged. Detail_Format reformats tagged boxes row by row
                 ' with their own currency.
-                TextBox1.Tag = "Currency"
+                txtColumnData.Tag = "Currency"
                 AddCurrencyTextBox("Symbol")
                 AddCurrencyTextBox("TrailingSymbol")
               End If
@@ -401,7 +401,7 @@ Public Class rptListViewReport
           Else
             For Each gridCol As DevExpress.XtraGrid.Columns.GridColumn In (CType(gvReportData, DevExpress.XtraGrid.Views.Base.ColumnView)).Columns
               If gridCol.VisibleIndex = intVisibleColumnsIndex AndAlso gridCol.DisplayFormat.FormatString <> String.Empty Then
-                TextBox1.OutputFormat = gridCol.DisplayFormat.FormatString
+                txtColumnData.OutputFormat = gridCol.DisplayFormat.FormatString
               End If
             Next
           End If
@@ -421,88 +421,88 @@ Public Class rptListViewReport
             ' Audit and check-in/out columns show the user's short date-time format, not the plain
             ' date format.
             If dgvReportData.Columns(intColumnIndex).HeaderText.Contains("Date Added") OrElse dgvReportData.Columns(intColumnIndex).HeaderText.Contains("Date Changed") OrElse dgvReportData.Columns(intColumnIndex).HeaderText.Contains("Check In Time") OrElse dgvReportData.Columns(intColumnIndex).HeaderText.Contains("Check Out Time") Then
-              TextBox1.OutputFormat = TELLERAUser.FormatDateTimeShort
+              txtColumnData.OutputFormat = TELLERAUser.FormatDateTimeShort
             Else
-              TextBox1.OutputFormat = dgvReportData.DateFormat
+              txtColumnData.OutputFormat = dgvReportData.DateFormat
             End If
           End If
 
           If dgvReportData.DecimalColumns.Contains(intColumnIndex) Then
             ' For example, DecimalPlaces 2 gives "f2".
-            TextBox1.OutputFormat = "f" & dgvReportData.DecimalPlaces
+            txtColumnData.OutputFormat = "f" & dgvReportData.DecimalPlaces
           End If
 
           If dgvReportData.MoneyColumns.Contains(intColumnIndex) Then
             If TELLERASettings.SingleCurrency = True Then
-              TextBox1.OutputFormat = CurrencyFormat(TELLERASettings.CurrencySymbol, CBool(TELLERASettings.CurrencyTrailingSymbol))
+              txtColumnData.OutputFormat = CurrencyFormat(TELLERASettings.CurrencySymbol, CBool(TELLERASettings.CurrencyTrailingSymbol))
             Else
               ' Without a single currency setting, money is shown as a plain two-decimal number
               ' with no symbol.
-              TextBox1.OutputFormat = "n2"
+              txtColumnData.OutputFormat = "n2"
             End If
           End If
 
           If dgvReportData.PercentColumns.Contains(intColumnIndex) Then
-            TextBox1.OutputFormat = "p" & dgvReportData.DecimalPlaces
+            txtColumnData.OutputFormat = "p" & dgvReportData.DecimalPlaces
           End If
 
           If dgvReportData.TimeColumns.Contains(intColumnIndex) Then
-            TextBox1.OutputFormat = dgvReportData.TimeFormat
+            txtColumnData.OutputFormat = dgvReportData.TimeFormat
           End If
 
           If dgvReportData.Columns(intColumnIndex).HeaderText.Trim.StartsWith("Booking Day Of The Week") OrElse dgvReportData.Columns(intColumnIndex).HeaderText.Trim.StartsWith("Weekday") Then
-            TextBox1.OutputFormat = "dddd"
+            txtColumnData.OutputFormat = "dddd"
           End If
 
           If dgvReportData.Columns(intColumnIndex).HeaderText.Trim.StartsWith("Month") Then
-            TextBox1.OutputFormat = "MMMM"
+            txtColumnData.OutputFormat = "MMMM"
           End If
 
           If dgvReportData.Columns(intColumnIndex).HeaderText.Trim.StartsWith("Year") Then
-            TextBox1.OutputFormat = "yyyy"
+            txtColumnData.OutputFormat = "yyyy"
           End If
         Else
           If lvwReportData.ColumnsDates.Contains(intVisibleColumnsIndex.ToString) Then
             If lvwReportData.Columns(intVisibleColumnsIndex).Text.Contains("Date Added") OrElse lvwReportData.Columns(intVisibleColumnsIndex).Text.Contains("Date Changed") Then
-              TextBox1.OutputFormat = TELLERAUser.FormatDateTimeShort
+              txtColumnData.OutputFormat = TELLERAUser.FormatDateTimeShort
             Else
-              TextBox1.OutputFormat = lvwReportData.DateFormat
+              txtColumnData.OutputFormat = lvwReportData.DateFormat
             End If
           End If
           If lvwReportData.ColumnsDecimals.Contains(intVisibleColumnsIndex.ToString) Then
-            TextBox1.OutputFormat = "f" & lvwReportData.DecimalPlaces
+            txtColumnData.OutputFormat = "f" & lvwReportData.DecimalPlaces
           End If
 
           If lvwReportData.ColumnsMoney.Contains(intVisibleColumnsIndex.ToString) Then
             If TELLERASettings.SingleCurrency = True Then
-              TextBox1.OutputFormat = CurrencyFormat(TELLERASettings.CurrencySymbol, CBool(TELLERASettings.CurrencyTrailingSymbol))
+              txtColumnData.OutputFormat = CurrencyFormat(TELLERASettings.CurrencySymbol, CBool(TELLERASettings.CurrencyTrailingSymbol))
             Else
-              TextBox1.OutputFormat = "n2"
+              txtColumnData.OutputFormat = "n2"
             End If
           End If
 
           If lvwReportData.ColumnsPercentages.Contains(intVisibleColumnsIndex.ToString) Then
-            TextBox1.OutputFormat = "p" & lvwReportData.DecimalPlaces
+            txtColumnData.OutputFormat = "p" & lvwReportData.DecimalPlaces
           End If
 
           If lvwReportData.ColumnsTimes.Contains(intVisibleColumnsIndex.ToString) Then
-            TextBox1.OutputFormat = lvwReportData.TimeFormat
+            txtColumnData.OutputFormat = lvwReportData.TimeFormat
           End If
 
           If lvwReportData.Columns(intVisibleColumnsIndex).Text.Trim.StartsWith("Booking Day Of The Week") OrElse lvwReportData.Columns(intVisibleColumnsIndex).Text.Trim.StartsWith("Weekday") Then
-            TextBox1.OutputFormat = "dddd"
+            txtColumnData.OutputFormat = "dddd"
           End If
 
           If lvwReportData.Columns(intVisibleColumnsIndex).Text.Trim.StartsWith("Month") Then
-            TextBox1.OutputFormat = "MMMM"
+            txtColumnData.OutputFormat = "MMMM"
           End If
 
           If lvwReportData.Columns(intVisibleColumnsIndex).Text.Trim.StartsWith("Year") Then
-            TextBox1.OutputFormat = "yyyy"
+            txtColumnData.OutputFormat = "yyyy"
           End If
         End If
 
-        Detail.Controls.Add(TextBox1)
+        Detail.Controls.Add(txtColumnData)
 
         ' The next column starts after this one plus the same 0.06 gap used in the width total.
         intLabelsToPage += txtColumnLabel.Width + 0.06
