@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports TELLERA.Common.Constants
 Imports TELLERA.Common.Globals
 Imports TELLERA.Reservations
@@ -36,7 +35,7 @@ Public Class NavigatorTests
 
     <Fact>
     Public Sub WithoutTheRemindersRight_TheReservationNewMenuOffersNoReminder()
-        GetType(User).GetField("gintSecurityProcesses", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Variables.TELLERAUser, New List(Of SecurityProcess) From {SecurityProcess.ReservationAdd})
+        FormReflection.Member(Variables.TELLERAUser, "gintSecurityProcesses").SetValue(Variables.TELLERAUser, New List(Of SecurityProcess) From {SecurityProcess.ReservationAdd})
         Using host As New AppFacadeHost(Function(r) AppFacadeHost.Table({"ID:System.Int32", "Description:System.String", "Active:System.Boolean", "ResourceCategoryTypeCode:System.String"})), watcher As New MessageWatcher(), frm As New frmNavigator()
             FormReflection.Invoke(frm, "InitializeContextMenus")
             Dim strReminder As String = CType(FormReflection.Member(frm, "_mnuNewReminder").GetValue(frm), MenuItem).Text
