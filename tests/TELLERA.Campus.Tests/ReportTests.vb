@@ -9,15 +9,6 @@ Public Class ReportTests
         TestGlobals.SetUp()
     End Sub
 
-    ''' <summary>Runs the report, which must show no message, and gives the lines of its pages.</summary>
-    Private Shared Function Run(ByVal rpt As DataDynamics.ActiveReports.ActiveReport) As List(Of String)
-        Using watcher As New MessageWatcher()
-            rpt.Run()
-            Assert.Empty(watcher.Messages)
-        End Using
-        Return rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(p) p.Lines).ToList()
-    End Function
-
     <Fact>
     Public Sub Units_Run_PrintsTheTitlesAndEachUnitOnce()
         Dim dtb As New DataTable("Data")
