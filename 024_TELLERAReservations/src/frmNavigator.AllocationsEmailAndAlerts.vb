@@ -213,11 +213,11 @@ Partial Public Class frmNavigator
             coll.Add("@ReservationID", SqlDbType.Int).Value = Me.intReservationID
 
             dvwHistory = dac.Retrieve("tellera_RES_NavigatorHistory", "Date DESC", coll)
+            dac.Dispose()
 
             ' An empty history shows a message and no report is run.
             If dvwHistory.Count = 0 Then
 
-                dac.Dispose()
                 Throw New Exception("No data to print.", TELLERAException)
 
             Else
@@ -263,7 +263,6 @@ Partial Public Class frmNavigator
             MyBase.ReportDataSource = dvwHistory
             MyBase.RunReport()
 
-            dac.Dispose()
             dac = Nothing
             coll = Nothing
 

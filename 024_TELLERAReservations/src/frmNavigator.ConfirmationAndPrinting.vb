@@ -667,15 +667,15 @@ Partial Public Class frmNavigator
 			par = cmd.ParameterCollection
 			par.Add("@ReservationID", SqlDbType.Int).Value = intReservationID
 			dtv = cmd.Retrieve("tellera_RES_Reservation_TransactionReport", "CurrencyDescription, Date, Type, InvoiceNo", par)
+			cmd.Dispose()
 			' An empty result raises an error before Report is replaced, so the previous
 			' report stays assigned.
-			If dtv.Count = 0 Then cmd.Dispose() : Throw New Exception("No data to print.", TELLERAException)
+			If dtv.Count = 0 Then Throw New Exception("No data to print.", TELLERAException)
 			rpt = New rptTransactionReport
 			Report = rpt
 			' The data source is set after Report is assigned, and RunReport follows.
 			ReportDataSource = dtv
 			RunReport()
-			cmd.Dispose()
 			par = Nothing
 
 		Catch exp As Exception
