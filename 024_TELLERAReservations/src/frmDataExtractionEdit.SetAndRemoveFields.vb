@@ -171,17 +171,15 @@ Partial Public Class frmDataExtractionEdit
                         dvwFields(0).Item("OrderBySequence") = 0
                     End If
                 Next
+                ' Each unselected row drops by the selected rows above it, which relies on the
+                ' grid order matching Sequence. Example: with rows 1 and 3 selected, row 2
+                ' drops by 1 and row 4 by 2. The rows are walked in order, so a running count of
+                ' the selected rows gives that number.
+                Dim intRemovedBefore As Integer = 0
                 For Each row As DataGridViewRow In dgvSelected.Rows
-                    ' Each unselected row drops by the selected rows above it, which relies on the
-                    ' grid order matching Sequence. Example: with rows 1 and 3 selected, row 2
-                    ' drops by 1 and row 4 by 2.
-                    Dim intRemovedBefore As Integer = 0
-                    If Not row.Selected Then
-                        For Each selRow As DataGridViewRow In dgvSelected.SelectedRows
-                            If selRow.Index < row.Index Then intRemovedBefore += 1
-                        Next
-                    End If
-                    If intRemovedBefore > 0 Then
+                    If row.Selected Then
+                        intRemovedBefore += 1
+                    ElseIf intRemovedBefore > 0 Then
                         dvwFields.RowFilter = "ID = " & row.Cells("ID").Value
                         If dvwFields.Count = 1 Then
                             ' dgvSelected is bound to a copy, so the Sequence values read here are
