@@ -418,7 +418,7 @@ Public Class frmPostPublishSyncCourses
     ''' system or logs a manual update. It returns True only when every prompt is accepted and
     ''' nothing throws.
     ''' </summary>
-    Private Function ProcessCourses() As Boolean
+    Private Function ProcessCourses(Optional ByVal intCourseDatesID As Integer = 0, Optional ByVal intSwapCourseDatesID As Integer = 0) As Boolean
 
         Dim DAC As TELLERA.Common.DataAccessComponent = Nothing
 
@@ -549,6 +549,13 @@ Public Class frmPostPublishSyncCourses
                     Return False
                 End If
 
+            End If
+
+            ' A swap unassigns both rooms only once every prompt above is answered Yes.
+            If intSwapCourseDatesID <> 0 Then
+                Params.Add("@CourseDatesID", SqlDbType.Int).Value = intCourseDatesID
+                Params.Add("@SwapCourseDatesID", SqlDbType.Int).Value = intSwapCourseDatesID
+                DAC.Execute("tellera_CAM_PostPublishSwap_UnassignRooms", Params)
             End If
 
             ' Save assigned rooms list before processing starts.
@@ -1446,20 +1453,13 @@ Public Class frmPostPublishSyncCourses
             row1.Cells("TELLERARoomID").Value = course2RoomID
             row2.Cells("TELLERARoomID").Value = course1RoomID
 
-            Dim DAC As New TELLERA.Common.DataAccessComponent()
-            Dim Params As SqlClient.SqlParameterCollection = DAC.ParameterCollection
-
-            Params.Add("@CourseDatesID", SqlDbType.Int).Value = course1ID
-            Params.Add("@SwapCourseDatesID", SqlDbType.Int).Value = course2ID
-            ' This runs before ProcessCourses, and it is not undone if the user declines a
-            ' ProcessCourses warning, because that decline happens afterwards.
-            DAC.Execute("tellera_CAM_PostPublishSwap_UnassignRooms", Params)
-            DAC.Dispose()
-
-            ' ProcessCourses shows its own warnings. If the user answers No to one, it returns
-            ' False and the grid is not refreshed.
-            If ProcessCourses() Then
+            ' ProcessCourses shows its own warnings and unassigns both rooms only after them. If
+            ' the user answers No to one, it returns False and the rows get their rooms back.
+            If ProcessCourses(course1ID, course2ID) Then
                 RefreshCourseDates()
+            Else
+                row1.Cells("TELLERARoomID").Value = course1RoomID
+                row2.Cells("TELLERARoomID").Value = course2RoomID
             End If
         Catch ex As Exception
             TELLERA.Common.Globals.Functions.ErrorHandler(ex)
