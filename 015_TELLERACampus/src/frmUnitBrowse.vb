@@ -54,11 +54,11 @@ Public Class frmUnitBrowse
     Private Sub dgvBrowse_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvBrowse.SelectionChanged
         Try
             ' OrElse stops Cells from being read when no row is selected. Column 4 lies past the
-            ' two visible columns. A 0 there enables Delete, and any other value disables it.
+            ' two visible columns. With no row, or a 0 there, Delete is disabled.
             If dgvBrowse.RowSelected Is Nothing OrElse dgvBrowse.RowSelected.Cells(4).Value = 0 Then ' Is AllowDelete
-                btnDelete.Enabled = True
-            Else
                 btnDelete.Enabled = False
+            Else
+                btnDelete.Enabled = True
             End If
         Catch ex As System.Exception
             ErrorHandler(ex)
@@ -186,6 +186,9 @@ Public Class frmUnitBrowse
             dgvBrowse.AutoResizeColumn(0, DataGridViewAutoSizeColumnMode.DisplayedCells)
             dgvBrowse.AutoResizeColumn(1, DataGridViewAutoSizeColumnMode.DisplayedCells)
         End If
+
+        ' The base enables Delete for any list with rows; the row selected after the fill decides.
+        dgvBrowse_SelectionChanged(dgvBrowse, EventArgs.Empty)
     End Sub
 
     '******************************************************************
