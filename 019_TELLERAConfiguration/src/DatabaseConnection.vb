@@ -144,8 +144,8 @@ Public Class DatabaseConnection
 		MyBase.Validated()
 
 		' Doubles single quotes so Database can sit inside the quoted filter below. The
-		' property itself holds the doubled value afterwards.
-		Database = Database.Replace("'", "''")
+		' property itself keeps the name as typed.
+		Dim strDatabase As String = Database.Replace("'", "''")
 		Dim strError As String
 
 		For Each row As DataRow In Me.Columns.Rows
@@ -155,7 +155,7 @@ Public Class DatabaseConnection
 					' The filter limits the duplicate check to the current user and this
 					' database name. The same server may therefore appear under another
 					' database or another user.
-					CheckForDuplicates("tblDatabaseConnection", "Server", Server, "ID", Me.ID.ToString, Me.ErrorList, "UserID = " & CStr(TELLERAUser.ID) & " AND [Database] = '" & Database & "'", False, Common.Globals.ErrorList.Type.Standard, String.Empty, True)
+					CheckForDuplicates("tblDatabaseConnection", "Server", Server, "ID", Me.ID.ToString, Me.ErrorList, "UserID = " & CStr(TELLERAUser.ID) & " AND [Database] = '" & strDatabase & "'", False, Common.Globals.ErrorList.Type.Standard, String.Empty, True)
 				Case "Database"
 					ValidateFieldString(Database, "Database", CBool(Not row("AllowDBNull")), CInt(row("ColumnSize")), Me.ErrorList)
 			End Select
