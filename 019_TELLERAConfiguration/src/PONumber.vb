@@ -169,8 +169,6 @@ Public Class PONumber
         If Validated() Then
             'Set the EditType based on whether the primary key has changed
             If strOriginalPONumber Is Nothing Then
-                ' A blank original key is sent for an add, so the parameter is never Nothing.
-                strOriginalPONumber = String.Empty
                 intEditType = EditType.Add
             Else
                 intEditType = EditType.Edit
@@ -181,7 +179,8 @@ Public Class PONumber
 
                 .Add("@EditType", SqlDbType.Int).Value = intEditType
                 .Add("@GroupID", SqlDbType.Int).Value = GroupID
-                .Add("@OriginalPONumber", SqlDbType.NVarChar).Value = strOriginalPONumber
+                ' A blank original key is sent for an add, so the parameter is never Nothing.
+                .Add("@OriginalPONumber", SqlDbType.NVarChar).Value = If(strOriginalPONumber, String.Empty)
                 .Add("@NewPONumber", SqlDbType.NVarChar).Value = stcCurrentPONumber.PONumber
                 .Add("@Description", SqlDbType.NVarChar).Value = stcCurrentPONumber.Description
                 .Add("@Notes", SqlDbType.NVarChar).Value = stcCurrentPONumber.Notes
@@ -222,6 +221,10 @@ Public Class PONumber
                 Throw New System.Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
 
             End If
+
+            ' Reading the saved row back keys the next save on the number as saved and its new
+            ' change counter.
+            Load(GroupID, stcCurrentPONumber.PONumber)
 
             Return True
         Else
