@@ -406,17 +406,19 @@ Partial Public Class frmGMTConversion
             blnUpdated = True
 
             NoTimeOut = True
-            dacUpdate.Execute(strSQL)
-
-            ' Runs after the bulk update so the trigger is enabled again once the GMT times
-            ' are written.
-            If IsSQLExpress AndAlso SQLExpressUseOBBEVOSaUser Then
-                Dim connection As New SqlConnection(TempConnectionString(Server, Database, True))
-                strSQL = "ENABLE TRIGGER tellera_tblBooking_upd ON tblBooking"
-                dacUpdate.Execute(connection, strSQL)
-                connection.Close()
-                connection.Dispose()
-            End If
+            Try
+                dacUpdate.Execute(strSQL)
+            Finally
+                ' Runs after the bulk update, also when it fails, so the trigger is never left
+                ' disabled.
+                If IsSQLExpress AndAlso SQLExpressUseOBBEVOSaUser Then
+                    Dim connection As New SqlConnection(TempConnectionString(Server, Database, True))
+                    strSQL = "ENABLE TRIGGER tellera_tblBooking_upd ON tblBooking"
+                    dacUpdate.Execute(connection, strSQL)
+                    connection.Close()
+                    connection.Dispose()
+                End If
+            End Try
 
             ' Hours whose CloseTime is earlier than OpenTime close on the next day. For those
             ' rows, 1440 minutes are added to the close time, and the next day's date picks
