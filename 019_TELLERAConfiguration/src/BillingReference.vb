@@ -143,9 +143,7 @@ Public Class BillingReference
         If Validated() Then
 
             Dim editTypeValue As EditType
-            ' The empty string gives the insert a value for @OriginalBillingReference.
             If strOriginalBillingReference Is Nothing Then
-                strOriginalBillingReference = String.Empty
                 editTypeValue = EditType.Insert
             Else
                 editTypeValue = EditType.Update
@@ -155,7 +153,8 @@ Public Class BillingReference
             With prmParams
                 .Add("@EditType", SqlDbType.Int).Value = editTypeValue
                 .Add("@GroupID", SqlDbType.Int).Value = GroupID
-                .Add("@OriginalBillingReference", SqlDbType.NVarChar).Value = strOriginalBillingReference
+                ' The empty string gives the insert a value for @OriginalBillingReference.
+                .Add("@OriginalBillingReference", SqlDbType.NVarChar).Value = If(strOriginalBillingReference, String.Empty)
                 .Add("@NewBillingReference", SqlDbType.NVarChar).Value = stcCurrentBillingReference.BillingReference
                 .Add("@Description", SqlDbType.NVarChar).Value = stcCurrentBillingReference.Description
                 .Add("@Notes", SqlDbType.NVarChar).Value = stcCurrentBillingReference.Notes
@@ -186,6 +185,9 @@ Public Class BillingReference
                 Invalid = True
                 Throw New Exception("Changes could not be saved. Another user has made changes to this record.", TELLERAException)
             End If
+            ' Reading the saved row back keys the next save on the code as saved and its new
+            ' change counter.
+            Load(GroupID, stcCurrentBillingReference.BillingReference)
             Return True
         End If
     End Function
