@@ -747,10 +747,10 @@ Public Class ReservationNode
 
                 ' add existing nodes if they should be displayed
                 If aintBookingIDs.Count > 0 AndAlso aintBookingIDs.Count <> Me.BookingCount AndAlso Nodes.Count > intStaticNodeCount Then
-                    ' Partial refresh: reuse the existing node with the same ID. If its row is
-                    ' now cancelled, old or deleted and that kind is hidden, queue it for
-                    ' removal. A queued node is still updated below and only removed after the
-                    ' loop.
+                    ' Partial refresh: reuse the existing node with the same ID, or make a new
+                    ' one for a new booking. If its row is cancelled, old or deleted and that
+                    ' kind is hidden, queue it for removal. A queued node is still updated below
+                    ' and only removed after the loop.
                     treBookingNode = Nothing
                     For Each treTempNode In Nodes
                         If TypeOf treTempNode Is BookingNode AndAlso CType(treTempNode, BookingNode).ID = dr("ID") Then
@@ -771,7 +771,9 @@ Public Class ReservationNode
                     Next treTempNode
                     If treBookingNode Is Nothing Then
                         treBookingNode = New BookingNode
-                        aobjAdditionalNodes.Add(treBookingNode)
+                        If (Not ShowCancelled AndAlso dr("StatusTypeID") = Constants.StatusType.Cancelled) OrElse (Not ShowOld AndAlso dr("Date") < GetTodayOffSet()) OrElse Not (ShowDeleted OrElse dr("Deleted") = 0) Then
+                            aobjAdditionalNodes.Add(treBookingNode)
+                        End If
                     End If
                 Else
                     ' Full rebuild: every row gets a new node, which is added at the end of
