@@ -528,8 +528,9 @@ Friend NotInheritable Class frmCalendar
 
                 'Set up holidays
                 blnIsHoliday = False
-                ' The selected day gets the highlight background. It keeps the holiday colour if
-                ' it is a holiday, so its ForeColor is never GrayText or HolidayColorLight.
+                ' The selected day gets the highlight background. In the shown month it keeps the
+                ' holiday colour if it is a holiday; outside it, it takes the out-of-month colour
+                ' that SetDateSelected reads.
                 If DateSerial(Year(dteCurrentDate), Month(dteCurrentDate), DateAndTime.Day(dteCurrentDate)) = DateSerial(Year(Me.DateSelected), Month(Me.DateSelected), DateAndTime.Day(Me.DateSelected)) Then
                     For Each objHoliday As stcHoliday In adteHolidays
                         If objHoliday.HolidayDate = dteCurrentDate Then
@@ -548,7 +549,9 @@ Friend NotInheritable Class frmCalendar
                             End If
                         End If
                     Next
-                    If Not blnIsHoliday Then
+                    If blnFirstWeek Then
+                        objLabel.ForeColor = If(blnIsHoliday, HolidayColorLight, System.Drawing.SystemColors.GrayText)
+                    ElseIf Not blnIsHoliday Then
                         objLabel.ForeColor = System.Drawing.SystemColors.HighlightText
                     End If
                     objLabel.BackColor = System.Drawing.SystemColors.Highlight

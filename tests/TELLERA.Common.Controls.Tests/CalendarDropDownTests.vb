@@ -1,4 +1,5 @@
 Imports TELLERA.Common.Controls
+Imports TELLERA.Common.Globals
 
 Public Class CalendarDropDownTests
     Inherits ControlTest
@@ -49,6 +50,35 @@ Public Class CalendarDropDownTests
             Assert.Contains("'2/30/2024' is not a valid date.", lstShown(0))
             Assert.Equal(Date.MinValue, dteRead)
             Assert.Equal(String.Empty, cal.Controls("txtDate").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ThePickedDayOfTheMonthBefore_KeepsItsMonth_WhenItIsTheSelectedDay()
+        Variables.TELLERASettings = New Settings
+        Variables.TELLERAUser = New User
+        Variables.TELLERAUser.SetDateTimeFormats()
+        Dim strNoHolidays As String = AppFacadeHost.Table({"Date:System.DateTime", "Description:System.String"})
+        Using host As New AppFacadeHost(Function(r) strNoHolidays), frmBase As New Form, cal As New CalendarDropDown With {.DateFormat = "yyyy-MM-dd"}, tmr As New Timer With {.Interval = 50}
+            TELLERA.Common.DataAccessComponent.BaseForm = frmBase
+            frmBase.Controls.Add(cal)
+            frmBase.Show()
+            cal.DateSelected = #1/30/2026#
+            AddHandler tmr.Tick, Sub()
+                                     Dim frm As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "frmCalendar")
+                                     If frm Is Nothing Then Return
+                                     tmr.Stop()
+                                     ' Forward to February 2026, a month starting on Sunday: its first row is 25 to 31 January.
+                                     Dim lblForward As Control = FormReflection.Find(Of Control)(frm, "lblForward")
+                                     FormReflection.Invoke(frm, "Navigate_MouseDown", lblForward, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                                     FormReflection.Invoke(frm, "Navigate_MouseUp", lblForward, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                                     FormReflection.Invoke(frm, "Day_Click", FormReflection.Find(Of Control)(frm, "lbl06"), EventArgs.Empty)
+                                 End Sub
+            tmr.Start()
+            cal.ShowCalendar()
+            TELLERA.Common.DataAccessComponent.BaseForm = Nothing
+
+            Assert.Equal(#1/30/2026#, cal.DateSelected)
         End Using
     End Sub
 
