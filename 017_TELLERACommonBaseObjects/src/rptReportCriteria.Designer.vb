@@ -47,6 +47,7 @@
         Me.subRoomTypes = New DataDynamics.ActiveReports.SubReport
         Me.subEventTypes = New DataDynamics.ActiveReports.SubReport
         Me.subGroupTypes = New DataDynamics.ActiveReports.SubReport
+        Me.subFloors = New DataDynamics.ActiveReports.SubReport
         Me.PageFooter = New DataDynamics.ActiveReports.PageFooter
         Me.Line3 = New DataDynamics.ActiveReports.Line
         Me.lblTELLERA = New DataDynamics.ActiveReports.Label
@@ -194,8 +195,8 @@
         '
         Me.Detail.CanShrink = True
         Me.Detail.ColumnSpacing = 0.0!
-        Me.Detail.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.subBuildings, Me.subStatuses, Me.subCategories, Me.subRoomTypes, Me.subEventTypes, Me.subGroupTypes})
-        Me.Detail.Height = 1.177083!
+        Me.Detail.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.subBuildings, Me.subStatuses, Me.subCategories, Me.subRoomTypes, Me.subEventTypes, Me.subGroupTypes, Me.subFloors})
+        Me.Detail.Height = 1.364583!
         Me.Detail.Name = "Detail"
         '
         'subBuildings
@@ -257,6 +258,16 @@
         Me.subGroupTypes.Report = Nothing
         Me.subGroupTypes.Top = 0.9375!
         Me.subGroupTypes.Width = 7.375!
+        '
+        'subFloors
+        '
+        Me.subFloors.CloseBorder = False
+        Me.subFloors.Height = 0.1875!
+        Me.subFloors.Left = 0.0625!
+        Me.subFloors.Name = "subFloors"
+        Me.subFloors.Report = Nothing
+        Me.subFloors.Top = 1.125!
+        Me.subFloors.Width = 7.375!
         '
         'PageFooter
         '
@@ -465,6 +476,7 @@
     Friend WithEvents subRoomTypes As DataDynamics.ActiveReports.SubReport
     Friend WithEvents subEventTypes As DataDynamics.ActiveReports.SubReport
     Friend WithEvents subGroupTypes As DataDynamics.ActiveReports.SubReport
+    Friend WithEvents subFloors As DataDynamics.ActiveReports.SubReport
     Friend WithEvents Line3 As DataDynamics.ActiveReports.Line
     Friend WithEvents lblTELLERA As DataDynamics.ActiveReports.Label
     Friend WithEvents lblReportFooterDate As DataDynamics.ActiveReports.Label

@@ -146,8 +146,8 @@ Public Class rptReportCriteria
 
     ''' <summary>
     ''' Builds one criteria section for each supplied view and stacks them in a fixed order:
-    ''' buildings, categories, statuses, room types, event types, group types. A view left as
-    ''' Nothing gets no subreport, and the next present section takes over its slot.
+    ''' buildings, categories, statuses, room types, event types, group types, floors. A view
+    ''' left as Nothing gets no subreport, and the next present section takes over its slot.
     ''' </summary>
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.Format
         Try
@@ -217,7 +217,6 @@ Public Class rptReportCriteria
                 subEventTypes.Top = subRoomTypes.Top + subRoomTypes.Height + 0.01
             End If
 
-            ' Group types is the last section, so when it is absent nothing below needs moving.
             If Not dvwGroupTypes Is Nothing Then
                 rptDetails = New rptReportCriteriaDetails
                 rptDetails.HeaderText = TELLERASettings.GroupTitleSingular & " Types"
@@ -227,6 +226,21 @@ Public Class rptReportCriteria
                     subGroupTypes.Top = subEventTypes.Top
                 Else
                     subGroupTypes.Top = subEventTypes.Top + subEventTypes.Height + 0.01
+                End If
+            Else
+                subGroupTypes.Top = subEventTypes.Top + subEventTypes.Height + 0.01
+            End If
+
+            ' Floors is the last section, so when it is absent nothing below needs moving.
+            If Not dvwFloors Is Nothing Then
+                rptDetails = New rptReportCriteriaDetails
+                rptDetails.HeaderText = "Floors"
+                rptDetails.DataSource = dvwFloors
+                subFloors.Report = rptDetails
+                If dvwGroupTypes Is Nothing Then
+                    subFloors.Top = subGroupTypes.Top
+                Else
+                    subFloors.Top = subGroupTypes.Top + subGroupTypes.Height + 0.01
                 End If
             End If
 

@@ -33,6 +33,7 @@ Public Class ReportCriteriaTests
         rpt.EndDate = #3/6/2026#
         rpt.Buildings = Items("North Hall", "South Hall")
         rpt.Statuses = Items("Confirmed")
+        rpt.Floors = Items("Second Floor")
         rpt.Run()
 
         Dim strText As String = String.Join(vbLf, rpt.Document.Pages.Select(Function(pg) pg.Text))
@@ -43,6 +44,7 @@ Public Class ReportCriteriaTests
         Assert.Contains("South Hall", strText)
         Assert.Contains("Statuses", strText)
         Assert.Contains("Confirmed", strText)
+        Assert.Contains("Second Floor", strText)
         Assert.DoesNotContain("Event Types", strText)
     End Sub
 
