@@ -13,15 +13,7 @@ Public Class BillingReferenceTests
     ''' <summary>An add, a rename and one more save: each save after the first is keyed on the code and counter as last saved.</summary>
     <Fact>
     Public Sub Save_AfterAnAddAndAfterARename_KeysTheNextSaveOnTheSavedRow()
-        Using host As New AppFacadeHost(Function(s)
-                                            If Not s.Contains("tellera_CFG_BillingReference_Edit") Then Return Nothing
-                                            If s.Contains("GetSchemaTable") Then Return AppFacadeHost.Table({"ColumnName:System.String", "ColumnSize:System.Int32", "AllowDBNull:System.Boolean"}, "{""ColumnName"":""BillingReference"",""ColumnSize"":50,""AllowDBNull"":false}")
-                                            If s.Contains("@NewBillingReference") Then Return AppFacadeHost.Table({"Success:System.Int32"}, "{""Success"":1}")
-                                            Dim intCounter As Integer = If(s.Contains("""BR-2"""), 2, 1)
-                                            Return AppFacadeHost.Table({"BillingReference:System.String", "Description:System.String", "Notes:System.String", "DateAdded:System.String", "AddedBy:System.String",
-                                                                        "DateChanged:System.String", "ChangedBy:System.String", "Active:System.Boolean", "ChangeCounter:System.Int32"},
-                                                                       "{""BillingReference"":""BR-" & intCounter & """,""Description"":"""",""Notes"":"""",""DateAdded"":""1/5/2026"",""AddedBy"":""admin"",""DateChanged"":""1/5/2026"",""ChangedBy"":""admin"",""Active"":true,""ChangeCounter"":" & intCounter & "}")
-                                        End Function)
+        Using host As New AppFacadeHost(Function(s) TestGlobals.SavedCodeReply("BillingReference", "BR-", s))
             Dim objBillingReference As New BillingReference(4) With {.BillingReference = "BR-1", .Description = String.Empty, .Notes = String.Empty}
 
             objBillingReference.Save()

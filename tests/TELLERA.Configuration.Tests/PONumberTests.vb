@@ -12,13 +12,7 @@ Public Class PONumberTests
     End Sub
 
     Private Shared Function Reply(ByVal strRequest As String) As String
-        If Not strRequest.Contains("tellera_CFG_PONumber_Edit") Then Return Nothing
-        If strRequest.Contains("GetSchemaTable") Then Return AppFacadeHost.Table({"ColumnName:System.String", "ColumnSize:System.Int32", "AllowDBNull:System.Boolean"}, "{""ColumnName"":""PONumber"",""ColumnSize"":50,""AllowDBNull"":false}")
-        If strRequest.Contains("@NewPONumber") Then Return AppFacadeHost.Table({"Success:System.Int32"}, "{""Success"":1}")
-        Dim intCounter As Integer = If(strRequest.Contains("""PO-2"""), 2, 1)
-        Return AppFacadeHost.Table({"PONumber:System.String", "Description:System.String", "Notes:System.String", "DateAdded:System.String", "AddedBy:System.String",
-                                    "DateChanged:System.String", "ChangedBy:System.String", "Active:System.Boolean", "ChangeCounter:System.Int32"},
-                                   "{""PONumber"":""PO-" & intCounter & """,""Description"":"""",""Notes"":"""",""DateAdded"":""1/5/2026"",""AddedBy"":""admin"",""DateChanged"":""1/5/2026"",""ChangedBy"":""admin"",""Active"":true,""ChangeCounter"":" & intCounter & "}")
+        Return TestGlobals.SavedCodeReply("PONumber", "PO-", strRequest)
     End Function
 
     ''' <summary>An add, a rename and one more save: each save after the first is keyed on the number and counter as last saved.</summary>

@@ -47,4 +47,19 @@ Friend NotInheritable Class TestGlobals
         Return objErrorList.Errors.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToList()
     End Function
 
+    ''' <summary>
+    ''' The loopback reply for a code object's procedure tellera_CFG_(key)_Edit: the key column's
+    ''' schema, success for each save, and for each read the row as saved (prefix-1 at change
+    ''' counter 1, prefix-2 at 2).
+    ''' </summary>
+    Public Shared Function SavedCodeReply(ByVal strKey As String, ByVal strPrefix As String, ByVal strRequest As String) As String
+        If Not strRequest.Contains("tellera_CFG_" & strKey & "_Edit") Then Return Nothing
+        If strRequest.Contains("GetSchemaTable") Then Return AppFacadeHost.Table({"ColumnName:System.String", "ColumnSize:System.Int32", "AllowDBNull:System.Boolean"}, "{""ColumnName"":""" & strKey & """,""ColumnSize"":50,""AllowDBNull"":false}")
+        If strRequest.Contains("@New" & strKey) Then Return AppFacadeHost.Table({"Success:System.Int32"}, "{""Success"":1}")
+        Dim intCounter As Integer = If(strRequest.Contains("""" & strPrefix & "2"""), 2, 1)
+        Return AppFacadeHost.Table({strKey & ":System.String", "Description:System.String", "Notes:System.String", "DateAdded:System.String", "AddedBy:System.String",
+                                    "DateChanged:System.String", "ChangedBy:System.String", "Active:System.Boolean", "ChangeCounter:System.Int32"},
+                                   "{""" & strKey & """:""" & strPrefix & intCounter & """,""Description"":"""",""Notes"":"""",""DateAdded"":""1/5/2026"",""AddedBy"":""admin"",""DateChanged"":""1/5/2026"",""ChangedBy"":""admin"",""Active"":true,""ChangeCounter"":" & intCounter & "}")
+    End Function
+
 End Class
