@@ -126,6 +126,7 @@ Public Class ArrivalsDepartures
 				prmCollection.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
 				prmCollection.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
 				prmCollection.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupType)
+				prmCollection.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.RoomType)
 				dv = objDataAccess.Retrieve(ReportingDatabaseConnection, "tellera_RPT_ArrivalsDepartures", strSort, prmCollection)
 			End If
 

@@ -175,6 +175,7 @@ Public Class ResourceStatistics
                         prms.Add("@StatusList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Status)
                         prms.Add("@EventTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.EventType)
                         prms.Add("@GroupTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.GroupType)
+                        prms.Add("@RoomTypeList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.RoomType)
                         prms.Add("@CategoryList", SqlDbType.Xml).Value = GetFilterXML(ReportConstraintType.Category)
 
                         dv = dac.Retrieve(DataAccessComponent.ReportingDatabaseConnection, strTable, "CategoryDescription, GroupingDescription, ResourceDescription", prms)
