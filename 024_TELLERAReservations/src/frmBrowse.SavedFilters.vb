@@ -376,6 +376,8 @@ Partial Public Class frmBrowse
             SetFilterList()
 
         Catch ex As Exception
+            ' Cleared here too, or SetFilterSimple would skip every later change.
+            blnResetingFields = False
             Functions.ErrorHandler(ex)
         End Try
     End Sub

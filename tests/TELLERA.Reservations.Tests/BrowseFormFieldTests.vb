@@ -83,6 +83,23 @@ Public Class BrowseFormFieldTests
         End Using
     End Sub
 
+    ''' <summary>Remove with no filter row picked says so, and the quick filter still follows its boxes.</summary>
+    <Fact>
+    Public Sub RemoveWithNoRowPickedLeavesTheQuickFilterWorking()
+        Using w As New MessageWatcher()
+            Dim frm As New frmBrowse(New BrowseFilter(BrowseMode.Reservation), BrowseType.Reservation)
+            frm.BindingContext = New BindingContext()
+            Member(frm, "intCurrentFilterMode").SetValue(frm, frmBrowse.BrowseFilterMode.QuickMode)
+
+            Invoke(frm, "RemoveFilter", False)
+            Find(Of TextBox)(frm, "txtContact").Text = "Ann"
+            Invoke(frm, "SetFilterSimple")
+
+            Assert.Contains("Select (highlight) an item from the list.", w.Messages)
+            Assert.Contains(Filter(frm).Fields.Cast(Of BrowseField)(), Function(f) f.FilterDescription <> String.Empty)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub BillingModeOffersOnlyTheBillingFields()
         Using New MessageWatcher()
