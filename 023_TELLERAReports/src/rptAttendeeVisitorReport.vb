@@ -67,7 +67,7 @@ Public Class rptAttendeeVisitorReport
             txtTimeEventEnd.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatTime
             txtBookingDate.OutputFormat = Common.Globals.Variables.TELLERAUser.FormatDateLong
             Label1.Text = Common.Globals.Variables.TELLERASettings.SODAttendeeName
-            lblCompanyName.Text = Common.Globals.Variables.TELLERASettings.SODAttendeeCompanyName
+            Label1.Text &= "/" + Common.Globals.Variables.TELLERASettings.SODAttendeeCompanyName
             lblAttended.Text = Common.Globals.Variables.TELLERASettings.SODAttendeeAttended
             ' One column shows phone above e-mail, so its caption joins both names, for example
             ' "Phone/Email".

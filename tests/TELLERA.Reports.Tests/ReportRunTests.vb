@@ -326,4 +326,31 @@ Public Class ReportRunTests
         Assert.StartsWith("Lunch", lines.Single(Function(l) l.Contains("Lunch")))
     End Sub
 
+    ''' <summary>
+    ''' The first column prints the attendee over the company: its caption names both, and the page
+    ''' header keeps the firm name.
+    ''' </summary>
+    <Fact>
+    Public Sub AttendeeVisitorReport_CaptionsTheAttendeeColumnWithTheCompanyToo_AndKeepsTheFirmName()
+        Common.Globals.Variables.TELLERASettings.SODAttendeeName = "Guest"
+        Common.Globals.Variables.TELLERASettings.SODAttendeeCompanyName = "Firm"
+        Dim dtb As New DataTable("Data")
+        dtb.Columns.Add("BookingDate", GetType(Date))
+        For Each strColumn As String In {"Attendee", "CompanyName", "GroupName", "EventName"}
+            dtb.Columns.Add(strColumn, GetType(String))
+        Next
+        dtb.Rows.Add(#3/2/2026#, "Ann Lee", "Acme Ltd", "Drama Club", "Rehearsal")
+
+        Dim rpt As New rptAttendeeVisitorReport
+        rpt.DataSource = New DataView(dtb)
+        Using watcher As New MessageWatcher()
+            rpt.Run()
+            Assert.Empty(watcher.Messages)
+        End Using
+
+        Dim lines As List(Of String) = TestGlobals.Lines(rpt)
+        Assert.Contains(lines, Function(l) l.Contains("Guest/Firm"))
+        Assert.Contains(lines, Function(l) l.Contains("Test College"))
+    End Sub
+
 End Class
