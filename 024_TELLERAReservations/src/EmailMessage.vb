@@ -466,7 +466,9 @@ Public Class EmailMessage
 
                 dtrReader = Nothing
             Else
-                .Execute(cnn, strEditStoredProcedure, pc)
+                Dim dtrReader As DataTableReader = .ExecuteReader(cnn, strEditStoredProcedure, pc)
+                If dtrReader.Read Then stcCurrentEmailMessage.ID = dtrReader("NextCounter")
+                dtrReader.Close()
                 intChanges = 1
             End If
 
