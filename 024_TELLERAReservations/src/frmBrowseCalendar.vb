@@ -1133,8 +1133,8 @@ Public Class frmBrowseCalendar
                 Me.Cursor = Cursors.WaitCursor
 
                 ' wParam 0 of WM_SETREDRAW stops the results tab repainting while the
-                ' calendar and grid are rebuilt. Both exits below send the matching call with
-                ' wParam 1, and a new exit must do the same or the tab stays frozen.
+                ' calendar and grid are rebuilt. Both exits below and the Catch send the matching
+                ' call with wParam 1, and a new exit must do the same or the tab stays frozen.
                 SendMessage(tabResults.Handle, WM_SETREDRAW, 0, 0)
 
                 ' A zero month or year means SetCalendarDates has run since the last load, so the
@@ -1301,6 +1301,14 @@ Public Class frmBrowseCalendar
 
         Catch ex As Exception
             ErrorHandler(ex)
+            ' A run stopped part way gives back navigation, the browse combo, redraw and the
+            ' guard flag as its normal end does, so later refreshes run again.
+            Me.calCalendar.UnlockNavigation()
+            Me.mcbBrowse.Enabled = True
+            Me.lblBrowseFor.Enabled = True
+            SendMessage(tabResults.Handle, WM_SETREDRAW, 1, 0)
+            Me.Invalidate(True)
+            Me.blnSettingCalendar = False
         Finally
             Me.Cursor = Cursors.Default
         End Try

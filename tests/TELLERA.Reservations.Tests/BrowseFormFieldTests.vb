@@ -136,6 +136,47 @@ Public Class BrowseFormFieldTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A calendar refresh that fails part way (a resource row with no quantity) gives the browse
+    ''' combo back, and the next refresh runs to its end.
+    ''' </summary>
+    <Fact>
+    Public Sub CalendarRefreshRunsAgainAfterAFailedOne()
+        Using New MessageWatcher()
+            Dim frm As New frmBrowseCalendar()
+            frm.BindingContext = New BindingContext()
+            Member(frm, "objFilter").SetValue(frm, New BrowseFilter(BrowseMode.Reservation))
+            Dim tbl As New DataTable("Data")
+            tbl.Columns.Add("Description", GetType(String))
+            tbl.Columns.Add("ID", GetType(Integer))
+            tbl.Rows.Add("Resource by day", CInt(BrowseType.ResourceByDay))
+            Dim mcb As TELLERA.Common.Controls.MenuComboBox = CType(Member(frm, "_mcbBrowse").GetValue(frm), TELLERA.Common.Controls.MenuComboBox)
+            mcb.DataSource = New DataView(tbl)
+            mcb.ValueMember = "ID"
+            mcb.SelectedValue = CInt(BrowseType.ResourceByDay)
+            ' March 2026 is shown (its grid starts on 22 February) and its results are loaded.
+            Dim cal As Object = Member(frm, "_calCalendar").GetValue(frm)
+            Member(cal, "dteStartDate").SetValue(cal, #2/22/2026#)
+            Member(frm, "intMonth").SetValue(frm, 3)
+            Member(frm, "intYear").SetValue(frm, 2026)
+            Member(frm, "blnGetData").SetValue(frm, True)
+            Dim tblResults As New DataTable("Data")
+            tblResults.Columns.Add("Date", GetType(Date))
+            tblResults.Columns.Add("Item Quantity", GetType(Double))
+            tblResults.Rows.Add(#3/10/2026#, DBNull.Value)
+            Dim dv As New DataView(tblResults)
+            CType(Member(frm, "_dgvResults").GetValue(frm), DevExpress.XtraGrid.GridControl).DataSource = dv
+
+            Invoke(frm, "SetCalendar", False)
+            Assert.True(mcb.Enabled)
+
+            tblResults.Rows(0)("Item Quantity") = 2
+            Invoke(frm, "SetCalendar", False)
+            ' Its end limits the grid to undated rows, as no day is picked.
+            Assert.Equal("Date Is Null", dv.RowFilter)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub GroupBrowseFiltersEachBoxWithCaptionAndSQL()
         Using New MessageWatcher()
