@@ -472,7 +472,7 @@ Public Class CampusAutoSync
 
         Try
             If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
-                cnn = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
+                cnn = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase, True))
             Else
                 cnn = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
             End If

@@ -51,7 +51,7 @@ Partial Public Class Functions
         Dim lstAutomatedReports As New List(Of AutomatedReportRule)
 
         If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
-            cnnTemp = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
+            cnnTemp = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase, True))
         Else
             cnnTemp = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
         End If
@@ -187,7 +187,7 @@ Partial Public Class Functions
 
         'Connect to the database
         If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
-            cnnTemp = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
+            cnnTemp = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase, True))
         Else
             cnnTemp = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
         End If

@@ -91,7 +91,7 @@ Partial Public Class Functions
         Dim sqlConn As SqlConnection = Nothing
 
         If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
-            sqlConn = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
+            sqlConn = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase, True))
 
         Else
             sqlConn = New SqlClient.SqlConnection(String.Concat("Data Source=", strServer, ";", "Integrated Security=SSPI;", "Initial Catalog=", strDatabase))

@@ -42,7 +42,7 @@ strSMTPPassword As String, intSMTPPort As Integer, blnSMTPUseSSL As Boolean, str
             Dim GroupEmail As String = String.Empty
 
             If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
-                Connection = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase))
+                Connection = New SqlClient.SqlConnection(DataAccessComponent.TempConnectionString(strServer, strDatabase, True))
             Else
                 Connection = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
             End If

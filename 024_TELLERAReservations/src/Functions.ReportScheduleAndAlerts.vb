@@ -62,7 +62,7 @@ Partial Public Class Functions
         Dim cnn As SqlClient.SqlConnection
 
         If intConnectionMode = DatabaseConnectionMode.TELLERAAuthentication Then
-            cnn = New SqlClient.SqlConnection(TELLERA.Common.DataAccessComponent.TempConnectionString(strServer, strDatabase))
+            cnn = New SqlClient.SqlConnection(TELLERA.Common.DataAccessComponent.TempConnectionString(strServer, strDatabase, True))
         Else
             cnn = New SqlClient.SqlConnection("Data Source=" & strServer & ";Integrated Security=SSPI;Initial Catalog=" & strDatabase)
         End If

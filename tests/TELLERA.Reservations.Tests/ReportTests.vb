@@ -68,4 +68,43 @@ Public Class ReportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A no-show run told to use the program's SQL login logs in with that login, not with the Windows
+    ''' account, even where the shared flag of the main program says Windows account. The loopback
+    ''' host answers the pre-login (no encryption) and keeps the login packet that follows.
+    ''' </summary>
+    <Fact>
+    Public Sub NoShowNotifications_InTELLERAAuthenticationMode_LogInWithTheSQLLogin()
+        Common.DataAccessComponent.SQLAuthentication = False
+        Dim tcp As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        tcp.Start()
+        Dim abytLogin() As Byte = {}
+        Dim worker As New Threading.Thread(
+            Sub()
+                Try
+                    Using client As Sockets.TcpClient = tcp.AcceptTcpClient()
+                        Dim abytBuffer(4095) As Byte
+                        client.GetStream().Read(abytBuffer, 0, abytBuffer.Length)
+                        Dim abytPreLogin() As Byte = {4, 1, 0, 26, 0, 0, 1, 0, 0, 0, 11, 0, 6, 1, 0, 17, 0, 1, 255, 14, 0, 0, 0, 0, 0, 2}
+                        client.GetStream().Write(abytPreLogin, 0, abytPreLogin.Length)
+                        abytLogin = abytBuffer.Take(client.GetStream().Read(abytBuffer, 0, abytBuffer.Length)).ToArray()
+                    End Using
+                Catch ex As Exception
+                End Try
+            End Sub) With {.IsBackground = True}
+        worker.Start()
+        Try
+            Dim tsk As Task(Of Integer) = Functions.GenerateNoShowNotifications(SMTPMode.Unauthenticated, "localhost", String.Empty, String.Empty, 25, False, "127.0.0.1," & CType(tcp.LocalEndpoint, IPEndPoint).Port, "TELLERA", Functions.DatabaseConnectionMode.TELLERAAuthentication, "desk@example.com", "desk@example.com")
+
+            ' The host closes after the login packet, so the run fails.
+            Assert.ThrowsAny(Of Exception)(Sub() tsk.Wait())
+            Assert.True(worker.Join(5000))
+            ' A login packet (type 0x10) whose OptionFlags2 (byte 8 + 25) lacks fIntSecurity (0x80).
+            Assert.True(abytLogin.Length > 33 AndAlso abytLogin(0) = &H10)
+            Assert.Equal(0, abytLogin(33) And &H80)
+        Finally
+            tcp.Stop()
+        End Try
+    End Sub
+
 End Class
