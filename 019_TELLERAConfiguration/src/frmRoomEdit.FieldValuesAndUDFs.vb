@@ -176,7 +176,7 @@ Partial Public Class frmRoomEdit
                     blnFlatPrice = True
                     blnHoursOnly = True
                     blnHalfAndFullDay = True
-                ' The three Hourly variants lock Flat Price and both day prices. Price, Hours,
+                ' The three Hourly variants lock Hours and both day prices. Price, Flat Price,
                 ' Min./Max. Charge and Discount stay editable.
                 Case "Hourly (Reserved Time)", "Hourly (Event Time)", "Hourly (Service Time)"
                     blnFlatPrice = True
