@@ -201,14 +201,15 @@ Partial Public Class Book
                 dvwRooms.Table.AcceptChanges()
             End If
 
+            ' Read before the flags are cleared: rooms loaded for available-only or booked-only
+            ' must be reloaded even while specific rooms were chosen.
+            blnRefreshRoomData = blnAvailableOnly OrElse blnBookedOnly OrElse Not blnRoomsFilteredSpecific
             intFloorID = -1
             intRoomTypeID = -1
             blnAvailableOnly = False
             blnBookedOnly = False
             blnAcademicOnly = False
             blnRedrawRooms = True
-            ' Both flags were cleared just above, so this reduces to Not blnRoomsFilteredSpecific.
-            blnRefreshRoomData = blnAvailableOnly OrElse blnBookedOnly OrElse Not blnRoomsFilteredSpecific
             blnRoomsFiltered = False
             blnRoomsFilteredSpecific = False
             blnCapacity = False

@@ -7,7 +7,8 @@ Imports TELLERA.Reservations
 ''' The book lays a room's bookings over its time ticks: the daily view of the user's defaults
 ''' (from 07:00, 15-minute intervals, so an hour is 48 pixels wide and the day starts 10 pixels in).
 ''' The rooms and bookings come from the server in FillBook; here they are handed to the book as
-''' the server would, and the book draws its ticks and the room's booking labels itself.
+''' the server would, and the book draws its ticks and the room's booking labels itself. A room
+''' filter that narrowed the rooms the server sent is undone by asking for them again.
 ''' </summary>
 Public Class BookLayoutTests
     Implements IDisposable
@@ -91,6 +92,35 @@ Public Class BookLayoutTests
 
         Assert.Empty(watcher.Messages)
         Assert.Equal(CInt(lblRoom.Top - 2 + (lblRoom.Height / 6) * intSixths), BookingLabel().Top)
+    End Sub
+
+    ''' <summary>
+    ''' Rooms loaded for the available-only filter hold only the rooms free in range; resetting the
+    ''' filter, with specific rooms chosen as well, asks the server for the building's rooms again.
+    ''' </summary>
+    <Fact>
+    Public Sub ResettingSpecificAndAvailableRooms_ReloadsTheRooms()
+        Using host As New AppFacadeHost(Function(r) AppFacadeHost.Table({"BuildingID:System.Int32", "Date:System.DateTime", "StatusTypeID:System.Int32", "BuildingCode:System.String", "BuildingDescription:System.String", "SeqNo:System.Int32", "Room:System.String", "Description:System.String"}))
+            Dim tblRooms As New DataTable("Data")
+            tblRooms.Columns.Add("Selected", GetType(Integer))
+            tblRooms.Rows.Add(1)
+            [Set]("dvwRooms", New DataView(tblRooms))
+            ' The building shown is the one in the list, so only the reset can ask for the rooms again.
+            Dim tblBuildings As New DataTable("Data")
+            tblBuildings.Columns.Add("ID", GetType(Integer))
+            tblBuildings.Rows.Add(5)
+            Dim mcbBuilding As MenuComboBox = CType([Get]("mcbBuilding"), MenuComboBox)
+            mcbBuilding.DataSource = New DataView(tblBuildings)
+            [Set]("intBuildingID", CInt(mcbBuilding.SelectedValue))
+            [Set]("blnRoomsFiltered", True)
+            [Set]("blnRoomsFilteredSpecific", True)
+            [Set]("blnAvailableOnly", True)
+
+            Invoke("ResetRoomFilter")
+
+            Assert.Contains(host.Requests, Function(r) r.Contains("tellera_RES_Book_Rooms"))
+            Assert.Empty(watcher.Messages)
+        End Using
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
