@@ -122,8 +122,8 @@ Partial Public Class frmNavigator
   ''' </summary>
   Private Sub RefreshAttachments(ByVal treNode As NavigatorNode)
 
-    ' These checks are separate Ifs, not ElseIf. Once a node is removed, its Parent is Nothing,
-    ' so no later TypeOf test on Parent matches.
+    ' These checks are separate Ifs, not ElseIf. Once a node is removed, treNode becomes its
+    ' former parent, whose own Parent is never of a type tested later, so no later test matches.
     If TypeOf treNode Is AttachmentNode Then
       If TypeOf treNode.Parent Is ReservationNode Then
         CType(treNode.Parent, ReservationNode).UpdateAttachments()
@@ -133,7 +133,9 @@ Partial Public Class frmNavigator
         tabAttachments.Text = "Attachments (" & CType(treNode.Parent, ReservationNode).AttachmentCount & ")"
         If CType(treNode.Parent, ReservationNode).AttachmentCount = 0 Then
           ' An attachment child with nothing under it is taken out of the tree.
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
       If TypeOf treNode.Parent Is BookingNode Then
@@ -142,7 +144,9 @@ Partial Public Class frmNavigator
         CType(treNode, AttachmentNode).UpdateDisplayText(CType(treNode.Parent, BookingNode).AttachmentCount)
         tabAttachments.Text = "Attachments (" & CType(treNode.Parent, BookingNode).AttachmentCount & ")"
         If CType(treNode.Parent, BookingNode).AttachmentCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
       If TypeOf treNode.Parent Is ServiceOrderNode Then
@@ -150,7 +154,9 @@ Partial Public Class frmNavigator
         CType(treNode, AttachmentNode).UpdateDisplayText(CType(treNode.Parent, ServiceOrderNode).AttachmentCount)
         tabAttachments.Text = "Attachments (" & CType(treNode.Parent, ServiceOrderNode).AttachmentCount & ")"
         If CType(treNode.Parent, ServiceOrderNode).AttachmentCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
     End If
@@ -220,7 +226,9 @@ Partial Public Class frmNavigator
       CType(treNode, DrawingNode).UpdateDisplayText(CType(treNode.Parent, BookingNode).DrawingCount)
       tabDrawings.Text = "Drawings (" & CType(treNode.Parent, BookingNode).DrawingCount & ")"
       If CType(treNode.Parent, BookingNode).DrawingCount = 0 Then
+        Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
         treNode.Remove()
+        treNode = treParent
       End If
     End If
 
@@ -257,14 +265,17 @@ Partial Public Class frmNavigator
   ''' </summary>
   Private Sub RefreshComments(ByVal treNode As NavigatorNode)
 
-    ' The separate Ifs rely on Parent becoming Nothing after Remove, as in RefreshAttachments.
+    ' The separate Ifs rely on treNode becoming the former parent after Remove, as in
+    ' RefreshAttachments.
     If TypeOf treNode Is CommentNode Then
       If TypeOf treNode.Parent Is ReservationNode Then
         CType(treNode.Parent, ReservationNode).UpdateComments()
         CType(treNode, CommentNode).UpdateDisplayText(CType(treNode.Parent, ReservationNode).CommentCount)
         tabComments.Text = "Comments (" & CType(treNode.Parent, ReservationNode).CommentCount & ")"
         If CType(treNode.Parent, ReservationNode).CommentCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
       If TypeOf treNode.Parent Is BookingNode Then
@@ -273,7 +284,9 @@ Partial Public Class frmNavigator
         CType(treNode, CommentNode).UpdateDisplayText(CType(treNode.Parent, BookingNode).CommentCount)
         tabComments.Text = "Comments (" & CType(treNode.Parent, BookingNode).CommentCount & ")"
         If CType(treNode.Parent, BookingNode).CommentCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
       If TypeOf treNode.Parent Is ServiceOrderNode Then
@@ -281,7 +294,9 @@ Partial Public Class frmNavigator
         CType(treNode, CommentNode).UpdateDisplayText(CType(treNode.Parent, ServiceOrderNode).CommentCount)
         tabComments.Text = "Comments (" & CType(treNode.Parent, ServiceOrderNode).CommentCount & ")"
         If CType(treNode.Parent, ServiceOrderNode).CommentCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
     End If
@@ -434,7 +449,9 @@ Partial Public Class frmNavigator
         CType(treNode, ReminderNode).UpdateDisplayText(CType(treNode.Parent, ReservationNode).ReminderCount)
         tabReminders.Text = "Reminders (" & CType(treNode.Parent, ReservationNode).ReminderCount & ")"
         If CType(treNode.Parent, ReservationNode).ReminderCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
       If TypeOf treNode.Parent Is BookingNode Then
@@ -443,7 +460,9 @@ Partial Public Class frmNavigator
         CType(treNode, ReminderNode).UpdateDisplayText(CType(treNode.Parent, BookingNode).ReminderCount)
         tabReminders.Text = "Reminders (" & CType(treNode.Parent, BookingNode).ReminderCount & ")"
         If CType(treNode.Parent, BookingNode).ReminderCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
       If TypeOf treNode.Parent Is ServiceOrderNode Then
@@ -451,7 +470,9 @@ Partial Public Class frmNavigator
         CType(treNode, ReminderNode).UpdateDisplayText(CType(treNode.Parent, ServiceOrderNode).ReminderCount)
         tabReminders.Text = "Reminders (" & CType(treNode.Parent, ServiceOrderNode).ReminderCount & ")"
         If CType(treNode.Parent, ServiceOrderNode).ReminderCount = 0 Then
+          Dim treParent As NavigatorNode = CType(treNode.Parent, NavigatorNode)
           treNode.Remove()
+          treNode = treParent
         End If
       End If
     End If

@@ -6,7 +6,8 @@ Imports TELLERA.Reservations
 ''' The navigator, for a selected node: its tabs (a service order or service order detail with
 ''' history shows the History tab, whether the user shows empty tabs or hides them) and its New
 ''' menu (a user who may add reservations but lacks the Reminders right is not offered a new
-''' reminder; the categories the menus read come through the App Facade host as an empty list).
+''' reminder; the categories the menus read come through the App Facade host as an empty list), and
+''' the node it selects once a reservation's last comment is deleted.
 ''' </summary>
 Public Class NavigatorTests
 
@@ -32,6 +33,27 @@ Public Class NavigatorTests
             Return CType(FormReflection.Member(frm, "_tabNavigator").GetValue(frm), TabControl).TabPages.Contains(CType(FormReflection.Member(frm, "_tabHistory").GetValue(frm), TabPage))
         End Using
     End Function
+
+    ''' <summary>
+    ''' With its last comment deleted, a comments node is taken out of the tree, and the
+    ''' reservation that held it is selected in its place.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletingTheLastComment_SelectsItsReservation()
+        Using host As New AppFacadeHost(Function(r) AppFacadeHost.Table({"ID:System.Int32", "Deleted:System.Int32", "Type:System.String"})), watcher As New MessageWatcher(), frm As New frmNavigator()
+            Dim treNavigator As TreeView = CType(FormReflection.Member(frm, "_treNavigator").GetValue(frm), TreeView)
+            Dim treReservation As New TELLERA.Common.Controls.ReservationNode
+            Dim treComments As New TELLERA.Common.Controls.CommentNode
+            treReservation.Nodes.Add(treComments)
+            treNavigator.Nodes.Add(treReservation)
+            treNavigator.SelectedNode = treComments
+
+            FormReflection.Invoke(frm, "RefreshComments", treComments)
+
+            Assert.Same(treReservation, treNavigator.SelectedNode)
+            Assert.Empty(watcher.Messages)
+        End Using
+    End Sub
 
     <Fact>
     Public Sub WithoutTheRemindersRight_TheReservationNewMenuOffersNoReminder()
