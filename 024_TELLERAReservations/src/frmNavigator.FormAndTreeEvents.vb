@@ -683,6 +683,8 @@ Partial Public Class frmNavigator : Inherits GenericForm
             End If
 
         Catch ex As Exception
+            ' A failed edit must not block the later edit clicks.
+            blnEditing = False
             ErrorHandler(ex)
         Finally
             ' Restore the cursor
