@@ -401,7 +401,7 @@ Partial Public Class frmReservationWizard
                         If Me.recurrencyType = 0 Then 'monthly relative
                             ' For monthly relative, pamByDay and pamDayOfWeekIndex are joined with
                             ' no text between them.
-                            strBuilder.AppendFormat("BYDAY={0}{1}", Me.pamByDay, Me.pamDayOfWeekIndex)
+                            strBuilder.AppendFormat("BYDAY={0}{1};", Me.pamByDay, Me.pamDayOfWeekIndex)
                         End If
 
                         strBuilder.AppendFormat("WKST={0}", "SU")
