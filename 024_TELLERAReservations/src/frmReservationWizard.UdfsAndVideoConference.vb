@@ -67,11 +67,11 @@ Partial Public Class frmReservationWizard
                 ' Set the correct dates format
                 If (drvUDFs("FieldType") = UDFFieldType.DateType AndAlso _
                     Nz(drvUDFs("Value"), String.Empty).Length <> 0) Then
-                    ' When the text is not a date, dtmDate keeps whatever it last held.
+                    ' Text that is not a date is left as it is.
                     If IsDate(drvUDFs("Value")) Then
                         dtmDate = drvUDFs("Value")
+                        drvUDFs("Value") = Format(dtmDate, Variables.TELLERAUser.FormatDateShortPlusDay)
                     End If
-                    drvUDFs("Value") = Format(dtmDate, Variables.TELLERAUser.FormatDateShortPlusDay)
                 End If
             Next
 
