@@ -444,9 +444,9 @@ Partial Public Class frmReservationWizard
 #Region "Other Events"
 
     ''' <summary>
-    ''' This also runs on Leave, so leaving the unit box clears the setup and teardown values too.
+    ''' Runs when a unit is picked or typed, so leaving the box unchanged keeps the values.
     ''' </summary>
-    Private Sub cboSetupTeardown_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSetupTeardown.SelectionChangeCommitted, cboSetupTeardown.SelectedValueValidated, cboSetupTeardown.Leave
+    Private Sub cboSetupTeardown_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSetupTeardown.SelectionChangeCommitted, cboSetupTeardown.SelectedValueValidated
         Try
             Select Case cboSetupTeardown.Text
                 Case "Minutes"

@@ -1,9 +1,10 @@
+Imports System.Reflection
 Imports TELLERA.Common.Constants
 Imports TELLERA.Reservations
 
 ''' <summary>
 ''' Values the user has given on the wizard's details panel stay as given: a date field's stored
-''' text. The form is not shown.
+''' text and the setup and teardown amounts. The form is not shown.
 ''' </summary>
 Public Class ReservationWizardDetailsTests
     Implements IDisposable
@@ -30,6 +31,20 @@ Public Class ReservationWizardDetailsTests
 
         Assert.Equal(Format(New Date(2027, 3, 15), TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShortPlusDay), tbl.Rows(0)("Value"))
         Assert.Equal("after finals", tbl.Rows(1)("Value"))
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheSetupUnitBoxUnchanged_KeepsTheSetupAndTeardownAmounts()
+        Dim txtSetup As TELLERA.Common.Controls.NumericTextBox = FormReflection.Find(Of TELLERA.Common.Controls.NumericTextBox)(frm, "txtSetupHours")
+        Dim txtTeardown As TELLERA.Common.Controls.NumericTextBox = FormReflection.Find(Of TELLERA.Common.Controls.NumericTextBox)(frm, "txtTeardownHours")
+        FormReflection.Find(Of ComboBox)(frm, "cboSetupTeardown").SelectedIndex = 1
+        txtSetup.Value = 30
+        txtTeardown.Value = 15
+
+        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(FormReflection.Find(Of ComboBox)(frm, "cboSetupTeardown"), {EventArgs.Empty})
+
+        Assert.Equal(30.0, txtSetup.Value)
+        Assert.Equal(15.0, txtTeardown.Value)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
