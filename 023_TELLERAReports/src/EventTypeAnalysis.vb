@@ -333,11 +333,10 @@ Public Class EventTypeAnalysis
 				dvResults = dac.Retrieve(Common.DataAccessComponent.ReportingDatabaseConnection, strStoredProcedure, strSortFields, sqlParameters)
 			End If
 
-			' AnalysisSettings keep the parameters of the most recent load. In the building
-			' format with charts, that is the last per-building call, so @BuildingID then
-			' holds the last building's ID rather than -1.
+			' AnalysisSettings keep the parameters of the main load (@BuildingID -1). The
+			' per-building chart loads leave them alone, so the analysis covers all buildings.
 			MyBase.AnalysisSettings.StoredProcedure = strStoredProcedure
-			MyBase.AnalysisSettings.Parameters = sqlParameters
+			If intBuildingID = -1 Then MyBase.AnalysisSettings.Parameters = sqlParameters
 
 			dac.Dispose()
 			dac = Nothing

@@ -382,8 +382,9 @@ Public Class ReservationSourceAnalysis
                 End Select
                 .StoredProcedure = SqlString
                 ' This is the same collection object, so the XML filter lists added below also
-                ' appear in AnalysisSettings.Parameters.
-                .Parameters = params
+                ' appear in AnalysisSettings.Parameters. Only the main load (@ChartBuildingID -1)
+                ' sets it, so a per-building chart load doesn't narrow the analysis to its building.
+                If intBuildingID = -1 Then .Parameters = params
             End With
             ' A connection passed to the constructor skips SetReportingDatabase.
             If TempConnection Is Nothing Then

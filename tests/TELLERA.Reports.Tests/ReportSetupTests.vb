@@ -184,4 +184,29 @@ Public Class ReportSetupTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' In the by-building format with charts, each chart reloads the rows of one building; the
+    ''' analysis drill-down keeps the parameters of the main report, all buildings (-1).
+    ''' </summary>
+    <Theory>
+    <InlineData(GetType(EventTypeAnalysis), "@BuildingID")>
+    <InlineData(GetType(ReservationSourceAnalysis), "@ChartBuildingID")>
+    Public Sub AnalysisByBuildingWithCharts_KeepsAllBuildings_NotTheLastChartsBuilding(ByVal typReport As Type, ByVal strParameter As String)
+        Dim strRows As String = AppFacadeHost.Table({"BuildingID:System.Int32", "BuildingDescription:System.String", "Building:System.String", "EventTypeDescription:System.String", "ReservationSourceDescription:System.String"},
+            "{""BuildingID"":3,""BuildingDescription"":""North Hall"",""Building"":""North Hall"",""EventTypeDescription"":""Lecture"",""ReservationSourceDescription"":""Web""}",
+            "{""BuildingID"":8,""BuildingDescription"":""South Hall"",""Building"":""South Hall"",""EventTypeDescription"":""Lecture"",""ReservationSourceDescription"":""Web""}")
+        Dim tblSettings As New DataTable("Data")
+        tblSettings.Columns.Add("FieldName", GetType(String))
+        tblSettings.Columns.Add("FieldValue", GetType(String))
+        tblSettings.Rows.Add("DisplayChart", "-1")
+        Using watcher As New MessageWatcher(), host As New AppFacadeHost(Function(r) If(r.Contains("tellera_RPT_" & typReport.Name), strRows, Nothing))
+            Dim objSetup As Common.BaseObjects.ReportSetup = CType(Activator.CreateInstance(typReport), Common.BaseObjects.ReportSetup)
+            objSetup.Settings = New DataView(tblSettings)
+            objSetup.FormatID = 2
+            objSetup.GetReport()
+            Assert.Equal(2, objSetup.MergeReports.Count)
+            Assert.Equal(-1, CInt(objSetup.AnalysisSettings.Parameters(strParameter).Value))
+        End Using
+    End Sub
+
 End Class
