@@ -266,7 +266,7 @@ Partial Public Class frmDashboard
                     End If
             End Select
             ' This check does not test BrowseMode. In History mode with the menu item checked, the
-            ' GreaterThan bound lands on HistoryReservationStart.
+            ' lower bound lands on HistoryReservationStart.
             If Me.mnuBookingStartsOrEnds.Checked AndAlso Me.calDateEnd.DateSelected <> Nothing AndAlso Me.calDateEnd.DateSelected <> #1/2/1900# AndAlso Me.calDateStart.DateSelected <> Nothing AndAlso Me.calDateStart.DateSelected <> #1/2/1900# Then
                 If fldDateTimeFilter Is Nothing Then
                     fldDateTimeFilter = objCurrentFilter.AddField(New BrowseFieldReservation(objCurrentFilter, BrowseFieldType.ReservationStartDateTime, False), False)
@@ -276,7 +276,7 @@ Partial Public Class frmDashboard
                     fldDateTimeFilter.SetFilter(BrowseOperator.GreaterThan, Format(CombineDateTime(Me.calDateStart.DateSelected, Me.timStartingTime.TimeSelected), TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateTimeShort))
                 Else
                     fldDateTimeFilter.DateAndTime = False
-                    fldDateTimeFilter.SetFilter(BrowseOperator.GreaterThan, Format(Me.calDateStart.DateSelected, TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShort))
+                    fldDateTimeFilter.SetFilter(BrowseOperator.GreaterThanOrEqualTo, Format(Me.calDateStart.DateSelected, TELLERA.Common.Globals.Variables.TELLERAUser.FormatDateShort))
                 End If
             Else
                 If Not (fldDateTimeFilter Is Nothing) Then

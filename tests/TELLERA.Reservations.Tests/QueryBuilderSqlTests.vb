@@ -135,9 +135,11 @@ Public Class QueryBuilderSqlTests
         Assert.True(BrowseSqlCheck.UnopenedTables(strSQL).Count = 0, String.Join(", ", BrowseSqlCheck.UnopenedTables(strSQL)) & vbNewLine & strSQL)
     End Sub
 
+    ''' <summary>The dashboard's filters name their columns; a range without times starts with its first day.</summary>
     <Theory>
     <InlineData(BrowseMode.Reservation, False, "tblReservation.DateAdded BETWEEN")>
     <InlineData(BrowseMode.Reservation, True, "tblBooking.TimeBookingEnd <=|tblBooking.TimeBookingStart >")>
+    <InlineData(BrowseMode.Reservation, True, "tblBooking.TimeBookingStart >= '3/1/2024 0:0'")>
     <InlineData(BrowseMode.Academic, False, "tblCampusDomain.ID = 3|tblCampusDomainTerm.ID = 7")>
     Public Sub DashboardQueryFiltersNameTheirColumns(ByVal intMode As BrowseMode, ByVal blnStartsOrEnds As Boolean, ByVal strWhere As String)
         Dim objFilter As New BrowseFilter(intMode)
