@@ -324,10 +324,10 @@ Partial Public Class Book
         objPAM.CalendarUID = drvResult.Item("CalendarUID")
         objPAM.ReservationID = drvResult.Item("ReservationID")
         If Me.lblBooking.MultiLocationPAM Then
-            ' A value of zero means the room list comes from all locations of the current booking.
-            ' Otherwise the room comes from the referenced booking.
+            ' A value of zero means the room list comes from all locations of this result row's
+            ' booking. Otherwise the room comes from the referenced booking.
             If drvResult.Item("MultiLocationPAMLastBookingID") = 0 Then
-                objPAM.Room = TELLERA.Reservations.Functions.GetPAMLocations(Me.lblBooking.BookingID)
+                objPAM.Room = TELLERA.Reservations.Functions.GetPAMLocations(drvResult.Item("ID"))
             Else
                 Dim objBooking As New Booking
                 objBooking.Load(drvResult.Item("MultiLocationPAMLastBookingID"))
@@ -343,13 +343,18 @@ Partial Public Class Book
             objPAM.Room = TELLERA.Common.Globals.Functions.PAMRoom(drvResult.Item("Building"), drvResult.Item("BuildingCode"), drvResult.Item("RoomCode"), drvResult.Item("RoomDescription"))
         End If
         ' The original and new GMT start are the same, because only the status changes and the
-        ' times do not move.
-        objPAM.OriginalGMTStartDateTime = Me.lblBooking.TimeEventStartGMT
-        objPAM.GMTStartDateTime = Me.lblBooking.TimeEventStartGMT
-        objPAM.GMTEndDateTime = Me.lblBooking.TimeEventEndGMT
-        ' For setup or teardown labels, the times come from the booking label they belong to, not
-        ' from the setup or teardown block.
-        If TypeOf Me.lblBooking Is TELLERA.Common.Controls.BookSetupTeardownLabel Then
+        ' times do not move. They are the result row's own, as each booking changed with the
+        ' selected one has its own occurrence.
+        objPAM.OriginalGMTStartDateTime = drvResult.Item("TimeEventStartGMT")
+        objPAM.GMTStartDateTime = drvResult.Item("TimeEventStartGMT")
+        objPAM.GMTEndDateTime = drvResult.Item("TimeEventEndGMT")
+        ' Another booking changed with the selected one keeps its own times. For setup or teardown
+        ' labels, the times come from the booking label they belong to, not from the setup or
+        ' teardown block.
+        If drvResult.Item("ID") <> Me.lblBooking.BookingID Then
+            objPAM.StartDateTime = drvResult.Item("TimeEventStart")
+            objPAM.EndDateTime = drvResult.Item("TimeEventEnd")
+        ElseIf TypeOf Me.lblBooking Is TELLERA.Common.Controls.BookSetupTeardownLabel Then
             objPAM.StartDateTime = CType(CType(Me.lblBooking, TELLERA.Common.Controls.BookSetupTeardownLabel).BookingLabel, TELLERA.Common.Controls.BookLabel).ActualStartDateTime
             objPAM.EndDateTime = CType(CType(Me.lblBooking, TELLERA.Common.Controls.BookSetupTeardownLabel).BookingLabel, TELLERA.Common.Controls.BookLabel).ActualEndDateTime
         Else

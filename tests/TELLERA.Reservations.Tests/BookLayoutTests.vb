@@ -123,6 +123,36 @@ Public Class BookLayoutTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Cancelling several bookings of a reservation from the book cancels each one's calendar
+    ''' occurrence: another booking's request carries its own start from its result row, not the
+    ''' selected booking's.
+    ''' </summary>
+    <Fact>
+    Public Sub CancellingAnotherBookingWithTheSelected_CancelsThatBookingsOccurrence()
+        Using host As New AppFacadeHost(Function(r) Nothing)
+            TELLERA.Common.Globals.Variables.TELLERASettings.PAMWebServiceURL = TELLERA.Common.DataAccessComponent.AppFacadeUrl & "/pam"
+            ' The service client starts from the part's own address setting, which a deployment names.
+            Dim objSettings As Object = GetType(Book).Assembly.GetType("TELLERA.Reservations.My.MySettings").GetProperty("Default").GetValue(Nothing)
+            objSettings("TELLERA_Reservations_dev_mike_Service") = TELLERA.Common.Globals.Variables.TELLERASettings.PAMWebServiceURL
+            GetType(Book).GetProperty("lblBooking", Flags).SetValue(bk, New BookEventLabel With {.BookingID = 77, .TimeEventStartGMT = New Date(2026, 3, 10, 14, 0, 0), .TimeEventEndGMT = New Date(2026, 3, 10, 15, 0, 0)})
+            Dim tbl As New DataTable("Data")
+            For Each strColumn As String In {"ID", "ReservationID", "PAMID", "CalendarUID", "Building", "BuildingCode", "RoomCode", "RoomDescription", "TimeEventStart", "TimeEventEnd", "TimeEventStartGMT", "TimeEventEndGMT"}
+                tbl.Columns.Add(strColumn, GetType(Object))
+            Next
+            tbl.Rows.Add(78, 12, "P1", "C1", "Hall", "H", "101", "Room 101", New Date(2026, 3, 17, 9, 0, 0), New Date(2026, 3, 17, 10, 0, 0), New Date(2026, 3, 17, 14, 0, 0), New Date(2026, 3, 17, 15, 0, 0))
+
+            ' The web user's constructor asks the server for its groups; the test needs none.
+            Invoke("UpdatePAM", System.Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(TELLERA.Configuration.WebUser)), tbl.DefaultView(0))
+
+            Dim dteWait As Date = Date.Now.AddSeconds(10)
+            Do While Date.Now < dteWait AndAlso Not host.Requests.ToArray().Any(Function(r) r.StartsWith("/pam "))
+                Threading.Thread.Sleep(50)
+            Loop
+            Assert.Contains(host.Requests.ToArray(), Function(r) r.StartsWith("/pam ") AndAlso r.Contains("CancelCalendarItem") AndAlso r.Contains("2026-03-17T14:00:00"))
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         watcher.Dispose()
         frm.Dispose()
