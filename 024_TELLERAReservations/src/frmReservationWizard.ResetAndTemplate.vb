@@ -63,7 +63,9 @@ Partial Public Class frmReservationWizard
                 timEndTime.TimeSelected = Variables.TELLERAUser.DefaultEndTime
             End If
             chkDefaultSetupTeardown.Checked = True
-            ' Setup and teardown go back to whole numbers in minutes.
+            ' Setup and teardown go back to whole numbers in minutes, up to 1440.
+            txtSetupHours.MaximumValue = 1440
+            txtTeardownHours.MaximumValue = 1440
             txtSetupHours.DecimalPlaces = 0
             txtTeardownHours.DecimalPlaces = 0
             txtSetupHours.Value = 0

@@ -47,6 +47,17 @@ Public Class ReservationWizardDetailsTests
         Assert.Equal(15.0, txtTeardown.Value)
     End Sub
 
+    <Fact>
+    Public Sub ResettingTheWizardAfterHours_TakesMinutesUpTo1440Again()
+        Dim txtSetup As TELLERA.Common.Controls.NumericTextBox = FormReflection.Find(Of TELLERA.Common.Controls.NumericTextBox)(frm, "txtSetupHours")
+        FormReflection.Find(Of ComboBox)(frm, "cboSetupTeardown").SelectedIndex = 0
+        FormReflection.Invoke(frm, "cboSetupTeardown_SelectionChangeCommitted", Nothing, EventArgs.Empty)
+
+        FormReflection.Invoke(frm, "ResetWizard", False)
+
+        Assert.Equal(1440.0, CDbl(txtSetup.MaximumValue))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         watcher.Dispose()
         frm.Dispose()
