@@ -429,9 +429,9 @@ Public Class TimeDropDown
                     Return CDate("1/1/1900 " & strString)
             End Select
         Catch
-            ' Any parse failure returns the sentinel. VerifyTime treats that value as invalid, so
-            ' text that parses to exactly midnight on 1/1/1900 is rejected the same way.
-            Return #1/1/1900#
+            ' Any parse failure returns Date.MaxValue, which no parsed time on 1/1/1900 can equal,
+            ' so VerifyTime rejects it while midnight (1/1/1900 12:00 AM) stays a valid time.
+            Return Date.MaxValue
         End Try
     End Function 'TimeStringToDate
 
@@ -460,7 +460,7 @@ Public Class TimeDropDown
                 End If
                 '-- Check to see if time string can be converted to a time;
                 '-- otherwise, return a message to the user and set the focus back to the control.
-                If TimeStringToDate(txtTime.Text) = #1/1/1900# Then
+                If TimeStringToDate(txtTime.Text) = Date.MaxValue Then
                     MessageBox.Show("'" & txtTime.Text & "' is not a valid time.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     '-- Set values.
                     dteTimeSelected = #1/1/1900#

@@ -775,14 +775,15 @@ Imports TELLERA.Common.Globals.Functions
 
             End If
 
-            ' 1 Jan 1900 midnight is the failure value; callers compare against it to detect an
-            ' unparseable string. Empty input ends here, and any exception, such as from CDate,
-            ' ends in the catch with the same value.
-            Return New DateTime(1900, 1, 1)
+            ' Date.MaxValue is the failure value; callers compare against it to detect an
+            ' unparseable string, and no parsed time on 1 Jan 1900, midnight included, equals it.
+            ' Empty input ends here, and any exception, such as from CDate, ends in the catch with
+            ' the same value.
+            Return Date.MaxValue
 
         Catch
             'Throw away and try to continue
-            Return New DateTime(1900, 1, 1)
+            Return Date.MaxValue
         End Try
     End Function
 
@@ -826,7 +827,7 @@ Imports TELLERA.Common.Globals.Functions
                 If Me.ParentForm IsNot Nothing Then Me.ParentForm.Cursor = Cursors.WaitCursor
 
                 'Notice, we want to check if the value is a valid date
-                If Me.TimeStringToDate(Me.txtTime.Text) = New Date(1900, 1, 1) Then
+                If Me.TimeStringToDate(Me.txtTime.Text) = Date.MaxValue Then
                     'This is not a valid date.  
                     MessageBox.Show("'" & Me.txtTime.Text & "' is not a valid time.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     ' The message box is modal, and callers include the TimeSelected getter and

@@ -41,6 +41,18 @@ Public Class TimeDropDownTests
     End Sub
 
     <Fact>
+    Public Sub TimeSelected_Midnight_IsATimeAndStays()
+        Using drop As New TimeDropDown
+            Dim dteRead As Date
+            Dim lstShown = MessageBoxes.Capture(Sub() dteRead = Typed(drop, "12:00 AM"))
+
+            Assert.Empty(lstShown)
+            Assert.Equal(New Date(1900, 1, 1), dteRead)
+            Assert.Equal("12:00 AM", drop.Controls("txtTime").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TimeSelected_Set_KeepsOnlyTheTimeOfDay()
         Using drop As New TimeDropDown
             drop.TimeSelected = New Date(2024, 3, 5, 9, 15, 0)

@@ -56,4 +56,23 @@ Public Class CampusAutoSyncConfigTests
         Assert.Equal(before, IO.File.ReadAllText(File))
     End Sub
 
+    <Fact>
+    Public Sub MidnightReachedByAddingAnHourAtElevenPmIsKept()
+        Dim strShown As String = Nothing
+        Dim dteRead As Date
+
+        Ui.Run(Sub()
+                   Using tim As New TimeDropDown()
+                       tim.TimeSelected = #1/1/1900 11:00:00 PM#
+                       tim.AddHourToTime()
+                       dteRead = tim.TimeSelected
+                       strShown = tim.Controls("txtTime").Text
+                   End Using
+               End Sub)
+
+        Assert.Empty(Ui.Messages)
+        Assert.Equal(#1/1/1900#, dteRead)
+        Assert.NotEqual(String.Empty, strShown)
+    End Sub
+
 End Class
