@@ -119,9 +119,9 @@ Public Class frmCalendarStyleEdit
         Static InFont As Boolean
         ' Set the font and font color that can be selected from the dialog.
         Try
-            ' Only the first opening of the dialog is seeded with the given font and colour. Later
-            ' openings start from the form's font in Black.
-            If Not InFont Then
+            ' Every opening of the dialog is seeded with the given font and colour. Only when no
+            ' font is given does it start from the form's font in Black.
+            If fnt IsNot Nothing Then
                 ' Select font and color
                 fntFont.Font = fnt
                 fntFont.Color = clr
