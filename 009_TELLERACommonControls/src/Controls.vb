@@ -311,8 +311,8 @@ Public Class ServiceOrderDetailNode
         Dim dacResource As DataAccessComponent
         Dim prmParameter As SqlParameterCollection
 
-        ' Refresh is shared with SetProperties and BuildChildNodes. Whichever method loads
-        ' first clears it, so the others keep their cached views.
+        ' Refresh is shared with SetProperties and BuildChildNodes, so it is left for
+        ' SetProperties to clear; that also drops this view, so the selections load again.
         If dvwSelections Is Nothing OrElse Refresh Then
 
             dacResource = New DataAccessComponent
@@ -321,8 +321,6 @@ Public Class ServiceOrderDetailNode
 
             dvwSelections = dacResource.Retrieve("tellera_RES_Navigator_Selections_ServiceOrderDetail", _
                 "Sequence, ItemSequence, Selection, Item", prmParameter)
-
-            Refresh = False
 
         End If
 
@@ -580,9 +578,10 @@ Public Class ServiceOrderDetailNode
             dvwTemp.Dispose()
             dvwTemp = Nothing
 
-            ' Clearing the shared flag here also stops SetSelections from reloading on its
-            ' next call.
+            ' The shared flag is cleared here, so the selections view is dropped with it and
+            ' SetSelections loads it again on its next call.
             Refresh = False
+            dvwSelections = Nothing
         End If
     End Sub
 
