@@ -116,7 +116,6 @@ Public Class frmCalendarStyleEdit
     End Sub
 
     Private Function GetFont(ByVal fnt As Font, ByVal clr As Color) As Font
-        Static InFont As Boolean
         ' Set the font and font color that can be selected from the dialog.
         Try
             ' Every opening of the dialog is seeded with the given font and colour. Only when no
@@ -125,7 +124,6 @@ Public Class frmCalendarStyleEdit
                 ' Select font and color
                 fntFont.Font = fnt
                 fntFont.Color = clr
-                InFont = True
             Else
                 fntFont.Font = Me.Font
                 fntFont.Color = Color.Black
