@@ -3662,7 +3662,7 @@ Public Class Constants
         [Rooming] = 47
         [Decorations] = 48
         [Housing] = 49
-        [Kitting] = 50
+        [Kitting] = [ResourcesWithoutServiceOrders]
         [Comments] = 51
         [SleepingRoom] = 52
         [GuestRoom] = 53

@@ -316,8 +316,10 @@ Partial Public Class frmNavigatorTools
             Select Case intToolMode
                 Case Tool.AddBookingDetails
                     intCategoryID = CInt(dgvAddBookingDetailCategories.RowSelected.Cells(1).Value)
+                    intCategoryType = GetCategoryType(CStr(dgvAddBookingDetailCategories.RowSelected.Cells(2).Value))
                 Case Tool.AddItem
                     intCategoryID = CInt(dgvAddItemCategories.RowSelected.Cells(1).Value)
+                    intCategoryType = GetCategoryType(CStr(dgvAddItemCategories.RowSelected.Cells(2).Value))
             End Select
 
             ' Resources, pricing and the category's block and notes settings load only when the

@@ -432,7 +432,7 @@ Partial Public Class frmNavigatorTools
      Dim frmResourceDetails As frmNavigatorToolsResourceDetails
 
      Try
-       frmResourceDetails = New frmNavigatorToolsResourceDetails(dgvResourcesSelected.RowSelected)
+       frmResourceDetails = New frmNavigatorToolsResourceDetails(dgvResourcesSelected.RowSelected, intCategoryType)
        frmResourceDetails.AllowNotesEdit = blnAllowNotesEdit
 
        ' Changes are accepted and the list refreshed only when the dialog returns OK.

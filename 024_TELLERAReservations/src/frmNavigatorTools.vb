@@ -161,6 +161,7 @@ Partial Public Class frmNavigatorTools
     ''' ResourceBlock until it is assigned.
     ''' </summary>
     Private intCategoryResourceBlockID As ResourceBlock
+    Private intCategoryType As CategoryType
     Private intSelectedCategoryID As Integer
 
     ''' <summary>

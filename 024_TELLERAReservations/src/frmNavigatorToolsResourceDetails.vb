@@ -10,11 +10,12 @@ Public Class frmNavigatorToolsResourceDetails
     Private intCategoryType As CategoryType
     Private rResource As DataGridViewRow
 
-    Public Sub New(ByVal r As DataGridViewRow)
+    Public Sub New(ByVal r As DataGridViewRow, ByVal ctyCategoryType As CategoryType)
         InitializeComponent()
         ' The dialog edits this grid row in place; its cells are only written in SaveDetails, so
         ' Cancel leaves the row untouched.
         rResource = r
+        intCategoryType = ctyCategoryType
     End Sub
 
     Public WriteOnly Property AllowNotesEdit() As Boolean
