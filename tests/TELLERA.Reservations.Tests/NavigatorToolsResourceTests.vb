@@ -10,21 +10,27 @@ Public Class NavigatorToolsResourceTests
         TestGlobals.SetUp()
     End Sub
 
+    ''' <summary>
+    ''' Loads the category's resources with no grouping picked, as the form does on the first visit.
+    ''' </summary>
+    Private Shared Sub LoadCategoryResources(ByVal frm As frmNavigatorTools)
+        Dim dtbAvailable As New DataTable()
+        dtbAvailable.Columns.Add("Description", GetType(String))
+        FormReflection.Member(frm, "dvwResources").SetValue(frm, New DataView(dtbAvailable))
+        Dim dtbGroups As New DataTable()
+        dtbGroups.Columns.Add("ID", GetType(Integer))
+        dtbGroups.Rows.Add(-1)
+        Dim cboGrouping As ComboBox = FormReflection.Find(Of ComboBox)(frm, "cboResourceGrouping")
+        cboGrouping.DataSource = dtbGroups
+        cboGrouping.ValueMember = "ID"
+        FormReflection.Invoke(frm, "SetResources")
+    End Sub
+
     <Fact>
     Public Sub RemoveAll_RemovesEveryResource_AndTheirSubItems()
         Using watcher As New MessageWatcher(), frm As New frmNavigatorTools()
-            ' The category's resources are loaded and no grouping is picked.
-            Dim dtbAvailable As New DataTable()
-            dtbAvailable.Columns.Add("Description", GetType(String))
-            FormReflection.Member(frm, "dvwResources").SetValue(frm, New DataView(dtbAvailable))
-            Dim dtbGroups As New DataTable()
-            dtbGroups.Columns.Add("ID", GetType(Integer))
-            dtbGroups.Rows.Add(-1)
-            Dim cboGrouping As ComboBox = FormReflection.Find(Of ComboBox)(frm, "cboResourceGrouping")
-            cboGrouping.DataSource = dtbGroups
-            cboGrouping.ValueMember = "ID"
             ' The form builds its selected-resources table and sub-item set on the first visit.
-            FormReflection.Invoke(frm, "SetResources")
+            LoadCategoryResources(frm)
             Dim dtbResources As DataTable = CType(FormReflection.Member(frm, "dvwResourcesSelected").GetValue(frm), DataView).Table
             Dim dtbSubItems As DataTable = CType(FormReflection.Member(frm, "dstSelections").GetValue(frm), DataSet).Tables(0)
             ' Two resources, each with a sub-item chosen.
@@ -58,17 +64,7 @@ Public Class NavigatorToolsResourceTests
             Dim dgvCategories As DataGridView = FormReflection.Find(Of DataGridView)(frm, "dgvAddItemCategories")
             dgvCategories.DataSource = dtbCategories
             dgvCategories.Rows(0).Selected = True
-            ' The category's resources are loaded and no grouping is picked.
-            Dim dtbAvailable As New DataTable()
-            dtbAvailable.Columns.Add("Description", GetType(String))
-            FormReflection.Member(frm, "dvwResources").SetValue(frm, New DataView(dtbAvailable))
-            Dim dtbGroups As New DataTable()
-            dtbGroups.Columns.Add("ID", GetType(Integer))
-            dtbGroups.Rows.Add(-1)
-            Dim cboGrouping As ComboBox = FormReflection.Find(Of ComboBox)(frm, "cboResourceGrouping")
-            cboGrouping.DataSource = dtbGroups
-            cboGrouping.ValueMember = "ID"
-            FormReflection.Invoke(frm, "SetResources")
+            LoadCategoryResources(frm)
             ' One resource has been added to the list, held for the event's time.
             Dim dtbResources As DataTable = CType(FormReflection.Member(frm, "dvwResourcesSelected").GetValue(frm), DataView).Table
             Dim drw As DataRow = dtbResources.NewRow()
